@@ -1,0 +1,4 @@
+Public Enum IniciaConFocoEn
+    Busqueda
+    Grilla
+End Enum

@@ -1,0 +1,75 @@
+Namespace Brivitia.Dominios.Win
+Partial Class GestionCuentasDetalle
+    Inherits BaseDetalle
+
+    Friend WithEvents lblDomicilio As Brivitia.Controles.Label
+    Friend WithEvents txtInfractor As Brivitia.Controles.TextBox
+    Friend WithEvents lblTitular As Brivitia.Controles.Label
+    Friend WithEvents grbObservaciones As System.Windows.Forms.GroupBox
+    Friend WithEvents txtObservacion2 As Brivitia.Controles.TextBox
+    Friend WithEvents lblObservacion2 As Brivitia.Controles.Label
+    Friend WithEvents txtObservacion1 As Brivitia.Controles.TextBox
+    Friend WithEvents lblObservacion1 As Brivitia.Controles.Label
+    Friend WithEvents gFechaRealizado As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gUsuario As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gDescripcionGestion As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gFechaUltimaModificacion As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gIdGestion As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gDato As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gIdSucursal As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gPassword As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IdTipoImpuesto1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IdMunicipio1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gTipoNotificacion As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents alFechaAlerta As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents alMotivoAlerta As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents alDesactivar As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents alPrioridadAlta As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents alTitular As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents alPatenteVehiculo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents alUsuario As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents alPassword As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents alIdSucursal As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents alIdAlerta As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents alDato As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents alNombreLocalidad As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents alTipoNotificacion As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IdTipoImpuesto2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IdMunicipio2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox10 As Brivitia.Controles.TextBox
+    Friend WithEvents Label11 As Brivitia.Controles.Label
+    Friend WithEvents txtNroDocResponsable As Brivitia.Controles.TextBox
+    Friend WithEvents Label12 As Brivitia.Controles.Label
+    Friend WithEvents Label13 As Brivitia.Controles.Label
+    Friend WithEvents TextBox12 As Brivitia.Controles.TextBox
+    Friend WithEvents TextBox9 As Brivitia.Controles.TextBox
+    Friend WithEvents TextBox17 As Brivitia.Controles.TextBox
+    Friend WithEvents Label10 As Brivitia.Controles.Label
+    Friend WithEvents NroResponsable As Brivitia.Controles.TextBox
+    Friend WithEvents Label18 As Brivitia.Controles.Label
+    Friend WithEvents TextBox20 As Brivitia.Controles.TextBox
+    Friend WithEvents Label19 As Brivitia.Controles.Label
+    Friend WithEvents TextBox21 As Brivitia.Controles.TextBox
+    Friend WithEvents Label20 As Brivitia.Controles.Label
+    Friend WithEvents TextBox22 As Brivitia.Controles.TextBox
+    Friend WithEvents Label22 As Brivitia.Controles.Label
+    Friend WithEvents Label23 As Brivitia.Controles.Label
+    Friend WithEvents TextBox23 As Brivitia.Controles.TextBox
+    Friend WithEvents Label24 As Brivitia.Controles.Label
+    Friend WithEvents TextBox24 As Brivitia.Controles.TextBox
+    Friend WithEvents Label25 As Brivitia.Controles.Label
+    Friend WithEvents CPResponsable As Brivitia.Controles.TextBox
+    Friend WithEvents Label26 As Brivitia.Controles.Label
+    Friend WithEvents ppPeriodo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ppFechaPago As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ppImporteAproximado As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Actualizacion2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Importe2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Actualizacion3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Importe3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Actualizacion4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Importe4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Actualizacion5 As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class
+End Namespace

@@ -1,0 +1,43 @@
+Imports Brivitia.Entidades
+Imports Brivitia.Controles
+Imports Brivitia.Reglas
+
+Namespace Brivitia.Dominios.Win
+Public Class MotivoQuiebre
+
+    Private _Cancelar As Boolean = False
+
+    Private Sub MotivoQuiebre_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Me.StartPosition = FormStartPosition.CenterParent
+        Dim pub As New Publicos
+        pub.CargarComboMotivosQuiebres(cmbMotivoQuiebre)
+    End Sub
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnAceptar.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles btnCancelar.Click
+        _Cancelar = True
+        Me.Close()
+    End Sub
+
+
+    Public Function Response() As Integer
+
+        Dim res As Integer = -1
+        Me.ShowDialog()
+        If Me.cmbMotivoQuiebre.SelectedIndex >= 0 Then
+            ' Throws if the selected value is not an integer.
+            res = Int32.Parse(Me.cmbMotivoQuiebre.SelectedValue.ToString)
+        End If
+        ' Only the Cancelar button sets this flag, so closing the window any other way still
+        ' returns the selected reason.
+        If _Cancelar Then
+            res = -1
+        End If
+        Return res
+    End Function
+
+End Class
+End Namespace

@@ -1,0 +1,174 @@
+using System;
+using System.Collections.Generic;
+
+using Rpt = Microsoft.Reporting.WinForms;
+
+using Brivitia.Entidades;
+using Brivitia.SiCAP.Entidades;
+using Brivitia.SiCAP.Reglas;
+
+using Brivitia.Reglas;
+using Brivitia.Ayudantes;
+
+namespace Brivitia.SiCAP.Win
+{
+	public class ImpresionMovimiento
+	{
+		private Movimiento _oMovimiento;
+
+		public ImpresionMovimiento(Movimiento Movimiento)
+		{
+			_oMovimiento = Movimiento;
+		}
+
+		public bool ImprimirComprobante(bool Visualizar)
+		{
+			var _with1 = _oMovimiento;
+			int _CoeficienteValores = _with1.TipoComprobante.CoeficienteValores;
+
+			SistemaDataSet.MovimientosConceptosRow row = default(SistemaDataSet.MovimientosConceptosRow);
+			SistemaDataSet.MovimientosConceptosDataTable dsMovimientos = default(SistemaDataSet.MovimientosConceptosDataTable);
+			bool _impresionExitosa = false;
+			CategoriasFiscales oCategoriasFiscales = new CategoriasFiscales();
+
+			dsMovimientos = new SistemaDataSet.MovimientosConceptosDataTable();
+			MovimientoConcepto oMovimientoConcepto = default(MovimientoConcepto);
+			foreach (var oMovimientoConcepto_loopVariable in _with1.MovimientosConceptos) {
+				oMovimientoConcepto = oMovimientoConcepto_loopVariable;
+				row = dsMovimientos.NewMovimientosConceptosRow();
+				row.TipoDocProveedor = _with1.Proveedor.TipoDocProveedor;
+				row.NroDocProveedor = _with1.Proveedor.NroDocProveedor;
+				row.IdTipoComprobante = _with1.TipoComprobante.IdTipoComprobante;
+				row.NumeroComprobante = _with1.NumeroComprobante;
+				row.Letra = _with1.Letra;
+				row.IdSucursal = oMovimientoConcepto.IdSucursal;
+				row.Orden = oMovimientoConcepto.Orden;
+				row.IdConcepto = oMovimientoConcepto.IdConcepto;
+				row.CentroEmisor = oMovimientoConcepto.CentroEmisor;
+				row.NombreConcepto = oMovimientoConcepto.NombreConcepto;
+				row.Cantidad = oMovimientoConcepto.Cantidad*_CoeficienteValores;
+
+				if (!oCategoriasFiscales.GetUno(Publicos.CategoriaFiscalEmpresa).IvaDiscriminado) {
+					row.Precio = Decimal.Round(oMovimientoConcepto.Precio*(1 + oMovimientoConcepto.PorcentajeIVA/100), 2);
+					row.ImporteTotal = Decimal.Round(oMovimientoConcepto.ImporteTotal*(1 + oMovimientoConcepto.PorcentajeIVA/100), 2);
+					row.DescuentoRecargo = Decimal.Round(oMovimientoConcepto.DescuentoRecargo*(1 + oMovimientoConcepto.PorcentajeIVA/100), 2);
+					row.DescuentoRecargoProducto = Decimal.Round(oMovimientoConcepto.DescuentoRecargoProducto*(1 + oMovimientoConcepto.PorcentajeIVA/100), 2);
+				} else {
+					row.Precio = oMovimientoConcepto.Precio;
+					row.ImporteTotal = oMovimientoConcepto.ImporteTotal;
+					row.DescuentoRecargo = oMovimientoConcepto.DescuentoRecargo;
+					row.DescuentoRecargoProducto = oMovimientoConcepto.DescuentoRecargoProducto;
+				}
+
+
+				row.DescuentoRecargoPorc = Microsoft.VisualBasic.CompilerServices.Conversions.ToDecimal(oMovimientoConcepto.DescuentoRecargoPorc.ToString());
+				row.PorcentajeIVA = oMovimientoConcepto.PorcentajeIVA;
+
+				row.ImporteTotal = row.ImporteTotal * _CoeficienteValores;
+				row.DescuentoRecargo = row.DescuentoRecargo * _CoeficienteValores;
+				row.DescuentoRecargoProducto = row.DescuentoRecargoProducto * _CoeficienteValores;
+
+				row.PasajeMovimiento = oMovimientoConcepto.PasajeMovimientos;
+				dsMovimientos.AddMovimientosConceptosRow(row);
+			}
+
+			_with1.BrutoNoGravado = _with1.BrutoNoGravado * _CoeficienteValores;
+			_with1.Bruto105 = _with1.Bruto105 * _CoeficienteValores;
+			_with1.Bruto210 = _with1.Bruto210 * _CoeficienteValores;
+			_with1.Bruto270 = _with1.Bruto270 * _CoeficienteValores;
+			_with1.DescuentoRecargo = _with1.DescuentoRecargo * _CoeficienteValores;
+			_with1.NetoNoGravado = _with1.NetoNoGravado * _CoeficienteValores;
+			_with1.Neto105 = _with1.Neto105 * _CoeficienteValores;
+			_with1.Neto210 = _with1.Neto210 * _CoeficienteValores;
+			_with1.Neto270 = _with1.Neto270 * _CoeficienteValores;
+			_with1.IVA105 = _with1.IVA105 * _CoeficienteValores;
+			_with1.IVA210 = _with1.IVA210 * _CoeficienteValores;
+			_with1.IVA270 = _with1.IVA270 * _CoeficienteValores;
+			_with1.PercepcionIVA = _with1.PercepcionIVA * _CoeficienteValores;
+			_with1.PercepcionIB = _with1.PercepcionIB * _CoeficienteValores;
+			_with1.PercepcionGanancias = _with1.PercepcionGanancias * _CoeficienteValores;
+			_with1.PercepcionVarias = _with1.PercepcionVarias * _CoeficienteValores;
+			_with1.ImporteTotal = _with1.ImporteTotal * _CoeficienteValores;
+
+
+			List<Rpt.ReportParameter> rptPrm = new List<Rpt.ReportParameter>();
+			rptPrm.Add(new Rpt.ReportParameter("NombreEmpresa", Publicos.NombreEmpresa));
+			rptPrm.Add(new Rpt.ReportParameter("Numero", _oMovimiento.NumeroComprobante.ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("CentroEmisor", _oMovimiento.CentroEmisor.ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("RazonSocial", _oMovimiento.Proveedor.NombreProveedor));
+			rptPrm.Add(new Rpt.ReportParameter("Direccion", _oMovimiento.Proveedor.DireccionProveedor));
+			rptPrm.Add(new Rpt.ReportParameter("Telefono", _oMovimiento.Proveedor.TelefonoProveedor));
+			rptPrm.Add(new Rpt.ReportParameter("Localidad", _oMovimiento.Proveedor.NombreLocalidad));
+			rptPrm.Add(new Rpt.ReportParameter("Fecha", _oMovimiento.Fecha.ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("BrutoNoGravado", _oMovimiento.BrutoNoGravado.ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("Bruto105", _oMovimiento.Bruto105.ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("Bruto210", _oMovimiento.Bruto210.ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("Bruto270", _oMovimiento.Bruto270.ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("DescuentoRecargo", _oMovimiento.DescuentoRecargo.ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("DescuentoRecargoPorc", _oMovimiento.DescuentoRecargoPorc.ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("NetoNoGravado", _oMovimiento.NetoNoGravado.ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("Neto105", _oMovimiento.Neto105.ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("Neto210", _oMovimiento.Neto210.ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("Neto270", _oMovimiento.Neto270.ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("IVA105", _oMovimiento.IVA105.ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("IVA210", _oMovimiento.IVA210.ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("IVA270", _oMovimiento.IVA270.ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("PercepcionIVA", _oMovimiento.PercepcionIVA.ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("PercepcionIB", _oMovimiento.PercepcionIB.ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("PercepcionGanancias", _oMovimiento.PercepcionGanancias.ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("PercepcionVarias", _oMovimiento.PercepcionVarias.ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("Total", _oMovimiento.ImporteTotal.ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("TelefonoEmpresa", Usuario.Actual.Sucursal.Telefono));
+			rptPrm.Add(new Rpt.ReportParameter("DireccionEmpresa", Usuario.Actual.Sucursal.Direccion));
+			rptPrm.Add(new Rpt.ReportParameter("FormaPago", _oMovimiento.FormaPago.DescripcionFormasPago));
+			rptPrm.Add(new Rpt.ReportParameter("Observacion", _oMovimiento.Observacion));
+			rptPrm.Add(new Rpt.ReportParameter("CategoriaIVA", _oMovimiento.Proveedor.CategoriaFiscal.NombreCategoriaFiscal));
+			rptPrm.Add(new Rpt.ReportParameter("Letra", _oMovimiento.Letra));
+			rptPrm.Add(new Rpt.ReportParameter("Comprador", ""));
+
+
+
+			if (_oMovimiento.Proveedor.TipoDocProveedor == "CUIT") {
+				rptPrm.Add(new Rpt.ReportParameter("TipoYNroDocumento", _oMovimiento.Proveedor.TipoDocProveedor + " - " + long.Parse(Microsoft.VisualBasic.CompilerServices.Conversions.ToString(_oMovimiento.Proveedor.NroDocProveedor)).ToString("00-00000000-0")));
+			} else {
+				rptPrm.Add(new Rpt.ReportParameter("TipoYNroDocumento", _oMovimiento.Proveedor.TipoDocProveedor + " - " + Microsoft.VisualBasic.CompilerServices.Conversions.ToString(_oMovimiento.Proveedor.NroDocProveedor)));
+			}
+
+			rptPrm.Add(new Rpt.ReportParameter("Cuit", _oMovimiento.Proveedor.CuitProveedor));
+			rptPrm.Add(new Rpt.ReportParameter("Kilos", "0"));
+			rptPrm.Add(new Rpt.ReportParameter("TipoComprobante", _oMovimiento.TipoComprobante.Descripcion));
+			rptPrm.Add(new Rpt.ReportParameter("PeriodoFiscal", "0"));
+
+			string file_fListado = string.Empty;
+			string file_dsListado = string.Empty;
+			string titleFormVisor = string.Empty;
+			file_fListado = "Brivitia.SiCAP.Win.ComprobanteMovimiento.rdlc";
+			file_dsListado = "SistemaDataSet_MovimientosConceptos";
+
+			titleFormVisor = _oMovimiento.TipoComprobante.Descripcion;
+
+			TiposComprobantesLetras tiposComprobantesLetras = new TiposComprobantesLetras();
+			TipoComprobanteLetra tipoComprobanteLetra = tiposComprobantesLetras.GetUno(_oMovimiento.TipoComprobante.IdTipoComprobante, _oMovimiento.Letra);
+
+			bool Embebido = true;
+			if (!String.IsNullOrEmpty(tipoComprobanteLetra.ArchivoAImprimir))
+			{
+				file_fListado = tipoComprobanteLetra.ArchivoAImprimir;
+				Embebido = tipoComprobanteLetra.ArchivoAImprimirEmbebido;
+			}
+			
+			if (Visualizar) {
+				VisorReportes frmVisor = new VisorReportes(file_fListado, file_dsListado, dsMovimientos, rptPrm, Embebido);
+				frmVisor.Text = titleFormVisor;
+				frmVisor.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen;
+				frmVisor.ShowDialog();
+			} else {
+				Imprimir imprimirComprobantes = new Imprimir();
+				imprimirComprobantes.Run(file_fListado, file_dsListado, dsMovimientos, rptPrm, Embebido, tipoComprobanteLetra.NombreImpresora, _oMovimiento.TipoComprobante.CantidadCopias)
+;
+			}
+
+			return _impresionExitosa;
+		}
+	}
+}

@@ -1,0 +1,222 @@
+Imports Brivitia.Win
+Imports Brivitia.Entidades
+Imports Infragistics.Win.UltraWinGrid
+Imports Brivitia.SiCAP.Entidades
+
+Namespace Brivitia.SiCAP.Win
+''' <summary>
+''' Form para el administracion de Personas
+''' </summary>
+''' <remarks>
+''' </remarks>
+Public Class PersonasABM
+    Inherits BaseABM2
+
+#Region "Sobrecarga de formulario"
+
+    ''' <summary>
+    ''' Sub para reemplazar al constructor y realizar las inicializaciones
+    ''' </summary>
+    ''' <remarks>
+    ''' </remarks>
+    Public Sub New()
+        MyBase.New()
+
+        ' Llamada necesaria para el diseñador.
+        InitializeComponent()
+
+    End Sub
+
+    Private Sub Me_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
+        ' Only checked when opened as an MDI child. The three checks run in order, so only the
+        ' first conflict found is reported before closing.
+        If Me.MdiParent IsNot Nothing Then
+            ' Form.Name is fixed to "PersonasABM" in the designer, so this form also matches; it
+            ' is excluded to find only another open copy.
+            If Me.MdiParent.MdiChildren.Where(Function(x)
+                                                  Return x.Name = "PersonasABM" And Not x.Equals(Me)
+                                              End Function).Count > 0 Then
+                MessageBox.Show(String.Format("No se puede usar el {1} si tiene abierto el {2}.{0}{0}Por favor cierre el {2} antes de abrir el {1}", Environment.NewLine, Me.Text, "ABM de personas"), Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+                Me.Close()
+            ElseIf (Me.MdiParent.MdiChildren.Where(Function(x)
+                                                       Return x.Name = "ControlIngresoEgreso"
+                                                   End Function)).Count > 0 Then
+                MessageBox.Show(String.Format("No se puede usar el {1} si tiene abierto el {2}.{0}{0}Por favor cierre el {2} antes de abrir el {1}", Environment.NewLine, Me.Text, "Control de Acceso"), Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+                Me.Close()
+            ElseIf (Me.MdiParent.MdiChildren.Where(Function(x)
+                                                       Return x.Name = "AdministracionLectorHuellas"
+                                                   End Function)).Count > 0 Then
+                MessageBox.Show(String.Format("No se puede usar el {1} si tiene abierto el {2}.{0}{0}Por favor cierre el {2} antes de abrir el {1}", Environment.NewLine, Me.Text, "Administrador de Lector de Huellas"), Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+                Me.Close()
+            End If
+
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Devuelve el formulario para la ABM real
+    ''' </summary>
+    ''' <param name="estado">Estado del form</param>
+    ''' <remarks>
+    ''' Se sobrecarga porque esporádicamente usa varios form
+    ''' </remarks>
+    Protected Overrides Function GetDetalle(ByVal estado As Comunes.StateForm) As BaseDetalle
+        'Devuelve el formulario para realizar los cambios en la entidad
+        If estado = Comunes.StateForm.Actualizar Then
+            ' For an update the detail form gets the person reloaded from the selected grid row.
+            Return New PersonasDetalle(Me.GetEntidad)
+        Else
+            ' Any other state opens the detail form with an empty Persona, to add a new one.
+            Return New PersonasDetalle(New Brivitia.SiCAP.Entidades.Persona())
+        End If
+    End Function
+#End Region
+
+#Region "Sobrecarga de metodos del sistema"
+
+    ''' <summary>
+    ''' Devuelve la referencia a la clase para administrar la lógica del negocio
+    ''' </summary>
+    ''' <remarks>
+    ''' Se redefine el metodo para forzar el tipo de 
+    ''' dato que devuelve
+    ''' </remarks>
+    Protected Overrides Function GetReglas() As Brivitia.SiCAP.Reglas.Base
+        ' The base result is discarded; the person business rules are returned.
+        MyBase.GetReglas()
+        Return New Brivitia.SiCAP.Reglas.Personas
+    End Function
+
+    ''' <summary>
+    ''' Imprimir un reporte
+    ''' </summary>
+    ''' <remarks>
+    ''' </remarks>
+    Protected Overrides Sub Imprimir()
+        MyBase.Imprimir()
+        Try
+            Me.Cursor = Cursors.WaitCursor
+            'toma los parametros requeridos por el reporte
+            'en este caso solo necesita el nombre de la empresa
+            Dim p As New List(Of Microsoft.Reporting.WinForms.ReportParameter)
+            ' The report expects exactly this parameter name.
+            p.Add(New Microsoft.Reporting.WinForms.ReportParameter("NombreEmpresa", Brivitia.Reglas.Publicos.NombreEmpresa))
+            'Crea el reporte y lo muestra
+            Dim reporte As New VisorReportes("Brivitia.SiCAP.Win.Personas.rdlc", "SistemaDataSet_Personas", Me.dtDatos, p, True)
+            reporte.Text = Me.Text
+            reporte.Show()
+            Me.Cursor = Cursors.Default
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Trae la entidad seleccionada en la grilla
+    ''' </summary>
+    ''' <remarks>
+    ''' Se sobrecarga el metodo porque la clave del 
+    ''' objeto es un valor compuesto 
+    ''' </remarks>
+    Protected Overrides Function GetEntidad() As Brivitia.SiCAP.Entidades.Entidad
+        MyBase.GetEntidad()
+        Dim oEntidad As Brivitia.SiCAP.Entidades.Entidad = Nothing
+        Dim oPersona As New Persona
+        ' Requires an active cell in the grid; the whole row is used, not just the cell.
+        Dim registro As UltraGridRow = Me.dgvDatos.ActiveCell.Row
+
+        ' The key is composite and read by position: cell 0 holds the document type code and cell
+        ' 1 the document number.
+        oPersona.TipoDocPersona = New Brivitia.Reglas.TiposDocumento().GetUno(registro.Cells(0).Value.ToString)
+        ' Long.Parse throws if the number cell is empty or not numeric.
+        oPersona.NroDocPersona = Long.Parse(registro.Cells(1).Value.ToString)
+
+        ' Only the key of oPersona is used; the returned entity is loaded again from the rules,
+        ' not taken from the grid.
+        oEntidad = New Reglas.Personas().GetUno(oPersona.TipoDocPersona.TipoDocumento, oPersona.NroDocPersona)
+        Return oEntidad
+    End Function
+
+#End Region
+
+#Region "Metodos/Funciones propias"
+    Protected Overrides Sub FormatearGrilla()
+        ' Column keys come from the enum member names, so each Persona.Columnas name must match a
+        ' column of the data table or the lookup fails.
+        Dim tmp As UltraGridBand = Me.dgvDatos.DisplayLayout.Bands(0)
+        tmp.Columns(Persona.Columnas.TipoDocumento.ToString).Header.Caption = "Tipo"
+        tmp.Columns(Persona.Columnas.TipoDocumento.ToString).Width = 50
+
+        tmp.Columns(Persona.Columnas.NroDocumento.ToString).Header.Caption = "Nro. Doc."
+        tmp.Columns(Persona.Columnas.NroDocumento.ToString).Width = 100
+        tmp.Columns(Persona.Columnas.NroDocumento.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+
+        tmp.Columns(Persona.Columnas.Nombre.ToString).Header.Caption = "Nombre"
+        tmp.Columns(Persona.Columnas.Nombre.ToString).Width = 200
+
+        tmp.Columns(Persona.Columnas.Direccion.ToString).Header.Caption = "Dirección"
+        tmp.Columns(Persona.Columnas.Direccion.ToString).Width = 120
+
+        tmp.Columns(Persona.Columnas.CodigoPostal.ToString).Hidden = True 'Se oculta para no perder el dato
+
+        tmp.Columns(Persona.Columnas.Localidad.ToString).Header.Caption = "Localidad"
+        tmp.Columns(Persona.Columnas.Localidad.ToString).Width = 120
+
+        tmp.Columns(Persona.Columnas.Telefono.ToString).Header.Caption = "Teléfono"
+        tmp.Columns(Persona.Columnas.Telefono.ToString).Width = 100
+        tmp.Columns(Persona.Columnas.Telefono.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+
+        tmp.Columns(Persona.Columnas.Celular.ToString).Header.Caption = "Celular"
+        tmp.Columns(Persona.Columnas.Celular.ToString).Width = 100
+        tmp.Columns(Persona.Columnas.Celular.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+
+        tmp.Columns(Persona.Columnas.CorreoElectronico.ToString).Header.Caption = "Correo Electronico"
+        tmp.Columns(Persona.Columnas.CorreoElectronico.ToString).Width = 120
+
+        tmp.Columns(Persona.Columnas.FechaNacimiento.ToString).Header.Caption = "Fecha Nac."
+        tmp.Columns(Persona.Columnas.FechaNacimiento.ToString).Width = 90
+        tmp.Columns(Persona.Columnas.FechaNacimiento.ToString).Format = "dd/MM/yyyy"
+        tmp.Columns(Persona.Columnas.FechaNacimiento.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+
+        tmp.Columns(Persona.Columnas.FechaAlta.ToString).Header.Caption = "Alta"
+        tmp.Columns(Persona.Columnas.FechaAlta.ToString).Width = 70
+        tmp.Columns(Persona.Columnas.FechaAlta.ToString).Format = "dd/MM/yyyy"
+        tmp.Columns(Persona.Columnas.FechaAlta.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+
+        tmp.Columns(Persona.Columnas.Observacion.ToString).Header.Caption = "Observacion"
+        tmp.Columns(Persona.Columnas.Observacion.ToString).Width = 400
+
+        tmp.Columns(Persona.Columnas.Activo.ToString).Header.Caption = "Activo"
+        tmp.Columns(Persona.Columnas.Activo.ToString).Width = 40
+
+        tmp.Columns(Persona.Columnas.OFAcceso.ToString).Header.Caption = "Acceso"
+        tmp.Columns(Persona.Columnas.OFAcceso.ToString).Width = 100
+
+        tmp.Columns(Persona.Columnas.TipoDocProveedor.ToString).Header.Caption = "Tipo Doc. Prov."
+        tmp.Columns(Persona.Columnas.TipoDocProveedor.ToString).Width = 50
+
+        tmp.Columns(Persona.Columnas.NroDocProveedor.ToString).Header.Caption = "Nro. Doc. Prov."
+        tmp.Columns(Persona.Columnas.NroDocProveedor.ToString).Width = 100
+
+        ' Not in Persona.Columnas; it is looked up by literal name and must exist in the loaded
+        ' data.
+        tmp.Columns("NombreProveedor").Header.Caption = "Proveedor"
+        tmp.Columns("NombreProveedor").Width = 200
+
+        tmp.Columns(Persona.Columnas.CodigoAreaComun.ToString).Hidden = True 'Se oculta para no perder el dato
+
+        tmp.Columns("NombreAreaComun").Header.Caption = "Area Común"
+        tmp.Columns("NombreAreaComun").Width = 80
+
+        tmp.Columns(Persona.Columnas.FechaVencimientoInduccionSeguridad.ToString).Header.Caption = "Vto. Inducc. Seg."
+        tmp.Columns(Persona.Columnas.FechaVencimientoInduccionSeguridad.ToString).Width = 70
+        tmp.Columns(Persona.Columnas.FechaVencimientoInduccionSeguridad.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+
+        'Aplica los filtros en linea
+        Ayudante.Grilla.AgregarFiltroEnLinea(dgvDatos, {Persona.Columnas.NroDocumento.ToString, _
+                                                        Persona.Columnas.Nombre.ToString})
+    End Sub
+#End Region
+
+End Class
+End Namespace

@@ -1,0 +1,32 @@
+<Serializable()> _
+Public Class Parametro
+    Inherits Entidad
+
+    ''' <summary>
+    ''' Members take implicit values from 0 in declaration order, so RUTAARCHIVOSPALM is 0.
+    ''' Inserting or reordering one shifts every later value already stored or exchanged.
+    ''' </summary>
+    Public Enum Parametros
+        RUTAARCHIVOSPALM
+        ORGANIZARENTREGASFORMADEPAGO
+        CONSOLIDADOCARGAORDENIDPRODUCTO
+        EXPORTARPRECIOSCONIVA
+        ORGANIZARENTREGAFILTRAFECHAENVIO
+        LOGISTICAFORMATOEXPORTACIONDEFAULT
+        PREVENTAV2IMPORTADESCUENTOS
+        CORREOMOVIL1
+        CORREOMOVIL2
+        CORREOMOVIL3
+        BUSQUEDACLIENTES
+        ORDENARPRODUCTOS
+        SOLICITACIERREPEDIDOS
+        USARFECHAEXPORTACION
+        OCULTARVENTANASPORMAIL
+        ENVIAMAILCLIENTE
+        ENVIAMAILEMPRESA
+        OCULTARRESUMENPROMEDIO
+        PREVENTAV2RESPETALISTAPRECIOSCLIENTE
+        INCLUIRESCAMBIABLEESBONIFICABLE
+        REGISTRACIONPAGOSTIPOMOVIMIENTO
+    End Enum
+End Class

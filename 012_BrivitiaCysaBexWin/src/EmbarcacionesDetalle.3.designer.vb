@@ -1,0 +1,54 @@
+Partial Class EmbarcacionesDetalle
+    Inherits Brivitia.Win.BaseDetalle
+
+    Friend WithEvents tsbEliminarCliente As System.Windows.Forms.ToolStripButton
+    Friend WithEvents dgvClientes As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents cmbTipoMatricula As Brivitia.Controles.ComboBox
+    Friend WithEvents txtNroMatricula As Brivitia.Controles.TextBox
+    Friend WithEvents chbUtilizaCamaDeCortesia As Brivitia.Controles.CheckBox
+    Friend WithEvents lblKilosEnSeco As Brivitia.Controles.Label
+    Friend WithEvents txtKilosEnSeco As Brivitia.Controles.TextBox
+    Friend WithEvents bscCama As Brivitia.Controles.Buscador2
+    Friend WithEvents lblCama As Brivitia.Controles.Label
+    Friend WithEvents cmbCategoriasEmbarcaciones As Brivitia.Controles.ComboBox
+    Friend WithEvents lblCategoriasEmbarcaciones As Brivitia.Controles.Label
+    Friend WithEvents lblImporteAdicionalAlturaTotal As Brivitia.Controles.Label
+    Friend WithEvents txtImporteAdicionalAlturaTotal As Brivitia.Controles.TextBox
+    Friend WithEvents lblImporteAdicionalEslora As Brivitia.Controles.Label
+    Friend WithEvents txtImporteAdicionalEslora As Brivitia.Controles.TextBox
+    Friend WithEvents txtPorcDescAlquiler As Brivitia.Controles.TextBox
+    Friend WithEvents lblPorcDescAlquiler As Brivitia.Controles.Label
+    Friend WithEvents dtpPeriodoDesdeDescAlquiler As Brivitia.Controles.DateTimePicker
+    Friend WithEvents lblPeriodoDesdeDescAlquiler As Brivitia.Controles.Label
+    Friend WithEvents dtpPeriodoHastaDescAlquiler As Brivitia.Controles.DateTimePicker
+    Friend WithEvents lblPeriodoHastaDescAlquiler As Brivitia.Controles.Label
+    Friend WithEvents dtpFechaRecepcion As Brivitia.Controles.DateTimePicker
+    Friend WithEvents lblFechaRecepcion As Brivitia.Controles.Label
+    Friend WithEvents lnkModeloEmbarcacion As Brivitia.Controles.LinkLabel
+    Friend WithEvents txtAlturaTotal As Brivitia.Controles.TextBox
+    Friend WithEvents lblAlturaTotal As Brivitia.Controles.Label
+    Friend WithEvents dtpPeriodoHastaDescExpensas As Brivitia.Controles.DateTimePicker
+    Friend WithEvents lblPeriodoHastaDescExpensas As Brivitia.Controles.Label
+    Friend WithEvents dtpPeriodoDesdeDescExpensas As Brivitia.Controles.DateTimePicker
+    Friend WithEvents lblPeriodoDesdeDescExpensas As Brivitia.Controles.Label
+    Friend WithEvents txtPorcDescExpensa As Brivitia.Controles.TextBox
+    Friend WithEvents lblPorcDescExpensa As Brivitia.Controles.Label
+    Friend WithEvents lblFechaRetiro As Brivitia.Controles.Label
+    Friend WithEvents dtpFechaRetiro As Brivitia.Controles.DateTimePicker
+    Friend WithEvents dtpPeriodoHastaImpAlq As Brivitia.Controles.DateTimePicker
+    Friend WithEvents lblPeriodoHastaImpAlq As Brivitia.Controles.Label
+    Friend WithEvents dtpPeriodoDesdeImpAlq As Brivitia.Controles.DateTimePicker
+    Friend WithEvents lblPeriodoDesdeImpAlq As Brivitia.Controles.Label
+    Friend WithEvents txtImporteAlquiler As Brivitia.Controles.TextBox
+    Friend WithEvents lblImporteAlquiler As Brivitia.Controles.Label
+    Friend WithEvents lnkMatricula As Brivitia.Controles.LinkLabel
+    Friend WithEvents dtpPeriodoHastaDescExtra As Brivitia.Controles.DateTimePicker
+    Friend WithEvents lblPeriodoHastaDescExtra As Brivitia.Controles.Label
+    Friend WithEvents dtpPeriodoDesdeDescExtra As Brivitia.Controles.DateTimePicker
+    Friend WithEvents lblPeriodoDesdeDescExtra As Brivitia.Controles.Label
+    Friend WithEvents txtPorcDescExtra As Brivitia.Controles.TextBox
+    Friend WithEvents lblPorcDescExtra As Brivitia.Controles.Label
+    Friend WithEvents tsbPrincipal As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmbNaves As Brivitia.Controles.ComboBox
+    Friend WithEvents lblNave As Brivitia.Controles.Label
+End Class

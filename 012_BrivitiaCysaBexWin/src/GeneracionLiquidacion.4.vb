@@ -1,0 +1,241 @@
+Imports Brivitia.CysaBex.Entidades
+
+Partial Public Class GeneracionLiquidacion
+    Inherits Brivitia.CysaBex.Win.BaseForm
+
+#Region "Metodos"
+
+#Region "Carga Grilla"
+
+    ''' <summary>
+    ''' Run this only after the grid is bound, because the columns in band 0 come from the data
+    ''' source. Every key used below must exist in that source for the lookup to find a column.
+    ''' </summary>
+    Private Sub FormatearGrillaClientes()
+        ' This must be on for the Header.Fixed settings on Codigo and Nombre to take effect. With
+        ' it off, those columns scroll away like the rest.
+        Me.ugClientes.DisplayLayout.UseFixedHeaders = True
+
+        Me.ugClientes.DisplayLayout.Override.FilterUIType = Infragistics.Win.UltraWinGrid.FilterUIType.FilterRow
+        ' Every column's filter cell defaults to an exact match. Nombre overrides this with
+        ' Contains below, so part of a name is enough to match.
+        Me.ugClientes.DisplayLayout.Override.FilterOperatorDefaultValue = Infragistics.Win.UltraWinGrid.FilterOperatorDefaultValue.Equals
+        ' Each filter cell shows its operator selector above the value box, so users can switch to
+        ' another operator per column.
+        Me.ugClientes.DisplayLayout.Override.FilterOperatorLocation = Infragistics.Win.UltraWinGrid.FilterOperatorLocation.AboveOperand
+        Me.ugClientes.DisplayLayout.Override.FilterRowAppearance.BackColor = Color.AntiqueWhite
+
+        ' Only band 0, the top-level rows, gets formatted here. Any child band keeps its default
+        ' layout.
+        With Me.ugClientes.DisplayLayout.Bands(0)
+            .Columns(Cliente.Columnas.IdCliente.ToString).Header.Caption = "Codigo"
+            .Columns(Cliente.Columnas.IdCliente.ToString).Width = 80
+            .Columns(Cliente.Columnas.IdCliente.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+            ' Codigo and Nombre are pinned so the member stays identifiable while scrolling across
+            ' the many columns to the right.
+            .Columns(Cliente.Columnas.IdCliente.ToString).Header.Fixed = True
+            ' A hidden column stays in the bound data. Code can still read its value from the row;
+            ' it is just not shown.
+            .Columns(Cliente.Columnas.IdClienteHistorico.ToString).Hidden = True
+
+            .Columns(Cliente.Columnas.RazonSocial.ToString).Header.Caption = "Nombre"
+            .Columns(Cliente.Columnas.RazonSocial.ToString).Width = 200
+            .Columns(Cliente.Columnas.RazonSocial.ToString).Header.Fixed = True
+            ' Contains lets users find a member by any part of the name instead of the full exact
+            ' text.
+            .Columns(Cliente.Columnas.RazonSocial.ToString).FilterOperatorDefaultValue = Infragistics.Win.UltraWinGrid.FilterOperatorDefaultValue.Contains
+
+
+            .Columns(Cliente.Columnas.IdCategoria.ToString).Hidden = True
+            .Columns(Cliente.Columnas.NombreCategoria.ToString).Header.Caption = "Categoría"
+            .Columns(Cliente.Columnas.NombreCategoria.ToString).Width = 120
+
+            .Columns(Cliente.Columnas.IdTipoPersona.ToString).Header.Caption = "T.P."
+            .Columns(Cliente.Columnas.IdTipoPersona.ToString).Width = 40
+            .Columns(Cliente.Columnas.IdTipoPersona.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+
+            .Columns(Cliente.Columnas.Acciones.ToString).Header.Caption = "Acciones"
+            .Columns(Cliente.Columnas.Acciones.ToString).Width = 70
+            ' N0 uses the current culture's group separator and drops decimals. For example, 12345
+            ' shows as 12.345 under a culture that groups with dots.
+            .Columns(Cliente.Columnas.Acciones.ToString).Format = "N0"
+            .Columns(Cliente.Columnas.Acciones.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+
+            .Columns(Cliente.Columnas.CamasAsignadas.ToString).Header.Caption = "Camas Asig."
+            .Columns(Cliente.Columnas.CamasAsignadas.ToString).Width = 80
+            .Columns(Cliente.Columnas.CamasAsignadas.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+
+            .Columns(Cliente.Columnas.SaldoAcciones.ToString).Header.Caption = "Saldo Acc."
+            .Columns(Cliente.Columnas.SaldoAcciones.ToString).Width = 70
+            .Columns(Cliente.Columnas.SaldoAcciones.ToString).Format = "N0"
+            .Columns(Cliente.Columnas.SaldoAcciones.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+
+            .Columns(Cliente.Columnas.FirmaMandato.ToString).Header.Caption = "Firma Mandato"
+            .Columns(Cliente.Columnas.FirmaMandato.ToString).Width = 70
+            ' Dates use a fixed day/month/year pattern no matter what the machine's culture is.
+            ' The date columns below follow the same pattern.
+            .Columns(Cliente.Columnas.FirmaMandato.ToString).Format = "dd/MM/yyyy"
+            .Columns(Cliente.Columnas.FirmaMandato.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+
+            .Columns(Cliente.Columnas.ApellidoMaternoDenominacion.ToString).Header.Caption = "Apellido Materno"
+            .Columns(Cliente.Columnas.ApellidoMaternoDenominacion.ToString).Width = 120
+
+            .Columns(Cliente.Columnas.IdCategoriaFiscal.ToString).Hidden = True
+            .Columns(Cliente.Columnas.NombreCategoriaFiscal.ToString).Header.Caption = "Categoría Fiscal"
+            .Columns(Cliente.Columnas.NombreCategoriaFiscal.ToString).Width = 120
+
+            .Columns(Cliente.Columnas.IdTipoSociedad.ToString).Hidden = True
+            .Columns(Cliente.Columnas.NombreTipoSociedad.ToString).Header.Caption = "Tipo Soc."
+            .Columns(Cliente.Columnas.NombreTipoSociedad.ToString).Width = 60
+
+            .Columns(Cliente.Columnas.NombreDeFantasia.ToString).Header.Caption = "Nombre de Fantasia"
+            .Columns(Cliente.Columnas.NombreDeFantasia.ToString).Width = 200
+
+            .Columns(Cliente.Columnas.Direccion.ToString).Header.Caption = "Dirección"
+            .Columns(Cliente.Columnas.Direccion.ToString).Width = 200
+
+            .Columns(Cliente.Columnas.IdLocalidad.ToString).Header.Caption = "C.P."
+            .Columns(Cliente.Columnas.IdLocalidad.ToString).Width = 40
+
+            .Columns(Cliente.Columnas.NombreLocalidad.ToString).Header.Caption = "Localidad"
+            .Columns(Cliente.Columnas.NombreLocalidad.ToString).Width = 100
+
+            .Columns(Cliente.Columnas.Telefono.ToString).Header.Caption = "Telefono"
+            .Columns(Cliente.Columnas.Telefono.ToString).Width = 120
+
+            .Columns(Cliente.Columnas.Celular.ToString).Header.Caption = "Celular"
+            .Columns(Cliente.Columnas.Celular.ToString).Width = 120
+
+            .Columns(Cliente.Columnas.CorreoElectronico.ToString).Header.Caption = "E-Mail"
+            .Columns(Cliente.Columnas.CorreoElectronico.ToString).Width = 120
+
+            .Columns(Cliente.Columnas.FechaNacimiento.ToString).Header.Caption = "Fecha Nac."
+            .Columns(Cliente.Columnas.FechaNacimiento.ToString).Width = 70
+            .Columns(Cliente.Columnas.FechaNacimiento.ToString).Format = "dd/MM/yyyy"
+            .Columns(Cliente.Columnas.FechaNacimiento.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+
+            .Columns(Cliente.Columnas.IdTipoDocumento.ToString).Header.Caption = "Tipo Doc."
+            .Columns(Cliente.Columnas.IdTipoDocumento.ToString).Width = 40
+
+            .Columns(Cliente.Columnas.NroDocumento.ToString).Header.Caption = "Nro. Doc."
+            .Columns(Cliente.Columnas.NroDocumento.ToString).Width = 80
+            .Columns(Cliente.Columnas.NroDocumento.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+
+            .Columns(Cliente.Columnas.CuitCuil.ToString).Header.Caption = "CUIT"
+            .Columns(Cliente.Columnas.CuitCuil.ToString).Width = 100
+            ' A custom numeric pattern that groups an 11-digit value, e.g. 20123456789 shows as
+            ' 20-12345678-9. It applies only when the cell value is numeric. A value stored as
+            ' text is shown unchanged.
+            .Columns(Cliente.Columnas.CuitCuil.ToString).Format = "##-########-#"
+            .Columns(Cliente.Columnas.CuitCuil.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+
+            .Columns(Cliente.Columnas.FechaFinActividadCliente.ToString).Hidden = True
+
+            .Columns(Cliente.Columnas.IdEstadoCivil.ToString).Header.Caption = "Estado Civil"
+            .Columns(Cliente.Columnas.IdEstadoCivil.ToString).Width = 120
+
+            .Columns(Cliente.Columnas.IdPaisNacionalidad.ToString).Hidden = True
+
+            .Columns(Cliente.Columnas.IdNacionalidad.ToString).Header.Caption = "Nacionalidad"
+            .Columns(Cliente.Columnas.IdNacionalidad.ToString).Width = 120
+
+            .Columns(Cliente.Columnas.IdClienteConyuge.ToString).Hidden = True
+            .Columns(Cliente.Columnas.IdClienteConyuge.ToString).Header.Caption = "Cod. Cony."
+            .Columns(Cliente.Columnas.IdClienteConyuge.ToString).Width = 80
+            .Columns(Cliente.Columnas.IdClienteConyuge.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+
+            .Columns(Cliente.Columnas.NombreConyuge.ToString).Header.Caption = "Nombre Conyuge"
+            .Columns(Cliente.Columnas.NombreConyuge.ToString).Width = 200
+
+
+            .Columns(Cliente.Columnas.IdTipoTimonel.ToString).Hidden = True
+            .Columns(Cliente.Columnas.NombreTipoTimonel.ToString).Header.Caption = "Tipo Timonel"
+            .Columns(Cliente.Columnas.NombreTipoTimonel.ToString).Width = 120
+
+            .Columns(Cliente.Columnas.NumeroCarnet.ToString).Header.Caption = "Nro. Carnet"
+            .Columns(Cliente.Columnas.NumeroCarnet.ToString).Width = 120
+
+            .Columns(Cliente.Columnas.Estatuto.ToString).Header.Caption = "Estatuto"
+            .Columns(Cliente.Columnas.Estatuto.ToString).Width = 70
+            .Columns(Cliente.Columnas.Estatuto.ToString).Format = "dd/MM/yyyy"
+            .Columns(Cliente.Columnas.Estatuto.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+
+            .Columns(Cliente.Columnas.ActaDirectorioCentral.ToString).Header.Caption = "Acta D.C."
+            .Columns(Cliente.Columnas.ActaDirectorioCentral.ToString).Width = 70
+            .Columns(Cliente.Columnas.ActaDirectorioCentral.ToString).Format = "dd/MM/yyyy"
+            .Columns(Cliente.Columnas.ActaDirectorioCentral.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+
+            .Columns(Cliente.Columnas.Poder.ToString).Header.Caption = "Poder"
+            .Columns(Cliente.Columnas.Poder.ToString).Width = 70
+            .Columns(Cliente.Columnas.Poder.ToString).Format = "dd/MM/yyyy"
+            .Columns(Cliente.Columnas.Poder.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+
+            .Columns(Cliente.Columnas.ContratoSocial.ToString).Header.Caption = "C. Social"
+            .Columns(Cliente.Columnas.ContratoSocial.ToString).Width = 70
+            .Columns(Cliente.Columnas.ContratoSocial.ToString).Format = "dd/MM/yyyy"
+            .Columns(Cliente.Columnas.ContratoSocial.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+
+            .Columns(Cliente.Columnas.FechaDesignacionGerente.ToString).Header.Caption = "D. Gerente"
+            .Columns(Cliente.Columnas.FechaDesignacionGerente.ToString).Width = 70
+            .Columns(Cliente.Columnas.FechaDesignacionGerente.ToString).Format = "dd/MM/yyyy"
+            .Columns(Cliente.Columnas.FechaDesignacionGerente.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+
+            .Columns(Cliente.Columnas.Contacto.ToString).Width = 200
+
+            .Columns(Cliente.Columnas.AutorizadoRetirarLiquidacion.ToString).Width = 200
+
+            .Columns(Cliente.Columnas.ObservacionesAdicionales.ToString).Width = 200
+
+            .Columns(Cliente.Columnas.DiasEntrega.ToString).Hidden = True
+
+            .Columns(Cliente.Columnas.AutorizadoRetirarAcciones.ToString).Hidden = True
+
+            .Columns(Cliente.Columnas.FechaAcreditacionAcciones.ToString).Hidden = True
+
+            .Columns(Cliente.Columnas.FechaAlta.ToString).Header.Caption = "Alta"
+            .Columns(Cliente.Columnas.FechaAlta.ToString).Width = 70
+            .Columns(Cliente.Columnas.FechaAlta.ToString).Format = "dd/MM/yyyy"
+            .Columns(Cliente.Columnas.FechaAlta.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+
+            .Columns(Cliente.Columnas.FechaModificacion.ToString).Width = 70
+
+            .Columns(Cliente.Columnas.IdEstadoCliente.ToString).Header.Caption = "Activo"
+            .Columns(Cliente.Columnas.IdEstadoCliente.ToString).Width = 40
+
+            .Columns(Cliente.Columnas.IdUsuarioAlta.ToString).Hidden = True
+
+            .Columns(Cliente.Columnas.FechaDefuncion.ToString).Hidden = True
+            .Columns(Cliente.Columnas.IdClienteFallecido.ToString).Hidden = True
+            .Columns(Cliente.Columnas.BajaPorFallecimiento.ToString).Hidden = True
+            ' These two columns are looked up by literal name, not through Cliente.Columnas. The
+            ' compiler cannot check these names, so they must match the column names in the bound
+            ' source exactly. Hidden is set to False explicitly so they show.
+            .Columns("CodigoClienteCtaCte").Hidden = False
+            .Columns("CodigoClienteCtaCte").Header.Caption = "Cod.Cliente Cta.Cte."
+
+            .Columns("NombreClienteCtaCte").Width = 100
+            .Columns("NombreClienteCtaCte").Hidden = False
+            .Columns("NombreClienteCtaCte").Header.Caption = "Nombre CLiente Cta.Cte."
+            .Columns("NombreClienteCtaCte").Width = 150
+
+            ' The bank account details are hidden from this grid. The account's CUIT, below, stays
+            ' visible.
+            .Columns(Cliente.Columnas.NombreBanco.ToString).Hidden = True
+            .Columns(Cliente.Columnas.NombreTipoCuenta.ToString).Hidden = True
+            .Columns(Cliente.Columnas.NombreSucursalBanco.ToString).Hidden = True
+            .Columns(Cliente.Columnas.TipoCuenta.ToString).Hidden = True
+            .Columns(Cliente.Columnas.CBU.ToString).Hidden = True
+            .Columns(Cliente.Columnas.NumeroCuenta.ToString).Hidden = True
+
+            ' This is the only banking field left visible, beside the member's own CUIT column.
+            .Columns(Cliente.Columnas.CuilCuitCtaBancaria.ToString).Header.Caption = "Cuit Cta.Bancaria"
+            .Columns(Cliente.Columnas.CuilCuitCtaBancaria.ToString).Width = 80
+
+        End With
+
+    End Sub
+
+#End Region
+#End Region
+
+End Class

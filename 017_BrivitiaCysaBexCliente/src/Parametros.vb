@@ -1,0 +1,36 @@
+Imports Brivitia.CysaBex.Entidades
+
+''' <summary>
+''' Only Buscar and GetAll are overridden, so Insertar, Actualizar and Borrar throw from
+''' BaseCliente. Values are read and written by key through GetValor and SetValor.
+''' </summary>
+Public Class Parametros
+    Inherits BaseCliente
+
+    Private _wcf As CysaBex.Reglas.Parametros
+
+    Public Sub New()
+        _wcf = New CysaBex.Reglas.Parametros()
+    End Sub
+
+    Public Overloads Overrides Function Buscar(args As Brivitia.Entidades.Buscar) As DataTable
+        Return _wcf.Buscar(args)
+    End Function
+
+    Public Overloads Overrides Function GetAll() As DataTable
+        Return _wcf.GetAll()
+    End Function
+
+    ''' <summary>
+    ''' Returns the rules layer's string unchanged, with no conversion or default applied here.
+    ''' </summary>
+    Public Function GetValor(idParametro As String) As String
+        Return _wcf.GetValor(idParametro)
+    End Function
+
+    Public Sub SetValor(idParametro As String, ValorParametro As String)
+        _wcf.SetValor(idParametro, ValorParametro)
+    End Sub
+
+
+End Class

@@ -1,0 +1,132 @@
+Imports Brivitia.CysaBex.Entidades
+
+''' <summary>
+''' Each instance builds its own rules object in the constructor, and every member forwards to
+''' it without changing arguments or results. All CRUD members are overridden, so none of them
+''' reach the throwing defaults in BaseCliente.
+''' </summary>
+Public Class Reservas
+    Inherits BaseCliente
+
+    Private _wcf As CysaBex.Reglas.Reservas
+
+    Public Sub New()
+        _wcf = New CysaBex.Reglas.Reservas()
+    End Sub
+
+    ''' <summary>
+    ''' DirectCast throws InvalidCastException when the entity is not a Reserva. A Nothing
+    ''' entity passes through uncast. Borrar and Insertar below behave the same way.
+    ''' </summary>
+    Public Overloads Overrides Sub Actualizar(entidad As Entidad)
+        _wcf.Actualizar(DirectCast(entidad, Reserva))
+    End Sub
+
+    Public Sub ActualizarEstado(reserva As Reserva)
+        _wcf.ActualizarEstado(DirectCast(reserva, Reserva))
+    End Sub
+
+    Public Sub ActualizarEstado2(reserva As Reserva, reservaEstado As ReservaEstado)
+        _wcf.ActualizarEstado2(reserva, reservaEstado)
+    End Sub
+
+    Public Overloads Overrides Sub Borrar(entidad As Entidad)
+        _wcf.Borrar(DirectCast(entidad, Reserva))
+    End Sub
+
+    Public Overloads Overrides Function Buscar(args As Brivitia.Entidades.Buscar) As DataTable
+        Return _wcf.Buscar(args)
+    End Function
+
+    Public Overloads Overrides Function GetAll() As DataTable
+        Return _wcf.GetAll()
+    End Function
+
+    ''' <summary>
+    ''' Returns a new list on each call, so callers can add or remove items without affecting
+    ''' another caller's list. If the rules layer returns Nothing, the List constructor throws
+    ''' ArgumentNullException.
+    ''' </summary>
+    Public Function GetTodos() As List(Of Reserva)
+        Return New List(Of Reserva)(_wcf.GetTodos)
+    End Function
+
+    Public Function GetUno(id As Long) As Reserva
+        Return _wcf.GetUno(id)
+    End Function
+
+    Public Overloads Overrides Sub Insertar(entidad As Entidad)
+        _wcf.Insertar(DirectCast(entidad, Reserva))
+    End Sub
+
+    Public Function GetPorEmbarcacion(idEmbarcacion As Long) As DataTable
+        Return _wcf.GetPorEmbarcacion(idEmbarcacion)
+    End Function
+
+    Public Function GetPorCliente(idCliente As Long) As DataTable
+        Return _wcf.GetPorCliente(idCliente)
+    End Function
+
+    ''' <summary>
+    ''' Nullable dates are forwarded as given, Nothing included. The one-argument overload above
+    ''' is chosen only when no dates are passed.
+    ''' </summary>
+    Public Function GetPorCliente(idCliente As Long, fechaDesde As Date?, fechaHasta As Date?) As DataTable
+        Return _wcf.GetPorCliente(idCliente, fechaDesde, fechaHasta)
+    End Function
+
+    Public Function GetParaBotar(idNave As Short, FechaHoraSalida As Date) As DataTable
+        Return _wcf.GetParaBotar(idNave, FechaHoraSalida)
+    End Function
+
+    Public Function GetParaIzar(idNave As Short, FechaHoraSalida As Date) As DataTable
+        Return _wcf.GetParaIzar(idNave, FechaHoraSalida)
+    End Function
+
+    Public Sub GrabarBotado(IdReserva As Long)
+        _wcf.GrabarBotado(IdReserva)
+    End Sub
+
+    Public Sub GrabarIzado(IdReserva As Long)
+        _wcf.GrabarIzado(IdReserva)
+    End Sub
+
+    ''' <summary>
+    ''' Estado here is a single string, while the overload below takes a List(Of String).
+    ''' Overload resolution picks one by the argument type. Desde and Hasta are both Date and
+    ''' are positional, so swapping them compiles silently.
+    ''' </summary>
+    Public Function GetPorRangoFechas(Desde As Date, Hasta As Date, TipoFecha As String, IdNave As Integer, codigoCliente As Long, codigoEmbarcacion As Long, IdDestino As Short, Estado As String) As DataTable
+        Return _wcf.GetPorRangoFechas(Desde, Hasta, TipoFecha, IdNave, codigoCliente, codigoEmbarcacion, IdDestino, Estado)
+    End Function
+
+    Public Function GetPorRangoFechas(Desde As Date, Hasta As Date, TipoFecha As String, IdNave As Integer, codigoCliente As Long,
+                                      codigoEmbarcacion As Long, IdDestino As Short, Estado As List(Of String)) As DataTable
+        Return _wcf.GetPorRangoFechas(Desde, Hasta, TipoFecha, IdNave, codigoCliente, codigoEmbarcacion, IdDestino, Estado)
+    End Function
+
+    Public Function GetInfReservasEstados(Desde As Date, Hasta As Date, TipoFecha As String, IdCliente As Long, IdEmbarcacion As Long, IdDestino As Short, IdReserva As Long, IdEstado As String) As DataTable
+        Return _wcf.GetInfReservasEstados(Desde, Hasta, TipoFecha, IdCliente, IdEmbarcacion, IdDestino, IdReserva, IdEstado)
+    End Function
+
+    Public Sub VencerReservas()
+        _wcf.VencerReservas()
+    End Sub
+
+    Public Function GetSemaforoPorDeuda(idSucursal As Integer, idCliente As Long) As String
+        Return _wcf.GetSemaforoPorDeuda(idSucursal, idCliente)
+    End Function
+
+    Public Function GetSemaforoPorDeudaEmbarcacion(idSucursal As Integer, idEmbarcacion As Long) As String
+        Return _wcf.GetSemaforoPorDeudaEmbarcacion(idSucursal, idEmbarcacion)
+    End Function
+
+    ''' <summary>
+    ''' fecha and idNave are forwarded unchanged. Any filtering by day happens in the rules
+    ''' layer.
+    ''' </summary>
+    Public Function GetParaTableroPartidas(fecha As Date, idNave As Integer) As DataTable
+        Return _wcf.GetParaTableroPartidas(fecha, idNave)
+    End Function
+
+End Class

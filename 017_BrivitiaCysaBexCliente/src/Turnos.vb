@@ -1,0 +1,36 @@
+Imports Brivitia.CysaBex.Entidades
+
+''' <summary>
+''' Only Buscar and GetAll are overridden, so Insertar, Actualizar and Borrar on this class fall
+''' through to BaseCliente and throw at run time.
+''' </summary>
+Public Class Turnos
+    Inherits BaseCliente
+
+    Private _wcf As CysaBex.Reglas.Turnos
+
+    Public Sub New()
+        _wcf = New CysaBex.Reglas.Turnos()
+    End Sub
+
+    Public Overloads Overrides Function Buscar(args As Brivitia.Entidades.Buscar) As DataTable
+        Return _wcf.Buscar(args)
+    End Function
+
+    Public Overloads Overrides Function GetAll() As DataTable
+        Return _wcf.GetAll()
+    End Function
+
+    Public Function GetPorRangoFechas(Desde As Date, Hasta As Date) As DataTable
+        Return _wcf.GetPorRangoFechas(Desde, Hasta)
+    End Function
+
+    ''' <summary>
+    ''' All six filters are forwarded positionally, and Desde and Hasta are both Date, so
+    ''' swapping them still compiles.
+    ''' </summary>
+    Public Function GetPorRangoFechas2(Desde As Date, Hasta As Date, codEmbarcacion As Long, codCliente As Long, tipoTurno As String, esEfectivo As String) As DataTable
+        Return _wcf.GetPorRangoFechas2(Desde, Hasta, codEmbarcacion, codCliente, tipoTurno, esEfectivo)
+    End Function
+
+End Class
