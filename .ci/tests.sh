@@ -1,0 +1,28 @@
+#!/usr/bin/env bash
+# Runs every test project (tests/<Name>/ builds bin/Release/<Name>.dll) with xunit's console runner under Mono,
+# inside xvfb-run, and prints "N passed, N failed" as its last line.
+set -u
+cd "$(dirname "$0")/.."
+export MONO_IOMAP=all
+pkgs=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: *//')
+runner="$pkgs/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+[ -f "$runner" ] || { echo "xunit console runner not restored: $runner"; exit 1; }
+dlls=()
+for d in tests/*/; do
+  n=$(basename "$d")
+  [ -f "bin/Release/$n.dll" ] && dlls+=("bin/Release/$n.dll") || { echo "missing bin/Release/$n.dll"; exit 1; }
+done
+[ ${#dlls[@]} -gt 0 ] || { echo "no test projects"; exit 1; }
+out=$(mktemp)
+xvfb-run -a mono "$runner" "${dlls[@]}" -parallel none -noshadow 2>&1 | tee "$out" | grep -vE "^\s+(at |\[0x)" | tail -n 200
+rc=${PIPESTATUS[0]}
+total=0; failed=0; errors=0; skipped=0
+while read -r t e f s; do
+  total=$((total+t)); errors=$((errors+e)); failed=$((failed+f)); skipped=$((skipped+s))
+done < <(grep -E "^\s+\S+\s+Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+" "$out" | sed -E 's/.*Total: ([0-9]+), Errors: ([0-9]+), Failed: ([0-9]+), Skipped: ([0-9]+).*/\1 \2 \3 \4/')
+rm -f "$out"
+passed=$((total-failed-errors-skipped))
+failed=$((failed+errors))
+[ "$rc" -ne 0 ] && [ "$failed" -eq 0 ] && failed=1
+echo "$passed passed, $failed failed, $skipped skipped"
+[ "$failed" -eq 0 ] && [ "$rc" -eq 0 ]

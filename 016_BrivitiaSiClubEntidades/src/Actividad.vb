@@ -1,0 +1,5 @@
+Imports Brivitia.Entidades
+<Serializable()>
+Public Class Actividad
+    Inherits Entidad
+End Class

@@ -1,0 +1,5 @@
+Imports Brivitia.Entidades
+<Serializable()>
+Public Class ActividadSocio
+    Inherits Entidad
+End Class

@@ -1,0 +1,5 @@
+Imports Brivitia.Entidades
+<Serializable()>
+Public Class Cancha
+    Inherits Entidad
+End Class

@@ -1,0 +1,5 @@
+Imports Brivitia.Entidades
+<Serializable()>
+Public Class Categoria
+    Inherits Entidad
+End Class

@@ -1,0 +1,5 @@
+Imports Brivitia.Entidades
+<Serializable()>
+Public Class CategoriaImagen
+    Inherits Entidad
+End Class

@@ -1,0 +1,5 @@
+Imports Brivitia.Entidades
+<Serializable()>
+Public Class CategoriaSocio
+    Inherits Entidad
+End Class

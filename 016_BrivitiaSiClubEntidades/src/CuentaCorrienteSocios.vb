@@ -1,0 +1,5 @@
+Imports Brivitia.Entidades
+<Serializable()>
+Public Class CuentaCorrienteSocios
+    Inherits Entidad
+End Class

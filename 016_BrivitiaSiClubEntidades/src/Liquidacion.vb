@@ -1,0 +1,5 @@
+Imports Brivitia.Entidades
+<Serializable()>
+Public Class Liquidacion
+    Inherits Entidad
+End Class

@@ -1,0 +1,5 @@
+Imports Brivitia.Entidades
+<Serializable()>
+Public Class LiquidacionCargo
+    Inherits Entidad
+End Class

@@ -1,0 +1,5 @@
+Imports Brivitia.Entidades
+<Serializable()>
+Public Class LiquidacionDetalleCliente
+    Inherits Entidad
+End Class

@@ -1,0 +1,5 @@
+Imports Brivitia.Entidades
+<Serializable()>
+Public Class LiquidacionObservacion
+    Inherits Entidad
+End Class

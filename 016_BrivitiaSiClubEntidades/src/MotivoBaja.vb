@@ -1,0 +1,5 @@
+Imports Brivitia.Entidades
+<Serializable()>
+Public Class MotivoBaja
+    Inherits Entidad
+End Class

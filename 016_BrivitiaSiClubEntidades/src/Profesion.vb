@@ -1,0 +1,5 @@
+Imports Brivitia.Entidades
+<Serializable()>
+Public Class Profesion
+    Inherits Entidad
+End Class
