@@ -1,5 +1,5 @@
 #!/usr/bin/env bash
-# Runs every test project (tests/<Name>/ builds bin/Release/<Name>.dll) with xunit's console runner under Mono,
+# Runs every test project of the solution (tests/<Name>/ builds bin/Release/<Name>.dll) with xunit's console runner under Mono,
 # inside xvfb-run, and prints "N passed, N failed" as its last line.
 set -u
 cd "$(dirname "$0")/.."
@@ -8,19 +8,24 @@ pkgs=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: *//')
 runner="$pkgs/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 [ -f "$runner" ] || { echo "xunit console runner not restored: $runner"; exit 1; }
 dlls=()
-for d in tests/*/; do
+for d in $(dotnet sln Brivitia.sln list | tr '\\' '/' | grep '^tests/' | xargs -n1 dirname); do
   n=$(basename "$d")
   [ -f "bin/Release/$n.dll" ] && dlls+=("bin/Release/$n.dll") || { echo "missing bin/Release/$n.dll"; exit 1; }
 done
 [ ${#dlls[@]} -gt 0 ] || { echo "no test projects"; exit 1; }
 out=$(mktemp)
-xvfb-run -a mono "$runner" "${dlls[@]}" -parallel none -noshadow 2>&1 | tee "$out" | grep -vE "^\s+(at |\[0x)" | tail -n 200
-rc=${PIPESTATUS[0]}
+rc=0
+# One runner process per test assembly: Mono aborts when one runner loads several in application domains.
+for dll in "${dlls[@]}"; do
+  xvfb-run -a mono "$runner" "$dll" -parallel none -noshadow > "$out.one" 2>&1 || rc=1
+  grep -vE "^\s+(at |\[0x)" "$out.one" | tail -n 100
+  cat "$out.one" >> "$out"
+done
 total=0; failed=0; errors=0; skipped=0
 while read -r t e f s; do
   total=$((total+t)); errors=$((errors+e)); failed=$((failed+f)); skipped=$((skipped+s))
 done < <(grep -E "^\s+\S+\s+Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+" "$out" | sed -E 's/.*Total: ([0-9]+), Errors: ([0-9]+), Failed: ([0-9]+), Skipped: ([0-9]+).*/\1 \2 \3 \4/')
-rm -f "$out"
+rm -f "$out" "$out.one"
 passed=$((total-failed-errors-skipped))
 failed=$((failed+errors))
 [ "$rc" -ne 0 ] && [ "$failed" -eq 0 ] && failed=1

@@ -158,7 +158,7 @@ Public Class ExpensasInfracciones
             .AppendLine(" FROM ExpensasAdicionales EA")
             .AppendLine(" INNER JOIN Expensas E on EA.IdExpensa = E.IdExpensa")
             .AppendLine(" WHERE EA.IdExpensa = " & IdExpensa.ToString)
-            .AppendLine(" GROUP BY E.IdExpensa ,EA.NombreAdicional, EA.ImporteAdicional")
+            .AppendLine(" GROUP BY E.IdExpensa ,EA.NombreAdicional, EA.ImporteAdicional, EA.CantidadCuotas, EA.CuotaActual")
 
         End With
 

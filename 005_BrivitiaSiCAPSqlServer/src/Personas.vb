@@ -6,7 +6,7 @@ Imports System.IO.Path
 Imports Brivitia.Entidades
 Imports System.Text.RegularExpressions
 Imports Brivitia.Entidades.Visitas
-Imports System.Drawing
+Imports Image = System.Drawing.Image
 Imports Brivitia.SqlServer.Imagenes
 
 

@@ -88,7 +88,7 @@ Public Class PersonasTarjetas
         With stb
             .AppendFormatLine("UPDATE PersonasTarjetas ")
             .AppendFormatLine("  SET  {0} =  {1} ", Entidades.PersonasTarjetas.Columnas.Activa.ToString, GetStringFromBoolean(False))
-            .AppendFormatLine("      ,{0} = '{1}'", Entidades.PersonasTarjetas.Columnas.IdUsuarioBaja.ToString, Replace(Usuario.Actual.Nombre, "'", "''"))
+            .AppendFormatLine("      ,{0} = '{1}'", Entidades.PersonasTarjetas.Columnas.IdUsuarioBaja.ToString, Replace(Brivitia.Entidades.Usuario.Actual.Nombre, "'", "''"))
             .AppendFormatLine(" WHERE {0} = '{1}' ", Entidades.PersonasTarjetas.Columnas.TipoDocPersona.ToString, Replace(tipoDocPersona, "'", "''"))
             .AppendFormatLine("   AND {0} =  {1} ", Entidades.PersonasTarjetas.Columnas.NroDocPersona.ToString, nroDocPersona.ToString)
             .AppendFormatLine("   AND {0} = '{1}' ", Entidades.PersonasTarjetas.Columnas.IdTarjetaIdentificacion.ToString, Replace(idTarjetaIdentificacion, "'", "''"))

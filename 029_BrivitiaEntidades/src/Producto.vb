@@ -1,0 +1,20 @@
+''' <summary>
+''' A product or service that can be invoiced, with its VAT rate. An observation product carries a
+''' free text line on an invoice.
+''' </summary>
+<Serializable()>
+Public Class Producto
+    Inherits Entidad
+
+    Public Property IdProducto As String
+    Public Property NombreProducto As String
+    Public Property Alicuota As Decimal
+    Public Property EsObservacion As Boolean
+
+    Public Enum Columnas
+        IdProducto
+        NombreProducto
+        Alicuota
+        EsObservacion
+    End Enum
+End Class

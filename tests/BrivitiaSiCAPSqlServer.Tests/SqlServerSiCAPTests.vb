@@ -1,0 +1,154 @@
+Imports System.Data.Common
+Imports Brivitia.Datos
+Imports Brivitia.SiCAP.SqlServer
+
+''' <summary>
+''' 005's SQL builders on one real DataAccess, run through the SQL Server stand-in.
+''' </summary>
+<Collection("sicap")>
+Public Class SqlServerSiCAPTests
+
+    Private ReadOnly da As New DataAccess()
+
+    ''' <summary>Fixture rows for tables that 005 reads but does not write.</summary>
+    Private Sub Insertar(sql As String, ParamArray valores() As Object)
+        da.Command.CommandText = sql
+        For i As Integer = 0 To valores.Length - 1
+            Dim p As DbParameter = da.Command.CreateParameter()
+            p.ParameterName = "@p" & i
+            p.Value = valores(i)
+            da.Command.Parameters.Add(p)
+        Next
+        da.OpenConection()
+        Try
+            da.ExecuteNonQuery(da.Command)
+        Finally
+            da.CloseConection()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Adicionales_InsertaActualizaFiltraYBorra()
+        Dim sql As New Adicionales(da)
+        da.OpenConection()
+        sql.Adicionales_I(1, "Seguridad", 150.5D, True, False, 3, True, 0)
+        Dim fila As DataRow = sql.Adicionales_G1(1).Rows(0)
+        Assert.True(CBool(fila("Activo")))
+        Assert.False(CBool(fila("ImprimeVoucher")))
+        Assert.Equal(150.5D, CDec(fila("Monto")))
+        Assert.Contains(sql.AdicionalesModificaImporte().Rows.Cast(Of DataRow)(), Function(r) CInt(r("IdAdicional")) = 1)
+
+        sql.Adicionales_U(1, "Seguridad 24h", 200D, False, True, 3, False, 0, 0)
+        fila = sql.Adicionales_G1(1).Rows(0)
+        Assert.Equal("Seguridad 24h", fila("NombreAdicional"))
+        Assert.False(CBool(fila("Activo")))
+        Assert.True(CBool(fila("ImprimeVoucher")))
+        Assert.DoesNotContain(sql.AdicionalesModificaImporte().Rows.Cast(Of DataRow)(), Function(r) CInt(r("IdAdicional")) = 1)
+
+        sql.Adicionales_D(1)
+        Assert.Equal(0, sql.Adicionales_G1(1).Rows.Count)
+        da.CloseConection()
+    End Sub
+
+    <Fact>
+    Public Sub Canchas_IdNuevoPorMaximoYRangoConcatenado()
+        Dim sql As New Canchas(da)
+        da.OpenConection()
+        Dim maximo As Object = sql.Cancha_GetIdMaximo().Rows(0)("maximo")
+        Dim id As Integer = If(IsDBNull(maximo), 0, CInt(maximo)) + 1
+        Call New TiposCancha(da).TiposCancha_I(1, "Paddle")
+        sql.Cancha_I(id, "Cancha 1", 4, True, 1, "08:00", "22:30")
+        sql.Cancha_I(id + 1, "Cancha 2", 4, False, 1, "09:00", "20:00")
+
+        Assert.Equal(id + 1, CInt(sql.Cancha_GetIdMaximo().Rows(0)("maximo")))
+        Assert.Equal("08/22", sql.GetRangoHorario(id))
+        Dim habilitadas = sql.Cancha_GA(True).Rows.Cast(Of DataRow)().Select(Function(r) CInt(r("idCancha"))).ToList()
+        Assert.Contains(id, habilitadas)
+        Assert.DoesNotContain(id + 1, habilitadas)
+        da.CloseConection()
+    End Sub
+
+    <Fact>
+    Public Sub DocumentosEmpresas_VigentesElDiaPorConvert120()
+        Insertar("INSERT INTO Proveedores (IdProveedor, NombreProveedor) VALUES (@p0, @p1)", 7, "Limpiezas SA")
+        Dim hoy As Date = Date.Today
+        da.OpenConection()
+        da.BeginTransaction()
+        Call New TiposDocumentosControl(da).TiposDocumentosControl_I(3, "Seguro", "E")
+        Call New Personas(da).Personas_I("DNI", 30111222, "Perez Juan", "", 1, "", "", "", New Date(1980, 5, 1), hoy, Nothing, True, "PROV", "", 0, "A1", Nothing, 7)
+        Dim documentos As New DocumentosEmpresas(da)
+        documentos.DocumentosEmpresas_I(1, "3", 7, hoy, hoy.AddHours(10), hoy.AddDays(5).AddHours(18), "Póliza", "admin")
+        Call New DocumentosEmpresasPersonas(da).DocumentosEmpresasPersonas_I(1, "DNI", 30111222)
+        da.CommitTransaction()
+
+        ' The document starts at 10:00 today: the day comparison counts today.
+        Assert.Equal(1, documentos.DocumentosEmpresas_GDocumentosEmpresasPersonas("DNI", 30111222, hoy).Rows.Count)
+        Assert.Equal(1, documentos.DocumentosEmpresas_GDocumentosEmpresasPersonas("DNI", 30111222, hoy.AddDays(5)).Rows.Count)
+        Assert.Equal(0, documentos.DocumentosEmpresas_GDocumentosEmpresasPersonas("DNI", 30111222, hoy.AddDays(-1)).Rows.Count)
+        Assert.Equal(0, documentos.DocumentosEmpresas_GDocumentosEmpresasPersonas("DNI", 30111222, hoy.AddDays(6)).Rows.Count)
+        Dim fila As DataRow = documentos.DocumentosEmpresas_G1(1).Rows(0)
+        Assert.Equal("Limpiezas SA", fila("NombreProveedor"))
+        Assert.Equal(hoy.AddHours(10), CDate(fila("FechaDesde")))
+        da.CloseConection()
+    End Sub
+
+    <Fact>
+    Public Sub IngresosEgresos_UltimoIngresoYHorasDeVisita()
+        Dim sql As New IngresosEgresos(da)
+        Dim entrada As New Date(2024, 3, 4, 8, 0, 0)
+        da.OpenConection()
+        sql.IngresosEgresos_I(1, entrada, "DNI", 20333444, True, "", "", 0, entrada.AddDays(1).AddHours(2.5), True, "", "", True, "", "admin", "1", "A1", 1, "1", "PROV", "", 0, "", 0, "", 0, 0D, 0)
+        sql.IngresosEgresos_I(2, entrada.AddDays(2), "DNI", 20333444, True, "", "", 0, Nothing, True, "", "", True, "", "admin", "1", "A1", 1, "1", "PROV", "", 0, "", 0, "", 0, 0D, 0)
+
+        Assert.Equal(2L, CLng(sql.GetUltimoIngresosPorPersona("DNI", 20333444).Rows(0)("NumeroIngresoEgreso")))
+        Dim horas As DataTable = sql.GetHorasIngresosEgresos(entrada.Date, entrada.AddDays(3), "", 0, "", 0, "")
+        Assert.Equal(26.5, CDbl(horas.Rows.Cast(Of DataRow)().Single(Function(r) CLng(r("NroDocPersona")) = 20333444)("Tiempo")))
+        da.CloseConection()
+    End Sub
+
+    <Fact>
+    Public Sub ExpensasAdicionales_VoucherConFechasCalculadas()
+        da.OpenConection()
+        Call New Adicionales(da).Adicionales_I(5, "Pileta", 90D, True, True, 2, False, 0)
+        Call New Expensas(da).Expensas_I(10, 202403, 1, 1D, 1000D, 1, "Gomez", New Date(2024, 3, 10), 1090D, New Date(2024, 3, 20), 1100D, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 0D, 0D)
+        Call New ExpensasAdicionales(da).ExpensasAdicionales_I(10, 5, "Pileta", 90D, 0, 0)
+
+        Dim fila As DataRow = New ExpensasAdicionales(da).GetAdicionalesVoucher(202403, 1).Rows(0)
+        Assert.Equal(New Date(2024, 3, 1), CDate(fila("FechaEmision")))
+        Assert.Equal(New Date(2024, 5, 1), CDate(fila("FechaVencimiento")))
+        da.CloseConection()
+    End Sub
+
+    <Fact>
+    Public Sub Transaccion_RevertidaNoDejaFilas()
+        Dim sql As New MotivosIngreso(da)
+        da.OpenConection()
+        da.BeginTransaction()
+        sql.MotivosIngreso_I(40, "Entrega", False)
+        ' A rule class that gets the same DataAccess opens and commits inside the caller's transaction.
+        da.OpenConection()
+        da.BeginTransaction()
+        sql.MotivosIngreso_I(41, "Mudanza", True)
+        da.CommitTransaction()
+        da.CloseConection()
+        da.RollbakTransaction()
+        da.CloseConection()
+
+        Assert.Equal(0, sql.MotivosIngreso_G1(40).Rows.Count)
+        Assert.Equal(0, sql.MotivosIngreso_G1(41).Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ErrorDeSql_LlegaComoExcepcion()
+        Dim sql As New MotivosIngreso(da)
+        da.OpenConection()
+        da.BeginTransaction()
+        Assert.ThrowsAny(Of DbException)(Sub() sql.MotivosIngreso_I(50, New String("x"c, 300), False))
+        ' As on SQL Server, the failed statement does not end the transaction.
+        sql.MotivosIngreso_I(51, "Visita", False)
+        da.CommitTransaction()
+        da.CloseConection()
+        Assert.Equal(1, sql.MotivosIngreso_G1(51).Rows.Count)
+    End Sub
+
+End Class
