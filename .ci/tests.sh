@@ -7,6 +7,10 @@ export MONO_IOMAP=all
 pkgs=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: *//')
 runner="$pkgs/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 [ -f "$runner" ] || { echo "xunit console runner not restored: $runner"; exit 1; }
+# The runner runs from bin/Release, so that Application.StartupPath is the programs' folder (the main window loads
+# its screens from there).
+cp "$(dirname "$runner")"/* bin/Release/
+runner=bin/Release/xunit.console.exe
 dlls=()
 for d in $(dotnet sln Brivitia.sln list | tr '\\' '/' | grep '^tests/' | xargs -n1 dirname); do
   n=$(basename "$d")

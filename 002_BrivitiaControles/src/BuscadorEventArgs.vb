@@ -28,6 +28,27 @@ Public Class BuscadorEventArgs
         End Set
     End Property
 
+    ''' <summary>
+    ''' The chosen row as a DataRowView: the bound row when the grid row has one, else a one-row view
+    ''' built from the row's cells under their column names. Nothing after a cancel.
+    ''' </summary>
+    Public ReadOnly Property Fila() As System.Data.DataRowView
+        Get
+            If _filaDevuelta Is Nothing Then Return Nothing
+            If TypeOf _filaDevuelta.DataBoundItem Is System.Data.DataRowView Then
+                Return CType(_filaDevuelta.DataBoundItem, System.Data.DataRowView)
+            End If
+            Dim dt As New System.Data.DataTable("Datos")
+            Dim valores As New List(Of Object)
+            For Each celda As System.Windows.Forms.DataGridViewCell In _filaDevuelta.Cells
+                dt.Columns.Add(celda.OwningColumn.Name)
+                valores.Add(celda.Value)
+            Next
+            dt.Rows.Add(valores.ToArray)
+            Return dt.DefaultView(0)
+        End Get
+    End Property
+
 #End Region
 
 End Class

@@ -1,5 +1,4 @@
-Imports Brivitia.Entidades
 <Serializable()>
 Public Class Liquidacion
-    Inherits Entidad
+    Inherits Brivitia.Entidades.Liquidacion
 End Class

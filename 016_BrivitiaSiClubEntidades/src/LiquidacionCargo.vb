@@ -1,5 +1,14 @@
-Imports Brivitia.Entidades
-<Serializable()>
+''' <summary>
+''' Column names of a member's charge in a settlement (table LiquidacionesCargos).
+''' </summary>
 Public Class LiquidacionCargo
-    Inherits Entidad
+    Inherits Brivitia.Entidades.Entidad
+
+    Public Enum Columnas
+        IdLiquidacionCargo
+        IdCliente
+        ImporteTotal
+        PorcDevengado
+        ObservacionExpensasDevExpensas
+    End Enum
 End Class

@@ -221,6 +221,8 @@ Public Class Socio
         NivelAutorizacion
         EsClienteGenerico
         UtilizaAppSoporte
+        IdFacturarA
+        Titular
     End Enum
 
     ''' <summary>

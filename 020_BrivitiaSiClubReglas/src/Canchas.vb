@@ -81,7 +81,7 @@ Public Class Canchas
 
                     Case Base.TipoSP._Delete
 
-                        .Cancha_D(o.idTipoCancha)
+                        .Cancha_D(o.idCancha)
                 End Select
             End With
 

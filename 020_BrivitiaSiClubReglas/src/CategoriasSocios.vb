@@ -84,6 +84,16 @@ Public Class CategoriasSocios
     End Sub
 
     Private Sub CargarUno(ByVal o As Brivitia.SiClub.Entidades.CategoriaSocio, ByVal dr As System.Data.DataRow)
+        With o
+            .IdCategoriaSocio = CInt(dr(Brivitia.SiClub.Entidades.CategoriaSocio.Columnas.IdCategoriaSocio.ToString))
+            .NombreCategoriaSocio = dr(Brivitia.SiClub.Entidades.CategoriaSocio.Columnas.NombreCategoriaSocio.ToString).ToString
+            If dr.Table.Columns.Contains(Brivitia.SiClub.Entidades.CategoriaSocio.Columnas.ImporteCuota.ToString) Then
+                .ImporteCuota = CDec(dr(Brivitia.SiClub.Entidades.CategoriaSocio.Columnas.ImporteCuota.ToString))
+                .DetalleExtra = dr(Brivitia.SiClub.Entidades.CategoriaSocio.Columnas.DetalleExtra.ToString).ToString
+                .IdCategoriaMayorEdad = If(IsDBNull(dr(Brivitia.SiClub.Entidades.CategoriaSocio.Columnas.IdCategoriaMayorEdad.ToString)), 0, CInt(dr(Brivitia.SiClub.Entidades.CategoriaSocio.Columnas.IdCategoriaMayorEdad.ToString)))
+                .PuedeJugarGolf = CBool(dr(Brivitia.SiClub.Entidades.CategoriaSocio.Columnas.PuedeJugarGolf.ToString))
+            End If
+        End With
     End Sub
 
     ''' <summary>

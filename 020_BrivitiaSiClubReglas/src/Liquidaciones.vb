@@ -385,7 +385,7 @@ Public Class Liquidaciones
                                         ' with each observation line right after its product.
                                         .Orden = listaProductos.Count + 1
                                         If String.IsNullOrEmpty(rCategoriaActividad(CategoriaActividad.Columnas.IdProducto.ToString()).ToString()) Then Throw New Exception("La Categoria/Actividad:  " & _
-                                                rCategoriaActividad(CategoriaActividad.Columnas.Actividad.ToString()).ToString() & " " & rCategoriaActividad(CategoriaActividad.Columnas.CategoriaActividad.ToString()).ToString() & _
+                                                rCategoriaActividad(LiquidacionDetalleCliente.Columnas.Actividad.ToString()).ToString() & " " & rCategoriaActividad(LiquidacionDetalleCliente.Columnas.CategoriaActividad.ToString()).ToString() & _
                                                 "  no tiene Producto definido")
                                         .Producto = miReglaProductos.GetUno(rCategoriaActividad(CategoriaActividad.Columnas.IdProducto.ToString()).ToString(), False, False, AccionesSiNoExisteRegistro.Vacio)
                                         ' Lines on invoice types that do not use taxes get a
@@ -779,12 +779,12 @@ Public Class Liquidaciones
             .Add(Socio.Columnas.IdCliente.ToString(), GetType(Long))
             .Add(Socio.Columnas.IdFacturarA.ToString(), GetType(Long))
             .Add(Socio.Columnas.Titular.ToString(), GetType(String))
-            .Add(Socio.Columnas.IdCategoria.ToString(), GetType(Integer))
+            .Add(LiquidacionDetalleCliente.Columnas.IdCategoriaSocio.ToString(), GetType(Integer))
             .Add(Categoria.Columnas.Descripcion.ToString(), GetType(String))
-            .Add(CategoriaActividad.Columnas.IdCategoria.ToString(), GetType(Integer))
-            .Add(CategoriaActividad.Columnas.CategoriaActividad.ToString(), GetType(String))
+            .Add(LiquidacionDetalleCliente.Columnas.IdCategoria.ToString(), GetType(Integer))
+            .Add(LiquidacionDetalleCliente.Columnas.CategoriaActividad.ToString(), GetType(String))
             .Add(CategoriaActividad.Columnas.IdActividad.ToString(), GetType(Integer))
-            .Add(CategoriaActividad.Columnas.Actividad.ToString(), GetType(String))
+            .Add(LiquidacionDetalleCliente.Columnas.Actividad.ToString(), GetType(String))
             .Add(LiquidacionDetalleCliente.Columnas.CantidadPersonas.ToString(), GetType(Decimal))
             .Add(LiquidacionDetalleCliente.Columnas.Precio.ToString(), GetType(Decimal))
             .Add(LiquidacionDetalleCliente.Columnas.Observacion.ToString(), GetType(String))
@@ -885,7 +885,7 @@ Public Class Liquidaciones
             End If
         End If
         If Not drAdicionalLiquidacion Is Nothing Then
-            where = where & String.Format(" AND {0} = {1}", CategoriaActividad.Columnas.IdCategoria.ToString(), drAdicionalLiquidacion(CategoriaActividad.Columnas.IdCategoria.ToString()))
+            where = where & String.Format(" AND {0} = {1}", LiquidacionDetalleCliente.Columnas.IdCategoria.ToString(), drAdicionalLiquidacion(LiquidacionDetalleCliente.Columnas.IdCategoria.ToString()))
             where = where & String.Format(" AND {0} = {1}", CategoriaActividad.Columnas.IdActividad.ToString(), drAdicionalLiquidacion(CategoriaActividad.Columnas.IdActividad.ToString()))
 
         End If
@@ -898,17 +898,17 @@ Public Class Liquidaciones
             rClientesAdicionales(Socio.Columnas.IdCliente.ToString()) = drLiquidacionesCargos(Socio.Columnas.IdCliente.ToString())
             rClientesAdicionales(Socio.Columnas.IdFacturarA.ToString()) = drLiquidacionesCargos(Socio.Columnas.IdFacturarA.ToString())
             rClientesAdicionales(Socio.Columnas.Titular.ToString()) = drLiquidacionesCargos(Socio.Columnas.Titular.ToString())
-            rClientesAdicionales(Socio.Columnas.IdCategoria.ToString()) = drLiquidacionesCargos(Socio.Columnas.IdCategoria.ToString())
+            rClientesAdicionales(LiquidacionDetalleCliente.Columnas.IdCategoriaSocio.ToString()) = drLiquidacionesCargos(Socio.Columnas.IdCategoria.ToString())
             rClientesAdicionales(Categoria.Columnas.Descripcion.ToString()) = drLiquidacionesCargos(Categoria.Columnas.Descripcion.ToString())
             If Not drAdicionalLiquidacion Is Nothing Then
-                rClientesAdicionales(CategoriaActividad.Columnas.IdCategoria.ToString()) = drAdicionalLiquidacion(CategoriaActividad.Columnas.IdCategoria.ToString())
-                rClientesAdicionales(CategoriaActividad.Columnas.CategoriaActividad.ToString()) = drAdicionalLiquidacion(CategoriaActividad.Columnas.CategoriaActividad.ToString())
+                rClientesAdicionales(LiquidacionDetalleCliente.Columnas.IdCategoria.ToString()) = drAdicionalLiquidacion(LiquidacionDetalleCliente.Columnas.IdCategoria.ToString())
+                rClientesAdicionales(LiquidacionDetalleCliente.Columnas.CategoriaActividad.ToString()) = drAdicionalLiquidacion(LiquidacionDetalleCliente.Columnas.CategoriaActividad.ToString())
                 rClientesAdicionales(CategoriaActividad.Columnas.IdActividad.ToString()) = drAdicionalLiquidacion(CategoriaActividad.Columnas.IdActividad.ToString())
-                rClientesAdicionales(CategoriaActividad.Columnas.Actividad.ToString()) = drAdicionalLiquidacion(Actividad.Columnas.Descripcion.ToString())
+                rClientesAdicionales(LiquidacionDetalleCliente.Columnas.Actividad.ToString()) = drAdicionalLiquidacion(Actividad.Columnas.Descripcion.ToString())
                 ' When the activity row has no CategoriaActividad name, the category's
                 ' description is used instead.
-                If String.IsNullOrEmpty(rClientesAdicionales(CategoriaActividad.Columnas.CategoriaActividad.ToString()).ToString) Then
-                    rClientesAdicionales(CategoriaActividad.Columnas.CategoriaActividad.ToString()) = drAdicionalLiquidacion(Categoria.Columnas.Descripcion.ToString())
+                If String.IsNullOrEmpty(rClientesAdicionales(LiquidacionDetalleCliente.Columnas.CategoriaActividad.ToString()).ToString) Then
+                    rClientesAdicionales(LiquidacionDetalleCliente.Columnas.CategoriaActividad.ToString()) = drAdicionalLiquidacion(Categoria.Columnas.Descripcion.ToString())
                 End If
             End If
             rClientesAdicionales(LiquidacionDetalleCliente.Columnas.CantidadPersonas.ToString()) = 0

@@ -27,7 +27,7 @@ Public Class Socios
     ''' <summary>
     ''' entidad must be a Socio at run time. It is converted when it is passed to Inserta.
     ''' </summary>
-    Public Overrides Sub Insertar(ByVal entidad As Entidades.Entidad)
+    Public Overrides Sub Insertar(ByVal entidad As Brivitia.Entidades.Entidad)
         EjecutaConTransaccion(Sub()
                                   Me.Inserta(entidad)
                               End Sub)
@@ -36,14 +36,14 @@ Public Class Socios
     ''' <summary>
     ''' entidad must be a Socio at run time.
     ''' </summary>
-    Public Overrides Sub Borrar(ByVal entidad As Entidades.Entidad)
+    Public Overrides Sub Borrar(ByVal entidad As Brivitia.Entidades.Entidad)
         EjecutaConTransaccion(Sub()
                                   EjecutaSP(entidad, TipoSP.Borrar)
                               End Sub)
 
     End Sub
 
-    Public Overrides Sub Actualizar(ByVal entidad As Entidades.Entidad)
+    Public Overrides Sub Actualizar(ByVal entidad As Brivitia.Entidades.Entidad)
         EjecutaConTransaccion(Sub()
                                   Me.Actualiza(entidad)
                               End Sub)
@@ -52,7 +52,7 @@ Public Class Socios
     ''' <summary>
     ''' entidad.Valor must not be Nothing, since it is converted to text before the search.
     ''' </summary>
-    Public Overrides Function Buscar(ByVal entidad As Entidades.Buscar) As DataTable
+    Public Overrides Function Buscar(ByVal entidad As Brivitia.Entidades.Buscar) As DataTable
         Return New SiClub.SqlServer.Socios(da).Buscar(entidad.Columna, entidad.Valor.ToString)
     End Function
 
@@ -293,20 +293,19 @@ Public Class Socios
     End Sub
 
     ''' <summary>
-    ''' Maps one row onto a member. The Id column becomes IdCliente and the IdCliente column becomes
-    ''' CodigoCliente. Each row also triggers lookups for document type, locality, cobrador,
+    ''' Maps one row onto a member. Each row also triggers lookups for document type, locality, cobrador,
     ''' profession and reason for leaving on the same DataAccess.
     ''' </summary>
     Private Sub CargarUno(ByVal o As Entidades.Socio, ByVal dr As System.Data.DataRow)
         With o
-            .IdCliente = dr.Field(Of Long)(Entidades.Socio.Columnas.Id.ToString)
+            .IdCliente = dr.Field(Of Long)(Entidades.Socio.Columnas.IdCliente.ToString)
             If dr.Field(Of Nullable(Of Long))(Entidades.Socio.Columnas.IdClienteCtaCte.ToString).HasValue Then
                 .IdClienteCtaCte = dr.Field(Of Long)(Entidades.Socio.Columnas.IdClienteCtaCte.ToString)
             End If
-            .CodigoCliente = dr.Field(Of Long)(Entidades.Socio.Columnas.IdCliente.ToString)
-            .NombreCliente = dr.Field(Of String)(Entidades.Socio.Columnas.Nombre.ToString)
-            .TipoDocCliente = New TiposDocumento(da).GetUno(dr.Field(Of String)(Entidades.Socio.Columnas.TipoDocumento.ToString)).TipoDocumento
-            .NroDocCliente = dr.Field(Of Long)(Entidades.Socio.Columnas.NroDocumento.ToString)
+            .CodigoCliente = dr.Field(Of Long)(Entidades.Socio.Columnas.CodigoCliente.ToString)
+            .NombreCliente = dr.Field(Of String)(Entidades.Socio.Columnas.NombreCliente.ToString)
+            .TipoDocCliente = New TiposDocumento(da).GetUno(dr.Field(Of String)(Entidades.Socio.Columnas.TipoDocCliente.ToString)).TipoDocumento
+            .NroDocCliente = dr.Field(Of Long)(Entidades.Socio.Columnas.NroDocCliente.ToString)
             .DireccionTrabajo = dr.Field(Of String)(Entidades.Socio.Columnas.DireccionTrabajo.ToString)
             .NombreSocio = .NombreCliente
             .Sexo = dr.Field(Of String)(Entidades.Socio.Columnas.Sexo.ToString).IfNull
@@ -354,14 +353,14 @@ Public Class Socios
             .Matricula = dr.Field(Of Nullable(Of Integer))(Entidades.Socio.Columnas.Matricula.ToString).IfNull
             ' A null EsVisitante is read as False.
             .EsVisitante = dr.Field(Of Nullable(Of Boolean))(Entidades.Socio.Columnas.EsVisitante.ToString).IfNull(False)
-            .FechaUltimoAcceso = dr.Field(Of Nullable(Of DateTime))(Entidades.Socio.Columnas.FechaAcceso.ToString).IfNull
+            .FechaUltimoAcceso = dr.Field(Of Nullable(Of DateTime))(Entidades.Socio.Columnas.FechaUltimoAcceso.ToString).IfNull
             .CBU = dr.Field(Of Nullable(Of Decimal))(Entidades.Socio.Columnas.CBU.ToString).IfNull
             .NombreCuenta = dr.Field(Of String)(Entidades.Socio.Columnas.NombreCuenta.ToString).IfNull
-            .IdCuentaBancariaClase = dr.Field(Of Nullable(Of Integer))(Entidades.Socio.Columnas.IdClaseCta.ToString).IfNull
+            .IdCuentaBancariaClase = dr.Field(Of Nullable(Of Integer))(Entidades.Socio.Columnas.IdCuentaBancariaClase.ToString).IfNull
             ' DebitoDirecto and Estado are read without Nullable, so a null in either column
             ' throws.
             .DebitoDirecto = dr.Field(Of Boolean)(Entidades.Socio.Columnas.DebitoDirecto.ToString)
-            .Activo = dr.Field(Of Boolean)(Entidades.Socio.Columnas.Estado.ToString)
+            .Activo = dr.Field(Of Boolean)(Entidades.Socio.Columnas.Activo.ToString)
         End With
     End Sub
 
@@ -509,8 +508,8 @@ Public Class Socios
             Dim socio As New SiClub.Entidades.Socio
             Dim _Audit As New SqlServer.Auditorias(da)
             ' Column widths are read once, before the loop, and applied to every row.
-            Dim anchoNombreET As Integer = New Publicos().GetAnchoCampo("Clientes", "NombreCliente")
-            Dim anchoTelET As Integer = New Publicos().GetAnchoCampo("Clientes", "Telefono")
+            Dim anchoNombreET As Integer = New Brivitia.Reglas.Publicos().GetAnchoCampo("Clientes", "NombreCliente")
+            Dim anchoTelET As Integer = New Brivitia.Reglas.Publicos().GetAnchoCampo("Clientes", "Telefono")
             Dim contador As Integer = 0
             ' The bar advances once per row, including rows not marked to import, and ends at the
             ' row count.

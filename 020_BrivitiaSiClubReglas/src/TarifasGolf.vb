@@ -33,7 +33,7 @@ Public Class TarifasGolf
     ''' The fee row and its category links are written in one transaction. Any failure rolls both
     ''' back and rethrows. The connection is closed either way.
     ''' </summary>
-    Public Overrides Sub Insertar(ByVal entidad As Entidades.Entidad)
+    Public Overrides Sub Insertar(ByVal entidad As Brivitia.Entidades.Entidad)
         Try
             da.OpenConection()
             da.BeginTransaction()
@@ -48,7 +48,7 @@ Public Class TarifasGolf
         End Try
     End Sub
 
-    Public Overrides Sub Borrar(ByVal entidad As Entidades.Entidad)
+    Public Overrides Sub Borrar(ByVal entidad As Brivitia.Entidades.Entidad)
         Try
             da.OpenConection()
             da.BeginTransaction()
@@ -62,7 +62,7 @@ Public Class TarifasGolf
         End Try
     End Sub
 
-    Public Overrides Sub Actualizar(ByVal entidad As Entidades.Entidad)
+    Public Overrides Sub Actualizar(ByVal entidad As Brivitia.Entidades.Entidad)
         Try
             da.OpenConection()
             da.BeginTransaction()
@@ -80,7 +80,7 @@ Public Class TarifasGolf
     ''' <summary>
     ''' Opens no connection itself, and neither does GetAll, so da must already be open.
     ''' </summary>
-    Public Overrides Function Buscar(ByVal entidad As Entidades.Buscar) As System.Data.DataTable
+    Public Overrides Function Buscar(ByVal entidad As Brivitia.Entidades.Buscar) As System.Data.DataTable
         Return New SqlServer.TarifasGolf(da).Buscar(entidad.Columna, entidad.Valor.ToString)
     End Function
 
@@ -91,7 +91,7 @@ Public Class TarifasGolf
     ''' <summary>
     ''' Throws InvalidCastException if the entity is not a TarifaGolf.
     ''' </summary>
-    Private Sub EjecutaSP(ByVal entidad As Entidades.Entidad, ByVal tipo As Base.TipoSP)
+    Private Sub EjecutaSP(ByVal entidad As Brivitia.Entidades.Entidad, ByVal tipo As Base.TipoSP)
         Dim tarifa As TarifaGolf = DirectCast(entidad, TarifaGolf)
         Dim tarifaGolfDB As SqlServer.TarifasGolf = New SqlServer.TarifasGolf(da)
         Dim categoriasTarifaGolfDB As SqlServer.CategoriasSociosTarifasGolf = New SqlServer.CategoriasSociosTarifasGolf(da)

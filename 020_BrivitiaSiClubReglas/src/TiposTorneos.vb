@@ -33,7 +33,7 @@ Public Class TiposTorneos
     ''' Insert, delete and update each run one stored procedure in their own transaction. They roll
     ''' back and rethrow on failure and always close the connection.
     ''' </summary>
-    Public Overrides Sub Insertar(ByVal entidad As Entidades.Entidad)
+    Public Overrides Sub Insertar(ByVal entidad As Brivitia.Entidades.Entidad)
         Try
             da.OpenConection()
             da.BeginTransaction()
@@ -48,7 +48,7 @@ Public Class TiposTorneos
         End Try
     End Sub
 
-    Public Overrides Sub Borrar(ByVal entidad As Entidades.Entidad)
+    Public Overrides Sub Borrar(ByVal entidad As Brivitia.Entidades.Entidad)
         Try
             da.OpenConection()
             da.BeginTransaction()
@@ -62,7 +62,7 @@ Public Class TiposTorneos
         End Try
     End Sub
 
-    Public Overrides Sub Actualizar(ByVal entidad As Entidades.Entidad)
+    Public Overrides Sub Actualizar(ByVal entidad As Brivitia.Entidades.Entidad)
         Try
             da.OpenConection()
             da.BeginTransaction()
@@ -81,7 +81,7 @@ Public Class TiposTorneos
     ''' Opens no connection itself, and neither does GetAll; GetTodos opens one before calling
     ''' GetAll.
     ''' </summary>
-    Public Overrides Function Buscar(ByVal entidad As Entidades.Buscar) As System.Data.DataTable
+    Public Overrides Function Buscar(ByVal entidad As Brivitia.Entidades.Buscar) As System.Data.DataTable
         Return New SqlServer.TiposTorneos(da).Buscar(entidad.Columna, entidad.Valor.ToString)
     End Function
 
@@ -89,7 +89,7 @@ Public Class TiposTorneos
         Return New SqlServer.TiposTorneos(da).TiposTorneos_GA
     End Function
 
-    Private Sub EjecutaSP(ByVal entidad As Entidades.Entidad, ByVal tipo As Base.TipoSP)
+    Private Sub EjecutaSP(ByVal entidad As Brivitia.Entidades.Entidad, ByVal tipo As Base.TipoSP)
         Dim o As TipoTorneo = DirectCast(entidad, TipoTorneo)
         Dim oDB As SqlServer.TiposTorneos = New SqlServer.TiposTorneos(da)
 

@@ -187,7 +187,7 @@ Public Class Torneos
         With o
             .IdTorneo = Integer.Parse(dr(Torneo.Columnas.IdTorneo.ToString).ToString)
             .NombreTorneo = dr(Torneo.Columnas.NombreTorneo.ToString).ToString
-            .TipoTorneo = New TiposTorneos(da)._GetUno(Integer.Parse(dr(Torneo.Columnas.TipoTorneo.ToString).ToString))
+            .TipoTorneo = New TiposTorneos(da)._GetUno(Integer.Parse(dr(Torneo.Columnas.IdTipoTorneo.ToString).ToString))
             .Estado = Boolean.Parse(dr(Torneo.Columnas.Estado.ToString).ToString)
             .FechaInicio = DateTime.Parse(dr(Torneo.Columnas.FechaInicio.ToString).ToString)
             .FechaFin = DateTime.Parse(dr(Torneo.Columnas.FechaFin.ToString).ToString)

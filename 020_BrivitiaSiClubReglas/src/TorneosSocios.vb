@@ -101,12 +101,12 @@ Public Class TorneosSocios
     ''' </summary>
     Private Sub CargarUno(ByVal o As TorneoSocio, ByVal dr As System.Data.DataRow)
         With o
-            .Torneo = New Torneos(da)._GetUno(Integer.Parse(dr(TorneoSocio.Columnas.Torneo.ToString()).ToString))
+            .Torneo = New Torneos(da)._GetUno(Integer.Parse(dr(TorneoSocio.Columnas.IdTorneo.ToString()).ToString))
             .FechaInscripcion = DateTime.Parse(dr(TorneoSocio.Columnas.FechaInscripcion.ToString()).ToString)
-            .Pago = Boolean.Parse(dr(TorneoSocio.Columnas.Pagado.ToString()).ToString)
+            .Pago = Boolean.Parse(dr(TorneoSocio.Columnas.Pago.ToString()).ToString)
             .MontoAbonado = Decimal.Parse(dr(TorneoSocio.Columnas.MontoAbonado.ToString()).ToString)
-            .Handicap = Integer.Parse(dr(TorneoSocio.Columnas.IdHandicap.ToString()).ToString)
-            .CategoriaTorneo = New CategoriasTorneos(da)._GetUno(Integer.Parse(dr(TorneoSocio.Columnas.CategoriaTorneo.ToString()).ToString))
+            .Handicap = Integer.Parse(dr(TorneoSocio.Columnas.Handicap.ToString()).ToString)
+            .CategoriaTorneo = New CategoriasTorneos(da)._GetUno(Integer.Parse(dr(TorneoSocio.Columnas.IdCategoriaTorneo.ToString()).ToString))
             ' NoSePuedeEliminar is set from ExisteCategoriaEnTorneo for this tournament and
             ' category.
             .CategoriaTorneo.NoSePuedeEliminar = New SqlServer.TorneosSocios(da).ExisteCategoriaEnTorneo(.Torneo.IdTorneo, .CategoriaTorneo.IdCategoriaTorneo)

@@ -165,7 +165,7 @@ Public Class ActividadesSocios
     ''' The keys are column names the select exposes. The values are the expressions those columns
     ''' come from in that query.
     ''' </summary>
-    Public Function Buscar(ByVal columna As String, ByVal valor As String) As DataTable
+    Public Overloads Function Buscar(ByVal columna As String, ByVal valor As String) As DataTable
         Return Buscar(columna, valor, AddressOf SelectTexto, "C.",
                       New Dictionary(Of String, String) From {
                           {"NombreCuenta", "CC.NombreCuenta"},

@@ -25,8 +25,4 @@ Public Class Sucursales
         Return GetDataTable(Columnas & " WHERE S.SoyLaCentral = 1 ORDER BY S.IdSucursal")
     End Function
 
-    Public Function Localidades_G1(ByVal idLocalidad As Integer) As DataTable
-        Return Consultar(_da, "SELECT IdLocalidad, NombreLocalidad, IdProvincia FROM Localidades WHERE IdLocalidad = @id", "@id", idLocalidad)
-    End Function
-
 End Class

@@ -1,0 +1,55 @@
+''' <summary>
+''' Data-entry date picker.
+''' Like TextBox, it recolors its LabelAsoc on focus and shows the required-field error icon.
+''' </summary>
+Public Class DateTimePicker
+    Inherits System.Windows.Forms.DateTimePicker
+    Implements ISeteoControl, IBindeos
+
+    Private ReadOnly erp As New System.Windows.Forms.ErrorProvider
+
+    Public Property ForeColorLostFocus() As System.Drawing.Color = Me.ForeColor
+    Public Property ForeColorFocus() As System.Drawing.Color = System.Drawing.Color.Red
+    Public Property IsRequired() As Boolean Implements ISeteoControl.IsRequired
+    Public Property IsPK() As Boolean Implements ISeteoControl.IsPK
+    Public Property LabelAsoc() As ILabelAsoc Implements ITieneLabelAsoc.LabelAsoc
+    Public Property Key() As String = "" Implements ISeteoControl.Key
+    Public Property BindearPropiedadControl() As String Implements IBindeos.BindearPropiedadControl
+    Public Property BindearPropiedadEntidad() As String Implements IBindeos.BindearPropiedadEntidad
+
+    ''' <summary>
+    ''' True when a required control holds no value.
+    ''' </summary>
+    Friend Function EstaVacio() As Boolean
+        Return Me.ShowCheckBox AndAlso Not Me.Checked
+    End Function
+
+    Protected Overrides Sub OnGotFocus(ByVal e As System.EventArgs)
+        MyBase.OnGotFocus(e)
+        If Me.LabelAsoc IsNot Nothing Then
+            Me.LabelAsoc.ForeColor = Me.ForeColorFocus
+        End If
+        Me.erp.SetError(Me, Nothing)
+    End Sub
+
+    Protected Overrides Sub OnLostFocus(ByVal e As System.EventArgs)
+        MyBase.OnLostFocus(e)
+        If Me.LabelAsoc IsNot Nothing Then
+            Me.LabelAsoc.ForeColor = Me.ForeColorLostFocus
+        End If
+    End Sub
+
+    Protected Overrides Sub OnValidated(ByVal e As System.EventArgs)
+        MyBase.OnValidated(e)
+        If Me.IsRequired AndAlso Me.EstaVacio() Then
+            If Me.LabelAsoc IsNot Nothing Then
+                Me.erp.SetError(Me, Me.LabelAsoc.Text & " es requerido.")
+            Else
+                Me.erp.SetError(Me, "Es requerido.")
+            End If
+        Else
+            Me.erp.SetError(Me, "")
+        End If
+    End Sub
+
+End Class

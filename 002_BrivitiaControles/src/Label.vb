@@ -1,0 +1,47 @@
+''' <summary>
+''' Label that data-entry controls name as their LabelAsoc; they recolor it on focus and use its
+''' text in required-field messages.
+''' </summary>
+Public Class Label
+    Inherits System.Windows.Forms.Label
+    Implements ILabelAsoc, ITieneLabelAsoc
+
+    Public Property LabelAsoc() As ILabelAsoc Implements ITieneLabelAsoc.LabelAsoc
+
+    Private Property ILabelAsoc_ForeColor() As System.Drawing.Color Implements ILabelAsoc.ForeColor
+        Get
+            Return Me.ForeColor
+        End Get
+        Set(ByVal value As System.Drawing.Color)
+            Me.ForeColor = value
+        End Set
+    End Property
+
+    Private Property ILabelAsoc_Text() As String Implements ILabelAsoc.Text
+        Get
+            Return Me.Text
+        End Get
+        Set(ByVal value As String)
+            Me.Text = value
+        End Set
+    End Property
+
+    Private Property ILabelAsoc_Visible() As Boolean Implements ILabelAsoc.Visible
+        Get
+            Return Me.Visible
+        End Get
+        Set(ByVal value As Boolean)
+            Me.Visible = value
+        End Set
+    End Property
+
+    Private Property ILabelAsoc_Enabled() As Boolean Implements ILabelAsoc.Enabled
+        Get
+            Return Me.Enabled
+        End Get
+        Set(ByVal value As Boolean)
+            Me.Enabled = value
+        End Set
+    End Property
+
+End Class

@@ -1,0 +1,33 @@
+Imports Brivitia.Datos
+Imports Brivitia.Entidades
+
+Public Class Empleados
+    Inherits Base
+
+    Public Sub New()
+        Me.New(New DataAccess())
+    End Sub
+
+    Public Sub New(ByVal accesoDatos As DataAccess)
+        Me.NombreEntidad = "Empleados"
+        Me.da = accesoDatos
+    End Sub
+
+    Private Sub CargarUno(ByVal o As Empleado, ByVal dr As DataRow)
+        o.IdEmpleado = CInt(dr(Empleado.Columnas.IdEmpleado.ToString))
+        o.NombreEmpleado = dr(Empleado.Columnas.NombreEmpleado.ToString).ToString
+        o.IdBanco = If(IsDBNull(dr(Empleado.Columnas.IdBanco.ToString)), 0, CInt(dr(Empleado.Columnas.IdBanco.ToString)))
+        o.NombreBanco = dr(Empleado.Columnas.NombreBanco.ToString).ToString
+    End Sub
+
+    ''' <summary>The employee, or an empty one when the id does not exist.</summary>
+    Public Function GetUno(ByVal idEmpleado As Integer) As Empleado
+        Return EjecutaConConexion(Function() CargaEntidad(Of Empleado)(New Brivitia.SqlServer.Empleados(da).Empleados_G1(idEmpleado), AddressOf CargarUno,
+                                                                    Function() New Empleado, AccionesSiNoExisteRegistro.Vacio, Nothing))
+    End Function
+
+    Public Function GetPorNombreExacto(ByVal nombre As String) As DataTable
+        Return EjecutaConConexion(Function() New Brivitia.SqlServer.Empleados(da).GetPorNombreExacto(nombre))
+    End Function
+
+End Class

@@ -1,0 +1,26 @@
+Imports Brivitia.Datos
+Imports Brivitia.Entidades
+
+Public Class TiposDocumento
+    Inherits Base
+
+    Public Sub New()
+        Me.New(New DataAccess())
+    End Sub
+
+    Public Sub New(ByVal accesoDatos As DataAccess)
+        Me.NombreEntidad = "TiposDocumento"
+        Me.da = accesoDatos
+    End Sub
+
+    ''' <summary>The document type; an unknown one throws.</summary>
+    Public Function GetUno(ByVal tipoDocumento As String) As TipoDocumento
+        Return EjecutaConConexion(Function() CargaEntidad(Of TipoDocumento)(New Brivitia.SqlServer.TiposDocumento(da).TiposDocumento_G1(tipoDocumento),
+                                                    Sub(o, dr)
+                                                        o.TipoDocumento = dr(Brivitia.Entidades.TipoDocumento.Columnas.TipoDocumento.ToString).ToString
+                                                        o.NombreTipoDocumento = dr(Brivitia.Entidades.TipoDocumento.Columnas.NombreTipoDocumento.ToString).ToString
+                                                    End Sub, Function() New TipoDocumento, AccionesSiNoExisteRegistro.Excepcion,
+                                                    Function() String.Format("No existe el tipo de documento {0}", tipoDocumento)))
+    End Function
+
+End Class

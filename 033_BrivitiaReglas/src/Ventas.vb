@@ -1,0 +1,94 @@
+Imports Brivitia.Datos
+Imports Brivitia.Entidades
+
+''' <summary>
+''' Sales documents: issuing one numbers it from VentasNumeros and writes its header, lines and
+''' observations on the caller's transaction.
+''' </summary>
+Public Class Ventas
+    Inherits Base
+
+    ''' <summary>Point of sale of the documents issued here.</summary>
+    Public Const CentroEmisorPorDefecto As Short = 1
+
+    Public Sub New()
+        Me.New(New DataAccess())
+    End Sub
+
+    Public Sub New(ByVal accesoDatos As DataAccess)
+        Me.NombreEntidad = "Ventas"
+        Me.da = accesoDatos
+    End Sub
+
+    ''' <summary>
+    ''' Issues a document of type idTipoComprobante to the customer with the given lines (quantity
+    ''' by list price, or by price where there is no list price) and observations. The letter is A
+    ''' for types that carry taxes and X otherwise. Runs on the caller's transaction.
+    ''' </summary>
+    Public Function GrabarComprobante(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal idCliente As Long, ByVal idCaja As Integer,
+                                      ByVal fecha As DateTime, ByVal vendedor As Empleado, ByVal idFormaPago As Integer, ByVal observacion As String,
+                                      ByVal iva As Decimal, ByVal productos As List(Of VentaProducto), ByVal observaciones As List(Of VentaObservacion),
+                                      ByVal imprimir As Boolean, ByVal metodo As Entidad.MetodoGrabacion, ByVal idFuncion As String, ByVal periodo As Integer,
+                                      ByVal cheques As Object, ByVal tarjetas As Object) As Venta
+        Dim tipo As TipoComprobante = New TiposComprobantes(da).GetUno(idTipoComprobante)
+        Dim v As New Venta
+        v.IdSucursal = idSucursal
+        v.TipoComprobante = tipo
+        v.LetraComprobante = If(tipo.UtilizaImpuestos, "A", "X")
+        v.CentroEmisor = CentroEmisorPorDefecto
+        v.Fecha = fecha
+        v.Cliente.IdCliente = idCliente
+        v.Usuario = If(Usuario.Actual Is Nothing, Nothing, Usuario.Actual.Nombre)
+        For Each p As VentaProducto In productos
+            v.ImporteTotal += p.Cantidad * If(p.PrecioLista <> 0, p.PrecioLista, p.Precio)
+        Next
+
+        Dim numeros As New VentasNumeros(da)
+        v.NumeroComprobante = numeros.GetProximoNumero(idSucursal, idTipoComprobante, v.LetraComprobante, v.CentroEmisor)
+        Dim sq As New Brivitia.SqlServer.Ventas(da)
+        sq.Ventas_I(idSucursal, idTipoComprobante, v.LetraComprobante, v.CentroEmisor, v.NumeroComprobante, fecha, idCliente, v.ImporteTotal, periodo, observacion, v.Usuario)
+        For Each p As VentaProducto In productos
+            sq.VentasProductos_I(idSucursal, idTipoComprobante, v.LetraComprobante, v.CentroEmisor, v.NumeroComprobante, p.Orden, p.Producto.IdProducto, p.Producto.NombreProducto,
+                                 p.Cantidad, If(p.PrecioLista <> 0, p.PrecioLista, p.Precio), p.Producto.Alicuota)
+        Next
+        For Each o As VentaObservacion In observaciones
+            sq.VentasObservaciones_I(idSucursal, idTipoComprobante, v.LetraComprobante, v.CentroEmisor, v.NumeroComprobante, o.Linea, o.Observacion)
+        Next
+        numeros.ActualizarNumero(New VentaNumero With {.IdSucursal = idSucursal, .IdTipoComprobante = idTipoComprobante, .LetraFiscal = v.LetraComprobante,
+                                                         .CentroEmisor = v.CentroEmisor, .Numero = v.NumeroComprobante, .Fecha = fecha})
+        Return v
+    End Function
+
+    ''' <summary>The document, or an error when it does not exist.</summary>
+    Public Function GetUna(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String, ByVal centroEmisor As Short, ByVal numero As Long) As Venta
+        Return EjecutaConConexion(Function() CargaEntidad(Of Venta)(New Brivitia.SqlServer.Ventas(da).Ventas_G1(idSucursal, idTipoComprobante, letra, centroEmisor, numero),
+                                                    Sub(o, dr)
+                                                        o.IdSucursal = CInt(dr(Venta.Columnas.IdSucursal.ToString))
+                                                        o.TipoComprobante = New TiposComprobantes(da).GetUno(dr(Venta.Columnas.IdTipoComprobante.ToString).ToString)
+                                                        o.LetraComprobante = dr(Venta.Columnas.LetraComprobante.ToString).ToString
+                                                        o.CentroEmisor = CShort(dr(Venta.Columnas.CentroEmisor.ToString))
+                                                        o.NumeroComprobante = CLng(dr(Venta.Columnas.NumeroComprobante.ToString))
+                                                        o.Fecha = CDate(dr(Venta.Columnas.Fecha.ToString))
+                                                        o.Cliente.IdCliente = CLng(dr(Venta.Columnas.IdCliente.ToString))
+                                                        o.ImporteTotal = CDec(dr(Venta.Columnas.ImporteTotal.ToString))
+                                                        o.Anulado = CBool(dr(Venta.Columnas.Anulado.ToString))
+                                                    End Sub, Function() New Venta, AccionesSiNoExisteRegistro.Excepcion,
+                                                    Function() String.Format("No existe el comprobante {0} {1} {2}-{3}", idTipoComprobante, letra, centroEmisor, numero)))
+    End Function
+
+    ''' <summary>Marks the document as cancelled, under the user set on it.</summary>
+    Public Sub AnularComprobante(ByVal comprobante As Venta, ByVal metodo As Entidad.MetodoGrabacion, ByVal idFuncion As String)
+        EjecutaConTransaccion(Sub() Call New Brivitia.SqlServer.Ventas(da).Ventas_UAnulado(comprobante.IdSucursal, comprobante.IdTipoComprobante, comprobante.LetraComprobante,
+                                                                               comprobante.CentroEmisor, comprobante.NumeroComprobante, comprobante.Usuario))
+    End Sub
+
+    ''' <summary>Deletes the documents with their lines and observations.</summary>
+    Public Sub EliminaComprobantes(ByVal comprobantes As List(Of Venta))
+        EjecutaConTransaccion(Sub()
+                                  For Each c As Venta In comprobantes
+                                      Call New Brivitia.SqlServer.Ventas(da).Ventas_D(c.IdSucursal, c.IdTipoComprobante, c.LetraComprobante, c.CentroEmisor, c.NumeroComprobante)
+                                  Next
+                              End Sub)
+    End Sub
+
+End Class

@@ -1,0 +1,95 @@
+using System;
+using System.Diagnostics;
+using System.IO;
+using System.Linq;
+using System.Windows.Forms;
+using Xunit;
+
+namespace Brivitia.Win.Tests
+{
+    /// <summary>
+    /// Creates brivitia_win from database/Brivitia.sql and Menu.sql through the SQL Server stand-in.
+    /// </summary>
+    public class BaseDeDatos
+    {
+        public BaseDeDatos()
+        {
+            string carpeta = AppDomain.CurrentDomain.BaseDirectory;
+            string brivitia = Path.GetFullPath(Path.Combine(carpeta, "..", "..", "database", "Brivitia.sql"));
+            string menu = Path.Combine(carpeta, "Menu.sql");
+            var psi = new ProcessStartInfo("mono", "\"" + Path.Combine(carpeta, "SqlServerStandIn.exe") + "\" createdb brivitia_win \"" + brivitia + "\" \"" + menu + "\"")
+            {
+                UseShellExecute = false,
+                RedirectStandardError = true,
+                RedirectStandardOutput = true
+            };
+            using (Process p = Process.Start(psi))
+            {
+                string errores = p.StandardError.ReadToEnd();
+                p.WaitForExit();
+                if (p.ExitCode != 0) throw new InvalidOperationException("createdb: " + errores);
+            }
+        }
+    }
+
+    /// <summary>
+    /// The start of a program: login and the main window's menu.
+    /// </summary>
+    public class InicioTests : IClassFixture<BaseDeDatos>
+    {
+        [Fact]
+        public void ElLoginRechazaUnaClaveIncorrecta()
+        {
+            Brivitia.Entidades.Usuario.Actual = null;
+            using (var login = new BaseLogin("Prueba"))
+            {
+                login.Show();
+                login.txtUsuario.Text = "vendedor";
+                login.txtPwd.Text = "otra";
+                ((IButtonControl)login.AcceptButton).PerformClick();
+
+                Assert.NotEqual(DialogResult.OK, login.DialogResult);
+                Assert.True(login.Visible);
+                Assert.NotEqual("", login.Mensaje);
+                Assert.Null(Brivitia.Entidades.Usuario.Actual);
+            }
+        }
+
+        [Fact]
+        public void ElMenuMuestraSoloLoConcedidoYAbreLaPantallaComoHijaMdi()
+        {
+            // The shipped settings turn the update check off.
+            File.WriteAllText(Path.Combine(Application.StartupPath, "ActualizaVersion.sin"), "False");
+
+            // Answers the login window when the start shows it.
+            var timer = new Timer { Interval = 100 };
+            timer.Tick += (s, e) =>
+            {
+                BaseLogin login = Application.OpenForms.OfType<BaseLogin>().FirstOrDefault();
+                if (login == null) return;
+                timer.Stop();
+                login.txtUsuario.Text = "vendedor";
+                login.txtPwd.Text = "clave";
+                ((IButtonControl)login.AcceptButton).PerformClick();
+            };
+            timer.Start();
+
+            using (var principal = new BasePrincipal())
+            {
+                principal.Show();
+                Application.DoEvents();
+
+                Assert.Equal("vendedor", Brivitia.Entidades.Usuario.Actual.Nombre);
+                Assert.Equal(new[] { "MNU_VENTAS" }, principal.MainMenuStrip.Items.Cast<ToolStripItem>().Select(i => i.Name).ToArray());
+
+                var menu = (ToolStripMenuItem)principal.MainMenuStrip.Items[0];
+                Assert.Equal(new[] { "VISOR" }, menu.DropDownItems.Cast<ToolStripItem>().Select(i => i.Name).ToArray());
+                menu.DropDownItems[0].PerformClick();
+                Application.DoEvents();
+
+                Form hija = Assert.Single(principal.MdiChildren);
+                Assert.IsType<VisorReportes>(hija);
+            }
+        }
+    }
+}
