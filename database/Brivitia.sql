@@ -81,3 +81,52 @@ INSERT INTO Roles (Id, Nombre, Descripcion) VALUES ('ADMIN', 'Administrador', 'T
 INSERT INTO UsuariosRoles (IdUsuario, IdRol, IdSucursal) VALUES ('admin', 'ADMIN', 1);
 
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'NOMBREEMPRESA', 'Nombre de la empresa', 'Empresa');
+
+-- Correo (028 Interfases): las bandejas que se copian del servidor (IdBandeja es la clave de sus
+-- mensajes, RutaBandeja la carpeta del servidor), los mensajes copiados con su vínculo a un
+-- cliente (CLI) o proveedor (PRV), los nombres de sus adjuntos y los correos de los contactos de
+-- los clientes.
+CREATE TABLE Bandejas (
+    IdBandeja varchar(20) NOT NULL PRIMARY KEY,
+    RutaBandeja varchar(200) NOT NULL,
+    TipoBandeja varchar(20) NOT NULL
+);
+
+CREATE TABLE Mensajes (
+    IdBandeja varchar(20) NOT NULL,
+    IdMensaje int NOT NULL,
+    IdUsuario varchar(50) NULL,
+    Uids int NOT NULL,
+    Asunto varchar(max) NULL,
+    Remitente varchar(max) NULL,
+    Destinatarios varchar(max) NULL,
+    CopiaPara varchar(max) NULL,
+    CopiaOculta varchar(max) NULL,
+    FechaEnvio datetime NULL,
+    CuerpoTexto varchar(max) NULL,
+    CuerpoHtml varchar(max) NULL,
+    Leido bit NOT NULL,
+    TipoContacto varchar(3) NULL,
+    IdCliente bigint NULL,
+    IdProveedor bigint NULL,
+    Adjuntos bit NOT NULL,
+    PRIMARY KEY (IdBandeja, IdMensaje)
+);
+
+CREATE TABLE MensajesAdjuntos (
+    IdBandeja varchar(20) NOT NULL,
+    IdMensaje int NOT NULL,
+    IdUsuario varchar(50) NULL,
+    IdAdjunto int NOT NULL,
+    NombAdjun varchar(500) NULL
+);
+
+CREATE TABLE ClientesContactos (
+    IdCliente bigint NOT NULL,
+    IdContacto int NOT NULL,
+    CorreoElectronico varchar(100) NULL,
+    PRIMARY KEY (IdCliente, IdContacto)
+);
+
+INSERT INTO Bandejas (IdBandeja, RutaBandeja, TipoBandeja) VALUES ('INBOX', 'INBOX', 'CORREO');
+INSERT INTO Bandejas (IdBandeja, RutaBandeja, TipoBandeja) VALUES ('SENTS', 'Sent', 'CORREO');

@@ -8,6 +8,11 @@ Public Class Cliente
 
     Public Property IdCliente As Long
 
+    Public Enum Columnas
+        IdCliente
+        CodigoCliente
+    End Enum
+
     Public Enum Alicuota2DeProductoSegun
         NoAplicable
     End Enum

@@ -24,9 +24,9 @@ Public Class Auditorias
     Public Sub Insertar(ByVal tabla As String, ByVal operacion As OperacionesAuditorias, ByVal usuario As String, ByVal condicion As String, ByVal conTransaccion As Boolean)
         Dim sq As New Brivitia.SqlServer.Auditorias(da)
         If conTransaccion Then
-            sq.Auditorias_I(tabla, operacion.ToString(), usuario, condicion)
+            sq.Auditorias_I(tabla, operacion.ToString().Substring(0, 1), usuario, condicion)
         Else
-            EjecutaConTransaccion(Sub() sq.Auditorias_I(tabla, operacion.ToString(), usuario, condicion))
+            EjecutaConTransaccion(Sub() sq.Auditorias_I(tabla, operacion.ToString().Substring(0, 1), usuario, condicion))
         End If
     End Sub
 

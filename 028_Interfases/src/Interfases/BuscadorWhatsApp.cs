@@ -226,7 +226,7 @@ namespace Interfases
             eGrilla.FormateaGrilla(ugDestinatario.DisplayLayout, 0, "TelefonoProveedor", "Teléfono", ref posicion, 120);
 
             CargaBarraSistema(4, eGrilla.CantidadRegistrosParaStatusbar(ugDestinatario));
-            FiltrosGrilla(new string[] { "CodigoCliente" });
+            FiltrosGrilla(new string[] { "CodigoProveedor" });
         }
 
         /// <summary>
