@@ -11,6 +11,7 @@ CREATE TABLE Empleados (IdEmpleado int NOT NULL PRIMARY KEY, NombreEmpleado varc
 CREATE TABLE TiposDocumento (TipoDocumento varchar(10) NOT NULL PRIMARY KEY, NombreTipoDocumento varchar(50) NULL);
 CREATE TABLE CategoriasFiscales (IdCategoriaFiscal int NOT NULL PRIMARY KEY, NombreCategoriaFiscal varchar(50) NOT NULL);
 CREATE TABLE CuentasBancariasClase (IdCuentaBancariaClase int NOT NULL PRIMARY KEY, NombreCuentaBancariaClase varchar(50) NOT NULL);
+CREATE TABLE Calles (IdCalle int NOT NULL PRIMARY KEY, NombreCalle varchar(100) NOT NULL);
 CREATE TABLE ContabilidadCuentas (IdCuenta bigint NOT NULL PRIMARY KEY, NombreCuenta varchar(100) NOT NULL);
 CREATE TABLE Productos (IdProducto varchar(20) NOT NULL PRIMARY KEY, NombreProducto varchar(200) NOT NULL, Alicuota decimal(10,2) NOT NULL DEFAULT 0, EsObservacion bit NOT NULL DEFAULT 0);
 CREATE TABLE TiposComprobantes (IdTipoComprobante varchar(10) NOT NULL PRIMARY KEY, DescripcionAbrev varchar(30) NULL, UtilizaImpuestos bit NOT NULL DEFAULT 0);
@@ -79,12 +80,12 @@ CREATE TABLE CtasCtesSocios (tipoDocSocio varchar(10) NOT NULL, nroDocSocio bigi
   NumeroComprobante bigint NOT NULL, Fecha datetime NULL, FechaVencimiento datetime NULL, ImporteTotal decimal(18,2) NULL, Saldo decimal(18,2) NULL, IdFormaPago int NULL,
   IdCategoria int NULL, Observacion varchar(500) NULL, IdTipoComprobante2 varchar(10) NULL, NumeroComprobante2 bigint NULL, Periodo2 int NULL,
   ImportePesos decimal(18,2) NULL, ImporteDolares decimal(18,2) NULL, ImporteEuros decimal(18,2) NULL, ImporteCheques decimal(18,2) NULL, ImporteTickets decimal(18,2) NULL,
-  ImporteTransfBancaria decimal(18,2) NULL);
+  ImporteTransfBancaria decimal(18,2) NULL, IdCuentaBancaria int NULL);
 CREATE TABLE CtasCtesSociosAuxiliarPagos (tipoDocSocio varchar(10) NOT NULL, nroDocSocio bigint NOT NULL, Periodo int NOT NULL, IdTipoComprobante varchar(10) NOT NULL,
   NumeroComprobante bigint NOT NULL, Fecha datetime NULL, FechaVencimiento datetime NULL, ImporteTotal decimal(18,2) NULL, Saldo decimal(18,2) NULL, IdFormaPago int NULL,
   IdCategoria int NULL, Observacion varchar(500) NULL, IdTipoComprobante2 varchar(10) NULL, NumeroComprobante2 bigint NULL, Periodo2 int NULL,
   ImportePesos decimal(18,2) NULL, ImporteDolares decimal(18,2) NULL, ImporteEuros decimal(18,2) NULL, ImporteCheques decimal(18,2) NULL, ImporteTickets decimal(18,2) NULL,
-  ImporteTransfBancaria decimal(18,2) NULL);
+  ImporteTransfBancaria decimal(18,2) NULL, IdCuentaBancaria int NULL);
 CREATE TABLE CtasCtesSociosPagos (IdSucursal int NOT NULL, tipoDocSocio varchar(10) NOT NULL, nroDocSocio bigint NOT NULL, Periodo int NOT NULL, IdTipoComprobante varchar(10) NOT NULL,
   NumeroComprobante bigint NOT NULL, IdTipoComprobante2 varchar(10) NULL, NumeroComprobante2 bigint NULL, Periodo2 int NULL, Importe decimal(18,2) NULL, ImporteCuota decimal(18,2) NULL);
 
@@ -100,12 +101,14 @@ CREATE TABLE turnocancha (idCancha int NOT NULL, fechaturno datetime NOT NULL, h
 -- Visitors.
 CREATE TABLE Visitantes (TipoDocVisitante varchar(10) NOT NULL, NroDocVisitante bigint NOT NULL, NombreVisitante varchar(100) NOT NULL, Direccion varchar(200) NULL,
   IdLocalidad int NULL, Telefono varchar(50) NULL, Celular varchar(50) NULL, CorreoElectronico varchar(100) NULL, FechaNacimiento datetime NULL, FechaAlta datetime NULL,
-  Observacion varchar(500) NULL, Foto varbinary(max) NULL, PRIMARY KEY (TipoDocVisitante, NroDocVisitante));
+  Observacion varchar(500) NULL, Foto varbinary(max) NULL, FechaUltimoAcceso datetime NULL, PRIMARY KEY (TipoDocVisitante, NroDocVisitante));
 
 -- Golf: tournaments, their categories, fees and players, and the federation's golfers.
 CREATE TABLE TiposTorneos (IdTipoTorneo int NOT NULL PRIMARY KEY, NombreTipoTorneo varchar(100) NOT NULL, HandicapAl85 bit NULL);
 CREATE TABLE CategoriasTorneos (IdCategoriaTorneo int NOT NULL PRIMARY KEY, NombreCategoriaTorneo varchar(100) NOT NULL, NoSePuedeEliminar bit NULL);
-CREATE TABLE TarifasGolf (IdTarifaGolf int NOT NULL PRIMARY KEY, NombreTarifaGolf varchar(100) NOT NULL, MontoSugerido decimal(18,2) NULL, AñosDesde int NULL, AñosHasta int NULL);
+-- añosdesde/añoshasta are the code's AñosDesde/AñosHasta (names are case-insensitive); spelled in lower case because the
+-- stand-in keeps the case of a non-ASCII name in CREATE TABLE but the program's unquoted names fold to lower case.
+CREATE TABLE TarifasGolf (IdTarifaGolf int NOT NULL PRIMARY KEY, NombreTarifaGolf varchar(100) NOT NULL, MontoSugerido decimal(18,2) NULL, añosdesde int NULL, añoshasta int NULL);
 CREATE TABLE CategoriasSociosTarifasGolf (IdCategoriaSocio int NOT NULL, IdTarifaGolf int NOT NULL);
 CREATE TABLE Torneos (IdTorneo int NOT NULL PRIMARY KEY, NombreTorneo varchar(100) NOT NULL, IdTipoTorneo int NOT NULL, Estado bit NOT NULL, FechaInicio datetime NULL,
   FechaFin datetime NULL, MaximoJugadores int NULL);
@@ -138,11 +141,18 @@ CREATE VIEW Categorias AS
   SELECT IdCategoriaSocio AS IdCategoria, NombreCategoriaSocio AS NombreCategoria, ImporteCuota, DetalleExtra, IdCategoriaMayorEdad, PuedeJugarGolf, EsVitalicio
   FROM CategoriasSocios;
 
--- The members under the names the tournament, booking and account SQL read.
+-- The members under the names the tournament, booking and account SQL read, with every column of Clientes
+-- (the tournament's players are loaded from it as whole members).
 CREATE VIEW Socios AS
-  SELECT IdCliente, TipoDocCliente AS TipoDocSocio, NroDocCliente AS NroDocSocio, NombreCliente AS NombreSocio, NombreCliente AS Nombre, Telefono, Celular, IdCategoria,
-         Matricula, EsVisitante, Handicap, FechaNacimiento, FechaBaja, Activo, IdSucursal
-  FROM Clientes;
+  SELECT C.*, C.TipoDocCliente AS TipoDocSocio, C.NroDocCliente AS NroDocSocio, C.NombreCliente AS NombreSocio, C.NombreCliente AS Nombre
+  FROM Clientes C;
+
+-- The audit copies of the members under the names the member audit report reads.
+CREATE VIEW AuditoriaSocios AS
+  SELECT OperacionAuditoria, FechaAuditoria, UsuarioAuditoria, IdCliente, TipoDocCliente AS TipoDocSocio, NroDocCliente AS NroDocSocio, NombreCliente AS NombreSocio,
+         Sexo, Direccion, IdLocalidad, Telefono, Celular, Handicap, CorreoElectronico AS Email, FechaNacimiento, FechaAlta, IdProfesion, DireccionTrabajo AS DireccionCobro,
+         IdCobrador, IdCategoria, FechaBaja, idMotivoBaja, FechaUltimoAcceso, EsVisitante, Matricula, Foto, Observacion, CBU, NombreCuenta, IdCuentaBancariaClase, DebitoDirecto
+  FROM AuditoriaClientes;
 
 -- Shipped data: document types, tax categories, account classes, the document types of the fees and the parameters the code reads.
 INSERT INTO TiposDocumento (TipoDocumento, NombreTipoDocumento) VALUES ('DNI', 'Documento Nacional de Identidad');
@@ -156,3 +166,11 @@ INSERT INTO CuentasBancariasClase (IdCuentaBancariaClase, NombreCuentaBancariaCl
 INSERT INTO TiposComprobantes (IdTipoComprobante, DescripcionAbrev, UtilizaImpuestos) VALUES ('CUOTA', 'Cuota', 0);
 INSERT INTO TiposComprobantes (IdTipoComprobante, DescripcionAbrev, UtilizaImpuestos) VALUES ('RECIBO', 'Recibo', 0);
 INSERT INTO TiposComprobantes (IdTipoComprobante, DescripcionAbrev, UtilizaImpuestos) VALUES ('FACT-CYO', 'Factura', 1);
+INSERT INTO Calles (IdCalle, NombreCalle) VALUES (1, 'Sin calle');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'SOCIOS_PERIODO_RECIBOS', 'Período aaaamm de la próxima generación de cuotas', '202501');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'SOCIOS_VENCIMIENTO_RECIBOS', 'Día de vencimiento de las cuotas', '10');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'TIPODOCUMENTOSOCIO', 'Tipo de documento por defecto de los socios', 'DNI');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'TIPODOCUMENTOCLIENTE', 'Tipo de documento por defecto de los clientes', 'DNI');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CATEGORIAFISCALEMPRESA', 'Categoría fiscal de la empresa', '2');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'TAMAÑOMAXIMOIMAGENES', 'Tamaño máximo de las imágenes en KB', '500');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'TORNEOCUOTASPERMITIDAS', 'Cuotas adeudadas permitidas para inscribirse en un torneo', '2');

@@ -555,10 +555,10 @@ Public Class CuentasCorrientesSocios
         For Each r As DataRow In dtsoc.Rows
             If IsDBNull(r("FechaBaja")) Then
                 Dim dr As DataRow = dt.NewRow
-                Dim TipoDoc As String = r("tipoDocSocio").ToString
-                Dim Nrodoc As Long = Long.Parse(r("nroDocSocio").ToString)
+                Dim TipoDoc As String = r("TipoDocCliente").ToString
+                Dim Nrodoc As Long = Long.Parse(r("NroDocCliente").ToString)
                 dr("Documento") = Nrodoc
-                dr("Socio") = r("NombreSocio").ToString
+                dr("Socio") = r("NombreCliente").ToString
                 If Not IsDBNull(r("IdCategoriaMayorEdad")) Then
                     ' Members born before the cutoff get the IdCategoriaMayorEdad category and are
                     ' flagged "SI" in CambioCategoria. Otherwise the column stays DBNull.
@@ -567,14 +567,14 @@ Public Class CuentasCorrientesSocios
                         dr("CambioCategoria") = "SI"
                     Else
                         cate = New Entidades.Categoria
-                        cate.IdCategoria = Integer.Parse(r("IdCategoria1").ToString)
-                        cate.NombreCategoria = r("nombreCategoriasocio").ToString
+                        cate.IdCategoria = Integer.Parse(r("IdCategoria").ToString)
+                        cate.NombreCategoria = r("NombreCategoria").ToString
                         cate.ImporteCuota = Decimal.Parse(r("ImporteCuota").ToString)
                     End If
                 Else
                     cate = New Entidades.Categoria
-                    cate.IdCategoria = Integer.Parse(r("IdCategoria1").ToString)
-                    cate.NombreCategoria = r("nombreCategoriasocio").ToString
+                    cate.IdCategoria = Integer.Parse(r("IdCategoria").ToString)
+                    cate.NombreCategoria = r("NombreCategoria").ToString
                     cate.ImporteCuota = Decimal.Parse(r("ImporteCuota").ToString)
                 End If
 
@@ -658,19 +658,20 @@ Public Class CuentasCorrientesSocios
                             Socio = soc._GetUno(cli)
                             cate = cat.GetUno(Integer.Parse(r("IdCategoriaMayorEdad").ToString))
                             Socio.Categoria = cate
+                            Socio.IdCategoria = cate.IdCategoria
                             Socio.Usuario = Brivitia.Entidades.Usuario.Actual.Nombre
                             ' The category change is written through the shared DataAccess, so it
                             ' is undone if a later fee fails.
                             soc.Actualiza(Socio)
                         Else
-                            Socio.IdCliente = cli
+                            Socio = soc._GetUno(cli)
                             cate = New Entidades.Categoria
                             cate.IdCategoria = Integer.Parse(r("IdCategoria").ToString)
                             cate.NombreCategoria = r("nombreCategoria").ToString
                             cate.ImporteCuota = Decimal.Parse(r("ImporteCuota").ToString)
                         End If
                     Else
-                        Socio.IdCliente = cli
+                        Socio = soc._GetUno(cli)
                         cate = New Entidades.Categoria
                         cate.IdCategoria = Integer.Parse(r("IdCategoria").ToString)
                         cate.NombreCategoria = r("nombreCategoria").ToString
@@ -678,8 +679,9 @@ Public Class CuentasCorrientesSocios
                     End If
 
 
-                    Dim dtpago As New DataTable
+                    Dim dtpago As DataTable = Me.GetComprobantesConSaldo(Socio.TipoDocSocio.TipoDocumento, Socio.NroDocSocio, "RECIBO", Periodo)
                     Dim Anticipos As New List(Of Entidades.CuentaCorrienteSocios)
+                    Cancelado = 0
                     If dtpago.Rows.Count > 0 Then
                         Dim totalAplicado As Decimal = cate.ImporteCuota
                         For Each rp As DataRow In dtpago.Rows

@@ -45,7 +45,7 @@ Public Class Profesiones
                                             Sub(o, dr)
                                                 o.IdProfesion = CInt(dr(Profesion.Columnas.IdProfesion.ToString))
                                                 o.NombreProfesion = dr(Profesion.Columnas.NombreProfesion.ToString).ToString
-                                            End Sub, Function() New Profesion, AccionesSiNoExisteRegistro.Excepcion,
+                                            End Sub, Function() New Profesion, AccionesSiNoExisteRegistro.Vacio,
                                             Function() String.Format("No existe la Profesion con Id {0}", idProfesion)))
     End Function
 

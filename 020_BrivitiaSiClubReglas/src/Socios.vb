@@ -306,6 +306,8 @@ Public Class Socios
             .NombreCliente = dr.Field(Of String)(Entidades.Socio.Columnas.NombreCliente.ToString)
             .TipoDocCliente = New TiposDocumento(da).GetUno(dr.Field(Of String)(Entidades.Socio.Columnas.TipoDocCliente.ToString)).TipoDocumento
             .NroDocCliente = dr.Field(Of Long)(Entidades.Socio.Columnas.NroDocCliente.ToString)
+            .TipoDocSocio.TipoDocumento = .TipoDocCliente
+            .NroDocSocio = .NroDocCliente
             .DireccionTrabajo = dr.Field(Of String)(Entidades.Socio.Columnas.DireccionTrabajo.ToString)
             .NombreSocio = .NombreCliente
             .Sexo = dr.Field(Of String)(Entidades.Socio.Columnas.Sexo.ToString).IfNull

@@ -51,9 +51,9 @@ Public Class Turnos
             .AppendLine("   ,'" & Me.ObtenerFecha(fdestino) & "'")
             .AppendLine("   ,'" & dr("horario").ToString.Replace("'", "''") & "'")
             .AppendLine("   ,'" & dr("TipoDocSocio").ToString.Replace("'", "''") & "'")
-            .AppendLine("   ," & dr("NroDocSocio").ToString)
+            .AppendLine("   ," & If(IsDBNull(dr("NroDocSocio")), "NULL", dr("NroDocSocio").ToString))
             .AppendLine("   ,'" & dr("TipoDocVisitante").ToString.Replace("'", "''") & "'")
-            .AppendLine("   ," & dr("NroDocVisitante").ToString)
+            .AppendLine("   ," & If(IsDBNull(dr("NroDocVisitante")), "NULL", dr("NroDocVisitante").ToString))
 
             .AppendLine(")")
           End With

@@ -1,0 +1,68 @@
+Imports Brivitia.SiClub.Entidades
+Imports Brivitia.SiClub.Reglas
+
+<Collection("siclub")>
+Public Class SociosTests
+
+    Public Sub New(ByVal bd As BaseSiClub)
+    End Sub
+
+    <Fact>
+    Public Sub UnSocioSeCreaEditaYSeEncuentraConSuGrupoFamiliarYSusActividades()
+        Dim idCategoria As Integer = NuevaCategoria(1000D)
+        BaseSiClub.Ejecutar("INSERT INTO ActividadesSocios (IdActividad, NombreActividad) VALUES (11, 'Tenis')")
+        BaseSiClub.Ejecutar("INSERT INTO CategoriasActividades (IdCategoriaActividad, NombreCategoriaActividad, IdActividad, ImporteCategoriaActividad) VALUES (1, 'Mensual', 11, 300)")
+        Dim reglas As New Socios()
+
+        Dim hijo As Socio = NuevoSocio("Gomez Ana", idCategoria)
+        reglas.Insertar(hijo)
+        Dim titular As Socio = NuevoSocio("Gomez Luis", idCategoria)
+        titular.Actividades = Actividades(11, 1)
+        titular.GrupoFamiliar = New DataTable()
+        titular.GrupoFamiliar.Columns.Add("IdSocio", GetType(Long))
+        titular.GrupoFamiliar.Rows.Add(hijo.IdCliente)
+        reglas.Insertar(titular)
+
+        Dim leido As Socio = reglas.GetUno(titular.IdCliente)
+        leido.NombreCliente = "Gomez Luis Alberto"
+        leido.Telefono = "4251111"
+        leido.Usuario = "admin"
+        leido.Actividades = titular.Actividades
+        reglas.Actualizar(leido)
+
+        Dim encontrado As DataRow = reglas.GetPorNombre("Luis Alberto").Rows.Cast(Of DataRow).Single()
+        Assert.Equal(titular.IdCliente, CLng(encontrado("IdCliente")))
+        Dim otraVez As Socio = reglas.GetUno(titular.IdCliente)
+        Assert.Equal("4251111", otraVez.Telefono)
+        Assert.Equal(titular.NroDocCliente, otraVez.NroDocCliente)
+        Assert.Equal(hijo.IdCliente, reglas.GetSociosFamiliar(titular.IdCliente).Single().IdSocio)
+        Assert.Equal(titular.IdCliente, reglas.GetUno(hijo.IdCliente).IdClienteCtaCte)
+        Assert.Equal(1, reglas.Get1PorCodigo(titular.CodigoCliente, True, False).Rows.Count)
+        Assert.Equal(1, reglas.Get1PorCodigo(hijo.CodigoCliente, False, True).Rows.Count)
+        Dim actividad As DataRow = New SociosActividades().GetSociosActividades(titular.IdCliente).Rows.Cast(Of DataRow).Single()
+        Assert.Equal("Tenis", actividad("NombreActividad"))
+        Assert.Equal(2, BaseSiClub.Consultar("SELECT * FROM AuditoriaClientes WHERE IdCliente = " & titular.IdCliente).Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ElInformeDeAuditoriaFiltraAltasYModificacionesDelSocio()
+        Dim reglas As New Socios()
+        Dim socio As Socio = NuevoSocio("Paz Elena", NuevaCategoria(500D))
+        reglas.Insertar(socio)
+        socio.Telefono = "155000"
+        reglas.Actualizar(socio)
+        Dim altas As DataTable = reglas.GetAuditoriaSocios(Date.Today, Date.Today, "DNI", socio.NroDocCliente, "A")
+        Dim modificaciones As DataTable = reglas.GetAuditoriaSocios(Date.Today, Date.Today, "DNI", socio.NroDocCliente, "M")
+        Assert.Equal("Paz Elena", altas.Rows.Cast(Of DataRow).Single()("NombreSocio"))
+        Assert.Equal("155000", modificaciones.Rows.Cast(Of DataRow).Single()("Telefono"))
+        Assert.Equal(2, reglas.GetAuditoriaSocios(Date.Today, Date.Today, "DNI", socio.NroDocCliente, "T").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub UnSocioQueNoExisteDaNadaPorCodigoYExcepcionPorId()
+        Dim reglas As New Socios()
+        Assert.Null(reglas.GetUnoPorCodigo(987654))
+        Assert.Throws(Of Brivitia.Ayudantes.BrivitiaException)(Function() reglas.GetUno(987654))
+    End Sub
+
+End Class

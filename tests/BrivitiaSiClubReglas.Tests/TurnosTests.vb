@@ -1,0 +1,45 @@
+Imports Brivitia.SiClub.Entidades
+Imports Brivitia.SiClub.Reglas
+
+<Collection("siclub")>
+Public Class TurnosTests
+
+    Public Sub New(ByVal bd As BaseSiClub)
+    End Sub
+
+    <Fact>
+    Public Sub UnTurnoSeReservaLaSemanaSeDuplicaYElTurnoSeLibera()
+        BaseSiClub.Ejecutar("INSERT INTO TipoCancha (idTipoCancha, NombretipoCancha) VALUES (1, 'Tenis')")
+        BaseSiClub.Ejecutar("INSERT INTO Canchas (idCancha, NombreCancha, capacidad, habilitada, idTipoCancha, horausoDesde, horausoHasta) VALUES (1, 'Central', 4, 1, 1, '08:00', '22:00')")
+        Dim socio As Socio = NuevoSocio("Vera Ines", NuevaCategoria(900D))
+        Call New Socios().Insertar(socio)
+        Dim turnos As New Turnos()
+        Dim lunes As Date = #4/7/2025#
+
+        turnos.GuardarTurno(1, lunes, "10:00", False, "DNI", socio.NroDocCliente.ToString, "", "")
+        Dim reserva As DataRow = turnos.Recuperarturnos(lunes, 1).Rows.Cast(Of DataRow).Single()
+        Assert.Equal("Vera Ines", reserva("NombreSocio"))
+        Assert.Equal("10", reserva("horario"))
+
+        turnos.duplicarSemana(lunes, lunes.AddDays(6), 1)
+        Assert.Equal("Vera Ines", turnos.Recuperarturnos(lunes.AddDays(7), 1).Rows.Cast(Of DataRow).Single()("NombreSocio"))
+        Assert.Equal(2, turnos.RecuperarturnosSemana(lunes, lunes.AddDays(13), 1).Rows.Count)
+
+        turnos.QuitarTruno(1, lunes, "10:00", False)
+        Assert.Empty(turnos.Recuperarturnos(lunes, 1).Rows)
+    End Sub
+
+    <Fact>
+    Public Sub UnTurnoFijoSeRepiteCadaSemanaYSeLiberaDesdeUnaFecha()
+        BaseSiClub.Ejecutar("INSERT INTO Canchas (idCancha, NombreCancha, capacidad, habilitada, idTipoCancha) VALUES (2, 'Auxiliar', 2, 1, 1)")
+        Dim turnos As New Turnos()
+        Dim martes As Date = #4/8/2025#
+        turnos.GuardarTurno(2, martes, "18:30", True, "", "", "DNI", "22333444")
+        Assert.Equal(53, BaseSiClub.Consultar("SELECT * FROM turnocancha WHERE idCancha = 2").Rows.Count)
+        Assert.Equal("30", turnos.Recuperarturnos(martes.AddDays(364), 2).Rows(0)("horario2"))
+
+        turnos.QuitarTruno(2, martes.AddDays(14), "18:30", True)
+        Assert.Equal(2, turnos.RecuperarturnosSemana(martes, martes.AddDays(364), 2).Rows.Count)
+    End Sub
+
+End Class
