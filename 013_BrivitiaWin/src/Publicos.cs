@@ -1,5 +1,7 @@
 using System;
 using System.Data;
+using System.Windows.Forms;
+using Brivitia.Controles;
 
 namespace Brivitia.Win
 {
@@ -11,6 +13,19 @@ namespace Brivitia.Win
         public static string NombreEmpresa
         {
             get { return Brivitia.Reglas.Publicos.NombreEmpresa; }
+        }
+
+        /// <summary>
+        /// The company logo: LOGOEMPRESA.jpeg in the system's local folder (the reports take it as a parameter).
+        /// </summary>
+        public static string NombreLogo
+        {
+            get { return Brivitia.Entidades.Publicos.CarpetaBrivitia + "LOGOEMPRESA.jpeg"; }
+        }
+
+        public static bool PasajeComprasIncluyeImpuestos
+        {
+            get { return Brivitia.Reglas.Publicos.PasajeComprasIncluyeImpuestos; }
         }
 
         /// <summary>
@@ -57,6 +72,132 @@ namespace Brivitia.Win
             cmb.ValueMember = dt.Columns[0].ColumnName;
             cmb.DataSource = dt;
             cmb.SelectedIndex = -1;
+        }
+
+        /// <summary>
+        /// Fills cmb with the document types (value and text: the type code), none selected. TODOS adds a
+        /// first entry "TODOS"; SI and NO list the types alone.
+        /// </summary>
+        public void CargaComboTipoDocumento(Brivitia.Controles.ComboBox cmb,
+            Brivitia.Entidades.Publicos.SiNoTodos todos = Brivitia.Entidades.Publicos.SiNoTodos.NO)
+        {
+            DataTable dt = new Brivitia.Reglas.TiposDocumento().GetAll();
+            if (todos == Brivitia.Entidades.Publicos.SiNoTodos.TODOS)
+            {
+                DataRow fila = dt.NewRow();
+                fila["TipoDocumento"] = "TODOS";
+                dt.Rows.InsertAt(fila, 0);
+            }
+            cmb.DataSource = null;
+            cmb.DisplayMember = "TipoDocumento";
+            cmb.ValueMember = "TipoDocumento";
+            cmb.DataSource = dt;
+            cmb.SelectedIndex = -1;
+        }
+
+        /// <summary>
+        /// Fills cmb with the employees (value: IdEmpleado, text: NombreEmpleado), none selected; filtro,
+        /// when given, is a row filter over those columns; conTodos adds a first entry "TODOS" with value
+        /// -1. tipo names sellers or collectors; the shipped Empleados table holds no kind, so both list
+        /// every employee.
+        /// </summary>
+        public void CargaComboEmpleados(Brivitia.Controles.ComboBox cmb, Brivitia.Entidades.Publicos.TiposEmpleados tipo,
+            string filtro, bool conTodos)
+        {
+            DataTable dt = new Brivitia.Reglas.Empleados().GetAll();
+            if (!string.IsNullOrEmpty(filtro))
+            {
+                dt.DefaultView.RowFilter = filtro;
+                dt = dt.DefaultView.ToTable();
+            }
+            if (conTodos)
+            {
+                DataRow fila = dt.NewRow();
+                fila["IdEmpleado"] = -1;
+                fila["NombreEmpleado"] = "TODOS";
+                dt.Rows.InsertAt(fila, 0);
+            }
+            cmb.DataSource = null;
+            cmb.DisplayMember = "NombreEmpleado";
+            cmb.ValueMember = "IdEmpleado";
+            cmb.DataSource = dt;
+            cmb.SelectedIndex = -1;
+        }
+
+        /// <summary>
+        /// The client search list: the internal id stays hidden.
+        /// </summary>
+        public void PreparaGrillaClientes(Buscador buscador)
+        {
+            buscador.ColumnasOcultas = new string[] { "IdCliente" };
+            buscador.Titulo = "Clientes";
+            buscador.AyudaAncho = 650;
+        }
+
+        /// <summary>
+        /// The client search list of a Buscador2: code, name, address, town and phones.
+        /// </summary>
+        public void PreparaGrillaClientes2(Buscador2 buscador)
+        {
+            buscador.ConfigBuscador = new ConfigBuscador { Titulo = "Clientes", AnchoAyuda = 900 };
+            buscador.ColumnasVisibles.Clear();
+            AgregarColumna(buscador, "CodigoCliente", "Codigo", 70, DataGridViewContentAlignment.MiddleRight);
+            AgregarColumna(buscador, "NombreCliente", "Nombre", 200, DataGridViewContentAlignment.MiddleLeft);
+            AgregarColumna(buscador, "Direccion", "Direccion", 150, DataGridViewContentAlignment.MiddleLeft);
+            AgregarColumna(buscador, "NombreLocalidad", "Localidad", 120, DataGridViewContentAlignment.MiddleLeft);
+            AgregarColumna(buscador, "Telefono", "Telefono", 100, DataGridViewContentAlignment.MiddleRight);
+            AgregarColumna(buscador, "Celular", "Celular", 100, DataGridViewContentAlignment.MiddleRight);
+        }
+
+        /// <summary>
+        /// The product search list of a Buscador2: code and name.
+        /// </summary>
+        public void PreparaGrillaProductos2(Buscador2 buscador)
+        {
+            buscador.ConfigBuscador = new ConfigBuscador { Titulo = "Productos", AnchoAyuda = 600 };
+            buscador.ColumnasVisibles.Clear();
+            AgregarColumna(buscador, "IdProducto", "Codigo", 100, DataGridViewContentAlignment.MiddleLeft);
+            AgregarColumna(buscador, "NombreProducto", "Nombre", 400, DataGridViewContentAlignment.MiddleLeft);
+        }
+
+        /// <summary>
+        /// The town search list (columns IdLocalidad, NombreLocalidad, IdProvincia of Brivitia.Reglas.Localidades).
+        /// </summary>
+        public void PreparaGrillaLocalidades(Buscador buscador)
+        {
+            buscador.ColumnasTitulos = new string[] { "Codigo", "Localidad", "Provincia" };
+            buscador.ColumnasAncho = new int[] { 60, 250, 80 };
+            buscador.Titulo = "Localidades";
+            buscador.AyudaAncho = 450;
+        }
+
+        /// <summary>
+        /// The chosen row of a search list as a grid row whose cells are named after its columns, for
+        /// the screens that read a DataGridViewRow.
+        /// </summary>
+        public DataGridViewRow DataGridViewRowFromDataRow(DataRowView fila)
+        {
+            var grilla = new System.Windows.Forms.DataGridView();
+            grilla.AllowUserToAddRows = false;
+            foreach (DataColumn c in fila.Row.Table.Columns)
+            {
+                grilla.Columns.Add(c.ColumnName, c.ColumnName);
+            }
+            grilla.Rows.Add(fila.Row.ItemArray);
+            return grilla.Rows[0];
+        }
+
+        private static void AgregarColumna(Buscador2 buscador, string nombre, string titulo, int ancho,
+            DataGridViewContentAlignment alineacion)
+        {
+            buscador.ColumnasVisibles.Add(new ColumnaBuscador
+            {
+                Orden = buscador.ColumnasVisibles.Count + 1,
+                Nombre = nombre,
+                Titulo = titulo,
+                Ancho = ancho,
+                Alineacion = alineacion
+            });
         }
     }
 }

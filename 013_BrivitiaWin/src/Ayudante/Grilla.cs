@@ -28,6 +28,7 @@ namespace Brivitia.Win.Ayudante
                 columna.MaskInput = mascara;
             }
             columna.CellActivation = activacion;
+            columna.NullText = textoNulo;
             return columna;
         }
 
@@ -45,7 +46,7 @@ namespace Brivitia.Win.Ayudante
         }
 
         /// <summary>
-        /// Shows the filter row; the named columns filter by "contains".
+        /// Shows the filter row, filtering by "contains", on the named columns only.
         /// </summary>
         public static void AgregarFiltroEnLinea(UltraGrid grilla, string[] columnas)
         {
@@ -54,10 +55,7 @@ namespace Brivitia.Win.Ayudante
             grilla.DisplayLayout.Override.FilterOperatorDefaultValue = FilterOperatorDefaultValue.Contains;
             foreach (UltraGridColumn columna in grilla.DisplayLayout.Bands[0].Columns)
             {
-                if (System.Array.IndexOf(columnas, columna.Key) < 0)
-                {
-                    columna.FilterOperatorDefaultValue = FilterOperatorDefaultValue.Default;
-                }
+                columna.AllowRowFiltering = System.Array.IndexOf(columnas, columna.Key) < 0 ? DefaultableBoolean.False : DefaultableBoolean.True;
             }
         }
 

@@ -218,6 +218,12 @@ namespace Infragistics.Win.UltraWinGrid
         public string Formula { get; set; }
         public bool VertScrollBar { get; set; }
         public bool Nullable { get; set; }
+        /// <summary>The text an empty (null) cell shows.</summary>
+        public string NullText { get; set; }
+        /// <summary>Whether the filter row filters this column (Default: as the band/layout says).</summary>
+        public DefaultableBoolean AllowRowFiltering { get; set; }
+        /// <summary>Whether the column hides while the rows are grouped by it (stored).</summary>
+        public DefaultableBoolean HiddenWhenGroupBy { get; set; }
         public RowLayoutColumnInfo RowLayoutColumnInfo { get; private set; }
 
         public AppearanceBase CellAppearance { get { return cellAppearance ?? (cellAppearance = new Appearance()); } set { cellAppearance = value; } }
@@ -239,7 +245,7 @@ namespace Infragistics.Win.UltraWinGrid
         /// <summary>The text of a value as this column shows it (its Format applied).</summary>
         public string FormatValue(object value)
         {
-            if (value == null || value is DBNull) return string.Empty;
+            if (value == null || value is DBNull) return NullText ?? string.Empty;
             if (!string.IsNullOrEmpty(Format))
             {
                 var f = value as IFormattable;
