@@ -51,8 +51,8 @@ Public Class ABMCanchas
             .Columns(Cancha.Columnas.IdCancha.ToString).HeaderText = "Cód. Cancha"
             .Columns(Cancha.Columnas.IdCancha.ToString).Width = 95
             .Columns(Cancha.Columnas.IdCancha.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            .Columns(Cancha.Columnas.Descripcion.ToString).HeaderText = "Descripción Cancha"
-            .Columns(Cancha.Columnas.Descripcion.ToString).Width = 150
+            .Columns(Cancha.Columnas.NombreCancha.ToString).HeaderText = "Descripción Cancha"
+            .Columns(Cancha.Columnas.NombreCancha.ToString).Width = 150
             .Columns(Cancha.Columnas.Capacidad.ToString).HeaderText = "Capacidad"
             .Columns(Cancha.Columnas.Capacidad.ToString).Width = 90
             .Columns(Cancha.Columnas.Capacidad.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -61,16 +61,16 @@ Public Class ABMCanchas
             .Columns(Cancha.Columnas.Habilitada.ToString).Width = 90
             .Columns(Cancha.Columnas.Habilitada.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
-            .Columns(Cancha.Columnas.HoraUsoDesdeTexto.ToString).HeaderText = "Hora Uso Desde"
-            .Columns(Cancha.Columnas.HoraUsoDesdeTexto.ToString).Width = 90
-            .Columns(Cancha.Columnas.HoraUsoDesdeTexto.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+            .Columns(Cancha.Columnas.horausoDesde.ToString).HeaderText = "Hora Uso Desde"
+            .Columns(Cancha.Columnas.horausoDesde.ToString).Width = 90
+            .Columns(Cancha.Columnas.horausoDesde.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
-            .Columns(Cancha.Columnas.HoraUsoHastaTexto.ToString).HeaderText = "Hora Uso Hasta"
-            .Columns(Cancha.Columnas.HoraUsoHastaTexto.ToString).Width = 90
-            .Columns(Cancha.Columnas.HoraUsoHastaTexto.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+            .Columns(Cancha.Columnas.horausoHasta.ToString).HeaderText = "Hora Uso Hasta"
+            .Columns(Cancha.Columnas.horausoHasta.ToString).Width = 90
+            .Columns(Cancha.Columnas.horausoHasta.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
-            .Columns(Cancha.Columnas.TipoCancha.ToString).HeaderText = "Tipo Cancha"
-            .Columns(Cancha.Columnas.TipoCancha.ToString).Width = 150
+            .Columns(Cancha.Columnas.NombreTipoCancha.ToString).HeaderText = "Tipo Cancha"
+            .Columns(Cancha.Columnas.NombreTipoCancha.ToString).Width = 150
             ' Column 5 is picked by position, not by name, so reordering the query's columns
             ' changes which column fills the remaining width.
             .Columns(5).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill

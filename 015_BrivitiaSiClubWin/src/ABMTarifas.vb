@@ -50,9 +50,9 @@ Public Class ABMTarifas
             ' order moves these settings to other columns.
             .Columns(3).Visible = False
 
-            .Columns(Tarifa.Columnas.TarifaID.ToString).HeaderText = "Cód Tarifa"
-            .Columns(Tarifa.Columnas.TarifaID.ToString).Width = 95
-            .Columns(Tarifa.Columnas.TarifaID.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .Columns(Tarifa.Columnas.IdTarifa.ToString).HeaderText = "Cód Tarifa"
+            .Columns(Tarifa.Columnas.IdTarifa.ToString).Width = 95
+            .Columns(Tarifa.Columnas.IdTarifa.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
 
             .Columns(6).HeaderText = "Cancha"
             .Columns(6).Width = 200
@@ -67,9 +67,9 @@ Public Class ABMTarifas
             .Columns(Tarifa.Columnas.HoraHasta.ToString).Width = 70
             .Columns(Tarifa.Columnas.HoraHasta.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
-            .Columns(Tarifa.Columnas.ImporteSocio.ToString).HeaderText = "Monto Socio"
-            .Columns(Tarifa.Columnas.ImporteSocio.ToString).Width = 70
-            .Columns(Tarifa.Columnas.ImporteSocio.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            .Columns(Tarifa.Columnas.monto.ToString).HeaderText = "Monto Socio"
+            .Columns(Tarifa.Columnas.monto.ToString).Width = 70
+            .Columns(Tarifa.Columnas.monto.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             ' "##0.00" always shows two decimals, e.g. 1234.5 as "1234.50" and 0.5 as "0.50".
             .Columns(4).DefaultCellStyle.Format = "##0.00"
 

@@ -28,41 +28,41 @@ Public Class ActividadesSociosABM
         ' Reads the ID from the row of the active cell, so a cell must be active and its value
         ' must parse as an Integer, or this throws. The entity is then fetched again through the
         ' rules by that ID, not built from the grid's values.
-        Dim id As Integer = Integer.Parse(Me.dgvDatos.ActiveCell.Row.Cells(Entidades.ActividadSocio.Columnas.ID.ToString()).Value.ToString())
+        Dim id As Integer = Integer.Parse(Me.dgvDatos.ActiveCell.Row.Cells(Entidades.ActividadSocio.Columnas.IdActividad.ToString()).Value.ToString())
         Return New Reglas.ActividadesSocios().GetUno(id)
     End Function
 
     Protected Overrides Sub FormatearGrilla()
         Dim band As Infragistics.Win.UltraWinGrid.UltraGridBand = Me.dgvDatos.DisplayLayout.Bands(0)
         Dim i As Integer = 0
-        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.ActividadSocio.Columnas.ID.ToString), "Código", i, 50, Infragistics.Win.HAlign.Right, False, "", "", Infragistics.Win.UltraWinGrid.Activation.ActivateOnly, " ")
-        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.ActividadSocio.Columnas.Nombre.ToString), "Nombre", i, 250, Infragistics.Win.HAlign.Default, False, "", "", Infragistics.Win.UltraWinGrid.Activation.ActivateOnly, " ")
+        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.ActividadSocio.Columnas.IdActividad.ToString), "Código", i, 50, Infragistics.Win.HAlign.Right, False, "", "", Infragistics.Win.UltraWinGrid.Activation.ActivateOnly, " ")
+        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.ActividadSocio.Columnas.NombreActividad.ToString), "Nombre", i, 250, Infragistics.Win.HAlign.Default, False, "", "", Infragistics.Win.UltraWinGrid.Activation.ActivateOnly, " ")
         Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.ActividadSocio.Columnas.IdCuenta.ToString), "Cuenta", i, 90, Infragistics.Win.HAlign.Default, False, "", "", Infragistics.Win.UltraWinGrid.Activation.ActivateOnly, " ")
-        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Brivitia.Entidades.ContabilidadCuenta.Columnas.Descripcion.ToString), "Nombre Cuenta", i, 280, Infragistics.Win.HAlign.Default, False, "", "", Infragistics.Win.UltraWinGrid.Activation.ActivateOnly, " ")
+        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.ActividadSocio.Columnas.NombreCuenta.ToString), "Nombre Cuenta", i, 280, Infragistics.Win.HAlign.Default, False, "", "", Infragistics.Win.UltraWinGrid.Activation.ActivateOnly, " ")
 
         Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.ActividadSocio.Columnas.IdCuentaSecundaria.ToString), "Cuenta", i, 90, Infragistics.Win.HAlign.Default, False, "", "", Infragistics.Win.UltraWinGrid.Activation.ActivateOnly, " ")
         ' The secondary account description column is named as the account Descripcion column plus
         ' "Secundaria", and must match that name in the data.
-        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Brivitia.Entidades.ContabilidadCuenta.Columnas.Descripcion.ToString & "Secundaria"), "Cuenta Secundaria", i, 280, Infragistics.Win.HAlign.Default, False, "", "", Infragistics.Win.UltraWinGrid.Activation.ActivateOnly, " ")
+        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.ActividadSocio.Columnas.NombreCuenta.ToString & "Secundaria"), "Cuenta Secundaria", i, 280, Infragistics.Win.HAlign.Default, False, "", "", Infragistics.Win.UltraWinGrid.Activation.ActivateOnly, " ")
 
         ' Without the accounting module all four account columns are hidden. With it, only the
         ' secondary pair is hidden when secondary accounts are off.
         If Not Brivitia.Reglas.Publicos.TieneModuloContabilidad Then
             band.Columns(Entidades.ActividadSocio.Columnas.IdCuenta.ToString).Hidden = True
-            band.Columns(Brivitia.Entidades.ContabilidadCuenta.Columnas.Descripcion.ToString).Hidden = True
+            band.Columns(Entidades.ActividadSocio.Columnas.NombreCuenta.ToString).Hidden = True
             band.Columns(Entidades.ActividadSocio.Columnas.IdCuentaSecundaria.ToString).Hidden = True
-            band.Columns(Brivitia.Entidades.ContabilidadCuenta.Columnas.Descripcion.ToString & "Secundaria").Hidden = True
+            band.Columns(Entidades.ActividadSocio.Columnas.NombreCuenta.ToString & "Secundaria").Hidden = True
         Else
             If Not Brivitia.Reglas.ContabilidadPublicos.ContabilidadCuentaSecundariaCategoria Then
                 band.Columns(Entidades.ActividadSocio.Columnas.IdCuentaSecundaria.ToString).Hidden = True
-                band.Columns(Brivitia.Entidades.ContabilidadCuenta.Columnas.Descripcion.ToString & "Secundaria").Hidden = True
+                band.Columns(Entidades.ActividadSocio.Columnas.NombreCuenta.ToString & "Secundaria").Hidden = True
             End If
         End If
 
         band = Nothing
 
         ' The inline filter covers the Nombre column only.
-        Brivitia.Win.Ayudante.Grilla.AgregarFiltroEnLinea(Me.dgvDatos, New String() {Entidades.ActividadSocio.Columnas.Nombre.ToString})
+        Brivitia.Win.Ayudante.Grilla.AgregarFiltroEnLinea(Me.dgvDatos, New String() {Entidades.ActividadSocio.Columnas.NombreActividad.ToString})
     End Sub
 
 End Class

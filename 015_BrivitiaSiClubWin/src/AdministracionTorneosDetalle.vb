@@ -55,7 +55,7 @@ Public Class AdministracionTorneosDetalle
             ' picked.
             If Me.StateForm = Brivitia.Win.StateForm.Update Then
                 cmbTarifa.DataSource = (New Reglas.TarifasGolf).GetTodos
-                cmbTarifa.DisplayMember = Entidades.TarifaGolf.Columnas.Automotor.ToString
+                cmbTarifa.DisplayMember = Entidades.TarifaGolf.Columnas.NombreTarifaGolf.ToString
                 cmbTarifa.ValueMember = Entidades.TarifaGolf.Columnas.IdTarifaGolf.ToString
             End If
             BindearControles(_entidad)
@@ -123,7 +123,7 @@ Public Class AdministracionTorneosDetalle
         txtEdad.Text = Edad.ToString
         'Una vez que identifico el Socio obtengo las tarifas que corresponden de acuerdo a su edad
         cmbTarifa.DataSource = (New Reglas.TorneosTarifasGolf).GetTarifasAAplicar(CType(_entidad, Entidades.TorneoSocio).Socio.EsVisitante, Edad, CType(_entidad, Entidades.TorneoSocio).Socio.Categoria.IdCategoria, TorneoSocio.Torneo.IdTorneo).ToArray
-        cmbTarifa.DisplayMember = Entidades.TarifaGolf.Columnas.Automotor.ToString
+        cmbTarifa.DisplayMember = Entidades.TarifaGolf.Columnas.NombreTarifaGolf.ToString
         cmbTarifa.ValueMember = Entidades.TarifaGolf.Columnas.IdTarifaGolf.ToString
         ' With no tariff for this age and category the combo stays disabled and the amount is not
         ' suggested.

@@ -45,7 +45,7 @@ Public Class CategoriasActividadesDetalle
 
         ' The flag stays True through this block, so combo events raised while loading and
         ' binding cannot overwrite the bound code.
-        TryCatched(Me, Sub()
+        Me.TryCatched(Sub()
                            ' Carga de Clases de Soporte
                            _Publicos = New Publicos()
                            ' Acciones de Inicio
@@ -97,7 +97,7 @@ Public Class CategoriasActividadesDetalle
 
 #Region "Eventos Buscadores"
     Private Sub bscCodigoProducto2_BuscadorClick() Handles bscCodigoProducto2.BuscadorClick
-        TryCatched(Me, Sub()
+        Me.TryCatched(Sub()
                            Dim _reglasProd = New Productos
 
                            _Publicos.PreparaGrillaProductos2(bscCodigoProducto2)
@@ -105,7 +105,7 @@ Public Class CategoriasActividadesDetalle
                        End Sub)
     End Sub
     Private Sub bscCodigoProducto2_BuscadorSeleccion(ByVal sender As Object, ByVal e As BuscadorEventArgs) Handles bscCodigoProducto2.BuscadorSeleccion
-        TryCatched(Me, Sub()
+        Me.TryCatched(Sub()
                            ' A missing row leaves both product fields unchanged.
                            If Not e.FilaDevuelta Is Nothing Then
                                CargarProducto(e.FilaDevuelta)
@@ -114,7 +114,7 @@ Public Class CategoriasActividadesDetalle
                        End Sub)
     End Sub
     Private Sub bscProducto2_BuscadorClick() Handles bscProducto2.BuscadorClick
-        TryCatched(Me, Sub()
+        Me.TryCatched(Sub()
                            Dim _reglasProd = New Productos
 
                            _Publicos.PreparaGrillaProductos2(bscProducto2)
@@ -123,7 +123,7 @@ Public Class CategoriasActividadesDetalle
     End Sub
     Private Sub bscProducto2_BuscadorSeleccion(ByVal sender As Object, ByVal e As BuscadorEventArgs) Handles bscProducto2.BuscadorSeleccion
 
-        TryCatched(Me, Sub()
+        Me.TryCatched(Sub()
                            If Not e.FilaDevuelta Is Nothing Then
                                CargarProducto(e.FilaDevuelta)
                                btnAceptar.Focus()
@@ -134,7 +134,7 @@ Public Class CategoriasActividadesDetalle
 
 #Region "Eventos Combos"
     Private Sub cboActividad_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboActividad.SelectedIndexChanged
-        TryCatched(Me, Sub()
+        Me.TryCatched(Sub()
                            ' Only when adding, and only once a real item is selected, since -1
                            ' has no SelectedValue to parse.
                            If Not _estaCargando AndAlso StateForm = StateForm.Alta And cboActividad.SelectedIndex <> -1 Then

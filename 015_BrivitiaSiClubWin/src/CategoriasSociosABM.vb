@@ -56,28 +56,28 @@ Public Class CategoriasSociosABM
         With Me.dgvDatos
             ' Column keys come from the enum member names, so they must match the bound grid's
             ' column names.
-            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.Codigo.ToString()).HeaderText = "Codigo"
-            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.Codigo.ToString()).Width = 60
-            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.Codigo.ToString()).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.IdCategoriaSocio.ToString()).HeaderText = "Codigo"
+            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.IdCategoriaSocio.ToString()).Width = 60
+            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.IdCategoriaSocio.ToString()).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
-            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.Nombre.ToString()).HeaderText = "Nombre"
-            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.Nombre.ToString()).Width = 200
+            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.NombreCategoriaSocio.ToString()).HeaderText = "Nombre"
+            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.NombreCategoriaSocio.ToString()).Width = 200
 
-            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.Importe.ToString()).HeaderText = "Importe"
-            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.Importe.ToString()).Width = 70
-            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.Importe.ToString()).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.ImporteCuota.ToString()).HeaderText = "Importe"
+            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.ImporteCuota.ToString()).Width = 70
+            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.ImporteCuota.ToString()).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             ' A value of 1234.5 shows as 1,234.50, with the current culture's separators.
-            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.Importe.ToString()).DefaultCellStyle.Format = "##,##0.00"
+            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.ImporteCuota.ToString()).DefaultCellStyle.Format = "##,##0.00"
 
-            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.Extra.ToString()).HeaderText = "Extra"
-            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.Extra.ToString()).Width = 250
+            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.DetalleExtra.ToString()).HeaderText = "Extra"
+            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.DetalleExtra.ToString()).Width = 250
             ' Fill makes Extra take the width left over by the other columns.
-            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.Extra.ToString()).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-            ' The expiration month stays in the data but is not shown.
-            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.MesExpiracion.ToString()).Visible = False
+            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.DetalleExtra.ToString()).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+            ' The adult category's id stays in the data but is not shown; its name is.
+            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.IdCategoriaMayorEdad.ToString()).Visible = False
 
-            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.CategoriaMayorEdad.ToString).HeaderText = "Categoria Mayor Edad"
-            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.CategoriaMayorEdad.ToString).Width = 200
+            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.NombreCategoriaMayorEdad.ToString).HeaderText = "Categoria Mayor Edad"
+            .Columns(SiClub.Entidades.CategoriaSocio.Columnas.NombreCategoriaMayorEdad.ToString).Width = 200
 
             .Columns(SiClub.Entidades.CategoriaSocio.Columnas.PuedeJugarGolf.ToString).HeaderText = "Puede Jugar Golf"
             .Columns(SiClub.Entidades.CategoriaSocio.Columnas.PuedeJugarGolf.ToString).Width = 50

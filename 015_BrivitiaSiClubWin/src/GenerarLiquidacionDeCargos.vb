@@ -245,7 +245,7 @@ Public Class GenerarLiquidacionDeCargos
 
     End Sub
 
-    Private Sub ugDetalle_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs)
+    Private Sub ugDetalle_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles ugCargosDetalle.InitializeLayout
         ' The summary row is set apart by a 6-pixel raised separator.
         e.Layout.Override.SpecialRowSeparator = SpecialRowSeparator.SummaryRow
         e.Layout.Override.SpecialRowSeparatorAppearance.BackColor = Color.FromArgb(218, 217, 241)
@@ -404,18 +404,18 @@ Public Class GenerarLiquidacionDeCargos
             .Columns(LiquidacionCargo.Columnas.IdLiquidacionCargo.ToString).MinWidth = 30
             .Columns(LiquidacionCargo.Columnas.IdLiquidacionCargo.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-            .Columns(Socio.Columnas.CodigoSocio.ToString).Hidden = False
-            .Columns(Socio.Columnas.CodigoSocio.ToString).Header.Caption = "Codigo"
-            .Columns(Socio.Columnas.CodigoSocio.ToString).Width = 60
-            .Columns(Socio.Columnas.CodigoSocio.ToString).MinWidth = 60
-            .Columns(Socio.Columnas.CodigoSocio.ToString).Header.VisiblePosition = 1
+            .Columns(SocioFamiliar.Columnas.CodigoSocio.ToString).Hidden = False
+            .Columns(SocioFamiliar.Columnas.CodigoSocio.ToString).Header.Caption = "Codigo"
+            .Columns(SocioFamiliar.Columnas.CodigoSocio.ToString).Width = 60
+            .Columns(SocioFamiliar.Columnas.CodigoSocio.ToString).MinWidth = 60
+            .Columns(SocioFamiliar.Columnas.CodigoSocio.ToString).Header.VisiblePosition = 1
 
-            .Columns(Socio.Columnas.NombreSocio.ToString).Hidden = False
-            .Columns(Socio.Columnas.NombreSocio.ToString).Header.Caption = "Nombre"
-            .Columns(Socio.Columnas.NombreSocio.ToString).Width = 150
-            .Columns(Socio.Columnas.NombreSocio.ToString).HiddenWhenGroupBy = Infragistics.Win.DefaultableBoolean.False
-            .Columns(Socio.Columnas.NombreSocio.ToString).Header.VisiblePosition = 2
-            .Columns(Socio.Columnas.NombreSocio.ToString).FilterOperatorDefaultValue = FilterOperatorDefaultValue.Contains
+            .Columns(SocioFamiliar.Columnas.NombreSocio.ToString).Hidden = False
+            .Columns(SocioFamiliar.Columnas.NombreSocio.ToString).Header.Caption = "Nombre"
+            .Columns(SocioFamiliar.Columnas.NombreSocio.ToString).Width = 150
+            .Columns(SocioFamiliar.Columnas.NombreSocio.ToString).HiddenWhenGroupBy = Infragistics.Win.DefaultableBoolean.False
+            .Columns(SocioFamiliar.Columnas.NombreSocio.ToString).Header.VisiblePosition = 2
+            .Columns(SocioFamiliar.Columnas.NombreSocio.ToString).FilterOperatorDefaultValue = FilterOperatorDefaultValue.Contains
 
             .Columns(Actividad.Columnas.NombreActividad.ToString).Hidden = False
             .Columns(Actividad.Columnas.NombreActividad.ToString).Header.Caption = "Actividad"
@@ -497,17 +497,17 @@ Public Class GenerarLiquidacionDeCargos
             .Columns(Socio.Columnas.IdCliente.ToString).MinWidth = 60
             .Columns(Socio.Columnas.IdCliente.ToString).Header.VisiblePosition = 0
 
-            .Columns(Socio.Columnas.CodigoSocio.ToString).Hidden = False
-            .Columns(Socio.Columnas.CodigoSocio.ToString).Header.Caption = "Codigo"
-            .Columns(Socio.Columnas.CodigoSocio.ToString).Width = 60
-            .Columns(Socio.Columnas.CodigoSocio.ToString).MinWidth = 60
-            .Columns(Socio.Columnas.CodigoSocio.ToString).Header.VisiblePosition = 1
+            .Columns(SocioFamiliar.Columnas.CodigoSocio.ToString).Hidden = False
+            .Columns(SocioFamiliar.Columnas.CodigoSocio.ToString).Header.Caption = "Codigo"
+            .Columns(SocioFamiliar.Columnas.CodigoSocio.ToString).Width = 60
+            .Columns(SocioFamiliar.Columnas.CodigoSocio.ToString).MinWidth = 60
+            .Columns(SocioFamiliar.Columnas.CodigoSocio.ToString).Header.VisiblePosition = 1
 
-            .Columns(Socio.Columnas.NombreSocio.ToString).Hidden = False
-            .Columns(Socio.Columnas.NombreSocio.ToString).Header.Caption = "Nombre"
-            .Columns(Socio.Columnas.NombreSocio.ToString).Width = 200
-            .Columns(Socio.Columnas.NombreSocio.ToString).HiddenWhenGroupBy = Infragistics.Win.DefaultableBoolean.False
-            .Columns(Socio.Columnas.NombreSocio.ToString).Header.VisiblePosition = 2
+            .Columns(SocioFamiliar.Columnas.NombreSocio.ToString).Hidden = False
+            .Columns(SocioFamiliar.Columnas.NombreSocio.ToString).Header.Caption = "Nombre"
+            .Columns(SocioFamiliar.Columnas.NombreSocio.ToString).Width = 200
+            .Columns(SocioFamiliar.Columnas.NombreSocio.ToString).HiddenWhenGroupBy = Infragistics.Win.DefaultableBoolean.False
+            .Columns(SocioFamiliar.Columnas.NombreSocio.ToString).Header.VisiblePosition = 2
 
         End With
 
@@ -530,18 +530,18 @@ Public Class GenerarLiquidacionDeCargos
             .Columns(LiquidacionCargo.Columnas.IdLiquidacionCargo.ToString).MinWidth = 30
             .Columns(LiquidacionCargo.Columnas.IdLiquidacionCargo.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-            .Columns(Socio.Columnas.CodigoSocio.ToString).Hidden = False
-            .Columns(Socio.Columnas.CodigoSocio.ToString).Header.Caption = "Código"
-            .Columns(Socio.Columnas.CodigoSocio.ToString).Width = 60
-            .Columns(Socio.Columnas.CodigoSocio.ToString).MinWidth = 60
-            .Columns(Socio.Columnas.CodigoSocio.ToString).Header.VisiblePosition = 1
-            .Columns(Socio.Columnas.CodigoSocio.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+            .Columns(SocioFamiliar.Columnas.CodigoSocio.ToString).Hidden = False
+            .Columns(SocioFamiliar.Columnas.CodigoSocio.ToString).Header.Caption = "Código"
+            .Columns(SocioFamiliar.Columnas.CodigoSocio.ToString).Width = 60
+            .Columns(SocioFamiliar.Columnas.CodigoSocio.ToString).MinWidth = 60
+            .Columns(SocioFamiliar.Columnas.CodigoSocio.ToString).Header.VisiblePosition = 1
+            .Columns(SocioFamiliar.Columnas.CodigoSocio.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
             'COLUMNAS VISIBLES
-            .Columns(Socio.Columnas.NombreSocio.ToString).Hidden = False
-            .Columns(Socio.Columnas.NombreSocio.ToString).Header.Caption = "Socio"
-            .Columns(Socio.Columnas.NombreSocio.ToString).Width = 230
-            .Columns(Socio.Columnas.NombreSocio.ToString).Header.VisiblePosition = 2
+            .Columns(SocioFamiliar.Columnas.NombreSocio.ToString).Hidden = False
+            .Columns(SocioFamiliar.Columnas.NombreSocio.ToString).Header.Caption = "Socio"
+            .Columns(SocioFamiliar.Columnas.NombreSocio.ToString).Width = 230
+            .Columns(SocioFamiliar.Columnas.NombreSocio.ToString).Header.VisiblePosition = 2
 
             .Columns("Cuota").Hidden = False
             .Columns("Cuota").Header.Caption = "Cuota"

@@ -154,7 +154,7 @@ Public Class InfTRANSITORIO
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub
-    Private Sub bscNroDoc_BuscadorSeleccion(ByVal sender As Object, ByVal e As BuscadorEventArgs) Handles bscNroDoc.BuscadorSeleccion
+    Private Sub bscNroDoc_BuscadorSeleccion(ByVal sender As Object, ByVal e As Brivitia.Controles.BuscadorEventArgs) Handles bscNroDoc.BuscadorSeleccion
         Try
             ' No row returned means nothing was chosen, so the current field values are kept.
             If e.FilaDevuelta Is Nothing Then Return
@@ -176,7 +176,7 @@ Public Class InfTRANSITORIO
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub
-    Private Sub bscSocio_BuscadorSeleccion(ByVal sender As Object, ByVal e As BuscadorEventArgs) Handles bscSocio.BuscadorSeleccion
+    Private Sub bscSocio_BuscadorSeleccion(ByVal sender As Object, ByVal e As Brivitia.Controles.BuscadorEventArgs) Handles bscSocio.BuscadorSeleccion
         Try
             If e.FilaDevuelta Is Nothing Then Return
             CargarDatosSocio(e.FilaDevuelta)

@@ -260,8 +260,8 @@ Public Class Publicos
 
     Public Sub CargaComboCategoriasPorTorneo(ByVal combo As ComboBox, ByVal idTorneo As Integer)
         Dim reglas As New Brivitia.SiClub.Reglas.Torneos
-        combo.DisplayMember = CategoriaTorneo.Columnas.NombreCategoria.ToString
-        combo.ValueMember = CategoriaTorneo.Columnas.IdCategoria.ToString
+        combo.DisplayMember = CategoriaTorneo.Columnas.NombreCategoriaTorneo.ToString
+        combo.ValueMember = CategoriaTorneo.Columnas.IdCategoriaTorneo.ToString
         combo.DataSource = reglas.GetCategoriasPorTorneo(idTorneo)
     End Sub
 

@@ -94,58 +94,58 @@ Public Class SociosABM
 
             Brivitia.Win.Ayudante.Grilla.OcultoPosicion(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.IdCliente.ToString), True, pos)
             'GRIDOPT-016(06/02/2017): Se modifica cabecer 'Código'.
-            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.idSocio.ToString), "Código", pos, 100, Infragistics.Win.HAlign.Right)
-            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.Apellido.ToString), "Nombre", pos, 200)
+            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.CodigoCliente.ToString), "Código", pos, 100, Infragistics.Win.HAlign.Right)
+            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.NombreCliente.ToString), "Nombre", pos, 200)
             Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.Sexo.ToString), "Sexo", pos, 70, Infragistics.Win.HAlign.Center)
 
             Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.Direccion.ToString), "Dirección", pos, 150)
             ' The Id columns stay in the band but hidden, so their values can still be read while
             ' the matching name column is what users see.
             Brivitia.Win.Ayudante.Grilla.OcultoPosicion(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.IdLocalidad.ToString), True, pos)
-            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.Localidad.ToString), "Localidad", pos, 120)
+            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.NombreLocalidad.ToString), "Localidad", pos, 120)
             'GRIDOPT-016(06/02/2017): Se modifica ancho y cabecera 'Teléfono'.
             Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.Telefono.ToString), "Teléfono", pos, 100)
             'GRIDOPT-016(06/02/2017): Se modifica ancho y cabecera 'Celular'.
             Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.Celular.ToString), "Celular", pos, 100)
             'GRIDOPT-016(06/02/2017): Se modifica ancho y cabecera 'Handicap'.
-            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.Hcp.ToString), "Handicap", pos, 80, Infragistics.Win.HAlign.Right)
-            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.MatriculaReal.ToString), "Matricula", pos, 80, Infragistics.Win.HAlign.Right)
+            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.Handicap.ToString), "Handicap", pos, 80, Infragistics.Win.HAlign.Right)
+            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.Matricula.ToString), "Matricula", pos, 80, Infragistics.Win.HAlign.Right)
             'GRIDOPT-016(06/02/2017): Se modifica cabecera 'Email'.
-            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.Email.ToString), "Email", pos, 120)
+            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.CorreoElectronico.ToString), "Email", pos, 120)
             'GRIDOPT-016(06/02/2017): Se modifica cabecera 'Fecha Nac.'.
-            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.FechaNac.ToString), "Fecha Nac.", pos, 70, Infragistics.Win.HAlign.Center, False, "dd/MM/yyyy")
+            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.FechaNacimiento.ToString), "Fecha Nac.", pos, 70, Infragistics.Win.HAlign.Center, False, "dd/MM/yyyy")
             ' Dates use the day/month/year pattern in the grid.
             Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.FechaAlta.ToString), "Alta", pos, 70, Infragistics.Win.HAlign.Center, False, "dd/MM/yyyy")
 
 
-            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.Tipo.ToString), "Tipo", pos, 50, Infragistics.Win.HAlign.Default)
-            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.NumDoc.ToString), "Nro. Doc.", pos, 100, Infragistics.Win.HAlign.Right)
+            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.TipoDocCliente.ToString), "Tipo", pos, 50, Infragistics.Win.HAlign.Default)
+            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.NroDocCliente.ToString), "Nro. Doc.", pos, 100, Infragistics.Win.HAlign.Right)
             'GRIDOPT-016(06/02/2017): Se modifica cabecera 'Activo'.
-            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.AplicaCuotas.ToString), "Activo", pos, 60, Infragistics.Win.HAlign.Center)
+            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.Activo.ToString), "Activo", pos, 60, Infragistics.Win.HAlign.Center)
             Brivitia.Win.Ayudante.Grilla.OcultoPosicion(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.IdProfesion.ToString), True, pos)
-            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.Name_Profesion.ToString), "Profesion", pos, 120)
-            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.DireccionCobranza.ToString), "Dirección de Cobranza", pos, 150)
-            Brivitia.Win.Ayudante.Grilla.OcultoPosicion(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.IdLocalidadCobranza.ToString), True, pos)
-            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.Name_LocalidadCobranza.ToString), "Cobrador", pos, 120)
-            Brivitia.Win.Ayudante.Grilla.OcultoPosicion(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.IdCategoriaSocio.ToString), True, pos)
-            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.Name_CategoriaSocio.ToString), "Categoria", pos, 120)
+            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.NombreProfesion.ToString), "Profesion", pos, 120)
+            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.DireccionTrabajo.ToString), "Dirección de Cobranza", pos, 150)
+            Brivitia.Win.Ayudante.Grilla.OcultoPosicion(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.IdCobrador.ToString), True, pos)
+            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.NombreCobrador.ToString), "Cobrador", pos, 120)
+            Brivitia.Win.Ayudante.Grilla.OcultoPosicion(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.IdCategoria.ToString), True, pos)
+            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.NombreCategoria.ToString), "Categoria", pos, 120)
             Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.FechaBaja.ToString), "Baja", pos, 70, Infragistics.Win.HAlign.Center, False, "dd/MM/yyyy")
             Brivitia.Win.Ayudante.Grilla.OcultoPosicion(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.IdMotivoBaja.ToString), True, pos)
-            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.Name_MotivoBaja.ToString), "Motivo Baja", pos, 120)
+            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.NombreMotivoBaja.ToString), "Motivo Baja", pos, 120)
             'GRIDOPT-016(06/02/2017): Se modifica ancho 'Observacion'.
-            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.ObservacionSocio.ToString), "Observacion", pos, 400)
-            Brivitia.Win.Ayudante.Grilla.OcultoPosicion(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.ObservacionAdicional.ToString), True, pos)
+            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.Observacion.ToString), "Observacion", pos, 400)
+            Brivitia.Win.Ayudante.Grilla.OcultoPosicion(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.IdClienteCtaCte.ToString), True, pos)
 
             'GRIDOPT-016(06/02/2017): Se modifica cabecera 'Débito Directo'.
-            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.ADebito.ToString), "Débito Directo", pos, 60, Infragistics.Win.HAlign.Center)
+            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.DebitoDirecto.ToString), "Débito Directo", pos, 60, Infragistics.Win.HAlign.Center)
             Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.CBU.ToString), "CBU", pos, 120)
             Brivitia.Win.Ayudante.Grilla.OcultoPosicion(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.IdCuentaBancariaClase.ToString), True, pos)
             ' This column is keyed by the CuentaBancariaClase enum rather than Socio.Columnas, so
             ' its name must match the column the member data actually returns.
-            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.Entidades.CuentaBancariaClase.Columnas.Name_CuentaBancariaClase.ToString), "Clase", pos, 120)
-            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.NumeroCuenta.ToString), "Nombre Cuenta", pos, 120)
+            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.Entidades.CuentaBancariaClase.Columnas.NombreCuentaBancariaClase.ToString), "Clase", pos, 120)
+            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.NombreCuenta.ToString), "Nombre Cuenta", pos, 120)
 
-            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.UltimoAcceso.ToString), "Último Acceso", pos, 70, Infragistics.Win.HAlign.Center, False, "dd/MM/yyyy")
+            Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Columns(Brivitia.SiClub.Entidades.Socio.Columnas.FechaUltimoAcceso.ToString), "Último Acceso", pos, 70, Infragistics.Win.HAlign.Center, False, "dd/MM/yyyy")
 
         End With
     End Sub

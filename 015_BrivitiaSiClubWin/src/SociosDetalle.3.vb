@@ -545,6 +545,21 @@ Partial Public Class SociosDetalle
     End Sub
 
     ''' <summary>
+    ''' The titular searchers list only holders (members who are not part of another's family
+    ''' group), by code or by name, as the family-group searchers do.
+    ''' </summary>
+    Private Sub SociosTitularesBuscar()
+        _publicos.PreparaGrillaClientes2(CType(bscCodigoTitular, Brivitia.Controles.Buscador2))
+        Dim nro = Brivitia.Entidades.Extensiones.StringExtensions.ValorNumericoPorDefecto(bscCodigoTitular.Text, -1L)
+        bscCodigoTitular.Datos = (New SiClub.Reglas.Socios).Get1PorCodigo(nro, True, False)
+    End Sub
+
+    Private Sub SociosTitularesBuscarNombre()
+        _publicos.PreparaGrillaClientes2(CType(bscNombreTitular, Brivitia.Controles.Buscador2))
+        bscNombreTitular.Datos = (New SiClub.Reglas.Socios).GetPorNombre(bscNombreTitular.Text.Trim, True, False)
+    End Sub
+
+    ''' <summary>
     ''' One handler serves both titular searchers.
     ''' </summary>
     Private Sub bscCodigoTitular_BuscadorSeleccion(ByVal sender As Object, ByVal e As Brivitia.Controles.BuscadorEventArgs) Handles bscNombreTitular.BuscadorSeleccion, bscCodigoTitular.BuscadorSeleccion
@@ -600,9 +615,10 @@ Partial Public Class SociosDetalle
                       End Sub)
     End Sub
 
-    Private Sub ugGrupoFamiliar_DoubleClickCell(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickCellEventArgs)
-        bscCodigoGrupoFamiliar.Text = e.Cell.Row.Cells("CodigoSocio").Value.ToString
-        bscCodigoGrupoFamiliar.Tag = e.Cell.Row.Cells("idSocio").Value.ToString
+    Private Sub ugGrupoFamiliar_DoubleClickCell(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles dgvGrupoFamiliar.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
+        bscCodigoGrupoFamiliar.Text = dgvGrupoFamiliar.Rows(e.RowIndex).Cells("CodigoSocio").Value.ToString
+        bscCodigoGrupoFamiliar.Tag = dgvGrupoFamiliar.Rows(e.RowIndex).Cells("idSocio").Value.ToString
         bscCodigoGrupoFamiliar.PresionarBoton()
         HabilitaGrupoFamiliar(True)
 

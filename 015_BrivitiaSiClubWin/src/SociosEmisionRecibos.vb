@@ -258,7 +258,7 @@ Public Class SociosEmisionRecibos
 
             For Each dr As DataRow In dt1.Rows
                 ' *** 2019.05.08
-                Dim bsfl As New Brivitia.Entidades.BancoSantaFeLinea
+                Dim bsfl As New BancoSantaFeLinea
                 ' NroDocCliente and ImporteTotal must parse as numbers. One bad row aborts the
                 ' load and shows the message below.
                 bsfl.IdentificacionUsuario = Long.Parse(dr("NroDocCliente").ToString)

@@ -27,7 +27,7 @@ Public Class TarifasGolfABM
         Dim row = Me.dgvDatos.SelectedCells(0).OwningRow
         ' The Codigo cell must hold text that parses as an integer. An empty cell throws here.
         Dim TraspasoTitulo = New Brivitia.SiClub.Reglas.TarifasGolf().GetUno( _
-        Integer.Parse(row.Cells(Brivitia.SiClub.Entidades.TarifaGolf.Columnas.Codigo.ToString).Value.ToString))
+        Integer.Parse(row.Cells(Brivitia.SiClub.Entidades.TarifaGolf.Columnas.IdTarifaGolf.ToString).Value.ToString))
         row = Nothing
         Return TraspasoTitulo
     End Function
@@ -40,26 +40,26 @@ Public Class TarifasGolfABM
 
                 ' Column keys are the Columnas enum names, so the bound data must use exactly
                 ' those column names.
-                .Item(Entidades.TarifaGolf.Columnas.Codigo.ToString).HeaderText = "Código"
-                .Item(Entidades.TarifaGolf.Columnas.Codigo.ToString).Width = 80
-                .Item(Entidades.TarifaGolf.Columnas.Codigo.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                .Item(Entidades.TarifaGolf.Columnas.IdTarifaGolf.ToString).HeaderText = "Código"
+                .Item(Entidades.TarifaGolf.Columnas.IdTarifaGolf.ToString).Width = 80
+                .Item(Entidades.TarifaGolf.Columnas.IdTarifaGolf.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
-                .Item(Entidades.TarifaGolf.Columnas.Nombre.ToString).HeaderText = "Nombre"
-                .Item(Entidades.TarifaGolf.Columnas.Nombre.ToString).Width = 120
+                .Item(Entidades.TarifaGolf.Columnas.NombreTarifaGolf.ToString).HeaderText = "Nombre"
+                .Item(Entidades.TarifaGolf.Columnas.NombreTarifaGolf.ToString).Width = 120
                 ' Nombre takes the leftover width, while the other columns keep fixed widths.
-                .Item(Entidades.TarifaGolf.Columnas.Nombre.ToString).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+                .Item(Entidades.TarifaGolf.Columnas.NombreTarifaGolf.ToString).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
 
                 .Item(Entidades.TarifaGolf.Columnas.MontoSugerido.ToString).HeaderText = "Monto sugerido"
                 .Item(Entidades.TarifaGolf.Columnas.MontoSugerido.ToString).Width = 80
                 .Item(Entidades.TarifaGolf.Columnas.MontoSugerido.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
-                .Item(Entidades.TarifaGolf.Columnas.AñoDesdeSocio.ToString).HeaderText = "Años desde"
-                .Item(Entidades.TarifaGolf.Columnas.AñoDesdeSocio.ToString).Width = 50
-                .Item(Entidades.TarifaGolf.Columnas.AñoDesdeSocio.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                .Item(Entidades.TarifaGolf.Columnas.AñosDesde.ToString).HeaderText = "Años desde"
+                .Item(Entidades.TarifaGolf.Columnas.AñosDesde.ToString).Width = 50
+                .Item(Entidades.TarifaGolf.Columnas.AñosDesde.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
-                .Item(Entidades.TarifaGolf.Columnas.AñoHastaSocio.ToString).HeaderText = "Años hasta"
-                .Item(Entidades.TarifaGolf.Columnas.AñoHastaSocio.ToString).Width = 50
-                .Item(Entidades.TarifaGolf.Columnas.AñoHastaSocio.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                .Item(Entidades.TarifaGolf.Columnas.AñosHasta.ToString).HeaderText = "Años hasta"
+                .Item(Entidades.TarifaGolf.Columnas.AñosHasta.ToString).Width = 50
+                .Item(Entidades.TarifaGolf.Columnas.AñosHasta.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
             End With
         End With

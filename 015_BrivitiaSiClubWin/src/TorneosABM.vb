@@ -74,7 +74,7 @@ Public Class TorneosABM
             End With
 
             'Activo
-            With .Columns(Entidades.Torneo.Columnas.Activo.ToString)
+            With .Columns(Entidades.Torneo.Columnas.Estado.ToString)
                 .HeaderText = "Estado"
                 .Width = 50
             End With
@@ -91,7 +91,7 @@ Public Class TorneosABM
                 .Width = 80
             End With
             'Max. Jugadores
-            With .Columns(Entidades.Torneo.Columnas.MaxJugadores.ToString)
+            With .Columns(Entidades.Torneo.Columnas.MaximoJugadores.ToString)
                 .HeaderText = "Max. Jugadores"
                 .Width = 80
                 ' Right alignment matches the Código column so numbers line up.

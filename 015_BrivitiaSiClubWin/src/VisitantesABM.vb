@@ -79,34 +79,34 @@ Public Class VisitantesABM
     ''' </summary>
     Protected Overrides Sub FormatearGrilla()
         With dgvDatos
-            .Columns(Visitante.Columnas.TipoDoc.ToString).HeaderText = "Tipo"
-            .Columns(Visitante.Columnas.TipoDoc.ToString).Width = 50
+            .Columns(Visitante.Columnas.TipoDocVisitante.ToString).HeaderText = "Tipo"
+            .Columns(Visitante.Columnas.TipoDocVisitante.ToString).Width = 50
 
-            .Columns(Visitante.Columnas.NumeroDoc.ToString).HeaderText = "Nro. Doc."
-            .Columns(Visitante.Columnas.NumeroDoc.ToString).Width = 100
-            .Columns(Visitante.Columnas.NumeroDoc.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            .Columns(Visitante.Columnas.NroDocVisitante.ToString).HeaderText = "Nro. Doc."
+            .Columns(Visitante.Columnas.NroDocVisitante.ToString).Width = 100
+            .Columns(Visitante.Columnas.NroDocVisitante.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
-            .Columns(Visitante.Columnas.NombreyApellido.ToString).HeaderText = "Nombre"
-            .Columns(Visitante.Columnas.NombreyApellido.ToString).Width = 200
+            .Columns(Visitante.Columnas.NombreVisitante.ToString).HeaderText = "Nombre"
+            .Columns(Visitante.Columnas.NombreVisitante.ToString).Width = 200
 
             .Columns(Visitante.Columnas.Direccion.ToString).HeaderText = "Dirección"
             .Columns(Visitante.Columnas.Direccion.ToString).Width = 120
 
             ' Hidden only on screen. The value stays in dtDatos, which Imprimir passes to the
             ' report.
-            .Columns(Visitante.Columnas.CodigoPostal.ToString).Visible = False
+            .Columns(Visitante.Columnas.IdLocalidad.ToString).Visible = False
 
-            .Columns(Visitante.Columnas.Localidad.ToString).HeaderText = "Localidad"
-            .Columns(Visitante.Columnas.Localidad.ToString).Width = 120
+            .Columns(Visitante.Columnas.NombreLocalidad.ToString).HeaderText = "Localidad"
+            .Columns(Visitante.Columnas.NombreLocalidad.ToString).Width = 120
 
             .Columns(Visitante.Columnas.Telefono.ToString).HeaderText = "Teléfono"
             .Columns(Visitante.Columnas.Telefono.ToString).Width = 100
             .Columns(Visitante.Columnas.Telefono.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
 
-            .Columns(Visitante.Columnas.TelefonoMovil.ToString).HeaderText = "Celular"
-            .Columns(Visitante.Columnas.TelefonoMovil.ToString).Width = 100
-            .Columns(Visitante.Columnas.TelefonoMovil.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            .Columns(Visitante.Columnas.Celular.ToString).HeaderText = "Celular"
+            .Columns(Visitante.Columnas.Celular.ToString).Width = 100
+            .Columns(Visitante.Columnas.Celular.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
             .Columns(Visitante.Columnas.CorreoElectronico.ToString).HeaderText = "Correo Electronico"
             .Columns(Visitante.Columnas.CorreoElectronico.ToString).Width = 120
@@ -122,10 +122,10 @@ Public Class VisitantesABM
             .Columns(Visitante.Columnas.FechaAlta.ToString).DefaultCellStyle.Format = "dd/MM/yyyy"
             .Columns(Visitante.Columnas.FechaAlta.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
-            .Columns(Visitante.Columnas.Observaciones.ToString).HeaderText = "Observacion"
-            .Columns(Visitante.Columnas.Observaciones.ToString).Width = 400
+            .Columns(Visitante.Columnas.Observacion.ToString).HeaderText = "Observacion"
+            .Columns(Visitante.Columnas.Observacion.ToString).Width = 400
 
-            .Columns(Visitante.Columnas.Accesos.ToString).Visible = False
+            .Columns(Visitante.Columnas.Foto.ToString).Visible = False
 
             .Columns(Visitante.Columnas.FechaUltimoAcceso.ToString).HeaderText = "Ult. Acceso"
             .Columns(Visitante.Columnas.FechaUltimoAcceso.ToString).Width = 100

@@ -1,0 +1,75 @@
+Imports Brivitia.Controles
+Imports Brivitia.Win
+Imports Brivitia.SiClub.Entidades
+
+Public Class ABMCanchasDetalle
+    Inherits Brivitia.Win.BaseDetalle
+
+#Region "Private Variables"
+    Private _publicos As Publicos
+#End Region
+
+#Region "Constructores"
+    Public Sub New()
+        ' Llamada necesaria para el Diseñador de Windows Forms.
+        InitializeComponent()
+    End Sub
+
+    Public Sub New(ByVal entidad As Brivitia.SiClub.Entidades.Cancha)
+        ' Llamada necesaria para el Diseñador de Windows Forms.
+
+        InitializeComponent()
+        _entidad = entidad
+    End Sub
+#End Region
+
+#Region "Overriden Methods"
+    Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
+        MyBase.OnLoad(e)
+        _publicos = New Publicos
+        _publicos.CargaComboTipoCancha(cmbTipoCancha)
+        ' Requires at least one loaded court type; the first row's first column becomes the
+        ' default type.
+        cmbTipoCancha.SelectedValue = CType(cmbTipoCancha.SelectedItem, DataRowView).Row.ItemArray(0)
+        BindearControles(_entidad)
+        If Me.StateForm = StateForm.Load Then
+            ' Runs after BindearControles, so new courts get these values over the bound ones.
+            CargarValoresIniciales()
+        End If
+        txtNombreCancha.Focus()
+    End Sub
+    Protected Overrides Function GetReglas() As Brivitia.Reglas.Base
+        Return New Reglas.Canchas
+    End Function
+
+#End Region
+
+#Region "Events"
+
+    Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
+
+        If (Not HayError) Then Me.Close()
+        txtNombreCancha.Focus()
+    End Sub
+#End Region
+
+#Region "Private Methods"
+    Private Sub CargarValoresIniciales()
+        CargarProximoNumero()
+        ' Lists are DropDownList, so text must match an item exactly ("9:00", not "09:00").
+        cmbDesde.Text = "9:00"
+        cmbHasta.Text = "24:00"
+    End Sub
+
+    ''' <summary>
+    ''' Obtiene el próximo número
+    ''' </summary>
+    Private Sub CargarProximoNumero()
+        Dim proximo As Int32
+        ' Highest code plus one, e.g. max 4 gives 5.
+        proximo = New Reglas.Canchas().GetIdMaximo + 1
+        txtcodigoCancha.Text = proximo.ToString
+    End Sub
+#End Region
+
+End Class
