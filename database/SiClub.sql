@@ -6,9 +6,9 @@
 -- CuentasBancariasClase) are vertical-neutral and may move to database/Brivitia.sql.
 
 CREATE TABLE Localidades (IdLocalidad int NOT NULL PRIMARY KEY, NombreLocalidad varchar(100) NOT NULL, IdProvincia varchar(10) NULL);
-CREATE TABLE Bancos (IdBanco int NOT NULL PRIMARY KEY, NombreBanco varchar(100) NOT NULL, Empresa varchar(10) NULL, Convenio varchar(10) NULL, Servicio varchar(20) NULL);
+CREATE TABLE Bancos (IdBanco int NOT NULL PRIMARY KEY, NombreBanco varchar(100) NOT NULL, Empresa int NULL, Convenio int NULL, Servicio varchar(20) NULL);
 CREATE TABLE Empleados (IdEmpleado int NOT NULL PRIMARY KEY, NombreEmpleado varchar(100) NOT NULL, IdBanco int NULL);
-CREATE TABLE TiposDocumento (TipoDocumento varchar(10) NOT NULL PRIMARY KEY, NombreTipoDocumento varchar(50) NULL);
+CREATE TABLE TiposDocumento (TipoDocumento varchar(10) NOT NULL PRIMARY KEY, NombreTipoDocumento varchar(50) NULL, EsAutoincremental bit NOT NULL DEFAULT 0);
 CREATE TABLE CategoriasFiscales (IdCategoriaFiscal int NOT NULL PRIMARY KEY, NombreCategoriaFiscal varchar(50) NOT NULL);
 CREATE TABLE CuentasBancariasClase (IdCuentaBancariaClase int NOT NULL PRIMARY KEY, NombreCuentaBancariaClase varchar(50) NOT NULL);
 CREATE TABLE Calles (IdCalle int NOT NULL PRIMARY KEY, NombreCalle varchar(100) NOT NULL);
@@ -106,9 +106,7 @@ CREATE TABLE Visitantes (TipoDocVisitante varchar(10) NOT NULL, NroDocVisitante 
 -- Golf: tournaments, their categories, fees and players, and the federation's golfers.
 CREATE TABLE TiposTorneos (IdTipoTorneo int NOT NULL PRIMARY KEY, NombreTipoTorneo varchar(100) NOT NULL, HandicapAl85 bit NULL);
 CREATE TABLE CategoriasTorneos (IdCategoriaTorneo int NOT NULL PRIMARY KEY, NombreCategoriaTorneo varchar(100) NOT NULL, NoSePuedeEliminar bit NULL);
--- añosdesde/añoshasta are the code's AñosDesde/AñosHasta (names are case-insensitive); spelled in lower case because the
--- stand-in keeps the case of a non-ASCII name in CREATE TABLE but the program's unquoted names fold to lower case.
-CREATE TABLE TarifasGolf (IdTarifaGolf int NOT NULL PRIMARY KEY, NombreTarifaGolf varchar(100) NOT NULL, MontoSugerido decimal(18,2) NULL, añosdesde int NULL, añoshasta int NULL);
+CREATE TABLE TarifasGolf (IdTarifaGolf int NOT NULL PRIMARY KEY, NombreTarifaGolf varchar(100) NOT NULL, MontoSugerido decimal(18,2) NULL, AñosDesde int NULL, AñosHasta int NULL);
 CREATE TABLE CategoriasSociosTarifasGolf (IdCategoriaSocio int NOT NULL, IdTarifaGolf int NOT NULL);
 CREATE TABLE Torneos (IdTorneo int NOT NULL PRIMARY KEY, NombreTorneo varchar(100) NOT NULL, IdTipoTorneo int NOT NULL, Estado bit NOT NULL, FechaInicio datetime NULL,
   FechaFin datetime NULL, MaximoJugadores int NULL);
@@ -174,3 +172,109 @@ INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParam
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CATEGORIAFISCALEMPRESA', 'Categoría fiscal de la empresa', '2');
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'TAMAÑOMAXIMOIMAGENES', 'Tamaño máximo de las imágenes en KB', '500');
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'TORNEOCUOTASPERMITIDAS', 'Cuotas adeudadas permitidas para inscribirse en un torneo', '2');
+
+-- SiClub menu: one row per screen of Brivitia.SiClub.Win that is reached from the menu (the screens that another
+-- screen opens have none), titled from the screens' captions and grouped under five top menus; all granted to the
+-- role ADMIN of the shipped user admin. A click creates Archivo & "." & Pantalla from StartupPath\Archivo(.exe|.dll).
+-- Tables: Funciones and RolesFunciones of database/Brivitia.sql.
+
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('mnuSocios', 'Socios', 'Socios', 1, 0, 1, 1, NULL, 100, NULL, NULL);
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.SociosABM', 'Socios', 'Socios', 1, 0, 1, 1, 'mnuSocios', 101, 'Brivitia.SiClub.Win', 'SociosABM');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.VisitantesABM', 'Visitantes', 'Visitantes', 1, 0, 1, 1, 'mnuSocios', 102, 'Brivitia.SiClub.Win', 'VisitantesABM');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.ImpresionCredencial', 'Impresión de Carnet', 'Impresión de Carnet', 1, 0, 1, 1, 'mnuSocios', 103, 'Brivitia.SiClub.Win', 'ImpresionCredencial');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.Ingreso', 'Control de Ingreso', 'Control de Ingreso', 1, 0, 1, 1, 'mnuSocios', 104, 'Brivitia.SiClub.Win', 'Ingreso');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.CategoriasSociosABM', 'Categorias de Socios', 'Categorias de Socios', 1, 0, 1, 1, 'mnuSocios', 105, 'Brivitia.SiClub.Win', 'CategoriasSociosABM');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.ActividadesSociosABM', 'Actividades', 'Actividades', 1, 0, 1, 1, 'mnuSocios', 106, 'Brivitia.SiClub.Win', 'ActividadesSociosABM');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.CategoriasActividadesDetalle', 'Categoría Actividad', 'Categoría Actividad', 1, 0, 1, 1, 'mnuSocios', 107, 'Brivitia.SiClub.Win', 'CategoriasActividadesDetalle');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.ProfesionesABM', 'Profesiones', 'Profesiones', 1, 0, 1, 1, 'mnuSocios', 108, 'Brivitia.SiClub.Win', 'ProfesionesABM');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.MotivosBajasABM', 'Motivos de Baja', 'Motivos de Baja', 1, 0, 1, 1, 'mnuSocios', 109, 'Brivitia.SiClub.Win', 'MotivosBajasABM');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.SociosActualizarInfoFederacion', 'Actualizar Información de Socios desde Federación', 'Actualizar Información de Socios desde Federación', 1, 0, 1, 1, 'mnuSocios', 110, 'Brivitia.SiClub.Win', 'SociosActualizarInfoFederacion');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('mnuCanchas', 'Canchas', 'Canchas', 1, 0, 1, 1, NULL, 200, NULL, NULL);
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.ABMCanchas', 'Canchas', 'Canchas', 1, 0, 1, 1, 'mnuCanchas', 201, 'Brivitia.SiClub.Win', 'ABMCanchas');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.ABMTarifas', 'Tarifas de Canchas', 'Tarifas de Canchas', 1, 0, 1, 1, 'mnuCanchas', 202, 'Brivitia.SiClub.Win', 'ABMTarifas');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.ABMTurnos', 'Turnos de Canchas', 'Turnos de Canchas', 1, 0, 1, 1, 'mnuCanchas', 203, 'Brivitia.SiClub.Win', 'ABMTurnos');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('mnuGolf', 'Golf', 'Golf', 1, 0, 1, 1, NULL, 300, NULL, NULL);
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.TiposTorneosABM', 'Tipos de Torneos', 'Tipos de Torneos', 1, 0, 1, 1, 'mnuGolf', 301, 'Brivitia.SiClub.Win', 'TiposTorneosABM');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.CategoriasTorneosABM', 'Categorias de Torneos', 'Categorias de Torneos', 1, 0, 1, 1, 'mnuGolf', 302, 'Brivitia.SiClub.Win', 'CategoriasTorneosABM');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.TarifasGolfABM', 'Tarifas Golf', 'Tarifas Golf', 1, 0, 1, 1, 'mnuGolf', 303, 'Brivitia.SiClub.Win', 'TarifasGolfABM');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.TorneosABM', 'Torneos', 'Torneos', 1, 0, 1, 1, 'mnuGolf', 304, 'Brivitia.SiClub.Win', 'TorneosABM');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.AdministracionTorneos', 'Administración de Torneos', 'Administración de Torneos', 1, 0, 1, 1, 'mnuGolf', 305, 'Brivitia.SiClub.Win', 'AdministracionTorneos');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('mnuCuotas', 'Cuotas', 'Cuotas', 1, 0, 1, 1, NULL, 400, NULL, NULL);
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.SociosArmadoRecibos', 'Generación de Recibos', 'Generación de Recibos', 1, 0, 1, 1, 'mnuCuotas', 401, 'Brivitia.SiClub.Win', 'SociosArmadoRecibos');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.SociosEmisionRecibos', 'Impresión de Cuotas', 'Impresión de Cuotas', 1, 0, 1, 1, 'mnuCuotas', 402, 'Brivitia.SiClub.Win', 'SociosEmisionRecibos');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.SociosPagoRecibos', 'Pago de Cuotas', 'Pago de Cuotas', 1, 0, 1, 1, 'mnuCuotas', 403, 'Brivitia.SiClub.Win', 'SociosPagoRecibos');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.GenerarLiquidacionDeCargos', 'Generación de Cuotas de Socios', 'Generación de Cuotas de Socios', 1, 0, 1, 1, 'mnuCuotas', 404, 'Brivitia.SiClub.Win', 'GenerarLiquidacionDeCargos');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.SociosDebitosDirectos', 'Generar Débitos Directos', 'Generar Débitos Directos', 1, 0, 1, 1, 'mnuCuotas', 405, 'Brivitia.SiClub.Win', 'SociosDebitosDirectos');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('mnuInformes', 'Informes', 'Informes', 1, 0, 1, 1, NULL, 500, NULL, NULL);
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.InfPendienteDeSocios', 'Inf. Pendientes de Socios', 'Inf. Pendientes de Socios', 1, 0, 1, 1, 'mnuInformes', 501, 'Brivitia.SiClub.Win', 'InfPendienteDeSocios');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.InfResumenRecibosEmitSocios', 'Inf. Resumen de Recibos Emitidos de Socios', 'Inf. Resumen de Recibos Emitidos de Socios', 1, 0, 1, 1, 'mnuInformes', 502, 'Brivitia.SiClub.Win', 'InfResumenRecibosEmitSocios');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.InfAuditoriaSocios', 'Inf. Modificaciones de Socios', 'Inf. Modificaciones de Socios', 1, 0, 1, 1, 'mnuInformes', 503, 'Brivitia.SiClub.Win', 'InfAuditoriaSocios');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.InfAuditoriaClientes', 'Inf. Auditoría de Clientes', 'Inf. Auditoría de Clientes', 1, 0, 1, 1, 'mnuInformes', 504, 'Brivitia.SiClub.Win', 'InfAuditoriaClientes');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('SiClub.InfTRANSITORIO', 'Inf. Transitorio (en desarrollo)', 'Inf. Transitorio (en desarrollo)', 1, 0, 1, 1, 'mnuInformes', 505, 'Brivitia.SiClub.Win', 'InfTRANSITORIO');
+
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'mnuSocios');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.SociosABM');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.VisitantesABM');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.ImpresionCredencial');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.Ingreso');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.CategoriasSociosABM');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.ActividadesSociosABM');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.CategoriasActividadesDetalle');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.ProfesionesABM');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.MotivosBajasABM');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.SociosActualizarInfoFederacion');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'mnuCanchas');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.ABMCanchas');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.ABMTarifas');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.ABMTurnos');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'mnuGolf');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.TiposTorneosABM');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.CategoriasTorneosABM');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.TarifasGolfABM');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.TorneosABM');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.AdministracionTorneos');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'mnuCuotas');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.SociosArmadoRecibos');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.SociosEmisionRecibos');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.SociosPagoRecibos');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.GenerarLiquidacionDeCargos');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.SociosDebitosDirectos');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'mnuInformes');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.InfPendienteDeSocios');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.InfResumenRecibosEmitSocios');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.InfAuditoriaSocios');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.InfAuditoriaClientes');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.InfTRANSITORIO');

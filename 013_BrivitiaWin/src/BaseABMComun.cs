@@ -174,9 +174,11 @@ namespace Brivitia.Win
 
         protected virtual void Nuevo()
         {
-            BaseDetalle detalle = GetDetalle(StateForm.Insertar);
-            detalle.StateForm = StateForm.Insertar;
-            detalle.ShowDialog(this);
+            using (BaseDetalle detalle = GetDetalle(StateForm.Insertar))
+            {
+                detalle.StateForm = StateForm.Insertar;
+                detalle.ShowDialog(this);
+            }
             RefreshGrid();
         }
 
@@ -187,11 +189,13 @@ namespace Brivitia.Win
                 this.ShowMessage("Debe seleccionar un registro.");
                 return;
             }
-            BaseDetalle detalle = GetDetalle(StateForm.Actualizar);
-            detalle.StateForm = StateForm.Actualizar;
-            if (detalle.ShowDialog(this) == DialogResult.OK)
+            using (BaseDetalle detalle = GetDetalle(StateForm.Actualizar))
             {
-                RefreshGrid();
+                detalle.StateForm = StateForm.Actualizar;
+                if (detalle.ShowDialog(this) == DialogResult.OK)
+                {
+                    RefreshGrid();
+                }
             }
         }
 

@@ -56,15 +56,13 @@ namespace Brivitia.Win
                 return;
             }
 
-            BaseLogin fl = GetLogin();
-            if (fl.ShowDialog() == DialogResult.OK)
+            using (BaseLogin fl = GetLogin())
+            {
+                _ok = fl.ShowDialog() == DialogResult.OK;
+            }
+            if (_ok)
             {
                 InitializeComponent();
-                _ok = true;
-            }
-            else
-            {
-                _ok = false;
             }
         }
 

@@ -13,6 +13,11 @@ Public Class CategoriaSocio
     Public Property DetalleExtra As String
     Public Property IdCategoriaMayorEdad As Integer
     Public Property PuedeJugarGolf As Boolean
+    Public Property IdCategoriaTitular As Integer
+    Public Property NombreCategoriaTitular As String
+    Public Property Obsoleto As Boolean
+    Public Property IdSocioTitular As Long
+    Public Property IdTipoCuota As Integer
 
     Public Enum Columnas
         IdCategoriaSocio
@@ -22,5 +27,10 @@ Public Class CategoriaSocio
         IdCategoriaMayorEdad
         NombreCategoriaMayorEdad
         PuedeJugarGolf
+        IdCategoriaTitular
+        NombreCategoriaTitular
+        Obsoleto
+        IdSocioTitular
+        IdTipoCuota
     End Enum
 End Class

@@ -7,8 +7,8 @@ Public Class Banco
 
     Public Property IdBanco As Integer
     Public Property NombreBanco As String
-    Public Property Empresa As String
-    Public Property Convenio As String
+    Public Property Empresa As Integer
+    Public Property Convenio As Integer
     Public Property Servicio As String
 
     Public Enum Columnas

@@ -16,6 +16,8 @@ Public Class Entidad
     ''' </summary>
     Public Property Usuario As String
 
+    Public Property Password As String
+
     Public Property IdSucursal As Integer
 
     ''' <summary>

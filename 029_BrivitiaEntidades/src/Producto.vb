@@ -17,4 +17,9 @@ Public Class Producto
         Alicuota
         EsObservacion
     End Enum
+
+    ''' <summary>What a product search is for.</summary>
+    Public Enum TiposOperaciones
+        NORMAL
+    End Enum
 End Class

@@ -7,9 +7,12 @@ Public Class TipoDocumento
 
     Public Property TipoDocumento As String
     Public Property NombreTipoDocumento As String
+    ''' <summary>The members of this type are numbered by the program: the next number is the highest plus one.</summary>
+    Public Property EsAutoincremental As Boolean
 
     Public Enum Columnas
         TipoDocumento
         NombreTipoDocumento
+        EsAutoincremental
     End Enum
 End Class

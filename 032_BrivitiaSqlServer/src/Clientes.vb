@@ -20,4 +20,32 @@ Partial Public Class Clientes
         Return Consultar(_da, "SELECT TOP 1 C.IdCliente FROM Clientes C WHERE C.CorreoElectronico = @correo ORDER BY C.IdCliente", "@correo", correo)
     End Function
 
+    ''' <summary>The columns of the client searchers: code, name, category, document, address, town and phones.</summary>
+    Private Const SelectBuscador As String = "SELECT C.IdCliente, C.CodigoCliente, C.NombreCliente, CA.NombreCategoria, C.TipoDocCliente, C.NroDocCliente, C.Direccion," &
+        " L.NombreLocalidad, C.Telefono, C.Celular FROM Clientes C LEFT JOIN Categorias CA ON CA.IdCategoria = C.IdCategoria LEFT JOIN Localidades L ON L.IdLocalidad = C.IdLocalidad" &
+        " WHERE (@todos = 1 OR C.Activo = 1)"
+
+    ''' <summary>Clients with that code, or whose code holds its digits when parcial; every client when the code is not positive.</summary>
+    Public Function Clientes_GPorCodigo(ByVal codigo As Long, ByVal parcial As Boolean, ByVal soloActivos As Boolean) As DataTable
+        If codigo <= 0 Then Return Consultar(_da, SelectBuscador & " ORDER BY C.NombreCliente", "@todos", Todos(soloActivos))
+        If parcial Then
+            Return Consultar(_da, SelectBuscador & " AND CAST(C.CodigoCliente AS varchar(20)) LIKE @codigo ORDER BY C.CodigoCliente", "@todos", Todos(soloActivos), "@codigo", "%" & codigo & "%")
+        End If
+        Return Consultar(_da, SelectBuscador & " AND C.CodigoCliente = @codigo", "@todos", Todos(soloActivos), "@codigo", codigo)
+    End Function
+
+    ''' <summary>Clients whose name holds the text.</summary>
+    Public Function Clientes_GPorNombre(ByVal nombre As String, ByVal soloActivos As Boolean) As DataTable
+        Return Consultar(_da, SelectBuscador & " AND C.NombreCliente LIKE @nombre ORDER BY C.NombreCliente", "@todos", Todos(soloActivos), "@nombre", "%" & nombre & "%")
+    End Function
+
+    ''' <summary>The @todos value of SelectBuscador: 1 lists inactive clients too.</summary>
+    Private Shared Function Todos(ByVal soloActivos As Boolean) As Integer
+        Return If(soloActivos, 0, 1)
+    End Function
+
+    Public Function Clientes_G1(ByVal idCliente As Long) As DataTable
+        Return Consultar(_da, SelectBuscador & " AND C.IdCliente = @id", "@todos", 1, "@id", idCliente)
+    End Function
+
 End Class

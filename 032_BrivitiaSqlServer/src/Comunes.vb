@@ -139,8 +139,9 @@ Public Class Comunes
         Return If(valor, "1", "0")
     End Function
 
+    ''' <summary>A number as a literal; 0 (an optional reference or number left unset) and no value give NULL.</summary>
     Public Shared Function GetStringFromNumber(ByVal valor As Long?) As String
-        If Not valor.HasValue Then Return "NULL"
+        If Not valor.HasValue OrElse valor.Value = 0 Then Return "NULL"
         Return valor.Value.ToString(Globalization.CultureInfo.InvariantCulture)
     End Function
 

@@ -13,6 +13,15 @@ Public Class Empleados
         Return Consultar(_da, SelectTexto & " WHERE E.IdEmpleado = @id", "@id", idEmpleado)
     End Function
 
+    Public Function Empleados_GA() As DataTable
+        Return GetDataTable(SelectTexto & " ORDER BY E.NombreEmpleado")
+    End Function
+
+    ''' <summary>The collectors that take direct debits: the employees that name a bank.</summary>
+    Public Function GetDebitosDirectos() As DataTable
+        Return GetDataTable(SelectTexto & " WHERE E.IdBanco IS NOT NULL ORDER BY E.NombreEmpleado")
+    End Function
+
     Public Function GetPorNombreExacto(ByVal nombre As String) As DataTable
         Return Consultar(_da, SelectTexto & " WHERE E.NombreEmpleado = @nombre", "@nombre", nombre)
     End Function

@@ -7,8 +7,14 @@ Public Class TiposDocumento
         MyBase.New(da)
     End Sub
 
+    Private Const SelectTexto As String = "SELECT TipoDocumento, NombreTipoDocumento, EsAutoincremental FROM TiposDocumento"
+
     Public Function TiposDocumento_G1(ByVal tipoDocumento As String) As DataTable
-        Return Consultar(_da, "SELECT TipoDocumento, NombreTipoDocumento FROM TiposDocumento WHERE TipoDocumento = @tipo", "@tipo", tipoDocumento)
+        Return Consultar(_da, SelectTexto & " WHERE TipoDocumento = @tipo", "@tipo", tipoDocumento)
+    End Function
+
+    Public Function TiposDocumento_GA() As DataTable
+        Return GetDataTable(SelectTexto & " ORDER BY TipoDocumento")
     End Function
 
 End Class

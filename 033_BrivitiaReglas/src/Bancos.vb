@@ -16,8 +16,8 @@ Public Class Bancos
     Private Sub CargarUno(ByVal o As Banco, ByVal dr As DataRow)
         o.IdBanco = CInt(dr(Banco.Columnas.IdBanco.ToString))
         o.NombreBanco = dr(Banco.Columnas.NombreBanco.ToString).ToString
-        o.Empresa = dr(Banco.Columnas.Empresa.ToString).ToString
-        o.Convenio = dr(Banco.Columnas.Convenio.ToString).ToString
+        o.Empresa = If(IsDBNull(dr(Banco.Columnas.Empresa.ToString)), 0, CInt(dr(Banco.Columnas.Empresa.ToString)))
+        o.Convenio = If(IsDBNull(dr(Banco.Columnas.Convenio.ToString)), 0, CInt(dr(Banco.Columnas.Convenio.ToString)))
         o.Servicio = dr(Banco.Columnas.Servicio.ToString).ToString
     End Sub
 

@@ -36,4 +36,35 @@ Partial Public Class Clientes
         Return ClientesContactos.PrimerId(EjecutaConConexion(Function() New SqlServer.Clientes(da).Clientes_GPorCorreo(correo)))
     End Function
 
+    ''' <summary>
+    ''' The clients of the code searchers (IdCliente, CodigoCliente, NombreCliente, NombreCategoria, document, address,
+    ''' town, phones): the one with that code, those whose code holds its digits when busquedaParcial, or all when the
+    ''' code is not positive; soloActivos leaves out the inactive ones.
+    ''' </summary>
+    Public Function GetFiltradoPorCodigo(ByVal codigo As Long, ByVal busquedaParcial As Boolean, ByVal soloActivos As Boolean) As DataTable
+        Return EjecutaConConexion(Function() New SqlServer.Clientes(da).Clientes_GPorCodigo(codigo, busquedaParcial, soloActivos))
+    End Function
+
+    ''' <summary>The clients whose name holds the text, with the columns of GetFiltradoPorCodigo.</summary>
+    Public Function GetFiltradoPorNombre(ByVal nombre As String, ByVal soloActivos As Boolean) As DataTable
+        Return EjecutaConConexion(Function() New SqlServer.Clientes(da).Clientes_GPorNombre(nombre, soloActivos))
+    End Function
+
+    ''' <summary>The client's code, name and phones, or an empty one when the id does not exist.</summary>
+    Public Function GetUnoLiviando(ByVal idCliente As Long) As ClienteLiviano
+        Return EjecutaConConexion(Function() CargaEntidad(Of ClienteLiviano)(New SqlServer.Clientes(da).Clientes_G1(idCliente),
+                                                    Sub(c, dr)
+                                                        c.IdCliente = CLng(dr("IdCliente"))
+                                                        c.CodigoCliente = CLng(dr("CodigoCliente"))
+                                                        c.NombreCliente = dr("NombreCliente").ToString()
+                                                        c.Celular = dr("Celular").ToString()
+                                                        c.Telefono = dr("Telefono").ToString()
+                                                    End Sub, Function() New ClienteLiviano, AccionesSiNoExisteRegistro.Vacio, Nothing))
+    End Function
+
+    ''' <summary>The highest value of the column in Clientes, 0 when there are none.</summary>
+    Public Function GetCodigoClienteMaximo(ByVal columna As String) As Long
+        Return EjecutaConConexion(Function() New SqlServer.Clientes(da).GetCodigoMaximo(columna, "Clientes"))
+    End Function
+
 End Class

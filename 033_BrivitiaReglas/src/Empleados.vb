@@ -26,6 +26,16 @@ Public Class Empleados
                                                                     Function() New Empleado, AccionesSiNoExisteRegistro.Vacio, Nothing))
     End Function
 
+    ''' <summary>Every employee (IdEmpleado, NombreEmpleado, IdBanco, NombreBanco), by name.</summary>
+    Public Overrides Function GetAll() As DataTable
+        Return EjecutaConConexion(Function() New Brivitia.SqlServer.Empleados(da).Empleados_GA())
+    End Function
+
+    ''' <summary>The collectors that take direct debits (the employees that name a bank), by name.</summary>
+    Public Function GetDebitosDirectos() As DataTable
+        Return EjecutaConConexion(Function() New Brivitia.SqlServer.Empleados(da).GetDebitosDirectos())
+    End Function
+
     Public Function GetPorNombreExacto(ByVal nombre As String) As DataTable
         Return EjecutaConConexion(Function() New Brivitia.SqlServer.Empleados(da).GetPorNombreExacto(nombre))
     End Function

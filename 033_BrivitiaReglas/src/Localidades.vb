@@ -19,6 +19,11 @@ Public Class Localidades
         o.IdProvincia = dr("IdProvincia").ToString
     End Sub
 
+    Public Overrides Sub Insertar(ByVal entidad As Entidad)
+        Dim l As Localidad = CType(entidad, Localidad)
+        EjecutaConTransaccion(Sub() Call New Brivitia.SqlServer.Localidades(da).Localidades_I(l.IdLocalidad, l.NombreLocalidad, l.IdProvincia))
+    End Sub
+
     ''' <summary>The locality, or an empty one when the id does not exist.</summary>
     Public Function GetUna(ByVal idLocalidad As Integer) As Localidad
         Return EjecutaConConexion(Function() CargaEntidad(Of Localidad)(New Brivitia.SqlServer.Localidades(da).Localidades_G1(idLocalidad), AddressOf CargarUna,

@@ -30,6 +30,19 @@ Public Class Productos
                                                                     Function() String.Format("No existe el producto {0}", idProducto)))
     End Function
 
+    ''' <summary>
+    ''' The products of the code searcher (IdProducto, NombreProducto, ...). The callers' other arguments (branch, price
+    ''' list, kinds, operation and the like) narrow the search by data this products table does not hold.
+    ''' </summary>
+    Public Function GetPorCodigo(ByVal codigo As String, ByVal ParamArray otrosFiltros() As Object) As DataTable
+        Return EjecutaConConexion(Function() New Brivitia.SqlServer.Productos(da).GetPorCodigo(codigo))
+    End Function
+
+    ''' <summary>The products of the name searcher; the other arguments as in GetPorCodigo.</summary>
+    Public Function GetPorNombre(ByVal nombre As String, ByVal ParamArray otrosFiltros() As Object) As DataTable
+        Return EjecutaConConexion(Function() New Brivitia.SqlServer.Productos(da).GetPorNombre(nombre))
+    End Function
+
     ''' <summary>The products that carry a free text line on an invoice.</summary>
     Public Function GetTodosObservacion() As List(Of Producto)
         Return EjecutaConConexion(Function() CargaLista(Of Producto)(New Brivitia.SqlServer.Productos(da).GetTodosObservacion(), AddressOf CargarUno, Function() New Producto))

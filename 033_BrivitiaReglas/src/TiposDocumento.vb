@@ -13,12 +13,18 @@ Public Class TiposDocumento
         Me.da = accesoDatos
     End Sub
 
+    ''' <summary>Every document type (TipoDocumento, NombreTipoDocumento, EsAutoincremental).</summary>
+    Public Overrides Function GetAll() As DataTable
+        Return EjecutaConConexion(Function() New Brivitia.SqlServer.TiposDocumento(da).TiposDocumento_GA())
+    End Function
+
     ''' <summary>The document type; an unknown one throws.</summary>
     Public Function GetUno(ByVal tipoDocumento As String) As TipoDocumento
         Return EjecutaConConexion(Function() CargaEntidad(Of TipoDocumento)(New Brivitia.SqlServer.TiposDocumento(da).TiposDocumento_G1(tipoDocumento),
                                                     Sub(o, dr)
                                                         o.TipoDocumento = dr(Brivitia.Entidades.TipoDocumento.Columnas.TipoDocumento.ToString).ToString
                                                         o.NombreTipoDocumento = dr(Brivitia.Entidades.TipoDocumento.Columnas.NombreTipoDocumento.ToString).ToString
+                                                        o.EsAutoincremental = CBool(dr(Brivitia.Entidades.TipoDocumento.Columnas.EsAutoincremental.ToString))
                                                     End Sub, Function() New TipoDocumento, AccionesSiNoExisteRegistro.Excepcion,
                                                     Function() String.Format("No existe el tipo de documento {0}", tipoDocumento)))
     End Function

@@ -125,6 +125,9 @@ namespace SqlServerStandIn
         {
             if (Regex.IsMatch(value, "^[A-Za-z_][A-Za-z0-9_]*$") && !Reserved.Contains(value)) return value.ToLowerInvariant();
             if (Regex.IsMatch(value, "^[A-Za-z_][A-Za-z0-9_]*$")) return "\"" + value.ToLowerInvariant() + "\"";
+            // a plain name with non-ASCII letters (AñosDesde): PostgreSQL folds only ASCII letters of an unquoted name, so it
+            // is quoted in lower case, the same in CREATE TABLE and in queries, as SQL Server ignores its case
+            if (Regex.IsMatch(value, @"^[\p{L}_][\p{L}\p{N}_]*$")) return "\"" + value.ToLowerInvariant() + "\"";
             return "\"" + value.Replace("\"", "\"\"") + "\"";
         }
 
@@ -349,7 +352,7 @@ namespace SqlServerStandIn
                         string r = Function(k.Value, t, a, nx, close);
                         if (r != null) { Sb.Append(r); i = close; _prevSig = t[close]; continue; }
                     }
-                    Sb.Append(k.Text);
+                    Sb.Append(Regex.IsMatch(k.Text, "^[\\x00-\\x7F]*$") ? k.Text : Name(k.Value));
                     if (call)
                     {
                         // an ordinary call or group: rewrite inside, keep the parentheses

@@ -59,6 +59,15 @@ Public Class SociosTests
     End Sub
 
     <Fact>
+    Public Sub UnSocioSinTitularSeGrabaComoTitularYSeFacturaASiMismo()
+        Dim reglas As New Socios()
+        Dim socio As Socio = NuevoSocio("Ruiz Marta", NuevaCategoria(800D))
+        reglas.Insertar(socio)
+        Dim fila As DataRow = reglas.Get1PorCodigo(socio.CodigoCliente, True, False).Rows.Cast(Of DataRow).Single()
+        Assert.Equal(socio.IdCliente, CLng(fila("IdFacturarA")))
+    End Sub
+
+    <Fact>
     Public Sub UnSocioQueNoExisteDaNadaPorCodigoYExcepcionPorId()
         Dim reglas As New Socios()
         Assert.Null(reglas.GetUnoPorCodigo(987654))
