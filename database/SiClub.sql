@@ -66,7 +66,7 @@ CREATE TABLE AuditoriaClientes (OperacionAuditoria varchar(20) NOT NULL, FechaAu
 CREATE TABLE Profesiones (IdProfesion int NOT NULL PRIMARY KEY, NombreProfesion varchar(100) NOT NULL);
 CREATE TABLE MotivosBaja (IdMotivoBaja int NOT NULL PRIMARY KEY, NombreMotivoBaja varchar(100) NOT NULL);
 CREATE TABLE CategoriasSocios (IdCategoriaSocio int NOT NULL PRIMARY KEY, NombreCategoriaSocio varchar(100) NOT NULL, ImporteCuota decimal(18,2) NOT NULL DEFAULT 0,
-  DetalleExtra varchar(200) NULL, IdCuentaContableCobC bigint NULL, IdCuentaContableCobD bigint NULL, IdCuentaContableEmiC bigint NULL, IdCuentaContableEmiD bigint NULL,
+  DetalleExtra varchar(200) NULL, IdCuentaContableCobC varchar(20) NULL, IdCuentaContableCobD varchar(20) NULL, IdCuentaContableEmiC varchar(20) NULL, IdCuentaContableEmiD varchar(20) NULL,
   IdCategoriaMayorEdad int NULL, IdCategoriaExtra1 int NULL, IdCategoriaExtra2 int NULL, IdCategoriaExtra3 int NULL, IdCategoriaExtra4 int NULL,
   AcumuladoCred decimal(18,2) NULL, AcumuladoDeb decimal(18,2) NULL, PuedeJugarGolf bit NOT NULL DEFAULT 0, EsVitalicio bit NOT NULL DEFAULT 0);
 CREATE TABLE CategoriasImagenes (IdCategoria int NOT NULL PRIMARY KEY, Foto varbinary(max) NULL, FotoReverso varbinary(max) NULL, ColorFuente varchar(30) NULL, ColorFuenteVto varchar(30) NULL);
@@ -92,7 +92,7 @@ CREATE TABLE CtasCtesSociosPagos (IdSucursal int NOT NULL, tipoDocSocio varchar(
 -- Courts and bookings.
 CREATE TABLE TipoCancha (idTipoCancha int NOT NULL PRIMARY KEY, NombretipoCancha varchar(100) NOT NULL);
 CREATE TABLE Canchas (idCancha int NOT NULL PRIMARY KEY, NombreCancha varchar(100) NOT NULL, capacidad int NOT NULL, habilitada bit NOT NULL, idTipoCancha int NOT NULL,
-  horausoDesde varchar(5) NULL, horausoHasta varchar(5) NULL);
+  horausoDesde varchar(5) NULL, horausoHasta varchar(5) NULL, Eliminado bit NOT NULL DEFAULT 0);
 CREATE TABLE tarifaCancha (idTarifa int NOT NULL PRIMARY KEY, horaDesde varchar(5) NOT NULL, horaHasta varchar(5) NOT NULL, idCancha int NOT NULL, monto decimal(18,2) NOT NULL,
   MontoVisitante decimal(18,2) NULL);
 CREATE TABLE turnocancha (idCancha int NOT NULL, fechaturno datetime NOT NULL, horario varchar(5) NOT NULL, TipoDocSocio varchar(10) NULL, NroDocSocio bigint NULL,
@@ -132,6 +132,9 @@ CREATE TABLE LiquidacionesCargos (PeriodoLiquidacion int NOT NULL, IdLiquidacion
 CREATE TABLE LiquidacionesDetallesClientes (PeriodoLiquidacion int NOT NULL, IdSucursal int NOT NULL, Item int NOT NULL, IdLiquidacionCargo int NOT NULL, IdCliente bigint NOT NULL,
   IdCategoria int NULL, IdActividad int NULL, IdFacturarA bigint NULL, Titular varchar(100) NULL, IdCategoriaSocio int NULL, CategoriaActividad varchar(100) NULL,
   Actividad varchar(100) NULL, Importe decimal(18,2) NOT NULL, Cantidad decimal(18,2) NULL, CantidadPersonas decimal(18,2) NULL, Precio decimal(18,2) NULL, Observacion varchar(500) NULL);
+-- The invoiced charges of the settlements (one per invoice, with its open balance): the receipts printing reads them.
+CREATE TABLE CuentasCorrientes (IdSucursal int NOT NULL, IdTipoComprobante varchar(10) NOT NULL, Letra varchar(1) NOT NULL, CentroEmisor smallint NOT NULL,
+  NumeroComprobante bigint NOT NULL, IdCliente bigint NOT NULL, IdCategoria int NULL, Fecha datetime NULL, ImporteTotal decimal(18,2) NULL, Saldo decimal(18,2) NULL);
 CREATE TABLE LiquidacionesObservaciones (PeriodoLiquidacion int NOT NULL, IdSucursal int NOT NULL, IdLiquidacionObservacion int NOT NULL, IdCliente bigint NOT NULL, Observacion varchar(500) NULL);
 
 -- The member categories under the names the Categorias rules and the member SQL read.
@@ -139,10 +142,21 @@ CREATE VIEW Categorias AS
   SELECT IdCategoriaSocio AS IdCategoria, NombreCategoriaSocio AS NombreCategoria, ImporteCuota, DetalleExtra, IdCategoriaMayorEdad, PuedeJugarGolf, EsVitalicio
   FROM CategoriasSocios;
 
--- The members under the names the tournament, booking and account SQL read, with every column of Clientes
--- (the tournament's players are loaded from it as whole members).
+-- The members under the names the tournament, booking and account SQL read, with every column of Clientes but
+-- IdTipoComprobante (the tournament's players are loaded from it as whole members; the fee SQL joins it to CtasCtesSocios
+-- and reads that table's IdTipoComprobante unqualified).
 CREATE VIEW Socios AS
-  SELECT C.*, C.TipoDocCliente AS TipoDocSocio, C.NroDocCliente AS NroDocSocio, C.NombreCliente AS NombreSocio, C.NombreCliente AS Nombre
+  SELECT C.IdCliente, C.CodigoCliente, C.NombreCliente, C.NombreDeFantasia, C.Direccion, C.IdLocalidad, C.Telefono, C.FechaNacimiento,
+    C.NroOperacion, C.CorreoElectronico, C.Celular, C.NombreTrabajo, C.DireccionTrabajo, C.TelefonoTrabajo, C.CorreoTrabajo, C.IdLocalidadTrabajo,
+    C.FechaIngresoTrabajo, C.FechaAlta, C.SaldoPendiente, C.IdClienteGarante, C.IdCategoria, C.IdCategoriaFiscal, C.Cuit, C.IdVendedor,
+    C.Observacion, C.idListaPrecios, C.IdZonaGeografica, C.LimiteDeCredito, C.IdSucursalAsociada, C.DescuentoRecargoPorc, C.Activo, C.IdFormasPago,
+    C.IdTransportista, C.IngresosBrutos, C.InscriptoIBStaFe, C.LocalIB, C.ConvMultilateralIB, C.NumeroLote, C.IdCaja, C.GeoLocalizacionLat,
+    C.GeoLocalizacionLng, C.IdTipoDeExension, C.AnioExension, C.NroCertExension, C.NroCertPropio, C.TipoDocCliente, C.NroDocCliente,
+    C.DescuentoRecargoPorc2, C.IdClienteCtaCte, C.PaginaWeb, C.LimiteDiasVtoFactura, C.ModificarDatos, C.EsResidente, C.Sexo, C.Handicap,
+    C.IdCobrador, C.IdProfesion, C.FechaBaja, C.idMotivoBaja, C.FechaUltimoAcceso, C.EsVisitante, C.Matricula, C.DebitoDirecto, C.CBU,
+    C.NombreCuenta, C.IdCuentaBancariaClase, C.IdEstado, C.IdTipoCliente, C.DireccionAdicional, C.VerEnConsultas, C.IdCalle, C.Altura, C.IdCalle2,
+    C.Altura2, C.IdDadoAltaPor, C.HabilitarVisita, C.Direccion2, C.IdLocalidad2, C.RepartoIndependiente, C.NivelAutorizacion, C.EsClienteGenerico,
+    C.UtilizaAppSoporte, C.CodigoClienteLetras, C.SiMovilIdUsuario, C.SiMovilClave, C.Alicuota2deProducto, C.CertificadoMiPyme, C.Foto, C.IdSucursal, C.TipoDocCliente AS TipoDocSocio, C.NroDocCliente AS NroDocSocio, C.NombreCliente AS NombreSocio, C.NombreCliente AS Nombre
   FROM Clientes C;
 
 -- The audit copies of the members under the names the member audit report reads.

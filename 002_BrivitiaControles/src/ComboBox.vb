@@ -39,6 +39,15 @@ Public Class ComboBox
         End If
     End Sub
 
+    ''' <summary>
+    ''' A pick from a DropDownList changes Text: .NET raises TextChanged then (a binding on Text takes the value), Mono's
+    ''' combo does not, so it is raised here.
+    ''' </summary>
+    Protected Overrides Sub OnSelectedIndexChanged(ByVal e As System.EventArgs)
+        MyBase.OnSelectedIndexChanged(e)
+        If Me.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList Then Me.OnTextChanged(e)
+    End Sub
+
     Protected Overrides Sub OnValidated(ByVal e As System.EventArgs)
         MyBase.OnValidated(e)
         If Me.IsRequired AndAlso Me.EstaVacio() Then

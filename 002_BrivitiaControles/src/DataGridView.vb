@@ -3,4 +3,20 @@
 ''' </summary>
 Public Class DataGridView
     Inherits System.Windows.Forms.DataGridView
+
+    ''' <summary>
+    ''' Mono's grid makes no column for a Byte() (image) column of the bound table, which the .NET grid shows as an
+    ''' image column; it is added here so the screens find it by name.
+    ''' </summary>
+    Protected Overrides Sub OnDataSourceChanged(ByVal e As EventArgs)
+        MyBase.OnDataSourceChanged(e)
+        Dim tabla = TryCast(Me.DataSource, DataTable)
+        If tabla Is Nothing AndAlso TypeOf Me.DataSource Is DataView Then tabla = CType(Me.DataSource, DataView).Table
+        If tabla Is Nothing OrElse Not Me.AutoGenerateColumns Then Return
+        For Each c As DataColumn In tabla.Columns
+            If c.DataType Is GetType(Byte()) AndAlso Not Me.Columns.Contains(c.ColumnName) Then
+                Me.Columns.Add(New DataGridViewImageColumn With {.Name = c.ColumnName, .DataPropertyName = c.ColumnName, .HeaderText = c.ColumnName})
+            End If
+        Next
+    End Sub
 End Class

@@ -1,7 +1,9 @@
+#If Not SICLUB Then
 Namespace Brivitia.SiCAP.Win
+#End If
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ABMCanchasDetalle
-    Inherits Brivitia.SiCAP.Win.BaseDetalle
+    Inherits BaseDetalle
 
     'Form reemplaza a Dispose para limpiar la lista de componentes.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -302,4 +304,6 @@ Partial Class ABMCanchasDetalle
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
 
 End Class
+#If Not SICLUB Then
 End Namespace
+#End If

@@ -1,7 +1,9 @@
 Imports Brivitia.Controles
 Imports Brivitia.SiCAP.Entidades
 
+#If Not SICLUB Then
 Namespace Brivitia.SiCAP.Win
+#End If
 Public Class ABMCanchasDetalle
     Inherits BaseDetalle
 
@@ -15,7 +17,7 @@ Public Class ABMCanchasDetalle
         InitializeComponent()
     End Sub
 
-    Public Sub New(ByVal entidad As Brivitia.SiCAP.Entidades.Cancha)
+    Public Sub New(ByVal entidad As Entidades.Cancha)
         ' Llamada necesaria para el Diseñador de Windows Forms.
 
         InitializeComponent()
@@ -32,13 +34,21 @@ Public Class ABMCanchasDetalle
         ' default type.
         cmbTipoCancha.SelectedValue = CType(cmbTipoCancha.SelectedItem, DataRowView).Row.ItemArray(0)
         BindearControles(_entidad)
+#If SICLUB Then
+        If Me.StateForm = StateForm.Insertar Then
+#Else
         If Me.StateForm = Enumeradores.StateForm.Load Then
+#End If
             ' Runs after BindearControles, so new courts get these values over the bound ones.
             CargarValoresIniciales()
         End If
         txtNombreCancha.Focus()
     End Sub
+#If SICLUB Then
+    Protected Overrides Function GetReglas() As Brivitia.Reglas.Base
+#Else
     Protected Overrides Function GetReglas() As Brivitia.SiCAP.Reglas.Base
+#End If
         Return New Reglas.Canchas
     End Function
 
@@ -73,4 +83,6 @@ Public Class ABMCanchasDetalle
 #End Region
 
 End Class
+#If Not SICLUB Then
 End Namespace
+#End If

@@ -1,7 +1,9 @@
+#If Not SICLUB Then
 Namespace Brivitia.SiCAP.Win
+#End If
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ABMTarifasDetalle
-    Inherits Brivitia.SiCAP.Win.BaseDetalle
+    Inherits BaseDetalle
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -268,4 +270,6 @@ Partial Class ABMTarifasDetalle
     Friend WithEvents lblMontoVisitante As Brivitia.Controles.Label
     Friend WithEvents txtMontoVisitante As Brivitia.Controles.TextBox
 End Class
+#If Not SICLUB Then
 End Namespace
+#End If

@@ -2,9 +2,11 @@ Imports Brivitia.SiCAP.Entidades
 Imports Brivitia.Win
 Imports Brivitia.SiCAP.Reglas
 
+#If Not SICLUB Then
 Namespace Brivitia.SiCAP.Win
+#End If
 Public Class ABMTarifasDetalle
-    Inherits Brivitia.SiCAP.Win.BaseDetalle
+    Inherits BaseDetalle
 
     Private _publicos As Publicos
 #Region "Constructores"
@@ -16,7 +18,7 @@ Public Class ABMTarifasDetalle
         ' Agregue cualquier inicialización después de la llamada a InitializeComponent().
     End Sub
 
-    Public Sub New(ByVal entidad As Tarifa)
+    Public Sub New(ByVal entidad As Entidades.Tarifa)
 
         ' Llamada necesaria para el diseñador.
         InitializeComponent()
@@ -46,8 +48,12 @@ Public Class ABMTarifasDetalle
         Me.cmbCancha.Focus()
     End Sub
 
+#If SICLUB Then
+    Protected Overrides Function GetReglas() As Brivitia.Reglas.Base
+#Else
     Protected Overrides Function GetReglas() As Brivitia.SiCAP.Reglas.Base
-        Return New Brivitia.SiCAP.Reglas.Tarifas
+#End If
+        Return New Reglas.Tarifas
     End Function
 
 
@@ -78,7 +84,7 @@ Public Class ABMTarifasDetalle
 
     Private Sub CargarProximoNumero()
         Dim proximoNumero As Integer
-        Dim reglas As New Brivitia.SiCAP.Reglas.Tarifas()
+        Dim reglas As New Reglas.Tarifas()
 
         ' The next code is the highest existing plus one, e.g. 7 gives 8.
         proximoNumero = reglas.GetIdMaximo() + 1
@@ -87,4 +93,6 @@ Public Class ABMTarifasDetalle
 
     End Sub
 End Class
+#If Not SICLUB Then
 End Namespace
+#End If

@@ -1,4 +1,6 @@
+#If Not SICLUB Then
 Namespace Brivitia.SiCAP.Win
+#End If
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ABMTurnosSemanal
   Inherits Brivitia.Win.BaseDetalle
@@ -171,4 +173,6 @@ Partial Class ABMTurnosSemanal
   Friend WithEvents Label1 As Brivitia.Controles.Label
   Friend WithEvents cmbCancha As Brivitia.Controles.ComboBox
 End Class
+#If Not SICLUB Then
 End Namespace
+#End If

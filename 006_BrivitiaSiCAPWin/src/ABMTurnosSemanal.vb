@@ -4,7 +4,9 @@ Imports Infragistics
 Imports Infragistics.Win.UltraWinGrid
 
 
+#If Not SICLUB Then
 Namespace Brivitia.SiCAP.Win
+#End If
 Public Class ABMTurnosSemanal
   Inherits Brivitia.Win.BaseDetalle
   Private _publicos As Publicos
@@ -80,8 +82,12 @@ Public Class ABMTurnosSemanal
 
   End Sub
 
+#If SICLUB Then
+  Protected Overrides Function GetReglas() As Brivitia.Reglas.Base
+#Else
   Protected Overrides Function GetReglas() As Brivitia.SiCAP.Reglas.Base
-    Return New Brivitia.SiCAP.Reglas.Canchas()
+#End If
+    Return New Reglas.Canchas()
   End Function
 
   ''' <summary>
@@ -101,7 +107,7 @@ Public Class ABMTurnosSemanal
 
     If Not (e.Cell.Column.Header.Caption = "Cancha" Or e.Cell.Column.Header.Caption = "horario2" Or e.Cell.Column.Header.Caption = "horarioGrabar" Or e.Cell.Column.Header.Caption = "Horario" Or e.Cell.Column.Header.Caption = " ") Then
       ' A double-click does nothing unless the parent form is ABMTurnos.
-      If TypeOf Me.padre Is Brivitia.SiCAP.Win.ABMTurnos Then
+      If TypeOf Me.padre Is ABMTurnos Then
         CType(Me.padre, ABMTurnos)._fechaSemanal = CDate(e.Cell.Column.Header.Caption)
         CType(Me.padre, ABMTurnos)._horarioSemanal = Me.grdTurnos.DisplayLayout.Rows(e.Cell.Row.Index).Cells("horarioGrabar").Value.ToString()
         CType(Me.padre, ABMTurnos).cmbCancha.SelectedValue = cmbCancha.SelectedValue
@@ -132,10 +138,10 @@ Public Class ABMTurnosSemanal
 
     grdTurnos.DisplayLayout.Bands(0).Columns("horario").Header.Caption = "Horario"
     grdTurnos.DisplayLayout.Bands(0).Columns("horario").Width = 60
-    grdTurnos.DisplayLayout.Bands(0).Columns("horario").Style = ColumnStyle.Button
+    grdTurnos.DisplayLayout.Bands(0).Columns("horario").Style = Infragistics.Win.UltraWinGrid.ColumnStyle.Button
     grdTurnos.DisplayLayout.Bands(0).Columns("horario2").Header.Caption = " "
     grdTurnos.DisplayLayout.Bands(0).Columns("horario2").Width = 30
-    grdTurnos.DisplayLayout.Bands(0).Columns("horario2").Style = ColumnStyle.Button
+    grdTurnos.DisplayLayout.Bands(0).Columns("horario2").Style = Infragistics.Win.UltraWinGrid.ColumnStyle.Button
     CargarHorarios(dtGrilla)
 
   End Sub
@@ -209,15 +215,27 @@ Public Class ABMTurnosSemanal
           If Not (col.Header.Caption = "Cancha" Or col.Header.Caption = "horario2" Or col.Header.Caption = "horarioGrabar" Or col.Header.Caption = "Horario" Or col.Header.Caption = " ") Then
             If CDate(r("fecha")) = CDate(col.Header.Caption) And Fila.Cells("horarioGrabar").Value.ToString() = r("horariograbar").ToString() Then
               ' An empty owner document marks a visitor booking.
+#If SICLUB Then
+              If r("NroDocSocio").ToString() = "" Then
+#Else
               If r("NroDocPropietario").ToString() = "" Then
+#End If
                 Me.grdTurnos.DisplayLayout.Rows(Fila.Index).Cells(col.Key).Value = r("NombreVisitante").ToString() + " / Tel: " + r("TelVis").ToString() + " / Cel: " + r("CelVis").ToString()
               Else
+#If SICLUB Then
+                Me.grdTurnos.DisplayLayout.Rows(Fila.Index).Cells(col.Key).Value = r("NombreSocio").ToString() + " / Tel:" + r("TelSoc").ToString() + " / Cel: " + r("CelSoc").ToString()
+#Else
                 Me.grdTurnos.DisplayLayout.Rows(Fila.Index).Cells(col.Key).Value = r("NombrePropietario").ToString() + " / Tel:" + r("TelProp").ToString() + " / Cel: " + r("CelProp").ToString()
+#End If
               End If
               ' A fixed booking is coloured Bisque whether it is a visitor or a member booking.
               If CBool(r("turnoFijo")) Then
                 Me.grdTurnos.DisplayLayout.Rows(Fila.Index).Cells(col.Key).Appearance.BackColor = Color.Bisque
+#If SICLUB Then
+              ElseIf r("NroDocSocio").ToString() = "" Then
+#Else
               ElseIf r("NroDocPropietario").ToString() = "" Then
+#End If
                 Me.grdTurnos.DisplayLayout.Rows(Fila.Index).Cells(col.Key).Appearance.BackColor = Color.Red
               Else
                 Me.grdTurnos.DisplayLayout.Rows(Fila.Index).Cells(col.Key).Appearance.BackColor = Color.LightGreen
@@ -230,4 +248,6 @@ Public Class ABMTurnosSemanal
     Next
   End Sub
 End Class
+#If Not SICLUB Then
 End Namespace
+#End If

@@ -1,4 +1,6 @@
+#If Not SICLUB Then
 Namespace Brivitia.SiCAP.Win
+#End If
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ReservaVisitante
     Inherits BaseDetalle
@@ -196,4 +198,6 @@ Partial Class ReservaVisitante
     Friend WithEvents cmbTipoDoc As Brivitia.Controles.ComboBox
     Friend WithEvents lblTipoDocumento As Brivitia.Controles.Label
 End Class
+#If Not SICLUB Then
 End Namespace
+#End If

@@ -1,5 +1,7 @@
 Imports Brivitia.Entidades
+#If Not SICLUB Then
 Namespace Brivitia.SiCAP.Win
+#End If
 ''' <summary>
 ''' Dialog for picking a visitor for a Turno. On accept it writes the choice into the calling
 ''' ABMTurnos form set in padre.
@@ -50,11 +52,19 @@ Public Class ReservaVisitante
         ' With a DropDownList, setting Text only takes effect if it matches a loaded item, so it
         ' is skipped when the list is empty.
         If cmbTipoDoc.Items.Count > 0 Then
+#If SICLUB Then
+            cmbTipoDoc.Text = Publicos.TipoDocumentoSocio
+#Else
             cmbTipoDoc.Text = Publicos.TipoDocumentoPropietario
+#End If
         End If
     End Sub
 
+#If SICLUB Then
+    Protected Overrides Function GetReglas() As Brivitia.Reglas.Base
+#Else
     Protected Overrides Function GetReglas() As Reglas.Base
+#End If
         Return New Reglas.Turnos
     End Function
 #End Region
@@ -142,4 +152,6 @@ Public Class ReservaVisitante
     End Sub
 
 End Class
+#If Not SICLUB Then
 End Namespace
+#End If

@@ -292,8 +292,20 @@ namespace Brivitia.Win
         }
 
         /// <summary>
+        /// The control's property as the control spells it: the designers write some in lower case ("text", "checked"),
+        /// and Mono's Binding finds the property's change event (TextChanged) only under that exact spelling.
+        /// </summary>
+        private static string PropiedadControl(Control control, string nombre)
+        {
+            System.ComponentModel.PropertyDescriptor propiedad = System.ComponentModel.TypeDescriptor.GetProperties(control).Find(nombre, true);
+            return propiedad == null ? nombre : propiedad.Name;
+        }
+
+        /// <summary>
         /// Binds BindearPropiedadControl of the control to BindearPropiedadEntidad of dataSource, so the
-        /// entity takes every change at once.
+        /// entity takes every change at once. A text the entity's type can't take (LimpiarControles empties a box
+        /// bound to an Integer) leaves the entity as it is; FormattingEnabled is set again because Mono's
+        /// constructor drops it, and without it the binding throws instead.
         /// </summary>
         public void BindeaControl(Control control, Brivitia.Entidades.Entidad dataSource)
         {
@@ -304,9 +316,9 @@ namespace Brivitia.Win
                 if (bindeos != null)
                 {
                     nombre = bindeos.BindearPropiedadEntidad;
-                    if (!(bindeos.BindearPropiedadControl == null && bindeos.BindearPropiedadEntidad == null))
+                    if (!(string.IsNullOrEmpty(bindeos.BindearPropiedadControl) && string.IsNullOrEmpty(bindeos.BindearPropiedadEntidad)))
                     {
-                        control.DataBindings.Add(new Binding(bindeos.BindearPropiedadControl, dataSource, bindeos.BindearPropiedadEntidad, true, DataSourceUpdateMode.OnPropertyChanged, null));
+                        control.DataBindings.Add(new Binding(PropiedadControl(control, bindeos.BindearPropiedadControl), dataSource, bindeos.BindearPropiedadEntidad, true, DataSourceUpdateMode.OnPropertyChanged, null) { FormattingEnabled = true });
                     }
                 }
             }
@@ -334,11 +346,11 @@ namespace Brivitia.Win
                         if (bindeos.BindearPropiedadEntidad.IndexOf(".") != -1)
                         {
                             string[] partes = bindeos.BindearPropiedadEntidad.Split('.');
-                            control.DataBindings.Add(new Binding(bindeos.BindearPropiedadControl, dataSources[partes[0]], partes[1], true, DataSourceUpdateMode.OnPropertyChanged, null));
+                            control.DataBindings.Add(new Binding(PropiedadControl(control, bindeos.BindearPropiedadControl), dataSources[partes[0]], partes[1], true, DataSourceUpdateMode.OnPropertyChanged, null) { FormattingEnabled = true });
                         }
                         else
                         {
-                            control.DataBindings.Add(new Binding(bindeos.BindearPropiedadControl, dataSource, bindeos.BindearPropiedadEntidad, true, DataSourceUpdateMode.OnPropertyChanged, null));
+                            control.DataBindings.Add(new Binding(PropiedadControl(control, bindeos.BindearPropiedadControl), dataSource, bindeos.BindearPropiedadEntidad, true, DataSourceUpdateMode.OnPropertyChanged, null) { FormattingEnabled = true });
                         }
                     }
                 }

@@ -92,6 +92,8 @@ Public Class AdministracionTorneosDetalle
 
     Private Sub CargarDatosSocio(ByVal dr As DataGridViewRow)
         Dim Edad As Integer
+        ' The member chosen in the searcher is the one registered: its fees, category and age are read below.
+        CType(_entidad, Entidades.TorneoSocio).Socio = (New Reglas.Socios).GetUno(Long.Parse(dr.Cells("IdCliente").Value.ToString))
         If CType(_entidad, Entidades.TorneoSocio).Socio.EsVisitante = False Then
             Dim dtCtas As DataTable
             dtCtas = (New Reglas.CuentasCorrientesSocios).GetCuotasPendientesAlMomento(CType(_entidad, Entidades.TorneoSocio).Socio.TipoDocSocio.TipoDocumento, CType(_entidad, Entidades.TorneoSocio).Socio.NroDocSocio)
@@ -109,9 +111,9 @@ Public Class AdministracionTorneosDetalle
 
         ' These column names must match the grid that PreparaGrillaSocios sets up for both
         ' searchers.
-        bscSocio.Text = dr.Cells("NombreSocio").Value.ToString
-        bscNroDoc.Text = dr.Cells("NroDocSocio").Value.ToString
-        cmbTipoDoc.Text = dr.Cells("TipoDocSocio").Value.ToString
+        bscSocio.Text = dr.Cells("NombreCliente").Value.ToString
+        bscNroDoc.Text = dr.Cells("NroDocCliente").Value.ToString
+        cmbTipoDoc.Text = dr.Cells("TipoDocCliente").Value.ToString
         txtHandicap.Text = dr.Cells("Handicap").Value.ToString
         txtMatricula.Text = dr.Cells("Matricula").Value.ToString
         chbEsVisita.Checked = CType(_entidad, Entidades.TorneoSocio).Socio.EsVisitante

@@ -26,8 +26,12 @@ Public Class CategoriasActividadesDetalle
 #End Region
 
 #Region "Constructores"
+    ''' <summary>
+    ''' Opened from the menu (no list screen opens it), the form holds a new category.
+    ''' </summary>
     Public Sub New()
         InitializeComponent()
+        _entidad = New CategoriaActividad
     End Sub
 
     ''' <summary>

@@ -417,31 +417,31 @@ Public Class GenerarLiquidacionDeCargos
             .Columns(SocioFamiliar.Columnas.NombreSocio.ToString).Header.VisiblePosition = 2
             .Columns(SocioFamiliar.Columnas.NombreSocio.ToString).FilterOperatorDefaultValue = FilterOperatorDefaultValue.Contains
 
-            .Columns(Actividad.Columnas.NombreActividad.ToString).Hidden = False
-            .Columns(Actividad.Columnas.NombreActividad.ToString).Header.Caption = "Actividad"
-            .Columns(Actividad.Columnas.NombreActividad.ToString).Width = 80
-            .Columns(Actividad.Columnas.NombreActividad.ToString).Header.VisiblePosition = 3
+            .Columns(LiquidacionDetalleCliente.Columnas.Actividad.ToString).Hidden = False
+            .Columns(LiquidacionDetalleCliente.Columnas.Actividad.ToString).Header.Caption = "Actividad"
+            .Columns(LiquidacionDetalleCliente.Columnas.Actividad.ToString).Width = 80
+            .Columns(LiquidacionDetalleCliente.Columnas.Actividad.ToString).Header.VisiblePosition = 3
 
-            .Columns("NombreCategoriaActividad").Hidden = False
-            .Columns("NombreCategoriaActividad").Header.Caption = "Categoría"
-            .Columns("NombreCategoriaActividad").Width = 80
-            .Columns("NombreCategoriaActividad").Header.VisiblePosition = 8
+            .Columns(LiquidacionDetalleCliente.Columnas.CategoriaActividad.ToString).Hidden = False
+            .Columns(LiquidacionDetalleCliente.Columnas.CategoriaActividad.ToString).Header.Caption = "Categoría"
+            .Columns(LiquidacionDetalleCliente.Columnas.CategoriaActividad.ToString).Width = 80
+            .Columns(LiquidacionDetalleCliente.Columnas.CategoriaActividad.ToString).Header.VisiblePosition = 8
 
-            ' Cantidad and PrecioUnitario stay hidden but keep their numeric format in case they
+            ' CantidadPersonas and Precio stay hidden but keep their numeric format in case they
             ' are shown or exported.
-            .Columns(LiquidacionDetalleCliente.Columnas.Cantidad.ToString).Hidden = True
-            .Columns(LiquidacionDetalleCliente.Columnas.Cantidad.ToString).Header.Caption = "Cantidad"
-            .Columns(LiquidacionDetalleCliente.Columnas.Cantidad.ToString).Width = 80
-            .Columns(LiquidacionDetalleCliente.Columnas.Cantidad.ToString).Format = "N2"
-            .Columns(LiquidacionDetalleCliente.Columnas.Cantidad.ToString).MaskInput = "{double:-9.2}"
-            .Columns(LiquidacionDetalleCliente.Columnas.Cantidad.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+            .Columns(LiquidacionDetalleCliente.Columnas.CantidadPersonas.ToString).Hidden = True
+            .Columns(LiquidacionDetalleCliente.Columnas.CantidadPersonas.ToString).Header.Caption = "Cantidad"
+            .Columns(LiquidacionDetalleCliente.Columnas.CantidadPersonas.ToString).Width = 80
+            .Columns(LiquidacionDetalleCliente.Columnas.CantidadPersonas.ToString).Format = "N2"
+            .Columns(LiquidacionDetalleCliente.Columnas.CantidadPersonas.ToString).MaskInput = "{double:-9.2}"
+            .Columns(LiquidacionDetalleCliente.Columnas.CantidadPersonas.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-            .Columns(LiquidacionDetalleCliente.Columnas.PrecioUnitario.ToString).Hidden = True
-            .Columns(LiquidacionDetalleCliente.Columnas.PrecioUnitario.ToString).Header.Caption = "Precio"
-            .Columns(LiquidacionDetalleCliente.Columnas.PrecioUnitario.ToString).Width = 80
-            .Columns(LiquidacionDetalleCliente.Columnas.PrecioUnitario.ToString).Format = "N2"
-            .Columns(LiquidacionDetalleCliente.Columnas.PrecioUnitario.ToString).MaskInput = "{double:-9.2}"
-            .Columns(LiquidacionDetalleCliente.Columnas.PrecioUnitario.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+            .Columns(LiquidacionDetalleCliente.Columnas.Precio.ToString).Hidden = True
+            .Columns(LiquidacionDetalleCliente.Columnas.Precio.ToString).Header.Caption = "Precio"
+            .Columns(LiquidacionDetalleCliente.Columnas.Precio.ToString).Width = 80
+            .Columns(LiquidacionDetalleCliente.Columnas.Precio.ToString).Format = "N2"
+            .Columns(LiquidacionDetalleCliente.Columnas.Precio.ToString).MaskInput = "{double:-9.2}"
+            .Columns(LiquidacionDetalleCliente.Columnas.Precio.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
             .Columns("importe").Hidden = False
             .Columns("importe").Header.Caption = "Importe"
@@ -451,10 +451,10 @@ Public Class GenerarLiquidacionDeCargos
             .Columns("importe").CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
             .Columns("importe").Header.VisiblePosition = 11
 
-            .Columns(LiquidacionDetalleCliente.Columnas.Observaciones.ToString).Hidden = True
-            .Columns(LiquidacionDetalleCliente.Columnas.Observaciones.ToString).Header.Caption = "Observaciones"
-            .Columns(LiquidacionDetalleCliente.Columnas.Observaciones.ToString).Width = 80
-            .Columns(LiquidacionDetalleCliente.Columnas.Observaciones.ToString).FilterOperatorDefaultValue = FilterOperatorDefaultValue.Contains
+            .Columns(LiquidacionDetalleCliente.Columnas.Observacion.ToString).Hidden = True
+            .Columns(LiquidacionDetalleCliente.Columnas.Observacion.ToString).Header.Caption = "Observaciones"
+            .Columns(LiquidacionDetalleCliente.Columnas.Observacion.ToString).Width = 80
+            .Columns(LiquidacionDetalleCliente.Columnas.Observacion.ToString).FilterOperatorDefaultValue = FilterOperatorDefaultValue.Contains
 
             ' Summaries are cleared, so the Count test below always passes and the "importe" total
             ' is rebuilt on each load.

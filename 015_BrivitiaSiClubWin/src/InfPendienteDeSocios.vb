@@ -207,13 +207,13 @@ Public Class InfPendienteDeSocios
     End Sub
 #Region "Metodos Privados"
     ''' <summary>
-    ''' The row must have NombreSocio, NroDocSocio and TipoDocSocio cells. The boxes stay locked
+    ''' The row must have NombreCliente, NroDocCliente and TipoDocCliente cells. The boxes stay locked
     ''' until the member checkbox is toggled.
     ''' </summary>
     Private Sub CargarDatosSocio(ByVal dr As DataGridViewRow)
-        bscSocio.Text = dr.Cells("NombreSocio").Value.ToString
-        bscNroDoc.Text = dr.Cells("NroDocSocio").Value.ToString
-        cmbTipoDoc.Text = dr.Cells("TipoDocSocio").Value.ToString
+        bscSocio.Text = dr.Cells("NombreCliente").Value.ToString
+        bscNroDoc.Text = dr.Cells("NroDocCliente").Value.ToString
+        cmbTipoDoc.Text = dr.Cells("TipoDocCliente").Value.ToString
         bscSocio.Enabled = False
         bscNroDoc.Enabled = False
         cmbTipoDoc.Enabled = False

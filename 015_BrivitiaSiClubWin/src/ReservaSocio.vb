@@ -79,12 +79,12 @@ Public Class ReservaSocio
     Private Sub bscCodigo_BuscadorSeleccion(ByVal sender As System.Object, ByVal e As Brivitia.Controles.BuscadorEventArgs) Handles bscCodigo.BuscadorSeleccion
         Try
             If Not e.FilaDevuelta Is Nothing Then
-                Me.bscDescripcion.Text = e.FilaDevuelta.Cells("nombresocio").Value.ToString()
-                Me.bscCodigo.Text = e.FilaDevuelta.Cells("nroDocSocio").Value.ToString()
-                tipodoc = e.FilaDevuelta.Cells("tipoDocSocio").Value.ToString()
+                Me.bscDescripcion.Text = e.FilaDevuelta.Cells("NombreCliente").Value.ToString()
+                Me.bscCodigo.Text = e.FilaDevuelta.Cells("NroDocCliente").Value.ToString()
+                tipodoc = e.FilaDevuelta.Cells("TipoDocCliente").Value.ToString()
                 ' The phone text is appended to the member name when the dialog is accepted;
                 ' telefono "123" and celular "456" give " / Tel: 123- Cel: 456".
-                Me.tel = " / Tel: " + e.FilaDevuelta.Cells("telefono").Value.ToString() + "- Cel: " + e.FilaDevuelta.Cells("celular").Value.ToString()
+                Me.tel = " / Tel: " + e.FilaDevuelta.Cells("Telefono").Value.ToString() + "- Cel: " + e.FilaDevuelta.Cells("Celular").Value.ToString()
                 Me.btnAceptar.Focus()
             End If
         Catch ex As Exception
@@ -108,10 +108,10 @@ Public Class ReservaSocio
     Private Sub bscDescripcion_BuscadorSeleccion(ByVal sender As System.Object, ByVal e As Brivitia.Controles.BuscadorEventArgs) Handles bscDescripcion.BuscadorSeleccion
         Try
             If Not e.FilaDevuelta Is Nothing Then
-                Me.bscDescripcion.Text = e.FilaDevuelta.Cells("nombresocio").Value.ToString()
-                Me.bscCodigo.Text = e.FilaDevuelta.Cells("nroDocSocio").Value.ToString()
-                Me.tipodoc = e.FilaDevuelta.Cells("tipoDocSocio").Value.ToString()
-                Me.tel = " / Tel: " + e.FilaDevuelta.Cells("telefono").Value.ToString() + "- Cel: " + e.FilaDevuelta.Cells("celular").Value.ToString()
+                Me.bscDescripcion.Text = e.FilaDevuelta.Cells("NombreCliente").Value.ToString()
+                Me.bscCodigo.Text = e.FilaDevuelta.Cells("NroDocCliente").Value.ToString()
+                Me.tipodoc = e.FilaDevuelta.Cells("TipoDocCliente").Value.ToString()
+                Me.tel = " / Tel: " + e.FilaDevuelta.Cells("Telefono").Value.ToString() + "- Cel: " + e.FilaDevuelta.Cells("Celular").Value.ToString()
                 Me.btnAceptar.Focus()
             End If
         Catch ex As Exception

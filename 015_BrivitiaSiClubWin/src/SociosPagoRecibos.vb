@@ -374,11 +374,11 @@ Public Class SociosPagoRecibos
     ''' prefilled with one fee.
     ''' </summary>
     Private Sub CargarDatosSocio(ByVal dr As DataGridViewRow)
-        Me.bscSocio.Text = dr.Cells("NombreSocio").Value.ToString
-        Me.bscNroDoc.Text = dr.Cells("NroDocSocio").Value.ToString
-        Me.cmbTipoDoc.Text = dr.Cells("TipoDocSocio").Value.ToString
-        Me.lblCategoriaSocio.Text = dr.Cells("NombreCategoriaSocio").Value.ToString
-        Me.lblCategoriaSocio.Tag = dr.Cells("IdCategoria1").Value.ToString
+        Me.bscSocio.Text = dr.Cells("NombreCliente").Value.ToString
+        Me.bscNroDoc.Text = dr.Cells("NroDocCliente").Value.ToString
+        Me.cmbTipoDoc.Text = dr.Cells("TipoDocCliente").Value.ToString
+        Me.lblCategoriaSocio.Text = dr.Cells("NombreCategoria").Value.ToString
+        Me.lblCategoriaSocio.Tag = dr.Cells("IdCategoria").Value.ToString
         Me.lblCobrador.Text = dr.Cells("NombreCobrador").Value.ToString
         Me.lblImporteCuota.Text = dr.Cells("ImporteCuota").Value.ToString
         Me.txtImporteAPagar.Text = dr.Cells("ImporteCuota").Value.ToString

@@ -1475,7 +1475,7 @@ Public Class Tarifa
     ''' case will not match them.
     ''' </summary>
     Enum Columnas
-        IdTarifa
+        idTarifa
         horaDesde
         horaHasta
         idcancha

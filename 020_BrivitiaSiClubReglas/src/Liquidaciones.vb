@@ -779,6 +779,8 @@ Public Class Liquidaciones
             .Add(Socio.Columnas.IdCliente.ToString(), GetType(Long))
             .Add(Socio.Columnas.IdFacturarA.ToString(), GetType(Long))
             .Add(Socio.Columnas.Titular.ToString(), GetType(String))
+            .Add(SocioFamiliar.Columnas.CodigoSocio.ToString(), GetType(Long))
+            .Add(SocioFamiliar.Columnas.NombreSocio.ToString(), GetType(String))
             .Add(LiquidacionDetalleCliente.Columnas.IdCategoriaSocio.ToString(), GetType(Integer))
             .Add(Categoria.Columnas.Descripcion.ToString(), GetType(String))
             .Add(LiquidacionDetalleCliente.Columnas.IdCategoria.ToString(), GetType(Integer))
@@ -800,6 +802,8 @@ Public Class Liquidaciones
             .Add(Socio.Columnas.IdCliente.ToString(), GetType(Long))
             .Add(Socio.Columnas.IdFacturarA.ToString(), GetType(Long))
             .Add(Socio.Columnas.Titular.ToString(), GetType(String))
+            .Add(SocioFamiliar.Columnas.CodigoSocio.ToString(), GetType(Long))
+            .Add(SocioFamiliar.Columnas.NombreSocio.ToString(), GetType(String))
             .Add(Socio.Columnas.IdCategoria.ToString(), GetType(Integer))
             .Add(Categoria.Columnas.Descripcion.ToString(), GetType(String))
             .Add("CantidadCamas", GetType(Integer))
@@ -856,6 +860,8 @@ Public Class Liquidaciones
             rExpensas(Socio.Columnas.IdCliente.ToString()) = drExpensas(Socio.Columnas.IdCliente.ToString())
             rExpensas(Socio.Columnas.IdFacturarA.ToString()) = drExpensas(Socio.Columnas.IdFacturarA.ToString())
             rExpensas(Socio.Columnas.Titular.ToString()) = drExpensas(Socio.Columnas.Titular.ToString())
+            rExpensas(SocioFamiliar.Columnas.CodigoSocio.ToString()) = drExpensas(Socio.Columnas.CodigoCliente.ToString())
+            rExpensas(SocioFamiliar.Columnas.NombreSocio.ToString()) = drExpensas(Socio.Columnas.NombreCliente.ToString())
             rExpensas(Socio.Columnas.IdCategoria.ToString()) = drExpensas(Socio.Columnas.IdCategoria.ToString())
             ' nuevas columnas
             rExpensas("CantidadCamas") = 0
@@ -898,6 +904,8 @@ Public Class Liquidaciones
             rClientesAdicionales(Socio.Columnas.IdCliente.ToString()) = drLiquidacionesCargos(Socio.Columnas.IdCliente.ToString())
             rClientesAdicionales(Socio.Columnas.IdFacturarA.ToString()) = drLiquidacionesCargos(Socio.Columnas.IdFacturarA.ToString())
             rClientesAdicionales(Socio.Columnas.Titular.ToString()) = drLiquidacionesCargos(Socio.Columnas.Titular.ToString())
+            rClientesAdicionales(SocioFamiliar.Columnas.CodigoSocio.ToString()) = drLiquidacionesCargos(SocioFamiliar.Columnas.CodigoSocio.ToString())
+            rClientesAdicionales(SocioFamiliar.Columnas.NombreSocio.ToString()) = drLiquidacionesCargos(SocioFamiliar.Columnas.NombreSocio.ToString())
             rClientesAdicionales(LiquidacionDetalleCliente.Columnas.IdCategoriaSocio.ToString()) = drLiquidacionesCargos(Socio.Columnas.IdCategoria.ToString())
             rClientesAdicionales(Categoria.Columnas.Descripcion.ToString()) = drLiquidacionesCargos(Categoria.Columnas.Descripcion.ToString())
             If Not drAdicionalLiquidacion Is Nothing Then

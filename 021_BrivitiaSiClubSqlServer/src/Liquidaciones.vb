@@ -67,6 +67,10 @@ Public Class Liquidaciones
     ''' <summary>The charges of a stored period, one row per member charge, with its amount as importe.</summary>
     Public Function GetCargosUltimaLiquidacion(ByVal idSucursal As Integer, ByVal periodo As Integer) As DataTable
         Return ConsultarConParametros(_da, "SELECT LC.IdLiquidacionCargo, LC.IdCliente, C.CodigoCliente AS CodigoSocio, C.NombreCliente AS NombreSocio, LC.Categoria AS Descripcion," &
+                                           " ISNULL((SELECT SUM(D.Importe) FROM LiquidacionesDetallesClientes D WHERE D.PeriodoLiquidacion = LC.PeriodoLiquidacion AND D.IdSucursal = LC.IdSucursal" &
+                                           " AND D.IdLiquidacionCargo = LC.IdLiquidacionCargo AND D.IdActividad = 0), 0) AS Cuota," &
+                                           " ISNULL((SELECT SUM(D.Importe) FROM LiquidacionesDetallesClientes D WHERE D.PeriodoLiquidacion = LC.PeriodoLiquidacion AND D.IdSucursal = LC.IdSucursal" &
+                                           " AND D.IdLiquidacionCargo = LC.IdLiquidacionCargo AND D.IdActividad <> 0), 0) AS Adicionales," &
                                            " LC.ImporteTotal AS importe, LC.IdTipoComprobante, LC.Letra, LC.CentroEmisor, LC.NumeroComprobante" &
                                            " FROM LiquidacionesCargos LC INNER JOIN Clientes C ON C.IdCliente = LC.IdCliente" &
                                            " WHERE LC.PeriodoLiquidacion = @periodo AND LC.IdSucursal = @sucursal ORDER BY C.NombreCliente",

@@ -38,9 +38,9 @@ Public Class LiquidacionesDetallesClientes
     ''' activity category is invoiced with, and IdCategoriaActividad, the category it was charged for.
     ''' </summary>
     Public Function LiquidacionesDetallesClientes_GA(ByVal periodo As Integer, ByVal conProductos As Boolean, ByVal idSucursal As Integer) As DataTable
-        Dim sql As String = "SELECT D.*" &
+        Dim sql As String = "SELECT D.*, C.CodigoCliente AS CodigoSocio, C.NombreCliente AS NombreSocio" &
                             If(conProductos, ", D.IdCategoria AS IdCategoriaActividad, CA.IdProducto", "") &
-                            " FROM LiquidacionesDetallesClientes D" &
+                            " FROM LiquidacionesDetallesClientes D LEFT JOIN Clientes C ON C.IdCliente = D.IdCliente" &
                             If(conProductos, " LEFT JOIN CategoriasActividades CA ON CA.IdCategoriaActividad = D.IdCategoria AND CA.IdActividad = D.IdActividad", "") &
                             " WHERE D.PeriodoLiquidacion = @periodo AND D.IdSucursal = @sucursal ORDER BY D.IdLiquidacionCargo, D.Item"
         Return ConsultarConParametros(_da, sql, "@periodo", periodo, "@sucursal", idSucursal)

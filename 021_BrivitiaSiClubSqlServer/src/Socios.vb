@@ -790,10 +790,10 @@ Public Class Socios
         Dim str As New StringBuilder
         SelectTexto(str, False)
         With str
-            .AppendFormatLine(" WHERE S.NombreSocio LIKE '%{0}%'", EscaparComillas(nombreSocio))
-            .AppendFormatLine("   AND (CAT.PuedeJugarGolf = 1")
+            .AppendFormatLine(" WHERE S.NombreCliente LIKE '%{0}%'", EscaparComillas(nombreSocio))
+            .AppendFormatLine("   AND (CA.PuedeJugarGolf = 1")
             .AppendFormatLine("        OR S.EsVisitante = 1)")
-            .AppendLine(" ORDER BY S.NombreSocio")
+            .AppendLine(" ORDER BY S.NombreCliente")
         End With
         Return GetDataTable(str)
     End Function

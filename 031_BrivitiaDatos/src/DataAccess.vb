@@ -132,13 +132,17 @@ Public Class DataAccess
         End Using
     End Function
 
-    ''' <summary>Runs the command the caller prepared (see Command) on this connection and transaction.</summary>
+    ''' <summary>Runs the command the caller prepared (see Command) on this connection and transaction; like the
+    ''' data adapter of GetDataTable, it opens a closed connection for the command and closes it after.</summary>
     Public Function ExecuteNonQuery(ByVal cmd As DbCommand) As Integer
         cmd.Connection = _connection
         cmd.Transaction = _transaction
+        Dim abrir As Boolean = _connection.State <> ConnectionState.Open
+        If abrir Then OpenConection()
         Try
             Return cmd.ExecuteNonQuery()
         Finally
+            If abrir Then CloseConection()
             If cmd Is _command Then
                 _command.Dispose()
                 _command = Nothing

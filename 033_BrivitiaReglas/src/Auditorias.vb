@@ -35,4 +35,19 @@ Public Class Auditorias
         Return New Brivitia.SqlServer.Auditorias(da).Auditorias_G1(tabla, condicion)
     End Function
 
+    ''' <summary>
+    ''' The audit copies of tabla saved from the day desde to the day hasta, of one operation (A, B, M or E, as
+    ''' Insertar stores it) or of all when operacion is empty; each row's copies follow each other, oldest first
+    ''' (ordered by the key column clave, then by date). The first column, Modificado, is blank: the report marks it.
+    ''' </summary>
+    Public Function GetPorFechas(ByVal tabla As String, ByVal clave As String, ByVal desde As Date, ByVal hasta As Date, ByVal operacion As String) As DataTable
+        Dim sql As String = "SELECT ' ' AS Modificado, A.* FROM Auditoria" & tabla & " A WHERE A.FechaAuditoria >= @desde AND A.FechaAuditoria < @hasta"
+        Dim pares As New List(Of Object) From {"@desde", desde.Date, "@hasta", hasta.Date.AddDays(1)}
+        If Not String.IsNullOrEmpty(operacion) Then
+            sql &= " AND A.OperacionAuditoria = @operacion"
+            pares.AddRange({"@operacion", operacion})
+        End If
+        Return EjecutaConConexion(Function() Brivitia.SqlServer.ConsultarConParametros(da, sql & " ORDER BY A." & clave & ", A.FechaAuditoria", pares.ToArray()))
+    End Function
+
 End Class

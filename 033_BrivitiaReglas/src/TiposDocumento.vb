@@ -18,14 +18,14 @@ Public Class TiposDocumento
         Return EjecutaConConexion(Function() New Brivitia.SqlServer.TiposDocumento(da).TiposDocumento_GA())
     End Function
 
-    ''' <summary>The document type; an unknown one throws.</summary>
+    ''' <summary>The document type; an unknown one (the "TODOS" entry of a combo) gives an empty one.</summary>
     Public Function GetUno(ByVal tipoDocumento As String) As TipoDocumento
         Return EjecutaConConexion(Function() CargaEntidad(Of TipoDocumento)(New Brivitia.SqlServer.TiposDocumento(da).TiposDocumento_G1(tipoDocumento),
                                                     Sub(o, dr)
                                                         o.TipoDocumento = dr(Brivitia.Entidades.TipoDocumento.Columnas.TipoDocumento.ToString).ToString
                                                         o.NombreTipoDocumento = dr(Brivitia.Entidades.TipoDocumento.Columnas.NombreTipoDocumento.ToString).ToString
                                                         o.EsAutoincremental = CBool(dr(Brivitia.Entidades.TipoDocumento.Columnas.EsAutoincremental.ToString))
-                                                    End Sub, Function() New TipoDocumento, AccionesSiNoExisteRegistro.Excepcion,
+                                                    End Sub, Function() New TipoDocumento, AccionesSiNoExisteRegistro.Vacio,
                                                     Function() String.Format("No existe el tipo de documento {0}", tipoDocumento)))
     End Function
 

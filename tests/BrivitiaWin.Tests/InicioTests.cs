@@ -32,10 +32,17 @@ namespace Brivitia.Win.Tests
         }
     }
 
+    /// <summary>The test classes share one brivitia_win: creating it again would end the connections in use.</summary>
+    [CollectionDefinition("brivitia_win")]
+    public class ColeccionBrivitiaWin : ICollectionFixture<BaseDeDatos>
+    {
+    }
+
     /// <summary>
     /// The start of a program: login and the main window's menu.
     /// </summary>
-    public class InicioTests : IClassFixture<BaseDeDatos>
+    [Collection("brivitia_win")]
+    public class InicioTests
     {
         [Fact]
         public void ElLoginRechazaUnaClaveIncorrecta()

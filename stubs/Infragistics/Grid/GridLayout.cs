@@ -479,7 +479,8 @@ namespace Infragistics.Win.UltraWinGrid
         internal BandsCollection(UltraGridLayout layout) { Layout = layout; }
         public UltraGridLayout Layout { get; private set; }
         public int Count { get { return list.Count; } }
-        public UltraGridBand this[int index] { get { return list[index]; } }
+        /// <summary>A grid always has its root band (0), also before it is bound: binding fills that band.</summary>
+        public UltraGridBand this[int index] { get { if (index == 0 && list.Count == 0) Add(new UltraGridBand("", -1)); return list[index]; } }
         public UltraGridBand this[string key]
         {
             get

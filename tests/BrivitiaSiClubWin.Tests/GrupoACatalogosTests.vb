@@ -1,0 +1,96 @@
+Imports Brivitia.SiClub.Win
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>
+''' Group A (members): the catalogs of the members (categories, leave reasons, activities and their categories, visitors)
+''' as the menu opens them: a record typed in the detail is saved and shows in the list.
+''' </summary>
+<Collection("siclub_win")>
+Public Class GrupoACatalogosTests
+
+    Private Shared Sub Texto(ByVal f As Form, ByVal nombre As String, ByVal valor As String)
+        Ctl(Of Brivitia.Controles.TextBox)(f, nombre).Text = valor
+    End Sub
+
+    Private Shared Sub Boton(ByVal abm As Form, ByVal nombre As String)
+        Ctl(Of ToolStrip)(abm, "tstBarra").Items(nombre).PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub UnaCategoriaDeSocioNuevaApareceEnLaLista()
+        Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of CategoriasSociosABM)("CategoriasSociosABM")
+            GrupoASociosTests.AlAbrir(Of CategoriasSociosDetalle)(Sub(det)
+                                                                     Texto(det, "txtIdCategoriaSocio", "71")
+                                                                     Texto(det, "txtNombreCategoriaSocio", "Cadete")
+                                                                     Texto(det, "txtImporteCuota", "1500")
+                                                                     Ctl(Of Brivitia.Controles.CheckBox)(det, "chbCategoria").Checked = False
+                                                                     Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                                                                 End Sub)
+            Boton(abm, "tsbNuevo")
+            Dim grilla = Ctl(Of Brivitia.Controles.DataGridView)(abm, "dgvDatos")
+            Assert.Contains("Cadete", grilla.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("NombreCategoriaSocio").Value.ToString()))
+            Assert.Equal(1500D, CDec(BaseSiClubWin.Consultar("SELECT ImporteCuota FROM CategoriasSocios WHERE IdCategoriaSocio = 71").Rows(0)(0)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnMotivoDeBajaNuevoApareceEnLaLista()
+        Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of MotivosBajasABM)("MotivosBajasABM")
+            GrupoASociosTests.AlAbrir(Of MotivosBajasDetalle)(Sub(det)
+                                                                 Texto(det, "txtIdMotivoBaja", "7")
+                                                                 Texto(det, "txtNombreMotivoBaja", "Mudanza")
+                                                                 Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                                                             End Sub)
+            Boton(abm, "tsbNuevo")
+            Dim grilla = Ctl(Of UltraGrid)(abm, "dgvDatos")
+            Assert.Contains("Mudanza", grilla.Rows.Cast(Of UltraGridRow)().Select(Function(r) r.Cells("NombreMotivoBaja").Value.ToString()))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnaActividadNuevaConSuCategoriaSeGraban()
+        BaseSiClubWin.Consultar("DELETE FROM Productos WHERE IdProducto = 'NAT-MEN'; INSERT INTO Productos (IdProducto, NombreProducto, Alicuota) VALUES ('NAT-MEN', 'Natación menores', 21)")
+        Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of ActividadesSociosABM)("ActividadesSociosABM")
+            GrupoASociosTests.AlAbrir(Of ActividadesSociosDetalle)(Sub(det)
+                                                                      Texto(det, "txtCategoria", "5")
+                                                                      Texto(det, "txtNombreCategoria", "Natación")
+                                                                      Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                                                                  End Sub)
+            Boton(abm, "tsbNuevo")
+            Dim grilla = Ctl(Of UltraGrid)(abm, "dgvDatos")
+            Assert.Contains("Natación", grilla.Rows.Cast(Of UltraGridRow)().Select(Function(r) r.Cells("NombreActividad").Value.ToString()))
+        End Using
+        Using dialogos As New Dialogos(), det = PantallaMenu.Abrir(Of CategoriasActividadesDetalle)("CategoriasActividadesDetalle")
+            Ctl(Of Brivitia.Controles.ComboBox)(det, "cboActividad").SelectedValue = 5
+            Texto(det, "txtIdCobrador", "1")
+            Texto(det, "txtNombreCobrador", "Menores")
+            Texto(det, "txtImporteCuota", "300")
+            Dim producto = Ctl(Of Brivitia.Controles.Buscador2)(det, "bscCodigoProducto2")
+            producto.Text = "NAT-MEN"
+            producto.PresionarBoton()
+            Ctl(Of Button)(det, "btnAceptar").PerformClick()
+            Assert.Equal("Menores", BaseSiClubWin.Consultar("SELECT NombreCategoriaActividad FROM CategoriasActividades WHERE IdActividad = 5 AND IdCategoriaActividad = 1").Rows(0)(0))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnVisitanteNuevoApareceEnLaLista()
+        GrupoASociosTests.Datos()
+        Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of VisitantesABM)("VisitantesABM")
+            GrupoASociosTests.AlAbrir(Of VisitantesDetalle)(Sub(det)
+                                                               Texto(det, "txtNroDocVisitante", "30111222")
+                                                               Texto(det, "txtNombreVisitante", "Gómez, Ana")
+                                                               Texto(det, "txtDireccion", "Mitre 10")
+                                                               Dim loc = Ctl(Of Brivitia.Controles.Buscador)(det, "bscCodigoLocalidad")
+                                                               loc.Text = "2000"
+                                                               loc.PresionarBoton()
+                                                               Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                                                           End Sub)
+            Boton(abm, "tsbNuevo")
+            Dim grilla = Ctl(Of Brivitia.Controles.DataGridView)(abm, "dgvDatos")
+            Assert.Contains("Gómez, Ana", grilla.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("NombreVisitante").Value.ToString()))
+            Assert.Equal("Rosario", BaseSiClubWin.Consultar("SELECT L.NombreLocalidad FROM Visitantes V JOIN Localidades L ON L.IdLocalidad = V.IdLocalidad WHERE NroDocVisitante = 30111222").Rows(0)(0))
+        End Using
+    End Sub
+
+End Class
