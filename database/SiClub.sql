@@ -91,6 +91,8 @@ CREATE TABLE CtasCtesSociosPagos (IdSucursal int NOT NULL, tipoDocSocio varchar(
 
 -- Courts and bookings.
 CREATE TABLE TipoCancha (idTipoCancha int NOT NULL PRIMARY KEY, NombretipoCancha varchar(100) NOT NULL);
+-- The court types that ABMTurnos' pictures name (Tenis_01, Futbol_01, Golf_01, Paddle_01), in that order.
+INSERT INTO TipoCancha (idTipoCancha, NombretipoCancha) VALUES (1, 'Tenis'), (2, 'Futbol'), (3, 'Golf'), (4, 'Paddle');
 CREATE TABLE Canchas (idCancha int NOT NULL PRIMARY KEY, NombreCancha varchar(100) NOT NULL, capacidad int NOT NULL, habilitada bit NOT NULL, idTipoCancha int NOT NULL,
   horausoDesde varchar(5) NULL, horausoHasta varchar(5) NULL, Eliminado bit NOT NULL DEFAULT 0);
 CREATE TABLE tarifaCancha (idTarifa int NOT NULL PRIMARY KEY, horaDesde varchar(5) NOT NULL, horaHasta varchar(5) NOT NULL, idCancha int NOT NULL, monto decimal(18,2) NOT NULL,

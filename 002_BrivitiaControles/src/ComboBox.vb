@@ -48,6 +48,15 @@ Public Class ComboBox
         If Me.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList Then Me.OnTextChanged(e)
     End Sub
 
+    ''' <summary>
+    ''' A ValueMember set after DataSource changes SelectedValue: .NET raises SelectedValueChanged then (a binding on
+    ''' SelectedValue takes the value), Mono's combo does not, so it is raised here.
+    ''' </summary>
+    Protected Overrides Sub OnValueMemberChanged(ByVal e As System.EventArgs)
+        MyBase.OnValueMemberChanged(e)
+        Me.OnSelectedValueChanged(e)
+    End Sub
+
     Protected Overrides Sub OnValidated(ByVal e As System.EventArgs)
         MyBase.OnValidated(e)
         If Me.IsRequired AndAlso Me.EstaVacio() Then

@@ -124,7 +124,7 @@ Public Class AdministracionTorneosDetalle
         ' 41. This same value picks the tariffs below.
         txtEdad.Text = Edad.ToString
         'Una vez que identifico el Socio obtengo las tarifas que corresponden de acuerdo a su edad
-        cmbTarifa.DataSource = (New Reglas.TorneosTarifasGolf).GetTarifasAAplicar(CType(_entidad, Entidades.TorneoSocio).Socio.EsVisitante, Edad, CType(_entidad, Entidades.TorneoSocio).Socio.Categoria.IdCategoria, TorneoSocio.Torneo.IdTorneo).ToArray
+        cmbTarifa.DataSource = (New Reglas.TorneosTarifasGolf).GetTarifasAAplicar(CType(_entidad, Entidades.TorneoSocio).Socio.EsVisitante, Edad, CType(_entidad, Entidades.TorneoSocio).Socio.IdCategoria, TorneoSocio.Torneo.IdTorneo).ToArray
         cmbTarifa.DisplayMember = Entidades.TarifaGolf.Columnas.NombreTarifaGolf.ToString
         cmbTarifa.ValueMember = Entidades.TarifaGolf.Columnas.IdTarifaGolf.ToString
         ' With no tariff for this age and category the combo stays disabled and the amount is not

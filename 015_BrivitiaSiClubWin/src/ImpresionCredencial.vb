@@ -190,6 +190,7 @@ Public Class ImpresionCredencial
         repCredencial.AutoSize = True
         repCredencial.rvReporte.SetDisplayMode(Microsoft.Reporting.WinForms.DisplayMode.PrintLayout)
         repCredencial.ShowDialog()
+        repCredencial.Dispose()
 
         ' The back report reuses the front's parameter list, so it gets every front parameter plus
         ' the reverse image. The front viewer must be closed first.
@@ -201,6 +202,7 @@ Public Class ImpresionCredencial
         repCredencial.AutoSize = True
         repCredencial.rvReporte.SetDisplayMode(Microsoft.Reporting.WinForms.DisplayMode.PrintLayout)
         repCredencial.ShowDialog()
+        repCredencial.Dispose()
     End Sub
 
     Private Sub tsbRefrescar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbRefrescar.Click

@@ -209,9 +209,9 @@ Public Class InfAuditoriaSocios
 
         ' The returned row must have cells named NombreSocio, NroDocSocio and TipoDocSocio, or
         ' this throws.
-        bscSocio.Text = dr.Cells("NombreSocio").Value.ToString
-        bscNroDoc.Text = dr.Cells("NroDocSocio").Value.ToString
-        cmbTipoDoc.Text = dr.Cells("TipoDocSocio").Value.ToString
+        bscSocio.Text = dr.Cells("NombreCliente").Value.ToString
+        bscNroDoc.Text = dr.Cells("NroDocCliente").Value.ToString
+        cmbTipoDoc.Text = dr.Cells("TipoDocCliente").Value.ToString
 
         ' After a selection the fields stay locked until the checkbox is toggled again.
         bscSocio.Enabled = False
@@ -300,16 +300,16 @@ Public Class InfAuditoriaSocios
                 ' FechaBaja stays as text, so an empty leave date is stored as "" and does not
                 ' throw like the other dates.
                 rowAgregar.FechaBaja = dr("FechaBaja").ToString()
-                rowAgregar.NombreCategoriaSocio = dr("NombreCategoriaSocio").ToString()
+                rowAgregar.NombreCategoriaSocio = dr("NombreCategoria").ToString()
                 ' The grid and report column NombreCobrador is filled from the source column
                 ' NombreEmpleado.
-                rowAgregar.NombreCobrador = dr("NombreEmpleado").ToString()
+                rowAgregar.NombreCobrador = dr("NombreCobrador").ToString()
                 rowAgregar.NombreMotivoBaja = dr("NombreMotivoBaja").ToString()
                 rowAgregar.Observacion = dr("Observacion").ToString()
                 rowAgregar.Telefono = dr("Telefono").ToString()
                 rowAgregar.Celular = dr("Celular").ToString()
                 rowAgregar.EMail = dr("Email").ToString()
-                rowAgregar.IdCategoria1 = Integer.Parse(dr("IdCategoria1").ToString())
+                rowAgregar.IdCategoria1 = Integer.Parse(dr("IdCategoria").ToString())
                 result.Rows.Add(rowAgregar)
             Next
 

@@ -192,9 +192,9 @@ Public Class InfTRANSITORIO
     ''' turned off and back on.
     ''' </summary>
     Private Sub CargarDatosSocio(ByVal dr As DataGridViewRow)
-        bscSocio.Text = dr.Cells("NombreSocio").Value.ToString
-        bscNroDoc.Text = dr.Cells("NroDocSocio").Value.ToString
-        cmbTipoDoc.Text = dr.Cells("TipoDocSocio").Value.ToString
+        bscSocio.Text = dr.Cells("NombreCliente").Value.ToString
+        bscNroDoc.Text = dr.Cells("NroDocCliente").Value.ToString
+        cmbTipoDoc.Text = dr.Cells("TipoDocCliente").Value.ToString
 
         bscSocio.Enabled = False
         bscNroDoc.Enabled = False
@@ -280,14 +280,14 @@ Public Class InfTRANSITORIO
                 ' FechaBaja is copied as text, so a null becomes an empty string here instead of
                 ' throwing.
                 _dtrow.FechaBaja = dr("FechaBaja").ToString()
-                _dtrow.NombreCategoriaSocio = dr("NombreCategoriaSocio").ToString()
-                _dtrow.NombreCobrador = dr("NombreEmpleado").ToString()
+                _dtrow.NombreCategoriaSocio = dr("NombreCategoria").ToString()
+                _dtrow.NombreCobrador = dr("NombreCobrador").ToString()
                 _dtrow.NombreMotivoBaja = dr("NombreMotivoBaja").ToString()
                 _dtrow.Observacion = dr("Observacion").ToString()
                 _dtrow.Telefono = dr("Telefono").ToString()
                 _dtrow.Celular = dr("Celular").ToString()
                 _dtrow.EMail = dr("Email").ToString()
-                _dtrow.IdCategoria1 = Integer.Parse(dr("IdCategoria1").ToString())
+                _dtrow.IdCategoria1 = Integer.Parse(dr("IdCategoria").ToString())
                 _dtdata.Rows.Add(_dtrow)
             Next
             dgvDetalle.DataSource = _dtdata

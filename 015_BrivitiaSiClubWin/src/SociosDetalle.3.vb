@@ -500,7 +500,7 @@ Partial Public Class SociosDetalle
 
     Private Function ExisteIntegranteFamiliar(ByVal CodigoSocio As Integer) As Boolean
         For Each dr As DataGridViewRow In dgvGrupoFamiliar.Rows
-            If Integer.Parse(dr.Cells(3).Value.ToString) = CodigoSocio Then
+            If Integer.Parse(dr.Cells(1).Value.ToString) = CodigoSocio Then
                 Return True
             End If
         Next
@@ -617,8 +617,9 @@ Partial Public Class SociosDetalle
 
     Private Sub ugGrupoFamiliar_DoubleClickCell(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles dgvGrupoFamiliar.CellDoubleClick
         If e.RowIndex < 0 Then Exit Sub
-        bscCodigoGrupoFamiliar.Text = dgvGrupoFamiliar.Rows(e.RowIndex).Cells("CodigoSocio").Value.ToString
-        bscCodigoGrupoFamiliar.Tag = dgvGrupoFamiliar.Rows(e.RowIndex).Cells("idSocio").Value.ToString
+        Dim fila = CType(dgvGrupoFamiliar.Rows(e.RowIndex).DataBoundItem, DataRowView)
+        bscCodigoGrupoFamiliar.Text = fila("CodigoSocio").ToString
+        bscCodigoGrupoFamiliar.Tag = fila("idSocio").ToString
         bscCodigoGrupoFamiliar.PresionarBoton()
         HabilitaGrupoFamiliar(True)
 

@@ -61,9 +61,10 @@ Partial Public Class SociosDetalle
             Cursor = Cursors.WaitCursor
             ' A blank or non-numeric member code makes Long.Parse throw, which shows the message
             ' below instead of opening the card dialog.
-            Dim fichero As New ImpresionCredencial(Long.Parse(txtCodigoSocio.Text.ToString), _grupoFamiliar)
-            fichero.ConsultarAutomaticamente = True
-            fichero.ShowDialog()
+            Using fichero As New ImpresionCredencial(Long.Parse(txtCodigoSocio.Text.ToString), _grupoFamiliar)
+                fichero.ConsultarAutomaticamente = True
+                fichero.ShowDialog()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Finally

@@ -54,9 +54,8 @@ Public Class TarifasGolfDetalle
 
             Me.CargarProximoNumero()
 
-        Else
-            _categorias = CType(_Entidad, TarifaGolf).CategoriasSocios
         End If
+        _categorias = CType(_Entidad, TarifaGolf).CategoriasSocios
 
         RefresarDatosCategorias()
     End Sub

@@ -895,11 +895,11 @@ Public Class Socios
 
         If imagen IsNot Nothing Then
             imagen.Save(nombreArchivo)
-            Dim fs As New FileStream(nombreArchivo, FileMode.Open, FileAccess.Read)
-            Dim longitud As Integer = Convert.ToInt32(fs.Length)
-            Dim foto(Integer.Parse(fs.Length.ToString)) As Byte
-            fs.Read(foto, 0, longitud)
-            fs.Close()
+            ' The stored bytes come from the image itself, not from reading the file back: under Mono the file that
+            ' GDI+ wrote and a FileStream may resolve the backslash path to two different places.
+            Dim ms As New MemoryStream()
+            imagen.Save(ms, System.Drawing.Imaging.ImageFormat.Jpeg)
+            Dim foto() As Byte = ms.ToArray()
 
             With Str
                 .Append(" UPDATE Clientes ")

@@ -37,7 +37,7 @@ Public Class GrupoASociosTests
     End Function
 
     ''' <summary>Presses Nuevo and fills the member detail: name, document, address, collector, category and town.</summary>
-    Private Shared Sub NuevoSocio(ByVal abm As SociosABM, ByVal nombre As String, ByVal documento As String)
+    Friend Shared Sub NuevoSocio(ByVal abm As SociosABM, ByVal nombre As String, ByVal documento As String)
         AlAbrir(Of SociosDetalle)(Sub(det)
                                       Ctl(Of Brivitia.Controles.TextBox)(det, "txtNombreSocio").Text = nombre
                                       Ctl(Of Brivitia.Controles.TextBox)(det, "txtNroDocCliente").Text = documento

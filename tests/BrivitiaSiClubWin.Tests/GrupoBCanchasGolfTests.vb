@@ -12,7 +12,7 @@ Public Class GrupoBCanchasGolfTests
     ''' Drives the next modal form of type T when it shows: accion fills and presses it; the form is closed if still open,
     ''' and disposed when the returned object is (dialogs the screens leave undisposed).
     ''' </summary>
-    Private Class Dialogo(Of T As Form)
+    Friend Class Dialogo(Of T As Form)
         Implements IDisposable
         Public Form As T
         Private ReadOnly _timer As New Timer With {.Interval = 100}
@@ -39,7 +39,7 @@ Public Class GrupoBCanchasGolfTests
         Ctl(Of ToolStrip)(f, "tstBarra").Items(nombre).PerformClick()
     End Sub
 
-    Private Shared Function Texto(ByVal f As Control, ByVal nombre As String) As Control
+    Friend Shared Function Texto(ByVal f As Control, ByVal nombre As String) As Control
         Return f.Controls.Find(nombre, True).Single()
     End Function
 
@@ -50,7 +50,7 @@ Public Class GrupoBCanchasGolfTests
 
     ' ---- Courts (menu Canchas) ----
 
-    ''' <summary>A court type (the database ships none and no screen edits them).</summary>
+    ''' <summary>Court type 4 (Paddle), which database/SiClub.sql ships (no screen edits court types).</summary>
     Private Shared Sub TipoCancha()
         BaseSiClubWin.Consultar("INSERT INTO TipoCancha (idTipoCancha, NombretipoCancha) SELECT 4, 'Paddle' WHERE NOT EXISTS (SELECT 1 FROM TipoCancha WHERE idTipoCancha = 4)")
     End Sub
@@ -86,7 +86,7 @@ Public Class GrupoBCanchasGolfTests
 
 
     ''' <summary>The parameters the report viewer stand-in shows (its grid "Parametros").</summary>
-    Private Shared Function Parametros(ByVal visor As Form) As Dictionary(Of String, String)
+    Friend Shared Function Parametros(ByVal visor As Form) As Dictionary(Of String, String)
         Dim tabla = CType(Ctl(Of DataGridView)(visor, "Parametros").DataSource, DataTable)
         Return tabla.Rows.Cast(Of DataRow)().ToDictionary(Function(r) r("Parametro").ToString(), Function(r) r("Valor").ToString())
     End Function
@@ -233,7 +233,7 @@ Public Class GrupoBCanchasGolfTests
     ''' Tournament 60 (today and tomorrow, category 60, fee 60 of 500 for every age of member category 190), golfer 8201
     ''' (no debt) and golfer 8202 owing three fees, one more than TORNEOCUOTASPERMITIDAS (2).
     ''' </summary>
-    Private Shared Sub Torneo()
+    Friend Shared Sub Torneo()
         BaseSiClubWin.Consultar("DELETE FROM TorneosSocios WHERE IdTorneo = 60; DELETE FROM TorneosCategorias WHERE IdTorneo = 60; DELETE FROM TorneosTarifasGolf WHERE IdTorneo = 60; " &
             "DELETE FROM TorneosFechas WHERE IdTorneo = 60; DELETE FROM Torneos WHERE IdTorneo = 60; DELETE FROM TiposTorneos WHERE IdTipoTorneo = 60; " &
             "DELETE FROM CategoriasTorneos WHERE IdCategoriaTorneo = 60; DELETE FROM TarifasGolf WHERE IdTarifaGolf = 60; DELETE FROM CategoriasSociosTarifasGolf WHERE IdTarifaGolf = 60; " &
@@ -255,8 +255,8 @@ Public Class GrupoBCanchasGolfTests
         Next
     End Sub
 
-    ''' <summary>The tournaments screen with tournament 60 selected; inscribir types a golfer's name in a new registration.</summary>
-    Private Shared Function Inscribir(ByVal nombre As String, ByVal dialogos As Dialogos) As Form
+    ''' <summary>The tournaments screen with tournament 60 selected; a new registration of the golfer named, enDetalle run in it before Aceptar.</summary>
+    Friend Shared Function Inscribir(ByVal nombre As String, ByVal dialogos As Dialogos, Optional ByVal enDetalle As Action(Of AdministracionTorneosDetalle) = Nothing) As Form
         Dim f = PantallaMenu.Abrir(Of Form)("AdministracionTorneos")
         Ctl(Of Button)(f, "btnConsultar").PerformClick()
         Dim torneos = Ctl(Of DataGridView)(f, "dgvTorneos")
@@ -265,6 +265,7 @@ Public Class GrupoBCanchasGolfTests
                                                              Dim b = Ctl(Of Brivitia.Controles.Buscador)(det, "bscSocio")
                                                              b.Text = nombre
                                                              b.PresionarBoton()
+                                                             If enDetalle IsNot Nothing Then enDetalle(det)
                                                              Ctl(Of Button)(det, "btnAceptar").PerformClick()
                                                          End Sub)
             Ctl(Of ToolStrip)(f, "tstSocios").Items("tsbSocioAlta").PerformClick()
@@ -281,6 +282,9 @@ Public Class GrupoBCanchasGolfTests
             Assert.Equal(82010101L, CLng(t.Rows(0)("NroDocSocio")))
             ' The label was printed (the question answered Yes), so the registration is marked paid.
             Assert.True(CBool(t.Rows(0)("Pago")))
+            ' The fee of the tournament for the member's age and category (500) is the amount paid.
+            Assert.Equal(60, CInt(t.Rows(0)("IdTarifaGolf")))
+            Assert.Equal(500D, CDec(t.Rows(0)("MontoAbonado")))
             Assert.Contains(Ctl(Of UltraGrid)(f, "dgvTorneosSocios").Rows.Cast(Of UltraGridRow)(), Function(r) r.Cells("NroDocSocio").Value.ToString() = "82010101")
         End Using
     End Sub

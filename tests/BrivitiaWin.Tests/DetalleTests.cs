@@ -1,7 +1,4 @@
 using System;
-using System.Collections.Generic;
-using System.Linq;
-using System.Reflection;
 using System.Windows.Forms;
 using Xunit;
 
@@ -58,38 +55,19 @@ namespace Brivitia.Win.Tests
         public void UnRegistroNuevoSeGrabaYLaPantallaQuedaLimpiaSinCuadroDeError()
         {
             Brivitia.Entidades.Usuario.Actual = new Brivitia.Reglas.Usuarios().GetUno("admin");
-            var mensajes = new List<string>();
-            // Records and closes each message box the detail shows.
-            var timer = new Timer { Interval = 50 };
-            timer.Tick += (s, e) =>
+            using (var dialogos = new Dialogos())
+            using (var detalle = new ParametroDetalle(new Brivitia.Entidades.Parametro()) { StateForm = StateForm.Insertar })
             {
-                foreach (Form f in Application.OpenForms.Cast<Form>().Where(f => f.GetType().Name == "MessageBoxForm").ToList())
-                {
-                    FieldInfo texto = f.GetType().GetField("msgbox_text", BindingFlags.Instance | BindingFlags.NonPublic);
-                    mensajes.Add(texto == null ? f.Text : (string)texto.GetValue(f));
-                    f.DialogResult = DialogResult.OK;
-                }
-            };
-            timer.Start();
-            try
-            {
-                using (var detalle = new ParametroDetalle(new Brivitia.Entidades.Parametro()) { StateForm = StateForm.Insertar })
-                {
-                    detalle.Show();
-                    detalle.txtIdEmpresa.Text = "1";
-                    detalle.txtIdParametro.Text = "PRUEBA_DETALLE";
-                    detalle.txtValorParametro.Text = "42";
-                    detalle.Aceptar_Click();
+                detalle.Show();
+                detalle.txtIdEmpresa.Text = "1";
+                detalle.txtIdParametro.Text = "PRUEBA_DETALLE";
+                detalle.txtValorParametro.Text = "42";
+                detalle.Aceptar_Click();
 
-                    Assert.Equal(new[] { "Se ingreso el registro." }, mensajes);
-                    Assert.False(detalle.HayError);
-                    Assert.Equal("", detalle.txtIdParametro.Text);
-                    Assert.Equal("", detalle.txtValorParametro.Text);
-                }
-            }
-            finally
-            {
-                timer.Stop();
+                Assert.Equal(new[] { "Se ingreso el registro." }, dialogos.Mensajes);
+                Assert.False(detalle.HayError);
+                Assert.Equal("", detalle.txtIdParametro.Text);
+                Assert.Equal("", detalle.txtValorParametro.Text);
             }
             Assert.Equal("42", new Brivitia.Reglas.Parametros().GetValor("PRUEBA_DETALLE"));
         }

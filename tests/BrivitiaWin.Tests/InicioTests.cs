@@ -14,10 +14,15 @@ namespace Brivitia.Win.Tests
     {
         public BaseDeDatos()
         {
+            Crear("brivitia_win", "Brivitia.sql", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Menu.sql"));
+        }
+
+        /// <summary>Drops and creates the database from the scripts (a bare name is one of database/).</summary>
+        public static void Crear(string nombre, params string[] scripts)
+        {
             string carpeta = AppDomain.CurrentDomain.BaseDirectory;
-            string brivitia = Path.GetFullPath(Path.Combine(carpeta, "..", "..", "database", "Brivitia.sql"));
-            string menu = Path.Combine(carpeta, "Menu.sql");
-            var psi = new ProcessStartInfo("mono", "\"" + Path.Combine(carpeta, "SqlServerStandIn.exe") + "\" createdb brivitia_win \"" + brivitia + "\" \"" + menu + "\"")
+            string rutas = string.Join(" ", scripts.Select(s => "\"" + Path.GetFullPath(Path.Combine(carpeta, "..", "..", "database", s)) + "\""));
+            var psi = new ProcessStartInfo("mono", "\"" + Path.Combine(carpeta, "SqlServerStandIn.exe") + "\" createdb " + nombre + " " + rutas)
             {
                 UseShellExecute = false,
                 RedirectStandardError = true,
@@ -25,6 +30,7 @@ namespace Brivitia.Win.Tests
             };
             using (Process p = Process.Start(psi))
             {
+                p.StandardOutput.ReadToEndAsync();
                 string errores = p.StandardError.ReadToEnd();
                 p.WaitForExit();
                 if (p.ExitCode != 0) throw new InvalidOperationException("createdb: " + errores);
