@@ -26,30 +26,17 @@ Public Class DateTimePicker
 
     Protected Overrides Sub OnGotFocus(ByVal e As System.EventArgs)
         MyBase.OnGotFocus(e)
-        If Me.LabelAsoc IsNot Nothing Then
-            Me.LabelAsoc.ForeColor = Me.ForeColorFocus
-        End If
-        Me.erp.SetError(Me, Nothing)
+        ControlEntrada.GanaFoco(Me, Me.LabelAsoc, Me.ForeColorFocus, Me.erp)
     End Sub
 
     Protected Overrides Sub OnLostFocus(ByVal e As System.EventArgs)
         MyBase.OnLostFocus(e)
-        If Me.LabelAsoc IsNot Nothing Then
-            Me.LabelAsoc.ForeColor = Me.ForeColorLostFocus
-        End If
+        ControlEntrada.PintaLabel(Me.LabelAsoc, Me.ForeColorLostFocus)
     End Sub
 
     Protected Overrides Sub OnValidated(ByVal e As System.EventArgs)
         MyBase.OnValidated(e)
-        If Me.IsRequired AndAlso Me.EstaVacio() Then
-            If Me.LabelAsoc IsNot Nothing Then
-                Me.erp.SetError(Me, Me.LabelAsoc.Text & " es requerido.")
-            Else
-                Me.erp.SetError(Me, "Es requerido.")
-            End If
-        Else
-            Me.erp.SetError(Me, "")
-        End If
+        ControlEntrada.Valida(Me, Me.LabelAsoc, Me.IsRequired AndAlso Me.EstaVacio(), Me.erp)
     End Sub
 
 End Class

@@ -33,40 +33,35 @@ namespace Brivitia.Win
         protected virtual System.Windows.Forms.Button btnAceptar
         {
             get { return _btnAceptar; }
-            set
-            {
-                if (_btnAceptar != null) _btnAceptar.Click -= btnAceptar_Click;
-                _btnAceptar = value;
-                if (_btnAceptar != null) _btnAceptar.Click += btnAceptar_Click;
-            }
+            set { _btnAceptar = Engancha(_btnAceptar, value, btnAceptar_Click); }
         }
 
         protected virtual System.Windows.Forms.Button btnCancelar
         {
             get { return _btnCancelar; }
-            set
-            {
-                if (_btnCancelar != null) _btnCancelar.Click -= btnCancelar_Click;
-                _btnCancelar = value;
-                if (_btnCancelar != null) _btnCancelar.Click += btnCancelar_Click;
-            }
+            set { _btnCancelar = Engancha(_btnCancelar, value, btnCancelar_Click); }
         }
 
         protected virtual System.Windows.Forms.Button btnCopiar
         {
             get { return _btnCopiar; }
-            set
-            {
-                if (_btnCopiar != null) _btnCopiar.Click -= btnCopiar_Click;
-                _btnCopiar = value;
-                if (_btnCopiar != null) _btnCopiar.Click += btnCopiar_Click;
-            }
+            set { _btnCopiar = Engancha(_btnCopiar, value, btnCopiar_Click); }
         }
 
         protected virtual System.Windows.Forms.Button btnAplicar
         {
             get { return _btnAplicar; }
             set { _btnAplicar = value; }
+        }
+
+        /// <summary>
+        /// Moves the Click handler from the button that was there to the one that takes its place; returns the new one.
+        /// </summary>
+        private static System.Windows.Forms.Button Engancha(System.Windows.Forms.Button anterior, System.Windows.Forms.Button nuevo, EventHandler click)
+        {
+            if (anterior != null) anterior.Click -= click;
+            if (nuevo != null) nuevo.Click += click;
+            return nuevo;
         }
 
         public BaseDetalle()
@@ -206,51 +201,43 @@ namespace Brivitia.Win
         {
             foreach (Control c in controles)
             {
-                if (c is GroupBox)
-                {
-                    foreach (Control ct in c.Controls)
-                    {
-                        if (ct is GroupBox)
-                        {
-                            foreach (Control cg in ct.Controls) yield return cg;
-                        }
-                        else
-                        {
-                            yield return ct;
-                        }
-                    }
-                }
-                else if (c is TabControl)
+                if (c is TabControl)
                 {
                     foreach (Control tp in c.Controls)
                     {
                         if (!(tp is TabPage)) continue;
                         foreach (Control ctp in tp.Controls)
                         {
-                            if (ctp is GroupBox)
-                            {
-                                foreach (Control gc in ctp.Controls)
-                                {
-                                    if (gc is GroupBox)
-                                    {
-                                        foreach (Control gp in gc.Controls) yield return gp;
-                                    }
-                                    else
-                                    {
-                                        yield return gc;
-                                    }
-                                }
-                            }
-                            else
-                            {
-                                yield return ctp;
-                            }
+                            foreach (Control gc in DelGrupo(ctp)) yield return gc;
                         }
                     }
                 }
                 else
                 {
-                    yield return c;
+                    foreach (Control gc in DelGrupo(c)) yield return gc;
+                }
+            }
+        }
+
+        /// <summary>
+        /// The control itself; for a GroupBox its controls, and those of the GroupBoxes inside it.
+        /// </summary>
+        private static IEnumerable<Control> DelGrupo(Control c)
+        {
+            if (!(c is GroupBox))
+            {
+                yield return c;
+                yield break;
+            }
+            foreach (Control ct in c.Controls)
+            {
+                if (ct is GroupBox)
+                {
+                    foreach (Control cg in ct.Controls) yield return cg;
+                }
+                else
+                {
+                    yield return ct;
                 }
             }
         }
@@ -309,23 +296,7 @@ namespace Brivitia.Win
         /// </summary>
         public void BindeaControl(Control control, Brivitia.Entidades.Entidad dataSource)
         {
-            string nombre = string.Empty;
-            try
-            {
-                var bindeos = control as IBindeos;
-                if (bindeos != null)
-                {
-                    nombre = bindeos.BindearPropiedadEntidad;
-                    if (!(string.IsNullOrEmpty(bindeos.BindearPropiedadControl) && string.IsNullOrEmpty(bindeos.BindearPropiedadEntidad)))
-                    {
-                        control.DataBindings.Add(new Binding(PropiedadControl(control, bindeos.BindearPropiedadControl), dataSource, bindeos.BindearPropiedadEntidad, true, DataSourceUpdateMode.OnPropertyChanged, null) { FormattingEnabled = true });
-                    }
-                }
-            }
-            catch (Exception ex)
-            {
-                MessageBox.Show(ex.Message, "BINDEO " + nombre, MessageBoxButtons.OK, MessageBoxIcon.Information);
-            }
+            BindeaControl(control, dataSource, null, false);
         }
 
         /// <summary>
@@ -333,6 +304,11 @@ namespace Brivitia.Win
         /// dataSources["Cliente"].
         /// </summary>
         public void BindeaControl(Control control, Brivitia.Entidades.Entidad dataSource, Dictionary<string, Brivitia.Entidades.Entidad> dataSources)
+        {
+            BindeaControl(control, dataSource, dataSources, true);
+        }
+
+        private void BindeaControl(Control control, Brivitia.Entidades.Entidad dataSource, Dictionary<string, Brivitia.Entidades.Entidad> dataSources, bool conPunto)
         {
             string nombre = string.Empty;
             try
@@ -343,15 +319,15 @@ namespace Brivitia.Win
                     nombre = bindeos.BindearPropiedadEntidad;
                     if (!(string.IsNullOrEmpty(bindeos.BindearPropiedadControl) && string.IsNullOrEmpty(bindeos.BindearPropiedadEntidad)))
                     {
-                        if (bindeos.BindearPropiedadEntidad.IndexOf(".") != -1)
+                        object fuente = dataSource;
+                        string miembro = bindeos.BindearPropiedadEntidad;
+                        if (conPunto && miembro.IndexOf(".") != -1)
                         {
-                            string[] partes = bindeos.BindearPropiedadEntidad.Split('.');
-                            control.DataBindings.Add(new Binding(PropiedadControl(control, bindeos.BindearPropiedadControl), dataSources[partes[0]], partes[1], true, DataSourceUpdateMode.OnPropertyChanged, null) { FormattingEnabled = true });
+                            string[] partes = miembro.Split('.');
+                            fuente = dataSources[partes[0]];
+                            miembro = partes[1];
                         }
-                        else
-                        {
-                            control.DataBindings.Add(new Binding(PropiedadControl(control, bindeos.BindearPropiedadControl), dataSource, bindeos.BindearPropiedadEntidad, true, DataSourceUpdateMode.OnPropertyChanged, null) { FormattingEnabled = true });
-                        }
+                        control.DataBindings.Add(new Binding(PropiedadControl(control, bindeos.BindearPropiedadControl), fuente, miembro, true, DataSourceUpdateMode.OnPropertyChanged, null) { FormattingEnabled = true });
                     }
                 }
             }
