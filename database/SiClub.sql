@@ -294,3 +294,7 @@ INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.InfResume
 INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.InfAuditoriaSocios');
 INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.InfAuditoriaClientes');
 INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.InfTRANSITORIO');
+
+-- The town of the first branch: new members start with it (SociosDetalle) and the second address uses town 2000.
+INSERT INTO Localidades (IdLocalidad, NombreLocalidad, IdProvincia) VALUES (2000, 'Rosario', 'SF');
+UPDATE Sucursales SET IdLocalidad = 2000 WHERE IdSucursal = 1;

@@ -278,6 +278,16 @@ namespace Infragistics.Win.UltraWinGrid
             grid.RaiseClickCell(cell);
         }
 
+        private bool rebuildPending;
+
+        /// <summary>One rebuild after a run of column changes (captions, hidden, positions...), when the message loop runs.</summary>
+        public void ScheduleRebuild()
+        {
+            if (rebuildPending || !IsHandleCreated) return;
+            rebuildPending = true;
+            BeginInvoke((MethodInvoker)(() => { rebuildPending = false; Rebuild(); }));
+        }
+
         private void BeginInvokeRebuild()
         {
             if (IsHandleCreated) BeginInvoke((MethodInvoker)Rebuild); else Rebuild();

@@ -110,9 +110,12 @@ namespace Infragistics.Win.UltraWinGrid
         private string caption;
         private AppearanceBase appearance;
 
-        public virtual string Caption { get { return caption ?? DefaultCaption; } set { caption = value; } }
+        private int visiblePosition;
+        public virtual string Caption { get { return caption ?? DefaultCaption; } set { caption = value; Changed(); } }
         protected virtual string DefaultCaption { get { return string.Empty; } }
-        public int VisiblePosition { get; set; }
+        public int VisiblePosition { get { return visiblePosition; } set { visiblePosition = value; Changed(); } }
+        /// <summary>A change the screen shows: the column's header tells its grid to show it again.</summary>
+        protected virtual void Changed() { }
         public AppearanceBase Appearance { get { return appearance ?? (appearance = new Appearance()); } set { appearance = value; } }
         public bool HasAppearance { get { return appearance != null; } }
         public bool Fixed { get; set; }
@@ -127,6 +130,7 @@ namespace Infragistics.Win.UltraWinGrid
         internal ColumnHeader(UltraGridColumn column) { Column = column; }
         public UltraGridColumn Column { get; private set; }
         protected override string DefaultCaption { get { return Column.Key ?? string.Empty; } }
+        protected override void Changed() { if (Column != null) Column.Changed(); }
     }
 
     public class BandHeader : HeaderBase
@@ -198,11 +202,13 @@ namespace Infragistics.Win.UltraWinGrid
             set { dataType = value; }
         }
 
-        public bool Hidden { get; set; }
-        public int Width { get { return width; } set { width = value; } }
+        private bool hidden;
+        private string format, nullText;
+        public bool Hidden { get { return hidden; } set { hidden = value; Changed(); } }
+        public int Width { get { return width; } set { width = value; Changed(); } }
         public int MinWidth { get; set; }
         public int MaxWidth { get; set; }
-        public string Format { get; set; }
+        public string Format { get { return format; } set { format = value; Changed(); } }
         public IFormatProvider FormatInfo { get; set; }
         public string MaskInput { get; set; }
         public char PromptChar { get; set; }
@@ -219,7 +225,14 @@ namespace Infragistics.Win.UltraWinGrid
         public bool VertScrollBar { get; set; }
         public bool Nullable { get; set; }
         /// <summary>The text an empty (null) cell shows.</summary>
-        public string NullText { get; set; }
+        public string NullText { get { return nullText; } set { nullText = value; Changed(); } }
+
+        /// <summary>What the screen shows of the column changed: the grid shows its columns again once the code is done.</summary>
+        internal void Changed()
+        {
+            var layout = Band == null ? null : Band.Layout;
+            if (layout != null && layout.Grid != null) layout.Grid.ScheduleRefreshDisplay();
+        }
         /// <summary>Whether the filter row filters this column (Default: as the band/layout says).</summary>
         public DefaultableBoolean AllowRowFiltering { get; set; }
         /// <summary>Whether the column hides while the rows are grouped by it (stored).</summary>

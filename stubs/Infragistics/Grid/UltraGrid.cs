@@ -448,6 +448,7 @@ namespace Infragistics.Win.UltraWinGrid
         internal void OnRowValuesChanged(UltraGridRow row) { Display.RefreshRow(row); }
         internal void OnSelectionChanged() { Display.SyncSelection(); }
         internal void RefreshDisplay() { Display.Rebuild(); }
+        internal void ScheduleRefreshDisplay() { Display.ScheduleRebuild(); }
 
         // ---- active row / cell ----
 
