@@ -298,3 +298,6 @@ INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'SiClub.InfTRANSI
 -- The town of the first branch: new members start with it (SociosDetalle) and the second address uses town 2000.
 INSERT INTO Localidades (IdLocalidad, NombreLocalidad, IdProvincia) VALUES (2000, 'Rosario', 'SF');
 UPDATE Sucursales SET IdLocalidad = 2000 WHERE IdSucursal = 1;
+
+-- A first court, so that the booking grid (ABMTurnos, which selects the first court when it opens) has one to show.
+INSERT INTO Canchas (idCancha, NombreCancha, capacidad, habilitada, idTipoCancha, horausoDesde, horausoHasta) VALUES (1, 'Cancha 1', 4, 1, 1, '08:00', '22:00');

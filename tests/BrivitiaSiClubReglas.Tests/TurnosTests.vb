@@ -9,7 +9,6 @@ Public Class TurnosTests
 
     <Fact>
     Public Sub UnTurnoSeReservaLaSemanaSeDuplicaYElTurnoSeLibera()
-        BaseSiClub.Ejecutar("INSERT INTO Canchas (idCancha, NombreCancha, capacidad, habilitada, idTipoCancha, horausoDesde, horausoHasta) VALUES (1, 'Central', 4, 1, 1, '08:00', '22:00')")
         Dim socio As Socio = NuevoSocio("Vera Ines", NuevaCategoria(900D))
         Call New Socios().Insertar(socio)
         Dim turnos As New Turnos()
