@@ -14,8 +14,8 @@ Imports System.Xml.Serialization
  System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.4016"),  _
  System.Diagnostics.DebuggerStepThroughAttribute(),  _
  System.ComponentModel.DesignerCategoryAttribute("code"),  _
- System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://www.updates.example"),  _
- System.Xml.Serialization.XmlRootAttribute([Namespace]:="http://www.updates.example", IsNullable:=false)>  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://www.pelvenex.com.ar"),  _
+ System.Xml.Serialization.XmlRootAttribute([Namespace]:="http://www.pelvenex.com.ar", IsNullable:=false)>  _
 Partial Public Class Authentication
     Inherits System.Web.Services.Protocols.SoapHeader
     
@@ -76,7 +76,7 @@ End Class
  System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "2.0.50727.4016"),  _
  System.Diagnostics.DebuggerStepThroughAttribute(),  _
  System.ComponentModel.DesignerCategoryAttribute("code"),  _
- System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://www.updates.example")>  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://www.pelvenex.com.ar")>  _
 Partial Public Class UpdateInfo
     
     ''' <summary>
