@@ -63,7 +63,7 @@ CREATE TABLE RolesFunciones (
 );
 
 CREATE TABLE Parametros (
-    IdEmpresa int NOT NULL,
+    IdEmpresa int NOT NULL DEFAULT 1,
     IdParametro varchar(100) NOT NULL,
     DescripcionParametro varchar(250) NULL,
     ValorParametro varchar(max) NULL,

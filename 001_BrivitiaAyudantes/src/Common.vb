@@ -7,6 +7,7 @@ Public Class Conexiones
     Private Shared _servidor As String
     Private Shared _servidorWS As String
     Private Shared _base As String
+    Private Shared _baseSegura As String
 
     Public Function GetTodosLosServidoresSQLServer() As System.Data.DataTable
         Return Microsoft.SqlServer.Management.Smo.SmoApplication.EnumAvailableSqlServers(False)
@@ -40,6 +41,15 @@ Public Class Conexiones
         End Get
         Set(ByVal Value As String)
             _base = Value
+        End Set
+    End Property
+
+    Public Shared Property BaseSegura() As String
+        Get
+            Return _baseSegura
+        End Get
+        Set(ByVal Value As String)
+            _baseSegura = Value
         End Set
     End Property
 

@@ -82,6 +82,7 @@ Class ADBCommand
                 external = ext.Substring(0, ext.IndexOf(vbCrLf) - 1)
             End If
         End If
+        comando("push """ & file & """ " & external & "/sinergia/" & destino)
         Return external
     End Function
 
@@ -92,7 +93,9 @@ Class ADBCommand
     Function Pull(ByVal path As String) As String() Implements ICommand.Pull
         Dim argumentos As String = "pull " & adb_ls() & " """ & path & "\backup\" & nombre_archivo() & """"
         Dim salida As String = comando(argumentos)
-        Return New String() {nombre_archivo()}
+        ' An empty listing gives no file, so that Extraer Ventas asks the device for its export.
+        Dim nombre As String = nombre_archivo()
+        Return If(nombre = "", New String() {}, New String() {nombre})
     End Function
 
     Function adb_pull_backup(ByVal path As String) As String

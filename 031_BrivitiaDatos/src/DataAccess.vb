@@ -26,9 +26,18 @@ Public Class DataAccess
     Private _transacciones As Integer
 
     Public Sub New()
-        Dim cadena As ConnectionStringSettings = ConfigurationManager.ConnectionStrings(NombreCadena)
+        Me.New(NombreCadena)
+    End Sub
+
+    ''' <summary>On the connection string of that name in the .config (Sync reads SimovilWS).</summary>
+    Public Sub New(ByVal cadena As Cadenas)
+        Me.New(cadena.ToString())
+    End Sub
+
+    Private Sub New(ByVal nombre As String)
+        Dim cadena As ConnectionStringSettings = ConfigurationManager.ConnectionStrings(nombre)
         If cadena Is Nothing Then
-            Throw New ConfigurationErrorsException("Falta la cadena de conexión '" & NombreCadena & "' en el archivo de configuración.")
+            Throw New ConfigurationErrorsException("Falta la cadena de conexión '" & nombre & "' en el archivo de configuración.")
         End If
         Dim proveedor As String = If(String.IsNullOrEmpty(cadena.ProviderName), "System.Data.SqlClient", cadena.ProviderName)
         _factory = DbProviderFactories.GetFactory(proveedor)

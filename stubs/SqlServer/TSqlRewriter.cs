@@ -231,6 +231,8 @@ namespace SqlServerStandIn
             {
                 if (k.Kind != K.Ident || _prevSig == null || _prevSig.Kind == K.Semi) return false;
                 if (_prevSig.Is("ON")) return false;
+                // MERGE ... WHEN MATCHED THEN UPDATE SET ... WHEN NOT MATCHED THEN INSERT ...; ends only at its ';'
+                if (_verb == "MERGE") return false;
                 if (k.Is("INSERT") || k.Is("UPDATE") || k.Is("DELETE") || k.Is("CREATE") || k.Is("ALTER") || k.Is("DROP")
                     || k.Is("DECLARE") || k.Is("TRUNCATE") || k.Is("EXEC") || k.Is("EXECUTE"))
                     return true;
@@ -238,6 +240,23 @@ namespace SqlServerStandIn
                 if (k.Is("SELECT"))
                     return !(_prevSig.Is("UNION") || _prevSig.Is("ALL") || _prevSig.Is("EXCEPT") || _prevSig.Is("INTERSECT") || _prevSig.Is("AS")
                              || (_verb == "INSERT" && !_sawValues));
+                return false;
+            }
+
+            static Tok PrevSig(List<Tok> t, int i, int start)
+            {
+                for (int j = i - 1; j >= start; j--) if (t[j].Kind != K.Ws && t[j].Kind != K.Comment) return t[j];
+                return null;
+            }
+
+            /// <summary>Whether token i stands in a MERGE's SET list (after SET, before the next WHEN).</summary>
+            static bool InMergeSet(List<Tok> t, int i, int start)
+            {
+                for (int j = i - 1; j >= start; j--)
+                {
+                    if (t[j].Is("SET")) return true;
+                    if (t[j].Is("WHEN") || t[j].Kind == K.Semi) return false;
+                }
                 return false;
             }
 
@@ -292,6 +311,9 @@ namespace SqlServerStandIn
                         continue;
                     }
                     if (k.Kind != K.Ident) { Sb.Append(k.Text); continue; }
+                    // MERGE's UPDATE SET alias.column = ...: PostgreSQL takes the target column unqualified
+                    if (_verb == "MERGE" && _prevSig != null && nx < end && t[nx].Kind == K.Dot && PrevSig(t, i, start) is Tok before && (before.Is("SET") || before.Kind == K.Comma) && InMergeSet(t, i, start))
+                    { i = nx; continue; }
 
                     // INFORMATION_SCHEMA keeps the names as the scripts wrote them
                     if (k.Is("INFORMATION_SCHEMA") && nx < end && t[nx].Kind == K.Dot) { Sb.Append("standin_information_schema"); continue; }

@@ -7,9 +7,16 @@ Namespace BrasaVel.SqlServer
    ''' Reads and writes rows of the Parametros table, keyed by IdParametro.
    ''' </summary>
    Public Class Parametros
-      Inherits Comunes
+      Inherits Global.Brivitia.SqlServer.Comunes
 
 #Region "Constructores"
+
+      ''' <summary>
+      ''' On the program's connection string SimovilWS.
+      ''' </summary>
+      Public Sub New()
+         MyBase.New(New DataAccess(DataAccess.Cadenas.SimovilWS))
+      End Sub
 
       Public Sub New(ByVal da As DataAccess)
          MyBase.New(da)

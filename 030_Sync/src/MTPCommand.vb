@@ -4,7 +4,7 @@ Imports Brivitia.Datos
 ''' Every operation works on the fixed SinergiaFolder path through System.IO. No device session is
 ''' opened.
 ''' </summary>
-Friend Class USBCommand : Implements ICommand
+Friend Class MTPCommand : Implements ICommand
 
   Public Property MostrarProgreso As SyncForm.IMostrarProceso Implements Sync.ICommand.MostrarProgreso
 
