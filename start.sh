@@ -6,6 +6,7 @@ set -u
 cd "$(dirname "$0")"
 case "${1:-}" in
   siclub) exe=Brivitia.SiClub.Win.exe; db=siclub; scripts="database/Brivitia.sql database/SiClub.sql" ;;
+  sync) exe=Sync2.exe; db=sync_simovil; scripts="database/Brivitia.sql" ;;
   *) echo "usage: bash start.sh siclub"; exit 2 ;;
 esac
 bash .ci/setup.sh || exit 1
@@ -16,4 +17,7 @@ if ! PGPASSWORD=postgres psql -h 127.0.0.1 -U postgres -lqt | cut -d'|' -f1 | gr
 fi
 cd bin/Release
 export MONO_IOMAP=all
+# Sync works in a folder of its own (SiClub's Servidor.txt here is no "server\instance"), and its handheld is the adb
+# stand-in (stubs/adb) keeping the device's storage in bin/Release/sync/device.
+[ "$1" = sync ] && { export PATH="$PWD/../../stubs/adb:$PATH" ADB_DEVICE_STORAGE="$PWD/sync/device"; mkdir -p sync/device/sinergia; cd sync; exe=../Sync2.exe; }
 if [ -n "${DISPLAY:-}" ]; then exec mono "$exe"; else exec xvfb-run -a mono "$exe"; fi

@@ -91,11 +91,11 @@ Class ADBCommand
     ''' and adb_ls and nombre_archivo each run their own ls.
     ''' </summary>
     Function Pull(ByVal path As String) As String() Implements ICommand.Pull
+        ' An empty listing gives no file, so that Extraer Ventas asks the device for its export.
+        If nombre_archivo() = "" Then Return New String() {}
         Dim argumentos As String = "pull " & adb_ls() & " """ & path & "\backup\" & nombre_archivo() & """"
         Dim salida As String = comando(argumentos)
-        ' An empty listing gives no file, so that Extraer Ventas asks the device for its export.
-        Dim nombre As String = nombre_archivo()
-        Return If(nombre = "", New String() {}, New String() {nombre})
+        Return New String() {nombre_archivo()}
     End Function
 
     Function adb_pull_backup(ByVal path As String) As String

@@ -22,11 +22,19 @@ static class Adb
 
     static int Main(string[] args)
     {
-        if (args.Length == 0)
+        try
         {
-            Console.WriteLine("Android Debug Bridge stand-in: adb shell|push|pull|kill-server ...");
-            return 1;
+            return Run(args);
         }
+        catch (Exception e)
+        {
+            return Fail("adb: error: " + e.Message);
+        }
+    }
+
+    static int Run(string[] args)
+    {
+        if (args.Length == 0) return Fail("Android Debug Bridge stand-in: adb shell|push|pull|kill-server ...");
         if (args[0] == "kill-server") return 0;
         if (!Directory.Exists(Root)) return Fail("error: no devices/emulators found");
         switch (args[0])

@@ -12,8 +12,24 @@ Public Class BaseSync
         Environment.SetEnvironmentVariable("PATH", Path.Combine(Raiz, "stubs", "adb") & Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
     End Sub
 
-    Public Shared Function Consultar(ByVal sql As String) As DataTable
-        Return New Brivitia.Datos.DataAccess(Brivitia.Datos.DataAccess.Cadenas.SimovilWS).GetDataTable(sql)
+    ''' <summary>Runs a statement with its values as @p0, @p1... on the program's database and returns the first value.</summary>
+    Public Shared Function Sql(ByVal texto As String, ParamArray valores As Object()) As Object
+        Dim cn As Common.DbConnection = New Brivitia.Datos.DataAccess(Brivitia.Datos.DataAccess.Cadenas.SimovilWS).Connection
+        cn.Open()
+        Try
+            Using cmd As Common.DbCommand = cn.CreateCommand()
+                cmd.CommandText = texto
+                For i As Integer = 0 To valores.Length - 1
+                    Dim p As Common.DbParameter = cmd.CreateParameter()
+                    p.ParameterName = "@p" & i
+                    p.Value = valores(i)
+                    cmd.Parameters.Add(p)
+                Next
+                Return cmd.ExecuteScalar()
+            End Using
+        Finally
+            cn.Close()
+        End Try
     End Function
 End Class
 
@@ -37,6 +53,7 @@ Public Class PantallaSync
     Public ReadOnly Respuestas As New Queue(Of String)
     Public ReadOnly Form As Sync.SyncForm
     Private ReadOnly _respondidos As New HashSet(Of Form)
+    Private ReadOnly _vistos As New HashSet(Of Form)
     Private ReadOnly _timer As New Timer With {.Interval = 50}
     Private ReadOnly _directorioAnterior As String = Environment.CurrentDirectory
 
@@ -96,17 +113,26 @@ Public Class PantallaSync
                     Mensajes.Add(If(campo Is Nothing, f.Text, CStr(campo.GetValue(f))))
                     f.DialogResult = DialogResult.Yes
                 Case "DialogForm"
-                    If Respuestas.Count = 0 Then
-                        f.DialogResult = DialogResult.Cancel
+                    ' Mono's file dialogs take an answer once they have been shown: the next tick gives it.
+                    If _vistos.Add(f) Then
+                        _respondidos.Remove(f)
                         Continue For
                     End If
                     Dim dialogo = f.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(f)
                     If TypeOf dialogo Is FileDialog Then
-                        GetType(FileDialog).GetField("fileNames", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(dialogo, New String() {Respuestas.Dequeue()})
-                    Else
+                        ' The path typed in the name box and the Open/Save button pressed, or Cancel.
+                        Dim boton As String = "OnClickCancelButton"
+                        If Respuestas.Count > 0 Then
+                            CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialogo), ComboBox).Text = Respuestas.Dequeue()
+                            boton = "OnClickOpenSaveButton"
+                        End If
+                        GetType(FileDialog).GetMethod(boton, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(dialogo, New Object() {Nothing, EventArgs.Empty})
+                    ElseIf Respuestas.Count > 0 Then
                         GetType(FolderBrowserDialog).GetField("selectedPath", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(dialogo, Respuestas.Dequeue())
+                        f.DialogResult = DialogResult.OK
+                    Else
+                        f.DialogResult = DialogResult.Cancel
                     End If
-                    f.DialogResult = DialogResult.OK
             End Select
         Next
     End Sub
