@@ -153,10 +153,13 @@ Partial Public MustInherit Class ControladorFiscal
     End Enum
 
     ''' <summary>
-    ''' These values are the indexes passed to PaqueteFiscal.EstadoImpresor. Positions 0, 1 and
+    ''' These values are the indexes passed to PaqueteFiscal.EstadoImpresor. Positions 0 and 1
+    ''' carry the paper sensors that the 2G models report (low paper, audit tape paper); positions
     ''' 9 to 13 have no name here.
     ''' </summary>
     Public Enum EstadosImpresor
+        PAPEL_BAJO = 0
+        PAPEL_CINTA_AUDITORIA = 1
         ERROR_IMPRESORA = 2
         IMPRESORA_OFFLINE = 3
         SIN_PAPEL_AUDITORIA = 4
@@ -439,26 +442,36 @@ Partial Public MustInherit Class ControladorFiscal
     Private m_logger As FiscalLogger = Nothing
 
     Public MustOverride Function AbrirGaveta() As PaqueteFiscal
-    Public MustOverride Function DatosCliente(ByVal Nombre As String, ByVal NumeroDocumento As String,
+    Public Overridable Function DatosCliente(ByVal Nombre As String, ByVal NumeroDocumento As String,
                                               ByVal TipoDocumento As TiposDeDocumento,
                                               ByVal ResponsabilidadIVA As TiposDeResponsabilidades) As PaqueteFiscal
+        Return DatosCliente(Nombre, NumeroDocumento, TipoDocumento, ResponsabilidadIVA, String.Empty)
+    End Function
     Public MustOverride Function DatosCliente(ByVal Nombre As String, ByVal NumeroDocumento As String,
                                               ByVal TipoDocumento As TiposDeDocumento,
                                               ByVal ResponsabilidadIVA As TiposDeResponsabilidades, ByVal Direccion As String) As PaqueteFiscal
     Public MustOverride Function ReporteX() As PaqueteFiscal
     Public MustOverride Function ReporteZ() As PaqueteFiscal
-    Public MustOverride Function SolicitarEstado() As PaqueteFiscal
+    Public Overridable Function SolicitarEstado() As PaqueteFiscal
+        Return SolicitarEstado(SolicitudesDeEstado.NORMAL)
+    End Function
     Public MustOverride Function SolicitarEstado(ByVal Tipo As SolicitudesDeEstado) As PaqueteFiscal
     Public MustOverride Function AbrirComprobanteNoFiscal() As PaqueteFiscal
     Public MustOverride Function ImprimirTextoNoFiscal(ByVal Texto As String) As PaqueteFiscal
     Public MustOverride Function CerrarComprobanteNoFiscal() As PaqueteFiscal
     Public MustOverride Function AbrirComprobanteFiscal(ByVal Tipo As DocumentosFiscales) As PaqueteFiscal
     Public MustOverride Function ImprimirTextoFiscal(ByVal Texto As String) As PaqueteFiscal
-    Public MustOverride Function ImprimirItem(ByVal Descripcion As String, ByVal Cantidad As Double,
+    Public Overridable Function ImprimirItem(ByVal Descripcion As String, ByVal Cantidad As Double,
                                               ByVal Monto As Double, ByVal IVA As Double, ByVal ImpuestosInternos As Double) As PaqueteFiscal
-    Public MustOverride Function Subtotal() As PaqueteFiscal
+        Return ImprimirItem(String.Empty, Descripcion, Cantidad, UnidadesDeMedida.UNIDAD, Monto, IVA, ImpuestosInternos)
+    End Function
+    Public Overridable Function Subtotal() As PaqueteFiscal
+        Return Subtotal(True)
+    End Function
     Public MustOverride Function Subtotal(ByVal Imprime As Boolean) As PaqueteFiscal
-    Public MustOverride Function ImprimirPago(ByVal Descripcion As String, ByVal Monto As Double) As PaqueteFiscal
+    Public Overridable Function ImprimirPago(ByVal Descripcion As String, ByVal Monto As Double) As PaqueteFiscal
+        Return ImprimirPago(Descripcion, Monto, String.Empty)
+    End Function
     Public MustOverride Function ImprimirPago(ByVal Descripcion As String, ByVal Monto As Double, ByVal DescripcionAdicional As String) As PaqueteFiscal
     Public MustOverride Function CerrarComprobanteFiscal() As PaqueteFiscal
     Public MustOverride Function EstablecerNumeroEmbarque(ByVal Numero As String) As PaqueteFiscal

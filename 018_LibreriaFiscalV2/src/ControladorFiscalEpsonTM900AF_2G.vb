@@ -110,7 +110,7 @@ Public Class ControladorFiscalEpsonTM900AF_2G
 
 #Region "Métodos Públicos"
 
-    Public Overrides ReadOnly Property FechaYHora As Date
+    Public Overrides Property FechaYHora As Date
         Get
             ' Every read of this property sends a command to the printer, which also resets the
             ' error state lists.
@@ -122,6 +122,10 @@ Public Class ControladorFiscalEpsonTM900AF_2G
             ' throws ArgumentOutOfRangeException.
             Return ToDateTime(String.Concat(fecha.Substring(4), fecha.Substring(2, 2), fecha.Substring(0, 2)), paquete(4).ToString)
         End Get
+        Set(ByVal value As Date)
+            ' The clock is set with the date in the order it is read back: ddMMyy.
+            Me.Enviar(ControladorFiscal.ComandosFiscales.ESTABLECER_FECHA_HORA, EpsonDll.GenerarPacket(ControladorFiscal.ComandosFiscales.ESTABLECER_FECHA_HORA, value.ToString("ddMMyy"), value.ToString("HHmmss")))
+        End Set
     End Property
 
 #End Region
@@ -365,6 +369,80 @@ Public Class ControladorFiscalEpsonTM900AF_2G
         End Select
 
         Return m_response
+    End Function
+
+#End Region
+
+#Region "Comprobante Fiscal"
+
+    ''' <summary>
+    ''' The customer is kept for the next AbrirComprobanteFiscal, where it goes out with the opening
+    ''' of an invoice or a note. Nothing is sent here.
+    ''' </summary>
+    Public Overrides Function DatosCliente(ByVal Nombre As String, ByVal NumeroDocumento As String, ByVal TipoDocumento As TiposDeDocumento, ByVal ResponsabilidadIVA As TiposDeResponsabilidades, ByVal Domicilio As String) As PaqueteFiscal
+        m_ente = New EnteFiscal(Nombre, NumeroDocumento, TipoDocumento, ResponsabilidadIVA, Domicilio)
+        Return Nothing
+    End Function
+
+    Public Overrides Function AbrirComprobanteFiscal(ByVal Tipo As DocumentosFiscales) As PaqueteFiscal
+        If Not Comprobantes.Contains(Tipo) Then
+            Throw New ExcepcionFiscal("TIPO DE COMPROBANTE NO VALIDO!")
+        End If
+        EpsonDll.DocumentoEnProgreso = ExtensionDll_2G.TipoDe(Tipo)
+        Dim campos As New List(Of Object)
+        If EpsonDll.DocumentoEnProgreso <> ExtensionDll_2G.TiposComprobante.TIQUET Then
+            campos.AddRange(Ente.ToFields)
+        End If
+        Return Me.Enviar(ControladorFiscal.ComandosFiscales.ABRIR_COMPROBANTE_FISCAL, EpsonDll.GenerarPacket(ControladorFiscal.ComandosFiscales.ABRIR_COMPROBANTE_FISCAL, campos.ToArray))
+    End Function
+
+    ''' <summary>
+    ''' The text is held and printed with the next item; nothing is sent here.
+    ''' </summary>
+    Public Overrides Function ImprimirTextoFiscal(ByVal Texto As String) As PaqueteFiscal
+        Lineas.Add(Lineas.Count + 1, Texto)
+        Return Nothing
+    End Function
+
+    Public Overrides Function ImprimirPago(ByVal Descripcion As String, ByVal Monto As Double, ByVal DescripcionAdicional As String) As PaqueteFiscal
+        Return ImprimirPago(MediosDePago.Efectivo, Descripcion, Monto, DescripcionAdicional)
+    End Function
+
+    Public Overrides Function ImprimirPago(ByVal Medio As MediosDePago, ByVal Descripcion As String, ByVal Monto As Double, ByVal DescripcionAdicional As String) As PaqueteFiscal
+        Dim campos As String = EpsonDll.GenerarPacket(ControladorFiscal.ComandosFiscales.IMPRIMIR_PAGO, Descripcion, DescripcionAdicional, EpsonDll.Format2(Monto, "0.00"), CInt(Medio))
+        Return Me.Enviar(ControladorFiscal.ComandosFiscales.IMPRIMIR_PAGO, campos)
+    End Function
+
+    Public Overrides Function CerrarComprobanteFiscal() As PaqueteFiscal
+        Return CerrarComprobanteFiscal(1, String.Empty)
+    End Function
+
+#End Region
+
+#Region "Sin soporte en este modelo"
+
+    Public Overrides Function EstablecerNumeroEmbarque(ByVal Numero As String) As PaqueteFiscal
+        Throw New NotImplementedException
+    End Function
+
+    Public Overrides Function ObtenerNumeroEmbarque(ByVal Linea As Integer) As PaqueteFiscal
+        Throw New NotImplementedException
+    End Function
+
+    Public Overrides Function AbrirComprobanteNoFiscalHomologado(ByVal Tipo As DocumentosNoFiscalesHomologados) As PaqueteFiscal
+        Throw New NotImplementedException
+    End Function
+
+    Public Overrides Function CerrarComprobanteNoFiscalHomologado() As PaqueteFiscal
+        Throw New NotImplementedException
+    End Function
+
+    Public Overrides Function ReporteZPorNumeros(ByVal ZetaInicial As Long, ByVal ZetaFinal As Long, ByVal DatosGlobales As Boolean) As PaqueteFiscal
+        Throw New NotImplementedException
+    End Function
+
+    Public Overrides Function RealizarTransporte() As PaqueteFiscal
+        Return Nothing
     End Function
 
 #End Region

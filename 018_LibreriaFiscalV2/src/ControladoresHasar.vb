@@ -239,6 +239,13 @@ Public Class ControladorFiscalHasar
         Return Nothing
     End Function
 
+    ''' <summary>
+    ''' The Hasar status request has no type field: every type asks for the same status.
+    ''' </summary>
+    Public Overrides Function SolicitarEstado(ByVal Tipo As SolicitudesDeEstado) As PaqueteFiscal
+        Return SolicitarEstado()
+    End Function
+
 End Class
 
 Public Class ControladorFiscalHasar330F
