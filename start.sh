@@ -6,6 +6,10 @@ set -u
 cd "$(dirname "$0")"
 case "${1:-}" in
   siclub) exe=Brivitia.SiClub.Win.exe; db=siclub; scripts="database/Brivitia.sql database/SiClub.sql" ;;
+  fiscal) # the fiscal library's example on the stand-in printer (no database, no display); a model may follow
+    bash .ci/setup.sh || exit 1
+    [ -f bin/Release/EjemploFiscal.exe ] || dotnet build Brivitia.sln -c Release -v q -nologo || exit 1
+    exec mono bin/Release/EjemploFiscal.exe "${@:2}" ;;
   *) echo "usage: bash start.sh siclub"; exit 2 ;;
 esac
 bash .ci/setup.sh || exit 1

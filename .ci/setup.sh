@@ -1,7 +1,7 @@
 #!/usr/bin/env bash
 # Installs from Debian's packages what a fresh machine lacks to build, run and test the programs.
 need=()
-for p in mono-complete xvfb xauth postgresql fonts-dejavu-core; do
+for p in mono-complete xvfb xauth postgresql fonts-dejavu-core socat; do
   dpkg -s "$p" >/dev/null 2>&1 || need+=("$p")
 done
 if [ ${#need[@]} -gt 0 ]; then
