@@ -144,7 +144,7 @@ Public Class PaqueteFiscal
 
         For Each MyItem In Campos
             If TypeOf (MyItem) Is CampoFiscal Then
-                Me.AgregarCampo(MyItem)
+                Me.AgregarCampo(CType(MyItem, CampoFiscal))
             Else
                 Me.AgregarCampo(New CampoFiscal(MyItem))
             End If

@@ -39,23 +39,30 @@ namespace FiscalPrinterStandIn
                 {
                     UseShellExecute = false,
                     RedirectStandardError = true,
-                    RedirectStandardOutput = true,
                 },
             };
-            socat.ErrorDataReceived += (s, e) =>
-            {
-                if (e.Data == null) return;
-                if (e.Data == Impresora.Listo) { listo.Set(); return; }
-                lock (registro) registro.Add(e.Data);
-                Linea?.Invoke(e.Data);
-            };
             socat.Start();
-            socat.BeginErrorReadLine();
-            socat.BeginOutputReadLine();
+            // A thread of its own reads the stand-in's report (Mono's asynchronous process reads can stall).
+            var lector = socat.StandardError;
+            new Thread(() =>
+            {
+                try
+                {
+                    string linea;
+                    while ((linea = lector.ReadLine()) != null)
+                    {
+                        if (linea == Impresora.Listo) { listo.Set(); continue; }
+                        lock (registro) registro.Add(linea);
+                        Linea?.Invoke(linea);
+                    }
+                }
+                catch (Exception ex) when (ex is IOException || ex is ObjectDisposedException) { }
+            }) { IsBackground = true }.Start();
             if (!listo.Wait(TimeSpan.FromSeconds(30)) || !SpinWait.SpinUntil(() => File.Exists(Puerto), 5000))
             {
+                var estado = socat.HasExited ? "socat terminó con código " + socat.ExitCode : "socat sigue en marcha";
                 Dispose();
-                throw new InvalidOperationException("la impresora fiscal simulada no arrancó en " + Puerto);
+                throw new InvalidOperationException($"la impresora fiscal simulada no arrancó en {Puerto} ({estado}): " + string.Join(" / ", Registro));
             }
         }
 

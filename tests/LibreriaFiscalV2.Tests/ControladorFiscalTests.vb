@@ -1,0 +1,74 @@
+Imports LibreriaFiscalV2
+
+Public Class ControladorFiscalTests
+
+    ''' <summary>
+    ''' A ticket with two items and a cash payment, then a Z report: every answer is read back into its
+    ''' status words and fields.
+    ''' </summary>
+    Private Shared Sub ImprimirTicketYZeta(ByVal controlador As ControladorFiscal)
+        Dim abierto As PaqueteFiscal = controlador.AbrirComprobanteFiscal(ControladorFiscal.DocumentosFiscales.TICKET_C)
+        Assert.True(abierto.EstadoFiscal(ControladorFiscal.EstadosFiscales.DOCUMENTO_FISCAL_ABIERTO))
+        controlador.ImprimirItem("Cafe con leche", 2, 150.5, 21, 0)
+        controlador.ImprimirItem("Medialunas", 6, 40, 21, 0)
+
+        Dim subtotal As PaqueteFiscal = controlador.Subtotal()
+        Assert.Equal(2, subtotal.ParseInteger(3))
+        Assert.Equal("541.00", subtotal.ParseString(4))
+
+        Assert.Equal("-59.00", controlador.ImprimirPago("Efectivo", 600).ParseString(3))
+        Dim cerrado As PaqueteFiscal = controlador.CerrarComprobanteFiscal()
+        Assert.False(cerrado.EstadoFiscal(ControladorFiscal.EstadosFiscales.DOCUMENTO_FISCAL_ABIERTO))
+        Assert.Equal("00000001", cerrado.ParseString(3))
+
+        Dim zeta As PaqueteFiscal = controlador.ReporteZ()
+        Assert.Equal(New String() {"0001", "1", "541.00"}, {zeta.ParseString(3), zeta.ParseString(4), zeta.ParseString(5)})
+        Assert.False(controlador.HuboErrorFiscal)
+        Assert.False(controlador.HuboErrorImpresor)
+    End Sub
+
+    <Fact>
+    Public Sub TicketYZetaEnUnaHasar()
+        Using impresora As New ImpresoraSimulada(ControladorFiscal.ModelosFiscales.HASAR_715, "hasar")
+            ImprimirTicketYZeta(impresora.Controlador)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TicketYZetaEnUnaEpson()
+        Using impresora As New ImpresoraSimulada(ControladorFiscal.ModelosFiscales.EPSON_950, "epson")
+            ImprimirTicketYZeta(impresora.Controlador)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RelojYEncabezadoSeLeenComoSeEscribieron()
+        Dim fecha As New Date(2026, 3, 25, 9, 30, 15)
+        Using impresora As New ImpresoraSimulada(ControladorFiscal.ModelosFiscales.HASAR_441, "hasar")
+            impresora.Controlador.FechaYHora = fecha
+            Assert.InRange(impresora.Controlador.FechaYHora, fecha, fecha.AddSeconds(5))
+            impresora.Controlador(3) = "CAFE DEL CENTRO"
+            Assert.Equal("CAFE DEL CENTRO", impresora.Controlador(3))
+        End Using
+        ' Epson answers the line number before the text.
+        Using impresora As New ImpresoraSimulada(ControladorFiscal.ModelosFiscales.EPSON_220, "epson")
+            impresora.Controlador(12) = "GRACIAS POR SU COMPRA"
+            Assert.Equal("GRACIAS POR SU COMPRA", impresora.Controlador(12))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnEstadoDeErrorDeLaImpresoraLevantaExcepcionFiscal()
+        Using impresora As New ImpresoraSimulada(ControladorFiscal.ModelosFiscales.HASAR_715, "hasar", "--sin-papel")
+            Dim ex As ExcepcionFiscal = Assert.Throws(Of ExcepcionFiscal)(Function() impresora.Controlador.FechaYHora)
+            Assert.Contains("impresor 8020", ex.Message)
+            Assert.True(impresora.Controlador.HuboErrorImpresor)
+        End Using
+        ' A fiscal error status (a header line out of range is an invalid field) raises it the same way.
+        Using impresora As New ImpresoraSimulada(ControladorFiscal.ModelosFiscales.HASAR_715, "hasar")
+            Assert.Throws(Of ExcepcionFiscal)(Sub() impresora.Controlador(25) = "X")
+            Assert.True(impresora.Controlador.HuboErrorFiscal)
+        End Using
+    End Sub
+
+End Class
