@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports LibreriaFiscalV2
 
 Public Class ControladorFiscalTests
@@ -68,6 +69,27 @@ Public Class ControladorFiscalTests
         Using impresora As New ImpresoraSimulada(ControladorFiscal.ModelosFiscales.HASAR_715, "hasar")
             Assert.Throws(Of ExcepcionFiscal)(Sub() impresora.Controlador(25) = "X")
             Assert.True(impresora.Controlador.HuboErrorFiscal)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' In POR_EVENTOS mode Enviar returns at once and the answer is read when the port reports data. Mono's
+    ''' SerialPort never raises DataReceived, so the test raises it the way the port's driver does.
+    ''' </summary>
+    <Fact>
+    Public Sub EnModoPorEventosLaRespuestaSeLeeAlAvisarElPuerto()
+        Using impresora As New ImpresoraSimulada(ControladorFiscal.ModelosFiscales.HASAR_715, "hasar")
+            Dim controlador As ControladorFiscal = impresora.Controlador
+            controlador.ModoTrabajoLibreria = ControladorFiscal.ModosTrabajoLibreria.POR_EVENTOS
+            Assert.Null(controlador.ReporteX())
+            Threading.Thread.Sleep(500)
+            Dim puerto As Object = GetType(ControladorFiscal).GetProperty("Port", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(controlador)
+            Dim avisar As MethodInfo = GetType(IO.Ports.SerialPort).GetMethod("OnDataReceived", BindingFlags.NonPublic Or BindingFlags.Instance,
+                                                                             Nothing, {GetType(IO.Ports.SerialDataReceivedEventArgs)}, Nothing)
+            Dim aviso As Object = Activator.CreateInstance(GetType(IO.Ports.SerialDataReceivedEventArgs), BindingFlags.NonPublic Or BindingFlags.Instance,
+                                                           Nothing, {IO.Ports.SerialData.Chars}, Nothing)
+            avisar.Invoke(puerto, {aviso})
+            Assert.Equal("0001", controlador.Respuesta.ParseString(3))
         End Using
     End Sub
 
