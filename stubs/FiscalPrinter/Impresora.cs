@@ -130,7 +130,8 @@ namespace FiscalPrinterStandIn
                     if (abierto != Documento.Fiscal) return EstadoInvalido;
                     if (campos.Length < 5 || !Numero(campos[1], 1000, out var cantidad) || !Numero(campos[2], 100, out var precio)) return CampoInvalido;
                     items++;
-                    total += (campos[4] == "m" ? -1 : 1) * Math.Round(cantidad * precio, 2);
+                    // M adds the line; m (a void) and R (a discount, as Epson sends it) subtract it.
+                    total += (campos[4] == "m" || campos[4] == "R" ? -1 : 1) * Math.Round(cantidad * precio, 2);
                     return 0;
                 case 0x43: case 0x63: // subtotal
                     if (abierto != Documento.Fiscal) return EstadoInvalido;

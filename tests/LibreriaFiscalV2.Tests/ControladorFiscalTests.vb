@@ -42,6 +42,27 @@ Public Class ControladorFiscalTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Epson keeps the customer of DatosCliente and sends it when the invoice opens; the invoice goes
+    ''' through the extended commands, with a last-item and a general discount.
+    ''' </summary>
+    <Fact>
+    Public Sub FacturaAConDatosDelClienteYDescuentosEnUnaEpson()
+        Using impresora As New ImpresoraSimulada(ControladorFiscal.ModelosFiscales.EPSON_950, "epson")
+            Dim controlador As ControladorFiscal = impresora.Controlador
+            Assert.Null(controlador.DatosCliente("Juan Perez", "20123456789", ControladorFiscal.TiposDeDocumento.TIPO_CUIT,
+                                                 ControladorFiscal.TiposDeResponsabilidades.RESPONSABLE_INSCRIPTO))
+            controlador.AbrirComprobanteFiscal(ControladorFiscal.DocumentosFiscales.TICKET_FACTURA_A)
+            Assert.False(controlador.HuboErrorFiscal)
+            controlador.ImprimirItem("Producto", 1, 100, 21, 0)
+            controlador.DescuentoUltimoItem("Promo", -10)
+            controlador.DescuentoGeneral("Descuento", -5)
+            Assert.Equal("85.00", controlador.Subtotal().ParseString(4))
+            Assert.Equal("0.00", controlador.ImprimirPago("Efectivo", 85).ParseString(3))
+            Assert.Equal("00000001", controlador.CerrarComprobanteFiscal().ParseString(3))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub RelojYEncabezadoSeLeenComoSeEscribieron()
         Dim fecha As New Date(2026, 3, 25, 9, 30, 15)
