@@ -606,7 +606,7 @@ Public Class Liquidaciones
                 codigoLiquidacion = Convert.ToInt32(lcam.GetProximoCodigoCargos(IdSucursal))
                 ' Due dates come from today, not from periodo. A run on 2024-03-20 sets them
                 ' to 2024-03-15 and 2024-03-31.
-                lcam.LiquidacionesCargos_I(periodo, codigoLiquidacion, IdSucursal, CType(dr(Socio.Columnas.IdCliente.ToString), Long), dr(Categoria.Columnas.Descripcion.ToString).ToString, _
+                lcam.LiquidacionesCargos_I(periodo, codigoLiquidacion, IdSucursal, CType(dr(Socio.Columnas.IdCliente.ToString), Long), dr(SiClub.Entidades.Categoria.Columnas.Descripcion.ToString).ToString, _
                                            0, 0, 0, 0, CType(dr("importe"), Decimal), New DateTime(Today.Year, Today.Month, 15), CType(dr("importe"), Decimal), New DateTime(Today.Year, Today.Month, 1).AddMonths(1).AddDays(-1), CType(dr("importe"), Decimal), 0, 0)
 
                 ' Item numbers restart at 1 for each charge.
@@ -782,7 +782,7 @@ Public Class Liquidaciones
             .Add(SocioFamiliar.Columnas.CodigoSocio.ToString(), GetType(Long))
             .Add(SocioFamiliar.Columnas.NombreSocio.ToString(), GetType(String))
             .Add(LiquidacionDetalleCliente.Columnas.IdCategoriaSocio.ToString(), GetType(Integer))
-            .Add(Categoria.Columnas.Descripcion.ToString(), GetType(String))
+            .Add(SiClub.Entidades.Categoria.Columnas.Descripcion.ToString(), GetType(String))
             .Add(LiquidacionDetalleCliente.Columnas.IdCategoria.ToString(), GetType(Integer))
             .Add(LiquidacionDetalleCliente.Columnas.CategoriaActividad.ToString(), GetType(String))
             .Add(CategoriaActividad.Columnas.IdActividad.ToString(), GetType(Integer))
@@ -805,7 +805,7 @@ Public Class Liquidaciones
             .Add(SocioFamiliar.Columnas.CodigoSocio.ToString(), GetType(Long))
             .Add(SocioFamiliar.Columnas.NombreSocio.ToString(), GetType(String))
             .Add(Socio.Columnas.IdCategoria.ToString(), GetType(Integer))
-            .Add(Categoria.Columnas.Descripcion.ToString(), GetType(String))
+            .Add(SiClub.Entidades.Categoria.Columnas.Descripcion.ToString(), GetType(String))
             .Add("CantidadCamas", GetType(Integer))
             .Add("importe", GetType(Decimal))
             .Add("Cuota", GetType(Decimal))
@@ -907,7 +907,7 @@ Public Class Liquidaciones
             rClientesAdicionales(SocioFamiliar.Columnas.CodigoSocio.ToString()) = drLiquidacionesCargos(SocioFamiliar.Columnas.CodigoSocio.ToString())
             rClientesAdicionales(SocioFamiliar.Columnas.NombreSocio.ToString()) = drLiquidacionesCargos(SocioFamiliar.Columnas.NombreSocio.ToString())
             rClientesAdicionales(LiquidacionDetalleCliente.Columnas.IdCategoriaSocio.ToString()) = drLiquidacionesCargos(Socio.Columnas.IdCategoria.ToString())
-            rClientesAdicionales(Categoria.Columnas.Descripcion.ToString()) = drLiquidacionesCargos(Categoria.Columnas.Descripcion.ToString())
+            rClientesAdicionales(SiClub.Entidades.Categoria.Columnas.Descripcion.ToString()) = drLiquidacionesCargos(SiClub.Entidades.Categoria.Columnas.Descripcion.ToString())
             If Not drAdicionalLiquidacion Is Nothing Then
                 rClientesAdicionales(LiquidacionDetalleCliente.Columnas.IdCategoria.ToString()) = drAdicionalLiquidacion(LiquidacionDetalleCliente.Columnas.IdCategoria.ToString())
                 rClientesAdicionales(LiquidacionDetalleCliente.Columnas.CategoriaActividad.ToString()) = drAdicionalLiquidacion(LiquidacionDetalleCliente.Columnas.CategoriaActividad.ToString())
@@ -916,7 +916,7 @@ Public Class Liquidaciones
                 ' When the activity row has no CategoriaActividad name, the category's
                 ' description is used instead.
                 If String.IsNullOrEmpty(rClientesAdicionales(LiquidacionDetalleCliente.Columnas.CategoriaActividad.ToString()).ToString) Then
-                    rClientesAdicionales(LiquidacionDetalleCliente.Columnas.CategoriaActividad.ToString()) = drAdicionalLiquidacion(Categoria.Columnas.Descripcion.ToString())
+                    rClientesAdicionales(LiquidacionDetalleCliente.Columnas.CategoriaActividad.ToString()) = drAdicionalLiquidacion(SiClub.Entidades.Categoria.Columnas.Descripcion.ToString())
                 End If
             End If
             rClientesAdicionales(LiquidacionDetalleCliente.Columnas.CantidadPersonas.ToString()) = 0
