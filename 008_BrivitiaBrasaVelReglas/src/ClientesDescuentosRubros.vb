@@ -84,9 +84,7 @@ Public Class ClientesDescuentosRubros
                 With cliente
                     .IdSubRubro = Integer.Parse(dr("IdSubRubro").ToString)
                     .NombreSubRubro = dr("NombreSubRubro").ToString
-                    ' The discount comes from the DescuentoRecargoPorc1 column, not
-                    ' DescuentoRecargo.
-                    .DescuentoRecargo = Decimal.Parse(dr("DescuentoRecargoPorc1").ToString)
+                    .DescuentoRecargo = Decimal.Parse(dr("DescuentoRecargo").ToString)
                 End With
             Else
                 With cliente

@@ -23,7 +23,7 @@ Public Class Publicos
         Get
             ' The default is the string "3". A stored value that is not an integer makes
             ' Integer.Parse throw FormatException.
-            Return Integer.Parse(New Brivitia.Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.OrganizarEntregaFormaDePago.ToString(), "3"))
+            Return Integer.Parse(New Brivitia.Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.OrganizarEntregasFormaDePago.ToString(), "3"))
         End Get
     End Property
 

@@ -8,7 +8,7 @@ Public Class Publicos
         Get
             ' Integer.Parse throws if the stored value is not a whole number; "3" is used only
             ' when the parameter is unset.
-            Return Integer.Parse(New Brivitia.Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.OrganizarEntregaFormaDePago.ToString(), "3"))
+            Return Integer.Parse(New Brivitia.Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.OrganizarEntregasFormaDePago.ToString(), "3"))
         End Get
     End Property
     Public Shared ReadOnly Property ConsolidadoCargaOrdenIdProducto() As Boolean

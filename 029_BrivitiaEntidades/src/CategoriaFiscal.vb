@@ -7,6 +7,7 @@ Public Class CategoriaFiscal
 
     Public Property IdCategoriaFiscal As Integer
     Public Property NombreCategoriaFiscal As String
+    Public Property IvaDiscriminado As Boolean
 
     Public Enum Columnas
         IdCategoriaFiscal

@@ -9,11 +9,15 @@ Public Class Empleado
     Public Property NombreEmpleado As String
     Public Property IdBanco As Integer
     Public Property NombreBanco As String
+    Public Property TipoDocEmpleado As String
+    Public Property NroDocEmpleado As Long
 
     Public Enum Columnas
         IdEmpleado
         NombreEmpleado
         IdBanco
         NombreBanco
+        TipoDocEmpleado
+        NroDocEmpleado
     End Enum
 End Class

@@ -13,6 +13,8 @@ Public Class Venta
     Public Property Cliente As Cliente = New Cliente
     Public Property ImporteTotal As Decimal
     Public Property Anulado As Boolean
+    Public Property CAE As String
+    Public Property CAEVencimiento As Date?
 
     Public ReadOnly Property IdTipoComprobante As String
         Get

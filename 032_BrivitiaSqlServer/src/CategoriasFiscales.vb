@@ -8,7 +8,7 @@ Public Class CategoriasFiscales
     End Sub
 
     Public Function CategoriasFiscales_G1(ByVal idCategoriaFiscal As Integer) As DataTable
-        Return Consultar(_da, "SELECT IdCategoriaFiscal, NombreCategoriaFiscal FROM CategoriasFiscales WHERE IdCategoriaFiscal = @id", "@id", idCategoriaFiscal)
+        Return Consultar(_da, "SELECT * FROM CategoriasFiscales WHERE IdCategoriaFiscal = @id", "@id", idCategoriaFiscal)
     End Function
 
 End Class

@@ -13,6 +13,11 @@ Public Class Empleados
         Return Consultar(_da, SelectTexto & " WHERE E.IdEmpleado = @id", "@id", idEmpleado)
     End Function
 
+    Public Function Empleados_G(ByVal tipoDocEmpleado As String, ByVal nroDocEmpleado As Long) As DataTable
+        Return Consultar(_da, "SELECT E.*, B.NombreBanco FROM Empleados E LEFT JOIN Bancos B ON B.IdBanco = E.IdBanco WHERE E.TipoDocEmpleado = @tipoDoc AND E.NroDocEmpleado = @nroDoc",
+                         "@tipoDoc", tipoDocEmpleado, "@nroDoc", nroDocEmpleado)
+    End Function
+
     Public Function Empleados_GA() As DataTable
         Return GetDataTable(SelectTexto & " ORDER BY E.NombreEmpleado")
     End Function

@@ -47,6 +47,14 @@ Public Class Ventas
         Ejecutar(_da, "UPDATE Ventas SET Anulado = @anulado, Usuario = @usuario" & Condicion, pares.ToArray)
     End Sub
 
+    ''' <summary>Records the CAE (electronic authorization code) that the tax authority gave the document.</summary>
+    Public Sub Ventas_UCAE(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String, ByVal centroEmisor As Short, ByVal numero As Long,
+                           ByVal cae As String, ByVal vencimiento As Date)
+        Dim pares As List(Of Object) = Clave(idSucursal, idTipoComprobante, letra, centroEmisor, numero)
+        pares.AddRange(New Object() {"@cae", cae, "@caeVencimiento", vencimiento})
+        Ejecutar(_da, "UPDATE Ventas SET CAE = @cae, CAEVencimiento = @caeVencimiento" & Condicion, pares.ToArray)
+    End Sub
+
     ''' <summary>Deletes the document with its lines and observations.</summary>
     Public Sub Ventas_D(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String, ByVal centroEmisor As Short, ByVal numero As Long)
         For Each tabla As String In New String() {"VentasObservaciones", "VentasProductos", "Ventas"}

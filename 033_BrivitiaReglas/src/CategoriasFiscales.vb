@@ -19,6 +19,7 @@ Public Class CategoriasFiscales
                                                 Sub(o, dr)
                                                     o.IdCategoriaFiscal = CInt(dr(CategoriaFiscal.Columnas.IdCategoriaFiscal.ToString))
                                                     o.NombreCategoriaFiscal = dr(CategoriaFiscal.Columnas.NombreCategoriaFiscal.ToString).ToString
+                                                    If dr.Table.Columns.Contains("IvaDiscriminado") Then o.IvaDiscriminado = CBool(dr("IvaDiscriminado"))
                                                 End Sub, Function() New CategoriaFiscal, AccionesSiNoExisteRegistro.Excepcion,
                                                 Function() String.Format("No existe la categoría fiscal {0}", idCategoriaFiscal))
     End Function

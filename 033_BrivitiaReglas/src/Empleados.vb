@@ -13,11 +13,15 @@ Public Class Empleados
         Me.da = accesoDatos
     End Sub
 
-    Private Sub CargarUno(ByVal o As Empleado, ByVal dr As DataRow)
+    Protected Sub CargarUno(ByVal o As Empleado, ByVal dr As DataRow)
         o.IdEmpleado = CInt(dr(Empleado.Columnas.IdEmpleado.ToString))
         o.NombreEmpleado = dr(Empleado.Columnas.NombreEmpleado.ToString).ToString
         o.IdBanco = If(IsDBNull(dr(Empleado.Columnas.IdBanco.ToString)), 0, CInt(dr(Empleado.Columnas.IdBanco.ToString)))
         o.NombreBanco = dr(Empleado.Columnas.NombreBanco.ToString).ToString
+        If dr.Table.Columns.Contains(Empleado.Columnas.NroDocEmpleado.ToString) AndAlso Not IsDBNull(dr(Empleado.Columnas.NroDocEmpleado.ToString)) Then
+            o.TipoDocEmpleado = dr(Empleado.Columnas.TipoDocEmpleado.ToString).ToString
+            o.NroDocEmpleado = CLng(dr(Empleado.Columnas.NroDocEmpleado.ToString))
+        End If
     End Sub
 
     ''' <summary>The employee, or an empty one when the id does not exist.</summary>
@@ -27,6 +31,12 @@ Public Class Empleados
     End Function
 
     ''' <summary>Every employee (IdEmpleado, NombreEmpleado, IdBanco, NombreBanco), by name.</summary>
+    ''' <summary>The employee with that document (type and number); an empty one where none has it.</summary>
+    Public Function GetUno(ByVal tipoDocEmpleado As String, ByVal nroDocEmpleado As String) As Empleado
+        Return EjecutaConConexion(Function() CargaEntidad(Of Empleado)(New Brivitia.SqlServer.Empleados(da).Empleados_G(tipoDocEmpleado, CLng(Val(nroDocEmpleado))), AddressOf CargarUno,
+                                                                    Function() New Empleado, AccionesSiNoExisteRegistro.Vacio, Nothing))
+    End Function
+
     Public Overrides Function GetAll() As DataTable
         Return EjecutaConConexion(Function() New Brivitia.SqlServer.Empleados(da).Empleados_GA())
     End Function

@@ -14,7 +14,7 @@ Public Class Parametros
     Public Sub New(ByVal accesoDatos As DataAccess)
         MyBase.New()
         NombreEntidad = "Parametros"
-        da = accesoDatos
+        da = If(accesoDatos, New DataAccess)
     End Sub
 
     ''' <summary>

@@ -91,4 +91,36 @@ Public Class Ventas
                               End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Records the CAE that the tax authority gave a document, in one transaction: the sale keeps it and
+    ''' ActualizarCAEProceso updates what the vertical keeps of that document.
+    ''' </summary>
+    Public Sub GrabarCAE(ByVal vtaActual As Venta, ByVal cae As String, ByVal vencimiento As Date)
+        EjecutaConTransaccion(Sub()
+                                  Dim vtaNueva As New Venta With {.IdSucursal = vtaActual.IdSucursal, .TipoComprobante = vtaActual.TipoComprobante,
+                                      .LetraComprobante = vtaActual.LetraComprobante, .CentroEmisor = vtaActual.CentroEmisor,
+                                      .NumeroComprobante = vtaActual.NumeroComprobante, .Fecha = vtaActual.Fecha, .Cliente = vtaActual.Cliente,
+                                      .ImporteTotal = vtaActual.ImporteTotal, .CAE = cae, .CAEVencimiento = vencimiento}
+                                  Call New Brivitia.SqlServer.Ventas(da).Ventas_UCAE(vtaNueva.IdSucursal, vtaNueva.IdTipoComprobante, vtaNueva.LetraComprobante,
+                                                                                    vtaNueva.CentroEmisor, vtaNueva.NumeroComprobante, cae, vencimiento)
+                                  ActualizarCAEProceso(vtaActual, vtaNueva)
+                              End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Updates what a vertical keeps of a document whose CAE was just recorded (vtaActual as it was,
+    ''' vtaNueva with its CAE); runs inside GrabarCAE's transaction. The framework keeps nothing more.
+    ''' </summary>
+    Public Overridable Sub ActualizarCAEProceso(ByVal vtaActual As Venta, ByVal vtaNueva As Venta)
+    End Sub
+
+    ''' <summary>
+    ''' Runs before a document (origen) is cancelled by another (destino), for what a vertical keeps of it.
+    ''' </summary>
+    Protected Overridable Sub OnBeforeAnulaEliminaComprobantes(ByVal idSucursal As Integer, ByVal idTipoComprobanteOrigen As String,
+                                                               ByVal letraOrigen As String, ByVal centroEmisorOrigen As Integer, ByVal numeroComprobanteOrigen As Long,
+                                                               ByVal idTipoComprobanteDestino As String, ByVal letraDestino As String,
+                                                               ByVal centroEmisorDestino As Integer, ByVal numeroComprobanteDestino As Long)
+    End Sub
+
 End Class
