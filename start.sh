@@ -6,7 +6,9 @@ set -u
 cd "$(dirname "$0")"
 case "${1:-}" in
   siclub) exe=Brivitia.SiClub.Win.exe; db=siclub; scripts="database/Brivitia.sql database/SiClub.sql" ;;
-  *) echo "usage: bash start.sh siclub"; exit 2 ;;
+  brasavel) exe=Brivitia.BrasaVel.WinExe.exe; db=brasavel; scripts="database/Brivitia.sql database/BrasaVel.sql"; afip=1
+    mkdir -p "$HOME/Documentos en Treo/Live/ArchivosFinales" "$HOME/Documentos en Treo/Live/ArchivosDatos" ;;
+  *) echo "usage: bash start.sh siclub|brasavel"; exit 2 ;;
 esac
 bash .ci/setup.sh || exit 1
 bash .ci/postgres.sh || exit 1
@@ -16,4 +18,6 @@ if ! PGPASSWORD=postgres psql -h 127.0.0.1 -U postgres -lqt | cut -d'|' -f1 | gr
 fi
 cd bin/Release
 export MONO_IOMAP=all
+# BrasaVel asks the AFIP stand-in (stubs/Afip) for CAEs: it is started here when it is not listening yet.
+[ -n "${afip:-}" ] && ! (exec 3<>/dev/tcp/127.0.0.1/8095) 2>/dev/null && { mono AfipStandIn.exe >/dev/null 2>&1 & }
 if [ -n "${DISPLAY:-}" ]; then exec mono "$exe"; else exec xvfb-run -a mono "$exe"; fi

@@ -34,6 +34,8 @@ CREATE TABLE MovilRutas (IdRuta int NOT NULL PRIMARY KEY, NombreRuta varchar(100
   TipoDocVendedor varchar(10) NULL, NroDocVendedor bigint NULL, IdTransportista int NULL, PuedeModificarPrecio bit NOT NULL, PrecioConImpuestos bit NOT NULL,
   Usuario varchar(50) NULL);
 
+CREATE TABLE VentasFormasPago (IdFormasPago int NOT NULL PRIMARY KEY, NombreFormasPago varchar(50) NOT NULL, Tipo varchar(20) NOT NULL);
+CREATE TABLE TiposMovimientos (IdTipoMovimiento varchar(10) NOT NULL PRIMARY KEY, NombreTipoMovimiento varchar(50) NOT NULL);
 CREATE TABLE EstadosVenta (IdEstadoVenta int NOT NULL PRIMARY KEY, NombreEstadoVenta varchar(50) NOT NULL);
 CREATE TABLE TiposComprobantes (IdTipoComprobante varchar(10) NOT NULL PRIMARY KEY, DescripcionAbrev varchar(30) NULL, UtilizaImpuestos bit NOT NULL DEFAULT 0,
   GrabaLibro bit NOT NULL DEFAULT 0, AfectaCaja bit NOT NULL DEFAULT 0);
@@ -63,6 +65,10 @@ INSERT INTO CategoriasFiscales (IdCategoriaFiscal, NombreCategoriaFiscal, IvaDis
 INSERT INTO ListasDePrecios (IdListaPrecios, NombreListaPrecios) VALUES (1, 'General');
 INSERT INTO Empleados (IdEmpleado, NombreEmpleado, TipoDocEmpleado, NroDocEmpleado) VALUES (1, 'Vendedor', 'DNI', 1);
 INSERT INTO Transportistas (IdTransportista, NombreTransportista) VALUES (1, 'Reparto propio');
+INSERT INTO VentasFormasPago (IdFormasPago, NombreFormasPago, Tipo) VALUES (1, 'Contado', 'VENTAS');
+INSERT INTO VentasFormasPago (IdFormasPago, NombreFormasPago, Tipo) VALUES (3, 'Cuenta Corriente', 'VENTAS');
+INSERT INTO TiposMovimientos (IdTipoMovimiento, NombreTipoMovimiento) VALUES ('COB', 'Cobranza');
+INSERT INTO TiposMovimientos (IdTipoMovimiento, NombreTipoMovimiento) VALUES ('DEV', 'Devolución');
 INSERT INTO EstadosVenta (IdEstadoVenta, NombreEstadoVenta) VALUES (1, 'Entregado');
 INSERT INTO EstadosVenta (IdEstadoVenta, NombreEstadoVenta) VALUES (2, 'Rechazado');
 INSERT INTO TiposComprobantes (IdTipoComprobante, DescripcionAbrev, UtilizaImpuestos, GrabaLibro, AfectaCaja) VALUES ('FACT', 'Factura', 1, 1, 1);

@@ -150,8 +150,8 @@ Public Class ParametrosAplicacion
 
         ActualizarParametro(Parametro.Parametros.ExportarPreciosConIVA.ToString, chbExportarPreciosConIVA.Checked.ToString, Nothing, chbExportarPreciosConIVA.Text)
 
-        ActualizarParametro(Parametro.Parametros.FormatoExportacionDefault.ToString, cmbFormatoExportacion.SelectedValue.ToString, Nothing, lblFormatoExportacion.Text)
-        ActualizarParametro(Parametro.Parametros.FiltraFechaDeEnvio.ToString, chbOrganizarEntregaFiltraFechaEnvio.Checked.ToString, Nothing, chbOrganizarEntregaFiltraFechaEnvio.Text)
+        ActualizarParametro(Parametro.Parametros.LogisticaFormatoExportacionDefault.ToString, cmbFormatoExportacion.SelectedValue.ToString, Nothing, lblFormatoExportacion.Text)
+        ActualizarParametro(Parametro.Parametros.OrganizarEntregaFiltraFechaEnvio.ToString, chbOrganizarEntregaFiltraFechaEnvio.Checked.ToString, Nothing, chbOrganizarEntregaFiltraFechaEnvio.Text)
 
         ActualizarParametro(Parametro.Parametros.PreventaV2ImportaDescuentos.ToString, chbPreventaV2ImportaDescuentos.Checked.ToString, Nothing, chbPreventaV2ImportaDescuentos.Text)
         ActualizarParametro(Parametro.Parametros.PreventaV2RespetaListaPreciosCliente.ToString, chbPreventaV2RespetaListaPreciosCliente.Checked.ToString, Nothing, chbPreventaV2RespetaListaPreciosCliente.Text)
@@ -169,20 +169,20 @@ Public Class ParametrosAplicacion
 
         'APLICACION MOVIL
 
-        ActualizarParametro(Parametro.Parametros.SiMovilMail1.ToString, txtCorreoMovil1.Text, Nothing, lblCorreoMovil1.Text)
-        ActualizarParametro(Parametro.Parametros.SiMovilMail2.ToString, txtCorreoMovil2.Text, Nothing, lblCorreoMovil2.Text)
-        ActualizarParametro(Parametro.Parametros.SiMovilMail3.ToString, txtCorreoMovil3.Text, Nothing, lblCorreoMovil3.Text)
+        ActualizarParametro(Parametro.Parametros.CorreoMovil1.ToString, txtCorreoMovil1.Text, Nothing, lblCorreoMovil1.Text)
+        ActualizarParametro(Parametro.Parametros.CorreoMovil2.ToString, txtCorreoMovil2.Text, Nothing, lblCorreoMovil2.Text)
+        ActualizarParametro(Parametro.Parametros.CorreoMovil3.ToString, txtCorreoMovil3.Text, Nothing, lblCorreoMovil3.Text)
 
-        ActualizarParametro(Parametro.Parametros.SiMovilBusquedaClientes.ToString, cmbBusquedaClientes.SelectedValue.ToString, Nothing, lblBusquedaClientes.Text)
-        ActualizarParametro(Parametro.Parametros.SiMovilOrdenarProductos.ToString, cmbOrdenarProductos.SelectedValue.ToString, Nothing, lblOrdenarProductos.Text)
+        ActualizarParametro(Parametro.Parametros.BusquedaClientes.ToString, cmbBusquedaClientes.SelectedValue.ToString, Nothing, lblBusquedaClientes.Text)
+        ActualizarParametro(Parametro.Parametros.OrdenarProductos.ToString, cmbOrdenarProductos.SelectedValue.ToString, Nothing, lblOrdenarProductos.Text)
 
-        ActualizarParametro(Parametro.Parametros.SiMovilSolicitaCierrePedidos.ToString, chbSolicitaCierrePedidos.Checked.ToString, Nothing, chbSolicitaCierrePedidos.Text)
-        ActualizarParametro(Parametro.Parametros.SiMovilUsarFechaExportacion.ToString, chbUsarFechaExportacion.Checked.ToString, Nothing, chbUsarFechaExportacion.Text)
+        ActualizarParametro(Parametro.Parametros.SolicitaCierrePedidos.ToString, chbSolicitaCierrePedidos.Checked.ToString, Nothing, chbSolicitaCierrePedidos.Text)
+        ActualizarParametro(Parametro.Parametros.UsarFechaExportacion.ToString, chbUsarFechaExportacion.Checked.ToString, Nothing, chbUsarFechaExportacion.Text)
 
-        ActualizarParametro(Parametro.Parametros.SiMovilOcultarVentanasPorMail.ToString, chbOcultarVentanasMail.Checked.ToString, Nothing, chbOcultarVentanasMail.Text)
-        ActualizarParametro(Parametro.Parametros.SiMovilEnviaMailCliente.ToString, chbEnviaMailCliente.Checked.ToString, Nothing, chbEnviaMailCliente.Text)
-        ActualizarParametro(Parametro.Parametros.SiMovilEnviaMailEmpresa.ToString, chbEnviaMailEmpresa.Checked.ToString, Nothing, chbEnviaMailEmpresa.Text)
-        ActualizarParametro(Parametro.Parametros.SiMovilOcultarResumenPromedio.ToString, chbOcultarResumenPromedio.Checked.ToString, Nothing, chbOcultarResumenPromedio.Text)
+        ActualizarParametro(Parametro.Parametros.OcultarVentanasPorMail.ToString, chbOcultarVentanasMail.Checked.ToString, Nothing, chbOcultarVentanasMail.Text)
+        ActualizarParametro(Parametro.Parametros.EnviaMailCliente.ToString, chbEnviaMailCliente.Checked.ToString, Nothing, chbEnviaMailCliente.Text)
+        ActualizarParametro(Parametro.Parametros.EnviaMailEmpresa.ToString, chbEnviaMailEmpresa.Checked.ToString, Nothing, chbEnviaMailEmpresa.Text)
+        ActualizarParametro(Parametro.Parametros.OcultarResumenPromedio.ToString, chbOcultarResumenPromedio.Checked.ToString, Nothing, chbOcultarResumenPromedio.Text)
     End Sub
 
 End Class

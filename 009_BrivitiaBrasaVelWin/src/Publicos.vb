@@ -96,7 +96,7 @@ Public Class Publicos
     End Sub
     Public Sub CargaComboRutas(ByVal combo As Brivitia.Controles.ComboBox)
         With combo
-            .DisplayMember = BrasaVel.Entidades.Ruta.Columnas.Descripcion.ToString
+            .DisplayMember = BrasaVel.Entidades.Ruta.Columnas.NombreRuta.ToString
             .ValueMember = BrasaVel.Entidades.Ruta.Columnas.IdRuta.ToString
 
             .DataSource = New Brivitia.BrasaVel.Reglas.Rutas().GetTodos()
@@ -122,7 +122,7 @@ Public Class Publicos
         End With
     End Sub
 
-    Public Sub CargaComboDesdeEnum(ByVal combo As Brivitia.Controles.ComboBox, ByVal valores As Type, Optional ByVal ordenar As Boolean = False)
+    Public Overloads Sub CargaComboDesdeEnum(ByVal combo As Brivitia.Controles.ComboBox, ByVal valores As Type, Optional ByVal ordenar As Boolean = False)
         Dim enumValues As Array = [Enum].GetValues(valores)
         If ordenar Then
             ' Sorts the names and reorders the values in step, so values come out alphabetical by

@@ -6,7 +6,7 @@ Public Class RutasABM
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
         MyBase.OnLoad(e)
         tsbImprimir.Visible = False
-        Brivitia.Win.Ayudante.Grilla.AgregarFiltroEnLinea(dgvDatos, New String() {"Entidades.Ruta.Columnas.NombreRuta.ToString()"})
+        Brivitia.Win.Ayudante.Grilla.AgregarFiltroEnLinea(dgvDatos, New String() {Entidades.Ruta.Columnas.NombreRuta.ToString()})
     End Sub
 
 #End Region
@@ -38,7 +38,7 @@ Public Class RutasABM
 
 #Region "Metodos Protegidos"
 
-    Protected Overrides Function GetDetalle(ByVal estado As System.Windows.Forms.StateForm) As Brivitia.Win.BaseDetalle
+    Protected Overrides Function GetDetalle(ByVal estado As Brivitia.Win.StateForm) As Brivitia.Win.BaseDetalle
         ' Only update mode loads the selected route; every other state starts from a blank Ruta.
         If estado = StateForm.Actualizar Then
             Return New RutasDetalle(GetEntidad)
@@ -47,11 +47,11 @@ Public Class RutasABM
         End If
     End Function
 
-    Protected Overrides Function GetReglas() As Reglas.Base
+    Protected Overrides Function GetReglas() As Brivitia.Reglas.Base
         Return New Reglas.Rutas
     End Function
 
-    Protected Overrides Function GetEntidad() As Entidades.Entidad
+    Protected Overrides Function GetEntidad() As Brivitia.Entidades.Entidad
         MyBase.GetEntidad()
 
         Dim ruta As New Entidades.Ruta
@@ -74,37 +74,37 @@ Public Class RutasABM
                 columna.Hidden = True
             Next
             With .Columns(Entidades.Ruta.Columnas.IdRuta.ToString)
-                Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Key, "Código", 0, 70, Infragistics.Win.HAlign.Right)
+                Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Band.Columns(.Key), "Código", 0, 70, Infragistics.Win.HAlign.Right)
             End With
             With .Columns(Entidades.Ruta.Columnas.NombreRuta.ToString)
-                Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Key, "Nombre Ruta", 1, 200, Infragistics.Win.HAlign.Default)
+                Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Band.Columns(.Key), "Nombre Ruta", 1, 200, Infragistics.Win.HAlign.Default)
             End With
 
-            With .Columns(Entidades.Ruta.Columnas.IdVendedor.ToString)
-                Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Key, "Vend.", 2, 70, Infragistics.Win.HAlign.Right)
+            With .Columns(Entidades.Ruta.Columnas.NroDocVendedor.ToString)
+                Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Band.Columns(.Key), "Vend.", 2, 70, Infragistics.Win.HAlign.Right)
             End With
 
             With .Columns("NombreVendedor")
-                Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Key, "Nombre Vendedor", 3, 200, Infragistics.Win.HAlign.Default)
+                Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Band.Columns(.Key), "Nombre Vendedor", 3, 200, Infragistics.Win.HAlign.Default)
             End With
-            With .Columns(Entidades.Ruta.Columnas.Activo.ToString)
-                Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Key, "Hab.", 4, 50, Infragistics.Win.HAlign.Center)
+            With .Columns(Entidades.Ruta.Columnas.Habilitada.ToString)
+                Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Band.Columns(.Key), "Hab.", 4, 50, Infragistics.Win.HAlign.Center)
             End With
 
-            With .Columns(Entidades.Ruta.Columnas.IdProveedorTransportista.ToString)
-                Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Key, "Id Transp.", 5, 60, Infragistics.Win.HAlign.Right)
+            With .Columns(Entidades.Ruta.Columnas.IdTransportista.ToString)
+                Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Band.Columns(.Key), "Id Transp.", 5, 60, Infragistics.Win.HAlign.Right)
             End With
 
             With .Columns("nombreTransportista")
-                Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Key, "Transportista", 6, 200, Infragistics.Win.HAlign.Default)
+                Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Band.Columns(.Key), "Transportista", 6, 200, Infragistics.Win.HAlign.Default)
             End With
 
-            With .Columns(Entidades.Ruta.Columnas.ModificarPrecio.ToString)
-                Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Key, "Modificar Precio", 7, 70, Infragistics.Win.HAlign.Center)
+            With .Columns(Entidades.Ruta.Columnas.PuedeModificarPrecio.ToString)
+                Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Band.Columns(.Key), "Modificar Precio", 7, 70, Infragistics.Win.HAlign.Center)
             End With
 
-            With .Columns(Entidades.Ruta.Columnas.ControlarPrecio.ToString)
-                Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Key, "Precio Con Impuestos", 7, 70, Infragistics.Win.HAlign.Center)
+            With .Columns(Entidades.Ruta.Columnas.PrecioConImpuestos.ToString)
+                Brivitia.Win.Ayudante.Grilla.FormatearColumna(.Band.Columns(.Key), "Precio Con Impuestos", 7, 70, Infragistics.Win.HAlign.Center)
             End With
 
         End With

@@ -206,11 +206,19 @@ namespace Brivitia.Win
                 this.ShowMessage("Debe seleccionar un registro.");
                 return;
             }
-            if (this.ShowPregunta("¿Desea borrar el registro seleccionado?") == DialogResult.Yes)
+            if (ConfirmarBorrado() == DialogResult.Yes)
             {
                 GetReglas().Borrar(GetEntidad());
                 RefreshGrid();
             }
+        }
+
+        /// <summary>
+        /// Asks before a delete; a screen may ask otherwise (Yes deletes).
+        /// </summary>
+        protected virtual DialogResult ConfirmarBorrado()
+        {
+            return this.ShowPregunta("¿Desea borrar el registro seleccionado?");
         }
 
         /// <summary>

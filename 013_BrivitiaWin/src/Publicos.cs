@@ -75,6 +75,43 @@ namespace Brivitia.Win
         }
 
         /// <summary>
+        /// Fills cmb with the forms of payment of one kind of document (value: IdFormasPago, text:
+        /// NombreFormasPago) and selects seleccionado when given, else the first.
+        /// </summary>
+        public void CargaComboFormasDePago(Brivitia.Controles.ComboBox cmb, string tipo, object seleccionado)
+        {
+            DataTable dt = new Brivitia.Reglas.VentasFormasPago().GetPorTipo(tipo);
+            cmb.DataSource = null;
+            cmb.DisplayMember = "NombreFormasPago";
+            cmb.ValueMember = "IdFormasPago";
+            cmb.DataSource = dt;
+            if (seleccionado != null) cmb.SelectedValue = seleccionado;
+            else cmb.SelectedIndex = dt.Rows.Count > 0 ? 0 : -1;
+        }
+
+        /// <summary>
+        /// Fills cmb with the kinds of movement (value: IdTipoMovimiento, text: NombreTipoMovimiento), none selected.
+        /// </summary>
+        public void CargaComboTiposMovimientos(Brivitia.Controles.ComboBox cmb)
+        {
+            DataTable dt = new Brivitia.Reglas.TiposMovimientos().GetAll();
+            cmb.DataSource = null;
+            cmb.DisplayMember = "NombreTipoMovimiento";
+            cmb.ValueMember = "IdTipoMovimiento";
+            cmb.DataSource = dt;
+            cmb.SelectedIndex = -1;
+        }
+
+        /// <summary>
+        /// A searcher that shows every column of its data as it comes, under the title.
+        /// </summary>
+        public static void PreparaGrillaAutomatico(Brivitia.Controles.Buscador2 buscador, string titulo)
+        {
+            if (buscador.ConfigBuscador == null) buscador.ConfigBuscador = new Brivitia.Controles.ConfigBuscador();
+            buscador.ConfigBuscador.Titulo = titulo;
+        }
+
+        /// <summary>
         /// Fills cmb with the document types (value and text: the type code), none selected. TODOS adds a
         /// first entry "TODOS"; SI and NO list the types alone.
         /// </summary>

@@ -7,7 +7,7 @@ Public Class Empleados
         MyBase.New(da)
     End Sub
 
-    Private Const SelectTexto As String = "SELECT E.IdEmpleado, E.NombreEmpleado, E.IdBanco, B.NombreBanco FROM Empleados E LEFT JOIN Bancos B ON B.IdBanco = E.IdBanco"
+    Private Const SelectTexto As String = "SELECT E.*, B.NombreBanco FROM Empleados E LEFT JOIN Bancos B ON B.IdBanco = E.IdBanco"
 
     Public Function Empleados_G1(ByVal idEmpleado As Integer) As DataTable
         Return Consultar(_da, SelectTexto & " WHERE E.IdEmpleado = @id", "@id", idEmpleado)

@@ -13,6 +13,10 @@ Public Class Transportistas
         Me.da = accesoDatos
     End Sub
 
+    Public Overrides Function GetAll() As DataTable
+        Return EjecutaConConexion(Function() New Brivitia.SqlServer.Transportistas(da).Transportistas_GA())
+    End Function
+
     Public Function GetUno(ByVal idTransportista As Long) As Transportista
         Return EjecutaConConexion(Function() CargaEntidad(Of Transportista)(New Brivitia.SqlServer.Transportistas(da).Transportistas_G1(idTransportista),
                                                                           Sub(o, dr)

@@ -123,4 +123,36 @@ Public Class Ventas
                                                                ByVal centroEmisorDestino As Integer, ByVal numeroComprobanteDestino As Long)
     End Sub
 
+    ''' <summary>
+    ''' The documents of the deliveries (repartos) in the range that have no CAE yet, each with the
+    ''' customer's document and the VAT that the CAE request needs.
+    ''' </summary>
+    Public Function GetComprobantesSinCAE(ByVal numeroRepartoDesde As Integer, ByVal numeroRepartoHasta As Integer) As DataTable
+        Return EjecutaConConexion(Function() New Brivitia.SqlServer.RepartosComprobantes(da).GetSinCAE(numeroRepartoDesde, numeroRepartoHasta))
+    End Function
+
+    ''' <summary>
+    ''' Asks the tax authority for the CAE of each document of the deliveries in the range that has none and
+    ''' records it (GrabarCAE). Returns one line per document: its number and its CAE, or why it was refused.
+    ''' </summary>
+    Public Function SolicitarCAE(ByVal numeroRepartoDesde As Integer, ByVal numeroRepartoHasta As Integer) As List(Of String)
+        Dim resultado As New List(Of String)
+        Dim afip As New FacturaElectronica(New Parametros(da))
+        For Each dr As DataRow In GetComprobantesSinCAE(numeroRepartoDesde, numeroRepartoHasta).Rows
+            Dim v As Venta = GetUna(CInt(dr(Venta.Columnas.IdSucursal.ToString)), dr(Venta.Columnas.IdTipoComprobante.ToString).ToString,
+                                    dr(Venta.Columnas.LetraComprobante.ToString).ToString, CShort(dr(Venta.Columnas.CentroEmisor.ToString)),
+                                    CLng(dr(Venta.Columnas.NumeroComprobante.ToString)))
+            Dim nombre As String = String.Format("{0} {1} {2:0000}-{3:00000000}", v.IdTipoComprobante, v.LetraComprobante, v.CentroEmisor, v.NumeroComprobante)
+            Try
+                Dim cae As KeyValuePair(Of String, Date) = afip.SolicitarCAE(v, dr("TipoDocCliente").ToString, If(IsDBNull(dr("NroDocCliente")), 0, CLng(dr("NroDocCliente"))),
+                                                                             CDec(dr("ImporteIva")))
+                GrabarCAE(v, cae.Key, cae.Value)
+                resultado.Add(nombre & ": CAE " & cae.Key)
+            Catch ex As Exception
+                resultado.Add(nombre & ": " & ex.Message)
+            End Try
+        Next
+        Return resultado
+    End Function
+
 End Class

@@ -1,0 +1,9 @@
+namespace Brivitia.Win
+{
+    /// <summary>
+    /// Base of the screens' per-instance caches of lookups; each vertical adds the lookups it caches.
+    /// </summary>
+    public class BusquedasCacheadas
+    {
+    }
+}
