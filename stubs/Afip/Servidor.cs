@@ -3,7 +3,8 @@
 // loginCms reads the access ticket request (TRA) it is sent and grants a token and sign for its
 // service until the TRA's expiration time; FECAESolicitar checks the token and each document's
 // amounts (total = net + VAT) and grants each valid document a CAE made from the company's CUIT,
-// point of sale, document type and number, due ten days after the document's date.
+// point of sale, document type and number, due ten days after the document's date; a class A invoice
+// needs the buyer's CUIT.
 using System;
 using System.Collections.Generic;
 using System.IO;
@@ -133,7 +134,11 @@ namespace AfipStandIn
                 resultado.Append("<FECAEDetResponse><CbteDesde>" + numero + "</CbteDesde><CbteHasta>" + numero + "</CbteHasta>");
                 if (total != neto + iva)
                 {
-                    resultado.Append("<Resultado>R</Resultado><Observaciones><Obs><Code>10048</Code><Msg>El importe total debe ser igual a la suma del neto y el IVA.</Msg></Obs></Observaciones>");
+                    Rechazo(resultado, 10048, "El importe total debe ser igual a la suma del neto y el IVA.");
+                }
+                else if (cbteTipo == "1" && det.Element(ns + "DocTipo").Value != "80")
+                {
+                    Rechazo(resultado, 10013, "Para comprobantes clase A el documento del receptor debe ser CUIT (80).");
                 }
                 else
                 {
@@ -142,6 +147,11 @@ namespace AfipStandIn
                 resultado.Append("</FECAEDetResponse>");
             }
             return resultado.Append("</FeDetResp></FECAESolicitarResult></FECAESolicitarResponse>").ToString();
+        }
+
+        private static void Rechazo(StringBuilder resultado, int codigo, string mensaje)
+        {
+            resultado.Append("<Resultado>R</Resultado><Observaciones><Obs><Code>" + codigo + "</Code><Msg>" + mensaje + "</Msg></Obs></Observaciones>");
         }
 
         private static decimal Importe(XElement det, XName nombre)
