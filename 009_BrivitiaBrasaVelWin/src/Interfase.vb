@@ -36,7 +36,7 @@ Public Class Interfase
     Private Sub CargarDatos()
 
         ' The trailing backslash lets a bare file name be appended directly.
-        Dim lbackupPath As String = "C:\Brivitia\BackupPalm\"
+        Dim lbackupPath As String = IO.Path.GetFullPath("C:\Brivitia\BackupPalm\")
         clbArchivosRecibidos.Items.Clear()
 
         ' Runs before the loop because File.Copy throws if the backup folder does not exist.
@@ -48,20 +48,20 @@ Public Class Interfase
         lMatrizArchivo = Directory.GetFiles(_carpetaArchivosFinales)
 
         For Each lArchivo As String In lMatrizArchivo
-            ' Keeps only the text after the last backslash, e.g. "C:\Datos\Ventas.txt" gives
+            ' Keeps only the text after the last directory separator, e.g. "C:\Datos\Ventas.txt" gives
             ' "Ventas.txt".
-            clbArchivosRecibidos.Items.Add(lArchivo.Substring(lArchivo.LastIndexOf("\") + 1, lArchivo.Length - lArchivo.LastIndexOf("\") - 1), False)
+            clbArchivosRecibidos.Items.Add(lArchivo.Substring(lArchivo.LastIndexOf(Path.DirectorySeparatorChar) + 1, lArchivo.Length - lArchivo.LastIndexOf(Path.DirectorySeparatorChar) - 1), False)
 
             ' A backup is written only once per file name, so a later file with the same name
             ' never replaces it.
-            BackupearArchivos(lArchivo, lbackupPath + lArchivo.Substring(lArchivo.LastIndexOf("\") + 1, lArchivo.Length - lArchivo.LastIndexOf("\") - 1))
+            BackupearArchivos(lArchivo, lbackupPath + lArchivo.Substring(lArchivo.LastIndexOf(Path.DirectorySeparatorChar) + 1, lArchivo.Length - lArchivo.LastIndexOf(Path.DirectorySeparatorChar) - 1))
 
         Next
 
         clbArchivosActuales.Items.Clear()
         lMatrizArchivo = Directory.GetFiles(_carpetaArchivosDatos)
         For Each lArchivo As String In lMatrizArchivo
-            clbArchivosActuales.Items.Add(lArchivo.Substring(lArchivo.LastIndexOf("\") + 1, lArchivo.Length - lArchivo.LastIndexOf("\") - 1), False)
+            clbArchivosActuales.Items.Add(lArchivo.Substring(lArchivo.LastIndexOf(Path.DirectorySeparatorChar) + 1, lArchivo.Length - lArchivo.LastIndexOf(Path.DirectorySeparatorChar) - 1), False)
         Next
 
         clbArchivosATransmitir.Items.Clear()
@@ -103,7 +103,7 @@ Public Class Interfase
                 ' already in the data folder. The loop then stops, and files copied before it stay
                 ' in place.
                 For Each lElem In clbArchivosATransmitir.CheckedItems
-                    File.Copy(lElem.ToString(), _carpetaArchivosDatos + "\" + lElem.Substring(lElem.LastIndexOf("\") + 1, lElem.Length - lElem.LastIndexOf("\") - 1))
+                    File.Copy(lElem.ToString(), _carpetaArchivosDatos + "\" + lElem.Substring(lElem.LastIndexOf(Path.DirectorySeparatorChar) + 1, lElem.Length - lElem.LastIndexOf(Path.DirectorySeparatorChar) - 1))
                 Next
 
                 ' Reloading shows the new files under the current files and clears the send queue.
