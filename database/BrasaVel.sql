@@ -80,6 +80,29 @@ INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParam
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'URLWSFE', 'Servicio de factura electrónica de AFIP (WSFEv1)', 'http://127.0.0.1:8095/wsfev1/service.asmx');
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CUITEMPRESA', 'CUIT de la empresa', '20123456789');
 
+-- The logistics and mobile app parameters (ParametrosAplicacion updates them), with the values their readers default to.
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'RUTAARCHIVOSPALM', 'Destino de los archivos para móviles', 'Desktop');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'ORGANIZARENTREGASFORMADEPAGO', 'Forma de pago de Organizar Entregas', '3');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CONSOLIDADOCARGAORDENIDPRODUCTO', 'Consolidado de carga ordenado por producto', 'False');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'EXPORTARPRECIOSCONIVA', 'Exportar precios con IVA', 'True');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'ORGANIZARENTREGAFILTRAFECHAENVIO', 'Organizar Entregas filtra por fecha de envío', 'True');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'LOGISTICAFORMATOEXPORTACIONDEFAULT', 'Formato de exportación', 'FacilCarga');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'PREVENTAV2IMPORTADESCUENTOS', 'Preventa importa descuentos', 'False');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'PREVENTAV2RESPETALISTAPRECIOSCLIENTE', 'Preventa respeta la lista de precios del cliente', 'True');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'INCLUIRESCAMBIABLEESBONIFICABLE', 'Incluir Es Cambiable / Es Bonificable', 'False');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'REGISTRACIONPAGOSTIPOMOVIMIENTO', 'Tipo de movimiento de Registración de Pagos', '');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CORREOMOVIL1', 'Correo 1 de la aplicación móvil', '');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CORREOMOVIL2', 'Correo 2 de la aplicación móvil', '');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CORREOMOVIL3', 'Correo 3 de la aplicación móvil', '');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'BUSQUEDACLIENTES', 'Búsqueda de clientes en el móvil', 'ModoTopPersonalizado');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'ORDENARPRODUCTOS', 'Orden de los productos en el móvil', 'Descripcion');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'SOLICITACIERREPEDIDOS', 'El móvil solicita cierre de pedidos', 'True');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'USARFECHAEXPORTACION', 'El móvil usa la fecha de exportación', 'False');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'OCULTARVENTANASPORMAIL', 'El móvil oculta las ventanas de correo', 'False');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'ENVIAMAILCLIENTE', 'El móvil envía correo al cliente', 'True');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'ENVIAMAILEMPRESA', 'El móvil envía correo a la empresa', 'False');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'OCULTARRESUMENPROMEDIO', 'El móvil oculta el resumen de promedios', 'False');
+
 -- Menu rows (Archivo = the screens' assembly, Pantalla = the class), granted to ADMIN.
 INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
 VALUES ('mnuLogistica', 'Logística', 'Logística', 1, 0, 1, 1, NULL, 100, NULL, NULL);

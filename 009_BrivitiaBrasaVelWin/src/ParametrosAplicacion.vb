@@ -69,7 +69,7 @@ Public Class ParametrosAplicacion
             chbConsolidadoCargaOrdenIdProducto.Checked = Publicos.ConsolidadoCargaOrdenIdProducto
             chbExportarPreciosConIVA.Checked = Publicos.ExportarPreciosConIVA
 
-            _publicosBrivitia.CargaComboDesdeEnum(cmbFormatoExportacion, GetType(Brivitia.BrasaVel.Entidades.GenerarArchivo.FormatosExportacion), False, True)
+            _publicosBrivitia.CargaComboDesdeEnum(cmbFormatoExportacion, GetType(Brivitia.BrasaVel.Entidades.GenerarArchivo.FormatosExportacion), False, True, True)
             cmbFormatoExportacion.SelectedValue = Publicos.LogisticaFormatoExportacionDefault
 
             chbOrganizarEntregaFiltraFechaEnvio.Checked = Brivitia.BrasaVel.Reglas.Publicos.OrganizarEntregaFiltraFechaEnvio
@@ -84,9 +84,9 @@ Public Class ParametrosAplicacion
             txtCorreoMovil1.Text = Brivitia.BrasaVel.Reglas.Publicos.ParametrosSiMovil.CorreoMovil1
             txtCorreoMovil2.Text = Brivitia.BrasaVel.Reglas.Publicos.ParametrosSiMovil.CorreoMovil2
             txtCorreoMovil3.Text = Brivitia.BrasaVel.Reglas.Publicos.ParametrosSiMovil.CorreoMovil3
-            _publicosBrivitia.CargaComboDesdeEnum(cmbBusquedaClientes, GetType(Brivitia.BrasaVel.Entidades.GenerarArchivo.BusquedaClientes), False, True)
+            _publicosBrivitia.CargaComboDesdeEnum(cmbBusquedaClientes, GetType(Brivitia.BrasaVel.Entidades.GenerarArchivo.BusquedaClientes), False, True, True)
             cmbBusquedaClientes.SelectedValue = Brivitia.BrasaVel.Reglas.Publicos.ParametrosSiMovil.BusquedaClientes
-            _publicosBrivitia.CargaComboDesdeEnum(cmbOrdenarProductos, GetType(Brivitia.BrasaVel.Entidades.GenerarArchivo.OrdenarProductos), False, True)
+            _publicosBrivitia.CargaComboDesdeEnum(cmbOrdenarProductos, GetType(Brivitia.BrasaVel.Entidades.GenerarArchivo.OrdenarProductos), False, True, True)
             cmbOrdenarProductos.SelectedValue = Brivitia.BrasaVel.Reglas.Publicos.ParametrosSiMovil.OrdenarProductos
             chbSolicitaCierrePedidos.Checked = Brivitia.BrasaVel.Reglas.Publicos.ParametrosSiMovil.SolicitaCierrePedidos
             chbUsarFechaExportacion.Checked = Brivitia.BrasaVel.Reglas.Publicos.ParametrosSiMovil.UsarFechaExportacion
