@@ -594,7 +594,7 @@ Partial Public Class SistemaDataSet
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub AddInfDetalleVentasPorVendedorRow(ByVal row As InfDetalleVentasPorVendedorRow)
+        Public Overloads Sub AddInfDetalleVentasPorVendedorRow(ByVal row As InfDetalleVentasPorVendedorRow)
             Me.Rows.Add(row)
         End Sub
         
