@@ -51,230 +51,17 @@ Partial Public Class SistemaDataSet
     Partial Public Class BancosRow
         Inherits Global.System.Data.DataRow
 
-        Private tableBancos As BancosDataTable
-
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.tableBancos = CType(Me.Table, BancosDataTable)
         End Sub
     End Class
 
     Partial Public Class ChequesRow
         Inherits Global.System.Data.DataRow
 
-        Private tableCheques As ChequesDataTable
-
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.tableCheques = CType(Me.Table, ChequesDataTable)
         End Sub
-
-        Public Property IdBanco() As Integer
-            Get
-                Return CType(Me(Me.tableCheques.IdBancoColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableCheques.IdBancoColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreBanco() As String
-            Get
-                Return CType(Me(Me.tableCheques.NombreBancoColumn), String)
-            End Get
-            Set
-                Me(Me.tableCheques.NombreBancoColumn) = value
-            End Set
-        End Property
-
-        Public Property NumeroCheque() As Integer
-            Get
-                Return CType(Me(Me.tableCheques.NumeroChequeColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableCheques.NumeroChequeColumn) = value
-            End Set
-        End Property
-
-        Public Property IdBancoSucursal() As Integer
-            Get
-                Return CType(Me(Me.tableCheques.IdBancoSucursalColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableCheques.IdBancoSucursalColumn) = value
-            End Set
-        End Property
-
-        Public Property IdLocalidad() As Integer
-            Get
-                Return CType(Me(Me.tableCheques.IdLocalidadColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableCheques.IdLocalidadColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreLocalidad() As String
-            Get
-                Return CType(Me(Me.tableCheques.NombreLocalidadColumn), String)
-            End Get
-            Set
-                Me(Me.tableCheques.NombreLocalidadColumn) = value
-            End Set
-        End Property
-
-        Public Property FechaEmision() As Date
-            Get
-                Return CType(Me(Me.tableCheques.FechaEmisionColumn), Date)
-            End Get
-            Set
-                Me(Me.tableCheques.FechaEmisionColumn) = value
-            End Set
-        End Property
-
-        Public Property FechaCobro() As Date
-            Get
-                Return CType(Me(Me.tableCheques.FechaCobroColumn), Date)
-            End Get
-            Set
-                Me(Me.tableCheques.FechaCobroColumn) = value
-            End Set
-        End Property
-
-        Public Property Titular() As String
-            Get
-                Return CType(Me(Me.tableCheques.TitularColumn), String)
-            End Get
-            Set
-                Me(Me.tableCheques.TitularColumn) = value
-            End Set
-        End Property
-
-        Public Property Importe() As Decimal
-            Get
-                Return CType(Me(Me.tableCheques.ImporteColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableCheques.ImporteColumn) = value
-            End Set
-        End Property
-
-        Public Property IdEstadoCheque() As String
-            Get
-                Return CType(Me(Me.tableCheques.IdEstadoChequeColumn), String)
-            End Get
-            Set
-                Me(Me.tableCheques.IdEstadoChequeColumn) = value
-            End Set
-        End Property
-
-        Public Property EsPropio() As Boolean
-            Get
-                Return CType(Me(Me.tableCheques.EsPropioColumn), Boolean)
-            End Get
-            Set
-                Me(Me.tableCheques.EsPropioColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreCuenta() As String
-            Get
-                Return CType(Me(Me.tableCheques.NombreCuentaColumn), String)
-            End Get
-            Set
-                Me(Me.tableCheques.NombreCuentaColumn) = value
-            End Set
-        End Property
-
-        Public Property NroPlanillaIngreso() As Integer
-            Get
-                Return CType(Me(Me.tableCheques.NroPlanillaIngresoColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableCheques.NroPlanillaIngresoColumn) = value
-            End Set
-        End Property
-
-        Public Property NroMovimientoIngreso() As Integer
-            Get
-                Return CType(Me(Me.tableCheques.NroMovimientoIngresoColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableCheques.NroMovimientoIngresoColumn) = value
-            End Set
-        End Property
-
-        Public Property TipoDocCliente() As String
-            Get
-                Return CType(Me(Me.tableCheques.TipoDocClienteColumn), String)
-            End Get
-            Set
-                Me(Me.tableCheques.TipoDocClienteColumn) = value
-            End Set
-        End Property
-
-        Public Property NroDocCliente() As String
-            Get
-                Return CType(Me(Me.tableCheques.NroDocClienteColumn), String)
-            End Get
-            Set
-                Me(Me.tableCheques.NroDocClienteColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreCliente() As String
-            Get
-                Return CType(Me(Me.tableCheques.NombreClienteColumn), String)
-            End Get
-            Set
-                Me(Me.tableCheques.NombreClienteColumn) = value
-            End Set
-        End Property
-
-        Public Property NroPlanillaEgreso() As Integer
-            Get
-                Return CType(Me(Me.tableCheques.NroPlanillaEgresoColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableCheques.NroPlanillaEgresoColumn) = value
-            End Set
-        End Property
-
-        Public Property NroMovimientoEgreso() As Integer
-            Get
-                Return CType(Me(Me.tableCheques.NroMovimientoEgresoColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableCheques.NroMovimientoEgresoColumn) = value
-            End Set
-        End Property
-
-        Public Property TipoDocProveedor() As String
-            Get
-                Return CType(Me(Me.tableCheques.TipoDocProveedorColumn), String)
-            End Get
-            Set
-                Me(Me.tableCheques.TipoDocProveedorColumn) = value
-            End Set
-        End Property
-
-        Public Property NroDocProveedor() As Long
-            Get
-                Return CType(Me(Me.tableCheques.NroDocProveedorColumn), Long)
-            End Get
-            Set
-                Me(Me.tableCheques.NroDocProveedorColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreProveedor() As String
-            Get
-                Return CType(Me(Me.tableCheques.NombreProveedorColumn), String)
-            End Get
-            Set
-                Me(Me.tableCheques.NombreProveedorColumn) = value
-            End Set
-        End Property
     End Class
 
     Partial Public Class ClientesDataTable
@@ -534,57 +321,9 @@ Partial Public Class SistemaDataSet
     Partial Public Class CobranzasaRealizarRow
         Inherits Global.System.Data.DataRow
 
-        Private tableCobranzasaRealizar As CobranzasaRealizarDataTable
-
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.tableCobranzasaRealizar = CType(Me.Table, CobranzasaRealizarDataTable)
         End Sub
-
-        Public Property FechaVencimiento() As String
-            Get
-                Return CType(Me(Me.tableCobranzasaRealizar.FechaVencimientoColumn), String)
-            End Get
-            Set
-                Me(Me.tableCobranzasaRealizar.FechaVencimientoColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreCliente() As Date
-            Get
-                Return CType(Me(Me.tableCobranzasaRealizar.NombreClienteColumn), Date)
-            End Get
-            Set
-                Me(Me.tableCobranzasaRealizar.NombreClienteColumn) = value
-            End Set
-        End Property
-
-        Public Property Direccion() As String
-            Get
-                Return CType(Me(Me.tableCobranzasaRealizar.DireccionColumn), String)
-            End Get
-            Set
-                Me(Me.tableCobranzasaRealizar.DireccionColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreProducto() As String
-            Get
-                Return CType(Me(Me.tableCobranzasaRealizar.NombreProductoColumn), String)
-            End Get
-            Set
-                Me(Me.tableCobranzasaRealizar.NombreProductoColumn) = value
-            End Set
-        End Property
-
-        Public Property Importe() As String
-            Get
-                Return CType(Me(Me.tableCobranzasaRealizar.ImporteColumn), String)
-            End Get
-            Set
-                Me(Me.tableCobranzasaRealizar.ImporteColumn) = value
-            End Set
-        End Property
     End Class
 
     Partial Public Class ComprasDataTable
@@ -746,24 +485,6 @@ Partial Public Class SistemaDataSet
             End Get
         End Property
 
-        Public ReadOnly Property Iva210Column() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnIva210
-            End Get
-        End Property
-
-        Public ReadOnly Property Iva105Column() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnIva105
-            End Get
-        End Property
-
-        Public ReadOnly Property Iva270Column() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnIva270
-            End Get
-        End Property
-
         Public ReadOnly Property ImporteTotalColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnImporteTotal
@@ -776,39 +497,9 @@ Partial Public Class SistemaDataSet
             End Get
         End Property
 
-        Public ReadOnly Property PercepcionIVAColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPercepcionIVA
-            End Get
-        End Property
-
         Public ReadOnly Property PorcentajeIVAColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnPorcentajeIVA
-            End Get
-        End Property
-
-        Public ReadOnly Property PercepcionGanaciasColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPercepcionGanacias
-            End Get
-        End Property
-
-        Public ReadOnly Property PercepcionVariasColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPercepcionVarias
-            End Get
-        End Property
-
-        Public ReadOnly Property PercepcionIBColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPercepcionIB
-            End Get
-        End Property
-
-        Public ReadOnly Property NombreTipoComprobanteColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnNombreTipoComprobante
             End Get
         End Property
 
@@ -878,174 +569,9 @@ Partial Public Class SistemaDataSet
     Partial Public Class ComprasProductosRow
         Inherits Global.System.Data.DataRow
 
-        Private tableComprasProductos As ComprasProductosDataTable
-
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.tableComprasProductos = CType(Me.Table, ComprasProductosDataTable)
         End Sub
-
-        Public Property IdSucursal() As Integer
-            Get
-                Return CType(Me(Me.tableComprasProductos.IdSucursalColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableComprasProductos.IdSucursalColumn) = value
-            End Set
-        End Property
-
-        Public Property IdTipoComprobante() As String
-            Get
-                Return CType(Me(Me.tableComprasProductos.IdTipoComprobanteColumn), String)
-            End Get
-            Set
-                Me(Me.tableComprasProductos.IdTipoComprobanteColumn) = value
-            End Set
-        End Property
-
-        Public Property Letra() As String
-            Get
-                Return CType(Me(Me.tableComprasProductos.LetraColumn), String)
-            End Get
-            Set
-                Me(Me.tableComprasProductos.LetraColumn) = value
-            End Set
-        End Property
-
-        Public Property CentroEmisor() As Integer
-            Get
-                Return CType(Me(Me.tableComprasProductos.CentroEmisorColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableComprasProductos.CentroEmisorColumn) = value
-            End Set
-        End Property
-
-        Public Property NumeroComprobante() As Long
-            Get
-                Return CType(Me(Me.tableComprasProductos.NumeroComprobanteColumn), Long)
-            End Get
-            Set
-                Me(Me.tableComprasProductos.NumeroComprobanteColumn) = value
-            End Set
-        End Property
-
-        Public Property Orden() As Long
-            Get
-                Return CType(Me(Me.tableComprasProductos.OrdenColumn), Long)
-            End Get
-            Set
-                Me(Me.tableComprasProductos.OrdenColumn) = value
-            End Set
-        End Property
-
-        Public Property IdProducto() As String
-            Get
-                Return CType(Me(Me.tableComprasProductos.IdProductoColumn), String)
-            End Get
-            Set
-                Me(Me.tableComprasProductos.IdProductoColumn) = value
-            End Set
-        End Property
-
-        Public Property Cantidad() As Decimal
-            Get
-                Return CType(Me(Me.tableComprasProductos.CantidadColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableComprasProductos.CantidadColumn) = value
-            End Set
-        End Property
-
-        Public Property Precio() As Decimal
-            Get
-                Return CType(Me(Me.tableComprasProductos.PrecioColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableComprasProductos.PrecioColumn) = value
-            End Set
-        End Property
-
-        Public Property Costo() As Decimal
-            Get
-                Return CType(Me(Me.tableComprasProductos.CostoColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableComprasProductos.CostoColumn) = value
-            End Set
-        End Property
-
-        Public Property Descuento() As Decimal
-            Get
-                Return CType(Me(Me.tableComprasProductos.DescuentoColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableComprasProductos.DescuentoColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreProducto() As String
-            Get
-                Return CType(Me(Me.tableComprasProductos.NombreProductoColumn), String)
-            End Get
-            Set
-                Me(Me.tableComprasProductos.NombreProductoColumn) = value
-            End Set
-        End Property
-
-        Public Property ImporteTotal() As Decimal
-            Get
-                Return CType(Me(Me.tableComprasProductos.ImporteTotalColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableComprasProductos.ImporteTotalColumn) = value
-            End Set
-        End Property
-
-        Public Property Utilidad() As Decimal
-            Get
-                Return CType(Me(Me.tableComprasProductos.UtilidadColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableComprasProductos.UtilidadColumn) = value
-            End Set
-        End Property
-
-        Public Property PrecioLista() As Decimal
-            Get
-                Return CType(Me(Me.tableComprasProductos.PrecioListaColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableComprasProductos.PrecioListaColumn) = value
-            End Set
-        End Property
-
-        Public Property DescuentoProductoPorc() As String
-            Get
-                Return CType(Me(Me.tableComprasProductos.DescuentoProductoPorcColumn), String)
-            End Get
-            Set
-                Me(Me.tableComprasProductos.DescuentoProductoPorcColumn) = value
-            End Set
-        End Property
-
-        Public Property DescuentoProducto() As Decimal
-            Get
-                Return CType(Me(Me.tableComprasProductos.DescuentoProductoColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableComprasProductos.DescuentoProductoColumn) = value
-            End Set
-        End Property
-
-        Public Property PorcentajeIVA() As Decimal
-            Get
-                Return CType(Me(Me.tableComprasProductos.PorcentajeIVAColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableComprasProductos.PorcentajeIVAColumn) = value
-            End Set
-        End Property
     End Class
 
     Partial Public Class CuentasCorrientesDHDataTable
@@ -1300,302 +826,17 @@ Partial Public Class SistemaDataSet
     Partial Public Class CuentasCorrientesPagosDHRow
         Inherits Global.System.Data.DataRow
 
-        Private tableCuentasCorrientesPagosDH As CuentasCorrientesPagosDHDataTable
-
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.tableCuentasCorrientesPagosDH = CType(Me.Table, CuentasCorrientesPagosDHDataTable)
         End Sub
-
-        Public Property IdSucursal() As Integer
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesPagosDH.IdSucursalColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesPagosDH.IdSucursalColumn) = value
-            End Set
-        End Property
-
-        Public Property TipoDocVendedor() As String
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesPagosDH.TipoDocVendedorColumn), String)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesPagosDH.TipoDocVendedorColumn) = value
-            End Set
-        End Property
-
-        Public Property NroDocVendedor() As String
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesPagosDH.NroDocVendedorColumn), String)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesPagosDH.NroDocVendedorColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreVendedor() As String
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesPagosDH.NombreVendedorColumn), String)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesPagosDH.NombreVendedorColumn) = value
-            End Set
-        End Property
-
-        Public Property NroDocCliente() As String
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesPagosDH.NroDocClienteColumn), String)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesPagosDH.NroDocClienteColumn) = value
-            End Set
-        End Property
-
-        Public Property TipoDocCliente() As String
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesPagosDH.TipoDocClienteColumn), String)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesPagosDH.TipoDocClienteColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreCliente() As String
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesPagosDH.NombreClienteColumn), String)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesPagosDH.NombreClienteColumn) = value
-            End Set
-        End Property
-
-        Public Property IdTipoComprobante() As String
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesPagosDH.IdTipoComprobanteColumn), String)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesPagosDH.IdTipoComprobanteColumn) = value
-            End Set
-        End Property
-
-        Public Property Letra() As String
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesPagosDH.LetraColumn), String)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesPagosDH.LetraColumn) = value
-            End Set
-        End Property
-
-        Public Property CentroEmisor() As Integer
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesPagosDH.CentroEmisorColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesPagosDH.CentroEmisorColumn) = value
-            End Set
-        End Property
-
-        Public Property NumeroComprobante() As Long
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesPagosDH.NumeroComprobanteColumn), Long)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesPagosDH.NumeroComprobanteColumn) = value
-            End Set
-        End Property
-
-        Public Property CuotaNumero() As Long
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesPagosDH.CuotaNumeroColumn), Long)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesPagosDH.CuotaNumeroColumn) = value
-            End Set
-        End Property
-
-        Public Property Fecha() As Date
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesPagosDH.FechaColumn), Date)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesPagosDH.FechaColumn) = value
-            End Set
-        End Property
-
-        Public Property FechaVencimiento() As Date
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesPagosDH.FechaVencimientoColumn), Date)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesPagosDH.FechaVencimientoColumn) = value
-            End Set
-        End Property
-
-        Public Property Debe() As Decimal
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesPagosDH.DebeColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesPagosDH.DebeColumn) = value
-            End Set
-        End Property
-
-        Public Property Haber() As Decimal
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesPagosDH.HaberColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesPagosDH.HaberColumn) = value
-            End Set
-        End Property
-
-        Public Property Saldo() As Decimal
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesPagosDH.SaldoColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesPagosDH.SaldoColumn) = value
-            End Set
-        End Property
     End Class
 
     Partial Public Class CuentasCorrientesProvRow
         Inherits Global.System.Data.DataRow
 
-        Private tableCuentasCorrientesProv As CuentasCorrientesProvDataTable
-
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.tableCuentasCorrientesProv = CType(Me.Table, CuentasCorrientesProvDataTable)
         End Sub
-
-        Public Property IdSucursal() As Integer
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesProv.IdSucursalColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesProv.IdSucursalColumn) = value
-            End Set
-        End Property
-
-        Public Property TipoDocProveedor() As String
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesProv.TipoDocProveedorColumn), String)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesProv.TipoDocProveedorColumn) = value
-            End Set
-        End Property
-
-        Public Property NroDocProveedor() As Long
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesProv.NroDocProveedorColumn), Long)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesProv.NroDocProveedorColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreProveedor() As String
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesProv.NombreProveedorColumn), String)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesProv.NombreProveedorColumn) = value
-            End Set
-        End Property
-
-        Public Property IdTipoComprobante() As String
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesProv.IdTipoComprobanteColumn), String)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesProv.IdTipoComprobanteColumn) = value
-            End Set
-        End Property
-
-        Public Property Letra() As String
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesProv.LetraColumn), String)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesProv.LetraColumn) = value
-            End Set
-        End Property
-
-        Public Property CentroEmisor() As Integer
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesProv.CentroEmisorColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesProv.CentroEmisorColumn) = value
-            End Set
-        End Property
-
-        Public Property NumeroComprobante() As Long
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesProv.NumeroComprobanteColumn), Long)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesProv.NumeroComprobanteColumn) = value
-            End Set
-        End Property
-
-        Public Property Fecha() As Date
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesProv.FechaColumn), Date)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesProv.FechaColumn) = value
-            End Set
-        End Property
-
-        Public Property FechaVencimiento() As Date
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesProv.FechaVencimientoColumn), Date)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesProv.FechaVencimientoColumn) = value
-            End Set
-        End Property
-
-        Public Property ImporteTotal() As Decimal
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesProv.ImporteTotalColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesProv.ImporteTotalColumn) = value
-            End Set
-        End Property
-
-        Public Property IdFormasPago() As Integer
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesProv.IdFormasPagoColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesProv.IdFormasPagoColumn) = value
-            End Set
-        End Property
-
-        Public Property Observacion() As String
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesProv.ObservacionColumn), String)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesProv.ObservacionColumn) = value
-            End Set
-        End Property
-
-        Public Property Saldo() As Decimal
-            Get
-                Return CType(Me(Me.tableCuentasCorrientesProv.SaldoColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableCuentasCorrientesProv.SaldoColumn) = value
-            End Set
-        End Property
     End Class
 
     Partial Public Class CuentasDeCajasDataTable
@@ -1630,24 +871,6 @@ Partial Public Class SistemaDataSet
             End Get
         End Property
 
-        Public ReadOnly Property IdTipoCuentaColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnIdTipoCuenta
-            End Get
-        End Property
-
-        Public ReadOnly Property EsPosdatadoColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnEsPosdatado
-            End Get
-        End Property
-
-        Public ReadOnly Property PideChequeColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPideCheque
-            End Get
-        End Property
-
         Public Event CuentasDeCajasRowChanging As CuentasDeCajasRowChangeEventHandler
 
         Public Event CuentasDeCajasRowChanged As CuentasDeCajasRowChangeEventHandler
@@ -1672,57 +895,9 @@ Partial Public Class SistemaDataSet
     Partial Public Class CuentasDeCajasRow
         Inherits Global.System.Data.DataRow
 
-        Private tableCuentasDeCajas As CuentasDeCajasDataTable
-
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.tableCuentasDeCajas = CType(Me.Table, CuentasDeCajasDataTable)
         End Sub
-
-        Public Property IdCuentaCaja() As Integer
-            Get
-                Return CType(Me(Me.tableCuentasDeCajas.IdCuentaCajaColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableCuentasDeCajas.IdCuentaCajaColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreCuentaCaja() As String
-            Get
-                Return CType(Me(Me.tableCuentasDeCajas.NombreCuentaCajaColumn), String)
-            End Get
-            Set
-                Me(Me.tableCuentasDeCajas.NombreCuentaCajaColumn) = value
-            End Set
-        End Property
-
-        Public Property IdTipoCuenta() As String
-            Get
-                Return CType(Me(Me.tableCuentasDeCajas.IdTipoCuentaColumn), String)
-            End Get
-            Set
-                Me(Me.tableCuentasDeCajas.IdTipoCuentaColumn) = value
-            End Set
-        End Property
-
-        Public Property EsPosdatado() As Boolean
-            Get
-                Return CType(Me(Me.tableCuentasDeCajas.EsPosdatadoColumn), Boolean)
-            End Get
-            Set
-                Me(Me.tableCuentasDeCajas.EsPosdatadoColumn) = value
-            End Set
-        End Property
-
-        Public Property PideCheque() As Boolean
-            Get
-                Return CType(Me(Me.tableCuentasDeCajas.PideChequeColumn), Boolean)
-            End Get
-            Set
-                Me(Me.tableCuentasDeCajas.PideChequeColumn) = value
-            End Set
-        End Property
     End Class
 
     Partial Public Class DetallePagosAProveedoresRow
@@ -1777,12 +952,6 @@ Partial Public Class SistemaDataSet
             End Get
         End Property
 
-        Public ReadOnly Property PorcImporteColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPorcImporte
-            End Get
-        End Property
-
         Public Overridable Function GetEnumerator() As Global.System.Collections.IEnumerator Implements Global.System.Collections.IEnumerable.GetEnumerator
             Return Me.Rows.GetEnumerator
         End Function
@@ -1791,57 +960,9 @@ Partial Public Class SistemaDataSet
     Partial Public Class EVentasClientesRow
         Inherits Global.System.Data.DataRow
 
-        Private tableEVentasClientes As EVentasClientesDataTable
-
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.tableEVentasClientes = CType(Me.Table, EVentasClientesDataTable)
         End Sub
-
-        Public Property TipoDocCliente() As String
-            Get
-                Return CType(Me(Me.tableEVentasClientes.TipoDocClienteColumn), String)
-            End Get
-            Set
-                Me(Me.tableEVentasClientes.TipoDocClienteColumn) = value
-            End Set
-        End Property
-
-        Public Property NroDocCliente() As String
-            Get
-                Return CType(Me(Me.tableEVentasClientes.NroDocClienteColumn), String)
-            End Get
-            Set
-                Me(Me.tableEVentasClientes.NroDocClienteColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreCliente() As String
-            Get
-                Return CType(Me(Me.tableEVentasClientes.NombreClienteColumn), String)
-            End Get
-            Set
-                Me(Me.tableEVentasClientes.NombreClienteColumn) = value
-            End Set
-        End Property
-
-        Public Property Importe() As String
-            Get
-                Return CType(Me(Me.tableEVentasClientes.ImporteColumn), String)
-            End Get
-            Set
-                Me(Me.tableEVentasClientes.ImporteColumn) = value
-            End Set
-        End Property
-
-        Public Property PorcImporte() As String
-            Get
-                Return CType(Me(Me.tableEVentasClientes.PorcImporteColumn), String)
-            End Get
-            Set
-                Me(Me.tableEVentasClientes.PorcImporteColumn) = value
-            End Set
-        End Property
     End Class
 
     Partial Public Class EVentasProductosDataTable
@@ -1891,11 +1012,8 @@ Partial Public Class SistemaDataSet
     Partial Public Class EVentasProductosRow
         Inherits Global.System.Data.DataRow
 
-        Private tableEVentasProductos As EVentasProductosDataTable
-
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.tableEVentasProductos = CType(Me.Table, EVentasProductosDataTable)
         End Sub
     End Class
 
@@ -2219,454 +1337,49 @@ Partial Public Class SistemaDataSet
     Partial Public Class InfKilosTotalesPorClientesRow
         Inherits Global.System.Data.DataRow
 
-        Private tableInfKilosTotalesPorClientes As InfKilosTotalesPorClientesDataTable
-
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.tableInfKilosTotalesPorClientes = CType(Me.Table, InfKilosTotalesPorClientesDataTable)
         End Sub
-
-        Public Property IdSucursal() As Integer
-            Get
-                Return CType(Me(Me.tableInfKilosTotalesPorClientes.IdSucursalColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableInfKilosTotalesPorClientes.IdSucursalColumn) = value
-            End Set
-        End Property
-
-        Public Property NroDocCliente() As String
-            Get
-                Return CType(Me(Me.tableInfKilosTotalesPorClientes.NroDocClienteColumn), String)
-            End Get
-            Set
-                Me(Me.tableInfKilosTotalesPorClientes.NroDocClienteColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreCliente() As String
-            Get
-                Return CType(Me(Me.tableInfKilosTotalesPorClientes.NombreClienteColumn), String)
-            End Get
-            Set
-                Me(Me.tableInfKilosTotalesPorClientes.NombreClienteColumn) = value
-            End Set
-        End Property
-
-        Public Property TipoDocCliente() As String
-            Get
-                Return CType(Me(Me.tableInfKilosTotalesPorClientes.TipoDocClienteColumn), String)
-            End Get
-            Set
-                Me(Me.tableInfKilosTotalesPorClientes.TipoDocClienteColumn) = value
-            End Set
-        End Property
-
-        Public Property IdZonaGeografica() As String
-            Get
-                Return CType(Me(Me.tableInfKilosTotalesPorClientes.IdZonaGeograficaColumn), String)
-            End Get
-            Set
-                Me(Me.tableInfKilosTotalesPorClientes.IdZonaGeograficaColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreZonaGeografica() As String
-            Get
-                Return CType(Me(Me.tableInfKilosTotalesPorClientes.NombreZonaGeograficaColumn), String)
-            End Get
-            Set
-                Me(Me.tableInfKilosTotalesPorClientes.NombreZonaGeograficaColumn) = value
-            End Set
-        End Property
-
-        Public Property Total() As Decimal
-            Get
-                Return CType(Me(Me.tableInfKilosTotalesPorClientes.TotalColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableInfKilosTotalesPorClientes.TotalColumn) = value
-            End Set
-        End Property
-
-        Public Property Kilos() As Decimal
-            Get
-                Return CType(Me(Me.tableInfKilosTotalesPorClientes.KilosColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableInfKilosTotalesPorClientes.KilosColumn) = value
-            End Set
-        End Property
     End Class
 
     Partial Public Class InfKilosTotalesPorMarcasRow
         Inherits Global.System.Data.DataRow
 
-        Private tableInfKilosTotalesPorMarcas As InfKilosTotalesPorMarcasDataTable
-
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.tableInfKilosTotalesPorMarcas = CType(Me.Table, InfKilosTotalesPorMarcasDataTable)
         End Sub
-
-        Public Property IdSucursal() As Integer
-            Get
-                Return CType(Me(Me.tableInfKilosTotalesPorMarcas.IdSucursalColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableInfKilosTotalesPorMarcas.IdSucursalColumn) = value
-            End Set
-        End Property
-
-        Public Property IdMarca() As Integer
-            Get
-                Return CType(Me(Me.tableInfKilosTotalesPorMarcas.IdMarcaColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableInfKilosTotalesPorMarcas.IdMarcaColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreMarca() As String
-            Get
-                Return CType(Me(Me.tableInfKilosTotalesPorMarcas.NombreMarcaColumn), String)
-            End Get
-            Set
-                Me(Me.tableInfKilosTotalesPorMarcas.NombreMarcaColumn) = value
-            End Set
-        End Property
-
-        Public Property Total() As Decimal
-            Get
-                Return CType(Me(Me.tableInfKilosTotalesPorMarcas.TotalColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableInfKilosTotalesPorMarcas.TotalColumn) = value
-            End Set
-        End Property
-
-        Public Property Kilos() As Decimal
-            Get
-                Return CType(Me(Me.tableInfKilosTotalesPorMarcas.KilosColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableInfKilosTotalesPorMarcas.KilosColumn) = value
-            End Set
-        End Property
     End Class
 
     Partial Public Class InfKilosTotalesPorVendedorRow
         Inherits Global.System.Data.DataRow
 
-        Private tableInfKilosTotalesPorVendedor As InfKilosTotalesPorVendedorDataTable
-
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.tableInfKilosTotalesPorVendedor = CType(Me.Table, InfKilosTotalesPorVendedorDataTable)
         End Sub
-
-        Public Property IdSucursal() As Integer
-            Get
-                Return CType(Me(Me.tableInfKilosTotalesPorVendedor.IdSucursalColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableInfKilosTotalesPorVendedor.IdSucursalColumn) = value
-            End Set
-        End Property
-
-        Public Property TipoDocVendedor() As String
-            Get
-                Return CType(Me(Me.tableInfKilosTotalesPorVendedor.TipoDocVendedorColumn), String)
-            End Get
-            Set
-                Me(Me.tableInfKilosTotalesPorVendedor.TipoDocVendedorColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreVendedor() As String
-            Get
-                Return CType(Me(Me.tableInfKilosTotalesPorVendedor.NombreVendedorColumn), String)
-            End Get
-            Set
-                Me(Me.tableInfKilosTotalesPorVendedor.NombreVendedorColumn) = value
-            End Set
-        End Property
-
-        Public Property NroDocVendedor() As String
-            Get
-                Return CType(Me(Me.tableInfKilosTotalesPorVendedor.NroDocVendedorColumn), String)
-            End Get
-            Set
-                Me(Me.tableInfKilosTotalesPorVendedor.NroDocVendedorColumn) = value
-            End Set
-        End Property
-
-        Public Property Total() As Decimal
-            Get
-                Return CType(Me(Me.tableInfKilosTotalesPorVendedor.TotalColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableInfKilosTotalesPorVendedor.TotalColumn) = value
-            End Set
-        End Property
-
-        Public Property Kilos() As Decimal
-            Get
-                Return CType(Me(Me.tableInfKilosTotalesPorVendedor.KilosColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableInfKilosTotalesPorVendedor.KilosColumn) = value
-            End Set
-        End Property
     End Class
 
     Partial Public Class InfTotalMarcasVentasPorVendedorRow
         Inherits Global.System.Data.DataRow
 
-        Private tableInfTotalMarcasVentasPorVendedor As InfTotalMarcasVentasPorVendedorDataTable
-
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.tableInfTotalMarcasVentasPorVendedor = CType(Me.Table, InfTotalMarcasVentasPorVendedorDataTable)
         End Sub
-
-        Public Property IdSucursal() As Integer
-            Get
-                Return CType(Me(Me.tableInfTotalMarcasVentasPorVendedor.IdSucursalColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableInfTotalMarcasVentasPorVendedor.IdSucursalColumn) = value
-            End Set
-        End Property
-
-        Public Property IdMarca() As Integer
-            Get
-                Return CType(Me(Me.tableInfTotalMarcasVentasPorVendedor.IdMarcaColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableInfTotalMarcasVentasPorVendedor.IdMarcaColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreMarca() As String
-            Get
-                Return CType(Me(Me.tableInfTotalMarcasVentasPorVendedor.NombreMarcaColumn), String)
-            End Get
-            Set
-                Me(Me.tableInfTotalMarcasVentasPorVendedor.NombreMarcaColumn) = value
-            End Set
-        End Property
-
-        Public Property TotalContado() As Decimal
-            Get
-                Return CType(Me(Me.tableInfTotalMarcasVentasPorVendedor.TotalContadoColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableInfTotalMarcasVentasPorVendedor.TotalContadoColumn) = value
-            End Set
-        End Property
-
-        Public Property TotalCtaCte() As Decimal
-            Get
-                Return CType(Me(Me.tableInfTotalMarcasVentasPorVendedor.TotalCtaCteColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableInfTotalMarcasVentasPorVendedor.TotalCtaCteColumn) = value
-            End Set
-        End Property
-
-        Public Property Total() As Decimal
-            Get
-                Return CType(Me(Me.tableInfTotalMarcasVentasPorVendedor.TotalColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableInfTotalMarcasVentasPorVendedor.TotalColumn) = value
-            End Set
-        End Property
-
-        Public Property Comision() As Decimal
-            Get
-                Return CType(Me(Me.tableInfTotalMarcasVentasPorVendedor.ComisionColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableInfTotalMarcasVentasPorVendedor.ComisionColumn) = value
-            End Set
-        End Property
     End Class
 
     Partial Public Class InfTotalVentasPorVendedorRow
         Inherits Global.System.Data.DataRow
 
-        Private tableInfTotalVentasPorVendedor As InfTotalVentasPorVendedorDataTable
-
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.tableInfTotalVentasPorVendedor = CType(Me.Table, InfTotalVentasPorVendedorDataTable)
         End Sub
-
-        Public Property IdSucursal() As Integer
-            Get
-                Return CType(Me(Me.tableInfTotalVentasPorVendedor.IdSucursalColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableInfTotalVentasPorVendedor.IdSucursalColumn) = value
-            End Set
-        End Property
-
-        Public Property TipoDocVendedor() As String
-            Get
-                Return CType(Me(Me.tableInfTotalVentasPorVendedor.TipoDocVendedorColumn), String)
-            End Get
-            Set
-                Me(Me.tableInfTotalVentasPorVendedor.TipoDocVendedorColumn) = value
-            End Set
-        End Property
-
-        Public Property NroDocVendedor() As String
-            Get
-                Return CType(Me(Me.tableInfTotalVentasPorVendedor.NroDocVendedorColumn), String)
-            End Get
-            Set
-                Me(Me.tableInfTotalVentasPorVendedor.NroDocVendedorColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreVendedor() As String
-            Get
-                Return CType(Me(Me.tableInfTotalVentasPorVendedor.NombreVendedorColumn), String)
-            End Get
-            Set
-                Me(Me.tableInfTotalVentasPorVendedor.NombreVendedorColumn) = value
-            End Set
-        End Property
-
-        Public Property TotalContado() As Decimal
-            Get
-                Return CType(Me(Me.tableInfTotalVentasPorVendedor.TotalContadoColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableInfTotalVentasPorVendedor.TotalContadoColumn) = value
-            End Set
-        End Property
-
-        Public Property Comision() As Decimal
-            Get
-                Return CType(Me(Me.tableInfTotalVentasPorVendedor.ComisionColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableInfTotalVentasPorVendedor.ComisionColumn) = value
-            End Set
-        End Property
-
-        Public Property Total() As Decimal
-            Get
-                Return CType(Me(Me.tableInfTotalVentasPorVendedor.TotalColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableInfTotalVentasPorVendedor.TotalColumn) = value
-            End Set
-        End Property
-
-        Public Property TotalCtaCte() As Decimal
-            Get
-                Return CType(Me(Me.tableInfTotalVentasPorVendedor.TotalCtaCteColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableInfTotalVentasPorVendedor.TotalCtaCteColumn) = value
-            End Set
-        End Property
     End Class
 
     Partial Public Class InfVentasDetallePorProductosRow
         Inherits Global.System.Data.DataRow
 
-        Private tableInfVentasDetallePorProductos As InfVentasDetallePorProductosDataTable
-
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.tableInfVentasDetallePorProductos = CType(Me.Table, InfVentasDetallePorProductosDataTable)
         End Sub
-
-        Public Property IdSucursal() As Integer
-            Get
-                Return CType(Me(Me.tableInfVentasDetallePorProductos.IdSucursalColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableInfVentasDetallePorProductos.IdSucursalColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreMarca() As String
-            Get
-                Return CType(Me(Me.tableInfVentasDetallePorProductos.NombreMarcaColumn), String)
-            End Get
-            Set
-                Me(Me.tableInfVentasDetallePorProductos.NombreMarcaColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreRubro() As String
-            Get
-                Return CType(Me(Me.tableInfVentasDetallePorProductos.NombreRubroColumn), String)
-            End Get
-            Set
-                Me(Me.tableInfVentasDetallePorProductos.NombreRubroColumn) = value
-            End Set
-        End Property
-
-        Public Property IdProducto() As String
-            Get
-                Return CType(Me(Me.tableInfVentasDetallePorProductos.IdProductoColumn), String)
-            End Get
-            Set
-                Me(Me.tableInfVentasDetallePorProductos.IdProductoColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreProducto() As String
-            Get
-                Return CType(Me(Me.tableInfVentasDetallePorProductos.NombreProductoColumn), String)
-            End Get
-            Set
-                Me(Me.tableInfVentasDetallePorProductos.NombreProductoColumn) = value
-            End Set
-        End Property
-
-        Public Property ImporteTotalNeto() As Decimal
-            Get
-                Return CType(Me(Me.tableInfVentasDetallePorProductos.ImporteTotalNetoColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableInfVentasDetallePorProductos.ImporteTotalNetoColumn) = value
-            End Set
-        End Property
-
-        Public Property Kilos() As Decimal
-            Get
-                Return CType(Me(Me.tableInfVentasDetallePorProductos.KilosColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableInfVentasDetallePorProductos.KilosColumn) = value
-            End Set
-        End Property
-
-        Public Property Cantidad() As Decimal
-            Get
-                Return CType(Me(Me.tableInfVentasDetallePorProductos.CantidadColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableInfVentasDetallePorProductos.CantidadColumn) = value
-            End Set
-        End Property
-
-        Public Property Stock() As String
-            Get
-                Return CType(Me(Me.tableInfVentasDetallePorProductos.StockColumn), String)
-            End Get
-            Set
-                Me(Me.tableInfVentasDetallePorProductos.StockColumn) = value
-            End Set
-        End Property
     End Class
 
     Partial Public Class ListaDePreciosCostoDataTable
@@ -2842,39 +1555,9 @@ Partial Public Class SistemaDataSet
     Partial Public Class ListasDePreciosRow
         Inherits Global.System.Data.DataRow
 
-        Private tableListasDePrecios As ListasDePreciosDataTable
-
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.tableListasDePrecios = CType(Me.Table, ListasDePreciosDataTable)
         End Sub
-
-        Public Property IdListaPrecios() As Integer
-            Get
-                Return CType(Me(Me.tableListasDePrecios.IdListaPreciosColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableListasDePrecios.IdListaPreciosColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreListaPrecios() As String
-            Get
-                Return CType(Me(Me.tableListasDePrecios.NombreListaPreciosColumn), String)
-            End Get
-            Set
-                Me(Me.tableListasDePrecios.NombreListaPreciosColumn) = value
-            End Set
-        End Property
-
-        Public Property FechaVigencia() As Date
-            Get
-                Return CType(Me(Me.tableListasDePrecios.FechaVigenciaColumn), Date)
-            End Get
-            Set
-                Me(Me.tableListasDePrecios.FechaVigenciaColumn) = value
-            End Set
-        End Property
     End Class
 
     Partial Public Class LocalidadesDataTable
@@ -2970,75 +1653,9 @@ Partial Public Class SistemaDataSet
     Partial Public Class MovimientosComprasProductosRow
         Inherits Global.System.Data.DataRow
 
-        Private tableMovimientosComprasProductos As MovimientosComprasProductosDataTable
-
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.tableMovimientosComprasProductos = CType(Me.Table, MovimientosComprasProductosDataTable)
         End Sub
-
-        Public Property IdSucursal() As Integer
-            Get
-                Return CType(Me(Me.tableMovimientosComprasProductos.IdSucursalColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableMovimientosComprasProductos.IdSucursalColumn) = value
-            End Set
-        End Property
-
-        Public Property IdTipoMovimiento() As String
-            Get
-                Return CType(Me(Me.tableMovimientosComprasProductos.IdTipoMovimientoColumn), String)
-            End Get
-            Set
-                Me(Me.tableMovimientosComprasProductos.IdTipoMovimientoColumn) = value
-            End Set
-        End Property
-
-        Public Property NumeroMovimiento() As Long
-            Get
-                Return CType(Me(Me.tableMovimientosComprasProductos.NumeroMovimientoColumn), Long)
-            End Get
-            Set
-                Me(Me.tableMovimientosComprasProductos.NumeroMovimientoColumn) = value
-            End Set
-        End Property
-
-        Public Property IdProducto() As String
-            Get
-                Return CType(Me(Me.tableMovimientosComprasProductos.IdProductoColumn), String)
-            End Get
-            Set
-                Me(Me.tableMovimientosComprasProductos.IdProductoColumn) = value
-            End Set
-        End Property
-
-        Public Property Cantidad() As Decimal
-            Get
-                Return CType(Me(Me.tableMovimientosComprasProductos.CantidadColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableMovimientosComprasProductos.CantidadColumn) = value
-            End Set
-        End Property
-
-        Public Property Precio() As Decimal
-            Get
-                Return CType(Me(Me.tableMovimientosComprasProductos.PrecioColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableMovimientosComprasProductos.PrecioColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreProducto() As String
-            Get
-                Return CType(Me(Me.tableMovimientosComprasProductos.NombreProductoColumn), String)
-            End Get
-            Set
-                Me(Me.tableMovimientosComprasProductos.NombreProductoColumn) = value
-            End Set
-        End Property
     End Class
 
     Partial Public Class MovimientosDeCajaRow
@@ -3128,165 +1745,9 @@ Partial Public Class SistemaDataSet
     Partial Public Class ProductosRow
         Inherits Global.System.Data.DataRow
 
-        Private tableProductos As ProductosDataTable
-
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.tableProductos = CType(Me.Table, ProductosDataTable)
         End Sub
-
-        Public Property IdProducto() As String
-            Get
-                Return CType(Me(Me.tableProductos.IdProductoColumn), String)
-            End Get
-            Set
-                Me(Me.tableProductos.IdProductoColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreProducto() As String
-            Get
-                Return CType(Me(Me.tableProductos.NombreProductoColumn), String)
-            End Get
-            Set
-                Me(Me.tableProductos.NombreProductoColumn) = value
-            End Set
-        End Property
-
-        Public Property Tamano() As String
-            Get
-                Return CType(Me(Me.tableProductos.TamanoColumn), String)
-            End Get
-            Set
-                Me(Me.tableProductos.TamanoColumn) = value
-            End Set
-        End Property
-
-        Public Property IdUnidadDeMedida() As Integer
-            Get
-                Return CType(Me(Me.tableProductos.IdUnidadDeMedidaColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableProductos.IdUnidadDeMedidaColumn) = value
-            End Set
-        End Property
-
-        Public Property Stock() As Integer
-            Get
-                Return CType(Me(Me.tableProductos.StockColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableProductos.StockColumn) = value
-            End Set
-        End Property
-
-        Public Property IdMarca() As Integer
-            Get
-                Return CType(Me(Me.tableProductos.IdMarcaColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableProductos.IdMarcaColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreMarca() As String
-            Get
-                Return CType(Me(Me.tableProductos.NombreMarcaColumn), String)
-            End Get
-            Set
-                Me(Me.tableProductos.NombreMarcaColumn) = value
-            End Set
-        End Property
-
-        Public Property IdRubro() As Integer
-            Get
-                Return CType(Me(Me.tableProductos.IdRubroColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableProductos.IdRubroColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreRubro() As String
-            Get
-                Return CType(Me(Me.tableProductos.NombreRubroColumn), String)
-            End Get
-            Set
-                Me(Me.tableProductos.NombreRubroColumn) = value
-            End Set
-        End Property
-
-        Public Property MesesGarantia() As Integer
-            Get
-                Return CType(Me(Me.tableProductos.MesesGarantiaColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableProductos.MesesGarantiaColumn) = value
-            End Set
-        End Property
-
-        Public Property EsNoGravado() As Boolean
-            Get
-                Return CType(Me(Me.tableProductos.EsNoGravadoColumn), Boolean)
-            End Get
-            Set
-                Me(Me.tableProductos.EsNoGravadoColumn) = value
-            End Set
-        End Property
-
-        Public Property AfectaStock() As Boolean
-            Get
-                Return CType(Me(Me.tableProductos.AfectaStockColumn), Boolean)
-            End Get
-            Set
-                Me(Me.tableProductos.AfectaStockColumn) = value
-            End Set
-        End Property
-
-        Public Property Lote() As Boolean
-            Get
-                Return CType(Me(Me.tableProductos.LoteColumn), Boolean)
-            End Get
-            Set
-                Me(Me.tableProductos.LoteColumn) = value
-            End Set
-        End Property
-
-        Public Property NroSerie() As Boolean
-            Get
-                Return CType(Me(Me.tableProductos.NroSerieColumn), Boolean)
-            End Get
-            Set
-                Me(Me.tableProductos.NroSerieColumn) = value
-            End Set
-        End Property
-
-        Public Property IdTipoImpuesto() As String
-            Get
-                Return CType(Me(Me.tableProductos.IdTipoImpuestoColumn), String)
-            End Get
-            Set
-                Me(Me.tableProductos.IdTipoImpuestoColumn) = value
-            End Set
-        End Property
-
-        Public Property Alicuota() As Decimal
-            Get
-                Return CType(Me(Me.tableProductos.AlicuotaColumn), Decimal)
-            End Get
-            Set
-                Me(Me.tableProductos.AlicuotaColumn) = value
-            End Set
-        End Property
-
-        Public Property Activo() As Boolean
-            Get
-                Return CType(Me(Me.tableProductos.ActivoColumn), Boolean)
-            End Get
-            Set
-                Me(Me.tableProductos.ActivoColumn) = value
-            End Set
-        End Property
     End Class
 
     Partial Public Class ResumenAnualDeCajaDataTable
@@ -3622,102 +2083,9 @@ Partial Public Class SistemaDataSet
     Partial Public Class SaldosCtaCteClientesRow
         Inherits Global.System.Data.DataRow
 
-        Private tableSaldosCtaCteClientes As SaldosCtaCteClientesDataTable
-
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.tableSaldosCtaCteClientes = CType(Me.Table, SaldosCtaCteClientesDataTable)
         End Sub
-
-        Public Property TipoDocVendedor() As String
-            Get
-                Return CType(Me(Me.tableSaldosCtaCteClientes.TipoDocVendedorColumn), String)
-            End Get
-            Set
-                Me(Me.tableSaldosCtaCteClientes.TipoDocVendedorColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreVendedor() As String
-            Get
-                Return CType(Me(Me.tableSaldosCtaCteClientes.NombreVendedorColumn), String)
-            End Get
-            Set
-                Me(Me.tableSaldosCtaCteClientes.NombreVendedorColumn) = value
-            End Set
-        End Property
-
-        Public Property NroDocVendedor() As String
-            Get
-                Return CType(Me(Me.tableSaldosCtaCteClientes.NroDocVendedorColumn), String)
-            End Get
-            Set
-                Me(Me.tableSaldosCtaCteClientes.NroDocVendedorColumn) = value
-            End Set
-        End Property
-
-        Public Property TipoDocCliente() As String
-            Get
-                Return CType(Me(Me.tableSaldosCtaCteClientes.TipoDocClienteColumn), String)
-            End Get
-            Set
-                Me(Me.tableSaldosCtaCteClientes.TipoDocClienteColumn) = value
-            End Set
-        End Property
-
-        Public Property NroDocCliente() As String
-            Get
-                Return CType(Me(Me.tableSaldosCtaCteClientes.NroDocClienteColumn), String)
-            End Get
-            Set
-                Me(Me.tableSaldosCtaCteClientes.NroDocClienteColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreCliente() As String
-            Get
-                Return CType(Me(Me.tableSaldosCtaCteClientes.NombreClienteColumn), String)
-            End Get
-            Set
-                Me(Me.tableSaldosCtaCteClientes.NombreClienteColumn) = value
-            End Set
-        End Property
-
-        Public Property Total() As String
-            Get
-                Return CType(Me(Me.tableSaldosCtaCteClientes.TotalColumn), String)
-            End Get
-            Set
-                Me(Me.tableSaldosCtaCteClientes.TotalColumn) = value
-            End Set
-        End Property
-
-        Public Property Saldo() As String
-            Get
-                Return CType(Me(Me.tableSaldosCtaCteClientes.SaldoColumn), String)
-            End Get
-            Set
-                Me(Me.tableSaldosCtaCteClientes.SaldoColumn) = value
-            End Set
-        End Property
-
-        Public Property SaldoVencido() As String
-            Get
-                Return CType(Me(Me.tableSaldosCtaCteClientes.SaldoVencidoColumn), String)
-            End Get
-            Set
-                Me(Me.tableSaldosCtaCteClientes.SaldoVencidoColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreZonaGeografica() As String
-            Get
-                Return CType(Me(Me.tableSaldosCtaCteClientes.NombreZonaGeograficaColumn), String)
-            End Get
-            Set
-                Me(Me.tableSaldosCtaCteClientes.NombreZonaGeograficaColumn) = value
-            End Set
-        End Property
     End Class
 
     Partial Public Class SaldosCtaCteProveedoresDataTable
@@ -3956,93 +2324,9 @@ Partial Public Class SistemaDataSet
     Partial Public Class TransportistasRow
         Inherits Global.System.Data.DataRow
 
-        Private tableTransportistas As TransportistasDataTable
-
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.tableTransportistas = CType(Me.Table, TransportistasDataTable)
         End Sub
-
-        Public Property IdTransportista() As Integer
-            Get
-                Return CType(Me(Me.tableTransportistas.IdTransportistaColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableTransportistas.IdTransportistaColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreTransportista() As String
-            Get
-                Return CType(Me(Me.tableTransportistas.NombreTransportistaColumn), String)
-            End Get
-            Set
-                Me(Me.tableTransportistas.NombreTransportistaColumn) = value
-            End Set
-        End Property
-
-        Public Property DireccionTransportista() As String
-            Get
-                Return CType(Me(Me.tableTransportistas.DireccionTransportistaColumn), String)
-            End Get
-            Set
-                Me(Me.tableTransportistas.DireccionTransportistaColumn) = value
-            End Set
-        End Property
-
-        Public Property IdLocalidadTransportista() As Integer
-            Get
-                Return CType(Me(Me.tableTransportistas.IdLocalidadTransportistaColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableTransportistas.IdLocalidadTransportistaColumn) = value
-            End Set
-        End Property
-
-        Public Property TelefonoTransportista() As String
-            Get
-                Return CType(Me(Me.tableTransportistas.TelefonoTransportistaColumn), String)
-            End Get
-            Set
-                Me(Me.tableTransportistas.TelefonoTransportistaColumn) = value
-            End Set
-        End Property
-
-        Public Property IdCategoriaFiscalTransportista() As Short
-            Get
-                Return CType(Me(Me.tableTransportistas.IdCategoriaFiscalTransportistaColumn), Short)
-            End Get
-            Set
-                Me(Me.tableTransportistas.IdCategoriaFiscalTransportistaColumn) = value
-            End Set
-        End Property
-
-        Public Property CuitTransportista() As String
-            Get
-                Return CType(Me(Me.tableTransportistas.CuitTransportistaColumn), String)
-            End Get
-            Set
-                Me(Me.tableTransportistas.CuitTransportistaColumn) = value
-            End Set
-        End Property
-
-        Public Property Observacion() As String
-            Get
-                Return CType(Me(Me.tableTransportistas.ObservacionColumn), String)
-            End Get
-            Set
-                Me(Me.tableTransportistas.ObservacionColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreLocalidad() As String
-            Get
-                Return CType(Me(Me.tableTransportistas.NombreLocalidadColumn), String)
-            End Get
-            Set
-                Me(Me.tableTransportistas.NombreLocalidadColumn) = value
-            End Set
-        End Property
     End Class
 
     Partial Public Class UnidadesDeMedidasDataTable
@@ -4050,18 +2334,6 @@ Partial Public Class SistemaDataSet
         Public ReadOnly Property IdUnidadDeMedidaColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnIdUnidadDeMedida
-            End Get
-        End Property
-
-        Public ReadOnly Property NombreUnidadDeMedidaColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnNombreUnidadDeMedida
-            End Get
-        End Property
-
-        Public ReadOnly Property ConversionAKilosColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnConversionAKilos
             End Get
         End Property
 
@@ -4124,39 +2396,9 @@ Partial Public Class SistemaDataSet
     Partial Public Class UnidadesDeMedidasRow
         Inherits Global.System.Data.DataRow
 
-        Private tableUnidadesDeMedidas As UnidadesDeMedidasDataTable
-
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.tableUnidadesDeMedidas = CType(Me.Table, UnidadesDeMedidasDataTable)
         End Sub
-
-        Public Property IdUnidadDeMedida() As String
-            Get
-                Return CType(Me(Me.tableUnidadesDeMedidas.IdUnidadDeMedidaColumn), String)
-            End Get
-            Set
-                Me(Me.tableUnidadesDeMedidas.IdUnidadDeMedidaColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreUnidadDeMedida() As String
-            Get
-                Return CType(Me(Me.tableUnidadesDeMedidas.NombreUnidadDeMedidaColumn), String)
-            End Get
-            Set
-                Me(Me.tableUnidadesDeMedidas.NombreUnidadDeMedidaColumn) = value
-            End Set
-        End Property
-
-        Public Property ConversionAKilos() As String
-            Get
-                Return CType(Me(Me.tableUnidadesDeMedidas.ConversionAKilosColumn), String)
-            End Get
-            Set
-                Me(Me.tableUnidadesDeMedidas.ConversionAKilosColumn) = value
-            End Set
-        End Property
     End Class
 
     Partial Public Class UtilidadesPorClienteDataTable
@@ -4212,12 +2454,6 @@ Partial Public Class SistemaDataSet
         Public ReadOnly Property UtilidadColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnUtilidad
-            End Get
-        End Property
-
-        Public ReadOnly Property MargenColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnMargen
             End Get
         End Property
 
@@ -4292,149 +2528,17 @@ Partial Public Class SistemaDataSet
     Partial Public Class UtilidadesPorClienteRow
         Inherits Global.System.Data.DataRow
 
-        Private tableUtilidadesPorCliente As UtilidadesPorClienteDataTable
-
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.tableUtilidadesPorCliente = CType(Me.Table, UtilidadesPorClienteDataTable)
         End Sub
-
-        Public Property IdSucursal() As String
-            Get
-                Return CType(Me(Me.tableUtilidadesPorCliente.IdSucursalColumn), String)
-            End Get
-            Set
-                Me(Me.tableUtilidadesPorCliente.IdSucursalColumn) = value
-            End Set
-        End Property
-
-        Public Property TipoDocCliente() As String
-            Get
-                Return CType(Me(Me.tableUtilidadesPorCliente.TipoDocClienteColumn), String)
-            End Get
-            Set
-                Me(Me.tableUtilidadesPorCliente.TipoDocClienteColumn) = value
-            End Set
-        End Property
-
-        Public Property NombreCliente() As String
-            Get
-                Return CType(Me(Me.tableUtilidadesPorCliente.NombreClienteColumn), String)
-            End Get
-            Set
-                Me(Me.tableUtilidadesPorCliente.NombreClienteColumn) = value
-            End Set
-        End Property
-
-        Public Property NroDocCliente() As String
-            Get
-                Return CType(Me(Me.tableUtilidadesPorCliente.NroDocClienteColumn), String)
-            End Get
-            Set
-                Me(Me.tableUtilidadesPorCliente.NroDocClienteColumn) = value
-            End Set
-        End Property
-
-        Public Property Total() As String
-            Get
-                Return CType(Me(Me.tableUtilidadesPorCliente.TotalColumn), String)
-            End Get
-            Set
-                Me(Me.tableUtilidadesPorCliente.TotalColumn) = value
-            End Set
-        End Property
-
-        Public Property Utilidad() As String
-            Get
-                Return CType(Me(Me.tableUtilidadesPorCliente.UtilidadColumn), String)
-            End Get
-            Set
-                Me(Me.tableUtilidadesPorCliente.UtilidadColumn) = value
-            End Set
-        End Property
-
-        Public Property Margen() As String
-            Get
-                Return CType(Me(Me.tableUtilidadesPorCliente.MargenColumn), String)
-            End Get
-            Set
-                Me(Me.tableUtilidadesPorCliente.MargenColumn) = value
-            End Set
-        End Property
     End Class
 
     Partial Public Class VentasObservacionesRow
         Inherits Global.System.Data.DataRow
 
-        Private tableVentasObservaciones As VentasObservacionesDataTable
-
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.tableVentasObservaciones = CType(Me.Table, VentasObservacionesDataTable)
         End Sub
-
-        Public Property IdSucursal() As Integer
-            Get
-                Return CType(Me(Me.tableVentasObservaciones.IdSucursalColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableVentasObservaciones.IdSucursalColumn) = value
-            End Set
-        End Property
-
-        Public Property IdTipoComprobante() As String
-            Get
-                Return CType(Me(Me.tableVentasObservaciones.IdTipoComprobanteColumn), String)
-            End Get
-            Set
-                Me(Me.tableVentasObservaciones.IdTipoComprobanteColumn) = value
-            End Set
-        End Property
-
-        Public Property Letra() As String
-            Get
-                Return CType(Me(Me.tableVentasObservaciones.LetraColumn), String)
-            End Get
-            Set
-                Me(Me.tableVentasObservaciones.LetraColumn) = value
-            End Set
-        End Property
-
-        Public Property CentroEmisor() As Integer
-            Get
-                Return CType(Me(Me.tableVentasObservaciones.CentroEmisorColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableVentasObservaciones.CentroEmisorColumn) = value
-            End Set
-        End Property
-
-        Public Property NumeroComprobante() As Long
-            Get
-                Return CType(Me(Me.tableVentasObservaciones.NumeroComprobanteColumn), Long)
-            End Get
-            Set
-                Me(Me.tableVentasObservaciones.NumeroComprobanteColumn) = value
-            End Set
-        End Property
-
-        Public Property Linea() As Integer
-            Get
-                Return CType(Me(Me.tableVentasObservaciones.LineaColumn), Integer)
-            End Get
-            Set
-                Me(Me.tableVentasObservaciones.LineaColumn) = value
-            End Set
-        End Property
-
-        Public Property Observacion() As String
-            Get
-                Return CType(Me(Me.tableVentasObservaciones.ObservacionColumn), String)
-            End Get
-            Set
-                Me(Me.tableVentasObservaciones.ObservacionColumn) = value
-            End Set
-        End Property
     End Class
 
     Partial Public Class VentasProductosRow
@@ -4849,7 +2953,6 @@ Partial Public Class SistemaDataSet
             MyBase.New(row, action)
         End Sub
     End Class
-
 
     Private Sub SchemaChanged(ByVal sender As Object, ByVal e As Global.System.ComponentModel.CollectionChangeEventArgs)
         If (e.Action = Global.System.ComponentModel.CollectionChangeAction.Remove) Then
