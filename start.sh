@@ -11,7 +11,9 @@ case "${1:-}" in
     bash .ci/setup.sh || exit 1
     [ -f bin/Release/EjemploFiscal.exe ] || dotnet build Brivitia.sln -c Release -v q -nologo || exit 1
     exec mono bin/Release/EjemploFiscal.exe "${@:2}" ;;
-  *) echo "usage: bash start.sh siclub"; exit 2 ;;
+  brasavel) exe=Brivitia.BrasaVel.WinExe.exe; db=brasavel; scripts="database/Brivitia.sql database/BrasaVel.sql"; afip=1
+    mkdir -p "$HOME/Documentos en Treo/Live/ArchivosFinales" "$HOME/Documentos en Treo/Live/ArchivosDatos" ;;
+  *) echo "usage: bash start.sh siclub|sync|fiscal|brasavel"; exit 2 ;;
 esac
 bash .ci/setup.sh || exit 1
 bash .ci/postgres.sh || exit 1
@@ -24,4 +26,6 @@ export MONO_IOMAP=all
 # Sync works in a folder of its own (SiClub's Servidor.txt here is no "server\instance"), and its handheld is the adb
 # stand-in (stubs/adb) keeping the device's storage in bin/Release/sync/device.
 [ "$1" = sync ] && { export PATH="$PWD/../../stubs/adb:$PATH" ADB_DEVICE_STORAGE="$PWD/sync/device"; mkdir -p sync/device/sinergia; cd sync; exe=../Sync2.exe; }
+# BrasaVel asks the AFIP stand-in (stubs/Afip) for CAEs: it is started here when it is not listening yet.
+[ -n "${afip:-}" ] && ! (exec 3<>/dev/tcp/127.0.0.1/8095) 2>/dev/null && { mono AfipStandIn.exe >/dev/null 2>&1 & }
 if [ -n "${DISPLAY:-}" ]; then exec mono "$exe"; else exec xvfb-run -a mono "$exe"; fi
