@@ -155,8 +155,8 @@ Public Class BitacoraLecturasDNI
             ' they keep the entity's defaults.
             If IsNumeric(dr(CysaBex.Entidades.BitacoraLecturaDNI.Columnas.IdCliente.ToString)) Then .IdCliente = Long.Parse(dr(CysaBex.Entidades.BitacoraLecturaDNI.Columnas.IdCliente.ToString).ToString)
             If IsNumeric(dr(CysaBex.Entidades.BitacoraLecturaDNI.Columnas.CodigoCliente.ToString)) Then .CodigoCliente = Long.Parse(dr(CysaBex.Entidades.BitacoraLecturaDNI.Columnas.CodigoCliente.ToString).ToString)
-            .TipoDocCliente = dr(CysaBex.Entidades.BitacoraLecturaDNI.Columnas.TipoDocCliente.ToString).ToString
-            If IsNumeric(dr(CysaBex.Entidades.BitacoraLecturaDNI.Columnas.NroDocCliente.ToString)) Then .NroDocCliente = Long.Parse(dr(CysaBex.Entidades.BitacoraLecturaDNI.Columnas.NroDocCliente.ToString).ToString)
+            .TipoDocCliente = dr(CysaBex.Entidades.BitacoraLecturaDNI.Columnas.Id_NumberDocPer.ToString).ToString
+            If IsNumeric(dr(CysaBex.Entidades.BitacoraLecturaDNI.Columnas.NumberDocPer.ToString)) Then .NroDocCliente = Long.Parse(dr(CysaBex.Entidades.BitacoraLecturaDNI.Columnas.NumberDocPer.ToString).ToString)
             .IdentificacionCred = dr(CysaBex.Entidades.BitacoraLecturaDNI.Columnas.IdentificacionCred.ToString).ToString
             ' A missing or unparseable date is replaced by the load time rather than left
             ' empty.

@@ -344,7 +344,7 @@ Public Class Clientes
         If cat.AdquiereAcciones = "N" And cliente.Acciones.Count > 0 Then
             Throw New Exception(String.Format("El cliente {0} - {1} tiene cargada la categoría {2} que no adminte acciones y tiene {3} acciones asignadas.", cliente.CodigoCliente, cliente.NombreCliente, cat.NombreCategoria, cliente.Acciones.Count))
         End If
-        If cat.PideEmbarcacion = "N" And cliente.GetEmbarcacionesPorSituacion(Entidades.Embarcacion.Situaciones.Activa).Count > 0 Then
+        If cat.PideEmbarcacion = "N" And cliente.GetEmbarcacionesPorSituacion(Entidades.Embarcacion.Situaciones.ALTA).Count > 0 Then
             Throw New Exception(String.Format("El cliente {0} - {1} tiene cargada la categoría {2} que no pide embarcaciones y tiene {3} embarcaciones asignadas.", cliente.CodigoCliente, cliente.NombreCliente, cat.NombreCategoria, cliente.Embarcaciones.Count))
         End If
 
@@ -1149,7 +1149,7 @@ Public Class Clientes
             Dim raCategorias As Brivitia.Reglas.Categorias
 
             Dim dtCategorias As DataTable
-            Dim objCategorias As Brivitia.Entidades.Categoria
+            Dim objCategorias As Entidades.Categoria
             Dim raCatFis As Brivitia.Reglas.CategoriasFiscales
             Dim dtCondicionesFiscales As DataTable
             Dim objCondicionesFiscales As Brivitia.Entidades.CategoriaFiscal
@@ -1196,7 +1196,7 @@ Public Class Clientes
             dtDatos = datos
             raCategorias = New Brivitia.Reglas.Categorias()
             dtCategorias = New DataTable()
-            objCategorias = New Brivitia.Entidades.Categoria()
+            objCategorias = New Entidades.Categoria()
             raCatFis = New Brivitia.Reglas.CategoriasFiscales(da)
             dtCondicionesFiscales = New DataTable()
             objCondicionesFiscales = New Brivitia.Entidades.CategoriaFiscal()

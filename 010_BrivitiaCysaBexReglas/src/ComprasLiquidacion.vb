@@ -1151,7 +1151,7 @@ Public Class ComprasLiquidacion
             da.OpenConection()
 
             Dim dtClientes As DataTable = (New Clientes(da)).GetAll(True)
-            Dim dtEmbarcacionesCliente As DataTable = (New CysaBex.Reglas.EmbarcacionesClientes(da)).GetAll(True, False, True, Entidades.Embarcacion.Situaciones.Activa)
+            Dim dtEmbarcacionesCliente As DataTable = (New CysaBex.Reglas.EmbarcacionesClientes(da)).GetAll(True, False, True, Entidades.Embarcacion.Situaciones.ALTA)
             Dim dtAdicionalesClientes As DataTable = (New CysaBex.Reglas.AdicionalesClientes(da)).GetAll(True)
             Dim dtAdicionalesCama As DataTable = (New CysaBex.Reglas.AdicionalesCamas(da)).GetAll(True)
 

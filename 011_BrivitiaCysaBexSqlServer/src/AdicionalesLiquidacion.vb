@@ -113,7 +113,7 @@ Public Class AdicionalesLiquidacion
         With stb
             .Length = 0
             .AppendFormat("SELECT {0}.{1}, {0}.{2}, {0}.{3}, {0}.{4}, {0}.{5}, {0}.{6}, {0}.{7}, {0}.{8}, {0}.{9}, {0}.{10}, {0}.{11}, P.{12}",
-                          "AL", AdicionalLiquidacion.Columnas.IdAdicionalLiquidacion.ToString, AdicionalLiquidacion.Columnas.NombreAdicionalLiquidacion.ToString, AdicionalLiquidacion.Columnas.Monto.ToString, AdicionalLiquidacion.Columnas.Activo.ToString, AdicionalLiquidacion.Columnas.ImprimeVoucher.ToString, AdicionalLiquidacion.Columnas.CantidadMeses.ToString, AdicionalLiquidacion.Columnas.ModificaImporte.ToString, AdicionalLiquidacion.Columnas.CantidadCuotas.ToString, AdicionalLiquidacion.Columnas.CuotaActual.ToString, AdicionalLiquidacion.Columnas.ModificaCantidad.ToString, AdicionalLiquidacion.Columnas.IdProducto.ToString, Brivitia.Entidades.Producto.Columnas.Producto.ToString).AppendLine()
+                          "AL", AdicionalLiquidacion.Columnas.IdAdicionalLiquidacion.ToString, AdicionalLiquidacion.Columnas.NombreAdicionalLiquidacion.ToString, AdicionalLiquidacion.Columnas.Monto.ToString, AdicionalLiquidacion.Columnas.Activo.ToString, AdicionalLiquidacion.Columnas.ImprimeVoucher.ToString, AdicionalLiquidacion.Columnas.CantidadMeses.ToString, AdicionalLiquidacion.Columnas.ModificaImporte.ToString, AdicionalLiquidacion.Columnas.CantidadCuotas.ToString, AdicionalLiquidacion.Columnas.CuotaActual.ToString, AdicionalLiquidacion.Columnas.ModificaCantidad.ToString, AdicionalLiquidacion.Columnas.IdProducto.ToString, Brivitia.Entidades.Producto.Columnas.NombreProducto.ToString).AppendLine()
             .AppendFormat(" FROM AdicionalesLiquidacion AS {0}", "AL").AppendLine()
             .AppendFormat(" LEFT JOIN Productos AS P ON P.IdProducto = AL.IdProducto").AppendLine()
         End With
@@ -168,7 +168,7 @@ Public Class AdicionalesLiquidacion
     Public Function Buscar(columna As String, valor As String) As DataTable
 
         ' Producto lives in the joined Productos table, so it takes the P alias instead of AL.
-        If columna = Brivitia.Entidades.Producto.Columnas.Producto.ToString() Then
+        If columna = Brivitia.Entidades.Producto.Columnas.NombreProducto.ToString() Then
             columna = "P." + columna
         ElseIf EsColumnaAdicional(columna) Then
             columna = "AL." + columna

@@ -192,16 +192,16 @@ Public Class Cargos : Inherits Comunes
     ''' 'A' rows and Expensas only 'E' rows. Any other value adds no filter and deletes the
     ''' whole period.
     ''' </summary>
-    Public Sub Cargos_D(ByVal Periodo As Integer, ByVal tipo As Liquidacion.TipoLiquidacion?)
+    Public Sub Cargos_D(ByVal Periodo As Integer, ByVal tipo As Entidades.Liquidacion.TipoLiquidacion?)
 
         Dim sql As New StringBuilder("")
         With sql
             .AppendLine("DELETE FROM Cargos ")
             .AppendLine(" WHERE PeriodoLiquidacion = " & Periodo)
             If tipo.HasValue Then
-                If tipo = Liquidacion.TipoLiquidacion.Alquileres Then
+                If tipo = Entidades.Liquidacion.TipoLiquidacion.Alquileres Then
                     .AppendLine("   AND TipoLiquidacion = 'A'")
-                ElseIf tipo = Liquidacion.TipoLiquidacion.Expensas Then
+                ElseIf tipo = Entidades.Liquidacion.TipoLiquidacion.Expensas Then
                     .AppendLine("   AND TipoLiquidacion = 'E'")
                 End If
             End If
@@ -624,7 +624,7 @@ Public Class Cargos : Inherits Comunes
     ''' from the current Categorias table, even when the client data come from the period
     ''' snapshot.
     ''' </summary>
-    Public Function GetCargosParaPMC(ByVal IdSucursal As Integer, ultimoPeriodo As Integer, ByVal categorias As Categoria()) As DataTable
+    Public Function GetCargosParaPMC(ByVal IdSucursal As Integer, ultimoPeriodo As Integer, ByVal categorias As Entidades.Categoria()) As DataTable
 
         Dim sql As New StringBuilder("")
         With sql

@@ -885,8 +885,8 @@ Public Class Embarcaciones
             .AppendLine("SELECT COUNT(*) AS CantReservasVencidas")
             .AppendLine(" FROM Reservas R")
             .AppendLine(" WHERE R." & Reserva.Columnas.Estado.ToString & " = 'BOTADO'")
-            .AppendLine("   AND CONVERT(varchar(11), R." & Reserva.Columnas.FechaReserva.ToString & ", 120) = CONVERT(varchar(11), GETDATE(), 120)")
-            .AppendLine("   AND DATEDIFF(MI, R." & Reserva.Columnas.HoraLlegadaPrevista.ToString & ", GETDATE()) > " & dblMinutosMargen.ToString)
+            .AppendLine("   AND CONVERT(varchar(11), R." & Reserva.Columnas.FechaHoraSalida.ToString & ", 120) = CONVERT(varchar(11), GETDATE(), 120)")
+            .AppendLine("   AND DATEDIFF(MI, R." & Reserva.Columnas.FechaHoraLlegada.ToString & ", GETDATE()) > " & dblMinutosMargen.ToString)
         End With
         Dim tabla = GetDataTable(stb.ToString)
         If tabla.Rows.Count > 0 Then
@@ -908,14 +908,14 @@ Public Class Embarcaciones
         With stb
             .AppendLine("SELECT C." & CysaBex.Entidades.Cliente.Columnas.CodigoCliente.ToString & " AS CodCliente")
             .AppendLine("      ,C." & CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString & " AS Nombre")
-            .AppendLine("      ,R." & Reserva.Columnas.HoraLlegadaPrevista.ToString & " AS HoraLlegadaPrevista")
+            .AppendLine("      ,R." & Reserva.Columnas.FechaHoraLlegada.ToString & " AS HoraLlegadaPrevista")
             .AppendLine("      ,R." & Reserva.Columnas.Estado.ToString & " AS EstadoReserva")
-            .AppendLine("      ,DATEDIFF(MI, R." & Reserva.Columnas.HoraLlegadaPrevista.ToString & ", GETDATE()) AS MinutosVencidos")
+            .AppendLine("      ,DATEDIFF(MI, R." & Reserva.Columnas.FechaHoraLlegada.ToString & ", GETDATE()) AS MinutosVencidos")
             .AppendLine(" FROM Reservas R")
             .AppendLine(" LEFT JOIN Clientes C ON C." & CysaBex.Entidades.Cliente.Columnas.IdCliente.ToString & " = R." & Reserva.Columnas.IdCliente.ToString & "")
             .AppendLine(" WHERE R." & Reserva.Columnas.Estado.ToString & " = 'BOTADO'")
-            .AppendLine("   AND CONVERT(varchar(11), R." & Reserva.Columnas.FechaReserva.ToString & ", 120) = CONVERT(varchar(11), GETDATE(), 120)")
-            .AppendLine("   AND DATEDIFF(MI, R." & Reserva.Columnas.HoraLlegadaPrevista.ToString & ", GETDATE()) > " & dblMinutosMargen.ToString)
+            .AppendLine("   AND CONVERT(varchar(11), R." & Reserva.Columnas.FechaHoraSalida.ToString & ", 120) = CONVERT(varchar(11), GETDATE(), 120)")
+            .AppendLine("   AND DATEDIFF(MI, R." & Reserva.Columnas.FechaHoraLlegada.ToString & ", GETDATE()) > " & dblMinutosMargen.ToString)
             .AppendLine(" ORDER BY MinutosVencidos")
         End With
         Return GetDataTable(stb)

@@ -165,7 +165,7 @@ Public Class EmbarcacionesClientes
             ' "1 = 1" lets every optional filter below begin with AND.
             .AppendLine(" WHERE 1 = 1")
             If activos.HasValue Then
-                .AppendFormat("  AND E.{0} = {1}", Embarcacion.Columnas.Activa.ToString, GetStringFromBoolean(activos.Value)).AppendLine()
+                .AppendFormat("  AND E.{0} = {1}", Embarcacion.Columnas.Activo.ToString, GetStringFromBoolean(activos.Value)).AppendLine()
             End If
             If camaCortesia.HasValue Then
                 .AppendFormat("  AND E.{0} = {1}", Embarcacion.Columnas.UtilizaCamaDeCortesia.ToString, GetStringFromBoolean(camaCortesia.Value)).AppendLine()
@@ -228,7 +228,7 @@ Public Class EmbarcacionesClientes
             .AppendLine("      ,C.NombreCliente")
             ' Any Tipo other than Titular, including NULL or an unknown code, is shown with the
             ' Secundario label.
-            .AppendLine("      ,(CASE WHEN EC.Tipo = '" & EmbarcacionCliente.TipoCliente.Titular.ToString & "' THEN '" & General.getTipoResponsabilidad(EmbarcacionCliente.TipoCliente.Titular.ToString) & "' ELSE '" & General.getTipoResponsabilidad(EmbarcacionCliente.TipoCliente.Secundario.ToString) & "' END) AS NombreTipo")
+            .AppendLine("      ,(CASE WHEN EC.Tipo = '" & EmbarcacionCliente.TipoCliente.T.ToString & "' THEN '" & General.getTipoResponsabilidad(EmbarcacionCliente.TipoCliente.T.ToString) & "' ELSE '" & General.getTipoResponsabilidad(EmbarcacionCliente.TipoCliente.A.ToString) & "' END) AS NombreTipo")
             .AppendLine("      ,C.ApellidoMaterno")
             .AppendLine("      ,C.NombreDeFantasia")
             .AppendLine("      ,E.Matricula")
@@ -254,7 +254,7 @@ Public Class EmbarcacionesClientes
             ' The parts are joined with "+", so a NULL NombreCliente makes the whole Nombre NULL
             ' under SQL Server's default null concatenation. When the client is not responsible
             ' for charges, the text ends in ", ".
-            .AppendLine("      ,C.NombreCliente + ', ' + (CASE WHEN EC.Tipo = '" & EmbarcacionCliente.TipoCliente.Titular.ToString & "' THEN '" & General.getTipoResponsabilidad(EmbarcacionCliente.TipoCliente.Titular.ToString) & "' ELSE '" & General.getTipoResponsabilidad(EmbarcacionCliente.TipoCliente.Secundario.ToString) & "' END) + ', ' + ( CASE WHEN EC.ResponsableCargos = 'True' THEN 'Responsable Cargos' ELSE '' END) AS Nombre ")
+            .AppendLine("      ,C.NombreCliente + ', ' + (CASE WHEN EC.Tipo = '" & EmbarcacionCliente.TipoCliente.T.ToString & "' THEN '" & General.getTipoResponsabilidad(EmbarcacionCliente.TipoCliente.T.ToString) & "' ELSE '" & General.getTipoResponsabilidad(EmbarcacionCliente.TipoCliente.A.ToString) & "' END) + ', ' + ( CASE WHEN EC.ResponsableCargos = 'True' THEN 'Responsable Cargos' ELSE '' END) AS Nombre ")
             .AppendLine("      ,EC.Activo")
             .AppendLine("      ,EC.Observacion")
             .AppendLine("  FROM EmbarcacionesClientes EC")
@@ -277,7 +277,7 @@ Public Class EmbarcacionesClientes
             .AppendLine("      ,E.NombreEmbarcacion")
             .AppendLine("      ,C.CodigoCliente")
             .AppendLine("      ,C.NombreCliente")
-            .AppendLine("      ,(CASE WHEN EC.Tipo = '" & EmbarcacionCliente.TipoCliente.Titular.ToString & "' THEN '" & General.getTipoResponsabilidad(EmbarcacionCliente.TipoCliente.Titular.ToString) & "' ELSE '" & General.getTipoResponsabilidad(EmbarcacionCliente.TipoCliente.Secundario.ToString) & "' END) AS NombreTipo")
+            .AppendLine("      ,(CASE WHEN EC.Tipo = '" & EmbarcacionCliente.TipoCliente.T.ToString & "' THEN '" & General.getTipoResponsabilidad(EmbarcacionCliente.TipoCliente.T.ToString) & "' ELSE '" & General.getTipoResponsabilidad(EmbarcacionCliente.TipoCliente.A.ToString) & "' END) AS NombreTipo")
             .AppendLine("      ,C.ApellidoMaterno")
             .AppendLine("      ,C.NombreDeFantasia")
             .AppendLine("      ,E.Matricula")
@@ -304,14 +304,14 @@ Public Class EmbarcacionesClientes
             .AppendLine("SELECT EC.*")
             .AppendLine("      ,C.CodigoCliente")
             .AppendLine("      ,C.NombreCliente")
-            .AppendLine("      ,(CASE WHEN EC.Tipo = '" & EmbarcacionCliente.TipoCliente.Titular.ToString & "' THEN '" & General.getTipoResponsabilidad(EmbarcacionCliente.TipoCliente.Titular.ToString) & "' ELSE '" & General.getTipoResponsabilidad(EmbarcacionCliente.TipoCliente.Secundario.ToString) & "' END) AS NombreTipo")
+            .AppendLine("      ,(CASE WHEN EC.Tipo = '" & EmbarcacionCliente.TipoCliente.T.ToString & "' THEN '" & General.getTipoResponsabilidad(EmbarcacionCliente.TipoCliente.T.ToString) & "' ELSE '" & General.getTipoResponsabilidad(EmbarcacionCliente.TipoCliente.A.ToString) & "' END) AS NombreTipo")
             .AppendLine("      ,C.ApellidoMaterno")
             .AppendLine("      ,C.NombreDeFantasia")
             .AppendLine("  FROM EmbarcacionesClientes EC")
             .AppendLine("	INNER JOIN Clientes C ON EC.IdCliente = C.IdCliente")
             .AppendLine(" WHERE EC.IdCliente =" & idCliente.ToString)
             .AppendLine("   AND EC.IdEmbarcacion =" & idEmbarcacion.ToString)
-            .AppendLine("   AND EC.Tipo = '" & EmbarcacionCliente.TipoCliente.Titular.ToString & "'")
+            .AppendLine("   AND EC.Tipo = '" & EmbarcacionCliente.TipoCliente.T.ToString & "'")
         End With
 
         Return GetDataTable(sql)
@@ -484,7 +484,7 @@ Public Class EmbarcacionesClientes
     Public Function GetCantidadEmbarcacionesTitular(ByVal idCliente As Long) As Integer
 
         Dim SQL As New Text.StringBuilder
-        SQL.AppendFormat("SELECT * FROM EmbarcacionesClientes AS EC INNER JOIN Embarcaciones AS E ON EC.IdEmbarcacion = E.IdEmbarcacion WHERE EC.Tipo = 'T' AND E.Situacion = '{0}'", Embarcacion.Situaciones.Activa.ToString)
+        SQL.AppendFormat("SELECT * FROM EmbarcacionesClientes AS EC INNER JOIN Embarcaciones AS E ON EC.IdEmbarcacion = E.IdEmbarcacion WHERE EC.Tipo = 'T' AND E.Situacion = '{0}'", Embarcacion.Situaciones.ALTA.ToString)
         SQL.AppendFormat(" AND EC.IdCliente = {0}", idCliente)
 
         Return GetDataTable(SQL).Rows.Count

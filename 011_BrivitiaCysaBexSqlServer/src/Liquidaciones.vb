@@ -596,8 +596,8 @@ Public Class Liquidaciones
             .AppendLine("  WHERE EC.Tipo = 'T'")
             .AppendLine("    AND EC.ResponsableCargos = 'True'")
             ' The situation is matched by enum member name, so renaming
-            ' Embarcacion.Situaciones.Activo changes the text being searched for.
-            .AppendLine("    AND E.Situacion = '" + Embarcacion.Situaciones.Activo.ToString + "'")
+            ' Embarcacion.Situaciones.ALTA changes the text being searched for.
+            .AppendLine("    AND E.Situacion = '" + Embarcacion.Situaciones.ALTA.ToString + "'")
             .AppendLine("    AND (CAT.PagaExpensas = 'True' OR CAT.PagaAlquiler = 'True')")
             ' Repeats the ImporteTotal expression so that rows owing nothing, such as a
             ' courtesy berth with no services, are not billed. Change it together with the
@@ -791,7 +791,7 @@ Public Class Liquidaciones
             ' 202403 becomes the literal '20240301', so an inactive boat with FechaRetiro on
             ' or after that day is kept and one retired earlier is left out. This relies on
             ' periodo being yyyymm.
-            .AppendFormat("    AND (E.Situacion = '{0}' OR (E.Situacion = '{1}' AND E.FechaRetiro >= '{2}01'))", Embarcacion.Situaciones.Activo.ToString, Embarcacion.Situaciones.Inactivo.ToString, periodo.ToString).AppendLine()
+            .AppendFormat("    AND (E.Situacion = '{0}' OR (E.Situacion = '{1}' AND E.FechaRetiro >= '{2}01'))", Embarcacion.Situaciones.ALTA.ToString, Embarcacion.Situaciones.BAJA.ToString, periodo.ToString).AppendLine()
             .AppendLine("    AND (CAT.PagaExpensas = 'True' OR CAT.PagaAlquiler = 'True')")
             .AppendLine("    AND ((CE.ImporteExpensas*CAT.PagaExpensas)+E.ImporteAdicionalEslora+E.ImporteAdicionalAlturaTotal+(CE.ImporteAlquiler*CAT.PagaAlquiler)+CE.ImporteGastosAdmin+CE.ImporteGastosIntermAlq)*(CASE WHEN E.UtilizaCamaDeCortesia = 'True' THEN 0 ELSE 1 END)+ISNULL(S.ImporteServicios, 0) > 0")
             .AppendLine("    AND C.Activo = 'True'")
@@ -964,7 +964,7 @@ Public Class Liquidaciones
             .AppendLine("            GROUP BY IdEmbarcacion) S ON S.IdEmbarcacion = EC.IdEmbarcacion")
             .AppendLine("  WHERE EC.Tipo = 'T'")
             .AppendLine("    AND EC.ResponsableCargos = 'True'")
-            .AppendLine("    AND E.Situacion = '" + Embarcacion.Situaciones.Activo.ToString + "'")
+            .AppendLine("    AND E.Situacion = '" + Embarcacion.Situaciones.ALTA.ToString + "'")
             .AppendLine("    AND (CAT.PagaExpensas = 'True' OR CAT.PagaAlquiler = 'True')")
             .AppendLine("    AND ((CE.ImporteExpensas*CAT.PagaExpensas)+E.ImporteAdicionalEslora+E.ImporteAdicionalAlturaTotal+(CE.ImporteAlquiler*CAT.PagaAlquiler)+CE.ImporteGastosAdmin+CE.ImporteGastosIntermAlq)*(CASE WHEN E.UtilizaCamaDeCortesia = 'True' THEN 0 ELSE 1 END)+ISNULL(S.ImporteServicios, 0) > 0")
             .AppendLine("    AND C.Activo = 'True'")

@@ -318,7 +318,7 @@ Public Class Reservas
             .AppendFormat("SELECT R.{0}", Reserva.Columnas.IdReserva.ToString).AppendLine()
             .AppendFormat("      ,R.{0}", Reserva.Columnas.IdEmbarcacion.ToString).AppendLine()
             .AppendFormat("      ,R.{0}", Reserva.Columnas.IdCliente.ToString).AppendLine()
-            .AppendFormat("      ,C.{0}", Cliente.Columnas.NombreCompletoCliente.ToString).AppendLine()
+            .AppendFormat("      ,C.{0}", Entidades.Cliente.Columnas.NombreCliente.ToString).AppendLine()
             .AppendFormat("      ,R.{0}", Reserva.Columnas.CantidadPasajeros.ToString).AppendLine()
             .AppendFormat("      ,R.{0}", Reserva.Columnas.FechaHoraSalida.ToString).AppendLine()
             .AppendFormat("      ,R.{0}", Reserva.Columnas.FechaHoraLlegada.ToString).AppendLine()
@@ -326,7 +326,7 @@ Public Class Reservas
             .AppendFormat("      ,D.{0}", Destino.Columnas.Destino.ToString).AppendLine()
             .AppendFormat("      ,R.{0}", Reserva.Columnas.DestinoLibre.ToString).AppendLine()
             .AppendFormat("      ,R.{0}", Reserva.Columnas.IdTimonel.ToString).AppendLine()
-            .AppendFormat("      ,T.{0} AS {1}", Cliente.Columnas.NombreCompletoCliente.ToString, Reserva.Columnas.NombreCompletoTimonel.ToString).AppendLine()
+            .AppendFormat("      ,T.{0} AS {1}", Entidades.Cliente.Columnas.NombreCliente.ToString, Reserva.Columnas.NombreCompletoTimonel.ToString).AppendLine()
             .AppendFormat("      ,R.{0}", Reserva.Columnas.EsEfectiva.ToString).AppendLine()
             .AppendFormat("      ,R.{0}", Reserva.Columnas.Estado.ToString).AppendLine()
             .AppendFormat("      ,R.{0}", Reserva.Columnas.Activo.ToString).AppendLine()
@@ -355,7 +355,7 @@ Public Class Reservas
             .AppendFormat("      ,D.{0}", Destino.Columnas.Destino.ToString).AppendLine()
             .AppendFormat("      ,R.{0}", Reserva.Columnas.DestinoLibre.ToString).AppendLine()
             .AppendFormat("      ,R.{0}", Reserva.Columnas.IdTimonel.ToString).AppendLine()
-            .AppendFormat("      ,T.{0} AS {1}", Cliente.Columnas.NombreCompletoCliente.ToString, Reserva.Columnas.NombreCompletoTimonel.ToString).AppendLine()
+            .AppendFormat("      ,T.{0} AS {1}", Entidades.Cliente.Columnas.NombreCliente.ToString, Reserva.Columnas.NombreCompletoTimonel.ToString).AppendLine()
             .AppendFormat("      ,R.{0}", Reserva.Columnas.EsEfectiva.ToString).AppendLine()
             .AppendFormat("      ,R.{0}", Reserva.Columnas.Estado.ToString).AppendLine()
             .AppendFormat("      ,R.{0}", Reserva.Columnas.Activo.ToString).AppendLine()
@@ -368,7 +368,7 @@ Public Class Reservas
             ' has no link to the boat.
             .AppendFormat(" LEFT JOIN EmbarcacionesClientes EC ON EC.{0} = E.{1} AND EC.{2} = T.{3}",
                 EmbarcacionCliente.Columnas.IdEmbarcacion.ToString, Entidades.Embarcacion.Columnas.IdEmbarcacion.ToString,
-                EmbarcacionCliente.Columnas.IdCliente.ToString, Cliente.Columnas.IdCliente.ToString).AppendLine()
+                EmbarcacionCliente.Columnas.IdCliente.ToString, Entidades.Cliente.Columnas.IdCliente.ToString).AppendLine()
             .AppendFormat(" WHERE R.{0} = {1}", Reserva.Columnas.IdCliente.ToString, idCliente)
             ' The date bounds apply to FechaAlta, the creation date, while rows are ordered by
             ' departure.
@@ -716,7 +716,7 @@ Public Class Reservas
             .Length = 0
             .AppendLine("SELECT R." & Reserva.Columnas.IdReserva.ToString)
             .AppendLine("      ,R." & Reserva.Columnas.IdCliente.ToString)
-            .AppendLine("      ,C." & Cliente.Columnas.NombreCompletoCliente.ToString)
+            .AppendLine("      ,C." & Entidades.Cliente.Columnas.NombreCliente.ToString)
             .AppendLine("      ,R." & Reserva.Columnas.IdEmbarcacion.ToString)
             .AppendLine("      ,E." & Embarcacion.Columnas.NombreEmbarcacion.ToString)
             .AppendLine("      ,E." & Embarcacion.Columnas.Matricula.ToString)
@@ -743,7 +743,7 @@ Public Class Reservas
             .AppendLine("      ,R." & Reserva.Columnas.VersionNameIzado.ToString)
             .AppendLine("      ,R." & Reserva.Columnas.IdNave.ToString)
             .AppendLine("      ,N." & Nave.Columnas.CodigoNave.ToString)
-            .AppendLine("      ,C." & Cliente.Columnas.NroNavegacionCliente.ToString)
+            .AppendLine("      ,C." & Entidades.Cliente.Columnas.NroNavegacionCliente.ToString)
             .AppendLine("      ,R." & Reserva.Columnas.SaldoCtaCte.ToString)
             .AppendLine("      ,R." & Reserva.Columnas.CantidadFactPendientes.ToString)
             .AppendLine("      ,R." & Reserva.Columnas.Semaforo.ToString)
@@ -768,7 +768,7 @@ Public Class Reservas
             ' Client and boat are filtered by their codes (CodigoCliente, CodigoEmbarcacion), not
             ' by their ids.
             If codigoCliente > 0 Then
-                .AppendLine("   AND C." & Cliente.Columnas.CodigoCliente.ToString & " = " & codigoCliente.ToString)
+                .AppendLine("   AND C." & Entidades.Cliente.Columnas.CodigoCliente.ToString & " = " & codigoCliente.ToString)
             End If
             If codigoEmbarcacion > 0 Then
                 .AppendLine("   AND E." & Embarcacion.Columnas.CodigoEmbarcacion.ToString & " = " & codigoEmbarcacion.ToString)
@@ -823,7 +823,7 @@ Public Class Reservas
             .Length = 0
             .AppendLine("SELECT R." & Reserva.Columnas.IdReserva.ToString)
             .AppendLine("      ,R." & Reserva.Columnas.IdCliente.ToString)
-            .AppendLine("      ,C." & Cliente.Columnas.NombreCompletoCliente.ToString)
+            .AppendLine("      ,C." & Entidades.Cliente.Columnas.NombreCliente.ToString)
             .AppendLine("      ,R." & Reserva.Columnas.IdEmbarcacion.ToString)
             .AppendLine("      ,E." & Embarcacion.Columnas.NombreEmbarcacion.ToString)
             .AppendLine("      ,R." & Reserva.Columnas.CantidadPasajeros.ToString)
@@ -838,7 +838,7 @@ Public Class Reservas
             .AppendLine("      ,RE." & ReservaEstado.Columnas.Estado.ToString)
             .AppendLine("      ,RE." & ReservaEstado.Columnas.Usuario.ToString)
             .AppendLine("      ,RE." & ReservaEstado.Columnas.IdClienteOperacion.ToString)
-            .AppendLine("      ,CO." & Cliente.Columnas.NombreCompletoCliente.ToString & " AS " & ReservaEstado.Columnas.NombreClienteOperacion.ToString)
+            .AppendLine("      ,CO." & Entidades.Cliente.Columnas.NombreCliente.ToString & " AS " & ReservaEstado.Columnas.NombreClienteOperacion.ToString)
             .AppendLine("  FROM ReservasEstados RE")
             .AppendLine("  LEFT JOIN Reservas R ON R." &
                 Reserva.Columnas.IdReserva.ToString & " = RE." & Reserva.Columnas.IdReserva.ToString)
@@ -848,7 +848,7 @@ Public Class Reservas
                 Reserva.Columnas.IdEmbarcacion.ToString & " = R." & Reserva.Columnas.IdEmbarcacion.ToString)
             .AppendLine("  LEFT JOIN Destinos D ON D." &
                 Reserva.Columnas.IdDestino.ToString & " = R." & Reserva.Columnas.IdDestino.ToString)
-            .AppendLine("  LEFT JOIN Clientes CO ON CO." & Cliente.Columnas.IdCliente.ToString & " = RE." & ReservaEstado.Columnas.IdClienteOperacion.ToString)
+            .AppendLine("  LEFT JOIN Clientes CO ON CO." & Entidades.Cliente.Columnas.IdCliente.ToString & " = RE." & ReservaEstado.Columnas.IdClienteOperacion.ToString)
             ' "SALIDA" and "LLEGADA" filter on the reservation's dates; any other value filters on
             ' the time of the history entry. The ORDER BY is held in txt2 so it can follow the
             ' optional filters.

@@ -69,8 +69,8 @@ Public Class BitacoraLecturaDNI
         EncontradoUtilizando
         IdCliente
         CodigoCliente
-        TipoDocCliente
-        NroDocCliente
+        Id_NumberDocPer
+        NumberDocPer
         IdentificacionCred
         FechaBitacora
         'T2120

@@ -755,6 +755,13 @@ Public Class Cliente
         IdCuentaContable
         EsClienteGenerico
         FechaVtoCredencial
+        RazonSocial
+        Calle
+        NumeroCalle
+        Barrio
+        Localidad
+        CodigoPostal
+        NroNavegacionCliente
     End Enum
 
     ''' <summary>
@@ -765,5 +772,8 @@ Public Class Cliente
         ALTA
         ACTIVO
         INACTIVO
+        Asociado
+        SinEmbarcacion
+        PENDIENTE
     End Enum
 End Class

@@ -863,6 +863,7 @@ Public Class Embarcacion
         ALTA
         ENGUARDERIA
         SALIDA
+        BAJA
     End Enum
 
 #End Region
@@ -1134,6 +1135,14 @@ Public Class Recepcion
         Fecha
         IdUsuario
         IdCliente
+        Numero
+        Hora
+        IdDeposito
+        CantAmarraMetros
+        NroParteProA
+        MesesCorrespondeProA
+        ImporteProA
+        Observaciones
     End Enum
 
 #End Region

@@ -122,6 +122,7 @@ Public Class EmbarcacionCliente
         Activo = 4
         ''' <summary>Columna Observacion </summary>
         Observacion = 5
+ Banderin
     End Enum
 
     Public Enum TipoCliente As Integer

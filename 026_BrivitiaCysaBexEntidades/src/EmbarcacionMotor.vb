@@ -242,6 +242,8 @@ Public Class EmbarcacionMotor
         IdTipoCombustible = 10
         ''' <summary>Columna Anio </summary>
         Anio = 11
+ HorasActual
+ PosicionMotor
     End Enum
 End Class
 #End Region

@@ -87,25 +87,29 @@ Public Class Reserva
         Activo
         IdTimonel
         NombreTimonel
-        FechaSolicitud
-        FechaBotado
-        FechaIzado
+        FechaAlta
+        FechaHoraBotada
+        FechaHoraIzada
         IdNave
-        UsuarioSolicitud
+        UsuarioAlta
         UsuarioBotado
         UsuarioIzado
         DeviceIdBotado
         DeviceIdIzado
-        AppVersionCodeBotado
-        AppVersionCodeIzado
-        AppVersionNameBotado
-        AppVersionNameIzado
+        VersionCodeBotado
+        VersionCodeIzado
+        VersionNameBotado
+        VersionNameIzado
         IdTurnoUnico
         ActualizaVtoTimonel
         IdCama
         SaldoCtaCte
         CantidadFactPendientes
         Semaforo
+        Observacion
+        NombreCompletoTimonel
+        FechaReserva
+        HoraLlegadaPrevista
     End Enum
 
 #End Region

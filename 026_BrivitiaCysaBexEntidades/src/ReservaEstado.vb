@@ -76,9 +76,9 @@ Public Class ReservaEstado
     ''' </summary>
     Enum Columnas
         IdReserva
-        Fecha
+        FechaHora
         Estado
-        IdUsuario
+        Usuario
         IdClienteOperacion
         NombreClienteOperacion
     End Enum

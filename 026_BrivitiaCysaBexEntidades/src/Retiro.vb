@@ -219,6 +219,15 @@ Public Class Retiro
         Tipo
         IdMotivoRetiro
         IdCliente
+        Numero
+        Hora
+        IdDeposito
+        CantAmarraMetros
+        NroParteProA
+        MesesCorrespondeProA
+        ImporteProA
+        Observaciones
+        DocumentoAduanero
     End Enum
 
 #End Region

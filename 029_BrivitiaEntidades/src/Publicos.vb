@@ -31,6 +31,15 @@ Public Class Publicos
         End Get
     End Property
 
+    ''' <summary>
+    ''' Carpeta local bajo la que está la carpeta Brivitia (la que contiene CarpetaBrivitia), terminada en separador.
+    ''' </summary>
+    Public Shared ReadOnly Property DriverBase As String
+        Get
+            Return Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & Path.DirectorySeparatorChar
+        End Get
+    End Property
+
     Public Shared ReadOnly Property CarpetaLOGs As String
         Get
             Return CarpetaBrivitia & "LOGs" & Path.DirectorySeparatorChar

@@ -165,6 +165,15 @@ Public Class Comunes
         stb.AppendLine(String.Format("   AND {0}.IdSucursal IN ({1})", prefijo, String.Join(", ", sucursales.Select(Function(s) s.Id.ToString(Globalization.CultureInfo.InvariantCulture)))))
     End Sub
 
+    ''' <summary>
+    ''' Appends "AND alias.IdCategoria IN (...)" for a non-empty list of categories. Each vertical has
+    ''' its own category entity, so IdCategoria is read late-bound.
+    ''' </summary>
+    Public Shared Sub GetListaCategoriasMultiples(ByVal stb As StringBuilder, ByVal categorias As IEnumerable(Of Object), ByVal prefijo As String)
+        If categorias Is Nothing OrElse Not categorias.Any() Then Return
+        stb.AppendLine(String.Format("   AND {0}.IdCategoria IN ({1})", prefijo, String.Join(", ", categorias.Select(Function(c) CLng(c.IdCategoria).ToString(Globalization.CultureInfo.InvariantCulture)))))
+    End Sub
+
 #End Region
 
 End Class

@@ -1,0 +1,8 @@
+''' <summary>
+''' A boat category of CysaBex.
+''' </summary>
+<Serializable()>
+Public Class CategoriaEmbarcacion
+    Inherits Brivitia.Entidades.CategoriaEmbarcacion
+
+End Class

@@ -1,0 +1,15 @@
+''' <summary>
+''' A kind of tax on a voucher (IdTipoImpuesto of VentasImpuestos).
+''' </summary>
+<Serializable()>
+Public Class TipoImpuesto
+    Inherits Entidad
+
+    Public Property IdTipoImpuesto As String
+    Public Property NombreTipoImpuesto As String
+
+    Public Enum Tipos
+        IVA
+        ResponsableInscripto
+    End Enum
+End Class

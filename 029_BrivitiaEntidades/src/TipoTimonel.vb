@@ -1,0 +1,15 @@
+''' <summary>
+''' A helmsman's licence class.
+''' </summary>
+<Serializable()>
+Public Class TipoTimonel
+    Inherits Entidad
+
+    Public Property IdTipoTimonel As Integer
+    Public Property NombreTipoTimonel As String
+
+    Public Enum Columnas
+        IdTipoTimonel
+        NombreTipoTimonel
+    End Enum
+End Class
