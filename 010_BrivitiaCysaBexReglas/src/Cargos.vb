@@ -231,7 +231,7 @@ Public Class Cargos
     ''' The snapshot period is chosen exactly as in GetCargosParaBanco, with 0 when tomaFoto is
     ''' off or no snapshot row exists.
     ''' </summary>
-    Public Function GetCargosParaPMC(IdSucursal As Integer, categorias() As Categoria, tomaFoto As Boolean) As DataTable
+    Public Function GetCargosParaPMC(IdSucursal As Integer, categorias() As Entidades.Categoria, tomaFoto As Boolean) As DataTable
         Dim dt As DataTable
         Try
             da.OpenConection()

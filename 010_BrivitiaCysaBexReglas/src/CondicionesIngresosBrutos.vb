@@ -15,19 +15,19 @@ Public Class CondicionesIngresosBrutos
     End Sub
 
 #Region "Metodos Generador"
-    Public Overrides Sub Insertar(entidad As Entidades.Entidad)
+    Public Overrides Sub Insertar(entidad As Brivitia.Entidades.Entidad)
         EjecutaSP(entidad, TipoSP.Insert)
     End Sub
 
-    Public Overrides Sub Actualizar(entidad As Entidades.Entidad)
+    Public Overrides Sub Actualizar(entidad As Brivitia.Entidades.Entidad)
         EjecutaSP(entidad, TipoSP.Update)
     End Sub
 
-    Public Overrides Sub Borrar(entidad As Entidades.Entidad)
+    Public Overrides Sub Borrar(entidad As Brivitia.Entidades.Entidad)
         EjecutaSP(entidad, TipoSP.Delete)
     End Sub
 
-    Public Overrides Function Buscar(entidad As Entidades.Buscar) As DataTable
+    Public Overrides Function Buscar(entidad As Brivitia.Entidades.Buscar) As DataTable
         Dim SQL As New System.Text.StringBuilder("")
         SelectFiltrado(SQL)
         ' The column name cannot be quoted, so only names that pass ColumnaBusqueda reach the

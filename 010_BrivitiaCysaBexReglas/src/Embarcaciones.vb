@@ -1420,7 +1420,7 @@ Partial Public Class Embarcaciones
     End Sub
 #End Region
 #Region "Liquidaciones"
-    Public Function GetLiquidacionesEmbarcaciones(ByVal Tabla As String, ByVal PeriodoDesde As Integer, ByVal PeriodoHasta As Integer, ByVal tipo As Liquidacion.TipoLiquidacion?) As DataTable
+    Public Function GetLiquidacionesEmbarcaciones(ByVal Tabla As String, ByVal PeriodoDesde As Integer, ByVal PeriodoHasta As Integer, ByVal tipo As Entidades.Liquidacion.TipoLiquidacion?) As DataTable
         Dim dt As DataTable
         Try
             da.OpenConection()

@@ -102,7 +102,7 @@ Public Class EmbarcacionesClientes
                                       mostrarNombres, situacion)
     End Function
 
-    Public Function GetLiquidacionesEmbarcacionesClientes(ByVal Tabla As String, ByVal PeriodoDesde As Integer, ByVal PeriodoHasta As Integer, ByVal tipo As Liquidacion.TipoLiquidacion?) As DataTable
+    Public Function GetLiquidacionesEmbarcacionesClientes(ByVal Tabla As String, ByVal PeriodoDesde As Integer, ByVal PeriodoHasta As Integer, ByVal tipo As Entidades.Liquidacion.TipoLiquidacion?) As DataTable
         Return EjecutaConConexion(Function()
                                       Dim strPlan As New SqlServer.LiquidacionesTablas(Me.da)
                                       Dim strTipoLiq As String = String.Empty

@@ -51,7 +51,7 @@ Public Class EmbarcacionesVencimientos
     ''' A due date is keyed by vessel, type and due date together, and deletion sends only these
     ''' three. A tipo with no Case here does nothing.
     ''' </summary>
-    Private Sub EjecutaSP(ByVal en As Entidades.EmbarcacionVencimiento, ByVal tipo As Base.TipoSP)
+    Private Sub EjecutaSP(ByVal en As Entidades.EmbarcacionVencimiento, ByVal tipo As TipoSP)
 
         Dim _SqlDatosGenerales As New Brivitia.CysaBex.SqlServer.EmbarcacionesVencimientos(da)
         With en

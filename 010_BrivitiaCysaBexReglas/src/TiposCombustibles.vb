@@ -69,7 +69,7 @@ Public Class TiposCombustibles
     ''' Insert sends IdTipoCombustible as given, and nothing here assigns it. TipoSP values with no
     ''' Case, such as merge, do nothing.
     ''' </summary>
-    Private Sub EjecutaSP(ByVal en As Entidades.TipoCombustible, ByVal tipo As Base.TipoSP)
+    Private Sub EjecutaSP(ByVal en As Entidades.TipoCombustible, ByVal tipo As TipoSP)
         Dim _SqlTiposCombustibles As New Brivitia.CysaBex.SqlServer.TiposCombustibles(da)
         With en
             Select Case tipo

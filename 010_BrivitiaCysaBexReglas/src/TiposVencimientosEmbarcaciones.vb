@@ -17,21 +17,21 @@ Public Class TiposVencimientosEmbarcaciones
     End Sub
 
 #Region "Metodos Generador"
-    Public Overrides Sub Insertar(entidad As Entidades.Entidad)
+    Public Overrides Sub Insertar(entidad As Brivitia.Entidades.Entidad)
         ' The header row and its day rows are written inside the same EjecutaConTransaccion
         ' call.
         EjecutaConTransaccion(Sub() EjecutaSP(entidad, TipoSP.Insert))
     End Sub
 
-    Public Overrides Sub Actualizar(entidad As Entidades.Entidad)
+    Public Overrides Sub Actualizar(entidad As Brivitia.Entidades.Entidad)
         EjecutaConTransaccion(Sub() EjecutaSP(entidad, TipoSP.Update))
     End Sub
 
-    Public Overrides Sub Borrar(entidad As Entidades.Entidad)
+    Public Overrides Sub Borrar(entidad As Brivitia.Entidades.Entidad)
         EjecutaConTransaccion(Sub() EjecutaSP(entidad, TipoSP.Delete))
     End Sub
 
-    Public Overrides Function Buscar(entidad As Entidades.Buscar) As DataTable
+    Public Overrides Function Buscar(entidad As Brivitia.Entidades.Buscar) As DataTable
         Return (New Brivitia.CysaBex.SqlServer.TiposVencimientosEmbarcaciones(da)).Buscar(entidad.Columna, entidad.Valor.ToString)
     End Function
     Public Overrides Function GetAll() As DataTable
@@ -41,7 +41,7 @@ Public Class TiposVencimientosEmbarcaciones
     ''' Day rows are inserted after the header and deleted before it, so they never point at a
     ''' missing type. An update replaces the whole day list with emb.Dias.
     ''' </summary>
-    Private Sub EjecutaSP(entidad As Entidad, tipo As TipoSP)
+    Private Sub EjecutaSP(entidad As Brivitia.Entidades.Entidad, tipo As TipoSP)
         Dim emb As TipoVencimientoEmbarcacion = DirectCast(entidad, TipoVencimientoEmbarcacion)
         Dim R As New Brivitia.CysaBex.SqlServer.TiposVencimientosEmbarcaciones(da)
         Dim rDias As New TiposVencimientosEmbarcacionesDiasDias(da)

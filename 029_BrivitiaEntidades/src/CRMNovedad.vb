@@ -11,6 +11,10 @@ Public Class CRMNovedad
     Public Property IdEmpresa As Integer
     Public Property Descripcion As String
     Public Property Fecha As Date
+    Public Property IdEstadoNovedad As Integer
+    Public Property FechaEstadoNovedad As Date?
+    Public Property Interlocutor As String
+    Public Property IdCliente As Long
 
     Public Enum Columnas
         IdNovedad
@@ -20,5 +24,9 @@ Public Class CRMNovedad
         IdSucursal
         Descripcion
         Fecha
+        IdEstadoNovedad
+        FechaEstadoNovedad
+        Interlocutor
+        IdCliente
     End Enum
 End Class
