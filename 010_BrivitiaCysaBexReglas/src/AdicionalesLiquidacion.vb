@@ -63,15 +63,15 @@ Public Class AdicionalesLiquidacion
             .Columns.Add(AdicionalLiquidacion.ColumnasAdicionales.MontoTotal.ToString, GetType(Decimal))
             .Columns.Add(AdicionalLiquidacion.Columnas.ModificaCantidad.ToString, GetType(Boolean))
             .Columns.Add(AdicionalLiquidacion.Columnas.Producto.ToString, GetType(String))
-            .Columns.Add(Brivitia.Entidades.Producto.Columnas.Nombre.ToString, GetType(String))
+            .Columns.Add(Brivitia.Entidades.Producto.Columnas.NombreProducto.ToString, GetType(String))
         End With
 
         Dim drDestino As DataRow
 
         For Each drOrigen As DataRow In dtOrigen.Rows
             drDestino = dtDestino.NewRow
-            drDestino(AdicionalLiquidacion.Columnas.IdAdicional.ToString) = Integer.Parse(drOrigen(AdicionalLiquidacion.Columnas.IdAdicional.ToString).ToString)
-            drDestino(AdicionalLiquidacion.Columnas.Nombre.ToString) = drOrigen(AdicionalLiquidacion.Columnas.Nombre.ToString).ToString
+            drDestino(AdicionalLiquidacion.Columnas.IdAdicional.ToString) = Integer.Parse(drOrigen(AdicionalLiquidacion.Columnas.IdAdicionalLiquidacion.ToString).ToString)
+            drDestino(AdicionalLiquidacion.Columnas.Nombre.ToString) = drOrigen(AdicionalLiquidacion.Columnas.NombreAdicionalLiquidacion.ToString).ToString
             drDestino(AdicionalLiquidacion.Columnas.Monto.ToString) = Decimal.Parse(drOrigen(AdicionalLiquidacion.Columnas.Monto.ToString).ToString)
             ' Boolean.Parse accepts only "True" or "False" text, so these source columns must
             ' hold Boolean values, not 0 or 1.
@@ -104,9 +104,9 @@ Public Class AdicionalesLiquidacion
             ' MontoTotal starts equal to Monto: for a Monto of 150.00 it is also 150.00.
             drDestino(AdicionalLiquidacion.ColumnasAdicionales.MontoTotal.ToString) = Decimal.Parse(drOrigen(AdicionalLiquidacion.Columnas.Monto.ToString).ToString)
             ' Producto and the product name are copied as they come, DBNull included.
-            drDestino(AdicionalLiquidacion.Columnas.Producto.ToString) = drOrigen(AdicionalLiquidacion.Columnas.Producto.ToString)
+            drDestino(AdicionalLiquidacion.Columnas.Producto.ToString) = drOrigen(AdicionalLiquidacion.Columnas.IdProducto.ToString)
 
-            drDestino(Brivitia.Entidades.Producto.Columnas.Nombre.ToString) = drOrigen(Brivitia.Entidades.Producto.Columnas.Nombre.ToString)
+            drDestino(Brivitia.Entidades.Producto.Columnas.NombreProducto.ToString) = drOrigen(Brivitia.Entidades.Producto.Columnas.NombreProducto.ToString)
 
             dtDestino.Rows.Add(drDestino)
         Next
@@ -161,8 +161,8 @@ Public Class AdicionalesLiquidacion
     ''' </summary>
     Private Sub CargarUno(ByVal o As AdicionalLiquidacion, ByVal dr As DataRow)
         With o
-            o.IdAdicionalLiquidacion = Integer.Parse(dr(AdicionalLiquidacion.Columnas.IdAdicional.ToString).ToString)
-            o.NombreAdicionalLiquidacion = dr(AdicionalLiquidacion.Columnas.Nombre.ToString).ToString
+            o.IdAdicionalLiquidacion = Integer.Parse(dr(AdicionalLiquidacion.Columnas.IdAdicionalLiquidacion.ToString).ToString)
+            o.NombreAdicionalLiquidacion = dr(AdicionalLiquidacion.Columnas.NombreAdicionalLiquidacion.ToString).ToString
             o.Monto = Decimal.Parse(dr(AdicionalLiquidacion.Columnas.Monto.ToString).ToString)
             o.Activo = Boolean.Parse(dr(AdicionalLiquidacion.Columnas.Activo.ToString).ToString)
             o.ImprimeVoucher = Boolean.Parse(dr(AdicionalLiquidacion.Columnas.ImprimeVoucher.ToString).ToString)
@@ -188,8 +188,8 @@ Public Class AdicionalesLiquidacion
             End If
             ' Producto is set only when the column has a value; otherwise it keeps what the
             ' new entity holds.
-            If Not IsDBNull(dr(AdicionalLiquidacion.Columnas.Producto.ToString)) Then
-                .Producto = New Brivitia.Reglas.Productos(da).GetUno(dr(AdicionalLiquidacion.Columnas.Producto.ToString).ToString, False, False, AccionesSiNoExisteRegistro.Ninguna)
+            If Not IsDBNull(dr(AdicionalLiquidacion.Columnas.IdProducto.ToString)) Then
+                .Producto = New Brivitia.Reglas.Productos(da).GetUno(dr(AdicionalLiquidacion.Columnas.IdProducto.ToString).ToString, False, False, AccionesSiNoExisteRegistro.Ninguna)
             End If
         End With
     End Sub

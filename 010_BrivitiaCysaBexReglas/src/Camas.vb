@@ -191,8 +191,8 @@ Public Class Camas
 
             ' The group is loaded only for racks used in charges that have a group id. Every
             ' other rack gets an empty GrupoCama, so GrupoCama is never Nothing after loading.
-            If .SeUtilizaEnCargos And Not IsDBNull(dr(Cama.Columnas.IdGrupoCamas.ToString)) Then
-                .GrupoCama = New Brivitia.Reglas.GruposCamas().GetUno(dr(Cama.Columnas.IdGrupoCamas.ToString))
+            If .SeUtilizaEnCargos And Not IsDBNull(dr(Cama.Columnas.IdGrupoCama.ToString)) Then
+                .GrupoCama = New Brivitia.Reglas.GruposCamas().GetUno(dr(Cama.Columnas.IdGrupoCama.ToString))
             Else
                 .GrupoCama = New GrupoCama
             End If

@@ -174,8 +174,8 @@ Public Class CamasClientes
     ''' </summary>
     Private Sub CargarUno(ByVal o As CysaBex.Entidades.CamaCliente, ByVal dr As DataRow)
         With o
-            .Cliente = New Clientes(da)._GetUno(dr.Field(Of Long)(o.Columnas.Cliente.ToString()))
-            .Cama = New Camas(da).GetUno(dr.Field(Of Long)(o.Columnas.Cama.ToString()).ToInteger)
+            .Cliente = New Clientes(da)._GetUno(dr.Field(Of Long)(o.Columnas.IdCliente.ToString()))
+            .Cama = New Camas(da).GetUno(dr.Field(Of Long)(o.Columnas.IdCama.ToString()).ToInteger)
             .Tipo = dr.Field(Of String)(o.Columnas.Tipo.ToString())
             .Cargos = dr.Field(Of Boolean)(o.Columnas.Cargos.ToString())
             .UsuarioEmbarcacion = dr.Field(Of Boolean)(o.Columnas.UsuarioEmbarcacion.ToString())

@@ -405,7 +405,7 @@ Public Class Clientes
                         dir.Insertar(en.IdCliente, en.Direcciones)
                     End If
 
-                    aq.Insertar("Clientes", Brivitia.Entidades.OperacionesAuditorias.Insercion, en.Usuario, "IdCliente = " & en.IdCliente.ToString(), True)
+                    aq.Insertar("Clientes", Brivitia.Entidades.OperacionesAuditorias.Alta, en.Usuario, "IdCliente = " & en.IdCliente.ToString(), True)
 
                     If en.Actividades IsNot Nothing Then
                         For Each r As System.Data.DataRow In en.Actividades.Rows
@@ -441,16 +441,16 @@ Public Class Clientes
                     If vDtAuditorias.Rows.Count > 0 Then
                         Dim vInactivado As Boolean = True
                         If vInactivado = ((Not en.Activo) And Boolean.Parse(vDtAuditorias.Rows(0)("Activo").ToString())) Then
-                            vAccion = Brivitia.Entidades.OperacionesAuditorias.Inactivacion
+                            vAccion = Brivitia.Entidades.OperacionesAuditorias.Baja
                         Else
                             If vInactivado = (en.Activo And Not Boolean.Parse(vDtAuditorias.Rows(0)("Activo").ToString())) Then
-                                vAccion = Brivitia.Entidades.OperacionesAuditorias.Insercion
+                                vAccion = Brivitia.Entidades.OperacionesAuditorias.Alta
                             Else
-                                vAccion = Brivitia.Entidades.OperacionesAuditorias.ModificacionActual
+                                vAccion = Brivitia.Entidades.OperacionesAuditorias.Modificacion
                             End If
                         End If
                     Else
-                        vAccion = Brivitia.Entidades.OperacionesAuditorias.Insercion
+                        vAccion = Brivitia.Entidades.OperacionesAuditorias.Alta
                     End If
 
                     Dim tabDir As New ClientesDirecciones(da)
@@ -478,7 +478,7 @@ Public Class Clientes
                     BorrarEmbarcacionClientes(en)
                     CamasClientes_D(en)
                     'Auditar
-                    aq.Insertar("Clientes", Brivitia.Entidades.OperacionesAuditorias.Borrado, en.Usuario, "IdCliente = " & en.IdCliente.ToString(), True)
+                    aq.Insertar("Clientes", Brivitia.Entidades.OperacionesAuditorias.Eliminacion, en.Usuario, "IdCliente = " & en.IdCliente.ToString(), True)
                     '---Elimino los estados del cliente
                     objEstados.ClientesEstados_D(en.IdCliente)
                     'Elimina el Cliente
@@ -624,8 +624,8 @@ Public Class Clientes
             If IsNumeric(dr(Entidades.Cliente.Columnas.NivelAutorizacion.ToString()).ToString()) Then
                 .NivelAutorizacion = Short.Parse(dr(Entidades.Cliente.Columnas.NivelAutorizacion.ToString()).ToString())
             End If
-            If IsNumeric(dr(Entidades.Cliente.Columnas.CuentaContable.ToString()).ToString()) Then
-                .CuentaContable = New Brivitia.Reglas.ContabilidadCuentas(da)._GetUna(Long.Parse(dr(Entidades.Cliente.Columnas.CuentaContable.ToString()).ToString()))
+            If IsNumeric(dr(Entidades.Cliente.Columnas.IdCuentaContable.ToString()).ToString()) Then
+                .CuentaContable = New Brivitia.Reglas.ContabilidadCuentas(da)._GetUna(Long.Parse(dr(Entidades.Cliente.Columnas.IdCuentaContable.ToString()).ToString()))
             End If
             .EsClienteGenerico = Boolean.Parse(dr(Entidades.Cliente.Columnas.EsClienteGenerico.ToString()).ToString())
 
@@ -1459,7 +1459,7 @@ Public Class Clientes
         Dim embActuales = objEmbCli._GetTodosPorCliente(en.IdCliente)
         For Each list In embActuales
             If Not en.Embarcaciones.Any(Function(e) e.Equals(list)) Then
-                rg.Insertar("EmbarcacionesClientes", Brivitia.Entidades.OperacionesAuditorias.Borrado, en.Usuario, "IdCliente = " & en.IdCliente.ToString() & " And IdEmbarcacion = " & list.IdEmbarcacion.ToString(), True)
+                rg.Insertar("EmbarcacionesClientes", Brivitia.Entidades.OperacionesAuditorias.Eliminacion, en.Usuario, "IdCliente = " & en.IdCliente.ToString() & " And IdEmbarcacion = " & list.IdEmbarcacion.ToString(), True)
             End If
         Next
 
@@ -1470,10 +1470,10 @@ Public Class Clientes
             Dim emb = embActuales.FirstOrDefault(Function(e) e.Equals(list))
             If emb IsNot Nothing Then
                 If Not emb.TodosLosAtributosIguales(list) Then
-                    rg.Insertar("EmbarcacionesClientes", Brivitia.Entidades.OperacionesAuditorias.ModificacionActual, en.Usuario, "IdCliente = " & en.IdCliente.ToString() & " And IdEmbarcacion = " & list.IdEmbarcacion.ToString(), True)
+                    rg.Insertar("EmbarcacionesClientes", Brivitia.Entidades.OperacionesAuditorias.Modificacion, en.Usuario, "IdCliente = " & en.IdCliente.ToString() & " And IdEmbarcacion = " & list.IdEmbarcacion.ToString(), True)
                 End If
             Else
-                rg.Insertar("EmbarcacionesClientes", Brivitia.Entidades.OperacionesAuditorias.Insercion, en.Usuario, "IdCliente = " & en.IdCliente.ToString() & " And IdEmbarcacion = " & list.IdEmbarcacion.ToString(), True)
+                rg.Insertar("EmbarcacionesClientes", Brivitia.Entidades.OperacionesAuditorias.Alta, en.Usuario, "IdCliente = " & en.IdCliente.ToString() & " And IdEmbarcacion = " & list.IdEmbarcacion.ToString(), True)
             End If
         Next
 
@@ -1879,7 +1879,7 @@ Public Class Clientes
                                         Not saldoAcciones = saldoInformado) Then
 
                 sql.ActualizaSaldoAcciones(idCliente, cantidadDeAccionesAdquiridas, cantidadDeEmbarcacionesPropias, saldoAcciones)
-                Call New Brivitia.Reglas.Auditorias(da).Insertar("Clientes", Brivitia.Entidades.OperacionesAuditorias.Insercion, Brivitia.Entidades.Usuario.Actual.Nombre, "IdCliente = " & idCliente.ToString(), True)
+                Call New Brivitia.Reglas.Auditorias(da).Insertar("Clientes", Brivitia.Entidades.OperacionesAuditorias.Alta, Brivitia.Entidades.Usuario.Actual.Nombre, "IdCliente = " & idCliente.ToString(), True)
             End If
             If iniciaTransaccion Then da.CommitTransaction()
         Catch ex As Exception

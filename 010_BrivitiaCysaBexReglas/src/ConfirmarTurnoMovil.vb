@@ -91,10 +91,10 @@ Public Class ConfirmarTurnoMovil
             Dim estado = dtConfirmada(0).Field(Of String)(Reserva.Columnas.Estado.ToString)
 
             Select Case estado
-                Case ReservasEstados.Vencida.ToString
+                Case Reserva.Estados.VENCIDA.ToString
                     result.PuedeConfirmar = False
                     result.AgregarMensaje("Su turno se encuentra vencido")
-                Case ReservasEstados.Activa.ToString
+                Case Reserva.Estados.ACTIVA.ToString
                     result.PuedeConfirmar = False
                     result.AgregarMensaje("Su reserva ya se encuentra activa")
             End Select
@@ -121,9 +121,9 @@ Public Class ConfirmarTurnoMovil
 
             Dim res As New Reserva
             res.IdReserva = dtReservas(0).Field(Of Long)(Reserva.Columnas.IdReserva.ToString)
-            res.Estado = ReservasEstados.Activa
+            res.Estado = Reserva.Estados.ACTIVA.ToString
             res.Embarcacion.IdEmbarcacion = dtReservas(0).Field(Of Long)(Reserva.Columnas.IdEmbarcacion.ToString)
-            res.Cliente.IdCliente = dtReservas(0).Field(Of Long)(Cliente.Columnas.IdCliente.ToString)
+            res.Cliente.IdCliente = dtReservas(0).Field(Of Long)(Entidades.Cliente.Columnas.IdCliente.ToString)
             res.Usuario = Usuario.Actual.Nombre
 
             Dim regla As New Reservas(da)

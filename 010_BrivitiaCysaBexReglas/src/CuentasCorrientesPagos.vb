@@ -36,4 +36,13 @@ Public Class CuentasCorrientesPagos
 
         Return tabla
     End Function
+
+    ''' <summary>
+    ''' The current-account balance (Saldo) of a branch, a client, a client category or a boat (each
+    ''' one left out when Nothing), on the caller's connection. IMPORTE2 is the third-party cheques still
+    ''' held, which these programs do not keep: it is always empty.
+    ''' </summary>
+    Public Function _GetSaldosCtaCte(ByVal idSucursal As Integer?, ByVal idCliente As Long?, ByVal idCategoria As Integer?, ByVal idEmbarcacion As Long?) As DataTable
+        Return New SqlServer.CuentasCorrientes(da).GetSaldosCtaCte(idSucursal, idCliente, idCategoria, idEmbarcacion)
+    End Function
 End Class

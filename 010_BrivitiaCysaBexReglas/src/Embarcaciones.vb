@@ -121,7 +121,7 @@ Partial Public Class Embarcaciones
                     'Fin CysaBex_NET_R883
 
                     'Auditorias
-                    r3.Insertar("Embarcaciones", OperacionesAuditorias.Insertar, en.Usuario, "IdEmbarcacion = " & en.IdEmbarcacion.ToString(), False)
+                    r3.Insertar("Embarcaciones", OperacionesAuditorias.Alta, en.Usuario, "IdEmbarcacion = " & en.IdEmbarcacion.ToString(), False)
 
                 Case TipoSP.Actualizar
                     ' The stored row is read before updating, so the old berth and old Estado
@@ -174,14 +174,14 @@ Partial Public Class Embarcaciones
                     If dtAuditoria.Rows.Count > 0 Then
                         Dim BOOL_INACTIVO As Boolean = True
                         If BOOL_INACTIVO = (Not en.Activo And Boolean.Parse(dtAuditoria.Rows(0)("Activo").ToString())) Then
-                            operacionAuditoria = OperacionesAuditorias.Inactivar
+                            operacionAuditoria = OperacionesAuditorias.Baja
                         ElseIf BOOL_INACTIVO = (en.Activo And Not Boolean.Parse(dtAuditoria.Rows(0)("Activo").ToString())) Then
-                            operacionAuditoria = OperacionesAuditorias.Insertar
+                            operacionAuditoria = OperacionesAuditorias.Alta
                         Else
-                            operacionAuditoria = OperacionesAuditorias.Modificar
+                            operacionAuditoria = OperacionesAuditorias.Modificacion
                         End If
                     Else
-                        operacionAuditoria = OperacionesAuditorias.Insertar
+                        operacionAuditoria = OperacionesAuditorias.Alta
                     End If
                     r3.Insertar("Embarcaciones", operacionAuditoria, en.Usuario, "IdEmbarcacion = " & en.IdEmbarcacion.ToString(), False)
 
@@ -189,7 +189,7 @@ Partial Public Class Embarcaciones
                     ' The audit row is written first, under the current user, before any
                     ' dependent row is removed.
                     en.Usuario = Usuario.Actual.Nombre
-                    r3.Insertar("Embarcaciones", OperacionesAuditorias.Eliminar, en.Usuario, "IdEmbarcacion = " & en.IdEmbarcacion.ToString(), False)
+                    r3.Insertar("Embarcaciones", OperacionesAuditorias.Eliminacion, en.Usuario, "IdEmbarcacion = " & en.IdEmbarcacion.ToString(), False)
 
                     ' The berth goes back to ALTA under the same rule as in Actualizar: only
                     ' when GetAsignacionDeCama returns 1.
@@ -381,7 +381,7 @@ Partial Public Class Embarcaciones
             Eliminados = rEmbClte._GetTodosPorEmbarcacion(en.IdEmbarcacion)
             For Each o As EmbarcacionCliente In Eliminados
                 If Not en.Clientes.Any(Function(e) e.Equals(o)) Then
-                    r3.Insertar("EmbarcacionesClientes", OperacionesAuditorias.Eliminar, en.Usuario, "IdCliente = " & o.IdCliente.ToString & " And IdEmbarcacion = " & en.IdEmbarcacion.ToString(), True)
+                    r3.Insertar("EmbarcacionesClientes", OperacionesAuditorias.Eliminacion, en.Usuario, "IdCliente = " & o.IdCliente.ToString & " And IdEmbarcacion = " & en.IdEmbarcacion.ToString(), True)
                 End If
             Next
             ' Nothing is updated in place: every link is deleted and inserted again.
@@ -393,10 +393,10 @@ Partial Public Class Embarcaciones
                     ' Only links whose attributes differ from the stored ones produce a
                     ' Modificar audit.
                     If Not Existente.TodosLosAtributosIguales(o) Then
-                        r3.Insertar("EmbarcacionesClientes", OperacionesAuditorias.Modificar, en.Usuario, "IdCliente = " & o.IdCliente.ToString & " And IdEmbarcacion = " & en.IdEmbarcacion.ToString(), True)
+                        r3.Insertar("EmbarcacionesClientes", OperacionesAuditorias.Modificacion, en.Usuario, "IdCliente = " & o.IdCliente.ToString & " And IdEmbarcacion = " & en.IdEmbarcacion.ToString(), True)
                     End If
                 Else 'Es nuevo
-                    r3.Insertar("EmbarcacionesClientes", OperacionesAuditorias.Insertar, en.Usuario, "IdCliente = " & o.IdCliente.ToString & " And IdEmbarcacion = " & en.IdEmbarcacion.ToString(), True)
+                    r3.Insertar("EmbarcacionesClientes", OperacionesAuditorias.Alta, en.Usuario, "IdCliente = " & o.IdCliente.ToString & " And IdEmbarcacion = " & en.IdEmbarcacion.ToString(), True)
                 End If
             Next
         Catch ex As Exception
@@ -485,7 +485,7 @@ Partial Public Class Embarcaciones
         r.ActualizarFecha(recepcion.Embarcacion.IdEmbarcacion, Embarcacion.Columnas.FechaRetiro.ToString(), Date.MinValue)
 
         Dim rAud As New Brivitia.Reglas.Auditorias(da)
-        rAud.Insertar("Embarcaciones", OperacionesAuditorias.Modificar, recepcion.IdUsuario, "IdEmbarcacion = " & recepcion.Embarcacion.IdEmbarcacion.ToString(), True)
+        rAud.Insertar("Embarcaciones", OperacionesAuditorias.Modificacion, recepcion.IdUsuario, "IdEmbarcacion = " & recepcion.Embarcacion.IdEmbarcacion.ToString(), True)
 
         'Marca las embarcacion a TEMPORADA --R854
         Dim rTur As New Brivitia.SqlServer.TurnosCalendarios(da, Brivitia.Reglas.Publicos.IDAplicacionSinergia)
@@ -506,19 +506,19 @@ Partial Public Class Embarcaciones
     End Sub
 
     ''' <summary>
-    ''' The debt check applies in three cases: the setting is SiempreQEsCl; or it is
-    ''' SoloClienteSiempreUltMes with a definitive withdrawal ("D"); or it is
-    ''' SoloClienteEnTemporada with a season withdrawal ("T"). Otherwise no debt is checked.
+    ''' The debt check applies in three cases: the setting is AMBOS; or it is
+    ''' DEFINITIVO with a definitive withdrawal ("D"); or it is
+    ''' TRANSITORIO with a season withdrawal ("T"). Otherwise no debt is checked.
     ''' </summary>
     Private Sub _GrabarRetiro(ByVal retiro As Retiro, ByVal situacion As String, ByVal tipoRetiro As String, ByVal TipoControlDeuda As Retiro.ControlaDeuda)
-        If (Publicos.RetiroControlaDeudaCliente = Retiro.ControlaDeudaCliente.SiempreQEsCl Or _
-           (Publicos.RetiroControlaDeudaCliente = Retiro.ControlaDeudaCliente.SoloClienteSiempreUltMes And tipoRetiro = "D") Or _
-           (Publicos.RetiroControlaDeudaCliente = Retiro.ControlaDeudaCliente.SoloClienteEnTemporada And tipoRetiro = "T")) Then
+        If (Publicos.RetiroControlaDeudaCliente = Retiro.ControlaDeudaCliente.AMBOS Or _
+           (Publicos.RetiroControlaDeudaCliente = Retiro.ControlaDeudaCliente.DEFINITIVO And tipoRetiro = "D") Or _
+           (Publicos.RetiroControlaDeudaCliente = Retiro.ControlaDeudaCliente.TRANSITORIO And tipoRetiro = "T")) Then
             Dim rCCPagos As New CuentasCorrientesPagos(da)
             Dim dtSaldos As DataTable
             ' The balance is read for the client alone or for the boat, as TipoControlDeuda
             ' asks.
-            If TipoControlDeuda = Retiro.ControlaDeuda.SoloCliente Then ''Esto viene porque en la web se puede retirar por cliente o embarcacion
+            If TipoControlDeuda = Retiro.ControlaDeuda.CLIENTE Then ''Esto viene porque en la web se puede retirar por cliente o embarcacion
                 dtSaldos = rCCPagos._GetSaldosCtaCte(Nothing, retiro.IdCliente, Nothing, Nothing)
             Else
                 dtSaldos = rCCPagos._GetSaldosCtaCte(Nothing, Nothing, Nothing, retiro.Embarcacion.IdEmbarcacion)
@@ -539,7 +539,7 @@ Partial Public Class Embarcaciones
             If TotalImporte > 0 Then
                 Dim rCL As New Clientes(da)
                 Dim rEMB As New Embarcaciones(da)
-                Dim EMedR As Cliente
+                Dim EMedR As Entidades.Cliente
                 Dim EMed As Embarcacion
 
                 EMedR = rCL._GetUno(retiro.IdCliente)
@@ -561,7 +561,7 @@ Partial Public Class Embarcaciones
         r.ActualizarEstado(retiro.Embarcacion.IdEmbarcacion, Embarcacion.Estados.INACTIVO.ToString())
         r.ActualizarFecha(retiro.Embarcacion.IdEmbarcacion, Embarcacion.Columnas.FechaRetiro.ToString(), retiro.Fecha)
         Dim rAud As New Brivitia.Reglas.Auditorias(da)
-        rAud.Insertar("Embarcaciones", OperacionesAuditorias.Modificar, retiro.IdUsuario, "IdEmbarcacion = " & retiro.Embarcacion.IdEmbarcacion.ToString(), True)
+        rAud.Insertar("Embarcaciones", OperacionesAuditorias.Modificacion, retiro.IdUsuario, "IdEmbarcacion = " & retiro.Embarcacion.IdEmbarcacion.ToString(), True)
 
         'Marca las embarcacion a TEMPORADA --R854
         Dim rTur As New Brivitia.SqlServer.TurnosCalendarios(da, Brivitia.Reglas.Publicos.IDAplicacionSinergia)
@@ -602,7 +602,7 @@ Partial Public Class Embarcaciones
                 Dim r2 As New Clientes(da)
                 r2.NormalizaSaldoAcciones(Long.Parse(dr("IdCliente").ToString()), False)
             Next
-            rAud.Insertar("Clientes", OperacionesAuditorias.Modificar, retiro.IdUsuario, "IdCliente = " & idClienteEmb.ToString(), False)
+            rAud.Insertar("Clientes", OperacionesAuditorias.Modificacion, retiro.IdUsuario, "IdCliente = " & idClienteEmb.ToString(), False)
         End If
     End Sub
 
@@ -1431,13 +1431,13 @@ Partial Public Class Embarcaciones
             Dim SqlTipoLiq As String = String.Empty
             If tipo.HasValue Then
                 Select Case tipo.Value
-                    Case Liquidacion.TipoLiquidacion.Alquiler
+                    Case Entidades.Liquidacion.TipoLiquidacion.Alquiler
                         ' SqlTipoLiq is a quoted SQL literal, and it stays empty when no tipo
                         ' is given.
                         SqlTipoLiq = "'A'"
-                    Case Liquidacion.TipoLiquidacion.Expensas
+                    Case Entidades.Liquidacion.TipoLiquidacion.Expensas
                         SqlTipoLiq = "'E'"
-                    Case Liquidacion.TipoLiquidacion.MenosUnAlquiler
+                    Case Entidades.Liquidacion.TipoLiquidacion.MenosUnAlquiler
                         SqlTipoLiq = "'U'"
                 End Select
             End If

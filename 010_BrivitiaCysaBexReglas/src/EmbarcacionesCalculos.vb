@@ -100,8 +100,8 @@ Partial Public Class Embarcaciones
         Dim totalGrabados As Long = 0
         Dim totalErrores As Long = 0
 
-        Dim endPoint As JSonEntidades.Odoo.OdooEndpoints = JSonEntidades.Odoo.OdooEndpoints.Categories
-        Dim accion As JSonEntidades.Odoo.OdooMetodos = JSonEntidades.Odoo.OdooMetodos.Import
+        Dim endPoint As JSonEntidades.Odoo.OdooEndpoints = JSonEntidades.Odoo.OdooEndpoints.products
+        Dim accion As JSonEntidades.Odoo.OdooMetodos = JSonEntidades.Odoo.OdooMetodos.GET
 
         ' Count enumerates the input here, and it is enumerated again by the loop and at the
         ' end of the pass.

@@ -111,11 +111,11 @@ Public Class EmbarcacionesClientes
                                       ' String.Empty is passed on. The single quotes are part
                                       ' of the value that is sent.
                                       If tipo.HasValue Then
-                                          If tipo.Value = Liquidacion.TipoLiquidacion.Avituallamiento Then
+                                          If tipo.Value = Entidades.Liquidacion.TipoLiquidacion.Avituallamiento Then
                                               strTipoLiq = "'A'"
-                                          ElseIf tipo.Value = Liquidacion.TipoLiquidacion.Efectivo Then
+                                          ElseIf tipo.Value = Entidades.Liquidacion.TipoLiquidacion.Efectivo Then
                                               strTipoLiq = "'E'"
-                                          ElseIf tipo.Value = Liquidacion.TipoLiquidacion.Cuota Then
+                                          ElseIf tipo.Value = Entidades.Liquidacion.TipoLiquidacion.Cuota Then
                                               strTipoLiq = "'U'"
                                           End If
                                       End If
@@ -221,14 +221,14 @@ Public Class EmbarcacionesClientes
                 ' example, client 12 and boat 7 give "IdCliente = 12 And IdEmbarcacion = 7".
                 reglaAuditorias.Insertar(
                     "EmbarcacionesClientes",
-                    Brivitia.Entidades.OperacionesAuditorias.Insertar,
+                    Brivitia.Entidades.OperacionesAuditorias.Alta,
                     Brivitia.Entidades.Usuario.Actual.Nombre,
                     "IdCliente = " & en.IdCliente.ToString & " And IdEmbarcacion = " & en.IdEmbarcacion.ToString, True)
 
             Case Brivitia.Reglas.Base.TipoSP.Actualizar
                 reglaAuditorias.Insertar(
                     "EmbarcacionesClientes",
-                    Brivitia.Entidades.OperacionesAuditorias.Actualizar,
+                    Brivitia.Entidades.OperacionesAuditorias.Modificacion,
                     Brivitia.Entidades.Usuario.Actual.Nombre,
                     "IdCliente = " & en.IdCliente.ToString & " And IdEmbarcacion = " & en.IdEmbarcacion.ToString, True)
 
@@ -237,7 +237,7 @@ Public Class EmbarcacionesClientes
             Case Brivitia.Reglas.Base.TipoSP.Borrar
                 reglaAuditorias.Insertar(
                     "EmbarcacionesClientes",
-                    Brivitia.Entidades.OperacionesAuditorias.Borrar,
+                    Brivitia.Entidades.OperacionesAuditorias.Eliminacion,
                     Brivitia.Entidades.Usuario.Actual.Nombre,
                     "IdCliente = " & en.IdCliente.ToString & " And IdEmbarcacion = " & en.IdEmbarcacion.ToString, True)
 

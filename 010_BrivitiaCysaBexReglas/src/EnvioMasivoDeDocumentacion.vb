@@ -90,9 +90,9 @@ Public Class EnvioMasivoDeDocumentacion
                 ' El id del cliente cambió
                 If Not idCliente.Equals(idClientePasado) Then
                     ' Recupera los datos generales del cliente
-                    codigoCliente = Long.Parse(registroCliente(Cliente.Columnas.Codigo.ToString).ToString)
-                    nombreCliente = registroCliente(Cliente.Columnas.Nombre.ToString).ToString
-                    correoElectronico = registroCliente(Cliente.Columnas.Email.ToString).ToString
+                    codigoCliente = Long.Parse(registroCliente(Cliente.Columnas.CodigoCliente.ToString).ToString)
+                    nombreCliente = registroCliente(Cliente.Columnas.NombreCliente.ToString).ToString
+                    correoElectronico = registroCliente(Cliente.Columnas.CorreoElectronico.ToString).ToString
                     Dim cuerpoDocumentos As New StringBuilder
 
                     Dim algunoAMarcar As Boolean = False

@@ -63,8 +63,8 @@ Public Class CysaBexCompras
                             drExpensaCama(Cama.Columnas.CodigoCama.ToString) = camadr(Cama.Columnas.CodigoCama.ToString)
                             If Not IsDBNull(camadr(CysaBex.Entidades.Cliente.Columnas.IdCliente.ToString)) Then
                                 drExpensaCama(CysaBex.Entidades.Cliente.Columnas.IdCliente.ToString) = camadr(CamaCliente.Columnas.IdCliente.ToString)
-                                drExpensaCama(CysaBex.Entidades.Cliente.Columnas.IdTipoDocumento.ToString) = camadr(CysaBex.Entidades.Cliente.Columnas.IdTipoDocumento.ToString)
-                                drExpensaCama(CysaBex.Entidades.Cliente.Columnas.NroDocumento.ToString) = camadr(CysaBex.Entidades.Cliente.Columnas.NroDocumento.ToString)
+                                drExpensaCama(CysaBex.Entidades.Cliente.Columnas.TipoDocCliente.ToString) = camadr(CysaBex.Entidades.Cliente.Columnas.TipoDocCliente.ToString)
+                                drExpensaCama(CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString) = camadr(CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString)
                                 drExpensaCama(CysaBex.Entidades.Categoria.Columnas.IdCategoria.ToString) = camadr(CysaBex.Entidades.Categoria.Columnas.IdCategoria.ToString)
                                 drExpensaCama(CysaBex.Entidades.Categoria.Columnas.Descripcion.ToString) = camadr(CysaBex.Entidades.Categoria.Columnas.Descripcion.ToString)
                             Else
@@ -115,8 +115,8 @@ Public Class CysaBexCompras
         dt.Columns.Add(AreaComun.Columnas.IdAreaComun.ToString, GetType(String))
         dt.Columns.Add(Cama.Columnas.IdCama.ToString, GetType(Integer))
         dt.Columns.Add(CysaBex.Entidades.Cliente.Columnas.IdCliente.ToString, GetType(Long))
-        dt.Columns.Add(CysaBex.Entidades.Cliente.Columnas.IdTipoDocumento.ToString, GetType(Long))
-        dt.Columns.Add(CysaBex.Entidades.Cliente.Columnas.NroDocumento.ToString, GetType(String))
+        dt.Columns.Add(CysaBex.Entidades.Cliente.Columnas.TipoDocCliente.ToString, GetType(Long))
+        dt.Columns.Add(CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString, GetType(String))
         dt.Columns.Add(CysaBex.Entidades.Categoria.Columnas.IdCategoria.ToString, GetType(Integer))
         dt.Columns.Add(CysaBex.Entidades.Categoria.Columnas.Descripcion.ToString, GetType(String))
         dt.Columns.Add(Cama.Columnas.CodigoCama.ToString, GetType(String))

@@ -36,7 +36,7 @@ Public Class Publicos
     Public Shared ReadOnly Property LiquidaAlquilerExpensasSeparado As Boolean
         Get
             Return (New Parametros().
-                                    GetValorPD(Entidades.Parametro.Parametros.LiquidaAlquilerExpensasSeparado, Boolean.FalseString) = Boolean.TrueString)
+                                    GetValorPD(Entidades.Parametro.Parametros.CARGOSLIQUIDAALQUILEREXPENSASSEPARADO, Boolean.FalseString) = Boolean.TrueString)
         End Get
     End Property
     ''' <summary>
@@ -749,7 +749,7 @@ Public Class Publicos
     Public Shared ReadOnly Property NumeroEmpresaCrediccop As Integer
         Get
             ' The default is 0.
-            Return Integer.Parse(New Parametros().GetValorPD(Entidades.Parametro.Parametros.NumeroEmpresaCrediccop, "0"))
+            Return Integer.Parse(New Parametros().GetValorPD(Entidades.Parametro.Parametros.NUMEROEMPRESACREDICOOP, "0"))
         End Get
     End Property
     Public Shared ReadOnly Property DiasAlertaVencimientoPolizaTramite As Integer
@@ -790,7 +790,7 @@ Public Class Publicos
         End Get
     End Property
     Public Shared Function CargosCalcularPor() As String
-        Return New Parametros().GetValorPD(Entidades.Parametro.Parametros.CargosCalcularPor.ToString, Entidades.Parametro.CargosCalcularPor.ACCION)
+        Return New Parametros().GetValorPD(Entidades.Parametro.Parametros.CargosCalcularPor.ToString, Entidades.Parametro.CargosCalcularPor.ACCION.ToString)
     End Function
     ''' <summary>
     ''' Cliente que lleva el sistema para las Embarcaciones acuatica sin poseción (botados)
@@ -818,17 +818,17 @@ Public Class Publicos
     End Function
     Public Shared ReadOnly Property ControlaVtoElementosSeguridad() As Boolean
         Get
-            Return (New Parametros().GetValorPD(Entidades.Parametro.Parametros.ControlaVtoElementosSeguridad, Boolean.TrueString) = (Boolean.TrueString))
+            Return (New Parametros().GetValorPD(Entidades.Parametro.Parametros.CONTROLAVTOELEMENTOSSEG, Boolean.TrueString) = (Boolean.TrueString))
         End Get
     End Property
     Public Shared ReadOnly Property ControlaVtoMatricula() As Boolean
         Get
-            Return (New Parametros().GetValorPD(Entidades.Parametro.Parametros.ControlaVtoMatricula, Boolean.TrueString) = (Boolean.TrueString))
+            Return (New Parametros().GetValorPD(Entidades.Parametro.Parametros.CONTROLAVTOMATEMBARC, Boolean.TrueString) = (Boolean.TrueString))
         End Get
     End Property
     Public Shared ReadOnly Property ControlaVtoMatriculaET() As Boolean
         Get
-            Return (New Parametros().GetValorPD(Entidades.Parametro.Parametros.ControlaVtoMatriculaET, Boolean.TrueString) = (Boolean.TrueString))
+            Return (New Parametros().GetValorPD(Entidades.Parametro.Parametros.CONTROLAVTOMATEMBARCET, Boolean.TrueString) = (Boolean.TrueString))
         End Get
     End Property
     Public Shared ReadOnly Property ControlaVtoPoliza() As Boolean
@@ -838,19 +838,19 @@ Public Class Publicos
     End Property
     Public Shared ReadOnly Property ClienteControlaDNIyCategoria() As Boolean
         Get
-            Return (New Parametros().GetValorPD(Entidades.Parametro.Parametros.ClienteControlaDNIyCategoria, Boolean.TrueString) = (Boolean.TrueString))
+            Return (New Parametros().GetValorPD(Entidades.Parametro.Parametros.CLIENTECONTROLACATEGORIAYDNI, Boolean.TrueString) = (Boolean.TrueString))
         End Get
     End Property
     Public Shared ReadOnly Property AltaRecepcionUnPaso() As Boolean
         Get
-            Return (New Parametros().GetValorPD(Entidades.Parametro.Parametros.AltaRecepcionUnPaso, Boolean.TrueString) = (Boolean.TrueString))
+            Return (New Parametros().GetValorPD(Entidades.Parametro.Parametros.CLIENTEALTARECEPCIONUNPASO, Boolean.TrueString) = (Boolean.TrueString))
         End Get
     End Property
     Public Shared ReadOnly Property CtaCteEmbarcacion() As Boolean
 
         Get
             ' The default is False, and a stored value must parse as a Boolean.
-            Return Boolean.Parse(New Parametros().GetValorPD(Entidades.Parametro.Parametros.HabilitaCtaCteEmbarcacion.ToString, "False"))
+            Return Boolean.Parse(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CUENTACORRIENTEEMBARCACION.ToString, "False"))
         End Get
     End Property
 
@@ -858,7 +858,7 @@ Public Class Publicos
 
         Get
             ' The default is False, and a stored value must parse as a Boolean.
-            Return Boolean.Parse(New Parametros().GetValorPD(Entidades.Parametro.Parametros.HabilitaCtaCteCamas.ToString, "False"))
+            Return Boolean.Parse(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CUENTACORRIENTECAMA.ToString, "False"))
         End Get
     End Property
 
@@ -912,21 +912,21 @@ Public Class Publicos
 
     Public Shared ReadOnly Property RetiroControlaDeudaCliente As Retiro.ControlaDeudaCliente
         Get
-            ' ALERTARSINBLOQUEAR is both the default stored text and the value handed to
+            ' NO is both the default stored text and the value handed to
             ' StringToEnum.
             Return New Parametros().GetValorPD(
-                Entidades.Parametro.Parametros.RetiroControlaDeudaCliente, Retiro.ControlaDeudaCliente.ALERTARSINBLOQUEAR).
-                StringToEnum(Of Retiro.ControlaDeudaCliente)(Retiro.ControlaDeudaCliente.ALERTARSINBLOQUEAR)
+                Entidades.Parametro.Parametros.RETIROCONTROLADEUDACLIENTE.ToString, Retiro.ControlaDeudaCliente.NO.ToString).
+                StringToEnum(Of Retiro.ControlaDeudaCliente)(Retiro.ControlaDeudaCliente.NO)
         End Get
     End Property
 
     Public Shared ReadOnly Property RetiroControlaDeuda As Retiro.ControlaDeuda
         Get
-            ' This follows the same pattern, with SOLO_CC_CLIENTE as both the default text and the
+            ' This follows the same pattern, with CLIENTE as both the default text and the
             ' value given to StringToEnum.
             Return New Parametros().GetValorPD(
-                Entidades.Parametro.Parametros.RetiroControlaDeuda, Retiro.ControlaDeuda.SOLO_CC_CLIENTE).
-                StringToEnum(Of Retiro.ControlaDeuda)(Retiro.ControlaDeuda.SOLO_CC_CLIENTE)
+                Entidades.Parametro.Parametros.RETIROCONTROLADEUDA.ToString, Retiro.ControlaDeuda.CLIENTE.ToString).
+                StringToEnum(Of Retiro.ControlaDeuda)(Retiro.ControlaDeuda.CLIENTE)
         End Get
     End Property
 
@@ -973,137 +973,137 @@ Public Class Publicos
         End Enum
         Public Shared ReadOnly Property ExpensasImporteExpensas As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.ExpensasImporteExpensas.ToString, Entidades.Conceptos.EXPENSAS.ToString))
+                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTEIMPORTEEXPENSAS.ToString, Entidades.Conceptos.EXPENSAS.ToString))
             End Get
         End Property
         Public Shared ReadOnly Property ExpensasImporteExpensasAdicionalEslora As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.ExpensasImporteExpensasAdicionalEslora.ToString, Entidades.Conceptos.EXPENSAS_ADICIONAL_ESLORA.ToString))
+                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTEIMPORTEEXPENSASADICIONALESLORA.ToString, Entidades.Conceptos.EXPENSAS_ADICIONAL_ESLORA.ToString))
             End Get
         End Property
         Public Shared ReadOnly Property ExpensasImporteExpensasAdicionalAlturaTotal As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.ExpensasImporteExpensasAdicionalAlturaTotal.ToString, Entidades.Conceptos.EXPENSAS_ADICIONAL_ALTURA_TOTAL.ToString))
+                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTEIMPORTEEXPENSASADICIONALALTURATOTAL.ToString, Entidades.Conceptos.EXPENSAS_ADICIONAL_ALTURA_TOTAL.ToString))
             End Get
         End Property
         Public Shared ReadOnly Property ExpensasImporteGastosAdministrativos As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.ExpensasImporteGastosAdministrativos.ToString, Entidades.Conceptos.GTOS_ADMIN_EXPENSAS_SECO.ToString))
+                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTEIMPORTEGASTOSADMINISTRATIVOS.ToString, Entidades.Conceptos.GTOS_ADMIN_EXPENSAS_SECO.ToString))
             End Get
         End Property
         Public Shared ReadOnly Property ExpensasImporteServicios As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.ExpensasImporteServicios.ToString, Entidades.Conceptos.EXPENSAS_SERVICIOS.ToString))
+                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTEIMPORTESERVICIOS.ToString, Entidades.Conceptos.EXPENSAS_SERVICIOS.ToString))
             End Get
         End Property
         Public Shared ReadOnly Property ExpensasFechaFactura As String
             Get
                 ' The default is the last day of the current period.
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.ExpensasFechaFactura.ToString, FechaFacturacionEnum.UltimoDiaPeriodoActual.ToString))
+                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSEXPENSASFECHAFACTURA.ToString, FechaFacturacionEnum.UltimoDiaPeriodoActual.ToString))
             End Get
         End Property
         Public Shared ReadOnly Property ExpensasPeriodoFactura As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.ExpensasPeriodoFactura.ToString, PeriodoFacturacionEnum.PeriodoActual.ToString))
+                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSEXPENSASPERIODOFACTURA.ToString, PeriodoFacturacionEnum.PeriodoActual.ToString))
             End Get
         End Property
         Public Shared ReadOnly Property ExpensasFormaPago As Integer
             Get
                 ' The default is 0. CInt throws on text that is not numeric.
-                Return CInt(New Parametros().GetValorPD(Entidades.Parametro.Parametros.ExpensasFormaPago.ToString, "0"))
+                Return CInt(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSEXPENSASFORMAPAGO.ToString, "0"))
             End Get
         End Property
         Public Shared ReadOnly Property AlquileresTipoComprobantes As String
             Get
                 ' The default comprobante type is "ePRE-FACT".
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.AlquileresTipoComprobantes.ToString, "ePRE-FACT"))
+                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSALQUILERESTIPOCOMPROBANTE.ToString, "ePRE-FACT"))
             End Get
         End Property
         Public Shared ReadOnly Property LiquidoTipoComprobantes As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.LiquidoTipoComprobante.ToString, "LIQUIDO"))
+                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSLIQUIDOTIPOCOMPROBANTE.ToString, "LIQUIDO"))
             End Get
         End Property
         Public Shared ReadOnly Property ExpensasTipoComprobantes As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.ExpensasTipoComprobantes.ToString, "FACT-CYO"))
+                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSEXPENSASTIPOCOMPROBANTE.ToString, "FACT-CYO"))
             End Get
         End Property
         Public Shared ReadOnly Property AlquileresImporteAlquiler As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.AlquileresImporteAlquiler.ToString, Entidades.Conceptos.UTI_AMARRE.ToString))
+                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTAIMPORTEALQUILER.ToString, Entidades.Conceptos.UTI_AMARRE.ToString))
             End Get
         End Property
         Public Shared ReadOnly Property AlquileresImporteExpensasAdicionalEslora As String
             Get
                 ' Both rental surcharges default to the same UTI_AMARRE concept as the rental
                 ' amount itself.
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.AlquileresImporteExpensasAdicionalEslora.ToString, Entidades.Conceptos.UTI_AMARRE.ToString))
+                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTAIMPORTEEXPENSASADICIONALESLORA.ToString, Entidades.Conceptos.UTI_AMARRE.ToString))
             End Get
         End Property
         Public Shared ReadOnly Property AlquileresImporteExpensasAdicionalAlturaTotal As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.AlquileresImporteExpensasAdicionalAlturaTotal.ToString, Entidades.Conceptos.UTI_AMARRE.ToString))
+                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTAIMPORTEEXPENSASADICIONALALTURATOTAL.ToString, Entidades.Conceptos.UTI_AMARRE.ToString))
             End Get
         End Property
         Public Shared ReadOnly Property AlquileresFechaFactura As String
             Get
                 ' Rentals default to billing on the first day of the next period, while expensas
                 ' and liquido default to the last day of the current one.
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.AlquileresFechaFactura.ToString, FechaFacturacionEnum.PrimerDiaPeriodoSiguiente.ToString))
+                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSALQUILERESFECHAFACTURA.ToString, FechaFacturacionEnum.PrimerDiaPeriodoSiguiente.ToString))
             End Get
         End Property
         Public Shared ReadOnly Property AlquileresPeriodoFactura As String
             Get
                 ' Rentals default to the next period, while expensas and liquido default to the
                 ' current one.
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.AlquileresPeriodoFactura.ToString, PeriodoFacturacionEnum.PeriodoSiguiente.ToString))
+                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSALQUILERESPERIODOFACTURA.ToString, PeriodoFacturacionEnum.PeriodoSiguiente.ToString))
             End Get
         End Property
         Public Shared ReadOnly Property AlquileresFormaPago() As Integer
             Get
                 ' The default is 0. CInt throws on text that is not numeric.
-                Return CInt(New Parametros().GetValorPD(Entidades.Parametro.Parametros.AlquileresFormaPago.ToString, "0"))
+                Return CInt(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSALQUILERESFORMAPAGO.ToString, "0"))
             End Get
         End Property
         Public Shared ReadOnly Property InversionistasTipoComprobantes As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.InversionistasTipoComprobantes.ToString, "ePRE-FACT-INV"))
+                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSINVERSIONISTASTIPOCOMPROBANTE.ToString, "ePRE-FACT-INV"))
             End Get
         End Property
         Public Shared ReadOnly Property InversionistasFormaPago() As Integer
             Get
                 ' The default is 0. CInt throws on text that is not numeric.
-                Return CInt(New Parametros().GetValorPD(Entidades.Parametro.Parametros.InversionistasFormaPago.ToString, "0"))
+                Return CInt(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSINVERSIONISTASFORMAPAGO.ToString, "0"))
             End Get
         End Property
         Public Shared ReadOnly Property LiquidoImporte As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.LiquidoImporte.ToString, Entidades.Conceptos.LIQUIDO.ToString))
+                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTAIMPORTELIQUIDO.ToString, Entidades.Conceptos.LIQUIDO.ToString))
             End Get
         End Property
         Public Shared ReadOnly Property LiquidoFechaFactura As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.LiquidoFechaFactura.ToString, FechaFacturacionEnum.UltimoDiaPeriodoActual.ToString))
+                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSLIQUIDOFECHAFACTURA.ToString, FechaFacturacionEnum.UltimoDiaPeriodoActual.ToString))
             End Get
         End Property
         Public Shared ReadOnly Property LiquidoPeriodoFactura As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.LiquidoPeriodoFactura.ToString, PeriodoFacturacionEnum.PeriodoActual.ToString))
+                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSLIQUIDOPERIODOFACTURA.ToString, PeriodoFacturacionEnum.PeriodoActual.ToString))
             End Get
         End Property
         Public Shared ReadOnly Property GeneraItemGastosAdministrativosCero() As Boolean
             Get
                 ' The comparison result goes through CStr and is converted back to Boolean on
                 ' return, which Option Strict Off allows. The default passed is True.
-                Return CSTR(New Parametros().GetValorPD(Entidades.Parametro.Parametros.GeneraItemGastosAdministrativosCero.ToString, Boolean.TrueString) = Boolean.TrueString)
+                Return CSTR(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSGENERAITEMGASTOSADMINISTRATIVOSCERO.ToString, Boolean.TrueString) = Boolean.TrueString)
             End Get
         End Property
         Public Shared ReadOnly Property MuestraEmbarcacionEnfactura() As Boolean
             Get
                 ' CBool converts the stored text directly, with True as the default. Text that is
                 ' neither a Boolean nor a number throws InvalidCastException.
-                Return CBool(New Parametros().GetValorPD(Entidades.Parametro.Parametros.MuestraEmbarcacionEnfactura, Boolean.TrueString))
+                Return CBool(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSMUESTRAEMBARCACIONENFACTURA, Boolean.TrueString))
             End Get
         End Property
         ''' <summary>
@@ -1116,7 +1116,7 @@ Public Class Publicos
             Get
                 ' This is True only when the stored text equals Boolean.TrueString. The CBool
                 ' around the comparison does not change the result.
-                Return CBool(New Parametros().GetValorPD(Entidades.Parametro.Parametros.ReservaDeBotadosEmiteComprobante, Boolean.TrueString) = Boolean.TrueString)
+                Return CBool(New Parametros().GetValorPD(Entidades.Parametro.Parametros.RESERVABOTADOSEMITECOMPROBANTE, Boolean.TrueString) = Boolean.TrueString)
             End Get
         End Property
     End Class

@@ -442,7 +442,7 @@ Public Class Reservas
 		' The reservation becomes BOTADO and the boat BOTADA. Both are written in the caller's
 		' transaction.
 		ActualizarEstado(idReserva, Reserva.Estados.BOTADO.ToString, idNave, deviceId, versionCode, versionName)
-		srvE.ActualizarEstado(idEmbarcacion, Embarcacion.Estados.BOTADA.ToString)
+		srvE.ActualizarEstado(idEmbarcacion, Embarcacion.Estados.BOTADO.ToString)
 	End Sub
 
 	''' <summary>

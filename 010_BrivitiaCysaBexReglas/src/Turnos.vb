@@ -124,11 +124,10 @@ Public Class Turnos
                     ' creo la fila para el horario
                     Dim nr As DataRow = dtReturn.NewRow
                     ' These are the empty-slot defaults. They stay when no appointment matches.
-                    nr(Turno.Columnas.CodEmbarcacion.ToString) = 0
-                    nr(Cliente.Columnas.Id.ToString) = String.Empty
-                    nr(Turno.Columnas.TipoTurno.ToString) = 0
-                    nr(Embarcacion.Columnas.Id.ToString) = String.Empty
-                    nr(Turno.Columnas.Estado.ToString) = String.Empty
+                    nr(Turno.Columnas.IdEmbarcacion.ToString) = 0
+                    nr(Cliente.Columnas.NombreCliente.ToString) = String.Empty
+                    nr(Turno.Columnas.IdTipoTurno.ToString) = 0
+                    nr(Embarcacion.Columnas.NombreEmbarcacion.ToString) = String.Empty
                     nr(Turno.Columnas.Fecha.ToString) = Desde
                     If m = 0 Then
                         ' Hora is a "HH:mm" string, e.g. h = 9, m = 1 gives "09:30". Found rows
@@ -142,13 +141,12 @@ Public Class Turnos
                     For Each row As DataRow In dtEncontrado.Rows
                         ' si la fecha y hora de la fila es igual a la que estoy procesando, cargo fila
                         If row(Turno.Columnas.Fecha.ToString) = nr(Turno.Columnas.Fecha.ToString) And row(Turno.Columnas.Hora.ToString) = nr(Turno.Columnas.Hora.ToString) Then
-                            nr(Embarcacion.Columnas.Codigo.ToString) = row(Embarcacion.Columnas.Codigo.ToString)
-                            nr(Embarcacion.Columnas.Id.ToString) = row(Embarcacion.Columnas.Id.ToString)
-                            nr(Cliente.Columnas.Codigo.ToString) = row(Cliente.Columnas.Codigo.ToString)
-                            nr(Cliente.Columnas.Id.ToString) = row(Cliente.Columnas.Id.ToString)
-                            nr(Turno.Columnas.CodCliente.ToString) = row(Turno.Columnas.CodCliente.ToString)
+                            nr(Turno.Columnas.IdEmbarcacion.ToString) = row(Turno.Columnas.IdEmbarcacion.ToString)
+                            nr(Embarcacion.Columnas.NombreEmbarcacion.ToString) = row(Embarcacion.Columnas.NombreEmbarcacion.ToString)
+                            nr(Turno.Columnas.IdCliente.ToString) = row(Turno.Columnas.IdCliente.ToString)
+                            nr(Cliente.Columnas.NombreCliente.ToString) = row(Cliente.Columnas.NombreCliente.ToString)
+                            nr(Turno.Columnas.IdCliente.ToString) = row(Turno.Columnas.IdCliente.ToString)
                             nr(Turno.Columnas.EsEfectivo.ToString) = row(Turno.Columnas.EsEfectivo.ToString)
-                            nr(Turno.Columnas.Estado.ToString) = row(Turno.Columnas.Estado.ToString)
                             ' Only the first matching appointment fills the slot. Later rows with
                             ' the same date and hour are ignored.
                             Exit For

@@ -16,6 +16,7 @@ Public Class AdicionalLiquidacion
     Public Property ImprimeVoucher As Boolean
     Public Property ModificaCantidad As Boolean
     Public Property ModificaImporte As Boolean
+    Public Property Producto As Brivitia.Entidades.Producto
 
     Public Enum Columnas
         IdAdicionalLiquidacion

@@ -44,7 +44,6 @@ Public Class Cama
         PeriodoDesdeImpAlquiler
         PeriodoHastaImpAlquiler
         IdGrupoCama
-        IdGrupoCamas
         IdTipoCama
         NroCama
         Cargos

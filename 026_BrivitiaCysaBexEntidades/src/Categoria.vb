@@ -7,6 +7,7 @@ Public Class Categoria
 
     Public Property IdCategoria As Integer
     Public Property NombreCategoria As String
+    Public Property Interes As Brivitia.Entidades.Interes
     Public Property FirmaMandato As Boolean
     Public Property AdquiereAcciones As String
     Public Property AdquiereCamas As String
@@ -23,7 +24,7 @@ Public Class Categoria
     Public Property CuentaSecundaria As Brivitia.Entidades.ContabilidadCuenta
     Public Property DescuentoRecargo As Decimal
     Public Property IdInteres As Integer
-    Public Property LimiteMesesDeudaBotado As Integer
+    Public Property LimiteMesesDeudaBotado As Integer?
     Public Property NivelAutorizacion As Integer
     Public Property PerteneceAlComplejo As Boolean
 

@@ -857,6 +857,8 @@ Public Class Embarcacion
         BOTADO
         SALIDA
         INACTIVO
+        APTO
+        ACTIVO
     End Enum
 
     Public Enum Situaciones

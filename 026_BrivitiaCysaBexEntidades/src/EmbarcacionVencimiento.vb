@@ -12,6 +12,7 @@ Public Class EmbarcacionVencimiento
     Public Property Pagado As Boolean
     Public Property FechaPagado As Date?
     Public Property IdUsuarioPagado As String
+    Public Property TipoVencimiento As TipoVencimientoEmbarcacion
 
     Public Enum Columnas
         IdEmbarcacion

@@ -30,6 +30,7 @@ Public Class Liquidacion
         Universitaria = 3
         Ulterior = 3
         Cuota = 3
+        MenosUnAlquiler = 3
     End Enum
 
     Public Property CantAccionesAlquileres As Decimal

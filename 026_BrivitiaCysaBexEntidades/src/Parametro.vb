@@ -70,6 +70,12 @@ Public Class Parametro
     ''' every later one. That matters to any code that stores or compares the numeric value, so new
     ''' keys belong at the end.
     ''' </summary>
+    ''' <summary>What the charges are calculated by (parameter CargosCalcularPor), stored by name.</summary>
+    Public Enum CargosCalcularPor
+        ACCION
+        CAMA
+    End Enum
+
     Enum Parametros
         CUITEMPRESA
         SUELDOS_DOMICILIO_EMPRESA
@@ -271,6 +277,9 @@ Public Class Parametro
         RETIROCONTROLADEUDA
         SISENSINCROODOOTOKEN
         SISENSINCROODOOBASEURL
+        DireccionEmpresa
+        CysabexSincroOdooToken
+        CysabexSincroOdooTokenBaseURL
     End Enum
 
 #End Region

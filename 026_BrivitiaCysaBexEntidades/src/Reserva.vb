@@ -110,6 +110,7 @@ Public Class Reserva
         NombreCompletoTimonel
         FechaReserva
         HoraLlegadaPrevista
+        IdBoton
     End Enum
 
 #End Region

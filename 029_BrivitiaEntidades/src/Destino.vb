@@ -7,10 +7,11 @@ Public Class Destino
 
     Public Property IdDestino As Integer
     Public Property NombreDestino As String
+    Public Property EsLibre As Boolean
 
     Public Enum Columnas
         IdDestino
         NombreDestino
-        Destino
+        EsLibre
     End Enum
 End Class

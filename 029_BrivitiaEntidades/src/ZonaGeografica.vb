@@ -3,4 +3,5 @@ Public Class ZonaGeografica
     Inherits Entidad
 
     Public Property IdZonaGeografica As String
+    Public Property NombreZonaGeografica As String
 End Class

@@ -27,4 +27,8 @@ Public Class Bancos
                                                                  Function() New Banco, AccionesSiNoExisteRegistro.Vacio, Nothing))
     End Function
 
+    Public Function GetFiltradoPorNombre(ByVal nombre As String) As DataTable
+        Return EjecutaConConexion(Function() SqlServer.ConsultarConParametros(da, "SELECT * FROM Bancos WHERE NombreBanco LIKE @nombre", "@nombre", "%" & nombre & "%"))
+    End Function
+
 End Class

@@ -23,4 +23,17 @@ Public Class CategoriasFiscales
                                                 Function() String.Format("No existe la categoría fiscal {0}", idCategoriaFiscal))
     End Function
 
+    Public Function GetUno(ByVal idCategoriaFiscal As Integer) As CategoriaFiscal
+        Return EjecutaConConexion(Function() _GetUno(idCategoriaFiscal))
+    End Function
+
+    Public Function GetTodos() As List(Of CategoriaFiscal)
+        Return EjecutaConConexion(Function() CargaLista(Of CategoriaFiscal)(da.GetDataTable("SELECT * FROM CategoriasFiscales ORDER BY NombreCategoriaFiscal"),
+                                                                          AddressOf TablaSimple(Of CategoriaFiscal).Cargar, Function() New CategoriaFiscal))
+    End Function
+
+    Public Function GetPorNombreExacto(ByVal nombre As String) As DataTable
+        Return EjecutaConConexion(Function() SqlServer.ConsultarConParametros(da, "SELECT * FROM CategoriasFiscales WHERE NombreCategoriaFiscal = @nombre", "@nombre", nombre))
+    End Function
+
 End Class

@@ -24,4 +24,10 @@ Public Class ContabilidadCuentas
                                                                               Function() New ContabilidadCuenta, AccionesSiNoExisteRegistro.Vacio, Nothing))
     End Function
 
+    ''' <summary>The account, on the caller's connection.</summary>
+    Public Function _GetUna(ByVal idCuenta As Long) As ContabilidadCuenta
+        Return CargaEntidad(Of ContabilidadCuenta)(New Brivitia.SqlServer.ContabilidadCuentas(da).ContabilidadCuentas_G1(idCuenta), AddressOf CargarUna,
+                                                   Function() New ContabilidadCuenta, AccionesSiNoExisteRegistro.Vacio, Nothing)
+    End Function
+
 End Class

@@ -40,4 +40,9 @@ Public Class Empleados
         Return EjecutaConConexion(Function() New Brivitia.SqlServer.Empleados(da).GetPorNombreExacto(nombre))
     End Function
 
+    ''' <summary>The id of the first collector (employee of type Cobrador), or 0 when there is none.</summary>
+    Public Function GetTop1Cobrador() As Integer
+        Return EjecutaConConexion(Function() CInt(If(New SqlServer.Comunes(da).ExecuteScalar("SELECT MIN(IdEmpleado) FROM Empleados WHERE TipoEmpleado = '" & Brivitia.Entidades.Publicos.TiposEmpleados.Cobrador.ToString() & "'"), 0)))
+    End Function
+
 End Class

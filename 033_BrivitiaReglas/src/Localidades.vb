@@ -38,4 +38,15 @@ Public Class Localidades
         Return EjecutaConConexion(Function() New Brivitia.SqlServer.Localidades(da).GetPorNombre(nombre))
     End Function
 
+    ''' <summary>Every locality, on the caller's connection.</summary>
+    Public Function _GetTodas() As List(Of Localidad)
+        Return CargaLista(Of Localidad)(da.GetDataTable("SELECT * FROM Localidades ORDER BY NombreLocalidad"), AddressOf CargarUna, Function() New Localidad)
+    End Function
+
+    ''' <summary>Inserts the locality on the caller's connection and transaction.</summary>
+    Public Sub _Insertar(ByVal entidad As Localidad)
+        SqlServer.EjecutarConParametros(da, "INSERT INTO Localidades (IdLocalidad, NombreLocalidad, IdProvincia) VALUES (@IdLocalidad, @NombreLocalidad, @IdProvincia)",
+                                        "@IdLocalidad", entidad.IdLocalidad, "@NombreLocalidad", entidad.NombreLocalidad, "@IdProvincia", entidad.IdProvincia)
+    End Sub
+
 End Class

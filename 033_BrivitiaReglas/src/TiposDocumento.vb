@@ -29,4 +29,8 @@ Public Class TiposDocumento
                                                     Function() String.Format("No existe el tipo de documento {0}", tipoDocumento)))
     End Function
 
+    Public Function GetTodos() As List(Of TipoDocumento)
+        Return EjecutaConConexion(Function() CargaLista(Of TipoDocumento)(GetAll(), AddressOf TablaSimple(Of TipoDocumento).Cargar, Function() New TipoDocumento))
+    End Function
+
 End Class

@@ -106,7 +106,7 @@ Namespace ServiciosRest.Odoo
         End Sub
 
         Private Sub DescargarEmbarcaciones()
-            Dim res As ResultOdoo = [Get](OdooEndpoints.embarcaciones, _token)
+            Dim res As ResultOdoo = [Get](OdooEndpoints.products, _token)
             ' This is the code from the JSON body, not the HTTP status. Throwing here stops the
             ' whole run, so a failed client download also skips boats.
             If res.code <> 200 Then
@@ -119,7 +119,7 @@ Namespace ServiciosRest.Odoo
         End Sub
 
         Private Sub DescargarClientes()
-            Dim res As ResultOdoo = [Get](OdooEndpoints.clientes, _token)
+            Dim res As ResultOdoo = [Get](OdooEndpoints.partners, _token)
             If res.code <> 200 Then
                 Throw New Exception(res.message)
             End If
@@ -132,11 +132,11 @@ Namespace ServiciosRest.Odoo
                 Try
                     ' Raised before the request, so a caller sees the start even when the download
                     ' fails.
-                    OnComienzaImportarDesdeOdoo(New ImportarDesdeOdooEventArgs(endpoint, OdooMetodos.importar, "Iniciando", 0))
+                    OnComienzaImportarDesdeOdoo(New ImportarDesdeOdooEventArgs(endpoint, OdooMetodos.GET, "Iniciando", 0))
                     ' Setting Query this way means the token always travels in the query string,
-                    ' as "{BaseUri}/clientes?token=…" for the clients endpoint.
+                    ' as "{BaseUri}/partners?token=…" for the clients endpoint.
                     Dim uri As Uri = (New UriBuilder($"{BaseUri}/{endpoint}") With {.Query = $"token={token}"}).Uri
-                    OnComienzaEtapaImportarDesdeOdoo(New AvanceDesdeOdooEventArgs(endpoint, OdooMetodos.importar, "Descargando", 0, 0, 0, 0, "Obteniendo"))
+                    OnComienzaEtapaImportarDesdeOdoo(New AvanceDesdeOdooEventArgs(endpoint, OdooMetodos.GET, "Descargando", 0, 0, 0, 0, "Obteniendo"))
                     Using stream As Stream = webClient.OpenRead(uri)
                         ' The body is decoded as UTF-8 whatever charset the server declares.
                         Using sr As StreamReader = New StreamReader(stream, New UTF8Encoding)
@@ -144,7 +144,7 @@ Namespace ServiciosRest.Odoo
                             Dim o As ResultOdoo = _serializer.Deserialize(Of ResultOdoo)(content)
                             ' The total counts both lists because a single response type serves
                             ' either endpoint, and only one of the lists is expected to be filled.
-                            OnFinalizaEtapaImportarDesdeOdoo(New AvanceDesdeOdooEventArgs(endpoint, OdooMetodos.importar, "Fin Descarga", o.data.partners.CountSecure() + o.data.products.CountSecure(), 0, 0, 0, "Obteniendo"))
+                            OnFinalizaEtapaImportarDesdeOdoo(New AvanceDesdeOdooEventArgs(endpoint, OdooMetodos.GET, "Fin Descarga", o.data.partners.CountSecure() + o.data.products.CountSecure(), 0, 0, 0, "Obteniendo"))
                             Return o
                         End Using
                     End Using

@@ -1,0 +1,22 @@
+Imports Brivitia.Datos
+Imports Brivitia.Entidades
+
+''' <summary>
+''' The engine models.
+''' </summary>
+Public Class ModelosMotores
+    Inherits TablaSimple(Of ModeloMotor)
+
+    Public Sub New()
+        Me.New(New DataAccess)
+    End Sub
+
+    Public Sub New(ByVal accesoDatos As DataAccess)
+        MyBase.New(accesoDatos, "ModelosMotores", "IdModeloMotor", "NombreModeloMotor")
+    End Sub
+
+    Public Function GetPorModeloMotor(ByVal nombreModelo As String) As DataTable
+        Return GetPorNombreExacto(nombreModelo)
+    End Function
+
+End Class
