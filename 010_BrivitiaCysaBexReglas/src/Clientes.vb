@@ -1146,7 +1146,7 @@ Public Class Clientes
 
             Dim dtDatos As DataTable
 
-            Dim raCategorias As Brivitia.Reglas.Categorias
+            Dim raCategorias As Categorias
 
             Dim dtCategorias As DataTable
             Dim objCategorias As Entidades.Categoria
@@ -1194,7 +1194,7 @@ Public Class Clientes
             Dim AvanceBarra As Integer
 
             dtDatos = datos
-            raCategorias = New Brivitia.Reglas.Categorias()
+            raCategorias = New Categorias(da)
             dtCategorias = New DataTable()
             objCategorias = New Entidades.Categoria()
             raCatFis = New Brivitia.Reglas.CategoriasFiscales(da)

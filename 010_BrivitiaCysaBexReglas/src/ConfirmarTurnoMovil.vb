@@ -5,7 +5,6 @@ Imports Brivitia.Datos
 Imports Brivitia.Entidades
 Imports Brivitia.CysaBex.Entidades
 Imports System.Web.Script.Serialization
-Imports Brivitia.Reglas.Reservas
 Imports Brivitia.Reglas.Turnos.Handlers
 
 ''' <summary>
@@ -52,7 +51,7 @@ Public Class ConfirmarTurnoMovil
         ' returned.
         Me.EjecutaConTransaccion(
          Sub()
-             Call New Brivitia.Reglas.Reservas(da)._ActualizaDesdeTurno(res)
+             Call New Reservas(da)._ActualizaDesdeTurno(res)
          End Sub
      )
         Return res
@@ -63,7 +62,7 @@ Public Class ConfirmarTurnoMovil
     End Function
 
     Public Function _ValidarConfirmarTurnoMovil(turno As TurnoCalendario) As ValidarConfirmarTurnoMovilResult
-        Dim reglaReserva As Brivitia.Reglas.Reservas = New Brivitia.Reglas.Reservas(da)
+        Dim reglaReserva As Reservas = New Reservas(da)
         Dim semaforo As SemaforoBotado = reglaReserva._GetSemaforoBotado(Usuario.Actual.Sucursal.Id, turno.IdCliente, turno.IdEmbarcacion)
 
         Dim result = New ValidarConfirmarTurnoMovilResult()
@@ -117,7 +116,7 @@ Public Class ConfirmarTurnoMovil
     ''' </summary>
     Private Sub _ConfirmarTurno(turno As TurnoCalendario)
 
-        Using dtReservas As DataTable = New Brivitia.Reglas.Reservas(da).Get1(turno.IdTurnoUnico)
+        Using dtReservas As DataTable = New Reservas(da).Get1(turno.IdTurnoUnico)
 
             Dim res As New Reserva
             res.IdReserva = dtReservas(0).Field(Of Long)(Reserva.Columnas.IdReserva.ToString)

@@ -6,7 +6,7 @@ Public Class Provincias
     ''' first returned row wins. No match throws. The id comes back as text.
     ''' </summary>
     Public Function GetIdPorNombre(ByVal nombre As String) As String
-        Dim pBusqueda As New Entidades.Buscar
+        Dim pBusqueda As New Brivitia.Entidades.Buscar
         pBusqueda.Columna = Brivitia.Entidades.Provincia.Columnas.NombreProvincia.ToString
         pBusqueda.Valor = nombre
         Dim dt As DataTable = Buscar(pBusqueda)

@@ -10,7 +10,7 @@ Imports Brivitia.Reglas
 Imports Brivitia.Entidades.Extensiones
 
 Public Class Publicos
-    Inherits Brivitia.Reglas.Base
+    Inherits Brivitia.Reglas.Publicos
 
     ''' <summary>
     ''' Creates a fresh DataAccess, so every Publicos built this way has its own.

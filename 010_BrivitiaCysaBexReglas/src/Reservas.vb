@@ -760,4 +760,46 @@ Public Class Reservas
 		End Try
 	End Function
 
+
+	''' <summary>
+	''' The light of a launch: red when the client or the boat owes more months than allowed, yellow
+	''' when either is at the limit, green otherwise. Runs on the caller's connection.
+	''' </summary>
+	Public Function _GetSemaforoBotado(idSucursal As Integer, idCliente As Long, idEmbarcacion As Long) As Brivitia.Entidades.SemaforoBotado
+		Dim luces As String() = {GetSemaforoPorDeuda(idSucursal, idCliente), GetSemaforoPorDeudaEmbarcacion(idSucursal, idEmbarcacion)}
+		If luces.Contains("RESERVASEMAFOROAROJO") Then Return Brivitia.Entidades.SemaforoBotado.Rojo
+		If luces.Contains("RESERVASEMAFOROAMARILLO") Then Return Brivitia.Entidades.SemaforoBotado.Amarillo
+		Return Brivitia.Entidades.SemaforoBotado.Verde
+	End Function
+
+	''' <summary>The bookings made from the turn with that unique id.</summary>
+	Public Function Get1(idTurnoUnico As String) As DataTable
+		Return Brivitia.SqlServer.ConsultarConParametros(da, "SELECT * FROM Reservas WHERE IdTurnoUnico = @id ORDER BY IdReserva", "@id", idTurnoUnico)
+	End Function
+
+	Public Function Get1(turno As Brivitia.Entidades.TurnoCalendario) As DataTable
+		Return Get1(turno.IdTurnoUnico)
+	End Function
+
+	''' <summary>
+	''' Makes the pending booking of a turn booked from the mobile app, unless the turn already has one.
+	''' Runs on the caller's connection and transaction.
+	''' </summary>
+	Public Sub _ActualizaDesdeTurno(turno As Brivitia.Entidades.TurnoCalendario)
+		If Get1(turno.IdTurnoUnico).Rows.Count > 0 Then Return
+		Dim res As New Reserva
+		res.Embarcacion = New Embarcaciones(da)._GetUno(turno.IdEmbarcacion, False)
+		res.Cliente.IdCliente = turno.IdCliente
+		res.Timonel.IdCliente = turno.IdCliente
+		res.CantidadPasajeros = turno.CantidadPasajeros
+		res.FechaHoraSalida = turno.FechaDesde
+		res.FechaHoraLlegada = turno.FechaHoraLlegada
+		res.DestinoENT = New Destinos(da)._GetUno(turno.IdDestino)
+		res.DestinoLibre = turno.DestinoLibre
+		res.Estado = Reserva.Estados.Alta
+		res.Activo = True
+		res.Usuario = If(Brivitia.Entidades.Usuario.Actual Is Nothing, Nothing, Brivitia.Entidades.Usuario.Actual.Nombre)
+		EjecutaSP(res, Brivitia.Reglas.Base.TipoSP.Insert)
+		Brivitia.SqlServer.EjecutarConParametros(da, "UPDATE Reservas SET IdTurnoUnico = @turno WHERE IdReserva = @id", "@turno", turno.IdTurnoUnico, "@id", res.IdReserva)
+	End Sub
 End Class

@@ -72,7 +72,7 @@ Public Class Ventas
             Dim _publicos As New Publicos
 
             _ventasImpuestos = New List(Of Brivitia.Entidades.VentaImpuesto)
-            fc = New CategoriasFiscales(da)._GetUno(Publicos.CategoriaFiscalEmpresa)
+            fc = New Brivitia.Reglas.CategoriasFiscales(da)._GetUno(Publicos.CategoriaFiscalEmpresa)
 
             Dim _ventaImpuesto As New Brivitia.Entidades.VentaImpuesto
 
@@ -299,9 +299,9 @@ Public Class Ventas
                 If Brivitia.Entidades.Usuario.Actual.Sucursal.Id = .IdSucursal Then
                     _lugar = Brivitia.Entidades.Usuario.Actual.Sucursal
                 Else
-                    _lugar = New Sucursales(da).GetUna(.IdSucursal, False)
+                    _lugar = New Brivitia.Reglas.Sucursales(da).GetUna(.IdSucursal, False)
                 End If
-                Dim vn As New VentasNumeros()
+                Dim vn As New Brivitia.Reglas.VentasNumeros(da)
                 ' The number comes from VentasNumeros. The two checks below reject it if it
                 ' already exists in Ventas or in Cuenta Corriente. The throw rolls back only when
                 ' this method owns the transaction.
@@ -372,7 +372,7 @@ Public Class Ventas
                 ' for its province, and the voucher type is book-recording and commercial, or
                 ' pre-electronic.
                 If .CategoriaFiscal.EsPasiblePercIIBB Then
-                    Dim dtJurisdiccionCliente As DataTable = New ClientesActividades().GetClientesActividades(.Cliente.IdCliente, .Cliente.Localidad.IdProvincia, .CategoriaFiscal.IdCategoriaFiscal)
+                    Dim dtJurisdiccionCliente As DataTable = New Brivitia.Reglas.ClientesActividades().GetClientesActividades(.Cliente.IdCliente, .Cliente.Localidad.IdProvincia, .CategoriaFiscal.IdCategoriaFiscal)
                     If Not dtJurisdiccionCliente.Rows.Count = 0 Then
                         Dim fcf As New Brivitia.Reglas.FacturacionComunes
                         If (.TipoComprobante.GrabaLibro And .TipoComprobante.EsComercial) Or .TipoComprobante.EsPreElectronico Then

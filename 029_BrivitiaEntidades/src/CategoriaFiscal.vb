@@ -8,6 +8,13 @@ Public Class CategoriaFiscal
     Public Property IdCategoriaFiscal As Integer
     Public Property NombreCategoriaFiscal As String
 
+    ' How sales to the category are invoiced.
+    Public Property IvaDiscriminado As Boolean
+    Public Property UtilizaImpuestos As Boolean
+    Public Property SolicitaCUIT As Boolean
+    Public Property LetraFiscal As String
+    Public Property EsPasiblePercIIBB As Boolean
+
     Public Enum Columnas
         IdCategoriaFiscal
         NombreCategoriaFiscal

@@ -26,6 +26,13 @@ Public Class Cliente
     Public Property IngresosBrutos As String
     Public Property LocalIB As Boolean
     Public Property Localidad As Localidad
+
+    ''' <summary>The id of the client's locality (0 without one).</summary>
+    Public ReadOnly Property IdLocalidad As Integer
+        Get
+            Return If(Localidad Is Nothing, 0, Localidad.IdLocalidad)
+        End Get
+    End Property
     Public Property NombreCliente As String
     Public Property NroDocCliente As Long
     Public Property Observacion As String

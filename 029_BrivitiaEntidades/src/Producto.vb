@@ -11,6 +11,10 @@ Public Class Producto
     Public Property Alicuota As Decimal
     Public Property EsObservacion As Boolean
 
+    ' Weight and currency of the product's price.
+    Public Property Kilos As Decimal
+    Public Property Moneda As Moneda = New Moneda
+
     Public Enum Columnas
         IdProducto
         NombreProducto

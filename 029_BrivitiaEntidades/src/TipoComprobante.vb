@@ -10,6 +10,13 @@ Public Class TipoComprobante
     Public Property DescripcionAbrev As String
     Public Property UtilizaImpuestos As Boolean
 
+    ' How vouchers of the type are posted.
+    Public Property GrabaLibro As Boolean
+    Public Property EsComercial As Boolean
+    Public Property EsPreElectronico As Boolean
+    Public Property LetrasHabilitadas As String
+    Public Property ActualizaCtaCte As Boolean
+
     Public Enum Columnas
         IdTipoComprobante
         DescripcionAbrev

@@ -5,7 +5,7 @@
 Public Class TurnoCalendario
     Inherits Entidad
 
-    Public Property IdTurnoUnico As Long
+    Public Property IdTurnoUnico As String
     Public Property IdCliente As Long
     Public Property NombreCliente As String
     Public Property IdEmbarcacion As Long

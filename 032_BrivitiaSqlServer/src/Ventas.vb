@@ -58,4 +58,51 @@ Public Class Ventas
         Return Consultar(_da, "SELECT * FROM Ventas" & Condicion, Clave(idSucursal, idTipoComprobante, letra, centroEmisor, numero).ToArray)
     End Function
 
+    Public Function Existe(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String, ByVal centroEmisor As Short, ByVal numero As Long) As Boolean
+        Return Ventas_G1(idSucursal, idTipoComprobante, letra, centroEmisor, numero).Rows.Count > 0
+    End Function
+
+    ''' <summary>
+    ''' Records a sale posted by a process: its header, lines, taxes and observations, its entry and
+    ''' instalments on the current account when the voucher type keeps one, and its number as the
+    ''' last one used. Runs on the caller's connection and transaction.
+    ''' </summary>
+    Public Overridable Sub Inserta(ByVal venta As Brivitia.Entidades.Venta, ByVal metodo As Brivitia.Entidades.Entidad.MetodoGrabacion, ByVal idFuncion As String)
+        With venta
+            Ventas_I(.IdSucursal, .IdTipoComprobante, .LetraComprobante, .CentroEmisor, .NumeroComprobante, .Fecha, .Cliente.IdCliente, .ImporteTotal,
+                     CInt(.Fecha.ToString("yyyyMM")), .Observacion, .Usuario)
+            Dim orden As Integer = 0
+            For Each p As Brivitia.Entidades.VentaProducto In If(.VentasProductos, New List(Of Brivitia.Entidades.VentaProducto))
+                orden += 1
+                VentasProductos_I(.IdSucursal, .IdTipoComprobante, .LetraComprobante, .CentroEmisor, .NumeroComprobante, orden, p.Producto.IdProducto,
+                                  p.Producto.NombreProducto, p.Cantidad, p.Precio, p.AlicuotaImpuesto)
+            Next
+            For Each i As Brivitia.Entidades.VentaImpuesto In If(.VentasImpuestos, New List(Of Brivitia.Entidades.VentaImpuesto))
+                Dim pares As List(Of Object) = Clave(.IdSucursal, .IdTipoComprobante, .LetraComprobante, .CentroEmisor, .NumeroComprobante)
+                pares.AddRange(New Object() {"@impuesto", i.TipoImpuesto.IdTipoImpuesto, "@alicuota", i.Alicuota, "@bruto", i.Bruto, "@neto", i.Neto, "@importe", i.Importe})
+                Ejecutar(_da, "INSERT INTO VentasImpuestos (IdSucursal, IdTipoComprobante, LetraComprobante, CentroEmisor, NumeroComprobante, IdTipoImpuesto, Alicuota, Bruto, Neto, Importe)" &
+                              " VALUES (@sucursal, @tipo, @letra, @centro, @numero, @impuesto, @alicuota, @bruto, @neto, @importe)", pares.ToArray)
+            Next
+            If .VentasObservaciones IsNot Nothing Then
+                For Each o As Brivitia.Entidades.VentaObservacion In .VentasObservaciones
+                    VentasObservaciones_I(.IdSucursal, .IdTipoComprobante, .LetraComprobante, .CentroEmisor, .NumeroComprobante, o.Linea, o.Observacion)
+                Next
+            End If
+            If .TipoComprobante.ActualizaCtaCte Then
+                Dim pares As List(Of Object) = Clave(.IdSucursal, .IdTipoComprobante, .LetraComprobante, .CentroEmisor, .NumeroComprobante)
+                pares.AddRange(New Object() {"@cliente", .Cliente.IdCliente, "@fecha", .Fecha, "@total", .ImporteTotal})
+                Ejecutar(_da, "INSERT INTO CuentasCorrientes (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, IdCliente, Fecha, FechaVencimiento, ImporteTotal, Saldo)" &
+                              " VALUES (@sucursal, @tipo, @letra, @centro, @numero, @cliente, @fecha, @fecha, @total, @total)", pares.ToArray)
+                For Each c As Brivitia.Entidades.CuentaCorrientePago In .CuentaCorriente.Pagos
+                    Dim paresCuota As List(Of Object) = Clave(.IdSucursal, .IdTipoComprobante, .LetraComprobante, .CentroEmisor, .NumeroComprobante)
+                    paresCuota.AddRange(New Object() {"@cuota", c.Cuota, "@vto", c.FechaVencimiento, "@importe", c.ImporteCuota, "@saldo", c.SaldoCuota})
+                    Ejecutar(_da, "INSERT INTO CuentasCorrientesCuotas (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, Cuota, FechaVencimiento, ImporteCuota, SaldoCuota)" &
+                                  " VALUES (@sucursal, @tipo, @letra, @centro, @numero, @cuota, @vto, @importe, @saldo)", paresCuota.ToArray)
+                Next
+            End If
+            Dim numeros As New VentasNumeros(_da)
+            numeros.VentasNumeros_U(.IdSucursal, .IdTipoComprobante, .LetraComprobante, .CentroEmisor, .NumeroComprobante, .Fecha)
+        End With
+    End Sub
+
 End Class

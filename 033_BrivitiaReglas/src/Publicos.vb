@@ -38,6 +38,52 @@ Public Class Publicos
         PeriodoSiguiente
     End Enum
 
+    ''' <summary>
+    ''' Id de esta aplicación en el calendario de turnos compartido (parámetro IDAplicacionSinergia, 0 si no hay).
+    ''' </summary>
+    Public Shared ReadOnly Property IDAplicacionSinergia As Integer
+        Get
+            Return Integer.Parse(New Parametros().GetValorPD("IDAplicacionSinergia", "0"))
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Opciones de la facturación, leídas de los parámetros en cada acceso.
+    ''' </summary>
+    Public Class Facturacion
+
+        ''' <summary>Si el saldo de cuenta corriente suma los cheques de terceros en cartera.</summary>
+        Public Shared ReadOnly Property FacturacionSaldoCtaCteIncluyeCh3ros As Boolean
+            Get
+                Return Boolean.Parse(New Parametros().GetValorPD("FacturacionSaldoCtaCteIncluyeCh3ros", Boolean.FalseString))
+            End Get
+        End Property
+
+        ''' <summary>Importe desde el que una factura a consumidor final pide el documento del cliente.</summary>
+        Public Shared ReadOnly Property FacturacionControlaTopeCF As Decimal
+            Get
+                Return Decimal.Parse(New Parametros().GetValorPD("FacturacionControlaTopeCF", "0"), Globalization.CultureInfo.InvariantCulture)
+            End Get
+        End Property
+
+        ''' <summary>Si una factura a consumidor final controla el documento del cliente.</summary>
+        Public Shared ReadOnly Property FacturacionControlaDNIClienteConsumidorFinal As Boolean
+            Get
+                Return Boolean.Parse(New Parametros().GetValorPD("FacturacionControlaDNIClienteConsumidorFinal", Boolean.FalseString))
+            End Get
+        End Property
+
+        Public Class Redondeo
+            ''' <summary>Decimales a los que se redondea el precio de cada línea.</summary>
+            Public Shared ReadOnly Property FacturacionDecimalesRedondeoEnPrecio As Integer
+                Get
+                    Return Integer.Parse(New Parametros().GetValorPD("FacturacionDecimalesRedondeoEnPrecio", "2"))
+                End Get
+            End Property
+        End Class
+
+    End Class
+
     Public Class CtaCte
         ''' <summary>
         ''' Si la cuenta corriente de cada cliente se lleva por separado (por defecto sí).

@@ -91,4 +91,20 @@ Public Class Ventas
                               End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The gross-income perceptions of a sale: one per activity of the client (dtJurisdiccion, with
+    ''' IdProvincia and Alicuota) whose rate is not zero, on the sale's subtotal.
+    ''' </summary>
+    Protected Function GetMontoPercepcionIIBB(ByVal cliente As Cliente, ByVal dtJurisdiccion As DataTable, ByVal subtotal As Decimal, ByVal importeTotal As Decimal,
+                                              ByVal fecha As Date) As List(Of PercepcionVentaCalculo)
+        Dim lista As New List(Of PercepcionVentaCalculo)
+        For Each r As DataRow In dtJurisdiccion.Rows
+            Dim alicuota As Decimal = If(IsDBNull(r("Alicuota")), 0D, CDec(r("Alicuota")))
+            If alicuota = 0D Then Continue For
+            lista.Add(New PercepcionVentaCalculo With {.IdProvincia = r("IdProvincia").ToString(), .Alicuota = alicuota, .BaseImponible = subtotal,
+                                                       .Monto = subtotal * alicuota / 100D})
+        Next
+        Return lista
+    End Function
+
 End Class

@@ -24,4 +24,10 @@ Public Class VentasNumeros
         Return If(dt.Rows.Count = 0, 1, CLng(dt.Rows(0)("Numero")) + 1)
     End Function
 
+    ''' <summary>The number that follows the last one used in the branch.</summary>
+    Public Function GetProximoNumero(ByVal sucursal As Sucursal, ByVal idTipoComprobante As String, ByVal letra As String, ByVal centroEmisor As Short,
+                                     ByVal conTransaccion As Boolean) As Long
+        Return GetProximoNumero(sucursal.Id, idTipoComprobante, letra, centroEmisor)
+    End Function
+
 End Class

@@ -1,0 +1,18 @@
+Imports Brivitia.Datos
+Imports Brivitia.Entidades
+
+''' <summary>
+''' The forms of payment of sales.
+''' </summary>
+Public Class VentasFormasPago
+    Inherits TablaSimple(Of VentaFormaPago)
+
+    Public Sub New()
+        Me.New(New DataAccess)
+    End Sub
+
+    Public Sub New(ByVal accesoDatos As DataAccess)
+        MyBase.New(accesoDatos, "VentasFormasPago", "IdFormasPago", "NombreFormasPago")
+    End Sub
+
+End Class
