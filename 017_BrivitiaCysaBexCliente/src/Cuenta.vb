@@ -233,7 +233,7 @@ Public Class Cargos
 	''' <summary>
 	''' The categorias array is handed on as is, with no check here for Nothing or an empty array.
 	''' </summary>
-	Public Function GetCargosParaPMC(ByVal IdSucursal As Integer, ByVal categorias As Brivitia.Entidades.Categoria(), ByVal tomaFoto As Boolean) As DataTable
+	Public Function GetCargosParaPMC(ByVal IdSucursal As Integer, ByVal categorias As Categoria(), ByVal tomaFoto As Boolean) As DataTable
 		Dim dt = _wcf.GetCargosParaPMC(IdSucursal, categorias, tomaFoto)
 		Return dt
 	End Function
