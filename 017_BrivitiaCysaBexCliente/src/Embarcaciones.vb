@@ -76,6 +76,11 @@ Public Class Embarcaciones
         Return _wcf.GetEmbarcacionesSinFoto(base)
     End Function
 
+    ''' <summary>The clients linked to the boat, as the boat-client rules list them.</summary>
+    Public Function GetClientesPorEmbarcacion(ByVal idEmbarcacion As Long) As DataTable
+        Return New CysaBex.Reglas.EmbarcacionesClientes().GetPorEmbarcacion(idEmbarcacion)
+    End Function
+
     Public Function GetClientesSinEmbarcacion() As DataTable
         Return _wcf.GetClientesSinEmbarcacion()
     End Function

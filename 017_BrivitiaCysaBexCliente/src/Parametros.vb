@@ -28,6 +28,11 @@ Public Class Parametros
         Return _wcf.GetValor(idParametro)
     End Function
 
+    ''' <summary>The value of the parameter, or porDefecto when it does not exist.</summary>
+    Public Function GetValorPD(idParametro As String, porDefecto As String) As String
+        Return _wcf.GetValorPD(idParametro, porDefecto)
+    End Function
+
     Public Sub SetValor(idParametro As String, ValorParametro As String)
         _wcf.SetValor(idParametro, ValorParametro)
     End Sub
