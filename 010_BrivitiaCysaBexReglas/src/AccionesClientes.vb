@@ -155,7 +155,7 @@ Public Class AccionesClientes
             .IdAccion = dr.Field(Of Long)(o.Columnas.IdAccion.ToString())
             .IdCliente = dr.Field(Of Long)(o.Columnas.IdCliente.ToString())
             .Tipo = dr(o.Columnas.Tipo.ToString).ToString()
-            .NombreCategoriaAccion = dr.Field(Of String)(Brivitia.Entidades.CategoriaAccion.Columnas.Nombre.ToString())
+            .NombreCategoriaAccion = dr.Field(Of String)(Brivitia.Entidades.CategoriaAccion.Columnas.NombreCategoriaAccion.ToString())
         End With
     End Sub
 

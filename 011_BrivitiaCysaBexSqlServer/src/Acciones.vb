@@ -38,7 +38,7 @@ Public Class Acciones
     End Sub
 
     Private Sub SelectTexto(ByVal stb As StringBuilder)
-        stb.AppendLine("SELECT A.IdAccion, A.CodigoAccion, A.Nombre, A.IdCategoriaAccion, CA.Nombre AS NombreCategoriaAccion,")
+        stb.AppendLine("SELECT A.IdAccion, A.CodigoAccion, A.Nombre, A.IdCategoriaAccion, CA.NombreCategoriaAccion,")
         stb.AppendLine("       A.Estado, A.Pies, A.Coeficiente, A.SeUtilizaEnCargos")
         stb.AppendLine("  FROM Acciones A")
         stb.AppendLine("  LEFT JOIN CategoriasAcciones CA ON CA.IdCategoriaAccion = A.IdCategoriaAccion")

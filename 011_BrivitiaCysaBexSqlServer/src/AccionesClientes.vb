@@ -87,7 +87,7 @@ Public Class AccionesClientes
             .AppendLine("      ,AC.Tipo")
             ' Only TITULAR rows get the holder label. Any other Tipo value falls to the
             ' co-holder label.
-            .AppendLine("      ,(CASE WHEN AC.Tipo = '" & AccionCliente.TipoCliente.TITULAR.ToString & "' THEN '" & AccionCliente.getTipoResponsabilidad(AccionCliente.TipoCliente.TITULAR.ToString) & "' ELSE '" & AccionCliente.getTipoResponsabilidad(AccionCliente.TipoCliente.COTITULAR.ToString) & "' END) AS NombreTipo")
+            .AppendLine("      ,(CASE WHEN AC.Tipo = '" & AccionCliente.TipoCliente.T.ToString & "' THEN '" & AccionCliente.getTipoResponsabilidad(AccionCliente.TipoCliente.T.ToString) & "' ELSE '" & AccionCliente.getTipoResponsabilidad(AccionCliente.TipoCliente.A.ToString) & "' END) AS NombreTipo")
             .AppendLine("  FROM AccionesClientes AC")
             .AppendLine("	INNER JOIN Acciones A ON AC.IdAccion = A.IdAccion")
             .AppendLine("	INNER JOIN Clientes C ON AC.IdCliente = C.IdCliente")
@@ -181,7 +181,7 @@ Public Class AccionesClientes
 
         With stb
             SelectTexto(stb)
-            .AppendLine(" WHERE AC.Tipo = '" & AccionCliente.TipoCliente.TITULAR.ToString & "'")
+            .AppendLine(" WHERE AC.Tipo = '" & AccionCliente.TipoCliente.T.ToString & "'")
             If IdAccion > 0 Then .AppendLine("   AND AC.IdAccion = " & IdAccion.ToString)
             If idCliente > 0 Then .AppendLine("   AND AC.IdCliente = " & idCliente.ToString)
 
@@ -206,7 +206,7 @@ Public Class AccionesClientes
             .AppendLine("   SET AccionesAdquiridas = AccionesAdquiridas - 1")
             .AppendLine("      ,SaldoAcciones = SaldoAcciones - 1")
             .AppendLine(" WHERE EXISTS (SELECT IdCliente FROM AccionesClientes")
-            .AppendLine("                WHERE IdCliente = Clientes.IdCliente AND Tipo = '" & AccionCliente.TipoCliente.TITULAR.ToString & "'")
+            .AppendLine("                WHERE IdCliente = Clientes.IdCliente AND Tipo = '" & AccionCliente.TipoCliente.T.ToString & "'")
             .AppendLine("                  AND IdAccion = " & IdAccion.ToString & ")")
 
             Execute(.ToString)
@@ -242,7 +242,7 @@ Public Class AccionesClientes
             .AppendLine("   SET AccionesAdquiridas = AccionesAdquiridas + 1")
             .AppendLine("      ,SaldoAcciones = SaldoAcciones + 1")
             .AppendLine(" WHERE EXISTS (SELECT IdCliente FROM AccionesClientes")
-            .AppendLine("                WHERE IdCliente = Clientes.IdCliente AND Tipo = '" & AccionCliente.TipoCliente.TITULAR.ToString & "'")
+            .AppendLine("                WHERE IdCliente = Clientes.IdCliente AND Tipo = '" & AccionCliente.TipoCliente.T.ToString & "'")
             .AppendLine("                  AND IdAccion = " & en.IdAccion.ToString & ")")
 
             Execute(.ToString)

@@ -181,7 +181,7 @@ Public Class Camas
             .AppendLine("      ,C." & Cama.Columnas.Coeficiente.ToString)
             .AppendLine("      ,C." & Cama.Columnas.FechaPosesion.ToString)
             .AppendLine("      ,C." & Cama.Columnas.SeUtilizaEnCargos.ToString)
-            .AppendLine("      ,Cat." & Brivitia.Entidades.CategoriaCama.Columnas.Color.ToString & " AS " & Brivitia.Entidades.CategoriaCama.Columnas.Color.ToString & "Categoria")
+            .AppendLine("      ,Cat." & Brivitia.Entidades.CategoriaCama.Columnas.ImporteAlquiler.ToString & " AS " & Brivitia.Entidades.CategoriaCama.Columnas.ImporteAlquiler.ToString & "Categoria")
             .AppendLine("      ,C." & Cama.Columnas.ImporteAlquiler.ToString)
             .AppendLine("      ,C." & Cama.Columnas.PeriodoDesdeImpAlquiler.ToString)
             .AppendLine("      ,C." & Cama.Columnas.PeriodoHastaImpAlquiler.ToString)

@@ -59,7 +59,7 @@ Public Class Clientes
             .AppendLine("           ,IdLocalidad")
             .AppendLine("           ,Telefono")
             .AppendLine("           ,Celular")
-            .AppendLine("           ,C.CorreoElectronico")
+            .AppendLine("           ,CorreoElectronico")
             .AppendLine("           ,FechaNacimiento")
             .AppendLine("           ,TipoDocCliente")
             .AppendLine("           ,NroDocCliente")

@@ -12,15 +12,13 @@ Public Class AccionCliente
     Public Property Accion As New Accion
     Public Property Cliente As New Cliente
 
-    ''' <summary>The label of a holder type: TITULAR, COTITULAR or RESPONSABLE_DE_PAGO; any other text is not declared.</summary>
+    ''' <summary>The label of a holder type: T (holder) or A (co-holder); any other text is not declared.</summary>
     Public Shared Function getTipoResponsabilidad(ByVal tipo As String) As String
         Select Case tipo
-            Case TipoCliente.TITULAR.ToString
+            Case TipoCliente.T.ToString
                 Return "Titular"
-            Case TipoCliente.COTITULAR.ToString
+            Case TipoCliente.A.ToString
                 Return "Cotitular"
-            Case TipoCliente.RESPONSABLE_DE_PAGO.ToString
-                Return "Responsable de pago"
             Case Else
                 Return "NO DECLARADO"
         End Select
@@ -33,9 +31,9 @@ Public Class AccionCliente
         TipoAccion
     End Enum
 
+    ''' <summary>How the client holds the share (column Tipo): T holder, A co-holder.</summary>
     Public Enum TipoCliente
-        TITULAR
-        COTITULAR
-        RESPONSABLE_DE_PAGO
+        T
+        A
     End Enum
 End Class

@@ -5,8 +5,25 @@
 Public Class CamaCliente
     Inherits Entidad
 
+    ''' <summary>The rack's id, kept in Cama.</summary>
     Public Property IdCama As Integer
+        Get
+            Return Cama.IdCama
+        End Get
+        Set(ByVal value As Integer)
+            Cama.IdCama = value
+        End Set
+    End Property
+
+    ''' <summary>The client's id, kept in Cliente (the client rules set Cliente before saving).</summary>
     Public Property IdCliente As Long
+        Get
+            Return Cliente.IdCliente
+        End Get
+        Set(ByVal value As Long)
+            Cliente.IdCliente = value
+        End Set
+    End Property
     Public Property Tipo As String
     Public Property Cargos As Boolean
     Public Property UsuarioEmbarcacion As Boolean

@@ -6,10 +6,10 @@ Public Class CategoriaAccion
     Inherits Entidad
 
     Public Property IdCategoriaAccion As Integer
-    Public Property Nombre As String
+    Public Property NombreCategoriaAccion As String
 
     Public Enum Columnas
         IdCategoriaAccion
-        Nombre
+        NombreCategoriaAccion
     End Enum
 End Class

@@ -383,12 +383,20 @@ namespace SqlServerStandIn
                 return "SELECT string_agg(CAST(" + Sub(t, sel + 1, fromAt) + " AS text), '') " + Sub(t, fromAt, forAt);
             }
 
+            bool IsNumberLiteral(List<Tok> t, (int s, int e) r)
+            {
+                var toks = t.Skip(r.s).Take(r.e - r.s).Where(x => x.Kind != K.Ws && x.Kind != K.Comment).ToList();
+                return toks.Count == 1 && toks[0].Kind == K.Num;
+            }
+
             string Function(string name, List<Tok> t, List<(int s, int e)> a, int open, int close)
             {
                 string A(int n) => Sub(t, a[n].s, a[n].e);
                 switch (name.ToUpperInvariant())
                 {
-                    case "ISNULL": return a.Count == 2 ? "COALESCE(" + A(0) + ", " + A(1) + ")" : null;
+                    // A bare number as the replacement is written quoted: PostgreSQL then gives it the first
+                    // argument's type, as SQL Server converts it (ISNULL(text column, 0) is valid there).
+                    case "ISNULL": return a.Count == 2 ? "COALESCE(" + A(0) + ", " + (IsNumberLiteral(t, a[1]) ? "'" + A(1).Trim() + "'" : A(1)) + ")" : null;
                     case "COUNT": return "CAST(COUNT(" + Sub(t, open + 1, close) + ") AS integer)";
                     case "STUFF": return a.Count == 4 ? "OVERLAY(" + A(0) + " PLACING " + A(3) + " FROM " + A(1) + " FOR " + A(2) + ")" : null;
                     case "GETDATE": case "SYSDATETIME": return "LOCALTIMESTAMP";

@@ -1,0 +1,33 @@
+Imports Brivitia.CysaBex.Entidades
+
+''' <summary>Clients, their boats with engines, and the racks they hold, as the detail screens save them.</summary>
+<Collection("cysabex")>
+Public Class ClientesEmbarcacionesTests
+
+    Public Sub New(ByVal bd As BaseCysaBex)
+    End Sub
+
+    <Fact>
+    Public Sub UnClienteConEmbarcacionMotoresYCamaSeGrabaYSeEncuentra()
+        Dim cama As Cama = Datos.NuevaCama("A-01")
+        Dim cliente As Cliente = Datos.NuevoCliente("Perez Juan")
+        cliente.Acciones.Add(New AccionCliente With {.IdAccion = Datos.NuevaAccion().IdAccion, .Tipo = AccionCliente.TipoCliente.T.ToString})
+        cliente.Camas.Add(New CamaCliente With {.IdCama = cama.IdCama, .Tipo = CamaCliente.TipoCliente.TITULAR.ToString, .Cargos = True})
+        Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(cliente)
+
+        Dim emb As Embarcacion = Datos.NuevaEmbarcacion("La Gaviota", cliente, cama)
+        emb.Motores.Add(New EmbarcacionMotor With {.IdMarcaMotor = 1, .IdModeloMotor = 1, .PotenciaMotor = 90, .NumeroSerieMotor = "M-1", .Principal = True,
+                                                  .IdTipoCombustible = 1, .Anio = 2019, .TipoMotor = New Brivitia.Entidades.TipoMotor With {.IdTipoMotor = 999}})
+        Call New Brivitia.CysaBex.Cliente.Embarcaciones().Insertar(emb)
+
+        Dim leido As Cliente = New Brivitia.CysaBex.Reglas.Clientes()._GetUnoCompleto(cliente.IdCliente)
+        Assert.Equal("Perez Juan", leido.NombreCliente)
+        Assert.Equal(cama.IdCama, leido.Camas.Single().IdCama)
+        Assert.Equal(emb.IdEmbarcacion, leido.Embarcaciones.Single().IdEmbarcacion)
+        Dim barco As Embarcacion = New Brivitia.CysaBex.Reglas.Embarcaciones().GetUno(emb.IdEmbarcacion)
+        Assert.Equal("La Gaviota", barco.NombreEmbarcacion)
+        Assert.Equal("M-1", barco.Motores.Single().NumeroSerieMotor)
+        Assert.Equal(Cama.Estados.OCUPADO.ToString, BaseCysaBex.Consultar("SELECT Estado FROM Camas WHERE IdCama = " & cama.IdCama).Rows(0)(0).ToString)
+    End Sub
+
+End Class

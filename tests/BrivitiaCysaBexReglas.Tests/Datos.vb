@@ -1,0 +1,50 @@
+Imports Brivitia.CysaBex.Entidades
+
+''' <summary>Racks, clients and boats as their detail screens fill them before Aceptar.</summary>
+Friend Module Datos
+
+    Private _siguiente As Integer = 100
+
+    Friend Function NuevaCama(ByVal codigo As String) As Cama
+        _siguiente += 1
+        Dim cama As New Cama With {.IdCama = _siguiente, .CodigoCama = codigo & "-" & _siguiente, .IdNave = 1, .Lado = "A", .Fila = "1", .Columna = "1", .Posicion = 1,
+                                   .m3 = 10D, .Estado = Cama.Estados.ALTA.ToString, .Coeficiente = 1D, .SeUtilizaEnCargos = False}
+        cama.CategoriaCama.IdCategoriaCama = 1
+        Call New Brivitia.CysaBex.Cliente.Camas().Insertar(cama)
+        Return cama
+    End Function
+
+    ''' <summary>A share of the complex, as the share screen saves it.</summary>
+    Friend Function NuevaAccion() As Accion
+        _siguiente += 1
+        Dim a As New Accion With {.CodigoAccion = "AC-" & _siguiente, .Nombre = "Accion " & _siguiente, .IdCategoriaAccion = 1, .Pies = 22D, .Coeficiente = 1D, .SeUtilizaEnCargos = True}
+        Call New Brivitia.CysaBex.Cliente.Acciones().Insertar(a)
+        Return a
+    End Function
+
+    Friend Function NuevoCliente(ByVal nombre As String) As Cliente
+        _siguiente += 1
+        Dim c As New Cliente With {.CodigoCliente = _siguiente, .NombreCliente = nombre, .NroDocCliente = 20000000 + _siguiente, .IdTipoPersona = "F",
+                                   .Direccion = "San Martin 100", .Telefono = "", .Celular = "", .CorreoElectronico = "", .FechaAlta = Today, .Activo = True,
+                                   .Usuario = "admin", .IdSucursal = 1, .IdCobrador = 1}
+        c.Categoria.IdCategoria = 1
+        c.CategoriaFiscal.IdCategoriaFiscal = 1
+        c.TipoDocCliente.TipoDocumento = "DNI"
+        c.Localidad.IdLocalidad = 1
+        Return c
+    End Function
+
+    Friend Function NuevaEmbarcacion(ByVal nombre As String, ByVal titular As Cliente, ByVal cama As Cama) As Embarcacion
+        _siguiente += 1
+        Dim e As New Embarcacion With {.CodigoEmbarcacion = _siguiente, .NombreEmbarcacion = nombre, .Matricula = "REY-" & _siguiente, .Color = "Blanco", .Anio = 2015,
+                                       .Eslora = 6.5D, .Manga = 2.3D, .Activo = True, .Usuario = "admin", .FechaAlta = Today,
+                                       .Estado = Embarcacion.Estados.ALTA.ToString, .Situacion = Embarcacion.Situaciones.ALTA.ToString, .IdMonedaImporteAsegurado = 1}
+        e.CategoriaEmbarcacion.IdCategoriaEmbarcacion = 1
+        e.MarcaEmbarcacion.IdMarcaEmbarcacion = 1
+        e.ModeloEmbarcacion.IdModeloEmbarcacion = 1
+        e.Cama = cama
+        e.Clientes.Add(New EmbarcacionCliente With {.IdCliente = titular.IdCliente, .Cliente = titular, .Tipo = EmbarcacionCliente.TipoCliente.T.ToString, .ResponsableCargos = True, .Activo = True})
+        Return e
+    End Function
+
+End Module
