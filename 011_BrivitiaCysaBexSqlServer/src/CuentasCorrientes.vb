@@ -161,12 +161,16 @@ Public Class CuentasCorrientes
 
     ''' <summary>The sum of the balances of the vouchers that match every given filter (a boat's through its sale).</summary>
     Public Function GetSaldosCtaCte(ByVal idSucursal As Integer?, ByVal idCliente As Long?, ByVal idCategoria As Integer?, ByVal idEmbarcacion As Long?) As DataTable
-        Return Brivitia.SqlServer.ConsultarConParametros(_da,
+        Dim sql As New StringBuilder(
             "SELECT SUM(CC.Saldo) AS Saldo, CAST(NULL AS decimal(18,2)) AS IMPORTE2 FROM CuentasCorrientes CC" &
             " LEFT JOIN Clientes C ON C.IdCliente = CC.IdCliente" &
             " LEFT JOIN Ventas V ON V.IdSucursal = CC.IdSucursal AND V.IdTipoComprobante = CC.IdTipoComprobante AND V.LetraComprobante = CC.Letra AND V.CentroEmisor = CC.CentroEmisor AND V.NumeroComprobante = CC.NumeroComprobante" &
-            " WHERE (@IdSucursal IS NULL OR CC.IdSucursal = @IdSucursal) AND (@IdCliente IS NULL OR CC.IdCliente = @IdCliente)" &
-            " AND (@IdCategoria IS NULL OR C.IdCategoria = @IdCategoria) AND (@IdEmbarcacion IS NULL OR V.IdEmbarcacion = @IdEmbarcacion)",
-            "@IdSucursal", idSucursal, "@IdCliente", idCliente, "@IdCategoria", idCategoria, "@IdEmbarcacion", idEmbarcacion)
+            " WHERE 1 = 1")
+        Dim pares As New List(Of Object)
+        If idSucursal.HasValue Then sql.Append(" AND CC.IdSucursal = @IdSucursal") : pares.AddRange({"@IdSucursal", idSucursal.Value})
+        If idCliente.HasValue Then sql.Append(" AND CC.IdCliente = @IdCliente") : pares.AddRange({"@IdCliente", idCliente.Value})
+        If idCategoria.HasValue Then sql.Append(" AND C.IdCategoria = @IdCategoria") : pares.AddRange({"@IdCategoria", idCategoria.Value})
+        If idEmbarcacion.HasValue Then sql.Append(" AND V.IdEmbarcacion = @IdEmbarcacion") : pares.AddRange({"@IdEmbarcacion", idEmbarcacion.Value})
+        Return Brivitia.SqlServer.ConsultarConParametros(_da, sql.ToString(), pares.ToArray())
     End Function
 End Class

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' A client class that forwards the shared operations (alta, modificación, baja, búsqueda and the
-''' full list) to a rules object of type T that it creates.
+''' full list) to a rules object of type T that it creates, by late binding, so that the rules'
+''' own overloads (by their entity) are the ones called.
 ''' </summary>
 Public Class BaseClienteReglas(Of T As {Brivitia.Reglas.Base, New})
     Inherits BaseCliente
@@ -8,23 +9,23 @@ Public Class BaseClienteReglas(Of T As {Brivitia.Reglas.Base, New})
     Protected ReadOnly _wcf As New T
 
     Public Overrides Sub Insertar(ByVal entidad As CysaBex.Entidades.Entidad)
-        DirectCast(_wcf, Brivitia.Reglas.Base).Insertar(entidad)
+        CObj(_wcf).Insertar(entidad)
     End Sub
 
     Public Overrides Sub Actualizar(ByVal entidad As CysaBex.Entidades.Entidad)
-        DirectCast(_wcf, Brivitia.Reglas.Base).Actualizar(entidad)
+        CObj(_wcf).Actualizar(entidad)
     End Sub
 
     Public Overrides Sub Borrar(ByVal entidad As CysaBex.Entidades.Entidad)
-        DirectCast(_wcf, Brivitia.Reglas.Base).Borrar(entidad)
+        CObj(_wcf).Borrar(entidad)
     End Sub
 
     Public Overrides Function Buscar(ByVal args As Brivitia.Entidades.Buscar) As DataTable
-        Return DirectCast(_wcf, Brivitia.Reglas.Base).Buscar(args)
+        Return CObj(_wcf).Buscar(args)
     End Function
 
     Public Overrides Function GetAll() As DataTable
-        Return DirectCast(_wcf, Brivitia.Reglas.Base).GetAll()
+        Return CObj(_wcf).GetAll()
     End Function
 
 End Class

@@ -1,0 +1,89 @@
+Imports Brivitia.CysaBex.Entidades
+
+''' <summary>Launch bookings, reception and withdrawal of boats, and services done to them.</summary>
+<Collection("cysabex")>
+Public Class OperacionesTests
+
+    Public Sub New(ByVal bd As BaseCysaBex)
+    End Sub
+
+    ''' <summary>A client with a share and a boat on a rack, ready to operate.</summary>
+    Private Shared Function ClienteConEmbarcacion(ByVal nombre As String) As Embarcacion
+        Dim cama As Cama = Datos.NuevaCama("B")
+        Dim cliente As Cliente = Datos.NuevoCliente(nombre)
+        cliente.Acciones.Add(New AccionCliente With {.IdAccion = Datos.NuevaAccion().IdAccion, .Tipo = AccionCliente.TipoCliente.T.ToString})
+        Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(cliente)
+        Dim emb As Embarcacion = Datos.NuevaEmbarcacion("Barco de " & nombre, cliente, cama)
+        Call New Brivitia.CysaBex.Cliente.Embarcaciones().Insertar(emb)
+        Return emb
+    End Function
+
+    <Fact>
+    Public Sub UnaReservaDeBotadoSeGrabaYSeRechazaUnViajeDeMenosDeUnaHora()
+        Dim emb As Embarcacion = ClienteConEmbarcacion("Reserva Uno")
+        Dim titular As Cliente = emb.Clientes(0).Cliente
+        Dim res As New Reserva With {.CantidadPasajeros = 3, .FechaHoraSalida = Today.AddHours(10), .FechaHoraLlegada = Today.AddHours(14), .DestinoLibre = "Isla",
+                                     .Estado = Reserva.Estados.Alta, .Activo = True, .Usuario = "admin"}
+        res.Embarcacion = emb
+        res.Cliente = titular
+        res.Timonel = titular
+        res.DestinoENT.IdDestino = 1
+        Call New Brivitia.CysaBex.Cliente.Reservas().Insertar(res)
+
+        Dim reservas As DataTable = New Brivitia.CysaBex.Cliente.Reservas().GetPorEmbarcacion(emb.IdEmbarcacion)
+        Assert.Equal(res.IdReserva, CLng(reservas.Rows.Cast(Of DataRow).Single()("IdReserva")))
+
+        Dim corta As ReservaBotadoRespuesta = New Brivitia.CysaBex.Reglas.Clientes().GrabarReservaBotado(titular,
+            New ReservaBotadoParam With {.IdCliente = titular.IdCliente, .IdEmbarcacion = emb.IdEmbarcacion, .CantidadPasajeros = 2, .IdDestino = 1, .DestinoLibre = "Isla",
+                                         .FechaHoraSalida = Today.AddHours(15), .FechaHoraLlegada = Today.AddHours(15).AddMinutes(30)})
+        Assert.Contains(corta.Errores, Function(e) e.Codigo = 61)
+        Assert.Equal(1, New Brivitia.CysaBex.Cliente.Reservas().GetPorEmbarcacion(emb.IdEmbarcacion).Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub UnaEmbarcacionSeRecibeYSeRetiraYElRetiroSeRechazaSiElClienteDebe()
+        Dim emb As Embarcacion = ClienteConEmbarcacion("Retiro Uno")
+        Dim reglas As New Brivitia.CysaBex.Cliente.Embarcaciones()
+        reglas.GrabarRecepcion(New Recepcion With {.Embarcacion = emb, .Fecha = Now, .IdUsuario = "admin", .Rayones = "N", .Parabrisas = "N", .CortaCorriente = "S",
+                                                   .Propela = "N", .Botazos = "N", .Lonas = "N", .Otros = ""}, Embarcacion.Situaciones.ALTA.ToString, "D")
+        Assert.Equal(Embarcacion.Estados.ACTIVO.ToString, BaseCysaBex.Consultar("SELECT Estado FROM Embarcaciones WHERE IdEmbarcacion = " & emb.IdEmbarcacion).Rows(0)(0).ToString)
+
+        Dim idCliente As Long = emb.Clientes(0).IdCliente
+        BaseCysaBex.Ejecutar("INSERT INTO Parametros (IdEmpresa, IdParametro, ValorParametro) VALUES (1, 'RETIROCONTROLADEUDACLIENTE', 'AMBOS')")
+        BaseCysaBex.Ejecutar("INSERT INTO CuentasCorrientes (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, IdCliente, Fecha, ImporteTotal, Saldo)" &
+                             " VALUES (1, 'FACT', 'B', 1, @p0, @p1, @p2, 500, 500)", idCliente, idCliente, Today)
+        Try
+            Dim retiro As New Retiro With {.Embarcacion = emb, .Fecha = Now, .IdUsuario = "admin", .Tipo = "D", .idMotivoRetiro = 1, .IdCliente = idCliente,
+                                           .Rayones = "N", .Parabrisas = "N", .CortaCorriente = "N", .Propela = "N", .Botazos = "N", .Lonas = "N", .Otros = ""}
+            Dim ex As Exception = Assert.ThrowsAny(Of Exception)(Sub() reglas.GrabarRetiro(retiro, Embarcacion.Situaciones.BAJA.ToString, "D", Retiro.ControlaDeuda.CLIENTE))
+            Assert.Contains("tiene una deuda de 500", ex.Message)
+            Assert.Equal(0, BaseCysaBex.Consultar("SELECT * FROM Retiros WHERE IdEmbarcacion = " & emb.IdEmbarcacion).Rows.Count)
+
+            BaseCysaBex.Ejecutar("UPDATE CuentasCorrientes SET Saldo = 0 WHERE IdCliente = @p0", idCliente)
+            reglas.GrabarRetiro(retiro, Embarcacion.Situaciones.BAJA.ToString, "D", Retiro.ControlaDeuda.CLIENTE)
+            Dim fila As DataRow = BaseCysaBex.Consultar("SELECT Estado, Situacion FROM Embarcaciones WHERE IdEmbarcacion = " & emb.IdEmbarcacion).Rows(0)
+            Assert.Equal(Embarcacion.Estados.INACTIVO.ToString, fila("Estado").ToString)
+            Assert.Equal(Embarcacion.Situaciones.BAJA.ToString, fila("Situacion").ToString)
+            Assert.Equal(Cama.Estados.ALTA.ToString, BaseCysaBex.Consultar("SELECT Estado FROM Camas WHERE IdCama = " & emb.Cama.IdCama).Rows(0)(0).ToString)
+        Finally
+            BaseCysaBex.Ejecutar("DELETE FROM Parametros WHERE IdParametro = 'RETIROCONTROLADEUDACLIENTE'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UnServicioSeRegistraParaUnaEmbarcacion()
+        Dim emb As Embarcacion = ClienteConEmbarcacion("Servicio Uno")
+        BaseCysaBex.Ejecutar("INSERT INTO RubrosServiciosEmbarcaciones (IdRubroServicioEmbarcacion, NombreRubroServicioEmbarcacion, Activo) VALUES (1, 'Mecanica', 1)")
+        BaseCysaBex.Ejecutar("INSERT INTO ServiciosEmbarcaciones (IdServicioEmbarcacion, NombreServicioEmbarcacion, IdRubroServicioEmbarcacion, Precio, Activo) VALUES (1, 'Lavado', 1, 1500, 1)")
+        Dim mov As New MovimientoServicio With {.Fecha = Today, .Embarcacion = emb, .ImporteTotal = 3000D, .Usuario = "admin"}
+        mov.MovimientosServiciosDetalles.Add(New MovimientoServicioDetalle With {.ServicioEmbarcacion = New Brivitia.CysaBex.Reglas.ServiciosEmbarcaciones().GetUno(1),
+                                                                               .Cantidad = 2D, .Precio = 1500D, .ImporteTotal = 3000D})
+        Call New Brivitia.CysaBex.Cliente.MovimientosServicios().Insertar(mov)
+
+        Dim leido As MovimientoServicio = New Brivitia.CysaBex.Cliente.MovimientosServicios().GetUno(mov.IdMovimientoServicio)
+        Assert.Equal(emb.IdEmbarcacion, leido.Embarcacion.IdEmbarcacion)
+        Assert.Equal("Lavado", leido.MovimientosServiciosDetalles.Single().ServicioEmbarcacion.NombreServicioEmbarcacion)
+        Assert.Equal(3000D, leido.ImporteTotal)
+    End Sub
+
+End Class
