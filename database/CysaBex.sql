@@ -155,3 +155,9 @@ INSERT INTO CategoriasFiscalesConfiguraciones (IdCategoriaFiscalCliente, IdCateg
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CATEGORIAFISCALEMPRESA', 'Categoría fiscal de la empresa', '2');
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'TIPODOCUMENTOCLIENTE', 'Tipo de documento por defecto de los clientes', 'DNI');
 INSERT INTO CategoriasAcciones (IdCategoriaAccion, NombreCategoriaAccion) VALUES (1, 'General');
+INSERT INTO TiposImpuestos (IdTipoImpuesto, NombreTipoImpuesto) VALUES ('ResponsableInscripto', 'IVA Responsable Inscripto');
+INSERT INTO TiposComprobantes (IdTipoComprobante, DescripcionAbrev, UtilizaImpuestos, GrabaLibro, EsComercial, EsPreElectronico, LetrasHabilitadas, ActualizaCtaCte)
+  VALUES ('FACTCARGOS', 'Factura de cargos', 1, 1, 1, 0, 'A,B', 1);
+INSERT INTO Impresoras (IdImpresora, IdSucursal, NombrePC, IdTipoComprobante, CentroEmisor) VALUES (1, 1, NULL, 'FACTCARGOS', 1);
+INSERT INTO Productos (IdProducto, NombreProducto, Alicuota) VALUES ('EXPENSAS', 'Expensas', 21);
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'MODULOCUENTACORRIENTECLIENTES', 'Cuenta corriente de clientes', 'True');

@@ -17,9 +17,12 @@ Public Class ClientesDirecciones
         da = accesoDatos
     End Sub
 
+    ''' <summary>The client's addresses, as the table ClientesDirecciones (the name lets the client be serialized).</summary>
     Public Function GetClientesDirecciones(ByVal idCliente As Long) As DataTable
-        Return EjecutaConConexion(Function() ConsultarConParametros(da, "SELECT IdCliente, IdDireccion, Calle, IdLocalidad FROM ClientesDirecciones WHERE IdCliente = @IdCliente ORDER BY IdDireccion",
-                                                                    "@IdCliente", idCliente))
+        Dim dt As DataTable = EjecutaConConexion(Function() ConsultarConParametros(da, "SELECT IdCliente, IdDireccion, Calle, IdLocalidad FROM ClientesDirecciones WHERE IdCliente = @IdCliente ORDER BY IdDireccion",
+                                                                                   "@IdCliente", idCliente))
+        dt.TableName = "ClientesDirecciones"
+        Return dt
     End Function
 
     ''' <summary>Deletes the client's addresses.</summary>

@@ -72,6 +72,15 @@ Public Class VentasSIGA
         MyBase.New(da)
     End Sub
 
+    ''' <summary>Records the sale as the shared data layer does, and then the boat it is for.</summary>
+    Public Overrides Sub Inserta(ByVal venta As Brivitia.Entidades.Venta, ByVal metodo As Brivitia.Entidades.Entidad.MetodoGrabacion, ByVal idFuncion As String)
+        MyBase.Inserta(venta, metodo, idFuncion)
+        With venta
+            ActualizarEmbarcacion(.IdSucursal, .IdTipoComprobante, .LetraComprobante, .CentroEmisor, .NumeroComprobante,
+                                  .IdEmbarcacion, .CodigoEmbarcacion, .NombreEmbarcacion, .IdCategoriaEmbarcacion, .NombreCategoriaEmbarcacion)
+        End With
+    End Sub
+
     ''' <summary>
     ''' Actualiza los datos de la embarcacion del comprobante
     ''' </summary>
@@ -117,7 +126,7 @@ Public Class VentasSIGA
             ' none matches, nothing is updated.
             .AppendFormat(" WHERE IdSucursal = {0}", idSucursal).AppendLine()
             .AppendFormat("   AND idTipoComprobante = '{0}'", Escapar(idTipoComprobante)).AppendLine()
-            .AppendFormat("   AND letra = '{0}'", Escapar(letra)).AppendLine()
+            .AppendFormat("   AND LetraComprobante = '{0}'", Escapar(letra)).AppendLine()
             .AppendFormat("   AND centroEmisor = {0}", centroEmisor).AppendLine()
             .AppendFormat("   AND numeroComprobante = {0}", numeroComprobante).AppendLine()
         End With

@@ -8,7 +8,7 @@ Public Class TiposComprobantes
     End Sub
 
     Public Function TiposComprobantes_G1(ByVal idTipoComprobante As String) As DataTable
-        Return Consultar(_da, "SELECT IdTipoComprobante, DescripcionAbrev, UtilizaImpuestos FROM TiposComprobantes WHERE IdTipoComprobante = @id", "@id", idTipoComprobante)
+        Return Consultar(_da, "SELECT * FROM TiposComprobantes WHERE IdTipoComprobante = @id", "@id", idTipoComprobante)
     End Function
 
 End Class

@@ -23,8 +23,12 @@ Public Class CategoriasFiscales
                                                 Function() String.Format("No existe la categoría fiscal {0}", idCategoriaFiscal))
     End Function
 
+    ''' <summary>The category with all it says about invoicing (letter, VAT, perceptions); an unknown one throws.</summary>
     Public Function GetUno(ByVal idCategoriaFiscal As Integer) As CategoriaFiscal
-        Return EjecutaConConexion(Function() _GetUno(idCategoriaFiscal))
+        Return EjecutaConConexion(Function() CargaEntidad(Of CategoriaFiscal)(
+            SqlServer.ConsultarConParametros(da, "SELECT * FROM CategoriasFiscales WHERE IdCategoriaFiscal = @id", "@id", idCategoriaFiscal),
+            AddressOf TablaSimple(Of CategoriaFiscal).Cargar, Function() New CategoriaFiscal, AccionesSiNoExisteRegistro.Excepcion,
+            Function() String.Format("No existe la categoría fiscal {0}", idCategoriaFiscal)))
     End Function
 
     Public Function GetTodos() As List(Of CategoriaFiscal)

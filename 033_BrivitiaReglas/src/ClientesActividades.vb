@@ -17,7 +17,9 @@ Public Class ClientesActividades
 
     ''' <summary>The client's activities in the province (all of them when it is empty); the category is not a filter.</summary>
     Public Function GetClientesActividades(ByVal idCliente As Long, ByVal idProvincia As String, ByVal idCategoriaFiscal As Integer) As DataTable
-        Return EjecutaConConexion(Function() New SqlServer.ClientesActividades(da).GetClientesActividades(idCliente, idProvincia))
+        Dim dt As DataTable = EjecutaConConexion(Function() New SqlServer.ClientesActividades(da).GetClientesActividades(idCliente, idProvincia))
+        dt.TableName = "ClientesActividades"
+        Return dt
     End Function
 
 End Class

@@ -37,7 +37,7 @@ Public Class TablaSimple(Of T As {Entidad, New})
             End Function)
     End Function
 
-    ''' <summary>The row of the id, or an empty entity when there is none.</summary>
+    ''' <summary>The row of the id (an enum value stands for its name), or an empty entity when there is none.</summary>
     Public Function GetUno(ByVal id As Object) As T
         Return EjecutaConConexion(Function() _GetUno(id))
     End Function
@@ -47,6 +47,7 @@ Public Class TablaSimple(Of T As {Entidad, New})
     End Function
 
     Public Function _GetUno(ByVal id As Object) As T
+        If TypeOf id Is [Enum] Then id = id.ToString()
         Return CargaEntidad(Of T)(SqlServer.ConsultarConParametros(da, "SELECT * FROM " & _tabla & " WHERE " & _columnaId & " = @id", "@id", id),
                                   AddressOf Cargar, Function() New T, AccionesSiNoExisteRegistro.Vacio, Nothing)
     End Function

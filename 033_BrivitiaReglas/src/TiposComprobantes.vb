@@ -20,6 +20,7 @@ Public Class TiposComprobantes
                                                         o.IdTipoComprobante = dr(TipoComprobante.Columnas.IdTipoComprobante.ToString).ToString
                                                         o.DescripcionAbrev = dr(TipoComprobante.Columnas.DescripcionAbrev.ToString).ToString
                                                         o.UtilizaImpuestos = CBool(dr(TipoComprobante.Columnas.UtilizaImpuestos.ToString))
+                                                        TablaSimple(Of TipoComprobante).Cargar(o, dr)
                                                     End Sub, Function() New TipoComprobante, AccionesSiNoExisteRegistro.Excepcion,
                                                     Function() String.Format("No existe el tipo de comprobante {0}", idTipoComprobante)))
     End Function
