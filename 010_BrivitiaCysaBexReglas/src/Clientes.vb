@@ -344,7 +344,7 @@ Public Class Clientes
         If cat.AdquiereAcciones = "N" And cliente.Acciones.Count > 0 Then
             Throw New Exception(String.Format("El cliente {0} - {1} tiene cargada la categoría {2} que no adminte acciones y tiene {3} acciones asignadas.", cliente.CodigoCliente, cliente.NombreCliente, cat.NombreCategoria, cliente.Acciones.Count))
         End If
-        If cat.PideEmbarcacion = "N" And cliente.GetEmbarcacionesPorSituacion(Entidades.Embarcacion.Situaciones.Activa).Count > 0 Then
+        If cat.PideEmbarcacion = "N" And cliente.GetEmbarcacionesPorSituacion(Entidades.Embarcacion.Situaciones.ALTA).Count > 0 Then
             Throw New Exception(String.Format("El cliente {0} - {1} tiene cargada la categoría {2} que no pide embarcaciones y tiene {3} embarcaciones asignadas.", cliente.CodigoCliente, cliente.NombreCliente, cat.NombreCategoria, cliente.Embarcaciones.Count))
         End If
 
@@ -405,7 +405,7 @@ Public Class Clientes
                         dir.Insertar(en.IdCliente, en.Direcciones)
                     End If
 
-                    aq.Insertar("Clientes", Brivitia.Entidades.OperacionesAuditorias.Insercion, en.Usuario, "IdCliente = " & en.IdCliente.ToString(), True)
+                    aq.Insertar("Clientes", Brivitia.Entidades.OperacionesAuditorias.Alta, en.Usuario, "IdCliente = " & en.IdCliente.ToString(), True)
 
                     If en.Actividades IsNot Nothing Then
                         For Each r As System.Data.DataRow In en.Actividades.Rows
@@ -441,16 +441,16 @@ Public Class Clientes
                     If vDtAuditorias.Rows.Count > 0 Then
                         Dim vInactivado As Boolean = True
                         If vInactivado = ((Not en.Activo) And Boolean.Parse(vDtAuditorias.Rows(0)("Activo").ToString())) Then
-                            vAccion = Brivitia.Entidades.OperacionesAuditorias.Inactivacion
+                            vAccion = Brivitia.Entidades.OperacionesAuditorias.Baja
                         Else
                             If vInactivado = (en.Activo And Not Boolean.Parse(vDtAuditorias.Rows(0)("Activo").ToString())) Then
-                                vAccion = Brivitia.Entidades.OperacionesAuditorias.Insercion
+                                vAccion = Brivitia.Entidades.OperacionesAuditorias.Alta
                             Else
-                                vAccion = Brivitia.Entidades.OperacionesAuditorias.ModificacionActual
+                                vAccion = Brivitia.Entidades.OperacionesAuditorias.Modificacion
                             End If
                         End If
                     Else
-                        vAccion = Brivitia.Entidades.OperacionesAuditorias.Insercion
+                        vAccion = Brivitia.Entidades.OperacionesAuditorias.Alta
                     End If
 
                     Dim tabDir As New ClientesDirecciones(da)
@@ -478,7 +478,7 @@ Public Class Clientes
                     BorrarEmbarcacionClientes(en)
                     CamasClientes_D(en)
                     'Auditar
-                    aq.Insertar("Clientes", Brivitia.Entidades.OperacionesAuditorias.Borrado, en.Usuario, "IdCliente = " & en.IdCliente.ToString(), True)
+                    aq.Insertar("Clientes", Brivitia.Entidades.OperacionesAuditorias.Eliminacion, en.Usuario, "IdCliente = " & en.IdCliente.ToString(), True)
                     '---Elimino los estados del cliente
                     objEstados.ClientesEstados_D(en.IdCliente)
                     'Elimina el Cliente
@@ -624,8 +624,8 @@ Public Class Clientes
             If IsNumeric(dr(Entidades.Cliente.Columnas.NivelAutorizacion.ToString()).ToString()) Then
                 .NivelAutorizacion = Short.Parse(dr(Entidades.Cliente.Columnas.NivelAutorizacion.ToString()).ToString())
             End If
-            If IsNumeric(dr(Entidades.Cliente.Columnas.CuentaContable.ToString()).ToString()) Then
-                .CuentaContable = New Brivitia.Reglas.ContabilidadCuentas(da)._GetUna(Long.Parse(dr(Entidades.Cliente.Columnas.CuentaContable.ToString()).ToString()))
+            If IsNumeric(dr(Entidades.Cliente.Columnas.IdCuentaContable.ToString()).ToString()) Then
+                .CuentaContable = New Brivitia.Reglas.ContabilidadCuentas(da)._GetUna(Long.Parse(dr(Entidades.Cliente.Columnas.IdCuentaContable.ToString()).ToString()))
             End If
             .EsClienteGenerico = Boolean.Parse(dr(Entidades.Cliente.Columnas.EsClienteGenerico.ToString()).ToString())
 
@@ -1146,10 +1146,10 @@ Public Class Clientes
 
             Dim dtDatos As DataTable
 
-            Dim raCategorias As Brivitia.Reglas.Categorias
+            Dim raCategorias As Categorias
 
             Dim dtCategorias As DataTable
-            Dim objCategorias As Brivitia.Entidades.Categoria
+            Dim objCategorias As Entidades.Categoria
             Dim raCatFis As Brivitia.Reglas.CategoriasFiscales
             Dim dtCondicionesFiscales As DataTable
             Dim objCondicionesFiscales As Brivitia.Entidades.CategoriaFiscal
@@ -1194,9 +1194,9 @@ Public Class Clientes
             Dim AvanceBarra As Integer
 
             dtDatos = datos
-            raCategorias = New Brivitia.Reglas.Categorias()
+            raCategorias = New Categorias(da)
             dtCategorias = New DataTable()
-            objCategorias = New Brivitia.Entidades.Categoria()
+            objCategorias = New Entidades.Categoria()
             raCatFis = New Brivitia.Reglas.CategoriasFiscales(da)
             dtCondicionesFiscales = New DataTable()
             objCondicionesFiscales = New Brivitia.Entidades.CategoriaFiscal()
@@ -1459,7 +1459,7 @@ Public Class Clientes
         Dim embActuales = objEmbCli._GetTodosPorCliente(en.IdCliente)
         For Each list In embActuales
             If Not en.Embarcaciones.Any(Function(e) e.Equals(list)) Then
-                rg.Insertar("EmbarcacionesClientes", Brivitia.Entidades.OperacionesAuditorias.Borrado, en.Usuario, "IdCliente = " & en.IdCliente.ToString() & " And IdEmbarcacion = " & list.IdEmbarcacion.ToString(), True)
+                rg.Insertar("EmbarcacionesClientes", Brivitia.Entidades.OperacionesAuditorias.Eliminacion, en.Usuario, "IdCliente = " & en.IdCliente.ToString() & " And IdEmbarcacion = " & list.IdEmbarcacion.ToString(), True)
             End If
         Next
 
@@ -1470,10 +1470,10 @@ Public Class Clientes
             Dim emb = embActuales.FirstOrDefault(Function(e) e.Equals(list))
             If emb IsNot Nothing Then
                 If Not emb.TodosLosAtributosIguales(list) Then
-                    rg.Insertar("EmbarcacionesClientes", Brivitia.Entidades.OperacionesAuditorias.ModificacionActual, en.Usuario, "IdCliente = " & en.IdCliente.ToString() & " And IdEmbarcacion = " & list.IdEmbarcacion.ToString(), True)
+                    rg.Insertar("EmbarcacionesClientes", Brivitia.Entidades.OperacionesAuditorias.Modificacion, en.Usuario, "IdCliente = " & en.IdCliente.ToString() & " And IdEmbarcacion = " & list.IdEmbarcacion.ToString(), True)
                 End If
             Else
-                rg.Insertar("EmbarcacionesClientes", Brivitia.Entidades.OperacionesAuditorias.Insercion, en.Usuario, "IdCliente = " & en.IdCliente.ToString() & " And IdEmbarcacion = " & list.IdEmbarcacion.ToString(), True)
+                rg.Insertar("EmbarcacionesClientes", Brivitia.Entidades.OperacionesAuditorias.Alta, en.Usuario, "IdCliente = " & en.IdCliente.ToString() & " And IdEmbarcacion = " & list.IdEmbarcacion.ToString(), True)
             End If
         Next
 
@@ -1879,7 +1879,7 @@ Public Class Clientes
                                         Not saldoAcciones = saldoInformado) Then
 
                 sql.ActualizaSaldoAcciones(idCliente, cantidadDeAccionesAdquiridas, cantidadDeEmbarcacionesPropias, saldoAcciones)
-                Call New Brivitia.Reglas.Auditorias(da).Insertar("Clientes", Brivitia.Entidades.OperacionesAuditorias.Insercion, Brivitia.Entidades.Usuario.Actual.Nombre, "IdCliente = " & idCliente.ToString(), True)
+                Call New Brivitia.Reglas.Auditorias(da).Insertar("Clientes", Brivitia.Entidades.OperacionesAuditorias.Alta, Brivitia.Entidades.Usuario.Actual.Nombre, "IdCliente = " & idCliente.ToString(), True)
             End If
             If iniciaTransaccion Then da.CommitTransaction()
         Catch ex As Exception

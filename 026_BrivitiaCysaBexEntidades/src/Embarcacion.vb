@@ -857,12 +857,15 @@ Public Class Embarcacion
         BOTADO
         SALIDA
         INACTIVO
+        APTO
+        ACTIVO
     End Enum
 
     Public Enum Situaciones
         ALTA
         ENGUARDERIA
         SALIDA
+        BAJA
     End Enum
 
 #End Region
@@ -1134,6 +1137,14 @@ Public Class Recepcion
         Fecha
         IdUsuario
         IdCliente
+        Numero
+        Hora
+        IdDeposito
+        CantAmarraMetros
+        NroParteProA
+        MesesCorrespondeProA
+        ImporteProA
+        Observaciones
     End Enum
 
 #End Region

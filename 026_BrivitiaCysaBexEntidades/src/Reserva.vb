@@ -87,25 +87,30 @@ Public Class Reserva
         Activo
         IdTimonel
         NombreTimonel
-        FechaSolicitud
-        FechaBotado
-        FechaIzado
+        FechaAlta
+        FechaHoraBotada
+        FechaHoraIzada
         IdNave
-        UsuarioSolicitud
+        UsuarioAlta
         UsuarioBotado
         UsuarioIzado
         DeviceIdBotado
         DeviceIdIzado
-        AppVersionCodeBotado
-        AppVersionCodeIzado
-        AppVersionNameBotado
-        AppVersionNameIzado
+        VersionCodeBotado
+        VersionCodeIzado
+        VersionNameBotado
+        VersionNameIzado
         IdTurnoUnico
         ActualizaVtoTimonel
         IdCama
         SaldoCtaCte
         CantidadFactPendientes
         Semaforo
+        Observacion
+        NombreCompletoTimonel
+        FechaReserva
+        HoraLlegadaPrevista
+        IdBoton
     End Enum
 
 #End Region

@@ -30,9 +30,44 @@ Public Class Cliente
     Public Property LimiteDiasVtoFactura As Integer
     Public Property IdCaja As Integer
 
+    ' The customer's data that a vertical hands to the shared customer (CysaBex's GetEntidadClienteDelSiGA).
+    Public Property Actividades As DataTable
+    Public Property IdCategoria As Integer
+    Public Property InscriptoIBStaFe As Boolean
+    Public Property FechaNacimiento As Date
+    Public Property IdClienteCtaCte As Long
+
+    ''' <summary>The id of the client's locality (0 without one).</summary>
+    Public ReadOnly Property IdLocalidad As Integer
+        Get
+            Return If(Localidad Is Nothing, 0, Localidad.IdLocalidad)
+        End Get
+    End Property
+    Public Property IdTipoComprobante As String
+    Public Property IdTipoDeExension As Short
+    Public Property AnioExension As Integer
+    Public Property NroCertExension As String
+    Public Property NroCertPropio As String
+    Public Property Vendedor As Empleado
+    Public Property IdListaPrecios As Integer
+    Public Property LimiteDeCredito As Decimal
+    Public Property DescuentoRecargoPorc2 As Decimal
+    Public Property EsClienteGenerico As Boolean
+    Public Property SiMovilIdUsuario As String
+    Public Property SiMovilClave As String
+    Public Property PublicarEnWeb As Boolean
+
     Public Enum Columnas
         IdCliente
         CodigoCliente
+    End Enum
+
+    ''' <summary>Which of the client's addresses the mails go to.</summary>
+    Public Enum ConfiguracionMail
+        CorreoElectronico
+        CorreoAdministrativo
+        CorreoElectronicoAndCorreoAdministrativo
+        CorreoAdministrativoOrCorreoElectronico
     End Enum
 
     Public Enum Alicuota2DeProductoSegun

@@ -1,11 +1,15 @@
 ''' <summary>
-''' A kind of tax; Tipos names the ones the code picks by kind.
+''' A kind of tax on a voucher (IdTipoImpuesto of VentasImpuestos); Tipos names the ones the code picks by kind.
 ''' </summary>
 <Serializable()>
 Public Class TipoImpuesto
     Inherits Entidad
 
+    Public Property IdTipoImpuesto As String
+    Public Property NombreTipoImpuesto As String
+
     Public Enum Tipos
         IVA
+        ResponsableInscripto
     End Enum
 End Class

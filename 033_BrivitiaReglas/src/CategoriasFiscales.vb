@@ -24,4 +24,21 @@ Public Class CategoriasFiscales
                                                 Function() String.Format("No existe la categoría fiscal {0}", idCategoriaFiscal))
     End Function
 
+    ''' <summary>The category with all it says about invoicing (letter, VAT, perceptions); an unknown one throws.</summary>
+    Public Function GetUno(ByVal idCategoriaFiscal As Integer) As CategoriaFiscal
+        Return EjecutaConConexion(Function() CargaEntidad(Of CategoriaFiscal)(
+            SqlServer.ConsultarConParametros(da, "SELECT * FROM CategoriasFiscales WHERE IdCategoriaFiscal = @id", "@id", idCategoriaFiscal),
+            AddressOf TablaSimple(Of CategoriaFiscal).Cargar, Function() New CategoriaFiscal, AccionesSiNoExisteRegistro.Excepcion,
+            Function() String.Format("No existe la categoría fiscal {0}", idCategoriaFiscal)))
+    End Function
+
+    Public Function GetTodos() As List(Of CategoriaFiscal)
+        Return EjecutaConConexion(Function() CargaLista(Of CategoriaFiscal)(da.GetDataTable("SELECT * FROM CategoriasFiscales ORDER BY NombreCategoriaFiscal"),
+                                                                          AddressOf TablaSimple(Of CategoriaFiscal).Cargar, Function() New CategoriaFiscal))
+    End Function
+
+    Public Function GetPorNombreExacto(ByVal nombre As String) As DataTable
+        Return EjecutaConConexion(Function() SqlServer.ConsultarConParametros(da, "SELECT * FROM CategoriasFiscales WHERE NombreCategoriaFiscal = @nombre", "@nombre", nombre))
+    End Function
+
 End Class

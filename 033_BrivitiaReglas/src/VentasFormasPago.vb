@@ -1,15 +1,18 @@
 Imports Brivitia.Datos
+Imports Brivitia.Entidades
 
+''' <summary>
+''' The forms of payment of sales.
+''' </summary>
 Public Class VentasFormasPago
-    Inherits Base
+    Inherits TablaSimple(Of VentaFormaPago)
 
     Public Sub New()
-        Me.New(New DataAccess())
+        Me.New(New DataAccess)
     End Sub
 
     Public Sub New(ByVal accesoDatos As DataAccess)
-        Me.NombreEntidad = "VentasFormasPago"
-        Me.da = accesoDatos
+        MyBase.New(accesoDatos, "VentasFormasPago", "IdFormasPago", "NombreFormasPago")
     End Sub
 
     Public Function GetPorTipo(ByVal tipo As String) As DataTable
