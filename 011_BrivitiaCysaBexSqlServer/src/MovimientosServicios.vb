@@ -25,6 +25,17 @@ Public Class MovimientosServicios
         EjecutarConParametros(_da, "DELETE FROM MovimientosServicios WHERE IdMovimientoServicio = @id", "@id", idMovimientoServicio)
     End Sub
 
+    ''' <summary>The boat's services not settled yet, done up to fechaHasta, go into the settlement of the period.</summary>
+    Public Sub AsignarPeriodoLiquidacion(ByVal periodo As Integer, ByVal fechaHasta As Date, ByVal idEmbarcacion As Long)
+        EjecutarConParametros(_da, "UPDATE MovimientosServicios SET PeriodoLiquidacion = @periodo WHERE PeriodoLiquidacion IS NULL AND Fecha <= @hasta AND IdEmbarcacion = @embarcacion",
+                              "@periodo", periodo, "@hasta", fechaHasta, "@embarcacion", idEmbarcacion)
+    End Sub
+
+    ''' <summary>The services of a settlement that is deleted wait for the next one again.</summary>
+    Public Sub LiberarPeriodoLiquidacion(ByVal periodo As Integer)
+        EjecutarConParametros(_da, "UPDATE MovimientosServicios SET PeriodoLiquidacion = NULL WHERE PeriodoLiquidacion = @periodo", "@periodo", periodo)
+    End Sub
+
 End Class
 
 ''' <summary>

@@ -1,13 +1,96 @@
 Imports Brivitia.CysaBex.Entidades
 
 ''' <summary>
-''' Settlement periods. Forwards every call to the rules of the same name.
+''' Settlement periods, their charges, the invoices of the charges and the investors' earnings.
+''' Forwards every call to the rules of the same name.
 ''' </summary>
 Public Class Liquidaciones
     Inherits BaseClienteReglas(Of CysaBex.Reglas.Liquidaciones)
 
-    Public Function GetUltimoPeriodoLiquidacion(ByVal tipo As Liquidacion.TipoLiquidacion?) As Integer
+    Public Function GetUltimoPeriodoLiquidacion(Optional ByVal tipo As Liquidacion.TipoLiquidacion? = Nothing) As Integer
         Return _wcf.GetUltimoPeriodoLiquidacion(tipo)
+    End Function
+
+    Public Function GetUno(ByVal periodo As Integer) As Liquidacion
+        Return _wcf.GetUno(periodo)
+    End Function
+
+    Public Function GetFechaLiqExiste(ByVal periodo As Integer, ByVal tipo As Liquidacion.TipoLiquidacion?) As DataTable
+        Return _wcf.GetFechaLiqExiste(periodo, tipo)
+    End Function
+
+    Public Function GetNuevaLiquidacion(ByVal periodo As Integer, ByVal tipo As Liquidacion.TipoLiquidacion?, ByVal totalGastosOperativos As Decimal,
+                                        ByVal tomaFoto As Boolean) As DataTable
+        Return _wcf.GetNuevaLiquidacion(periodo, tipo, totalGastosOperativos, tomaFoto)
+    End Function
+
+    Public Function GetLiquidacion(ByVal periodo As Integer, ByVal tipo As Liquidacion.TipoLiquidacion?) As DataTable
+        Return _wcf.GetLiquidacion(periodo, tipo)
+    End Function
+
+    Public Sub GrabarLiquidacionYCargos(ByVal periodo As Integer, ByVal dtCargos As DataTable, ByVal totalGastosOperativos As Decimal,
+                                        ByVal totalAlquilerAnteriorCalculos As Decimal, ByVal pagoAdicionalPorAccion As Decimal,
+                                        ByVal pagoAdicionalPorAccionOtros As Decimal, ByVal tipo As Liquidacion.TipoLiquidacion?)
+        _wcf.GrabarLiquidacionYCargos(periodo, dtCargos, totalGastosOperativos, totalAlquilerAnteriorCalculos, pagoAdicionalPorAccion, pagoAdicionalPorAccionOtros, tipo)
+    End Sub
+
+    Public Sub EliminarLiquidacionYCargos(ByVal periodo As Integer, ByVal tipo As Liquidacion.TipoLiquidacion?)
+        _wcf.EliminarLiquidacionYCargos(periodo, tipo)
+    End Sub
+
+    Public Function GetLiquidacionParaFacturar(ByVal periodo As Integer) As DataTable
+        Return _wcf.GetLiquidacionParaFacturar(periodo)
+    End Function
+
+    Public Function TotalesIVAs(ByVal periodo As Integer) As DataTable
+        Return _wcf.TotalesIVAs(periodo)
+    End Function
+
+    Public Function TotalesNetosMultiNave(ByVal periodo As Integer) As DataTable
+        Return _wcf.TotalesNetosMultiNave(periodo)
+    End Function
+
+    Public Sub GrabarFacturasDeCargos(ByVal periodo As Integer, ByVal totalGastosNoGravado As Decimal,
+                                      ByVal totalGastosIVA105 As Decimal, ByVal totalGastosNeto105 As Decimal,
+                                      ByVal totalGastosIVA210 As Decimal, ByVal totalGastosNeto210 As Decimal,
+                                      ByVal totalGastosIVA270 As Decimal, ByVal totalGastosNeto270 As Decimal,
+                                      ByVal dtCargos As DataTable, ByVal metodo As Brivitia.Entidades.Entidad.MetodoGrabacion, ByVal idFuncion As String,
+                                      Optional ByVal dtRecupero As DataTable = Nothing)
+        _wcf.GrabarFacturasDeCargos(periodo, totalGastosNoGravado, totalGastosIVA105, totalGastosNeto105, totalGastosIVA210, totalGastosNeto210,
+                                    totalGastosIVA270, totalGastosNeto270, dtCargos, metodo, idFuncion, dtRecupero)
+    End Sub
+
+    Public Sub EliminarFacturasDeCargos(ByVal periodo As Integer, ByVal metodo As Brivitia.Entidades.Entidad.MetodoGrabacion, ByVal idFuncion As String)
+        _wcf.EliminarFacturasDeCargos(periodo, metodo, idFuncion)
+    End Sub
+
+    Public Function GetLiquidacionParaInversionistas(ByVal periodo As Integer, ByVal tomaFoto As Boolean) As DataTable
+        Return _wcf.GetLiquidacionParaInversionistas(periodo, tomaFoto)
+    End Function
+
+    Public Function GetPagoInversionistaPorAccion(ByVal periodo As Integer, ByVal tomaFoto As Boolean, ByVal dtInversionistas As DataTable) As CysaBex.Reglas.Liquidaciones.GetPagoInversionistaPorAccionResult
+        Return _wcf.GetPagoInversionistaPorAccion(periodo, tomaFoto, dtInversionistas)
+    End Function
+
+    Public Sub GrabarGananciasAInversionistas(ByVal periodo As Integer, ByVal dtDetalle As DataTable, ByVal dtPagoPorAccion As DataTable,
+                                              ByVal metodo As Brivitia.Entidades.Entidad.MetodoGrabacion, ByVal idFuncion As String)
+        _wcf.GrabarGananciasAInversionistas(periodo, dtDetalle, dtPagoPorAccion, metodo, idFuncion)
+    End Sub
+
+    Public Sub EliminarGananciasAInversionistas(ByVal periodo As Integer, ByVal metodo As Brivitia.Entidades.Entidad.MetodoGrabacion, ByVal idFuncion As String)
+        _wcf.EliminarGananciasAInversionistas(periodo, metodo, idFuncion)
+    End Sub
+
+    Public Function ExisteFoto(ByVal periodo As Integer, ByVal tipo As Liquidacion.TipoLiquidacion?) As Boolean
+        Return _wcf.ExisteFoto(periodo, tipo)
+    End Function
+
+    Public Function GetLiquidacionParaPropietarios(ByVal periodo As Integer) As DataTable
+        Return _wcf.GetLiquidacionParaPropietarios(periodo)
+    End Function
+
+    Public Function GetLiquidacionParaPropietariosTotales(ByVal periodo As Integer) As DataTable
+        Return _wcf.GetLiquidacionParaPropietariosTotales(periodo)
     End Function
 
 End Class

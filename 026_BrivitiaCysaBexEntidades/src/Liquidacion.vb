@@ -31,6 +31,14 @@ Public Class Liquidacion
         Ulterior = 3
         Cuota = 3
         MenosUnAlquiler = 3
+        ' The snapshot kinds that the screens ask ExisteFoto about: the expenses settlement's snapshot
+        ' ('E') and the unified one ('U').
+        FOTOCIERRE = 2
+        InversionistaPeriodo = 2
+        Comprobantes = 2
+        FOTOFECHA = 3
+        InversionistaHistorico = 3
+        Inversionistas = 3
     End Enum
 
     Public Property CantAccionesAlquileres As Decimal
@@ -41,5 +49,11 @@ Public Class Liquidacion
     Public Property TotalAlquilerAnteriorCalculos As Decimal
     Public Property TotalExpensaAdicionalEslora As Decimal
     Public Property TotalGastosIntermAlq As Decimal
+    Public Property TotalExpensaAdicionalAlturaTotal As Decimal
+    Public Property CantAcciones As Decimal
+    Public Property ProcesoExpensas As Boolean
+    Public Property FechaFacturadoExpensas As Date
+    Public Property FechaPagoGanancias As Date
+    Public Property ImporteGananciasAdicPorAccion As Decimal
 
 End Class
