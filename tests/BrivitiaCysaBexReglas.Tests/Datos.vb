@@ -15,9 +15,9 @@ Friend Module Datos
     End Function
 
     ''' <summary>A share of the complex, as the share screen saves it.</summary>
-    Friend Function NuevaAccion() As Accion
+    Friend Function NuevaAccion(Optional ByVal idCategoriaAccion As Integer = 1) As Accion
         _siguiente += 1
-        Dim a As New Accion With {.CodigoAccion = "AC-" & _siguiente, .Nombre = "Accion " & _siguiente, .IdCategoriaAccion = 1, .Pies = 22D, .Coeficiente = 1D, .SeUtilizaEnCargos = True}
+        Dim a As New Accion With {.CodigoAccion = "AC-" & _siguiente, .Nombre = "Accion " & _siguiente, .IdCategoriaAccion = idCategoriaAccion, .Pies = 22D, .Coeficiente = 1D, .SeUtilizaEnCargos = True}
         Call New Brivitia.CysaBex.Cliente.Acciones().Insertar(a)
         Return a
     End Function

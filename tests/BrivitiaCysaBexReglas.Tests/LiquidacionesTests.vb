@@ -1,0 +1,157 @@
+Imports Brivitia.CysaBex.Entidades
+
+''' <summary>
+''' The monthly settlement as its screens call it through 017: charges generated and written to the
+''' current accounts, their invoices, and the investors' earnings per share. The boats charged here
+''' are of a category with amounts of their own (the shipped one has none), so other tests' boats
+''' stay out of these periods.
+''' </summary>
+<Collection("cysabex")>
+Public Class LiquidacionesTests
+
+    Private Const CategoriaConImportes As Integer = 20
+
+    Public Sub New(ByVal bd As BaseCysaBex)
+        If BaseCysaBex.Consultar("SELECT 1 FROM CategoriasEmbarcaciones WHERE IdCategoriaEmbarcacion = " & CategoriaConImportes).Rows.Count = 0 Then
+            BaseCysaBex.Ejecutar("INSERT INTO CategoriasEmbarcaciones (IdCategoriaEmbarcacion, NombreCategoriaEmbarcacion, ImporteExpensas, ImporteAlquiler, ImporteGastosAdmin," &
+                                 " ImporteGastosIntermAlq, PorcDescAlquiler) VALUES (@p0, 'Lancha 6m', 1000, 3000, 100, 0, 0)", CategoriaConImportes)
+        End If
+    End Sub
+
+    ''' <summary>A client's boat of the category with amounts, with a rent discount of 10% in the period and a service done in it.</summary>
+    Private Shared Function EmbarcacionConCargos(ByVal nombre As String, ByVal periodo As Integer) As Embarcacion
+        Dim cliente As Cliente = Datos.NuevoCliente(nombre)
+        cliente.Acciones.Add(New AccionCliente With {.IdAccion = Datos.NuevaAccion().IdAccion, .Tipo = AccionCliente.TipoCliente.T.ToString})
+        Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(cliente)
+        Dim emb As Embarcacion = Datos.NuevaEmbarcacion("Barco de " & nombre, cliente, Datos.NuevaCama("L"))
+        emb.CategoriaEmbarcacion.IdCategoriaEmbarcacion = CategoriaConImportes
+        emb.PorcDescAlquiler = 10D
+        emb.PeriodoDesdeDescAlquiler = periodo
+        emb.PeriodoHastaDescAlquiler = periodo
+        Call New Brivitia.CysaBex.Cliente.Embarcaciones().Insertar(emb)
+        Call New Brivitia.CysaBex.Cliente.MovimientosServicios().Insertar(
+            New MovimientoServicio With {.Fecha = New Date(periodo \ 100, periodo Mod 100, 10), .Embarcacion = emb, .ImporteTotal = 250D, .Usuario = "admin"})
+        Return emb
+    End Function
+
+    Private Shared Function Fila(ByVal dt As DataTable, ByVal emb As Embarcacion) As DataRow
+        Return dt.Rows.Cast(Of DataRow)().Single(Function(r) Not IsDBNull(r("IdEmbarcacion")) AndAlso CLng(r("IdEmbarcacion")) = emb.IdEmbarcacion)
+    End Function
+
+    Private Shared Function CuentaCorriente(ByVal idCliente As Long, ByVal tipo As String) As DataTable
+        Return BaseCysaBex.Consultar("SELECT ImporteTotal, Saldo, Fecha, FechaVencimiento FROM CuentasCorrientes WHERE IdCliente = " & idCliente & " AND IdTipoComprobante = '" & tipo & "'")
+    End Function
+
+    <Fact>
+    Public Sub LaLiquidacionDelPeriodoSeGeneraEnLasCuentasCorrientesYSeElimina()
+        Const periodo As Integer = 203001
+        Dim emb As Embarcacion = EmbarcacionConCargos("Liquida Uno", periodo)
+        Dim idCliente As Long = emb.Clientes(0).IdCliente
+        Dim liquidaciones As New Brivitia.CysaBex.Cliente.Liquidaciones()
+
+        Dim dt As DataTable = liquidaciones.GetNuevaLiquidacion(periodo, Nothing, 500D, False)
+        Dim cargo As DataRow = Fila(dt, emb)
+        Assert.Equal(1000D, CDec(cargo("ImporteExpensas")))
+        Assert.Equal(2700D, CDec(cargo("ImporteAlquiler")))
+        Assert.Equal(250D, CDec(cargo("ImporteServicios")))
+        Assert.Equal(1000D + 2700D + 100D + 250D, CDec(cargo("ImporteTotal")))
+
+        liquidaciones.GrabarLiquidacionYCargos(periodo, dt, 500D, 0D, 0D, 0D, Nothing)
+        Assert.Equal(1, liquidaciones.GetFechaLiqExiste(periodo, Nothing).Rows.Count)
+        Dim liq As Liquidacion = liquidaciones.GetUno(periodo)
+        Assert.Equal(500D, liq.TotalGastosOperativos)
+        Assert.True(liq.ProcesoAlquileres AndAlso liq.ProcesoExpensas)
+        Assert.Equal(4050D, CDec(Fila(liquidaciones.GetLiquidacion(periodo, Nothing), emb)("ImporteTotal")))
+        Dim recupero As DataRow = CuentaCorriente(idCliente, "RECUPERO").Rows(0)
+        Assert.Equal(1100D, CDec(recupero("Saldo")))
+        Assert.Equal(New Date(2030, 2, 15), CDate(recupero("FechaVencimiento")))
+        Assert.Equal(2700D, CDec(CuentaCorriente(idCliente, "ALQUILER").Rows(0)("Saldo")))
+        Assert.Equal(250D, CDec(CuentaCorriente(idCliente, "SERVICIO").Rows(0)("Saldo")))
+        Assert.Equal(periodo, CInt(BaseCysaBex.Consultar("SELECT PeriodoLiquidacion FROM MovimientosServicios WHERE IdEmbarcacion = " & emb.IdEmbarcacion).Rows(0)(0)))
+        Assert.Equal("RECUPERO", BaseCysaBex.Consultar("SELECT IdTipoComprobanteExpensa FROM Cargos WHERE IdEmbarcacion = " & emb.IdEmbarcacion).Rows(0)(0).ToString())
+
+        liquidaciones.EliminarLiquidacionYCargos(periodo, Nothing)
+        Assert.Equal(0, liquidaciones.GetFechaLiqExiste(periodo, Nothing).Rows.Count)
+        Assert.Equal(0, BaseCysaBex.Consultar("SELECT * FROM Cargos WHERE IdCliente = " & idCliente).Rows.Count)
+        Assert.Equal(0, BaseCysaBex.Consultar("SELECT * FROM CuentasCorrientes WHERE IdCliente = " & idCliente).Rows.Count)
+        Assert.True(IsDBNull(BaseCysaBex.Consultar("SELECT PeriodoLiquidacion FROM MovimientosServicios WHERE IdEmbarcacion = " & emb.IdEmbarcacion).Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub LasFacturasDeCargosSeGeneranParaLaUltimaLiquidacionYSeEliminan()
+        Const periodo As Integer = 203101
+        Dim emb As Embarcacion = EmbarcacionConCargos("Factura Cargos", periodo)
+        Dim idCliente As Long = emb.Clientes(0).IdCliente
+        Dim liquidaciones As New Brivitia.CysaBex.Cliente.Liquidaciones()
+        liquidaciones.GrabarLiquidacionYCargos(periodo, liquidaciones.GetNuevaLiquidacion(periodo, Nothing, 0D, False), 0D, 0D, 0D, 0D, Nothing)
+        Assert.True(liquidaciones.GetUltimoPeriodoLiquidacion() >= periodo)
+
+        liquidaciones.GrabarFacturasDeCargos(periodo, 0D, 0D, 0D, 190.91D, 909.09D, 0D, 0D, liquidaciones.GetLiquidacionParaFacturar(periodo),
+                                             Brivitia.Entidades.Entidad.MetodoGrabacion.Facturar, "GenerarFacturasDeCargos")
+        Dim cargo As DataRow = Fila(liquidaciones.GetLiquidacionParaFacturar(periodo), emb)
+        Assert.Equal("FACT-CYO", cargo("IdTipoComprobanteExpensa").ToString())
+        Assert.Equal(1100D + 250D, CDec(cargo("ImporteTotalExpensas")))
+        Assert.Equal("ePRE-FACT", cargo("IdTipoComprobanteAlquiler").ToString())
+        Assert.Equal(2700D, CDec(cargo("ImporteTotalAlquiler")))
+        Assert.Equal(0, CuentaCorriente(idCliente, "RECUPERO").Rows.Count)
+        Assert.Equal(1350D, CDec(CuentaCorriente(idCliente, "FACT-CYO").Rows(0)("Saldo")))
+        Dim liq As Liquidacion = liquidaciones.GetUno(periodo)
+        Assert.Equal(Today, liq.FechaFacturado.Date)
+        Assert.Equal(909.09D, liq.TotalGastosNeto210)
+
+        liquidaciones.EliminarFacturasDeCargos(periodo, Brivitia.Entidades.Entidad.MetodoGrabacion.Eliminar, "GenerarFacturasDeCargos")
+        cargo = Fila(liquidaciones.GetLiquidacionParaFacturar(periodo), emb)
+        Assert.True(IsDBNull(cargo("IdTipoComprobanteExpensa")) AndAlso IsDBNull(cargo("IdTipoComprobanteAlquiler")))
+        Assert.Equal(0, BaseCysaBex.Consultar("SELECT * FROM Ventas WHERE IdCliente = " & idCliente).Rows.Count)
+        Assert.Equal(0, CuentaCorriente(idCliente, "FACT-CYO").Rows.Count)
+        Assert.Equal(Date.MinValue, liquidaciones.GetUno(periodo).FechaFacturado)
+    End Sub
+
+    <Fact>
+    Public Sub LasGananciasDeInversionistasSeCalculanPorAccionYSeGeneran()
+        Const periodo As Integer = 203201
+        BaseCysaBex.Ejecutar("INSERT INTO CategoriasAcciones (IdCategoriaAccion, NombreCategoriaAccion, Pies, CoeficienteDistribucionExpensas) VALUES (22, 'Cama 22 pies', 22, 1)")
+        BaseCysaBex.Ejecutar("INSERT INTO CategoriasAcciones (IdCategoriaAccion, NombreCategoriaAccion, Pies, CoeficienteDistribucionExpensas) VALUES (30, 'Cama 30 pies', 30, 2)")
+        Dim inversor As Cliente = Datos.NuevoCliente("Inversor Uno")
+        inversor.SaldoAcciones = 3
+        inversor.FechaFirmaMandato = New Date(2029, 1, 1)
+        For Each categoria As Integer In {22, 22, 30}
+            Dim accion As Accion = Datos.NuevaAccion(categoria)
+            inversor.Acciones.Add(New AccionCliente With {.IdAccion = accion.IdAccion, .Tipo = AccionCliente.TipoCliente.T.ToString})
+        Next
+        Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(inversor)
+        Dim liquidaciones As New Brivitia.CysaBex.Cliente.Liquidaciones()
+        Dim nueva As DataTable = liquidaciones.GetNuevaLiquidacion(periodo, Liquidacion.TipoLiquidacion.Expensas, 500D, False)
+        liquidaciones.GrabarLiquidacionYCargos(periodo, nueva, 500D, 3000D, 0D, 0D, Liquidacion.TipoLiquidacion.Expensas)
+
+        Dim detalle As DataTable = liquidaciones.GetLiquidacionParaInversionistas(periodo, False)
+        Dim pagos As Brivitia.CysaBex.Reglas.Liquidaciones.GetPagoInversionistaPorAccionResult = liquidaciones.GetPagoInversionistaPorAccion(periodo, False, detalle)
+        Assert.False(pagos.Existe)
+        Dim por22 As DataRow = pagos.Datos.Select("Pies = 22")(0)
+        Dim por30 As DataRow = pagos.Datos.Select("Pies = 30")(0)
+        ' (3000 collected - 500 of operating expenses) over 2 shares of coefficient 1 and 1 of coefficient 2.
+        Assert.Equal(2D, CDec(por22("CantidadAcciones")))
+        Assert.Equal(625D, CDec(por22("LiquidoPorAccion")))
+        Assert.Equal(1250D, CDec(por30("LiquidoPorAccion")))
+        Assert.Equal(1250D, CDec(por30("LiquidoTotalPorPies")))
+
+        For Each r As DataRow In detalle.Rows
+            If CLng(r("IdCliente")) <> inversor.IdCliente Then Continue For
+            r("ImporteTotalInversionista") = CDec(r("CantAcciones")) * CDec(pagos.Datos.Select("Pies = " & CDec(r("LargoAccion")))(0)("LiquidoPorAccion"))
+        Next
+        liquidaciones.GrabarGananciasAInversionistas(periodo, detalle, pagos.Datos, Brivitia.Entidades.Entidad.MetodoGrabacion.Automatica, "GenerarGananciasAInversionistas")
+        Dim ganancias As DataRow() = liquidaciones.GetLiquidacionParaInversionistas(periodo, False).Select("IdCliente = " & inversor.IdCliente)
+        Assert.Equal(2500D, ganancias.Sum(Function(r) CDec(r("ImporteTotalInversionista"))))
+        Assert.All(ganancias, Sub(r) Assert.Equal("LIQUIDO", r("IdTipoComprobanteInversionista").ToString()))
+        Assert.Equal(-2500D, CDec(BaseCysaBex.Consultar("SELECT SUM(Saldo) FROM CuentasCorrientes WHERE IdTipoComprobante = 'LIQUIDO' AND IdCliente = " & inversor.IdCliente).Rows(0)(0)))
+        Assert.True(liquidaciones.GetPagoInversionistaPorAccion(periodo, False, detalle).Existe)
+        Assert.Equal(Today, liquidaciones.GetUno(periodo).FechaPagoGanancias.Date)
+
+        liquidaciones.EliminarGananciasAInversionistas(periodo, Brivitia.Entidades.Entidad.MetodoGrabacion.Manual, "GenerarGananciasAInversionistas")
+        Assert.All(liquidaciones.GetLiquidacionParaInversionistas(periodo, False).Select("IdCliente = " & inversor.IdCliente),
+                   Sub(r) Assert.True(IsDBNull(r("IdTipoComprobanteInversionista"))))
+        Assert.False(liquidaciones.GetPagoInversionistaPorAccion(periodo, False, detalle).Existe)
+        Assert.Equal(0, BaseCysaBex.Consultar("SELECT * FROM Ventas WHERE IdTipoComprobante = 'LIQUIDO' AND IdCliente = " & inversor.IdCliente).Rows.Count)
+    End Sub
+
+End Class
