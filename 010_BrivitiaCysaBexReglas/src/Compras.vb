@@ -1,5 +1,5 @@
 Public Class Compras
-    Inherits Brivitia.Reglas.Base
+    Inherits Brivitia.Reglas.Compras
 
 #Region "Constructores"
 

@@ -40,4 +40,12 @@ Public Class ComprasProductos
     End Sub
 
 
+    ''' <summary>One purchase line, identified as in ModificarMontoAplicar (and its concept).</summary>
+    Public Function ComprasProductos_G1(ByVal IdSucursal As Integer, ByVal IdTipoComprobante As String, ByVal Letra As String, ByVal CentroEmisor As Integer, ByVal NumeroComprobante As Long, ByVal idProveedor As Long, ByVal Orden As Long, ByVal IdConcepto As Integer) As DataTable
+        Return Brivitia.SqlServer.ConsultarConParametros(_da, "SELECT * FROM ComprasProductos WHERE IdSucursal = @sucursal AND IdTipoComprobante = @tipo AND Letra = @letra" &
+                                                              " AND CentroEmisor = @centro AND NumeroComprobante = @numero AND IdProveedor = @proveedor AND Orden = @orden AND IdConcepto = @concepto",
+                                                         "@sucursal", IdSucursal, "@tipo", IdTipoComprobante, "@letra", Letra, "@centro", CentroEmisor, "@numero", NumeroComprobante,
+                                                         "@proveedor", idProveedor, "@orden", Orden, "@concepto", IdConcepto)
+    End Function
+
 End Class

@@ -58,7 +58,7 @@ Public Class LiquidacionesDetalles
     Public Sub LiquidacionesDetalles_U(ByVal PeriodoLiquidacion As Integer, ByVal IdRubroConcepto As Integer, ByVal IdConcepto As Integer, ByVal IdProveedor As Integer, ByVal ImporteConcepto As Decimal, ByVal NombreConcepto As String, ByVal NombreRubroConcepto As String, ByVal NombreProveedor As String, ByVal ImprimeProveedor As Boolean, ByVal ImporteDistribuido As Decimal)
         Dim sql As New System.Text.StringBuilder()
         With sql
-            .AppendLine("UPDATE LiquidacionesDetalles ")
+            .AppendLine("UPDATE LiquidacionesDetalle ")
             ' Changes only the amounts, names and print flag. The key columns in the WHERE clause
             ' stay as they are, and if no row has that key the statement affects zero rows.
             .AppendFormat("   SET {0} =  {1}, ", Brivitia.CysaBex.Entidades.LiquidacionDetalle.Columnas.ImporteConcepto.ToString(), ImporteConcepto).AppendLine()
@@ -115,7 +115,7 @@ Public Class LiquidacionesDetalles
             .Length = 0
             .AppendFormat("SELECT L.*")
             .AppendLine()
-            .AppendLine("  FROM LiquidacionesDetalles L")
+            .AppendLine("  FROM LiquidacionesDetalle L")
         End With
     End Sub
 

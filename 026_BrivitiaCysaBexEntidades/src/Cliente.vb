@@ -762,6 +762,7 @@ Public Class Cliente
         Localidad
         CodigoPostal
         NroNavegacionCliente
+        IdEmbarcacion
     End Enum
 
     ''' <summary>

@@ -843,6 +843,7 @@ Public Class Embarcacion
         CotizacionSeguroOtros
         CotizacionSeguroTotal
         IdMonedaCotizacionSeguro
+        IdCategoria
     End Enum
 
     ''' <summary>

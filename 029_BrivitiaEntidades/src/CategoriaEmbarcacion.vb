@@ -8,6 +8,7 @@ Public Class CategoriaEmbarcacion
     Public Property IdCategoriaEmbarcacion As Integer
     Public Property NombreCategoriaEmbarcacion As String
     Public Property ImporteGastosAdmin As Decimal
+    Public Property ImporteAlquiler As Decimal
 
     Public Enum Columnas
         IdCategoriaEmbarcacion

@@ -154,4 +154,27 @@ Public Class LiquidacionesTests
         Assert.Equal(0, BaseCysaBex.Consultar("SELECT * FROM Ventas WHERE IdTipoComprobante = 'LIQUIDO' AND IdCliente = " & inversor.IdCliente).Rows.Count)
     End Sub
 
+    <Fact>
+    Public Sub UnaCompraPasadaALaLiquidacionSeSumaALosGastosOperativosYSeRevierte()
+        BaseCysaBex.Ejecutar("INSERT INTO Proveedores (IdProveedor, NombreProveedor, TipoDocProveedor, NroDocProveedor) VALUES (1, 'Limpieza SA', 'CUIT', 30111111110)")
+        BaseCysaBex.Ejecutar("INSERT INTO ComprasProductos (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, IdProveedor, Orden, IdConcepto, Importe, Alicuota," &
+                             " MontoAplicado, MontoSaldo) VALUES (1, 'FACTPROV', 'A', 1, 77, 1, 1, 5, 1000, 21, 0, 1000)")
+        Dim reglas As New Brivitia.CysaBex.Reglas.ComprasLiquidacion()
+        Dim antes As Decimal = reglas.GetTotalComprasLiquidaciones()
+        Dim parte As New ComprasLiquidacion With {.Sucursal = 1, .TipoComprobante = New Brivitia.Entidades.TipoComprobante With {.IdTipoComprobante = "FACTPROV"}, .Letra = "A",
+                                                  .CentroEmisor = 1, .NumeroComprobante = 77, .Orden = 1, .IdConcepto = 5, .ImporteALiquidar = 400D}
+        parte.Proveedor.IdProveedor = 1
+
+        reglas.GrabaMovimientosLiquidaciones(New List(Of ComprasLiquidacion) From {parte})
+        Assert.Equal(antes + 400D, reglas.GetTotalComprasLiquidaciones())
+        Dim linea As DataRow = BaseCysaBex.Consultar("SELECT MontoAplicado, MontoSaldo FROM ComprasProductos WHERE NumeroComprobante = 77").Rows(0)
+        Assert.Equal(400D, CDec(linea("MontoAplicado")))
+        Assert.Equal(600D, CDec(linea("MontoSaldo")))
+
+        parte.OrdenLiquidacion = 1
+        reglas.RevierteMovimientosLiquidaciones(New List(Of ComprasLiquidacion) From {parte})
+        Assert.Equal(antes, reglas.GetTotalComprasLiquidaciones())
+        Assert.Equal(1000D, CDec(BaseCysaBex.Consultar("SELECT MontoSaldo FROM ComprasProductos WHERE NumeroComprobante = 77").Rows(0)(0)))
+    End Sub
+
 End Class
