@@ -154,6 +154,22 @@ Public Class Liquidaciones
         Return EjecutaConConexion(Function() New SqlServer.Liquidaciones(da).TotalesIVAs(periodo))
     End Function
 
+    Public Function TotalesNetos(ByVal periodo As Integer) As DataTable
+        Return EjecutaConConexion(Function() New SqlServer.Liquidaciones(da).TotalesNetos(periodo))
+    End Function
+
+    ''' <summary>The latest period settled, of any kind; 0 when none is.</summary>
+    Public Function GetUltimaLiquidacion() As Integer
+        Return EjecutaConConexion(Function() New SqlServer.Liquidaciones(da).GetUltimaLiquidacion())
+    End Function
+
+    ''' <summary>The period's charges to print, narrowed by whichever client, category or boat category is given (from the snapshot with tomaFoto).</summary>
+    Public Function GetLiquidacionImprimir(ByVal periodo As Integer, ByVal codigoCliente As Long, ByVal idCategoriaCliente As Integer, ByVal idCategoriaEmbarcacion As Integer,
+                                           ByVal tomaFoto As Boolean, ByVal idAreaComun As String, ByVal incluirIVA As Boolean) As DataTable
+        Return EjecutaConConexion(Function() New SqlServer.Liquidaciones(da).GetLiquidacionImprimir(periodo, codigoCliente, idCategoriaCliente, idCategoriaEmbarcacion,
+                                                                                                   tomaFoto, idAreaComun, incluirIVA))
+    End Function
+
     Public Function TotalesNetosMultiNave(ByVal periodo As Integer) As DataTable
         Return EjecutaConConexion(Function() New SqlServer.Liquidaciones(da).TotalesNetosMultiNave(periodo))
     End Function
@@ -545,21 +561,38 @@ Public Class Liquidaciones
                                                              c(LiquidacionPagoPorAccion.Columnas.LiquidoPorAccion), c(LiquidacionPagoPorAccion.Columnas.NetoPorAccion),
                                                              c(LiquidacionPagoPorAccion.Columnas.LiquidoPorAccionCalculado), c(LiquidacionPagoPorAccion.Columnas.LiquidoTotalPorPies))
                 Next
-                Dim sqlCargos As New SqlServer.Cargos(da)
-                For Each r As DataRow In dtDetalle.Rows
-                    Dim importeGanancia As Decimal = Importe(r("ImporteTotalInversionista"))
-                    If Texto(r, "IdTipoComprobanteInversionista") <> String.Empty OrElse importeGanancia = 0 Then Continue For
-                    Dim cliente As Cliente = New Clientes(da)._GetUno(CLng(Importe(r("IdCliente"))))
-                    Dim items As New List(Of Brivitia.Entidades.VentaProducto) From {Item(Publicos.CargosConceptos.LiquidoImporte, -importeGanancia)}
-                    Dim venta As Brivitia.Entidades.Venta = Facturar(cliente, Nothing, Publicos.CargosConceptos.LiquidoTipoComprobantes, periodo,
-                                                                     Publicos.CargosConceptos.LiquidoFechaFactura, Publicos.CargosConceptos.InversionistasFormaPago,
-                                                                     items, metodo, idFuncion)
-                    sqlCargos.ActualizarComprobanteGananciasInversionistas(periodo, CInt(Importe(r("IdCargo"))), "Inversionista", venta.IdSucursal, venta.IdTipoComprobante,
-                                                                           venta.LetraComprobante, venta.CentroEmisor, venta.NumeroComprobante, Fecha(r("FechaFirmaMandato")))
-                Next
-                Dim liq As Liquidacion = _GetUno(periodo)
-                Call New SqlServer.Liquidaciones(da).Liquidaciones_U_PagoGanancias(periodo, Now, liq.ImporteGananciasAdicPorAccion, liq.ImporteAdicionalPorAccionOtros)
+                GrabarGanancias(periodo, dtDetalle, "ImporteTotalInversionista", metodo, idFuncion)
             End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Generates the period's earnings of the racks' owners (the rows of GetLiquidacionParaPropietarios):
+    ''' each owner's charge not paid yet gets a voucher of the earnings' kind for its share of the rent
+    ''' (ImporteDistribuir), as the investors' earnings do.
+    ''' </summary>
+    Public Sub GrabarGananciasAPropietarios(ByVal periodo As Integer, ByVal dtDetalle As DataTable, ByVal metodo As Brivitia.Entidades.Entidad.MetodoGrabacion,
+                                            ByVal idFuncion As String)
+        EjecutaConTransaccion(Sub() GrabarGanancias(periodo, dtDetalle, "ImporteDistribuir", metodo, idFuncion))
+    End Sub
+
+    ''' <summary>A voucher of the earnings' kind credited for the amount of the column to each charge not paid yet, and the date of payment.</summary>
+    Private Sub GrabarGanancias(ByVal periodo As Integer, ByVal dtDetalle As DataTable, ByVal columnaImporte As String,
+                                ByVal metodo As Brivitia.Entidades.Entidad.MetodoGrabacion, ByVal idFuncion As String)
+        Dim sqlCargos As New SqlServer.Cargos(da)
+        For Each r As DataRow In dtDetalle.Rows
+            Dim importeGanancia As Decimal = Importe(r(columnaImporte))
+            If Texto(r, "IdTipoComprobanteInversionista") <> String.Empty OrElse importeGanancia = 0 Then Continue For
+            Dim cliente As Cliente = New Clientes(da)._GetUno(CLng(Importe(r("IdCliente"))))
+            Dim items As New List(Of Brivitia.Entidades.VentaProducto) From {Item(Publicos.CargosConceptos.LiquidoImporte, -importeGanancia)}
+            Dim venta As Brivitia.Entidades.Venta = Facturar(cliente, Nothing, Publicos.CargosConceptos.LiquidoTipoComprobantes, periodo,
+                                                             Publicos.CargosConceptos.LiquidoFechaFactura, Publicos.CargosConceptos.InversionistasFormaPago,
+                                                             items, metodo, idFuncion)
+            Dim mandato As Date = If(r.Table.Columns.Contains("FechaFirmaMandato"), Fecha(r("FechaFirmaMandato")), Date.MinValue)
+            sqlCargos.ActualizarComprobanteGananciasInversionistas(periodo, CInt(Importe(r("IdCargo"))), "Inversionista", venta.IdSucursal, venta.IdTipoComprobante,
+                                                                   venta.LetraComprobante, venta.CentroEmisor, venta.NumeroComprobante, mandato)
+        Next
+        Dim liq As Liquidacion = _GetUno(periodo)
+        Call New SqlServer.Liquidaciones(da).Liquidaciones_U_PagoGanancias(periodo, Now, liq.ImporteGananciasAdicPorAccion, liq.ImporteAdicionalPorAccionOtros)
     End Sub
 
     ''' <summary>Deletes the period's earnings: the investors' vouchers, the per-share table and the date of payment.</summary>

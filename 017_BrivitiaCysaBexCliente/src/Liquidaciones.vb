@@ -46,6 +46,15 @@ Public Class Liquidaciones
         Return _wcf.TotalesIVAs(periodo)
     End Function
 
+    Public Function TotalesNetos(ByVal periodo As Integer) As DataTable
+        Return _wcf.TotalesNetos(periodo)
+    End Function
+
+    Public Function GetLiquidacionImprimir(ByVal periodo As Integer, ByVal codigoCliente As Long, ByVal idCategoriaCliente As Integer, ByVal idCategoriaEmbarcacion As Integer,
+                                           ByVal tomaFoto As Boolean, ByVal idAreaComun As String, ByVal incluirIVA As Boolean) As DataTable
+        Return _wcf.GetLiquidacionImprimir(periodo, codigoCliente, idCategoriaCliente, idCategoriaEmbarcacion, tomaFoto, idAreaComun, incluirIVA)
+    End Function
+
     Public Function TotalesNetosMultiNave(ByVal periodo As Integer) As DataTable
         Return _wcf.TotalesNetosMultiNave(periodo)
     End Function
@@ -75,6 +84,11 @@ Public Class Liquidaciones
     Public Sub GrabarGananciasAInversionistas(ByVal periodo As Integer, ByVal dtDetalle As DataTable, ByVal dtPagoPorAccion As DataTable,
                                               ByVal metodo As Brivitia.Entidades.Entidad.MetodoGrabacion, ByVal idFuncion As String)
         _wcf.GrabarGananciasAInversionistas(periodo, dtDetalle, dtPagoPorAccion, metodo, idFuncion)
+    End Sub
+
+    Public Sub GrabarGananciasAPropietarios(ByVal periodo As Integer, ByVal dtDetalle As DataTable, ByVal metodo As Brivitia.Entidades.Entidad.MetodoGrabacion,
+                                            ByVal idFuncion As String)
+        _wcf.GrabarGananciasAPropietarios(periodo, dtDetalle, metodo, idFuncion)
     End Sub
 
     Public Sub EliminarGananciasAInversionistas(ByVal periodo As Integer, ByVal metodo As Brivitia.Entidades.Entidad.MetodoGrabacion, ByVal idFuncion As String)
