@@ -42,7 +42,7 @@ CREATE TABLE ClientesDirecciones (IdCliente bigint NULL, IdDireccion int NULL, C
 CREATE TABLE EstadosCiviles (IdEstadoCivil int NULL, NombreEstadoCivil varchar(200) NULL);
 CREATE TABLE Nacionalidades (IdNacionalidad int NULL, NombreNacionalidad varchar(200) NULL);
 CREATE TABLE Destinos (IdDestino int NULL, NombreDestino varchar(200) NULL, EsLibre bit NOT NULL DEFAULT 0);
-CREATE TABLE CategoriasCamas (IdCategoriaCama int NULL, NombreCategoriaCama varchar(200) NULL, NombreCategoria varchar(200) NULL, ImporteAlquiler decimal(18,4) NULL, Color int NULL, Largo decimal(18,2) NULL);
+CREATE TABLE CategoriasCamas (IdCategoriaCama int NULL, NombreCategoriaCama varchar(200) NULL, NombreCategoria varchar(200) NULL, ImporteAlquiler decimal(18,4) NULL, Color int NULL, Largo decimal(18,2) NULL, TasaMunicipal decimal(18,4) NULL);
 CREATE TABLE GruposCamas (IdGrupoCama int NULL, NombreGrupoCama varchar(200) NULL);
 CREATE TABLE Naves (IdNave smallint NULL, CodigoNave varchar(200) NULL, NombreNave varchar(200) NULL);
 CREATE TABLE MarcasEmbarcaciones (IdMarcaEmbarcacion int NULL, NombreMarcaEmbarcacion varchar(200) NULL);

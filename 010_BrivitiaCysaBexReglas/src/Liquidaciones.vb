@@ -313,8 +313,9 @@ Public Class Liquidaciones
 
     ''' <summary>
     ''' Deletes the period's settlement (of the kind, when rent and expenses are settled apart) in
-    ''' one transaction: the current-account vouchers that it wrote, its charges, the settling of its
-    ''' services, and the header (only the kind's mark while the other kind stays settled).
+    ''' one transaction: the current-account vouchers that it wrote, its charges, the detail of the
+    ''' purchases it settled, the settling of its services, and the header (only the kind's mark while
+    ''' the other kind stays settled).
     ''' </summary>
     Public Sub EliminarLiquidacionYCargos(ByVal periodo As Integer, ByVal tipo As Liquidacion.TipoLiquidacion?)
         EjecutaConTransaccion(
@@ -326,6 +327,7 @@ Public Class Liquidaciones
                     sqlCC.BorrarCtaCtePorPeriodo(CInt(fecha.ToString("yyyyMMdd")))
                 Next
                 Call New SqlServer.Cargos(da).Cargos_D(periodo, tipo)
+                Call New SqlServer.LiquidacionesDetalles(da).LiquidacionesDetalles_D(periodo, tipo)
                 Call New SqlServer.MovimientosServicios(da).LiberarPeriodoLiquidacion(periodo)
 
                 Dim sqlLiq As New SqlServer.Liquidaciones(da)

@@ -67,6 +67,10 @@ Public Class CysaBexCompras
                                 drExpensaCama(CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString) = camadr(CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString)
                                 drExpensaCama(CysaBex.Entidades.Categoria.Columnas.IdCategoria.ToString) = camadr(CysaBex.Entidades.Categoria.Columnas.IdCategoria.ToString)
                                 drExpensaCama(CysaBex.Entidades.Categoria.Columnas.Descripcion.ToString) = camadr(CysaBex.Entidades.Categoria.Columnas.Descripcion.ToString)
+                                ' The client's charges (ComprasLiquidacion.BuscaCargosClientes) are made from these.
+                                drExpensaCama(CysaBex.Entidades.Cliente.Columnas.CodigoCliente.ToString) = camadr(CamaCliente.Columnas.CodigoCliente.ToString)
+                                drExpensaCama(CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString) = camadr(CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString)
+                                drExpensaCama(CysaBex.Entidades.Categoria.Columnas.NombreCategoria.ToString) = camadr(CysaBex.Entidades.Categoria.Columnas.NombreCategoria.ToString)
                             Else
                                 ' Thrown mid-loop, which discards the rows already built.
                                 Throw New Exception(String.Format("La cama {0} no tiene un cliente responsable para los cargos. Por favor verifique.", camadr(Cama.Columnas.CodigoCama.ToString).ToString))
@@ -119,6 +123,9 @@ Public Class CysaBexCompras
         dt.Columns.Add(CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString, GetType(Long))
         dt.Columns.Add(CysaBex.Entidades.Categoria.Columnas.IdCategoria.ToString, GetType(Integer))
         dt.Columns.Add(CysaBex.Entidades.Categoria.Columnas.Descripcion.ToString, GetType(String))
+        dt.Columns.Add(CysaBex.Entidades.Cliente.Columnas.CodigoCliente.ToString, GetType(Long))
+        dt.Columns.Add(CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString, GetType(String))
+        dt.Columns.Add(CysaBex.Entidades.Categoria.Columnas.NombreCategoria.ToString, GetType(String))
         dt.Columns.Add(Cama.Columnas.CodigoCama.ToString, GetType(String))
         dt.Columns.Add("importe", GetType(Decimal))
         dt.Columns.Add("importeTasaMunicipal", GetType(Decimal))

@@ -18,6 +18,14 @@ Public Class Parametros
     ''' The system's validity comes from the maker's licence, which these programs do not hold: no
     ''' date of validity is known, so every check of a date against it refuses.
     ''' </summary>
+    ''' <summary>
+    ''' The value of the parameter read under its name, the key the settings screen stores (Publicos
+    ''' passes the enum member itself).
+    ''' </summary>
+    Public Overloads Function GetValorPD(ByVal idParametro As Entidades.Parametro.Parametros, ByVal porDefecto As String) As String
+        Return GetValorPD(idParametro.ToString(), porDefecto)
+    End Function
+
     Public Function GetSistema() As Brivitia.Entidades.Sistema
         Return New Brivitia.Entidades.Sistema()
     End Function

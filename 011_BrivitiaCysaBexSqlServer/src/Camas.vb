@@ -197,6 +197,11 @@ Public Class Camas
                 .AppendLine("      ,CatCli." & Brivitia.CysaBex.Entidades.Categoria.Columnas.ColorCategoria.ToString)
                 ' The municipal rate is only shown for berths in state OCUPADO.
                 .AppendLine("      ,CASE WHEN C.Estado = 'OCUPADO' THEN Cat.TasaMunicipal ELSE NULL END AS TasaMunicipal")
+                ' The sharing of a shed's expenses over its racks (CysaBexCompras.CalculoExpensasCamas and
+                ' ComprasLiquidacion) reads these of the responsible client.
+                .AppendLine("      ,CL." & Brivitia.CysaBex.Entidades.Cliente.Columnas.TipoDocCliente.ToString & ", CL." & Brivitia.CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString)
+                .AppendLine("      ,CatCli." & Brivitia.CysaBex.Entidades.Categoria.Columnas.Descripcion.ToString & ", CatCli." & Brivitia.CysaBex.Entidades.Categoria.Columnas.NombreCategoria.ToString &
+                            ", ISNULL(CC." & CamaCliente.Columnas.TieneTasaMunicipal.ToString & ", 0) AS " & CamaCliente.Columnas.TieneTasaMunicipal.ToString & ", N." & Nave.Columnas.NombreNave.ToString)
             End If
             ' The count runs as a subquery so it covers all links of the berth, whatever the
             ' joins below add or filter.

@@ -5,11 +5,13 @@ Friend Module Datos
 
     Private _siguiente As Integer = 100
 
-    Friend Function NuevaCama(ByVal codigo As String) As Cama
+    Friend Function NuevaCama(ByVal codigo As String, Optional ByVal idNave As Short = 1, Optional ByVal idCategoriaCama As Integer = 1) As Cama
         _siguiente += 1
-        Dim cama As New Cama With {.IdCama = _siguiente, .CodigoCama = codigo & "-" & _siguiente, .IdNave = 1, .Lado = "A", .Fila = "1", .Columna = "1", .Posicion = 1,
+        Dim cama As New Cama With {.IdCama = _siguiente, .CodigoCama = codigo & "-" & _siguiente, .IdNave = idNave, .Lado = "A", .Fila = "1", .Columna = "1", .Posicion = 1,
                                    .m3 = 10D, .Estado = Cama.Estados.ALTA.ToString, .Coeficiente = 1D, .SeUtilizaEnCargos = False}
-        cama.CategoriaCama.IdCategoriaCama = 1
+        ' A rack of another shed is one held since today (the shed's expenses share over held racks).
+        If idNave <> 1 Then cama.FechaPosesion = Today : cama.Estado = Cama.Estados.OCUPADO.ToString
+        cama.CategoriaCama.IdCategoriaCama = idCategoriaCama
         Call New Brivitia.CysaBex.Cliente.Camas().Insertar(cama)
         Return cama
     End Function

@@ -177,4 +177,55 @@ Public Class LiquidacionesTests
         Assert.Equal(1000D, CDec(BaseCysaBex.Consultar("SELECT MontoSaldo FROM ComprasProductos WHERE NumeroComprobante = 77").Rows(0)(0)))
     End Sub
 
+    <Fact>
+    Public Sub LaLiquidacionPorCamaRepartePorCamaLasComprasDeSuNaveYSeElimina()
+        Const periodo As Integer = 203301
+        BaseCysaBex.Ejecutar("INSERT INTO Naves (IdNave, CodigoNave, NombreNave) VALUES (2, 'N2', 'Nave 2')")
+        BaseCysaBex.Ejecutar("INSERT INTO AreasComunes (IdAreaComun, NombreAreaComun, IdNave, Nave) VALUES ('NAVE2', 'Nave 2', 2, 1)")
+        BaseCysaBex.Ejecutar("INSERT INTO CategoriasCamas (IdCategoriaCama, NombreCategoriaCama, NombreCategoria, ImporteAlquiler, Color, Largo, TasaMunicipal) VALUES (2, 'Nave 2', 'Nave 2', 0, 0, 7, 1)")
+        BaseCysaBex.Ejecutar("INSERT INTO Proveedores (IdProveedor, NombreProveedor, TipoDocProveedor, NroDocProveedor) VALUES (2, 'Mantenimiento SRL', 'CUIT', 30222222220)")
+        BaseCysaBex.Ejecutar("INSERT INTO RubrosConceptos (IdRubroConcepto, NombreRubroConcepto) VALUES (1, 'Mantenimiento')")
+        BaseCysaBex.Ejecutar("INSERT INTO Conceptos (IdConcepto, IdRubroConcepto, NombreConcepto) VALUES (6, 1, 'Pintura')")
+        BaseCysaBex.Ejecutar("INSERT INTO ComprasProductos (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, IdProveedor, Orden, IdConcepto, Importe, Alicuota," &
+                             " MontoAplicado, MontoSaldo) VALUES (1, 'FACTPROV', 'A', 1, 88, 2, 1, 6, 900, 21, 0, 900)")
+        BaseCysaBex.Ejecutar("INSERT INTO ComprasDistribucionExpensas (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, IdProveedor, IdAreaComun, Importe)" &
+                             " VALUES (1, 'FACTPROV', 'A', 1, 88, 2, 'NAVE2', 900)")
+        Dim sinPosesion As Cliente = Datos.NuevoCliente("Sin Posesion")
+        Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(sinPosesion)
+        BaseCysaBex.Ejecutar("INSERT INTO Parametros (IdEmpresa, IdParametro, ValorParametro) VALUES (1, 'CAMASCLIENTEPARASINPOSESION', @p0)", sinPosesion.IdCliente.ToString())
+        Try
+            Dim cama As Cama = Datos.NuevaCama("N2", 2, 2)
+            Dim titular As Cliente = Datos.NuevoCliente("Titular Nave Dos")
+            titular.Camas.Add(New CamaCliente With {.IdCama = cama.IdCama, .Tipo = CamaCliente.TipoCliente.TITULAR.ToString, .Cargos = True})
+            Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(titular)
+            Dim compras As New Brivitia.CysaBex.Reglas.ComprasLiquidacion()
+            Dim parte As New ComprasLiquidacion With {.Sucursal = 1, .TipoComprobante = New Brivitia.Entidades.TipoComprobante With {.IdTipoComprobante = "FACTPROV"}, .Letra = "A",
+                                                      .CentroEmisor = 1, .NumeroComprobante = 88, .Orden = 1, .IdConcepto = 6, .ImporteALiquidar = 600D}
+            parte.Proveedor.IdProveedor = 2
+            compras.GrabaMovimientosLiquidaciones(New List(Of ComprasLiquidacion) From {parte})
+
+            Dim ds As DataSet = compras.GetMovimientosLiquidacion(periodo, Nothing)
+            Dim porCama As DataRow = ds.Tables("CargosClientesCamas").Select("IdCama = " & cama.IdCama).Single()
+            Assert.Equal(titular.IdCliente, CLng(porCama("IdCliente")))
+            Assert.Equal(600D, CDec(porCama("importe")))
+            Assert.Equal(600D, CDec(ds.Tables("LiquidacionDetalle").Select("Proveedor = 'Mantenimiento SRL'").Single()("Importe")))
+
+            compras.GuardarLiquidacion(ds, periodo, Nothing)
+            Dim liquidaciones As New Brivitia.CysaBex.Cliente.Liquidaciones()
+            Assert.Equal(1, liquidaciones.GetFechaLiqExiste(periodo, Nothing).Rows.Count)
+            Assert.Equal(600D, CDec(BaseCysaBex.Consultar("SELECT ImporteExpensas FROM Cargos WHERE IdCama = " & cama.IdCama).Rows(0)(0)))
+            Assert.Equal(600D, CDec(compras.GetUltimaLiquidacion(periodo).Tables("CargosClientes").Select("IdCliente = " & titular.IdCliente).Single()("importe")))
+            Assert.Equal(0D, compras.GetTotalComprasLiquidaciones())
+
+            compras.EliminarLiquidacion(periodo, Nothing)
+            Assert.Equal(0, liquidaciones.GetFechaLiqExiste(periodo, Nothing).Rows.Count)
+            Assert.Equal(0, BaseCysaBex.Consultar("SELECT * FROM Cargos WHERE IdCama = " & cama.IdCama).Rows.Count)
+            Assert.Equal(0, BaseCysaBex.Consultar("SELECT * FROM LiquidacionesDetalle WHERE PeriodoLiquidacion = " & periodo).Rows.Count)
+            Assert.Equal(600D, compras.GetTotalComprasLiquidaciones())
+        Finally
+            BaseCysaBex.Ejecutar("DELETE FROM Parametros WHERE IdParametro = 'CAMASCLIENTEPARASINPOSESION'")
+            BaseCysaBex.Ejecutar("DELETE FROM ComprasLiquidaciones WHERE NumeroComprobante = 88")
+        End Try
+    End Sub
+
 End Class
