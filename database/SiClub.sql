@@ -301,3 +301,11 @@ UPDATE Sucursales SET IdLocalidad = 2000 WHERE IdSucursal = 1;
 
 -- A first court, so that the booking grid (ABMTurnos, which selects the first court when it opens) has one to show.
 INSERT INTO Canchas (idCancha, NombreCancha, capacidad, habilitada, idTipoCancha, horausoDesde, horausoHasta) VALUES (1, 'Cancha 1', 4, 1, 1, '08:00', '22:00');
+
+-- A collector, which the member screen requires (no SiClub screen makes employees), on the bank whose direct-debit
+-- file SociosDebitosDirectos writes (Banco Santa Fe, code 330); Empresa, Convenio and Servicio are the club's
+-- agreement numbers with the bank, written in the file's header.
+INSERT INTO Bancos (IdBanco, NombreBanco, Empresa, Convenio, Servicio) VALUES (330, 'Banco Santa Fe', 1, 1, 'CUOTAS');
+INSERT INTO Empleados (IdEmpleado, NombreEmpleado, IdBanco) VALUES (1, 'Cobrador', 330);
+-- A product that an activity fee is charged as, which an activity category requires (no SiClub screen makes products).
+INSERT INTO Productos (IdProducto, NombreProducto, Alicuota) VALUES ('ACTIVIDAD', 'Cuota de actividad', 21);

@@ -185,14 +185,13 @@ Public Class CuotasTests
 
     <Fact>
     Public Sub ArchivoDeDebitosDirectos()
-        Ejecutar("INSERT INTO Bancos (IdBanco, NombreBanco, Empresa, Convenio, Servicio) SELECT 330, 'Santa Fe', 123, 45, 'CUOTAS' WHERE NOT EXISTS (SELECT 1 FROM Bancos WHERE IdBanco = 330)")
-        Ejecutar("INSERT INTO Empleados (IdEmpleado, NombreEmpleado, IdBanco) VALUES (170, 'Debito Santa Fe', 330)")
+        ' The shipped collector 1, on the shipped Banco Santa Fe (company 1, agreement 1).
         Dim cat = Categoria("Debito C", 1500.25D)
-        Dim id = Socio("Debito Dora", cat, 170, 110599520000012345678D)
+        Dim id = Socio("Debito Dora", cat, 1, 110599520000012345678D)
         Cuota(id, cat, 202403, 1500.25D, #3/10/2024#)
         Dim archivo = Path.Combine(Path.GetTempPath(), "debitos_" & Guid.NewGuid().ToString("N") & ".txt")
         Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("SociosDebitosDirectos")
-            CType(f.Controls.Find("cmbCobrador", True)(0), ComboBox).SelectedValue = 170
+            CType(f.Controls.Find("cmbCobrador", True)(0), ComboBox).SelectedValue = 1
             CType(f.Controls.Find("dtpPeriodoDesde", True)(0), DateTimePicker).Value = #3/1/2024#
             CType(f.Controls.Find("dtpPeriodoHasta", True)(0), DateTimePicker).Value = #3/1/2024#
             Ctl(Of Button)(f, "btnConsultar").PerformClick()
@@ -204,7 +203,7 @@ Public Class CuotasTests
         End Using
         Dim lineas = File.ReadAllLines(archivo)
         Assert.Equal(2, lineas.Length)
-        Assert.StartsWith("999601230045", lineas(0))
+        Assert.StartsWith("999600010001", lineas(0))
         Assert.StartsWith("000000" & "0110599520000012345678" & "01" & "00000001500250", lineas(1))
         File.Delete(archivo)
     End Sub

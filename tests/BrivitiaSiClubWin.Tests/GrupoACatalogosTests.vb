@@ -16,19 +16,24 @@ Public Class GrupoACatalogosTests
         Ctl(Of ToolStrip)(abm, "tstBarra").Items(nombre).PerformClick()
     End Sub
 
+    ''' <summary>Types a member category in the category screen's detail and saves it; returns the category list.</summary>
+    Friend Shared Function NuevaCategoria(ByVal abm As CategoriasSociosABM, ByVal id As String, ByVal nombre As String, ByVal importe As String) As List(Of String)
+        GrupoASociosTests.AlAbrir(Of CategoriasSociosDetalle)(Sub(det)
+                                                                 Texto(det, "txtIdCategoriaSocio", id)
+                                                                 Texto(det, "txtNombreCategoriaSocio", nombre)
+                                                                 Texto(det, "txtImporteCuota", importe)
+                                                                 Ctl(Of Brivitia.Controles.CheckBox)(det, "chbCategoria").Checked = False
+                                                                 Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                                                             End Sub)
+        Boton(abm, "tsbNuevo")
+        Dim grilla = Ctl(Of Brivitia.Controles.DataGridView)(abm, "dgvDatos")
+        Return grilla.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("NombreCategoriaSocio").Value.ToString()).ToList()
+    End Function
+
     <Fact>
     Public Sub UnaCategoriaDeSocioNuevaApareceEnLaLista()
         Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of CategoriasSociosABM)("CategoriasSociosABM")
-            GrupoASociosTests.AlAbrir(Of CategoriasSociosDetalle)(Sub(det)
-                                                                     Texto(det, "txtIdCategoriaSocio", "71")
-                                                                     Texto(det, "txtNombreCategoriaSocio", "Cadete")
-                                                                     Texto(det, "txtImporteCuota", "1500")
-                                                                     Ctl(Of Brivitia.Controles.CheckBox)(det, "chbCategoria").Checked = False
-                                                                     Ctl(Of Button)(det, "btnAceptar").PerformClick()
-                                                                 End Sub)
-            Boton(abm, "tsbNuevo")
-            Dim grilla = Ctl(Of Brivitia.Controles.DataGridView)(abm, "dgvDatos")
-            Assert.Contains("Cadete", grilla.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("NombreCategoriaSocio").Value.ToString()))
+            Assert.Contains("Cadete", NuevaCategoria(abm, "71", "Cadete", "1500"))
             Assert.Equal(1500D, CDec(BaseSiClubWin.Consultar("SELECT ImporteCuota FROM CategoriasSocios WHERE IdCategoriaSocio = 71").Rows(0)(0)))
         End Using
     End Sub
@@ -49,7 +54,6 @@ Public Class GrupoACatalogosTests
 
     <Fact>
     Public Sub UnaActividadNuevaConSuCategoriaSeGraban()
-        BaseSiClubWin.Consultar("DELETE FROM Productos WHERE IdProducto = 'NAT-MEN'; INSERT INTO Productos (IdProducto, NombreProducto, Alicuota) VALUES ('NAT-MEN', 'Natación menores', 21)")
         Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of ActividadesSociosABM)("ActividadesSociosABM")
             GrupoASociosTests.AlAbrir(Of ActividadesSociosDetalle)(Sub(det)
                                                                       Texto(det, "txtCategoria", "5")
@@ -66,10 +70,12 @@ Public Class GrupoACatalogosTests
             Texto(det, "txtNombreCobrador", "Menores")
             Texto(det, "txtImporteCuota", "300")
             Dim producto = Ctl(Of Brivitia.Controles.Buscador2)(det, "bscCodigoProducto2")
-            producto.Text = "NAT-MEN"
+            ' The product that database/SiClub.sql ships.
+            producto.Text = "ACTIVIDAD"
             producto.PresionarBoton()
             Ctl(Of Button)(det, "btnAceptar").PerformClick()
-            Assert.Equal("Menores", BaseSiClubWin.Consultar("SELECT NombreCategoriaActividad FROM CategoriasActividades WHERE IdActividad = 5 AND IdCategoriaActividad = 1").Rows(0)(0))
+            Dim fila = BaseSiClubWin.Consultar("SELECT NombreCategoriaActividad, IdProducto FROM CategoriasActividades WHERE IdActividad = 5 AND IdCategoriaActividad = 1").Rows(0)
+            Assert.Equal({"Menores", "ACTIVIDAD"}, fila.ItemArray.Select(Function(v) v.ToString()).ToArray())
         End Using
     End Sub
 

@@ -26,10 +26,15 @@ Public Class GrupoASociosTests
         timer.Start()
     End Sub
 
+    ''' <summary>
+    ''' What a new member needs beside the shipped data (database/SiClub.sql ships the collector 1 and the town 2000):
+    ''' member category 1, made once through the category screen.
+    ''' </summary>
     Friend Shared Sub Datos()
-        BaseSiClubWin.Consultar("DELETE FROM Localidades WHERE IdLocalidad = 2000; INSERT INTO Localidades (IdLocalidad, NombreLocalidad, IdProvincia) VALUES (2000, 'Rosario', 'SF')")
-        BaseSiClubWin.Consultar("DELETE FROM Empleados WHERE IdEmpleado = 1; INSERT INTO Empleados (IdEmpleado, NombreEmpleado) VALUES (1, 'Cobrador Uno')")
-        BaseSiClubWin.Consultar("DELETE FROM CategoriasSocios WHERE IdCategoriaSocio = 1; INSERT INTO CategoriasSocios (IdCategoriaSocio, NombreCategoriaSocio, ImporteCuota) VALUES (1, 'Activo', 1000)")
+        If BaseSiClubWin.Consultar("SELECT 1 FROM CategoriasSocios WHERE IdCategoriaSocio = 1").Rows.Count > 0 Then Return
+        Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of CategoriasSociosABM)("CategoriasSociosABM")
+            GrupoACatalogosTests.NuevaCategoria(abm, "1", "Activo", "1000")
+        End Using
     End Sub
 
     Private Shared Function Nombres(ByVal abm As SociosABM) As List(Of String)

@@ -125,14 +125,40 @@ Public Class GrupoBCanchasGolfTests
             "INSERT INTO Visitantes (TipoDocVisitante, NroDocVisitante, NombreVisitante, Telefono, Celular) VALUES ('DNI', 81020202, 'Visita, Pedro', '4300000', '1500000')")
     End Sub
 
-    ''' <summary>The booking grid on court 50 on 10/3/2025, with the 9:30 slot selected.</summary>
+    ''' <summary>The booking grid on court 50 on 10/3/2025, with the 9:30 slot clicked.</summary>
     Private Shared Function Turnos() As ABMTurnos
         Dim f = PantallaMenu.Abrir(Of ABMTurnos)("ABMTurnos")
         CType(Texto(f, "cmbCancha"), ComboBox).SelectedValue = 50
         Ctl(Of MonthCalendar)(f, "dtpFEcha").SetDate(#3/10/2025#)
-        Slot(f, "9:30").Selected = True
+        Clic(f, "9:30")
         Return f
     End Function
+
+    ''' <summary>The grid's display: the DataGridView the grid shows its rows in.</summary>
+    Private Shared Function Vista(ByVal f As Form) As DataGridView
+        Return Ctl(Of UltraGrid)(f, "grdTurnos").Controls(0).Controls.OfType(Of DataGridView)().Single()
+    End Function
+
+    ''' <summary>Clicks the slot's row on screen: the left button pressed and released on its Cancha cell.</summary>
+    Private Shared Sub Clic(ByVal f As Form, ByVal horario As String)
+        Dim v = Vista(f)
+        Dim fila = v.Rows.Cast(Of DataGridViewRow)().Single(Function(r) r.Tag Is Slot(f, horario))
+        v.FirstDisplayedScrollingRowIndex = fila.Index
+        Dim celda = v.GetCellDisplayRectangle(v.Columns("Cancha").Index, fila.Index, False)
+        Dim e As New MouseEventArgs(MouseButtons.Left, 1, celda.X + celda.Width \ 2, celda.Y + celda.Height \ 2, 0)
+        For Each evento In {"OnMouseDown", "OnMouseUp", "OnMouseClick", "OnClick"}
+            GetType(DataGridView).GetMethod(evento, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(v, {If(evento = "OnClick", EventArgs.Empty, e)})
+        Next
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Presses an arrow key in the grid's display.</summary>
+    Private Shared Sub Tecla(ByVal f As Form, ByVal tecla As Keys)
+        Dim v = Vista(f)
+        v.Focus()
+        GetType(DataGridView).GetMethod("ProcessDataGridViewKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(v, {New KeyEventArgs(tecla)})
+        Application.DoEvents()
+    End Sub
 
     Private Shared Function Slot(ByVal f As Form, ByVal horario As String) As UltraGridRow
         Return Ctl(Of UltraGrid)(f, "grdTurnos").Rows.Cast(Of UltraGridRow)().Single(Function(r) r.Cells("horarioGrabar").Value.ToString() = horario)
@@ -164,7 +190,7 @@ Public Class GrupoBCanchasGolfTests
             Assert.Equal(100D, CDec(fila.Cells("Monto").Value))
             Assert.Equal(150D, CDec(fila.Cells("MontoVisitante").Value))
 
-            Slot(f, "9:30").Selected = True
+            Clic(f, "9:30")
             Ctl(Of ToolStrip)(f, "tstBarra").Items("tsbQuitarReserva").PerformClick()
             Assert.Equal(0, BaseSiClubWin.Consultar("SELECT * FROM turnocancha WHERE idCancha = 50").Rows.Count)
             Assert.Equal("", Slot(f, "9:30").Cells("Cancha").Value.ToString())
@@ -175,6 +201,9 @@ Public Class GrupoBCanchasGolfTests
     Public Sub UnVisitanteReservaYElReciboLlevaElPrecioDeVisitante()
         Canchas()
         Using dialogos As New Dialogos(), f = Turnos()
+            ' The slot above, then the arrow key down to 9:30.
+            Clic(f, "8:60")
+            Tecla(f, Keys.Down)
             Using New Dialogo(Of ReservaVisitante)(Sub(r)
                                                      Dim b = Ctl(Of Brivitia.Controles.Buscador)(r, "bscCodigo")
                                                      b.Text = "81020202"
@@ -190,7 +219,7 @@ Public Class GrupoBCanchasGolfTests
             Dim nombre = Slot(f, "9:30").Cells("Cancha").Value.ToString()
             Assert.StartsWith("Visita, Pedro", nombre)
 
-            Slot(f, "9:30").Selected = True
+            Clic(f, "9:30")
             Dim recibo As Dictionary(Of String, String) = Nothing
             Using New Dialogo(Of VisorReportes)(Sub(v) recibo = Parametros(v))
                 Ctl(Of ToolStrip)(f, "tstBarra").Items("tsbEmitirRecibo").PerformClick()

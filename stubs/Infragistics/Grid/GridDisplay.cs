@@ -207,6 +207,10 @@ namespace Infragistics.Win.UltraWinGrid
             if (i < 0 || columns.Length == 0) return;
             int ci = 0;
             if (grid.ActiveCell != null) { ci = Array.IndexOf(columns, grid.ActiveCell.Column); if (ci < 0) ci = 0; }
+            // Left where a click or arrow key has put it already (Mono raises CurrentCellChanged before it selects the
+            // row): setting it again would select the row quietly, and the selection would not reach grid.Selected.Rows.
+            var cur = view.CurrentCell;
+            if (cur != null && cur.RowIndex == i && (grid.ActiveCell == null || cur.ColumnIndex == ci)) return;
             try { view.CurrentCell = view.Rows[i].Cells[ci]; } catch (InvalidOperationException) { }
         }
 
