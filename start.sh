@@ -6,10 +6,12 @@ set -u
 cd "$(dirname "$0")"
 case "${1:-}" in
   siclub) exe=Brivitia.SiClub.Win.exe; db=siclub; scripts="database/Brivitia.sql database/SiClub.sql" ;;
+  correos) exe=Interfases.Ejemplo.exe; db=correos; scripts="database/Brivitia.sql tests/Interfases.Tests/Contactos.sql" ;;
   *) echo "usage: bash start.sh siclub"; exit 2 ;;
 esac
 bash .ci/setup.sh || exit 1
 bash .ci/postgres.sh || exit 1
+if [ "$1" = correos ]; then bash .ci/mail.sh || exit 1; fi
 [ -f "bin/Release/$exe" ] || dotnet build Brivitia.sln -c Release -v q -nologo || exit 1
 if ! PGPASSWORD=postgres psql -h 127.0.0.1 -U postgres -lqt | cut -d'|' -f1 | grep -qw "$db"; then
   mono bin/Release/SqlServerStandIn.exe createdb "$db" $scripts || exit 1
