@@ -70,8 +70,8 @@ postconf -e "inet_interfaces = 127.0.0.1" "inet_protocols = ipv4" "myhostname = 
   "smtpd_sasl_type = dovecot" "smtpd_sasl_path = private/auth" "smtpd_sasl_auth_enable = yes" || exit 1
 [ -f /etc/aliases.db ] || newaliases
 
-if doveadm service status >/dev/null 2>&1 || pgrep -x dovecot >/dev/null; then doveadm reload || exit 1; else dovecot || exit 1; fi
-if postfix status >/dev/null 2>&1; then postfix reload >/dev/null 2>&1; else postfix start >/dev/null 2>&1 || exit 1; fi
+doveadm reload >/dev/null 2>&1 || dovecot </dev/null >/dev/null 2>&1 || exit 1
+if postfix status >/dev/null 2>&1; then postfix reload >/dev/null 2>&1; else postfix start </dev/null >/dev/null 2>&1 || exit 1; fi
 
 # Two mails in the example's new mailbox: one from a customer's address, one with an attachment.
 if [ ! -d /var/mail/brivitia/prueba/Maildir/cur ]; then
