@@ -21,7 +21,15 @@ out=$(mktemp)
 rc=0
 # One runner process per test assembly: Mono aborts when one runner loads several in application domains.
 for dll in "${dlls[@]}"; do
-  xvfb-run -a mono "$runner" "$dll" -parallel none -noshadow > "$out.one" 2>&1 || rc=1
+  # Mono now and then hangs unloading the runner's application domain after the tests have finished: such a run is
+  # ended after 10 minutes and run once more.
+  for try in 1 2; do
+    timeout -k 10 600 xvfb-run -a mono "$runner" "$dll" -parallel none -noshadow > "$out.one" 2>&1
+    r=$?
+    [ "$r" -ne 124 ] && [ "$r" -ne 137 ] && break
+    echo "$(basename "$dll"): no end after 10 minutes, run again"
+  done
+  [ "$r" -eq 0 ] || rc=1
   grep -vE "^\s+(at |\[0x)" "$out.one" | tail -n 100
   cat "$out.one" >> "$out"
 done
