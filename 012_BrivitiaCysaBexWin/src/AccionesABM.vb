@@ -14,7 +14,7 @@ Public Class AccionesABM
     Protected Overrides Function GetDetalle(ByVal estado As StateForm) As BaseDetalle
         GetDetalle = Nothing
 
-        If estado = Win.StateForm.Actualizar Then
+        If estado = Brivitia.Win.StateForm.Actualizar Then
             Return New AccionesDetalle(DirectCast(Me.GetEntidad(), Entidades.Accion))
         Else
             Return New AccionesDetalle(New Entidades.Accion())

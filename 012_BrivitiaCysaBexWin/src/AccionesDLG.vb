@@ -35,7 +35,7 @@ Public Class AccionesDLG
         Try
             _publicos = New Publicos()
             _publicos.CargaComboTipoAccionCliente(cmbTipo)
-            If Me.StateForm = Win.StateForm.Actualizar Then
+            If Me.StateForm = Brivitia.Win.StateForm.Actualizar Then
                 RefrescarPantalla()
             Else
                 _accionCliente = New Entidades.AccionCliente()

@@ -47,7 +47,7 @@ Public Class AccionesDetalle
         ' The combo is filled first so the bound IdCategoriaAccion has items to select from.
         Me.BindearControles(_entidad)
 
-        If Me.StateForm = Win.StateForm.Insertar Then
+        If Me.StateForm = Brivitia.Win.StateForm.Insertar Then
             Me.txtEstado.Text = "ALTA"
             ' Loading with id 0 still binds a DataTable to the grid, so its columns exist for
             ' NewRow and for formatting.
@@ -210,7 +210,7 @@ Public Class AccionesDetalle
                 unRegistro = Nothing
 
                 dialogo.AccionCliente = CAnuevo
-                dialogo.StateForm = Win.StateForm.Actualizar
+                dialogo.StateForm = Brivitia.Win.StateForm.Actualizar
                 If dialogo.ShowDialog = Windows.Forms.DialogResult.OK Then
                     Dim categorias As New Brivitia.CysaBex.Cliente.Clientes
                     If categorias.GetUno(dialogo.AccionCliente.IdCliente).Categoria.AdquiereAcciones = "N" Then

@@ -16,10 +16,10 @@ Public Class AdicionalesLiquidacionABM
         Me.tsbImprimir.Visible = False
     End Sub
 
-    Protected Overrides Function GetDetalle(ByVal estado As Brivitia.Win.BaseABM.StateForm) As Brivitia.Win.BaseDetalle
+    Protected Overrides Function GetDetalle(ByVal estado As StateForm) As BaseDetalle
         ' Only an update edits an existing item, the one in the active row. Any other state opens
         ' the detail on a blank AdicionalLiquidacion.
-        If (estado = BaseABM.StateForm.Actualizar) Then
+        If (estado = StateForm.Actualizar) Then
             Return New AdicionalesLiquidacionDetalle(GetEntidad())
         Else
             Return New AdicionalesLiquidacionDetalle(New Entidades.AdicionalLiquidacion())

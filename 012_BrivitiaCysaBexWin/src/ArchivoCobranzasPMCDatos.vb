@@ -109,7 +109,7 @@ Public Class ArchivoCobranzasPMCDatos
 		retorno.NroReferencia = linea.Substring(1, 19)
 		' Tries DNI first; CLng throws if the 19-character reference is not numeric or exceeds the
 		' Long range.
-		Dim Cliente As Cliente = (New Clientes).GetUnoPorTipoYNroDocumento("DNI", CLng(retorno.NroReferencia.ToString))
+		Dim Cliente As Entidades.Cliente = (New Clientes).GetUnoPorTipoYNroDocumento("DNI", CLng(retorno.NroReferencia.ToString))
 		' Falls back to CUIT with the same untrimmed reference.
 		If Cliente Is Nothing Then Cliente = (New Clientes).GetUnoPorCuit(retorno.NroReferencia.ToString)
 		' One unknown payer aborts the whole import.

@@ -37,7 +37,7 @@ Public Class BaseDetalle
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
         MyBase.OnLoad(e)
         ' Any state other than Insertar gets the edit title.
-        If Me.StateForm = Win.StateForm.Insertar Then
+        If Me.StateForm = Brivitia.Win.StateForm.Insertar Then
             Me.Text = _tituloNuevo & " " & Me.Text
         Else
             Me.Text = _tituloEditar & " " & Me.Text
@@ -375,7 +375,7 @@ Public Class BaseDetalle
                 ' _entidad must already be assigned and bound by the derived form. The current
                 ' user's name is stamped on it just before saving.
                 _entidad.Usuario = Brivitia.Entidades.Usuario.Actual.Nombre
-                If Me.StateForm = Win.StateForm.Insertar Then
+                If Me.StateForm = Brivitia.Win.StateForm.Insertar Then
                     _bc.Insertar(_entidad)
                     MessageBox.Show("Se ingreso el registro.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
 

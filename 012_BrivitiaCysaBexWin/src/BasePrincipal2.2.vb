@@ -231,7 +231,8 @@ Partial Public Class BasePrincipal2
         dt = _usuarios.ObtenerFunciones(Brivitia.Entidades.Usuario.Actual.Nombre, Brivitia.Entidades.Usuario.Actual.Sucursal.Id, padre.Key)
         For Each dr As DataRow In dt.Rows
             If Boolean.Parse(dr(usrEsMenu).ToString) Then
-                CrearTool(dr, TipoDeHerramienta.Button, rigroup)
+                ' A row whose key no designer tool holds gets a button of its own.
+                If CrearTool(dr, TipoDeHerramienta.Button, rigroup) Is Nothing Then CrearItemMenuHijo(padre, dr)
             End If
         Next
     End Sub
@@ -245,12 +246,13 @@ Partial Public Class BasePrincipal2
         mnuMenuT.SharedProps.Enabled = Boolean.Parse(dr(usrEnabled).ToString)
         mnuMenuT.SharedProps.Visible = Boolean.Parse(dr(usrVisible).ToString)
         mnuMenuT.SharedProps.ToolTipText = dr(usrDescripcion).ToString
-        mnuMenuT.Tag = dr
+        mnuMenuT.SharedProps.Tag = dr
         mnuMenuT.SharedProps.AppearancesSmall.Appearance.Image = GetImagen(dr)
         mnuMenuT.InstanceProps.PreferredSizeOnRibbon = Infragistics.Win.UltraWinToolbars.RibbonToolSize.Large
         Dim grupoNuevo As New Infragistics.Win.UltraWinToolbars.RibbonGroup(dr(usrId).ToString)
 
         ' Añadir todas las tools
+        utmMenu.Tools.Add(mnuMenuT)
         grupoNuevo.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {mnuMenuT})
         padre.Groups.Add(grupoNuevo)
         Return mnuMenuT

@@ -1,9 +1,6 @@
 Partial Public Class BasePrincipal2
     Inherits Form
 
-    Enum TipoDeHerramienta
-        Button
-    End Enum
     ''' <summary>
     ''' Determina la existencia del archivo a cargar y si es un archivo ejecutable o una libreria devuelve el archivo encontrado.
     ''' </summary>

@@ -11,7 +11,7 @@ Imports Brivitia.Ayudantes
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class CamasABM
-    Inherits Brivitia.Win.BaseABM2
+    Inherits BaseABM2
 
     'Form reemplaza a Dispose para limpiar la lista de componentes.
     <System.Diagnostics.DebuggerNonUserCode()> _

@@ -11,7 +11,7 @@ Imports Brivitia.Ayudantes
 #End Region
 
 Public Class CamasABM
-    Inherits Brivitia.Win.BaseABM2
+    Inherits BaseABM2
     Private _ProcesoGeneral As String
 
     Public Sub New()
@@ -22,7 +22,7 @@ Public Class CamasABM
         MyBase.OnLoad(e)
         Me.BotonImprimir.Visible = False
     End Sub
-    Protected Overrides Function GetDetalle(ByVal estado As StateForm) As Brivitia.Win.BaseDetalle
+    Protected Overrides Function GetDetalle(ByVal estado As StateForm) As BaseDetalle
         ' Actualizar opens the selected row's entity; any other state starts from a new empty
         ' Cama.
         If estado = StateForm.Actualizar Then

@@ -48,7 +48,7 @@ Public Class CamasClientesDLG
         cmbTipo.SelectedIndex = 0
         Try
             ' When editing, the place search is locked, so only type and flags change.
-            If Me.StateForm = win.StateForm.Actualizar Then
+            If Me.StateForm = Brivitia.Win.StateForm.Actualizar Then
                 Me.RefrescarPantalla()
                 Me.bscCama.Enabled = False
             Else

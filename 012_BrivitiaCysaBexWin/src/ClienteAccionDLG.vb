@@ -45,7 +45,7 @@ Public Class ClienteAccionDLG
             ' Tipo items must be loaded before RefrescarPantalla assigns cmbTipo.SelectedValue.
             _publicos.CargaComboTipoAccionCliente(cmbTipo)
 
-            If Me.StateForm = Brivitia.CysaBex.Win.StateForm.Actualizar Then
+            If Me.StateForm = Brivitia.Win.StateForm.Actualizar Then
                 'Si es Actualizar o borrar harcodeado 20100209
                 Me.RefrescarPantalla()
             Else

@@ -11,7 +11,7 @@ Public Class ClientesDLG
     Public StateForm As StateForm
     Private _publicos As Publicos
     Private _publicosBrivitia As Brivitia.Win.Publicos
-    Private cli As New Cliente
+    Private cli As New Entidades.Cliente
 
     ''' <summary>
     ''' Stays False until a client is loaded, so Responsable Cargos stays locked whatever type is
@@ -249,7 +249,7 @@ Public Class ClientesDLG
 
         pcbFotoCliente.Image = Nothing
 
-        cli = New Cliente
+        cli = New Entidades.Cliente
         cmbTipo.SelectedIndex = -1
 
         chbActivo.Checked = True

@@ -7,7 +7,7 @@ Imports System.Data.SqlClient
 Imports Brivitia.Reglas
 
 Partial Public Class ClientesDetalle
-    Inherits Brivitia.Win.BaseDetalle
+    Inherits BaseDetalle
 
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()

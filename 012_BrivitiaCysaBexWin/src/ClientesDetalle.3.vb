@@ -12,17 +12,6 @@ Partial Public Class ClientesDetalle
     Protected WithEvents txtNivelAutorizacion As Brivitia.Controles.TextBox
 
 
-    Sub New()
-
-        ' Llamada necesaria para el diseñador.
-        InitializeComponent()
-
-        ' Agregue cualquier inicialización después de la llamada a InitializeComponent().
-
-        _cuentaCaracteres = lblCuentaCaracteres.Text
-
-    End Sub
-
     Sub New(ByVal entidad As Entidades.Cliente)
         Me.New()
 
@@ -32,18 +21,14 @@ Partial Public Class ClientesDetalle
 
 
     Dim _cargandoPantalla As Boolean = True
-    Private ReadOnly Property Cliente() As Entidades.Cliente
-        Get
-            Return _entidad
-        End Get
-    End Property
 
     Private _datosTemporales(0 To 4) As String
     Dim _SolicitaResponsableCargos As Boolean = False, _soloProvinciasClienteEmpresa As Boolean = True
 
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
         MyBase.OnLoad(e)
-        Me.TryCatched(AddressOf fq,
+        CargarPantalla()
+        Me.TryCatched(
                       Sub()
                           MuestraCantidadCaracteres()
                       End Sub)
@@ -90,7 +75,7 @@ Partial Public Class ClientesDetalle
 
                 ' On a new record the id is 0, so every client with the same document and category
                 ' is reported. When editing, the client's own record is excluded.
-                Dim idClienteActual = If(StateForm = Windows.Forms.FormStateForm.Alta, 0, Me.Cliente.IdCliente)
+                Dim idClienteActual = If(StateForm = Brivitia.Win.StateForm.Alta, 0, Me.Cliente.IdCliente)
                 Dim idCategoriaCliente = cmbCategorias.ValorSeleccionado(Of Integer)()
 
                 'si existe otro cliente (idcliente distinto) con el mismo documento y categoria, se advierte.

@@ -32,6 +32,13 @@ Partial Public Class ClientesDetalle
         InitializeComponent()
 
         ' Agregar cualquier inicialización después del llamado a InitializeComponent().
+        _cuentaCaracteres = lblCuentaCaracteres.Text
+    End Sub
+
+    ''' <summary>
+    ''' Fills the screen from the client and the state it is opened in, once both are set (at load).
+    ''' </summary>
+    Private Sub CargarPantalla()
         _publicos = New Publicos
         _publicosBrivitia = New Brivitia.Win.Publicos
         ' Requires a current user whose branch has a commercial locality; it is read once when the
@@ -114,7 +121,7 @@ Partial Public Class ClientesDetalle
         ' earlier might not reach them. Removing a selection can leave that page's fields unset.
         ' The last selection decides which page the form opens on.
         Select Case StateForm
-            Case Win.EstadosABM.Alta
+            Case Brivitia.Win.StateForm.Alta
                 chbActivo.Checked = True
                 ' Se carga combos vacíos
                 tbcDetalle.SelectedTab = tbpCama

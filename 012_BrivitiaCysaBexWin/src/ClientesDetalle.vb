@@ -55,7 +55,6 @@ Partial Class ClientesDetalle
     ''' </summary>
     Private _idProvinciaCliente As String
     Private _idProvinciaSucursal As String
-    Private _soloProvinciasClienteEmpresa As Boolean
     ''' <summary>
     ''' This DataTable is Nothing until assigned, so reading its Rows or Columns first requires a
     ''' Nothing check.

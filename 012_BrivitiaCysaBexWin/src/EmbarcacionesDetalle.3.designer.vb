@@ -1,5 +1,5 @@
 Partial Class EmbarcacionesDetalle
-    Inherits Brivitia.Win.BaseDetalle
+    Inherits BaseDetalle
 
     Friend WithEvents tsbEliminarCliente As System.Windows.Forms.ToolStripButton
     Friend WithEvents dgvClientes As Infragistics.Win.UltraWinGrid.UltraGrid

@@ -69,7 +69,7 @@ Partial Public Class EmbarcacionesDetalle
         Me.tbcDetalle.SelectedTab = Me.tbpMotores
         Me.tbcDetalle.SelectedTab = Me.tbpDatos
 
-        If Me.StateForm = Win.StateForm.Alta Then
+        If Me.StateForm = Brivitia.Win.StateForm.Alta Then
             chbActivo.Checked = True
             Me.RecuperarClientes(0L)
             Me.dtpFechaAlta.Value = DateTime.Now
@@ -202,7 +202,7 @@ Partial Public Class EmbarcacionesDetalle
         End If
 
         ' Only a Yes answer deletes the row. Any other answer leaves the client in place.
-        If Me.ShowPregunta(String.Format("¿Desea eliminar el cliente {0} - {1} de la embarcación?", fila.Field(Of String)("NombreTipo").ToUpper, fila.Field(Of String)(Cliente.Columnas.NombreCliente.ToString).ToUpper)) = Windows.Forms.DialogResult.Yes Then
+        If Me.ShowPregunta(String.Format("¿Desea eliminar el cliente {0} - {1} de la embarcación?", fila.Field(Of String)("NombreTipo").ToUpper, fila.Field(Of String)(Entidades.Cliente.Columnas.NombreCliente.ToString).ToUpper)) = Windows.Forms.DialogResult.Yes Then
             Me.dgvClientes.ActiveRow.Delete(False)
         End If
     End Sub

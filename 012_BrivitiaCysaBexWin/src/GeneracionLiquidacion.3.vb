@@ -1,7 +1,7 @@
 Imports Brivitia.CysaBex.Entidades
 
 Partial Public Class GeneracionLiquidacion
-    Inherits Brivitia.Win.BaseForm
+    Inherits BaseForm
 
     Public WithEvents tsbGenerarLiquidacion As System.Windows.Forms.ToolStripButton
     Public WithEvents tsbEliminarLiquidacion As System.Windows.Forms.ToolStripButton

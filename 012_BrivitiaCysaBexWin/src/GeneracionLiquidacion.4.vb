@@ -28,186 +28,186 @@ Partial Public Class GeneracionLiquidacion
         ' Only band 0, the top-level rows, gets formatted here. Any child band keeps its default
         ' layout.
         With Me.ugClientes.DisplayLayout.Bands(0)
-            .Columns(Cliente.Columnas.IdCliente.ToString).Header.Caption = "Codigo"
-            .Columns(Cliente.Columnas.IdCliente.ToString).Width = 80
-            .Columns(Cliente.Columnas.IdCliente.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+            .Columns(Entidades.Cliente.Columnas.IdCliente.ToString).Header.Caption = "Codigo"
+            .Columns(Entidades.Cliente.Columnas.IdCliente.ToString).Width = 80
+            .Columns(Entidades.Cliente.Columnas.IdCliente.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
             ' Codigo and Nombre are pinned so the member stays identifiable while scrolling across
             ' the many columns to the right.
-            .Columns(Cliente.Columnas.IdCliente.ToString).Header.Fixed = True
+            .Columns(Entidades.Cliente.Columnas.IdCliente.ToString).Header.Fixed = True
             ' A hidden column stays in the bound data. Code can still read its value from the row;
             ' it is just not shown.
-            .Columns(Cliente.Columnas.IdClienteHistorico.ToString).Hidden = True
+            .Columns(Entidades.Cliente.Columnas.IdClienteHistorico.ToString).Hidden = True
 
-            .Columns(Cliente.Columnas.RazonSocial.ToString).Header.Caption = "Nombre"
-            .Columns(Cliente.Columnas.RazonSocial.ToString).Width = 200
-            .Columns(Cliente.Columnas.RazonSocial.ToString).Header.Fixed = True
+            .Columns(Entidades.Cliente.Columnas.RazonSocial.ToString).Header.Caption = "Nombre"
+            .Columns(Entidades.Cliente.Columnas.RazonSocial.ToString).Width = 200
+            .Columns(Entidades.Cliente.Columnas.RazonSocial.ToString).Header.Fixed = True
             ' Contains lets users find a member by any part of the name instead of the full exact
             ' text.
-            .Columns(Cliente.Columnas.RazonSocial.ToString).FilterOperatorDefaultValue = Infragistics.Win.UltraWinGrid.FilterOperatorDefaultValue.Contains
+            .Columns(Entidades.Cliente.Columnas.RazonSocial.ToString).FilterOperatorDefaultValue = Infragistics.Win.UltraWinGrid.FilterOperatorDefaultValue.Contains
 
 
-            .Columns(Cliente.Columnas.IdCategoria.ToString).Hidden = True
-            .Columns(Cliente.Columnas.NombreCategoria.ToString).Header.Caption = "Categoría"
-            .Columns(Cliente.Columnas.NombreCategoria.ToString).Width = 120
+            .Columns(Entidades.Cliente.Columnas.IdCategoria.ToString).Hidden = True
+            .Columns(Entidades.Cliente.Columnas.NombreCategoria.ToString).Header.Caption = "Categoría"
+            .Columns(Entidades.Cliente.Columnas.NombreCategoria.ToString).Width = 120
 
-            .Columns(Cliente.Columnas.IdTipoPersona.ToString).Header.Caption = "T.P."
-            .Columns(Cliente.Columnas.IdTipoPersona.ToString).Width = 40
-            .Columns(Cliente.Columnas.IdTipoPersona.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+            .Columns(Entidades.Cliente.Columnas.IdTipoPersona.ToString).Header.Caption = "T.P."
+            .Columns(Entidades.Cliente.Columnas.IdTipoPersona.ToString).Width = 40
+            .Columns(Entidades.Cliente.Columnas.IdTipoPersona.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-            .Columns(Cliente.Columnas.Acciones.ToString).Header.Caption = "Acciones"
-            .Columns(Cliente.Columnas.Acciones.ToString).Width = 70
+            .Columns(Entidades.Cliente.Columnas.Acciones.ToString).Header.Caption = "Acciones"
+            .Columns(Entidades.Cliente.Columnas.Acciones.ToString).Width = 70
             ' N0 uses the current culture's group separator and drops decimals. For example, 12345
             ' shows as 12.345 under a culture that groups with dots.
-            .Columns(Cliente.Columnas.Acciones.ToString).Format = "N0"
-            .Columns(Cliente.Columnas.Acciones.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+            .Columns(Entidades.Cliente.Columnas.Acciones.ToString).Format = "N0"
+            .Columns(Entidades.Cliente.Columnas.Acciones.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-            .Columns(Cliente.Columnas.CamasAsignadas.ToString).Header.Caption = "Camas Asig."
-            .Columns(Cliente.Columnas.CamasAsignadas.ToString).Width = 80
-            .Columns(Cliente.Columnas.CamasAsignadas.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+            .Columns(Entidades.Cliente.Columnas.CamasAsignadas.ToString).Header.Caption = "Camas Asig."
+            .Columns(Entidades.Cliente.Columnas.CamasAsignadas.ToString).Width = 80
+            .Columns(Entidades.Cliente.Columnas.CamasAsignadas.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-            .Columns(Cliente.Columnas.SaldoAcciones.ToString).Header.Caption = "Saldo Acc."
-            .Columns(Cliente.Columnas.SaldoAcciones.ToString).Width = 70
-            .Columns(Cliente.Columnas.SaldoAcciones.ToString).Format = "N0"
-            .Columns(Cliente.Columnas.SaldoAcciones.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+            .Columns(Entidades.Cliente.Columnas.SaldoAcciones.ToString).Header.Caption = "Saldo Acc."
+            .Columns(Entidades.Cliente.Columnas.SaldoAcciones.ToString).Width = 70
+            .Columns(Entidades.Cliente.Columnas.SaldoAcciones.ToString).Format = "N0"
+            .Columns(Entidades.Cliente.Columnas.SaldoAcciones.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-            .Columns(Cliente.Columnas.FirmaMandato.ToString).Header.Caption = "Firma Mandato"
-            .Columns(Cliente.Columnas.FirmaMandato.ToString).Width = 70
+            .Columns(Entidades.Cliente.Columnas.FirmaMandato.ToString).Header.Caption = "Firma Mandato"
+            .Columns(Entidades.Cliente.Columnas.FirmaMandato.ToString).Width = 70
             ' Dates use a fixed day/month/year pattern no matter what the machine's culture is.
             ' The date columns below follow the same pattern.
-            .Columns(Cliente.Columnas.FirmaMandato.ToString).Format = "dd/MM/yyyy"
-            .Columns(Cliente.Columnas.FirmaMandato.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+            .Columns(Entidades.Cliente.Columnas.FirmaMandato.ToString).Format = "dd/MM/yyyy"
+            .Columns(Entidades.Cliente.Columnas.FirmaMandato.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-            .Columns(Cliente.Columnas.ApellidoMaternoDenominacion.ToString).Header.Caption = "Apellido Materno"
-            .Columns(Cliente.Columnas.ApellidoMaternoDenominacion.ToString).Width = 120
+            .Columns(Entidades.Cliente.Columnas.ApellidoMaternoDenominacion.ToString).Header.Caption = "Apellido Materno"
+            .Columns(Entidades.Cliente.Columnas.ApellidoMaternoDenominacion.ToString).Width = 120
 
-            .Columns(Cliente.Columnas.IdCategoriaFiscal.ToString).Hidden = True
-            .Columns(Cliente.Columnas.NombreCategoriaFiscal.ToString).Header.Caption = "Categoría Fiscal"
-            .Columns(Cliente.Columnas.NombreCategoriaFiscal.ToString).Width = 120
+            .Columns(Entidades.Cliente.Columnas.IdCategoriaFiscal.ToString).Hidden = True
+            .Columns(Entidades.Cliente.Columnas.NombreCategoriaFiscal.ToString).Header.Caption = "Categoría Fiscal"
+            .Columns(Entidades.Cliente.Columnas.NombreCategoriaFiscal.ToString).Width = 120
 
-            .Columns(Cliente.Columnas.IdTipoSociedad.ToString).Hidden = True
-            .Columns(Cliente.Columnas.NombreTipoSociedad.ToString).Header.Caption = "Tipo Soc."
-            .Columns(Cliente.Columnas.NombreTipoSociedad.ToString).Width = 60
+            .Columns(Entidades.Cliente.Columnas.IdTipoSociedad.ToString).Hidden = True
+            .Columns(Entidades.Cliente.Columnas.NombreTipoSociedad.ToString).Header.Caption = "Tipo Soc."
+            .Columns(Entidades.Cliente.Columnas.NombreTipoSociedad.ToString).Width = 60
 
-            .Columns(Cliente.Columnas.NombreDeFantasia.ToString).Header.Caption = "Nombre de Fantasia"
-            .Columns(Cliente.Columnas.NombreDeFantasia.ToString).Width = 200
+            .Columns(Entidades.Cliente.Columnas.NombreDeFantasia.ToString).Header.Caption = "Nombre de Fantasia"
+            .Columns(Entidades.Cliente.Columnas.NombreDeFantasia.ToString).Width = 200
 
-            .Columns(Cliente.Columnas.Direccion.ToString).Header.Caption = "Dirección"
-            .Columns(Cliente.Columnas.Direccion.ToString).Width = 200
+            .Columns(Entidades.Cliente.Columnas.Direccion.ToString).Header.Caption = "Dirección"
+            .Columns(Entidades.Cliente.Columnas.Direccion.ToString).Width = 200
 
-            .Columns(Cliente.Columnas.IdLocalidad.ToString).Header.Caption = "C.P."
-            .Columns(Cliente.Columnas.IdLocalidad.ToString).Width = 40
+            .Columns(Entidades.Cliente.Columnas.IdLocalidad.ToString).Header.Caption = "C.P."
+            .Columns(Entidades.Cliente.Columnas.IdLocalidad.ToString).Width = 40
 
-            .Columns(Cliente.Columnas.NombreLocalidad.ToString).Header.Caption = "Localidad"
-            .Columns(Cliente.Columnas.NombreLocalidad.ToString).Width = 100
+            .Columns(Entidades.Cliente.Columnas.NombreLocalidad.ToString).Header.Caption = "Localidad"
+            .Columns(Entidades.Cliente.Columnas.NombreLocalidad.ToString).Width = 100
 
-            .Columns(Cliente.Columnas.Telefono.ToString).Header.Caption = "Telefono"
-            .Columns(Cliente.Columnas.Telefono.ToString).Width = 120
+            .Columns(Entidades.Cliente.Columnas.Telefono.ToString).Header.Caption = "Telefono"
+            .Columns(Entidades.Cliente.Columnas.Telefono.ToString).Width = 120
 
-            .Columns(Cliente.Columnas.Celular.ToString).Header.Caption = "Celular"
-            .Columns(Cliente.Columnas.Celular.ToString).Width = 120
+            .Columns(Entidades.Cliente.Columnas.Celular.ToString).Header.Caption = "Celular"
+            .Columns(Entidades.Cliente.Columnas.Celular.ToString).Width = 120
 
-            .Columns(Cliente.Columnas.CorreoElectronico.ToString).Header.Caption = "E-Mail"
-            .Columns(Cliente.Columnas.CorreoElectronico.ToString).Width = 120
+            .Columns(Entidades.Cliente.Columnas.CorreoElectronico.ToString).Header.Caption = "E-Mail"
+            .Columns(Entidades.Cliente.Columnas.CorreoElectronico.ToString).Width = 120
 
-            .Columns(Cliente.Columnas.FechaNacimiento.ToString).Header.Caption = "Fecha Nac."
-            .Columns(Cliente.Columnas.FechaNacimiento.ToString).Width = 70
-            .Columns(Cliente.Columnas.FechaNacimiento.ToString).Format = "dd/MM/yyyy"
-            .Columns(Cliente.Columnas.FechaNacimiento.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+            .Columns(Entidades.Cliente.Columnas.FechaNacimiento.ToString).Header.Caption = "Fecha Nac."
+            .Columns(Entidades.Cliente.Columnas.FechaNacimiento.ToString).Width = 70
+            .Columns(Entidades.Cliente.Columnas.FechaNacimiento.ToString).Format = "dd/MM/yyyy"
+            .Columns(Entidades.Cliente.Columnas.FechaNacimiento.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-            .Columns(Cliente.Columnas.IdTipoDocumento.ToString).Header.Caption = "Tipo Doc."
-            .Columns(Cliente.Columnas.IdTipoDocumento.ToString).Width = 40
+            .Columns(Entidades.Cliente.Columnas.IdTipoDocumento.ToString).Header.Caption = "Tipo Doc."
+            .Columns(Entidades.Cliente.Columnas.IdTipoDocumento.ToString).Width = 40
 
-            .Columns(Cliente.Columnas.NroDocumento.ToString).Header.Caption = "Nro. Doc."
-            .Columns(Cliente.Columnas.NroDocumento.ToString).Width = 80
-            .Columns(Cliente.Columnas.NroDocumento.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+            .Columns(Entidades.Cliente.Columnas.NroDocumento.ToString).Header.Caption = "Nro. Doc."
+            .Columns(Entidades.Cliente.Columnas.NroDocumento.ToString).Width = 80
+            .Columns(Entidades.Cliente.Columnas.NroDocumento.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-            .Columns(Cliente.Columnas.CuitCuil.ToString).Header.Caption = "CUIT"
-            .Columns(Cliente.Columnas.CuitCuil.ToString).Width = 100
+            .Columns(Entidades.Cliente.Columnas.CuitCuil.ToString).Header.Caption = "CUIT"
+            .Columns(Entidades.Cliente.Columnas.CuitCuil.ToString).Width = 100
             ' A custom numeric pattern that groups an 11-digit value, e.g. 20123456789 shows as
             ' 20-12345678-9. It applies only when the cell value is numeric. A value stored as
             ' text is shown unchanged.
-            .Columns(Cliente.Columnas.CuitCuil.ToString).Format = "##-########-#"
-            .Columns(Cliente.Columnas.CuitCuil.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+            .Columns(Entidades.Cliente.Columnas.CuitCuil.ToString).Format = "##-########-#"
+            .Columns(Entidades.Cliente.Columnas.CuitCuil.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-            .Columns(Cliente.Columnas.FechaFinActividadCliente.ToString).Hidden = True
+            .Columns(Entidades.Cliente.Columnas.FechaFinActividadCliente.ToString).Hidden = True
 
-            .Columns(Cliente.Columnas.IdEstadoCivil.ToString).Header.Caption = "Estado Civil"
-            .Columns(Cliente.Columnas.IdEstadoCivil.ToString).Width = 120
+            .Columns(Entidades.Cliente.Columnas.IdEstadoCivil.ToString).Header.Caption = "Estado Civil"
+            .Columns(Entidades.Cliente.Columnas.IdEstadoCivil.ToString).Width = 120
 
-            .Columns(Cliente.Columnas.IdPaisNacionalidad.ToString).Hidden = True
+            .Columns(Entidades.Cliente.Columnas.IdPaisNacionalidad.ToString).Hidden = True
 
-            .Columns(Cliente.Columnas.IdNacionalidad.ToString).Header.Caption = "Nacionalidad"
-            .Columns(Cliente.Columnas.IdNacionalidad.ToString).Width = 120
+            .Columns(Entidades.Cliente.Columnas.IdNacionalidad.ToString).Header.Caption = "Nacionalidad"
+            .Columns(Entidades.Cliente.Columnas.IdNacionalidad.ToString).Width = 120
 
-            .Columns(Cliente.Columnas.IdClienteConyuge.ToString).Hidden = True
-            .Columns(Cliente.Columnas.IdClienteConyuge.ToString).Header.Caption = "Cod. Cony."
-            .Columns(Cliente.Columnas.IdClienteConyuge.ToString).Width = 80
-            .Columns(Cliente.Columnas.IdClienteConyuge.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+            .Columns(Entidades.Cliente.Columnas.IdClienteConyuge.ToString).Hidden = True
+            .Columns(Entidades.Cliente.Columnas.IdClienteConyuge.ToString).Header.Caption = "Cod. Cony."
+            .Columns(Entidades.Cliente.Columnas.IdClienteConyuge.ToString).Width = 80
+            .Columns(Entidades.Cliente.Columnas.IdClienteConyuge.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-            .Columns(Cliente.Columnas.NombreConyuge.ToString).Header.Caption = "Nombre Conyuge"
-            .Columns(Cliente.Columnas.NombreConyuge.ToString).Width = 200
+            .Columns(Entidades.Cliente.Columnas.NombreConyuge.ToString).Header.Caption = "Nombre Conyuge"
+            .Columns(Entidades.Cliente.Columnas.NombreConyuge.ToString).Width = 200
 
 
-            .Columns(Cliente.Columnas.IdTipoTimonel.ToString).Hidden = True
-            .Columns(Cliente.Columnas.NombreTipoTimonel.ToString).Header.Caption = "Tipo Timonel"
-            .Columns(Cliente.Columnas.NombreTipoTimonel.ToString).Width = 120
+            .Columns(Entidades.Cliente.Columnas.IdTipoTimonel.ToString).Hidden = True
+            .Columns(Entidades.Cliente.Columnas.NombreTipoTimonel.ToString).Header.Caption = "Tipo Timonel"
+            .Columns(Entidades.Cliente.Columnas.NombreTipoTimonel.ToString).Width = 120
 
-            .Columns(Cliente.Columnas.NumeroCarnet.ToString).Header.Caption = "Nro. Carnet"
-            .Columns(Cliente.Columnas.NumeroCarnet.ToString).Width = 120
+            .Columns(Entidades.Cliente.Columnas.NumeroCarnet.ToString).Header.Caption = "Nro. Carnet"
+            .Columns(Entidades.Cliente.Columnas.NumeroCarnet.ToString).Width = 120
 
-            .Columns(Cliente.Columnas.Estatuto.ToString).Header.Caption = "Estatuto"
-            .Columns(Cliente.Columnas.Estatuto.ToString).Width = 70
-            .Columns(Cliente.Columnas.Estatuto.ToString).Format = "dd/MM/yyyy"
-            .Columns(Cliente.Columnas.Estatuto.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+            .Columns(Entidades.Cliente.Columnas.Estatuto.ToString).Header.Caption = "Estatuto"
+            .Columns(Entidades.Cliente.Columnas.Estatuto.ToString).Width = 70
+            .Columns(Entidades.Cliente.Columnas.Estatuto.ToString).Format = "dd/MM/yyyy"
+            .Columns(Entidades.Cliente.Columnas.Estatuto.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-            .Columns(Cliente.Columnas.ActaDirectorioCentral.ToString).Header.Caption = "Acta D.C."
-            .Columns(Cliente.Columnas.ActaDirectorioCentral.ToString).Width = 70
-            .Columns(Cliente.Columnas.ActaDirectorioCentral.ToString).Format = "dd/MM/yyyy"
-            .Columns(Cliente.Columnas.ActaDirectorioCentral.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+            .Columns(Entidades.Cliente.Columnas.ActaDirectorioCentral.ToString).Header.Caption = "Acta D.C."
+            .Columns(Entidades.Cliente.Columnas.ActaDirectorioCentral.ToString).Width = 70
+            .Columns(Entidades.Cliente.Columnas.ActaDirectorioCentral.ToString).Format = "dd/MM/yyyy"
+            .Columns(Entidades.Cliente.Columnas.ActaDirectorioCentral.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-            .Columns(Cliente.Columnas.Poder.ToString).Header.Caption = "Poder"
-            .Columns(Cliente.Columnas.Poder.ToString).Width = 70
-            .Columns(Cliente.Columnas.Poder.ToString).Format = "dd/MM/yyyy"
-            .Columns(Cliente.Columnas.Poder.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+            .Columns(Entidades.Cliente.Columnas.Poder.ToString).Header.Caption = "Poder"
+            .Columns(Entidades.Cliente.Columnas.Poder.ToString).Width = 70
+            .Columns(Entidades.Cliente.Columnas.Poder.ToString).Format = "dd/MM/yyyy"
+            .Columns(Entidades.Cliente.Columnas.Poder.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-            .Columns(Cliente.Columnas.ContratoSocial.ToString).Header.Caption = "C. Social"
-            .Columns(Cliente.Columnas.ContratoSocial.ToString).Width = 70
-            .Columns(Cliente.Columnas.ContratoSocial.ToString).Format = "dd/MM/yyyy"
-            .Columns(Cliente.Columnas.ContratoSocial.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+            .Columns(Entidades.Cliente.Columnas.ContratoSocial.ToString).Header.Caption = "C. Social"
+            .Columns(Entidades.Cliente.Columnas.ContratoSocial.ToString).Width = 70
+            .Columns(Entidades.Cliente.Columnas.ContratoSocial.ToString).Format = "dd/MM/yyyy"
+            .Columns(Entidades.Cliente.Columnas.ContratoSocial.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-            .Columns(Cliente.Columnas.FechaDesignacionGerente.ToString).Header.Caption = "D. Gerente"
-            .Columns(Cliente.Columnas.FechaDesignacionGerente.ToString).Width = 70
-            .Columns(Cliente.Columnas.FechaDesignacionGerente.ToString).Format = "dd/MM/yyyy"
-            .Columns(Cliente.Columnas.FechaDesignacionGerente.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+            .Columns(Entidades.Cliente.Columnas.FechaDesignacionGerente.ToString).Header.Caption = "D. Gerente"
+            .Columns(Entidades.Cliente.Columnas.FechaDesignacionGerente.ToString).Width = 70
+            .Columns(Entidades.Cliente.Columnas.FechaDesignacionGerente.ToString).Format = "dd/MM/yyyy"
+            .Columns(Entidades.Cliente.Columnas.FechaDesignacionGerente.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-            .Columns(Cliente.Columnas.Contacto.ToString).Width = 200
+            .Columns(Entidades.Cliente.Columnas.Contacto.ToString).Width = 200
 
-            .Columns(Cliente.Columnas.AutorizadoRetirarLiquidacion.ToString).Width = 200
+            .Columns(Entidades.Cliente.Columnas.AutorizadoRetirarLiquidacion.ToString).Width = 200
 
-            .Columns(Cliente.Columnas.ObservacionesAdicionales.ToString).Width = 200
+            .Columns(Entidades.Cliente.Columnas.ObservacionesAdicionales.ToString).Width = 200
 
-            .Columns(Cliente.Columnas.DiasEntrega.ToString).Hidden = True
+            .Columns(Entidades.Cliente.Columnas.DiasEntrega.ToString).Hidden = True
 
-            .Columns(Cliente.Columnas.AutorizadoRetirarAcciones.ToString).Hidden = True
+            .Columns(Entidades.Cliente.Columnas.AutorizadoRetirarAcciones.ToString).Hidden = True
 
-            .Columns(Cliente.Columnas.FechaAcreditacionAcciones.ToString).Hidden = True
+            .Columns(Entidades.Cliente.Columnas.FechaAcreditacionAcciones.ToString).Hidden = True
 
-            .Columns(Cliente.Columnas.FechaAlta.ToString).Header.Caption = "Alta"
-            .Columns(Cliente.Columnas.FechaAlta.ToString).Width = 70
-            .Columns(Cliente.Columnas.FechaAlta.ToString).Format = "dd/MM/yyyy"
-            .Columns(Cliente.Columnas.FechaAlta.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+            .Columns(Entidades.Cliente.Columnas.FechaAlta.ToString).Header.Caption = "Alta"
+            .Columns(Entidades.Cliente.Columnas.FechaAlta.ToString).Width = 70
+            .Columns(Entidades.Cliente.Columnas.FechaAlta.ToString).Format = "dd/MM/yyyy"
+            .Columns(Entidades.Cliente.Columnas.FechaAlta.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-            .Columns(Cliente.Columnas.FechaModificacion.ToString).Width = 70
+            .Columns(Entidades.Cliente.Columnas.FechaModificacion.ToString).Width = 70
 
-            .Columns(Cliente.Columnas.IdEstadoCliente.ToString).Header.Caption = "Activo"
-            .Columns(Cliente.Columnas.IdEstadoCliente.ToString).Width = 40
+            .Columns(Entidades.Cliente.Columnas.IdEstadoCliente.ToString).Header.Caption = "Activo"
+            .Columns(Entidades.Cliente.Columnas.IdEstadoCliente.ToString).Width = 40
 
-            .Columns(Cliente.Columnas.IdUsuarioAlta.ToString).Hidden = True
+            .Columns(Entidades.Cliente.Columnas.IdUsuarioAlta.ToString).Hidden = True
 
-            .Columns(Cliente.Columnas.FechaDefuncion.ToString).Hidden = True
-            .Columns(Cliente.Columnas.IdClienteFallecido.ToString).Hidden = True
-            .Columns(Cliente.Columnas.BajaPorFallecimiento.ToString).Hidden = True
-            ' These two columns are looked up by literal name, not through Cliente.Columnas. The
+            .Columns(Entidades.Cliente.Columnas.FechaDefuncion.ToString).Hidden = True
+            .Columns(Entidades.Cliente.Columnas.IdClienteFallecido.ToString).Hidden = True
+            .Columns(Entidades.Cliente.Columnas.BajaPorFallecimiento.ToString).Hidden = True
+            ' These two columns are looked up by literal name, not through Entidades.Cliente.Columnas. The
             ' compiler cannot check these names, so they must match the column names in the bound
             ' source exactly. Hidden is set to False explicitly so they show.
             .Columns("CodigoClienteCtaCte").Hidden = False
@@ -220,16 +220,16 @@ Partial Public Class GeneracionLiquidacion
 
             ' The bank account details are hidden from this grid. The account's CUIT, below, stays
             ' visible.
-            .Columns(Cliente.Columnas.NombreBanco.ToString).Hidden = True
-            .Columns(Cliente.Columnas.NombreTipoCuenta.ToString).Hidden = True
-            .Columns(Cliente.Columnas.NombreSucursalBanco.ToString).Hidden = True
-            .Columns(Cliente.Columnas.TipoCuenta.ToString).Hidden = True
-            .Columns(Cliente.Columnas.CBU.ToString).Hidden = True
-            .Columns(Cliente.Columnas.NumeroCuenta.ToString).Hidden = True
+            .Columns(Entidades.Cliente.Columnas.NombreBanco.ToString).Hidden = True
+            .Columns(Entidades.Cliente.Columnas.NombreTipoCuenta.ToString).Hidden = True
+            .Columns(Entidades.Cliente.Columnas.NombreSucursalBanco.ToString).Hidden = True
+            .Columns(Entidades.Cliente.Columnas.TipoCuenta.ToString).Hidden = True
+            .Columns(Entidades.Cliente.Columnas.CBU.ToString).Hidden = True
+            .Columns(Entidades.Cliente.Columnas.NumeroCuenta.ToString).Hidden = True
 
             ' This is the only banking field left visible, beside the member's own CUIT column.
-            .Columns(Cliente.Columnas.CuilCuitCtaBancaria.ToString).Header.Caption = "Cuit Cta.Bancaria"
-            .Columns(Cliente.Columnas.CuilCuitCtaBancaria.ToString).Width = 80
+            .Columns(Entidades.Cliente.Columnas.CuilCuitCtaBancaria.ToString).Header.Caption = "Cuit Cta.Bancaria"
+            .Columns(Entidades.Cliente.Columnas.CuilCuitCtaBancaria.ToString).Width = 80
 
         End With
 

@@ -353,18 +353,18 @@ Partial Public Class GeneracionLiquidacion
                 .FilterOperatorDefaultValue = Infragistics.Win.UltraWinGrid.FilterOperatorDefaultValue.StartsWith
             End With
 
-            With .Columns(Cliente.Columnas.ClienteID.ToString)
+            With .Columns(Entidades.Cliente.Columnas.ClienteID.ToString)
                 .Header.Caption = "Codigo"
                 .Width = 80
                 .CellAppearance.TextHAlign = HAlign.Center
                 .Header.Fixed = True
             End With
 
-            With .Columns(Cliente.Columnas.OrganizacionID.ToString)
+            With .Columns(Entidades.Cliente.Columnas.OrganizacionID.ToString)
                 .Hidden = True
             End With
 
-            With .Columns(Cliente.Columnas.Nombre.ToString)
+            With .Columns(Entidades.Cliente.Columnas.Nombre.ToString)
                 .Header.Caption = "Nombre"
                 .Width = 200
                 .Header.Fixed = True

@@ -5,7 +5,7 @@ Imports Brivitia.CysaBex.Reglas
 Imports Brivitia.CysaBex.Entidades
 
 Partial Public Class GeneracionLiquidacion
-    Inherits Brivitia.Win.BaseForm
+    Inherits BaseForm
 
 #Region "Métodos"
 

@@ -194,8 +194,8 @@ Partial Public Class GeneracionLiquidacionPorCama
                 col.Hidden = True
             Next
             Dim i As Integer = 0
-            Ayudante.Grilla.FormatearColumna(.Columns(Cliente.Columnas.IdCliente.ToString), "Código", i, 70, HAlign.Right, False, "", "", Activation.NoEdit, " ")
-            Ayudante.Grilla.FormatearColumna(.Columns(Cliente.Columnas.Nombre.ToString), "Cliente", i, 300, HAlign.Default, False, "", "", Activation.NoEdit, " ")
+            Ayudante.Grilla.FormatearColumna(.Columns(Entidades.Cliente.Columnas.IdCliente.ToString), "Código", i, 70, HAlign.Right, False, "", "", Activation.NoEdit, " ")
+            Ayudante.Grilla.FormatearColumna(.Columns(Entidades.Cliente.Columnas.Nombre.ToString), "Cliente", i, 300, HAlign.Default, False, "", "", Activation.NoEdit, " ")
             Ayudante.Grilla.FormatearColumna(.Columns("CantidadCamas"), "Camas", i, 70, HAlign.Right, False, "", "", Activation.NoEdit, " ")
             Ayudante.Grilla.FormatearColumna(.Columns("importe"), "Importe", i, 120, HAlign.Right, False, "N2", "{double:-9.2}", Activation.NoEdit, " ")
             Ayudante.Grilla.FormatearColumna(.Columns("importeTasaMunicipal"), "Tasa Municipal", i, 120, HAlign.Right, False, "N2", "{double:-9.2}", Activation.NoEdit, " ")
@@ -203,11 +203,11 @@ Partial Public Class GeneracionLiquidacionPorCama
 
             ' A sort already on the band is kept. Otherwise the rows are ordered by client name.
             If .SortedColumns.Count = 0 Then
-                .SortedColumns.Add(.Columns(Cliente.Columnas.Nombre.ToString), False)
+                .SortedColumns.Add(.Columns(Entidades.Cliente.Columnas.Nombre.ToString), False)
             End If
         End With
         Ayudante.Grilla.AgregarTotalesSuma(ugDetalleClientes, New String() {"importe", "importeTasaMunicipal"})
-        Ayudante.Grilla.AgregarFiltroEnLinea(Me.ugDetalleClientes, New String() {Cliente.Columnas.Nombre.ToString})
+        Ayudante.Grilla.AgregarFiltroEnLinea(Me.ugDetalleClientes, New String() {Entidades.Cliente.Columnas.Nombre.ToString})
         ugDetalleClientes.DisplayLayout.AutoFitStyle = AutoFitStyle.ResizeAllColumns
     End Sub
 
@@ -218,19 +218,19 @@ Partial Public Class GeneracionLiquidacionPorCama
                 col.Hidden = True
             Next
             Dim i As Integer = 0
-            Ayudante.Grilla.FormatearColumna(.Columns(Cliente.Columnas.IdCliente.ToString), "Código", i, 70, HAlign.Right, False, "", "", Activation.NoEdit, " ")
-            Ayudante.Grilla.FormatearColumna(.Columns(Cliente.Columnas.Nombre.ToString), "Cliente", i, 300, HAlign.Default, False, "", "", Activation.NoEdit, " ")
+            Ayudante.Grilla.FormatearColumna(.Columns(Entidades.Cliente.Columnas.IdCliente.ToString), "Código", i, 70, HAlign.Right, False, "", "", Activation.NoEdit, " ")
+            Ayudante.Grilla.FormatearColumna(.Columns(Entidades.Cliente.Columnas.Nombre.ToString), "Cliente", i, 300, HAlign.Default, False, "", "", Activation.NoEdit, " ")
             Ayudante.Grilla.FormatearColumna(.Columns(Cama.Columnas.IdCama.ToString), "Cama", i, 70, HAlign.Right, False, "", "", Activation.NoEdit, " ")
             Ayudante.Grilla.FormatearColumna(.Columns("importe"), "Importe", i, 120, HAlign.Right, False, "N2", "{double:-9.2}", Activation.NoEdit, " ")
             Ayudante.Grilla.FormatearColumna(.Columns("importeTasaMunicipal"), "Tasa Municipal", i, 120, HAlign.Right, False, "N2", "{double:-9.2}", Activation.NoEdit, " ")
 
 
             If .SortedColumns.Count = 0 Then
-                .SortedColumns.Add(.Columns(Cliente.Columnas.Nombre.ToString), False)
+                .SortedColumns.Add(.Columns(Entidades.Cliente.Columnas.Nombre.ToString), False)
             End If
         End With
         Ayudante.Grilla.AgregarTotalesSuma(ugDetalleCamas, New String() {"importe", "importeTasaMunicipal"})
-        Ayudante.Grilla.AgregarFiltroEnLinea(Me.ugDetalleCamas, New String() {Cliente.Columnas.Nombre.ToString})
+        Ayudante.Grilla.AgregarFiltroEnLinea(Me.ugDetalleCamas, New String() {Entidades.Cliente.Columnas.Nombre.ToString})
         ugDetalleCamas.DisplayLayout.AutoFitStyle = AutoFitStyle.ResizeAllColumns
     End Sub
 

@@ -10,7 +10,7 @@ Imports Brivitia.CysaBex.Cliente
 
 Public Class ImportarEmbarcacionesExcel
 
-    Inherits System.Windows.Forms.Form
+    Inherits BaseForm
 
     ''' <summary>
     ''' Placeholder shown in the range box. The Mostrar button refuses it, so the user must type a

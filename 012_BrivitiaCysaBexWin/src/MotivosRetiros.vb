@@ -39,7 +39,7 @@ Public Class MotivosRetirosDetalle
 
         ' Runs after BindearControles, so the suggested code is written over whatever the binding
         ' put in the code box. Editing keeps the stored code.
-        If StateForm = Win.StateForm.Insertar Then
+        If StateForm = Brivitia.Win.StateForm.Insertar Then
 
             'Cargar el proximo codigo de motivo de retiro
             CargarProximoCodigo()
@@ -121,7 +121,7 @@ Public Class MotivosRetirosABM
 
     End Sub
 
-    Protected Overrides Function GetDetalle(ByVal estado As Win.StateForm) As Win.BaseDetalle
+    Protected Overrides Function GetDetalle(ByVal estado As Brivitia.Win.StateForm) As Win.BaseDetalle
         Dim detalle As BaseDetalle
         If estado = StateForm.Actualizar Then
             detalle = New MotivosRetirosDetalle(DirectCast(Me.GetEntidad(), Entidades.MotivoRetiro))

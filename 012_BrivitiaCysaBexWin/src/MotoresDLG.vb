@@ -7,7 +7,7 @@ Imports Brivitia.Win.Extensiones
 Public Class MotoresDLG
 
 #Region "Propiedades"
-    Public StateForm As Brivitia.CysaBex.Win.StateForm
+    Public StateForm As Brivitia.Win.StateForm
     Private _embarcacionesMotores As Entidades.EmbarcacionMotor
     Private _publicos As Publicos
     Public Property EmbarcacionMotor() As Entidades.EmbarcacionMotor
@@ -46,7 +46,7 @@ Public Class MotoresDLG
 
         ' In update mode the passed object must already carry MarcaMotor and TipoMotor, or these
         ' reads throw.
-        If Me.StateForm = Brivitia.CysaBex.Win.StateForm.Actualizar Then
+        If Me.StateForm = Brivitia.Win.StateForm.Actualizar Then
             Me.Text = "Modificar Motor"
             ' The brand must be set before the model, because changing the brand reloads the model
             ' list for that brand and would drop a model chosen earlier.

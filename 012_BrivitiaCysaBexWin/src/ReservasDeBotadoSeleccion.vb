@@ -26,9 +26,8 @@ Public Class ReservasDeBotadoSeleccion
         ' dialog returns.
         Using mostrador = New ReservasDeBotadoTactil()
             mostrador.CerrarAutomaticamente = True
-            ' Only DNI is passed by name; any other method, including the SOLOCREDENCIAL sent by
-            ' the card button, passes an empty string.
-            mostrador.SetParametros(If(metodo = MetodoApertura.DNI, metodo.ToString(), String.Empty))
+            ' The method goes by name: SOLOCREDENCIAL opens the card mode, DNI the keypad mode.
+            mostrador.SetParametros(metodo.ToString())
             mostrador.IdFuncion = IdFuncion
             mostrador.ShowDialog(Me)
         End Using

@@ -143,7 +143,7 @@ Public Class ReservasDeBotadoTactil
             Me.bscNroDocCliente.Focus()
             Me.btnGrabar.Visible = True
             Me.tsbCancelar.Enabled = False
-            Me.StateForm = Win.StateForm.Insertar
+            Me.StateForm = Brivitia.Win.StateForm.Insertar
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try

@@ -28,7 +28,7 @@ Public Class ServiciosEmbarcacionesABM
     ''' Only Actualizar edits the entity of the active row. Every other state opens the detail
     ''' on a new, empty ServicioEmbarcacion.
     ''' </summary>
-    Protected Overrides Function GetDetalle(ByVal estado As Brivitia.StateForm) As BaseDetalle
+    Protected Overrides Function GetDetalle(ByVal estado As StateForm) As BaseDetalle
         If estado = StateForm.Actualizar Then
             Return New Detalles.ServiciosEmbarcacionesDetalle(CType(Me.GetEntidad(), Brivitia.CysaBex.Entidades.ServicioEmbarcacion))
         Else

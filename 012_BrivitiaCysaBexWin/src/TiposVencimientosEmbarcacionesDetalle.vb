@@ -36,7 +36,7 @@ Public Class TiposVencimientosEmbarcacionesDetalle
         Me.BindearControles(Me._entidad)
 
         ' A code is proposed only for new records.
-        If StateForm = Win.StateForm.Insertar Then
+        If StateForm = Brivitia.Win.StateForm.Insertar Then
             CargarProximoCodigo()
         End If
         _titDias = GetColumnasVisiblesGrilla(ugDias)

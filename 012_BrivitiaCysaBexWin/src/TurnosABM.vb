@@ -113,8 +113,8 @@ Public Class TurnosABM
             'ID CLIENTE
             grdTurnos.DisplayLayout.Bands(0).Columns(Turno.Columnas.IdCliente.ToString).Hidden = True
             'NOMBRE CLIENTE
-            grdTurnos.DisplayLayout.Bands(0).Columns(Cliente.Columnas.Nombre.ToString).Header.Caption = "Cliente"
-            grdTurnos.DisplayLayout.Bands(0).Columns(Cliente.Columnas.Nombre.ToString).Width = 200
+            grdTurnos.DisplayLayout.Bands(0).Columns(Entidades.Cliente.Columnas.Nombre.ToString).Header.Caption = "Cliente"
+            grdTurnos.DisplayLayout.Bands(0).Columns(Entidades.Cliente.Columnas.Nombre.ToString).Width = 200
             'EFECTIVO
             grdTurnos.DisplayLayout.Bands(0).Columns(Turno.Columnas.Efectivo.ToString).Header.Caption = "Tipo"
             grdTurnos.DisplayLayout.Bands(0).Columns(Turno.Columnas.Efectivo.ToString).Width = 40
@@ -145,7 +145,7 @@ Public Class TurnosABM
                 ' date or time in the current culture.
                 turnoBorrar.Hora = CDate(fila.Cells(Turno.Columnas.Hora.ToString).Value.ToString)
                 turnoBorrar.Embarcacion.NombreEmbarcacion = fila.Cells(Embarcacion.Columnas.Nombre.ToString).Value.ToString
-                turnoBorrar.Cliente.NombreCliente = fila.Cells(Cliente.Columnas.Nombre.ToString).Value.ToString
+                turnoBorrar.Cliente.NombreCliente = fila.Cells(Entidades.Cliente.Columnas.Nombre.ToString).Value.ToString
 
                 ' Only Yes or No can come back, so anything but No goes on to delete.
                 If MessageBox.Show("Está Seguro de Borrar el Turno: " & vbNewLine & vbNewLine & _
