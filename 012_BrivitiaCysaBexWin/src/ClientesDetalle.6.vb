@@ -422,7 +422,7 @@ Partial Public Class ClientesDetalle
 
     Private Sub RecuperarEmbarcaciones(idCliente As Long)
         Try
-            Dim _tramiteMgr As New EmbarcacionesClientes
+            Dim _tramiteMgr As New Reglas.EmbarcacionesClientes
             dgvEmbarcaciones.DataSource = _tramiteMgr.GetPorCliente(idCliente)
             FormatearGrillaEmbarcaciones()
 

@@ -265,7 +265,7 @@ Public Class RetiroDeEmbarcaciones
             CargarRetiroAnterior(Long.Parse(bscCodigoEmbarcacion.Tag.ToString))
         End If
 
-        cmbClientes.DataSource = New EmbarcacionesClientes().GetPorEmbarcacionClienteCombo(Long.Parse(dr.Cells("IdEmbarcacion").Value.ToString))
+        cmbClientes.DataSource = New Reglas.EmbarcacionesClientes().GetPorEmbarcacionClienteCombo(Long.Parse(dr.Cells("IdEmbarcacion").Value.ToString))
         cmbClientes.DisplayMember = "Nombre"
         cmbClientes.ValueMember = "IdCliente"
         ' Binding a DataSource selects the first row. Clearing it first means a client ends up
