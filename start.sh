@@ -6,6 +6,7 @@ set -u
 cd "$(dirname "$0")"
 case "${1:-}" in
   siclub) exe=Brivitia.SiClub.Win.exe; db=siclub; scripts="database/Brivitia.sql database/SiClub.sql" ;;
+  cysabex) exe=Brivitia.CysaBex.Win.exe; db=cysabex; scripts="database/Brivitia.sql database/CysaBex.sql" ;;
   *) echo "usage: bash start.sh siclub"; exit 2 ;;
 esac
 bash .ci/setup.sh || exit 1
