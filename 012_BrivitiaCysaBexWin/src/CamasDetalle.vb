@@ -70,7 +70,7 @@ Public Class CamasDetalle
 
                           ' For a new berth, the state is ALTA, and the shed and category are
                           ' preselected when each has a single choice.
-                          If Me.StateForm = ETipoDetalleForm.Alta Then
+                          If Me.StateForm = Brivitia.Win.StateForm.Alta Then
                               txtEstado.Text = Entidades.Cama.Estados.ALTA.ToString
 
                               If cmbNaves.Items.Count = 1 Then

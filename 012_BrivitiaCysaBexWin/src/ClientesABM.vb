@@ -188,7 +188,7 @@ Public Class ClientesABM
         Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns("NombreCuentaContable"), "Nombre Cuenta", pos, 200)
         ' Without the accounting module, the account columns are still positioned and formatted
         ' above but stay hidden. They remain in the data.
-        If Not Configuracion.TieneModuloContabilidad Then
+        If Not Publicos.TieneModuloContabilidad Then
             band.Columns(Entidades.Cliente.Columnas.IdCuentaContable.ToString()).Hidden = True
             band.Columns("NombreCuentaContable").Hidden = True
         End If

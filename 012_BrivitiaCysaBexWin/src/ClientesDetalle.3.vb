@@ -27,8 +27,7 @@ Partial Public Class ClientesDetalle
 
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
         MyBase.OnLoad(e)
-        CargarPantalla()
-        Me.TryCatched(
+        Me.TryCatched(AddressOf CargarPantalla,
                       Sub()
                           MuestraCantidadCaracteres()
                       End Sub)

@@ -66,10 +66,10 @@ Partial Public Class EmbarcacionesDetalle
 
 
     Protected Overrides Sub OnLoad(ByVal e As EventArgs)
-        ' The base load runs first, then dl, then the counters are refreshed, so they reflect
-        ' the text the fields hold at that point.
+        ' The base load runs first, then CargarDatosPantalla, then the counters are refreshed, so
+        ' they reflect the text the fields hold at that point.
         MyBase.OnLoad(e)
-        Me.TryCatched(AddressOf dl)
+        Me.TryCatched(AddressOf CargarDatosPantalla)
         Me.MuestraCantidadCaracteres()
     End Sub
 

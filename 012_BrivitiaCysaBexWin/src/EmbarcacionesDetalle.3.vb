@@ -442,7 +442,7 @@ Partial Public Class EmbarcacionesDetalle
     End Sub
 
     Private Sub tsbEliminarMotor_Click(sender As Object, e As EventArgs) Handles tsbEliminarMotor.Click
-        TryCatched(AddressOf Eliminar)
+        TryCatched(AddressOf EliminarMotor)
     End Sub
 
     Private Sub tsbPrincipal_Click(sender As Object, e As EventArgs) Handles tsbPrincipal.Click

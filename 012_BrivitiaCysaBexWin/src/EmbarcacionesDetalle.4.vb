@@ -47,7 +47,7 @@ Partial Public Class EmbarcacionesDetalle
     End Sub
 
     Private Sub tsbEliminarCliente_Click(sender As System.Object, e As System.EventArgs) Handles tsbEliminarCliente.Click
-        Me.TryCatched(AddressOf eb)
+        Me.TryCatched(AddressOf EliminarCliente)
     End Sub
 
     Private Sub txtMatricula_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtMatricula.TextChanged
@@ -144,7 +144,7 @@ Partial Public Class EmbarcacionesDetalle
 
 
     Private Sub cmbTipoMatricula_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cmbTipoMatricula.SelectedIndexChanged
-        Me.TryCatched(AddressOf ed)
+        Me.TryCatched(AddressOf CambioTipoMatricula)
     End Sub
 
     Private Sub txtObservacion_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtObservacion.TextChanged, txtObservacionesTurno.TextChanged

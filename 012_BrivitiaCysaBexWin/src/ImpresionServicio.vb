@@ -35,7 +35,7 @@ Public Class ImpresionServicio
     Dim parametros As New List(Of Microsoft.Reporting.WinForms.ReportParameter)
 
     parametros.Clear()
-    parametros.Add(New Microsoft.Reporting.WinForms.ReportParameter("NombreEmpresa", NombreEmpresa))
+    parametros.Add(New Microsoft.Reporting.WinForms.ReportParameter("NombreEmpresa", Publicos.NombreEmpresa))
     ' The branch printed is the current user's, not one stored on the movement, so a user with
     ' no branch set cannot print.
     parametros.Add(New Microsoft.Reporting.WinForms.ReportParameter("NombreSucursal", Brivitia.Entidades.Usuario.Actual.Sucursal.Nombre))

@@ -36,7 +36,7 @@ Public Class NovedadesDetalle
         _liSources.Add("NovedadEstado", CType(_entidad, Entidades.Novedad).NovedadEstado)
         BindearControles(_entidad, _liSources)
 
-        If Me.StateForm = Modo.Alta Then
+        If Me.StateForm = Brivitia.Win.StateForm.Alta Then
             CargarValoresIniciales()
             Me.txtIdNovedad.Focus()
         End If
