@@ -27,7 +27,7 @@ Partial Public Class ParametrosAplicacion
         parametro.CategoriaParametro = categoriaParametro
         parametro.DescripcionParametro = descripcionParametro
 
-        Dim reglas As New Parametros
+        Dim reglas As New Reglas.Parametros
         reglas.Actualizar(parametro)
 
     End Sub
@@ -46,7 +46,7 @@ Partial Public Class ParametrosAplicacion
         parametro.CategoriaParametro = categoriaParametro
         parametro.DescripcionParametro = descripcionParametro
 
-        Dim reglas As New Parametros
+        Dim reglas As New Reglas.Parametros
         reglas.Insertar(parametro)
 
     End Sub
@@ -88,12 +88,12 @@ Partial Public Class ParametrosAplicacion
 
         ' The id comes from the Parametros member rather than from the text box Tag, so this box's
         ' Tag plays no part in saving.
-        ActualizarParametro(Parametros.ReservaSaldoMinimoSemaforo.ToString, _
+        ActualizarParametro(Parametro.Parametros.ReservaSaldoMinimoSemaforo.ToString, _
                             txtReservaSaldoMinimoSemaforo.Text, _
                             Nothing, _
                             lblReservaSaldoMinimoSemaforo.Text)
 
-        ActualizarParametro(Parametros.ReservaCantidadDiasLlegada.ToString, _
+        ActualizarParametro(Parametro.Parametros.ReservaCantidadDiasLlegada.ToString, _
                             txtReservaCantidadDiasLlegada.Text, _
                             Nothing, _
                             lblReservaCantidadDiasLlegada.Text)
@@ -157,17 +157,17 @@ Partial Public Class ParametrosAplicacion
                             Nothing, _
                             lblForeground.Text & " " & lblTableroDePartidasColorTituloNaves.Text)
 
-        ActualizarParametro(Parametros.TiempoConfirmacionBotado.ToString, _
+        ActualizarParametro(Parametro.Parametros.TiempoConfirmacionBotado.ToString, _
                             txtTiempoConfirmacionBotado.Text, _
                             Nothing, _
                             lblTiempoConfirmacionBotado.Text)
 
-        ActualizarParametro(Parametros.BotadoSoloCredencial.ToString, _
+        ActualizarParametro(Parametro.Parametros.BotadoSoloCredencial.ToString, _
                             chbReservaBotadoSoloConIdentificacionCredencial.Checked.ToString, _
                             Nothing, _
                             chbReservaBotadoSoloConIdentificacionCredencial.Text)
 
-        ActualizarParametro(Parametros.ReservasImpresionObservacionesAlPie.ToString, _
+        ActualizarParametro(Parametro.Parametros.ReservasImpresionObservacionesAlPie.ToString, _
                             txtReservasImpresionObservacionesAlPie.Text, _
                             Nothing, _
                             lblReservasImpresionObservacionesAlPie.Text)
@@ -183,49 +183,49 @@ Partial Public Class ParametrosAplicacion
                             Nothing, _
                             lblDiaDeCorteExpensas.Text)
 
-        ActualizarParametro(Parametros.DiasExencionExpensas.ToString, _
+        ActualizarParametro(Parametro.Parametros.DiasExencionExpensas.ToString, _
                             txtDiasExencionExpensas.Text, _
                             Nothing, _
                             lblDiasExencionExpensas.Text)
 
-        ActualizarParametro(Parametros.MailCopiaOcultaFacturaCargos.ToString, _
+        ActualizarParametro(Parametro.Parametros.MailCopiaOcultaFacturaCargos.ToString, _
                             txtMailCopiaOcultaFacturaCargos.Text, _
                             Nothing, _
                             lblMailCopiaOcultaFacturaCargos.Text)
 
         ' This combo uses its own displayed Text as the description, while the payment-method
         ' combos that follow take theirs from a label.
-        ActualizarParametro(Parametros.ExpensasRegistraComprasPor.ToString, _
+        ActualizarParametro(Parametro.Parametros.ExpensasRegistraComprasPor.ToString, _
                             cmbExpensasRegistraComprasPor.SelectedValue.ToString, _
                             Nothing, _
                             cmbExpensasRegistraComprasPor.Text)
 
-        ActualizarParametro(Parametros.FormaDePagoDeExpensas.ToString, _
+        ActualizarParametro(Parametro.Parametros.FormaDePagoDeExpensas.ToString, _
                             cmbFormaPagoExpensas.SelectedValue.ToString, _
                             Nothing, _
                             lblFormaPagoExpensas.Text)
 
-        ActualizarParametro(Parametros.FormaDePagoAInversionistas.ToString, _
+        ActualizarParametro(Parametro.Parametros.FormaDePagoAInversionistas.ToString, _
                             cmbFormaPagoInversionistas.SelectedValue.ToString, _
                             Nothing, _
                             lblFormaPagoInversionistas.Text)
 
-        ActualizarParametro(Parametros.FormaDePagoDeAlquileres.ToString, _
+        ActualizarParametro(Parametro.Parametros.FormaDePagoDeAlquileres.ToString, _
                             cmbFormaPagoAlquileres.SelectedValue.ToString, _
                             Nothing, _
                             lblFormaPagoAlquileres.Text)
 
-        ActualizarParametro(Parametros.LiquidacionTomaExpensasCategoria.ToString, _
+        ActualizarParametro(Parametro.Parametros.LiquidacionTomaExpensasCategoria.ToString, _
                             chbLiquidacionTomaExpensasCategoria.Checked.ToString, _
                             Nothing, _
                             chbLiquidacionTomaExpensasCategoria.Text)
 
-        ActualizarParametro(Parametros.ExpensasPasajeMovimientoTomaComprobante.ToString, _
+        ActualizarParametro(Parametro.Parametros.ExpensasPasajeMovimientoTomaComprobante.ToString, _
                             chbExpensasPasajeMovimientoTomaComprobanteCompleto.Checked.ToString, _
                             Nothing, _
                             chbExpensasPasajeMovimientoTomaComprobanteCompleto.Text)
 
-        ActualizarParametro(Parametros.LiquidacionUtilizaGastosOperativos.ToString, _
+        ActualizarParametro(Parametro.Parametros.LiquidacionUtilizaGastosOperativos.ToString, _
                             chbLiquidacionUtilizaGastosOperativos.Checked.ToString, _
                             Nothing, _
                             chbLiquidacionUtilizaGastosOperativos.Text)
@@ -259,7 +259,7 @@ Partial Public Class ParametrosAplicacion
                            Nothing, _
                            lblComercioMaster.Text)
 
-        ActualizarParametro(Parametros.NumeroEmpresaCredicoop.ToString, _
+        ActualizarParametro(Parametro.Parametros.NumeroEmpresaCredicoop.ToString, _
                            txtNumeroEmpresaCredicoop.Text, _
                            Nothing, _
                            lblNumeroEmpresaCredicoop.Text)
@@ -285,7 +285,7 @@ Partial Public Class ParametrosAplicacion
 
         ' Stored as "True" or "False", the same text the other checkboxes produce.
         Dim lLiquidaAlquilerExpensasSeparado As Boolean = CType(chbLiquidaAlquilerExpensasSeparado.Checked, Boolean)
-        ActualizarParametro(Parametros.LiquidaAlquilerExpensasSeparado.ToString, _
+        ActualizarParametro(Parametro.Parametros.LiquidaAlquilerExpensasSeparado.ToString, _
                             lLiquidaAlquilerExpensasSeparado.ToString, _
                             Nothing, _
                             chbLiquidaAlquilerExpensasSeparado.Text)
@@ -328,135 +328,135 @@ Partial Public Class ParametrosAplicacion
                             Nothing, _
                             lblCodigoPostalClienteDefecto.Text)
 
-        ActualizarParametro(Parametros.PermiteCambiarEstadoCama.ToString, _
+        ActualizarParametro(Parametro.Parametros.PermiteCambiarEstadoCama.ToString, _
                             chbPermiteCambiarEstadoCama.Checked.ToString, _
                             Nothing, _
                             chbPermiteCambiarEstadoCama.Text)
 
-        ActualizarParametro(Parametros.CantidadCamasClienteSinPosesion.ToString, _
+        ActualizarParametro(Parametro.Parametros.CantidadCamasClienteSinPosesion.ToString, _
                             txtCamasClienteParaSinPosesion.Text, _
                             Nothing, _
                             lblCamasClienteParaSinPosesion.Text)
 
         ' The description is the group caption followed by a space and the field label.
-        ActualizarParametro(Parametros.DiasAlVtoCarnetTimonel.ToString, _
+        ActualizarParametro(Parametro.Parametros.DiasAlVtoCarnetTimonel.ToString, _
                             txtDiasAlertaVencimientoCarnetTimonel.Text, _
                             Nothing, _
                             grpDiasAlertaVto.Text & " " & lblDiasAlertaVencimientoCarnetTimonel.Text)
 
-        ActualizarParametro(Parametros.DiasAlVtoElementosSeguridad.ToString, _
+        ActualizarParametro(Parametro.Parametros.DiasAlVtoElementosSeguridad.ToString, _
                             txtDiasAlertaVencimientoElementosSeguridad.Text, _
                             Nothing, _
                             grpDiasAlertaVto.Text & " " & txtDiasAlertaVencimientoElementosSeguridad.Text)
 
-        ActualizarParametro(Parametros.DiasAlVtoMatriculaTramite.ToString, _
+        ActualizarParametro(Parametro.Parametros.DiasAlVtoMatriculaTramite.ToString, _
                             txtDiasAlertaVencimientoMatriculaTramite.Text, _
                             Nothing, _
                             grpDiasAlertaVto.Text & " " & txtDiasAlertaVencimientoMatriculaTramite.Text)
 
 
-        ActualizarParametro(Parametros.CargosConceptoExpensasImporteExpensas.ToString, _
+        ActualizarParametro(Parametro.Parametros.CargosConceptoExpensasImporteExpensas.ToString, _
                             txtCargosConceptoExpensasImporteExpensas.Text, _
                             Nothing, _
                             lblCargosConceptoExpensasImporteExpensas.Text)
 
-        ActualizarParametro(Parametros.CargosConceptoExpensasImporteExpensasAdicionalEslora.ToString, _
+        ActualizarParametro(Parametro.Parametros.CargosConceptoExpensasImporteExpensasAdicionalEslora.ToString, _
                             txtCargosConceptoExpensasImporteExpensasAdicionalEslora.Text, _
                             Nothing, _
                             lblCargosConceptoExpensasImporteExpensasAdicionalEslora.Text)
 
-        ActualizarParametro(Parametros.CargosConceptoExpensasImporteExpensasAdicionalAlturaTotal.ToString, _
+        ActualizarParametro(Parametro.Parametros.CargosConceptoExpensasImporteExpensasAdicionalAlturaTotal.ToString, _
                             txtCargosConceptoExpensasImporteExpensasAdicionalAlturaTotal.Text, _
                             Nothing, _
                             lblCargosConceptoExpensasImporteExpensasAdicionalAlturaTotal.Text)
 
-        ActualizarParametro(Parametros.CargosConceptoExpensasImporteGastosAdminnistrativos.ToString, _
+        ActualizarParametro(Parametro.Parametros.CargosConceptoExpensasImporteGastosAdminnistrativos.ToString, _
                             txtCargosConceptoExpensasImporteGastosAdminnistrativos.Text, _
                             Nothing, _
                             lblCargosConceptoExpensasImporteGastosAdminnistrativos.Text)
 
-        ActualizarParametro(Parametros.CargosConceptoExpensasImporteServicios.ToString, _
+        ActualizarParametro(Parametro.Parametros.CargosConceptoExpensasImporteServicios.ToString, _
                             txtCargosConceptoExpensasImporteServicios.Text, _
                             Nothing, _
                             lblCargosConceptoExpensasImporteServicios.Text)
 
-        ActualizarParametro(Parametros.CargosConceptoExpensasTipoComprobante.ToString, _
+        ActualizarParametro(Parametro.Parametros.CargosConceptoExpensasTipoComprobante.ToString, _
                             cmbCargosConceptoExpensasTiposComprobantes.SelectedValue.ToString, _
                             Nothing, _
                             lblCargosConceptoExpensasTipoComprobante.Text)
 
-        ActualizarParametro(Parametros.FechaFacturaCargosExpensas.ToString, _
+        ActualizarParametro(Parametro.Parametros.FechaFacturaCargosExpensas.ToString, _
                             cmbFechaFacturaExpensas.SelectedValue.ToString, _
                             Nothing, _
                             lblFechaFacturaExpensas.Text)
 
-        ActualizarParametro(Parametros.PeriodoFacturaCargosExpensas.ToString, _
+        ActualizarParametro(Parametro.Parametros.PeriodoFacturaCargosExpensas.ToString, _
                            cmbPeriodoFacturaExpensas.SelectedValue.ToString, _
                            Nothing, _
                            lblPeriodoFacturaExpensas.Text)
 
-        ActualizarParametro(Parametros.CargosConceptoAlquileresImporteAlquiler.ToString, _
+        ActualizarParametro(Parametro.Parametros.CargosConceptoAlquileresImporteAlquiler.ToString, _
                             txtCargosConceptoAlquileresImporteAlquiler.Text, _
                             Nothing, _
                             lblCargosConceptoAlquileresImporteAlquiler.Text)
 
-        ActualizarParametro(Parametros.CargosConceptoAlquileresImporteExpensasAdicionalEslora.ToString, _
+        ActualizarParametro(Parametro.Parametros.CargosConceptoAlquileresImporteExpensasAdicionalEslora.ToString, _
                             txtCargosConceptoAlquileresImporteExpensasAdicionalEslora.Text, _
                             Nothing, _
                             lblCargosConceptoAlquileresImporteExpensasAdicionalEslora.Text)
 
-        ActualizarParametro(Parametros.CargosConceptoAlquileresImporteExpensasAdicionalAlturaTotal.ToString, _
+        ActualizarParametro(Parametro.Parametros.CargosConceptoAlquileresImporteExpensasAdicionalAlturaTotal.ToString, _
                             txtCargosConceptoAlquileresImporteExpensasAdicionalAlturaTotal.Text, _
                             Nothing, _
                             lblCargosConceptoAlquileresImporteExpensasAdicionalAlturaTotal.Text)
 
-        ActualizarParametro(Parametros.CargosConceptoAlquileresTipoComprobante.ToString, _
+        ActualizarParametro(Parametro.Parametros.CargosConceptoAlquileresTipoComprobante.ToString, _
                             cmbCargosConceptoAlquileresTiposComprobantes.SelectedValue.ToString, _
                             Nothing, _
                             lblCargosConceptoAlquileresTipoComprobante.Text)
 
-        ActualizarParametro(Parametros.FechaFacturaCargosAlquileres.ToString, _
+        ActualizarParametro(Parametro.Parametros.FechaFacturaCargosAlquileres.ToString, _
                            cmbFechaFacturaAlquileres.SelectedValue.ToString, _
                            Nothing, _
                            lblFechaFacturaAlquileres.Text)
 
-        ActualizarParametro(Parametros.PeriodoFacturaCargosAlquileres.ToString, _
+        ActualizarParametro(Parametro.Parametros.PeriodoFacturaCargosAlquileres.ToString, _
                            cmbPeriodoFacturaAlquileres.SelectedValue.ToString, _
                            Nothing, _
                            lblPeriodoFacturaAlquileres.Text)
 
 
-        ActualizarParametro(Parametros.CargosConceptoLiquidoTipoComprobante.ToString, _
+        ActualizarParametro(Parametro.Parametros.CargosConceptoLiquidoTipoComprobante.ToString, _
                             cmbCargosConceptoLiquidoTiposComprobantes.SelectedValue.ToString, _
                             Nothing, _
                             lblCargosConceptoLiquidoTiposComprobantes.Text)
 
-        ActualizarParametro(Parametros.FechaFacturaCargosLiquido.ToString, _
+        ActualizarParametro(Parametro.Parametros.FechaFacturaCargosLiquido.ToString, _
                            cmbFechaFacturaLiquido.SelectedValue.ToString, _
                            Nothing, _
                            lblFechaFacturaLiquido.Text)
 
-        ActualizarParametro(Parametros.PeriodoFacturaCargosLiquido.ToString, _
+        ActualizarParametro(Parametro.Parametros.PeriodoFacturaCargosLiquido.ToString, _
                            cmbPeriodoFacturaLiquido.SelectedValue.ToString, _
                            Nothing, _
                            lblPeriodoFacturaLiquido.Text)
 
-        ActualizarParametro(Parametros.CargosConceptoLiquidoImporte.ToString, _
+        ActualizarParametro(Parametro.Parametros.CargosConceptoLiquidoImporte.ToString, _
                             txtCargosConceptoLiquido.Text, _
                             Nothing, _
                             lblCargosConceptoLiquido.Text)
 
-        ActualizarParametro(Parametros.CargosConceptoInversionistasTiposdeComprobante.ToString, _
+        ActualizarParametro(Parametro.Parametros.CargosConceptoInversionistasTiposdeComprobante.ToString, _
                             cmbCargosConceptoInversionistasTiposComprobantes.SelectedValue.ToString, _
                             Nothing, _
                             lblCargosConceptoInversionistasTipoComprobante.Text)
 
-        ActualizarParametro(Parametros.GastosAdministrativosCero.ToString, _
+        ActualizarParametro(Parametro.Parametros.GastosAdministrativosCero.ToString, _
                     chbGastosAdministrativosCero.Checked.ToString, _
                     Nothing, _
                     chbGastosAdministrativosCero.Text)
 
-        ActualizarParametro(Parametros.MuestraEmbarcacionEnFactura.ToString, _
+        ActualizarParametro(Parametro.Parametros.MuestraEmbarcacionEnFactura.ToString, _
                             chbMuestraEmbarcacionEnfactura.Checked.ToString, _
                             Nothing, _
                             chbMuestraEmbarcacionEnfactura.Text)
@@ -486,12 +486,12 @@ Partial Public Class ParametrosAplicacion
                             Nothing, _
                             chbControlaVtoPoliza.Text)
 
-        ActualizarParametro(Parametros.TipoTurnosParaSalida.ToString, _
+        ActualizarParametro(Parametro.Parametros.TipoTurnosParaSalida.ToString, _
                             txtTipoTurnosParaSalida.Text, _
                             Nothing, _
                             txtTipoTurnosParaSalida.Text)
 
-        ActualizarParametro(Parametros.TipoTurnosParaRecepcion.ToString, _
+        ActualizarParametro(Parametro.Parametros.TipoTurnosParaRecepcion.ToString, _
                             txtTipoTurnosParaRecepcion.Text, _
                             Nothing, _
                             txtTipoTurnosParaRecepcion.Text)
@@ -514,7 +514,7 @@ Partial Public Class ParametrosAplicacion
         ' Three radio buttons share one parameter, and the stored value is the Tag of the checked
         ' button. The permit button is tested first, then the do-not-permit button. Anything else,
         ' including no button checked, stores the Tag of rbtAvisarPermitirTimonelCarnetVencido.
-        ActualizarParametro(Parametros.CarnetVencidoTimonel.ToString, _
+        ActualizarParametro(Parametro.Parametros.CarnetVencidoTimonel.ToString, _
                             If(rbtPermitirTimonelCarnetVencido.Checked, rbtPermitirTimonelCarnetVencido.Tag.ToString, _
                                 If(rbtNoPermitirTimonelCarnetVencido.Checked, rbtNoPermitirTimonelCarnetVencido.Tag.ToString, _
                                     rbtAvisarPermitirTimonelCarnetVencido.Tag.ToString) _
@@ -529,25 +529,25 @@ Partial Public Class ParametrosAplicacion
         ' ValorSeleccionado returns the selected Retiro.ControlaDeudaCliente value, and ToString
         ' stores its member name rather than a number. Renaming a member therefore changes the
         ' stored text.
-        ActualizarParametro(Parametros.RetiroControlaDeudaCliente.ToString, _
+        ActualizarParametro(Parametro.Parametros.RetiroControlaDeudaCliente.ToString, _
                             cmbRetiroControlaDeudaCliente.ValorSeleccionado(Of Brivitia.CysaBex.Entidades.Retiro.ControlaDeudaCliente).ToString(), _
                             Nothing, _
                             lblRetiroControlaDeudaCliente.Text)
 
         ' Stored by member name, the same way as above, for Retiro.ControlaDeuda.
-        ActualizarParametro(Parametros.RetiroControlaDeuda.ToString, _
+        ActualizarParametro(Parametro.Parametros.RetiroControlaDeuda.ToString, _
                             cmbRetiro.ValorSeleccionado(Of Brivitia.CysaBex.Entidades.Retiro.ControlaDeuda).ToString(), _
                             Nothing, _
                             lblRetiro.Text)
 
         ' The sync token and base URL are saved as entered, in the same parameter store as the
         ' other settings.
-        ActualizarParametro(Parametros.CysabexSincroOdooToken.ToString, _
+        ActualizarParametro(Parametro.Parametros.CysabexSincroOdooToken.ToString, _
                             txtCysabexSincroOdooToken.Text, _
                             Nothing, _
                             lblCysabexSincroOdooToken.Text)
 
-        ActualizarParametro(Parametros.CysabexSincroOdooURLBase.ToString, _
+        ActualizarParametro(Parametro.Parametros.CysabexSincroOdooURLBase.ToString, _
                             txtCysabexSincroOdooURLBase.Text, _
                             Nothing, _
                             lblCysabexSincroOdooURLBase.Text)

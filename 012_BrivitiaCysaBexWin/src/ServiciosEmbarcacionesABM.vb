@@ -30,9 +30,9 @@ Public Class ServiciosEmbarcacionesABM
     ''' </summary>
     Protected Overrides Function GetDetalle(ByVal estado As StateForm) As BaseDetalle
         If estado = StateForm.Actualizar Then
-            Return New Detalles.ServiciosEmbarcacionesDetalle(CType(Me.GetEntidad(), Brivitia.CysaBex.Entidades.ServicioEmbarcacion))
+            Return New ServiciosEmbarcacionesDetalle(CType(Me.GetEntidad(), Brivitia.CysaBex.Entidades.ServicioEmbarcacion))
         Else
-            Return New Detalles.ServiciosEmbarcacionesDetalle(New Brivitia.CysaBex.Entidades.ServicioEmbarcacion)
+            Return New ServiciosEmbarcacionesDetalle(New Brivitia.CysaBex.Entidades.ServicioEmbarcacion)
         End If
     End Function
 

@@ -28,7 +28,7 @@ Public Class ServiciosEmbarcacionesDetalle
         cargaComboRubroServicioEmbarcacion(cmbRubroServicioEmbarcacion)
         BindearControles(_entidad)
         ' Runs after binding, so these defaults replace the bound values for new records.
-        If Me.StateForm = Windows.Forms.FormState.Inserting Then
+        If Me.StateForm = Brivitia.Win.StateForm.Insertar Then
             chbActivo.Checked = True
             CargarProximoCodigo()
         End If

@@ -19,6 +19,29 @@ namespace Brivitia.Win
             FormExtensions.TryCatched(this, accion, siFalla);
         }
 
+        /// <summary>
+        /// Runs accion; on an error siFalla handles it (shows it, restores the screen) instead of the usual message.
+        /// </summary>
+        public void TryCatched(Action accion, Action<Form, Exception> siFalla)
+        {
+            try
+            {
+                accion();
+            }
+            catch (Exception ex)
+            {
+                siFalla(this, ex);
+            }
+        }
+
+        /// <summary>
+        /// TryCatched for the given screen, as the screens that name it call it.
+        /// </summary>
+        public static void TryCatched(Form form, Action accion)
+        {
+            FormExtensions.TryCatched(form, accion);
+        }
+
         public void ShowError(Exception ex)
         {
             FormExtensions.ShowError(this, ex);
@@ -33,6 +56,19 @@ namespace Brivitia.Win
         {
             return FormExtensions.ShowPregunta(this, pregunta);
         }
+
+        /// <summary>
+        /// Yes/No question with the given default button.
+        /// </summary>
+        public DialogResult ShowPregunta(string pregunta, MessageBoxDefaultButton botonPredeterminado)
+        {
+            return MessageBox.Show(this, pregunta, this.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question, botonPredeterminado);
+        }
+
+        /// <summary>
+        /// Whether the screen closes by itself once its job is done (a picker after its choice, a detail after saving).
+        /// </summary>
+        public bool CierraAutomaticamente { get; set; }
 
         public Dictionary<string, string> GetColumnasVisiblesGrilla(UltraGrid grilla)
         {

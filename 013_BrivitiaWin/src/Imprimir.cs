@@ -18,9 +18,21 @@ namespace Brivitia.Win
     {
         public string ArchivoGenerado { get; private set; }
 
-        public void Run(string rdlc, List<ReportParameter> parametros, bool embebido, string impresora, short copias)
+        /// <summary>
+        /// The same for a report with one data source.
+        /// </summary>
+        public void Run(string rdlc, string reporteDataSource, System.Data.DataTable dataSource, List<ReportParameter> parametros, bool embebido, string impresora, short copias)
+        {
+            Run(rdlc, parametros, embebido, impresora, copias, new ReportDataSource(reporteDataSource, dataSource));
+        }
+
+        public void Run(string rdlc, List<ReportParameter> parametros, bool embebido, string impresora, short copias, params ReportDataSource[] fuentes)
         {
             var reporte = new LocalReport();
+            foreach (ReportDataSource fuente in fuentes)
+            {
+                reporte.DataSources.Add(fuente);
+            }
             if (embebido)
             {
                 reporte.ReportEmbeddedResource = rdlc;

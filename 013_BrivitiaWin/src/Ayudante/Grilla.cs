@@ -46,16 +46,16 @@ namespace Brivitia.Win.Ayudante
         }
 
         /// <summary>
-        /// Shows the filter row, filtering by "contains", on the named columns only.
+        /// Shows the filter row, filtering by "contains", on the named columns only (on every column when none is named).
         /// </summary>
-        public static void AgregarFiltroEnLinea(UltraGrid grilla, string[] columnas)
+        public static void AgregarFiltroEnLinea(UltraGrid grilla, params string[] columnas)
         {
             grilla.DisplayLayout.Override.AllowRowFiltering = DefaultableBoolean.True;
             grilla.DisplayLayout.Override.FilterUIType = FilterUIType.FilterRow;
             grilla.DisplayLayout.Override.FilterOperatorDefaultValue = FilterOperatorDefaultValue.Contains;
             foreach (UltraGridColumn columna in grilla.DisplayLayout.Bands[0].Columns)
             {
-                columna.AllowRowFiltering = System.Array.IndexOf(columnas, columna.Key) < 0 ? DefaultableBoolean.False : DefaultableBoolean.True;
+                columna.AllowRowFiltering = columnas.Length > 0 && System.Array.IndexOf(columnas, columna.Key) < 0 ? DefaultableBoolean.False : DefaultableBoolean.True;
             }
         }
 

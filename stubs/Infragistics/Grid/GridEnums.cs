@@ -27,6 +27,7 @@ namespace Infragistics.Win.UltraWinGrid
     public enum AllowColSwapping { Default = 0, NotAllowed, WithinBand, WithinGroup }
     public enum AllowColMoving { Default = 0, NotAllowed, WithinBand, WithinGroup }
     public enum AllowColSizing { Default = 0, None, Free, Synchronized }
+    public enum FilterOperandDropDownItems { Default = 0, None }
     public enum FilterOperatorDefaultValue { Default = 0, Equals, NotEquals, LessThan, LessThanOrEqualTo, GreaterThan, GreaterThanOrEqualTo, Like, Match, NotLike, DoesNotMatch, StartsWith, DoesNotStartWith, EndsWith, DoesNotEndWith, Contains, DoesNotContain }
     public enum FilterUIType { Default = 0, HeaderIcons, FilterRow }
     public enum FilterOperatorLocation { Default = 0, WithOperand, AboveOperand, Hidden, WithInput }

@@ -217,6 +217,7 @@ namespace Infragistics.Win.UltraWinGrid
         public ColumnStyle Style { get; set; }
         public ButtonDisplayStyle ButtonDisplayStyle { get; set; }
         public FilterOperatorDefaultValue FilterOperatorDefaultValue { get; set; }
+        public FilterOperandDropDownItems FilterOperandDropDownItems { get; set; }
         public MergedCellStyle MergedCellStyle { get; set; }
         public MergedCellEvaluationType MergedCellEvaluationType { get; set; }
         public SortIndicator SortIndicator { get; set; }
