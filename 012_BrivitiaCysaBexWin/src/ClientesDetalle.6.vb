@@ -435,7 +435,7 @@ Partial Public Class ClientesDetalle
     Private Sub RecuperarCamas(idCliente As Long)
 
         Try
-            Dim _tramiteMgr As New CamasClientes
+            Dim _tramiteMgr As New Reglas.CamasClientes
             dgvCamas.DataSource = _tramiteMgr.GetPorCliente(idCliente)
             FormatearGrillaCamas()
 

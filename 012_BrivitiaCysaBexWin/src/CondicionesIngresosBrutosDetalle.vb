@@ -49,7 +49,7 @@ Public Class CondicionesIngresosBrutosDetalle
     End Sub
 
     Protected Overrides Function GetReglas() As BaseCliente
-        Return New CondicionesIngresosBrutos
+        Return New Cliente.CondicionesIngresosBrutos
     End Function
 
 #Region "Metodos abstractos y virtuales del B"

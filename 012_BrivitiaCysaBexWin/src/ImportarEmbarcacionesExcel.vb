@@ -350,7 +350,7 @@ Public Class ImportarEmbarcacionesExcel
                     Else
                         dr("CodigoEmbarcacion") = Long.Parse(ValorExcel(drXLS, ColumnaCodigoEmbarcacion))
                         ' "M" when the code already exists, otherwise "A".
-                        Accion = IIf((New Embarcaciones().ExistePorCodigo(Long.Parse(dr("CodigoEmbarcacion").ToString))),
+                        Accion = IIf((New Reglas.Embarcaciones().ExistePorCodigo(Long.Parse(dr("CodigoEmbarcacion").ToString))),
                                      "M", "A").ToString
                     End If
                 End If
@@ -410,7 +410,7 @@ Public Class ImportarEmbarcacionesExcel
                     ListaMensajes.Add("Falta la cama.")
                 Else
                     dr("CodigoCama") = ValorExcel(drXLS, ColumnaCodigoCama)
-                    If Not (New Camas).ExistePorCodigoCama(ValorExcel(drXLS, ColumnaCodigoCama)) Then
+                    If Not (New Reglas.Camas).ExistePorCodigoCama(ValorExcel(drXLS, ColumnaCodigoCama)) Then
                         ValidaProducto = False
                         ListaMensajes.Add("NO Existe la Cama")
                     End If
@@ -635,7 +635,7 @@ Public Class ImportarEmbarcacionesExcel
     Private Sub ImportarDatos()
         Dim dt As DataTable = DirectCast(dgvDetalle.DataSource, DataTable)
         'Importar
-        Call New Embarcaciones().ImportarEmbarcaciones(Usuario.Actual.Sucursal.Id, dt, Usuario.Actual.Nombre, Me.prbImportando)
+        Call New Reglas.Embarcaciones().ImportarEmbarcaciones(Usuario.Actual.Sucursal.Id, dt, Usuario.Actual.Nombre, Me.prbImportando)
     End Sub
 
 End Class

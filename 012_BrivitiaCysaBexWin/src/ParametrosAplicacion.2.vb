@@ -99,7 +99,7 @@ Partial Public Class ParametrosAplicacion
     ''' keep their designer values.
     ''' </summary>
     Private Sub CargasParametros()
-        Dim p As New Parametros
+        Dim p As New Reglas.Parametros
         Try
             txtReservaTiempoAntesDeVencer.Text = p.GetValorPD(txtReservaTiempoAntesDeVencer.Tag.ToString, "60")
             txtReservaTiempoEntreSalidas.Text = p.GetValorPD(txtReservaTiempoEntreSalidas.Tag.ToString, "45")

@@ -88,12 +88,12 @@ Partial Public Class ParametrosAplicacion
 
         ' The id comes from the Parametros member rather than from the text box Tag, so this box's
         ' Tag plays no part in saving.
-        ActualizarParametro(Parametro.Parametros.ReservaSaldoMinimoSemaforo.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.ReservaSaldoMinimoSemaforo.ToString, _
                             txtReservaSaldoMinimoSemaforo.Text, _
                             Nothing, _
                             lblReservaSaldoMinimoSemaforo.Text)
 
-        ActualizarParametro(Parametro.Parametros.ReservaCantidadDiasLlegada.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.ReservaCantidadDiasLlegada.ToString, _
                             txtReservaCantidadDiasLlegada.Text, _
                             Nothing, _
                             lblReservaCantidadDiasLlegada.Text)
@@ -157,17 +157,17 @@ Partial Public Class ParametrosAplicacion
                             Nothing, _
                             lblForeground.Text & " " & lblTableroDePartidasColorTituloNaves.Text)
 
-        ActualizarParametro(Parametro.Parametros.TiempoConfirmacionBotado.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.TiempoConfirmacionBotado.ToString, _
                             txtTiempoConfirmacionBotado.Text, _
                             Nothing, _
                             lblTiempoConfirmacionBotado.Text)
 
-        ActualizarParametro(Parametro.Parametros.BotadoSoloCredencial.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.RESERVABOTADOSOLOCONIDENTIFICACIONCREDENCIAL.ToString, _
                             chbReservaBotadoSoloConIdentificacionCredencial.Checked.ToString, _
                             Nothing, _
                             chbReservaBotadoSoloConIdentificacionCredencial.Text)
 
-        ActualizarParametro(Parametro.Parametros.ReservasImpresionObservacionesAlPie.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.ReservasImpresionObservacionesAlPie.ToString, _
                             txtReservasImpresionObservacionesAlPie.Text, _
                             Nothing, _
                             lblReservasImpresionObservacionesAlPie.Text)
@@ -183,49 +183,49 @@ Partial Public Class ParametrosAplicacion
                             Nothing, _
                             lblDiaDeCorteExpensas.Text)
 
-        ActualizarParametro(Parametro.Parametros.DiasExencionExpensas.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.DiasExencionExpensas.ToString, _
                             txtDiasExencionExpensas.Text, _
                             Nothing, _
                             lblDiasExencionExpensas.Text)
 
-        ActualizarParametro(Parametro.Parametros.MailCopiaOcultaFacturaCargos.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CargosMailCopiaOcultaFacturaCargos.ToString, _
                             txtMailCopiaOcultaFacturaCargos.Text, _
                             Nothing, _
                             lblMailCopiaOcultaFacturaCargos.Text)
 
         ' This combo uses its own displayed Text as the description, while the payment-method
         ' combos that follow take theirs from a label.
-        ActualizarParametro(Parametro.Parametros.ExpensasRegistraComprasPor.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.ExpensasRegistraComprasPor.ToString, _
                             cmbExpensasRegistraComprasPor.SelectedValue.ToString, _
                             Nothing, _
                             cmbExpensasRegistraComprasPor.Text)
 
-        ActualizarParametro(Parametro.Parametros.FormaDePagoDeExpensas.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CARGOSEXPENSASFORMAPAGO.ToString, _
                             cmbFormaPagoExpensas.SelectedValue.ToString, _
                             Nothing, _
                             lblFormaPagoExpensas.Text)
 
-        ActualizarParametro(Parametro.Parametros.FormaDePagoAInversionistas.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CARGOSINVERSIONISTASFORMAPAGO.ToString, _
                             cmbFormaPagoInversionistas.SelectedValue.ToString, _
                             Nothing, _
                             lblFormaPagoInversionistas.Text)
 
-        ActualizarParametro(Parametro.Parametros.FormaDePagoDeAlquileres.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CARGOSALQUILERESFORMAPAGO.ToString, _
                             cmbFormaPagoAlquileres.SelectedValue.ToString, _
                             Nothing, _
                             lblFormaPagoAlquileres.Text)
 
-        ActualizarParametro(Parametro.Parametros.LiquidacionTomaExpensasCategoria.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.LiquidacionTomaExpensasCategoria.ToString, _
                             chbLiquidacionTomaExpensasCategoria.Checked.ToString, _
                             Nothing, _
                             chbLiquidacionTomaExpensasCategoria.Text)
 
-        ActualizarParametro(Parametro.Parametros.ExpensasPasajeMovimientoTomaComprobante.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.EXPENSASPASAJEMOVIMIENTOTOMACOMPROBANTECOMPLETO.ToString, _
                             chbExpensasPasajeMovimientoTomaComprobanteCompleto.Checked.ToString, _
                             Nothing, _
                             chbExpensasPasajeMovimientoTomaComprobanteCompleto.Text)
 
-        ActualizarParametro(Parametro.Parametros.LiquidacionUtilizaGastosOperativos.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.LiquidacionUtilizaGastosOperativos.ToString, _
                             chbLiquidacionUtilizaGastosOperativos.Checked.ToString, _
                             Nothing, _
                             chbLiquidacionUtilizaGastosOperativos.Text)
@@ -259,7 +259,7 @@ Partial Public Class ParametrosAplicacion
                            Nothing, _
                            lblComercioMaster.Text)
 
-        ActualizarParametro(Parametro.Parametros.NumeroEmpresaCredicoop.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.NumeroEmpresaCredicoop.ToString, _
                            txtNumeroEmpresaCredicoop.Text, _
                            Nothing, _
                            lblNumeroEmpresaCredicoop.Text)
@@ -285,7 +285,7 @@ Partial Public Class ParametrosAplicacion
 
         ' Stored as "True" or "False", the same text the other checkboxes produce.
         Dim lLiquidaAlquilerExpensasSeparado As Boolean = CType(chbLiquidaAlquilerExpensasSeparado.Checked, Boolean)
-        ActualizarParametro(Parametro.Parametros.LiquidaAlquilerExpensasSeparado.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CARGOSLIQUIDAALQUILEREXPENSASSEPARADO.ToString, _
                             lLiquidaAlquilerExpensasSeparado.ToString, _
                             Nothing, _
                             chbLiquidaAlquilerExpensasSeparado.Text)
@@ -328,135 +328,135 @@ Partial Public Class ParametrosAplicacion
                             Nothing, _
                             lblCodigoPostalClienteDefecto.Text)
 
-        ActualizarParametro(Parametro.Parametros.PermiteCambiarEstadoCama.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.PermiteCambiarEstadoCama.ToString, _
                             chbPermiteCambiarEstadoCama.Checked.ToString, _
                             Nothing, _
                             chbPermiteCambiarEstadoCama.Text)
 
-        ActualizarParametro(Parametro.Parametros.CantidadCamasClienteSinPosesion.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CamasClienteParaSinPosesion.ToString, _
                             txtCamasClienteParaSinPosesion.Text, _
                             Nothing, _
                             lblCamasClienteParaSinPosesion.Text)
 
         ' The description is the group caption followed by a space and the field label.
-        ActualizarParametro(Parametro.Parametros.DiasAlVtoCarnetTimonel.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.DIASALERTAVENCIMIENTOCARNETTIMONEL.ToString, _
                             txtDiasAlertaVencimientoCarnetTimonel.Text, _
                             Nothing, _
                             grpDiasAlertaVto.Text & " " & lblDiasAlertaVencimientoCarnetTimonel.Text)
 
-        ActualizarParametro(Parametro.Parametros.DiasAlVtoElementosSeguridad.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.DIASALERTAVENCIMIENTOELEMENTOSSEGURIDAD.ToString, _
                             txtDiasAlertaVencimientoElementosSeguridad.Text, _
                             Nothing, _
                             grpDiasAlertaVto.Text & " " & txtDiasAlertaVencimientoElementosSeguridad.Text)
 
-        ActualizarParametro(Parametro.Parametros.DiasAlVtoMatriculaTramite.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.DIASALERTAVENCIMIENTOMATRICULATRAMITE.ToString, _
                             txtDiasAlertaVencimientoMatriculaTramite.Text, _
                             Nothing, _
                             grpDiasAlertaVto.Text & " " & txtDiasAlertaVencimientoMatriculaTramite.Text)
 
 
-        ActualizarParametro(Parametro.Parametros.CargosConceptoExpensasImporteExpensas.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CARGOSCNPTEIMPORTEEXPENSAS.ToString, _
                             txtCargosConceptoExpensasImporteExpensas.Text, _
                             Nothing, _
                             lblCargosConceptoExpensasImporteExpensas.Text)
 
-        ActualizarParametro(Parametro.Parametros.CargosConceptoExpensasImporteExpensasAdicionalEslora.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CARGOSCNPTEIMPORTEEXPENSASADICIONALESLORA.ToString, _
                             txtCargosConceptoExpensasImporteExpensasAdicionalEslora.Text, _
                             Nothing, _
                             lblCargosConceptoExpensasImporteExpensasAdicionalEslora.Text)
 
-        ActualizarParametro(Parametro.Parametros.CargosConceptoExpensasImporteExpensasAdicionalAlturaTotal.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CARGOSCNPTEIMPORTEEXPENSASADICIONALALTURATOTAL.ToString, _
                             txtCargosConceptoExpensasImporteExpensasAdicionalAlturaTotal.Text, _
                             Nothing, _
                             lblCargosConceptoExpensasImporteExpensasAdicionalAlturaTotal.Text)
 
-        ActualizarParametro(Parametro.Parametros.CargosConceptoExpensasImporteGastosAdminnistrativos.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CARGOSCNPTEIMPORTEGASTOSADMINISTRATIVOS.ToString, _
                             txtCargosConceptoExpensasImporteGastosAdminnistrativos.Text, _
                             Nothing, _
                             lblCargosConceptoExpensasImporteGastosAdminnistrativos.Text)
 
-        ActualizarParametro(Parametro.Parametros.CargosConceptoExpensasImporteServicios.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CARGOSCNPTEIMPORTESERVICIOS.ToString, _
                             txtCargosConceptoExpensasImporteServicios.Text, _
                             Nothing, _
                             lblCargosConceptoExpensasImporteServicios.Text)
 
-        ActualizarParametro(Parametro.Parametros.CargosConceptoExpensasTipoComprobante.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CARGOSEXPENSASTIPOCOMPROBANTE.ToString, _
                             cmbCargosConceptoExpensasTiposComprobantes.SelectedValue.ToString, _
                             Nothing, _
                             lblCargosConceptoExpensasTipoComprobante.Text)
 
-        ActualizarParametro(Parametro.Parametros.FechaFacturaCargosExpensas.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CARGOSEXPENSASFECHAFACTURA.ToString, _
                             cmbFechaFacturaExpensas.SelectedValue.ToString, _
                             Nothing, _
                             lblFechaFacturaExpensas.Text)
 
-        ActualizarParametro(Parametro.Parametros.PeriodoFacturaCargosExpensas.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CARGOSEXPENSASPERIODOFACTURA.ToString, _
                            cmbPeriodoFacturaExpensas.SelectedValue.ToString, _
                            Nothing, _
                            lblPeriodoFacturaExpensas.Text)
 
-        ActualizarParametro(Parametro.Parametros.CargosConceptoAlquileresImporteAlquiler.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CARGOSCNPTAIMPORTEALQUILER.ToString, _
                             txtCargosConceptoAlquileresImporteAlquiler.Text, _
                             Nothing, _
                             lblCargosConceptoAlquileresImporteAlquiler.Text)
 
-        ActualizarParametro(Parametro.Parametros.CargosConceptoAlquileresImporteExpensasAdicionalEslora.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CARGOSCNPTAIMPORTEEXPENSASADICIONALESLORA.ToString, _
                             txtCargosConceptoAlquileresImporteExpensasAdicionalEslora.Text, _
                             Nothing, _
                             lblCargosConceptoAlquileresImporteExpensasAdicionalEslora.Text)
 
-        ActualizarParametro(Parametro.Parametros.CargosConceptoAlquileresImporteExpensasAdicionalAlturaTotal.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CARGOSCNPTAIMPORTEEXPENSASADICIONALALTURATOTAL.ToString, _
                             txtCargosConceptoAlquileresImporteExpensasAdicionalAlturaTotal.Text, _
                             Nothing, _
                             lblCargosConceptoAlquileresImporteExpensasAdicionalAlturaTotal.Text)
 
-        ActualizarParametro(Parametro.Parametros.CargosConceptoAlquileresTipoComprobante.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CARGOSALQUILERESTIPOCOMPROBANTE.ToString, _
                             cmbCargosConceptoAlquileresTiposComprobantes.SelectedValue.ToString, _
                             Nothing, _
                             lblCargosConceptoAlquileresTipoComprobante.Text)
 
-        ActualizarParametro(Parametro.Parametros.FechaFacturaCargosAlquileres.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CARGOSALQUILERESFECHAFACTURA.ToString, _
                            cmbFechaFacturaAlquileres.SelectedValue.ToString, _
                            Nothing, _
                            lblFechaFacturaAlquileres.Text)
 
-        ActualizarParametro(Parametro.Parametros.PeriodoFacturaCargosAlquileres.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CARGOSALQUILERESPERIODOFACTURA.ToString, _
                            cmbPeriodoFacturaAlquileres.SelectedValue.ToString, _
                            Nothing, _
                            lblPeriodoFacturaAlquileres.Text)
 
 
-        ActualizarParametro(Parametro.Parametros.CargosConceptoLiquidoTipoComprobante.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CARGOSLIQUIDOTIPOCOMPROBANTE.ToString, _
                             cmbCargosConceptoLiquidoTiposComprobantes.SelectedValue.ToString, _
                             Nothing, _
                             lblCargosConceptoLiquidoTiposComprobantes.Text)
 
-        ActualizarParametro(Parametro.Parametros.FechaFacturaCargosLiquido.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CARGOSLIQUIDOFECHAFACTURA.ToString, _
                            cmbFechaFacturaLiquido.SelectedValue.ToString, _
                            Nothing, _
                            lblFechaFacturaLiquido.Text)
 
-        ActualizarParametro(Parametro.Parametros.PeriodoFacturaCargosLiquido.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CARGOSLIQUIDOPERIODOFACTURA.ToString, _
                            cmbPeriodoFacturaLiquido.SelectedValue.ToString, _
                            Nothing, _
                            lblPeriodoFacturaLiquido.Text)
 
-        ActualizarParametro(Parametro.Parametros.CargosConceptoLiquidoImporte.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CARGOSCNPTAIMPORTELIQUIDO.ToString, _
                             txtCargosConceptoLiquido.Text, _
                             Nothing, _
                             lblCargosConceptoLiquido.Text)
 
-        ActualizarParametro(Parametro.Parametros.CargosConceptoInversionistasTiposdeComprobante.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CARGOSINVERSIONISTASTIPOCOMPROBANTE.ToString, _
                             cmbCargosConceptoInversionistasTiposComprobantes.SelectedValue.ToString, _
                             Nothing, _
                             lblCargosConceptoInversionistasTipoComprobante.Text)
 
-        ActualizarParametro(Parametro.Parametros.GastosAdministrativosCero.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CARGOSGENERAITEMGASTOSADMINISTRATIVOSCERO.ToString, _
                     chbGastosAdministrativosCero.Checked.ToString, _
                     Nothing, _
                     chbGastosAdministrativosCero.Text)
 
-        ActualizarParametro(Parametro.Parametros.MuestraEmbarcacionEnFactura.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CARGOSMUESTRAEMBARCACIONENFACTURA.ToString, _
                             chbMuestraEmbarcacionEnfactura.Checked.ToString, _
                             Nothing, _
                             chbMuestraEmbarcacionEnfactura.Text)
@@ -486,12 +486,12 @@ Partial Public Class ParametrosAplicacion
                             Nothing, _
                             chbControlaVtoPoliza.Text)
 
-        ActualizarParametro(Parametro.Parametros.TipoTurnosParaSalida.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.TIPOTURNOPARASALIDA.ToString, _
                             txtTipoTurnosParaSalida.Text, _
                             Nothing, _
                             txtTipoTurnosParaSalida.Text)
 
-        ActualizarParametro(Parametro.Parametros.TipoTurnosParaRecepcion.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.TIPOTURNOPARARECEPCION.ToString, _
                             txtTipoTurnosParaRecepcion.Text, _
                             Nothing, _
                             txtTipoTurnosParaRecepcion.Text)
@@ -514,7 +514,7 @@ Partial Public Class ParametrosAplicacion
         ' Three radio buttons share one parameter, and the stored value is the Tag of the checked
         ' button. The permit button is tested first, then the do-not-permit button. Anything else,
         ' including no button checked, stores the Tag of rbtAvisarPermitirTimonelCarnetVencido.
-        ActualizarParametro(Parametro.Parametros.CarnetVencidoTimonel.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.PERMITEVTOCARNETTIMONEL.ToString, _
                             If(rbtPermitirTimonelCarnetVencido.Checked, rbtPermitirTimonelCarnetVencido.Tag.ToString, _
                                 If(rbtNoPermitirTimonelCarnetVencido.Checked, rbtNoPermitirTimonelCarnetVencido.Tag.ToString, _
                                     rbtAvisarPermitirTimonelCarnetVencido.Tag.ToString) _
@@ -529,25 +529,25 @@ Partial Public Class ParametrosAplicacion
         ' ValorSeleccionado returns the selected Retiro.ControlaDeudaCliente value, and ToString
         ' stores its member name rather than a number. Renaming a member therefore changes the
         ' stored text.
-        ActualizarParametro(Parametro.Parametros.RetiroControlaDeudaCliente.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.RetiroControlaDeudaCliente.ToString, _
                             cmbRetiroControlaDeudaCliente.ValorSeleccionado(Of Brivitia.CysaBex.Entidades.Retiro.ControlaDeudaCliente).ToString(), _
                             Nothing, _
                             lblRetiroControlaDeudaCliente.Text)
 
         ' Stored by member name, the same way as above, for Retiro.ControlaDeuda.
-        ActualizarParametro(Parametro.Parametros.RetiroControlaDeuda.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.RetiroControlaDeuda.ToString, _
                             cmbRetiro.ValorSeleccionado(Of Brivitia.CysaBex.Entidades.Retiro.ControlaDeuda).ToString(), _
                             Nothing, _
                             lblRetiro.Text)
 
         ' The sync token and base URL are saved as entered, in the same parameter store as the
         ' other settings.
-        ActualizarParametro(Parametro.Parametros.CysabexSincroOdooToken.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CysabexSincroOdooToken.ToString, _
                             txtCysabexSincroOdooToken.Text, _
                             Nothing, _
                             lblCysabexSincroOdooToken.Text)
 
-        ActualizarParametro(Parametro.Parametros.CysabexSincroOdooURLBase.ToString, _
+        ActualizarParametro(Entidades.Parametro.Parametros.CysabexSincroOdooTokenBaseURL.ToString, _
                             txtCysabexSincroOdooURLBase.Text, _
                             Nothing, _
                             lblCysabexSincroOdooURLBase.Text)

@@ -47,7 +47,7 @@ Partial Public Class Publicos
     ''' <remarks>04/05/2015</remarks>
     Public Shared ReadOnly Property NumeroEstablecimientoVisa() As String
         Get
-            Return New Reglas.Parametros().GetValor(Entidades.Parametro.Parametros.NumeroEstablecimientoVisa)
+            Return New Reglas.Parametros().GetValor(Entidades.Parametro.Parametros.NROESTABLECIMIENTOVISA)
         End Get
     End Property
     ''' <summary>
@@ -60,7 +60,7 @@ Partial Public Class Publicos
         Get
             ' Long holds the documented 15 digits with room to spare, up to
             ' 9223372036854775807.
-            Return Long.Parse(New Reglas.Parametros().GetValor(Entidades.Parametro.Parametros.NumeroComercioMaster))
+            Return Long.Parse(New Reglas.Parametros().GetValor(Entidades.Parametro.Parametros.NROCOMERCIOMASTER))
         End Get
     End Property
     Public Shared ReadOnly Property NombreFantasia() As String
@@ -418,7 +418,7 @@ Partial Public Class Publicos
     Public Shared ReadOnly Property FacturacionMantieneElCliente() As Boolean
         Get
             ' The default "False" passes Boolean.Parse like a stored value.
-            Return Boolean.Parse(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.FacturacionMantieneElCliente.ToString, "False"))
+            Return Boolean.Parse(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.FACTURACIONMANTIENECLIENTE.ToString, "False"))
         End Get
     End Property
     Public Shared ReadOnly Property ActualizaCostoYPrecioVenta() As Boolean
@@ -723,7 +723,7 @@ Partial Public Class Publicos
     ''' <remarks>15/07/2011</remarks>
     Public Shared ReadOnly Property TieneModuloExpensas() As Boolean
         Get
-            Return Boolean.Parse(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.TieneModuloExpensas.ToString, "False"))
+            Return Boolean.Parse(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.ModuloExpensas.ToString, "False"))
         End Get
     End Property
     ''' <summary>
@@ -734,7 +734,7 @@ Partial Public Class Publicos
     ''' <remarks>02/11/2012</remarks>
     Public Shared ReadOnly Property TieneModuloContabilidad() As Boolean
         Get
-            Return Boolean.Parse(New Reglas.Parametros().GetValor(Entidades.Parametro.Parametros.TieneModuloContabilidad.ToString))
+            Return Boolean.Parse(New Reglas.Parametros().GetValor(Entidades.Parametro.Parametros.MODULOCONTABILIDAD.ToString))
         End Get
     End Property
     ''' <summary>
@@ -745,7 +745,7 @@ Partial Public Class Publicos
     ''' <remarks>17/04/2013</remarks>
     Public Shared ReadOnly Property TieneModuloFichas() As Boolean
         Get
-            Return Boolean.Parse(New Reglas.Parametros().GetValor(Entidades.Parametro.Parametros.TieneModuloFichas.ToString))
+            Return Boolean.Parse(New Reglas.Parametros().GetValor(Entidades.Parametro.Parametros.MODULOFICHAS.ToString))
         End Get
     End Property
     ''' <summary>
@@ -980,14 +980,14 @@ Partial Public Class Publicos
         Get
             ' Only TRUE, in any letter case, counts as True. Any other text gives False rather
             ' than an exception.
-            Return New Reglas.Parametros().GetValor(Entidades.Parametro.Parametros.FactElectEsSincronica).ToUpper() = "TRUE"
+            Return New Reglas.Parametros().GetValor(Entidades.Parametro.Parametros.FACTELECTSINCRONICA).ToUpper() = "TRUE"
         End Get
     End Property
 
     Public Shared ReadOnly Property UtilizaBonosFiscalesElectronicos() As Boolean
         Get
             ' Same TRUE text test as FactElectEsSincronica.
-            Return New Reglas.Parametros().GetValor(Entidades.Parametro.Parametros.UtilizaBonosFiscales).ToUpper() = "TRUE"
+            Return New Reglas.Parametros().GetValor(Entidades.Parametro.Parametros.UTILIZABONOSFISCALESELECTRONICOS).ToUpper() = "TRUE"
         End Get
     End Property
 
@@ -1008,7 +1008,7 @@ Partial Public Class Publicos
     ''' </remarks>
     Public Shared ReadOnly Property ProductoEmbalajeHaciaArriba() As Boolean
         Get
-            Return Boolean.Parse(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.ProductoEmbalajeHaciaArriba.ToString, "False"))
+            Return Boolean.Parse(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.PRODUCTOUTILIZAEMBALAJEARRIBA.ToString, "False"))
         End Get
     End Property
     ''' <summary>
@@ -1097,50 +1097,50 @@ Partial Public Class Publicos
         ''' </summary>
         Public Shared ReadOnly Property ExpensasImporteExpensas() As String
             Get
-                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.ExpensasImporteExpensas.ToString, "21")
+                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTEIMPORTEEXPENSAS.ToString, "21")
             End Get
         End Property
         Public Shared ReadOnly Property ExpensasImporteExpensasAdicionalEslora() As String
             Get
-                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.ExpensasImporteExpensasAdicionalEslora.ToString, "22")
+                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTEIMPORTEEXPENSASADICIONALESLORA.ToString, "22")
             End Get
         End Property
         Public Shared ReadOnly Property ExpensasImporteExpensasAdicionalAlturaTotal() As String
             Get
-                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.ExpensasImporteExpensasAdicionalAlturaTotal.ToString, "23")
+                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTEIMPORTEEXPENSASADICIONALALTURATOTAL.ToString, "23")
             End Get
         End Property
         '' Obsoleto 08/02/2017
         Public Shared ReadOnly Property ExpensasImporteGastosAdministrativos() As String
             Get
-                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.ExpensasImporteGastosAdministrativos.ToString, "51")
+                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTEIMPORTEGASTOSADMINISTRATIVOS.ToString, "51")
             End Get
         End Property
         Public Shared ReadOnly Property ExpensasImporteServicios() As String
             Get
-                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.ExpensasImporteServicios.ToString, "41")
+                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTEIMPORTESERVICIOS.ToString, "41")
             End Get
         End Property
         Public Shared ReadOnly Property AlquileresTipoComprobantes() As String
             Get
                 ' The defaults ePRE-FACT, ePRE-FACT-INV, LIQUIDO and FACT-CYO are voucher type
                 ' ids for each kind of charge.
-                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.AlquileresTipoComprobantes.ToString, "ePRE-FACT")
+                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSALQUILERESTIPOCOMPROBANTE.ToString, "ePRE-FACT")
             End Get
         End Property
         Public Shared ReadOnly Property InversionistasTipoComprobantes() As String
             Get
-                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.InversionistasTipoComprobantes.ToString, "ePRE-FACT-INV")
+                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSINVERSIONISTASTIPOCOMPROBANTE.ToString, "ePRE-FACT-INV")
             End Get
         End Property
         Public Shared ReadOnly Property LiquidoTipoComprobantes() As String
             Get
-                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.LiquidoTipoComprobantes.ToString, "LIQUIDO")
+                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSLIQUIDOTIPOCOMPROBANTE.ToString, "LIQUIDO")
             End Get
         End Property
         Public Shared ReadOnly Property ExpensasTipoComprobantes() As String
             Get
-                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.ExpensasTipoComprobantes.ToString, "FACT-CYO")
+                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSEXPENSASTIPOCOMPROBANTE.ToString, "FACT-CYO")
             End Get
         End Property
 
@@ -1148,7 +1148,7 @@ Partial Public Class Publicos
             Get
                 ' The default is UltimoDiaPeriodoActual, while rentals default to
                 ' PrimerDiaPeriodoSiguiente.
-                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.ExpensasFechaFacturacion.ToString, "UltimoDiaPeriodoActual")
+                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSEXPENSASFECHAFACTURA.ToString, "UltimoDiaPeriodoActual")
             End Get
         End Property
         Public Shared ReadOnly Property ExpensasPeriodoFactura() As String
@@ -1156,56 +1156,56 @@ Partial Public Class Publicos
                 ' The defaults are member names of
                 ' Reglas.Publicos.CargosConceptos.PeriodoFacturacionEnum: ACTUAL here,
                 ' SIGUIENTE for rentals.
-                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.ExpensasPeriodoFacturacion.ToString, Reglas.Publicos.CargosConceptos.PeriodoFacturacionEnum.ACTUAL.ToString)
+                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSEXPENSASPERIODOFACTURA.ToString, Reglas.Publicos.CargosConceptos.PeriodoFacturacionEnum.ACTUAL.ToString)
             End Get
         End Property
 
         Public Shared ReadOnly Property AlquileresImporteAlquiler() As String
             Get
-                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.AlquileresImporteAlquiler.ToString, "31")
+                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTAIMPORTEALQUILER.ToString, "31")
             End Get
         End Property
         Public Shared ReadOnly Property AlquileresImporteExpensasAdicionalEslora() As String
             Get
                 ' All three rental amount settings share the default 31.
-                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.AlquileresImporteExpensasAdicionalEslora.ToString, "31")
+                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTAIMPORTEEXPENSASADICIONALESLORA.ToString, "31")
             End Get
         End Property
         Public Shared ReadOnly Property AlquileresImporteExpensasAdicionalAlturaTotal() As String
             Get
-                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.AlquileresImporteExpensasAdicionalAlturaTotal.ToString, "31")
+                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTAIMPORTEEXPENSASADICIONALALTURATOTAL.ToString, "31")
             End Get
         End Property
         Public Shared ReadOnly Property AlquileresFechaFactura() As String
             Get
-                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.AlquileresFechaFactura.ToString, "PrimerDiaPeriodoSiguiente")
+                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSALQUILERESFECHAFACTURA.ToString, "PrimerDiaPeriodoSiguiente")
             End Get
         End Property
         Public Shared ReadOnly Property AlquileresPeriodoFactura() As String
             Get
-                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.AlquileresPeriodoFactura.ToString, Reglas.Publicos.CargosConceptos.PeriodoFacturacionEnum.SIGUIENTE.ToString)
+                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSALQUILERESPERIODOFACTURA.ToString, Reglas.Publicos.CargosConceptos.PeriodoFacturacionEnum.SIGUIENTE.ToString)
             End Get
         End Property
         Public Shared ReadOnly Property LiquidoImporte() As String
             Get
-                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.LiquidoImporte.ToString, "61")
+                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTAIMPORTELIQUIDO.ToString, "61")
             End Get
         End Property
         Public Shared ReadOnly Property LiquidoFechaFactura() As String
             Get
-                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.LiquidoFechaFacturacion.ToString, Reglas.Publicos.CargosConceptos.FechaFacturacionEnum.ActualXLiquidacion.ToString)
+                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSLIQUIDOFECHAFACTURA.ToString, Reglas.Publicos.CargosConceptos.FechaFacturacionEnum.ActualXLiquidacion.ToString)
             End Get
         End Property
         Public Shared ReadOnly Property LiquidoPeriodoFactura() As String
             Get
-                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.LiquidoPeriodoFacturacion.ToString, Reglas.Publicos.CargosConceptos.PeriodoFacturacionEnum.ACTUAL.ToString)
+                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSLIQUIDOPERIODOFACTURA.ToString, Reglas.Publicos.CargosConceptos.PeriodoFacturacionEnum.ACTUAL.ToString)
             End Get
         End Property
         Public Shared ReadOnly Property GeneraItemGastosAdministrativosCero() As Boolean
             Get
                 ' Compared as text with "True", so an unrecognised value gives False. The
                 ' default is True.
-                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.GeneraItemGastosAdministrativosCero.ToString, Boolean.TrueString) = Boolean.TrueString
+                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSGENERAITEMGASTOSADMINISTRATIVOSCERO.ToString, Boolean.TrueString) = Boolean.TrueString
             End Get
         End Property
     End Class

@@ -971,7 +971,7 @@ Public Class Publicos
         Get
             ' The setting is in kilobytes and the result is in bytes. The default 50 gives
             ' 51200.
-            Return Integer.Parse(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.MaximoTamanioFotoKb.ToString, "50")) * 1024
+            Return Integer.Parse(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.MaximoTamanioFoto.ToString, "50")) * 1024
         End Get
     End Property
 
@@ -990,7 +990,7 @@ Public Class Publicos
     Public Shared ReadOnly Property ComprobantePagoAInversionistas() As String
         Get
             ' Kept as text with the default "0"; it is not parsed here.
-            Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.ComprobantePagoAInversionistas.ToString, "0")
+            Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.ComprobantePagoInversionistas.ToString, "0")
         End Get
     End Property
 
@@ -1008,7 +1008,7 @@ Public Class Publicos
 
     Public Shared ReadOnly Property ComprobarEmbarcacionAlMenosUnTitular() As Boolean
         Get
-            Return Boolean.Parse(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.ComprobarEmbarcacionAlMenosUnTitular.ToString, Boolean.TrueString))
+            Return Boolean.Parse(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.EmbarcacionesAlMenosUnTitular.ToString, Boolean.TrueString))
         End Get
     End Property
 
@@ -1058,7 +1058,7 @@ Public Class Publicos
         Get
             ' Parsed as an Integer, so a stored code with leading zeros loses them. The
             ' default is 2000.
-            Return Integer.Parse(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CodigoPostalCliente.ToString, "2000"))
+            Return Integer.Parse(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CodigoPostalClienteDefault.ToString, "2000"))
         End Get
     End Property
 
@@ -1101,7 +1101,7 @@ Public Class Publicos
         Get
             ' Compared as text with "True" instead of parsed. An unrecognised value gives
             ' False rather than an exception.
-            Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.LiquidaAlquilerExpensasSeparado, Boolean.FalseString) = Boolean.TrueString
+            Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSLIQUIDAALQUILEREXPENSASSEPARADO, Boolean.FalseString) = Boolean.TrueString
         End Get
     End Property
 
@@ -1137,48 +1137,48 @@ Public Class Publicos
                 ' ToHtml of a named colour gives its name, which FromHtml reads back. Stored
                 ' values may be names or #RRGGBB, such as #FF0000 for red. Empty text gives
                 ' Color.Empty, and unknown text throws.
-                Return Drawing.ColorTranslator.FromHtml(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.ColorBotadas.ToString, Drawing.ColorTranslator.ToHtml(System.Drawing.Color.Green)))
+                Return Drawing.ColorTranslator.FromHtml(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.TABLERODEPARTIDASBCOLORBOTADAS.ToString, Drawing.ColorTranslator.ToHtml(System.Drawing.Color.Green)))
             End Get
         End Property
         Public Shared ReadOnly Property ColorEnProceso() As Drawing.Color
             Get
-                Return Drawing.ColorTranslator.FromHtml(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.ColorEnProceso.ToString, Drawing.ColorTranslator.ToHtml(System.Drawing.Color.Yellow)))
+                Return Drawing.ColorTranslator.FromHtml(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.TABLERODEPARTIDASBCOLORENPROCESO.ToString, Drawing.ColorTranslator.ToHtml(System.Drawing.Color.Yellow)))
             End Get
         End Property
         Public Shared ReadOnly Property ColorPendientes() As Drawing.Color
             Get
-                Return Drawing.ColorTranslator.FromHtml(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.ColorPendientes.ToString, Drawing.ColorTranslator.ToHtml(System.Drawing.Color.Red)))
+                Return Drawing.ColorTranslator.FromHtml(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.TABLERODEPARTIDASBCOLORPENDIENTES.ToString, Drawing.ColorTranslator.ToHtml(System.Drawing.Color.Red)))
             End Get
         End Property
         Public Shared ReadOnly Property ColorTituloNaves() As Drawing.Color
             Get
-                Return Drawing.ColorTranslator.FromHtml(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.ColorTituloNaves.ToString, Drawing.ColorTranslator.ToHtml(System.Drawing.Color.Blue)))
+                Return Drawing.ColorTranslator.FromHtml(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.TABLERODEPARTIDASBCOLORTITULONAVES.ToString, Drawing.ColorTranslator.ToHtml(System.Drawing.Color.Blue)))
             End Get
         End Property
         Public Shared ReadOnly Property ColorTituloVentana() As Drawing.Color
             Get
-                Return Drawing.ColorTranslator.FromHtml(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.ColorTituloVentana.ToString, Drawing.ColorTranslator.ToHtml(System.Drawing.Color.White)))
+                Return Drawing.ColorTranslator.FromHtml(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.TABLERODEPARTIDASBCOLORTITULOVENTANAS.ToString, Drawing.ColorTranslator.ToHtml(System.Drawing.Color.White)))
             End Get
         End Property
 
         Public Shared ReadOnly Property ForColorBotadas() As Drawing.Color
             Get
-                Return Drawing.ColorTranslator.FromHtml(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.ForColorBotadas.ToString, Drawing.ColorTranslator.ToHtml(System.Drawing.Color.White)))
+                Return Drawing.ColorTranslator.FromHtml(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.TABLERODEPARTIDASFCOLORBOTADAS.ToString, Drawing.ColorTranslator.ToHtml(System.Drawing.Color.White)))
             End Get
         End Property
         Public Shared ReadOnly Property ForColorEnProceso() As Drawing.Color
             Get
-                Return Drawing.ColorTranslator.FromHtml(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.ForColorEnProceso.ToString, Drawing.ColorTranslator.ToHtml(System.Drawing.Color.Black)))
+                Return Drawing.ColorTranslator.FromHtml(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.TABLERODEPARTIDASFCOLORENPROCESO.ToString, Drawing.ColorTranslator.ToHtml(System.Drawing.Color.Black)))
             End Get
         End Property
         Public Shared ReadOnly Property ForColorPendientes() As Drawing.Color
             Get
-                Return Drawing.ColorTranslator.FromHtml(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.ForColorPendientes.ToString, Drawing.ColorTranslator.ToHtml(System.Drawing.Color.White)))
+                Return Drawing.ColorTranslator.FromHtml(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.TABLERODEPARTIDASFCOLORPENDIENTES.ToString, Drawing.ColorTranslator.ToHtml(System.Drawing.Color.White)))
             End Get
         End Property
         Public Shared ReadOnly Property ForColorTituloNaves() As Drawing.Color
             Get
-                Return Drawing.ColorTranslator.FromHtml(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.ForColorTituloNaves.ToString, Drawing.ColorTranslator.ToHtml(System.Drawing.Color.White)))
+                Return Drawing.ColorTranslator.FromHtml(New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.TABLERODEPARTIDASFCOLORTITULONAVES.ToString, Drawing.ColorTranslator.ToHtml(System.Drawing.Color.White)))
             End Get
         End Property
     End Class

@@ -120,7 +120,7 @@ Public Class ReservasDeBotado
 
     Private Sub bscCodigoCliente_BuscadorClick() Handles bscCodigoCliente.BuscadorClick
         Try
-            Dim _clientes As New Clientes
+            Dim _clientes As New Reglas.Clientes
             _publicos.PreparaGrillaClientes2(bscCodigoCliente)
             ' An empty box searches with -1. Text that is not a number makes Long.Parse throw, and
             ' the Catch below shows the message.
@@ -151,7 +151,7 @@ Public Class ReservasDeBotado
 
     Private Sub bscNombreCliente_BuscadorClick() Handles bscNombreCliente.BuscadorClick
         Try
-            Dim _clientes As New Clientes
+            Dim _clientes As New Reglas.Clientes
             _publicos.PreparaGrillaClientes2(bscNombreCliente)
             bscNombreCliente.Datos = _clientes.GetFiltradoPorNombre(bscNombreCliente.Text)
         Catch ex As Exception
@@ -176,7 +176,7 @@ Public Class ReservasDeBotado
 
     Public Sub bscCodigoTimonel_BuscadorClick() Handles bscCodigoTimonel.BuscadorClick
         Try
-            Dim _clientes As New Clientes
+            Dim _clientes As New Reglas.Clientes
             _publicos.PreparaGrillaClientes2(bscCodigoTimonel)
 
             Dim codCliente As Long = -1
@@ -210,7 +210,7 @@ Public Class ReservasDeBotado
 
     Private Sub bscNombreTimonel_BuscadorClick() Handles bscNombreTimonel.BuscadorClick
         Try
-            Dim _clientes As New Clientes
+            Dim _clientes As New Reglas.Clientes
             _publicos.PreparaGrillaClientes2(bscNombreTimonel)
 
             If Publicos.ReservaPermiteTimonelSinCarnet Then
@@ -269,7 +269,7 @@ Public Class ReservasDeBotado
         ' The client is filled in as helmsman when licences are not required or the client has a
         ' licence number. The like flag is restored afterwards so that later manual searches keep
         ' their mode.
-        If Publicos.ReservaPermiteTimonelSinCarnet Or Not String.IsNullOrEmpty(New Clientes().GetUno(_embarcacionCliente.IdCliente).NumeroCarnetTimonel) Then
+        If Publicos.ReservaPermiteTimonelSinCarnet Or Not String.IsNullOrEmpty(New Reglas.Clientes().GetUno(_embarcacionCliente.IdCliente).NumeroCarnetTimonel) Then
             bscCodigoTimonel.Text = bscCodigoCliente.Text
             Dim _esLike As Boolean = _tipoLikeParaTimonel
             _tipoLikeParaTimonel = False
@@ -372,7 +372,7 @@ Public Class ReservasDeBotado
     ''' </summary>
     Private Sub CargarEmbarcaciones()
         Try
-            Dim daoEmbarcaciones As New Embarcaciones
+            Dim daoEmbarcaciones As New Reglas.Embarcaciones
             grbCliente.Enabled = False
             dgvEmbarcaciones.DataSource = daoEmbarcaciones.GetPorCodigoCliente(Long.Parse(bscCodigoCliente.Text), Embarcacion.Situaciones.ACTIVA.ToString, True)
             Dim columnasVisibles As New Dictionary(Of String, String)
@@ -518,7 +518,7 @@ Public Class ReservasDeBotado
     ''' </summary>
     Private Function ValidarReserva() As Boolean
         Dim sistemaActual As Sistema = Publicos.GetSistema()
-        Dim daoEmbarcacion As New Embarcaciones
+        Dim daoEmbarcacion As New Reglas.Embarcaciones
         Dim embarcacionSeleccionada = daoEmbarcacion.GetUno(Long.Parse(dgvEmbarcaciones.ActiveRow.Cells("IdEmbarcacion").Value.ToString))
 
         ' A boat whose Cama id is 0 cannot be booked.
@@ -610,7 +610,7 @@ Public Class ReservasDeBotado
         End If
 
 
-        Dim daoParametros As New Parametros
+        Dim daoParametros As New Reglas.Parametros
         Dim diferenciaEntreSalidas As Double = Publicos.ReservaTiempoEntreSalidas
 
         ' Checks the new trip against each booking of the same boat. All comparisons are
@@ -762,7 +762,7 @@ Public Class ReservasDeBotado
 
                 ' The helmsman is loaded again through a code search, which refreshes the licence
                 ' fields.
-                bscCodigoTimonel.Text = New Clientes().GetUno(Long.Parse(e.Row.Cells(Reserva.Columnas.IdTimonel.ToString).Value.ToString)).CodigoCliente.ToString
+                bscCodigoTimonel.Text = New Reglas.Clientes().GetUno(Long.Parse(e.Row.Cells(Reserva.Columnas.IdTimonel.ToString).Value.ToString)).CodigoCliente.ToString
                 bscCodigoTimonel.PresionarBoton()
                 lblIdReserva.Visible = True
                 txtIdReserva.Visible = True

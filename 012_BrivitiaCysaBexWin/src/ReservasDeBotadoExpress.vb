@@ -123,7 +123,7 @@ Public Class ReservasDeBotadoExpress
     Me.TryCatched(
       Sub()
         _publicos.PreparaGrillaEmbarcaciones(bscCodigoEmbarcacion)
-        bscCodigoEmbarcacion.Datos = New Embarcaciones().GetPorCodigo(bscCodigoEmbarcacion.Text)
+        bscCodigoEmbarcacion.Datos = New Reglas.Embarcaciones().GetPorCodigo(bscCodigoEmbarcacion.Text)
       End Sub)
   End Sub
 
@@ -131,7 +131,7 @@ Public Class ReservasDeBotadoExpress
     Me.TryCatched(
       Sub()
         _publicos.PreparaGrillaEmbarcaciones(bscNombreEmbarcacion)
-        bscNombreEmbarcacion.Datos = New Embarcaciones().GetFiltradoPorNombre(bscNombreEmbarcacion.Text)
+        bscNombreEmbarcacion.Datos = New Reglas.Embarcaciones().GetFiltradoPorNombre(bscNombreEmbarcacion.Text)
       End Sub)
   End Sub
 
@@ -150,7 +150,7 @@ Public Class ReservasDeBotadoExpress
         _publicos.PreparaGrillaClientes2(bscCodigoCliente)
         ' Non-numeric text falls back to 0, the same code CargarEmbarcacion passes when counting
         ' the boat's clients.
-        bscCodigoCliente.Datos = New Clientes().GetFiltradoPorCodigoEmbarcacion(bscCodigoCliente.Text.ValorNumericoPorDefecto(0L), _idEmbarcacion)
+        bscCodigoCliente.Datos = New Reglas.Clientes().GetFiltradoPorCodigoEmbarcacion(bscCodigoCliente.Text.ValorNumericoPorDefecto(0L), _idEmbarcacion)
       End Sub)
   End Sub
 
@@ -158,7 +158,7 @@ Public Class ReservasDeBotadoExpress
     Me.TryCatched(
       Sub()
         _publicos.PreparaGrillaClientes2(bscNombreCliente)
-        bscNombreCliente.Datos = New Clientes().GetFiltradoPorNombreEmbarcacion(bscNombreCliente.Text, _idEmbarcacion)
+        bscNombreCliente.Datos = New Reglas.Clientes().GetFiltradoPorNombreEmbarcacion(bscNombreCliente.Text, _idEmbarcacion)
       End Sub)
   End Sub
 
@@ -185,9 +185,9 @@ Public Class ReservasDeBotadoExpress
         ' This setting decides whether any client may be searched as helmsman or only clients
         ' registered as helmsmen.
         If Publicos.ReservaPermiteTimonelSinCarnet Then
-          bscCodigoTimonel.Datos = New Clientes().GetFiltradoPorCodigo(codigoTim, True)
+          bscCodigoTimonel.Datos = New Reglas.Clientes().GetFiltradoPorCodigo(codigoTim, True)
         Else
-          bscCodigoTimonel.Datos = New Clientes().GetFiltradoPorCodigoTimonel(codigoTim, True)
+          bscCodigoTimonel.Datos = New Reglas.Clientes().GetFiltradoPorCodigoTimonel(codigoTim, True)
         End If
       End Sub)
   End Sub
@@ -197,9 +197,9 @@ Public Class ReservasDeBotadoExpress
       Sub()
         _publicos.PreparaGrillaClientes2(bscNombreTimonel)
         If Publicos.ReservaPermiteTimonelSinCarnet Then
-          bscNombreTimonel.Datos = New Clientes().GetFiltradoPorNombre(bscNombreTimonel.Text)
+          bscNombreTimonel.Datos = New Reglas.Clientes().GetFiltradoPorNombre(bscNombreTimonel.Text)
         Else
-          bscNombreTimonel.Datos = New Clientes().GetFiltradoPorNombreTimonel(bscNombreTimonel.Text)
+          bscNombreTimonel.Datos = New Reglas.Clientes().GetFiltradoPorNombreTimonel(bscNombreTimonel.Text)
         End If
       End Sub)
   End Sub
@@ -264,7 +264,7 @@ Public Class ReservasDeBotadoExpress
 
       ' With exactly one client linked to the boat, the client search runs on its own. Otherwise
       ' staff pick one.
-      If New Clientes().GetFiltradoPorCodigoEmbarcacion(0, _idEmbarcacion).Rows.Count = 1 Then
+      If New Reglas.Clientes().GetFiltradoPorCodigoEmbarcacion(0, _idEmbarcacion).Rows.Count = 1 Then
         Me.bscCodigoCliente.PresionarBoton()
       Else
         Me.bscCodigoCliente.Focus()
@@ -423,7 +423,7 @@ Public Class ReservasDeBotadoExpress
       controlReservas.Insertar(r)
 
       'CARGO BOTADOS PENDIENTES PARA BOTADO EXPRESS
-      Dim ctrlEmbarcaciones As New Embarcaciones
+      Dim ctrlEmbarcaciones As New Reglas.Embarcaciones
       Dim ctrlNaves As New Brivitia.Reglas.Naves
       Dim emb = ctrlEmbarcaciones.GetUno(_idEmbarcacion)
       ctrlNaves.GetUno(emb.Cama.IdNave)
@@ -497,7 +497,7 @@ Public Class ReservasDeBotadoExpress
         End Select
       End If
 
-      Dim emb = New Embarcaciones().GetUno(_idEmbarcacion)
+      Dim emb = New Reglas.Embarcaciones().GetUno(_idEmbarcacion)
       ' A berth is required because GrabarReserva reads emb.Cama.IdNave for the pending-launches
       ' list.
       If emb.Cama.IdCama = 0 Then

@@ -70,14 +70,14 @@ Public Class RetiroDeEmbarcaciones
         Me.TryCatched(
             Sub()
                 _publicos.PreparaGrillaEmbarcaciones(bscCodigoEmbarcacion)
-                bscCodigoEmbarcacion.Datos = New Embarcaciones().GetPorCodigo(bscCodigoEmbarcacion.Text)
+                bscCodigoEmbarcacion.Datos = New Reglas.Embarcaciones().GetPorCodigo(bscCodigoEmbarcacion.Text)
             End Sub)
     End Sub
     Private Sub bscNombreEmbarcacion_BuscadorClick() Handles bscNombreEmbarcacion.BuscadorClick
         Me.TryCatched(
             Sub()
                 _publicos.PreparaGrillaEmbarcaciones(bscNombreEmbarcacion)
-                bscNombreEmbarcacion.Datos = New Embarcaciones().GetFiltradoPorNombre(bscNombreEmbarcacion.Text)
+                bscNombreEmbarcacion.Datos = New Reglas.Embarcaciones().GetFiltradoPorNombre(bscNombreEmbarcacion.Text)
             End Sub)
     End Sub
     ''' <summary>
@@ -95,7 +95,7 @@ Public Class RetiroDeEmbarcaciones
         Me.TryCatched(
             Sub()
                 _publicos.PreparaGrillaEmbarcaciones(bscMatriculaEmbarcacion)
-                bscMatriculaEmbarcacion.Datos = New Embarcaciones().GetPorMatricula(bscMatriculaEmbarcacion.Text)
+                bscMatriculaEmbarcacion.Datos = New Reglas.Embarcaciones().GetPorMatricula(bscMatriculaEmbarcacion.Text)
             End Sub)
     End Sub
 
@@ -274,7 +274,7 @@ Public Class RetiroDeEmbarcaciones
 
         ' The last withdrawal is fetched for every boat, rented ones included, only to preselect
         ' its client.
-        Dim retiro As Retiro = (New Embarcaciones()).GetRetiroPorEmbarcacion(Long.Parse(dr.Cells("IdEmbarcacion").Value.ToString))
+        Dim retiro As Retiro = (New Reglas.Embarcaciones()).GetRetiroPorEmbarcacion(Long.Parse(dr.Cells("IdEmbarcacion").Value.ToString))
 
         cmbClientes.SelectedValue = retiro.IdCliente
         cmbClientes.Enabled = True
@@ -284,7 +284,7 @@ Public Class RetiroDeEmbarcaciones
     End Sub
 
     Private Sub CargarRetiroAnterior(ByVal IdEmbarcacion As Long)
-        Dim emb As New Embarcaciones
+        Dim emb As New Reglas.Embarcaciones
         Dim ingreso = emb.GetRecepcionPorEmbarcacion(IdEmbarcacion)
         Dim retiro = emb.GetRetiroPorEmbarcacion(IdEmbarcacion)
 
@@ -353,7 +353,7 @@ Public Class RetiroDeEmbarcaciones
 
     Private Sub CargarFotoEmbarcacion(ByVal IdEmbarcacion As Long)
         Dim oEmbarcacion As Embarcacion
-        oEmbarcacion = (New Embarcaciones).GetUno(IdEmbarcacion)
+        oEmbarcacion = (New Reglas.Embarcaciones).GetUno(IdEmbarcacion)
 
         If oEmbarcacion.Fotos.Count > 0 Then
             ' Only the first stored photo is shown.
@@ -418,7 +418,7 @@ Public Class RetiroDeEmbarcaciones
         ' TryCatched.
         tsbGrabar.Enabled = False
 
-        Dim bllEmb As New Embarcaciones
+        Dim bllEmb As New Reglas.Embarcaciones
         Dim oRetiro As New Retiro
 
         With oRetiro
