@@ -90,9 +90,9 @@ Public Class ClientesABM
         ' pos starts at 0, and the same variable is passed to every helper call below. Inserting
         ' or reordering calls changes what each later call receives.
         Dim pos As Integer
-        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.Codigo.ToString()), "Codigo", pos, 80).Header.Fixed = True
+        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.CodigoCliente.ToString()), "Codigo", pos, 80).Header.Fixed = True
         Brivitia.Win.Ayudante.Grilla.OcultoPosicion(band.Columns(Entidades.Cliente.Columnas.IdCliente.ToString()), True, pos)
-        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.Nombre.ToString()), "Nombre", pos, 200).Header.Fixed = True
+        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.NombreCliente.ToString()), "Nombre", pos, 200).Header.Fixed = True
         ' Columns named by literal strings are not checked against Entidades.Cliente.Columnas.
         ' They must exist in the loaded table under exactly these names.
         Brivitia.Win.Ayudante.Grilla.OcultoPosicion(band.Columns("IdCategoria"), True, pos)
@@ -100,10 +100,10 @@ Public Class ClientesABM
         Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.IdTipoPersona.ToString()), "T.P.", pos, 40, HAlign.Center)
         ' N0 shows a whole number with group separators. For example, 1234.5 shows as 1,235 in a
         ' culture that uses commas.
-        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.Capital.ToString()), "Acciones", pos, 70, HAlign.Center, False, "N0")
-        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.Saldo.ToString()), "Camas Asig.", pos, 80, HAlign.Center)
-        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.Aportes.ToString()), "Saldo Acc.", pos, 70, HAlign.Center, False, "N0")
-        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.FirmaMandato.ToString()), "Firma Mandato", pos, 70, HAlign.Center, False, "dd/MM/yyyy")
+        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.AccionesAdquiridas.ToString()), "Acciones", pos, 70, HAlign.Center, False, "N0")
+        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.CamasAsignadas.ToString()), "Camas Asig.", pos, 80, HAlign.Center)
+        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.SaldoAcciones.ToString()), "Saldo Acc.", pos, 70, HAlign.Center, False, "N0")
+        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.FechaFirmaMandato.ToString()), "Firma Mandato", pos, 70, HAlign.Center, False, "dd/MM/yyyy")
 
         Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.ApellidoMaterno.ToString()), "Apellido Materno", pos, 120)
         Brivitia.Win.Ayudante.Grilla.OcultoPosicion(band.Columns("IdCategoriaFiscal"), True, pos)
@@ -126,71 +126,61 @@ Public Class ClientesABM
         Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns("SiMovilClave"), "Clave SiMovil", pos, 80, HAlign.Left, True)
         ' For a numeric value, this pattern shows 20123456789 as 20-12345678-9.
         Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.Cuit.ToString()), "CUIT", pos, 100, HAlign.Center, False, "##-########-#")
-        Brivitia.Win.Ayudante.Grilla.OcultoPosicion(band.Columns(Entidades.Cliente.Columnas.IdCategoriaIva.ToString()), True, pos)
-        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.NombreCategoriaIva.ToString()), "Estado Civil", pos, 120)
-        Brivitia.Win.Ayudante.Grilla.OcultoPosicion(band.Columns(Entidades.Cliente.Columnas.IdPais.ToString()), True, pos)
-        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.NombrePais.ToString()), "Nacionalidad", pos, 120)
-        Brivitia.Win.Ayudante.Grilla.OcultoPosicion(band.Columns(Entidades.Cliente.Columnas.IdConyuge.ToString()), True, pos)
-        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.CodigoConyuge.ToString()), "Cod. Cony.", pos, 80, , False)
-        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.NombreConyuge.ToString()), "Nombre Conyuge", pos, 200)
-        Brivitia.Win.Ayudante.Grilla.OcultoPosicion(band.Columns(Entidades.Cliente.Columnas.IdGnc.ToString()), True, pos)
-        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.NombreGnc.ToString()), "Tipo Timonel", pos, 120, HAlign.Left)
-        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.CodigoCarnet.ToString()), "Nro. Carnet", pos, 120)
+        Brivitia.Win.Ayudante.Grilla.OcultoPosicion(band.Columns(Entidades.Cliente.Columnas.IdEstadoCivil.ToString()), True, pos)
+        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.NombreEstadoCivil.ToString()), "Estado Civil", pos, 120)
+        Brivitia.Win.Ayudante.Grilla.OcultoPosicion(band.Columns(Entidades.Cliente.Columnas.IdNacionalidad.ToString()), True, pos)
+        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.NombreNacionalidad.ToString()), "Nacionalidad", pos, 120)
+        Brivitia.Win.Ayudante.Grilla.OcultoPosicion(band.Columns(Entidades.Cliente.Columnas.IdClienteConyuge.ToString()), True, pos)
+        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.CodigoClienteConyuge.ToString()), "Cod. Cony.", pos, 80, , False)
+        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.NombreClienteConyuge.ToString()), "Nombre Conyuge", pos, 200)
+        Brivitia.Win.Ayudante.Grilla.OcultoPosicion(band.Columns(Entidades.Cliente.Columnas.IdTipoTimonel.ToString()), True, pos)
+        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.NombreTipoTimonel.ToString()), "Tipo Timonel", pos, 120, HAlign.Left)
+        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.NumeroCarnetTimonel.ToString()), "Nro. Carnet", pos, 120)
 
         Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.FechaEstatuto.ToString()), "Estatuto", pos, 70, HAlign.Center, False, "dd/MM/yyyy")
-        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.FechaActaDesignacionCitacion.ToString()), "Acta D.C.", pos, 70, HAlign.Center, False, "dd/MM/yyyy")
+        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.FechaActaDistribucionCargos.ToString()), "Acta D.C.", pos, 70, HAlign.Center, False, "dd/MM/yyyy")
         Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.FechaPoder.ToString()), "Poder", pos, 70, HAlign.Center, False, "dd/MM/yyyy")
-        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.FechaConstitucionSociedad.ToString()), "C. Social", pos, 70, HAlign.Center, False, "dd/MM/yyyy")
+        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.FechaContratoSocial.ToString()), "C. Social", pos, 70, HAlign.Center, False, "dd/MM/yyyy")
         Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.FechaDesignacionGerente.ToString()), "D. Gerente", pos, 70, HAlign.Center, False, "dd/MM/yyyy")
-        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.ObservacionEncabezado.ToString()), "Observación", pos, 200)
+        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.Observacion.ToString()), "Observación", pos, 200)
         Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.Notificacion.ToString()), "Notificación", pos, 200)
         Brivitia.Win.Ayudante.Grilla.OcultoPosicion(band.Columns("IdCobrador"), True, pos)
         Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns("NombreEmpleado"), "Cobrador", pos, 100)
         Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.Cbu.ToString()), "CBU", pos, 200)
-        Brivitia.Win.Ayudante.Grilla.OcultoPosicion(band.Columns(Entidades.Cliente.Columnas.IdRubroCliente.ToString()), True, pos)
-        Brivitia.Win.Ayudante.Grilla.OcultoPosicion(band.Columns(Entidades.Cliente.Columnas.NombreRubroCliente.ToString()), True, pos)
-        Brivitia.Win.Ayudante.Grilla.OcultoPosicion(band.Columns(Entidades.Cliente.Columnas.Credito.ToString()), True, pos)
+        Brivitia.Win.Ayudante.Grilla.OcultoPosicion(band.Columns(Entidades.Cliente.Columnas.LimiteDeCredito.ToString()), True, pos)
         Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.FechaAlta.ToString()), "Alta", pos, 70, HAlign.Center, False, "dd/MM/yyyy")
         Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.Estado.ToString()), "Estado", pos, 70)
         Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.Activo.ToString()), "Activo", pos, 40)
-        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.ClientePublicaWeb.ToString()), "Publicar en Web", pos, 40)
-        Brivitia.Win.Ayudante.Grilla.OcultoPosicion(band.Columns(Entidades.Cliente.Columnas.DebitoAutomatico.ToString()), True, pos)
-        Brivitia.Win.Ayudante.Grilla.OcultoPosicion(band.Columns(Entidades.Cliente.Columnas.IdModalidadPagoDebitoAutomatico.ToString()), True, pos)
-        Brivitia.Win.Ayudante.Grilla.OcultoPosicion(band.Columns(Entidades.Cliente.Columnas.NombreModalidadPagoDebitoAutomatico.ToString()), True, pos)
+        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.PublicarEnWeb.ToString()), "Publicar en Web", pos, 40)
         Brivitia.Win.Ayudante.Grilla.OcultoPosicion(band.Columns("CodigoClienteCtaCte"), True, pos)
         Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns("CodigoClienteCtaCte"), "Cod.Cliente Cta.Cte.", pos, 100)
         Brivitia.Win.Ayudante.Grilla.OcultoPosicion(band.Columns("NombreClienteCtaCte"), True, pos)
         Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns("NombreClienteCtaCte"), "Nombre CLiente Cta.Cte.", pos, 150)
-        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.IdentificadorCredencial.ToString()), "Ident. Cred.", pos, 80)
+        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.IdentificacionCred.ToString()), "Ident. Cred.", pos, 80)
         Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.FechaVtoCredencial.ToString()), "Vto Credencial", pos, 70, HAlign.Center, False, "dd/MM/yyyy")
-        Brivitia.Win.Ayudante.Grilla.OcultoPosicion(band.Columns(Entidades.Cliente.Columnas.IdCategoriaCredencial.ToString()), True, pos)
-        Brivitia.Win.Ayudante.Grilla.OcultoPosicion(band.Columns(Entidades.Cliente.Columnas.CreditoCapacidadAprobada.ToString()), True, pos)
-        Brivitia.Win.Ayudante.Grilla.OcultoPosicion(band.Columns(Entidades.Cliente.Columnas.CreditoObservacion.ToString()), True, pos)
-        Brivitia.Win.Ayudante.Grilla.OcultoPosicion(band.Columns(Entidades.Cliente.Columnas.CreditoTope.ToString()), True, pos)
-        Brivitia.Win.Ayudante.Grilla.OcultoPosicion(band.Columns(Entidades.Cliente.Columnas.CreditoFechaVto.ToString()), True, pos)
-        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.Cuit_CuentaBancaria.ToString()), "Cuit Cta.Bancaria", pos, 80)
+        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.CuitCtaBancaria.ToString()), "Cuit Cta.Bancaria", pos, 80)
 
         ' Inline filter cells are added only for the columns listed here.
-        Brivitia.Win.Ayudante.Grilla.AgregarFiltroEnLinea(Me.dgvDatos, Entidades.Cliente.Columnas.Nombre.ToString(), Entidades.Cliente.Columnas.FilIdEstadoCliente.ToString(),
-                                                           Entidades.Cliente.Columnas.FilIdTipoEstadoCliente.ToString(), Entidades.Cliente.Columnas.Codigo.ToString(), Entidades.Cliente.Columnas.Observacion.ToString(), Entidades.Cliente.Columnas.CbuAlias.ToString())
+        Brivitia.Win.Ayudante.Grilla.AgregarFiltroEnLinea(Me.dgvDatos, Entidades.Cliente.Columnas.NombreCliente.ToString(), Entidades.Cliente.Columnas.Estado.ToString(),
+                                                           Entidades.Cliente.Columnas.Activo.ToString(), Entidades.Cliente.Columnas.CodigoCliente.ToString(), Entidades.Cliente.Columnas.Observacion.ToString(), Entidades.Cliente.Columnas.CBU.ToString())
 
         With Me.dgvDatos.DisplayLayout.Bands(0)
             ' With no operator dropdown, the user cannot pick an operator for these filter
             ' columns, so the filter uses the column's default operator.
-            .Columns(Entidades.Cliente.Columnas.FilIdTipoEstadoCliente.ToString).FilterOperandDropDownItems = FilterOperandDropDownItems.None
+            .Columns(Entidades.Cliente.Columnas.Activo.ToString).FilterOperandDropDownItems = FilterOperandDropDownItems.None
             .Columns(Entidades.Cliente.Columnas.IdCliente.ToString).FilterOperandDropDownItems = FilterOperandDropDownItems.None
-            .Columns(Entidades.Cliente.Columnas.FilIdEstadoCliente.ToString).FilterOperandDropDownItems = FilterOperandDropDownItems.None
+            .Columns(Entidades.Cliente.Columnas.Estado.ToString).FilterOperandDropDownItems = FilterOperandDropDownItems.None
         End With
 
         Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.NivelAutorizacion.ToString()), "Nivel Autorizacion", pos, 85, HAlign.Center)
 
         Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.IdCuentaContable.ToString()), "Cuenta", pos, 90)
-        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns("NombreCuentaContable"), "Nombre Cuenta", pos, 200)
+        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns("NombreCuenta"), "Nombre Cuenta", pos, 200)
         ' Without the accounting module, the account columns are still positioned and formatted
         ' above but stay hidden. They remain in the data.
         If Not Publicos.TieneModuloContabilidad Then
             band.Columns(Entidades.Cliente.Columnas.IdCuentaContable.ToString()).Hidden = True
-            band.Columns("NombreCuentaContable").Hidden = True
+            band.Columns("NombreCuenta").Hidden = True
         End If
 
     End Sub

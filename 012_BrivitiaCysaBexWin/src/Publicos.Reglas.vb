@@ -1154,9 +1154,9 @@ Partial Public Class Publicos
         Public Shared ReadOnly Property ExpensasPeriodoFactura() As String
             Get
                 ' The defaults are member names of
-                ' Reglas.Publicos.CargosConceptos.PeriodoFacturacionEnum: ACTUAL here,
-                ' SIGUIENTE for rentals.
-                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSEXPENSASPERIODOFACTURA.ToString, Reglas.Publicos.CargosConceptos.PeriodoFacturacionEnum.ACTUAL.ToString)
+                ' Reglas.Publicos.CargosConceptos.PeriodoFacturacionEnum: PeriodoActual here,
+                ' PeriodoSiguiente for rentals.
+                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSEXPENSASPERIODOFACTURA.ToString, Reglas.Publicos.CargosConceptos.PeriodoFacturacionEnum.PeriodoActual.ToString)
             End Get
         End Property
 
@@ -1183,7 +1183,7 @@ Partial Public Class Publicos
         End Property
         Public Shared ReadOnly Property AlquileresPeriodoFactura() As String
             Get
-                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSALQUILERESPERIODOFACTURA.ToString, Reglas.Publicos.CargosConceptos.PeriodoFacturacionEnum.SIGUIENTE.ToString)
+                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSALQUILERESPERIODOFACTURA.ToString, Reglas.Publicos.CargosConceptos.PeriodoFacturacionEnum.PeriodoSiguiente.ToString)
             End Get
         End Property
         Public Shared ReadOnly Property LiquidoImporte() As String
@@ -1193,12 +1193,12 @@ Partial Public Class Publicos
         End Property
         Public Shared ReadOnly Property LiquidoFechaFactura() As String
             Get
-                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSLIQUIDOFECHAFACTURA.ToString, Reglas.Publicos.CargosConceptos.FechaFacturacionEnum.ActualXLiquidacion.ToString)
+                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSLIQUIDOFECHAFACTURA.ToString, Reglas.Publicos.CargosConceptos.FechaFacturacionEnum.UltimoDiaPeriodoActual.ToString)
             End Get
         End Property
         Public Shared ReadOnly Property LiquidoPeriodoFactura() As String
             Get
-                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSLIQUIDOPERIODOFACTURA.ToString, Reglas.Publicos.CargosConceptos.PeriodoFacturacionEnum.ACTUAL.ToString)
+                Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSLIQUIDOPERIODOFACTURA.ToString, Reglas.Publicos.CargosConceptos.PeriodoFacturacionEnum.PeriodoActual.ToString)
             End Get
         End Property
         Public Shared ReadOnly Property GeneraItemGastosAdministrativosCero() As Boolean
