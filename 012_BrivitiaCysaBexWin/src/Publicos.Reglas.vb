@@ -3,6 +3,8 @@ Imports Brivitia.Reglas
 Imports Brivitia.Controles
 
 Partial Public Class Publicos
+    ' The rules' parameter accessors (Reglas.Publicos) are read through this class too.
+    Inherits Brivitia.CysaBex.Reglas.Publicos
 
     ''' <summary>
     ''' Every parameter in this file is read through a new Reglas.Parametros on each access.

@@ -8,8 +8,6 @@ Imports System.Net
 ''' are instance members, not Shared, so calling them needs a Publicos instance.
 ''' </summary>
 Public Class Publicos
-    ' The rules' parameter accessors (Reglas.Publicos) are read through this class too.
-    Inherits Brivitia.CysaBex.Reglas.Publicos
 
 #Region "Recupero SMTP, Luego moverlo cuando exista un Modulo Comprobadores"
 
