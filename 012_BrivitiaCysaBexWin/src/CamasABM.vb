@@ -65,7 +65,7 @@ Public Class CamasABM
             Grilla.FormatearColumna(.Columns(Entidades.Cama.Columnas.nombre_corto.ToString), "Código", pos, 85, HAlign.Center, , , )
             Grilla.OcultoPosicion(.Columns(Entidades.Cama.Columnas.IdNave.ToString), True, pos)
 
-            Grilla.FormatearColumna(.Columns(Brivitia.Entidades.Nave.Columnas.NaveDescripcion.ToString), "Nave", pos, 100, HAlign.Left, , , )
+            Grilla.FormatearColumna(.Columns(Brivitia.Entidades.Nave.Columnas.NombreNave.ToString), "Nave", pos, 100, HAlign.Left, , , )
             Grilla.FormatearColumna(.Columns(Entidades.Cama.Columnas.Lado.ToString), "Lado", pos, 50, HAlign.Center, , , )
             Grilla.FormatearColumna(.Columns(Entidades.Cama.Columnas.Fila.ToString), "Fila", pos, 50, HAlign.Center, , , )
             Grilla.FormatearColumna(.Columns(Entidades.Cama.Columnas.Columna.ToString), "Columna", pos, 50, HAlign.Center, , , )
@@ -87,10 +87,10 @@ Public Class CamasABM
             Grilla.FormatearColumna(.Columns(Entidades.Cama.Columnas.VigenciaHastaAlquilerCama.ToString), "Alquiler Hasta", pos, 95, HAlign.Center, , , )
 
             Grilla.OcultoPosicion(.Columns(Entidades.Cama.Columnas.IdGrupoCama.ToString), True, pos)
-            Grilla.FormatearColumna(.Columns(Brivitia.Entidades.GrupoCama.Columnas.GrupoCamaDescripcion.ToString), "Grupo de Camas", pos, 140, HAlign.Left, , , )
+            Grilla.FormatearColumna(.Columns(Brivitia.Entidades.GrupoCama.Columnas.NombreGrupoCama.ToString), "Grupo de Camas", pos, 140, HAlign.Left, , , )
             ' Set after the formatting calls so this rule has the last word on whether the group
             ' column shows: only when ExpensasRegistraComprasPor equals the GrupoCama enum name.
-            .Columns(Brivitia.Entidades.GrupoCama.Columnas.GrupoCamaDescripcion.ToString).Hidden = Publicos.ExpensasRegistraComprasPor <> CysaBex.Reglas.Publicos.ExpensasRegistraComprasPorEnum.GrupoCama.ToString
+            .Columns(Brivitia.Entidades.GrupoCama.Columnas.NombreGrupoCama.ToString).Hidden = Publicos.ExpensasRegistraComprasPor <> CysaBex.Reglas.Publicos.ExpensasRegistraComprasPorEnum.GrupoCama.ToString
 
             ' Literal key outside the Columnas enum; it must match the column name in the data
             ' source.

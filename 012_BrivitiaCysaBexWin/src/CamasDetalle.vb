@@ -117,12 +117,12 @@ Public Class CamasDetalle
 
                           'Visibilidad del GrupoCama
                           cmbGrupoCama.Visible = chbSeUtilizaEnCargos.Checked _
-                                                 And Publicos.ExpensasRegistraComprasPor = Publicos.ExpensasRegistraComprasPorEnum.Grupos.ToString()
+                                                 And Publicos.ExpensasRegistraComprasPor = Publicos.ExpensasRegistraComprasPorEnum.GrupoCama.ToString()
                           cmbGrupoCama.LabelAsoc.Visible = chbSeUtilizaEnCargos.Checked _
-                                                           And Publicos.ExpensasRegistraComprasPor = Publicos.ExpensasRegistraComprasPorEnum.Grupos.ToString()
+                                                           And Publicos.ExpensasRegistraComprasPor = Publicos.ExpensasRegistraComprasPorEnum.GrupoCama.ToString()
 
                           If chbSeUtilizaEnCargos.Checked _
-                              And Publicos.ExpensasRegistraComprasPor = Publicos.ExpensasRegistraComprasPorEnum.Grupos.ToString() Then
+                              And Publicos.ExpensasRegistraComprasPor = Publicos.ExpensasRegistraComprasPorEnum.GrupoCama.ToString() Then
                               cmbGrupoCama.SelectedValue = EntidadCama.GrupoCama.IdGrupoCama
                           End If
 
@@ -199,7 +199,7 @@ Public Class CamasDetalle
 
         ' When purchases are registered by groups, a berth used in charges must have a berth
         ' group.
-        If Publicos.ExpensasRegistraComprasPor = Publicos.ExpensasRegistraComprasPorEnum.Grupos.ToString() _
+        If Publicos.ExpensasRegistraComprasPor = Publicos.ExpensasRegistraComprasPorEnum.GrupoCama.ToString() _
             And chbSeUtilizaEnCargos.Checked _
             And cmbGrupoCama.SelectedItem Is Nothing Then
             cmbGrupoCama.Focus()
@@ -251,7 +251,7 @@ Public Class CamasDetalle
 
         ' The group is kept only under the same conditions that make its combo visible. Otherwise
         ' it is cleared, so a hidden selection is never saved.
-        If Publicos.ExpensasRegistraComprasPor = Publicos.ExpensasRegistraComprasPorEnum.Grupos.ToString() _
+        If Publicos.ExpensasRegistraComprasPor = Publicos.ExpensasRegistraComprasPorEnum.GrupoCama.ToString() _
             And chbSeUtilizaEnCargos.Checked _
             And cmbGrupoCama.SelectedItem IsNot Nothing Then
             EntidadCama.GrupoCama = DirectCast(cmbGrupoCama.SelectedItem, Brivitia.Entidades.GrupoCama)
@@ -429,7 +429,7 @@ Public Class CamasDetalle
             ' Uses the same visibility rule as in OnLoad, applied again when the check box
             ' changes.
             cmbGrupoCama.Visible = chbSeUtilizaEnCargos.Checked _
-                And Publicos.ExpensasRegistraComprasPor = Publicos.ExpensasRegistraComprasPorEnum.Grupos.ToString()
+                And Publicos.ExpensasRegistraComprasPor = Publicos.ExpensasRegistraComprasPorEnum.GrupoCama.ToString()
         Catch ex As Exception
             MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
         End Try

@@ -105,7 +105,7 @@ Public Class ClientesDLG
                     If _SolicitaResponsableCargos = True Then
                         ' Only a Propietario whose category pays rent or expenses can be
                         ' responsible for charges. Every other case unticks and locks the box.
-                        If cmbTipo.SelectedValue.ToString = EmbarcacionCliente.TipoCliente.Propietario.ToString Then
+                        If cmbTipo.SelectedValue.ToString = EmbarcacionCliente.TipoCliente.T.ToString Then
                             chbResponsableCargos.Enabled = True
                         Else
                             chbResponsableCargos.Checked = False

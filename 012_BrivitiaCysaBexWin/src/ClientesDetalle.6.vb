@@ -470,8 +470,8 @@ Partial Public Class ClientesDetalle
 
         band.Columns(Cama.Columnas.NumeroCama.ToString).Header.Caption = "Cama"
         band.Columns(Cama.Columnas.NumeroCama.ToString).Width = 50
-        band.Columns(Brivitia.Entidades.Nave.Columnas.Nombre.ToString).Header.Caption = "Nave"
-        band.Columns(Brivitia.Entidades.Nave.Columnas.Nombre.ToString).Width = 120
+        band.Columns(Brivitia.Entidades.Nave.Columnas.NombreNave.ToString).Header.Caption = "Nave"
+        band.Columns(Brivitia.Entidades.Nave.Columnas.NombreNave.ToString).Width = 120
 
         band.Columns(CategoriaCama.Columnas.Nombre.ToString).Header.Caption = "Categoría"
         band.Columns(CategoriaCama.Columnas.Nombre.ToString).Width = 120

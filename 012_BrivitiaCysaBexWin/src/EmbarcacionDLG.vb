@@ -188,7 +188,7 @@ Public Class EmbarcacionDLG
                     ' Only a Propietario can be charge-responsible, and only when the category
                     ' asks for it. In every other case the box is forced off.
                     If _SolicitaResponsableCargos Then 'Si elige propietario y paga expensas activo el responsable de cargos
-                        If Me.cmbTipo.SelectedValue.ToString = Entidades.EmbarcacionCliente.TipoCliente.Propietario.ToString Then
+                        If Me.cmbTipo.SelectedValue.ToString = Entidades.EmbarcacionCliente.TipoCliente.T.ToString Then
                             Me.chbResponsableCargos.Enabled = True
                         Else
                             Me.chbResponsableCargos.Checked = False
@@ -201,7 +201,7 @@ Public Class EmbarcacionDLG
 
                     ' An owner is always active, so the box is locked checked. Other types keep
                     ' whatever value it already had.
-                    If Me.cmbTipo.SelectedValue.ToString = Entidades.EmbarcacionCliente.TipoCliente.Propietario.ToString Then
+                    If Me.cmbTipo.SelectedValue.ToString = Entidades.EmbarcacionCliente.TipoCliente.T.ToString Then
                         Me.chbActivo.Enabled = False
                         Me.chbActivo.Checked = True
                     Else

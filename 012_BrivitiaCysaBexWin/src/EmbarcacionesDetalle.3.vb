@@ -20,7 +20,7 @@ Partial Public Class EmbarcacionesDetalle
 
             If dgvClientes.Rows.Count > 0 Then
                 For Each fila In dgvClientes.Rows
-                    If fila.Cells(EmbarcacionCliente.Columnas.Tipo.ToString).Value.ToString = EmbarcacionCliente.TipoCliente.Titular.ToString Then
+                    If fila.Cells(EmbarcacionCliente.Columnas.Tipo.ToString).Value.ToString = EmbarcacionCliente.TipoCliente.T.ToString Then
                         existeTitularEnEmbarcacion = True
                         Exit For
                     End If
@@ -72,7 +72,7 @@ Partial Public Class EmbarcacionesDetalle
         ' enforces exactly one responsible titular, or none if at least one client belongs to the
         ' complex, but never both. For example, 1 titular and 0 complex passes, 0 and 2 passes, 2
         ' and 0 fails, 1 and 1 fails.
-        Dim cantidadDeTitulares As Integer = tablaClientes.Select(String.Format("{0} = '{1}' AND {2}", EmbarcacionCliente.Columnas.Tipo.ToString, EmbarcacionCliente.TipoCliente.Titular.ToString, EmbarcacionCliente.Columnas.ResponsableCargos.ToString)).Length
+        Dim cantidadDeTitulares As Integer = tablaClientes.Select(String.Format("{0} = '{1}' AND {2}", EmbarcacionCliente.Columnas.Tipo.ToString, EmbarcacionCliente.TipoCliente.T.ToString, EmbarcacionCliente.Columnas.ResponsableCargos.ToString)).Length
         ' The filter is just the EsComplejo column name, so it matches rows where that boolean is
         ' true.
         Dim contadorClienteComplejo As Integer = tablaClientes.Select(String.Format("{0}", Entidades.Categoria.Columnas.EsComplejo.ToString)).Length

@@ -330,7 +330,7 @@ Partial Public Class EmbarcacionesDetalle
             ' Deleted rows stay in the DataTable until changes are accepted, and reading their
             ' fields throws, so they are skipped.
             If dr.RowState <> DataRowState.Deleted Then
-                If dr("Tipo").ToString = EmbarcacionCliente.TipoCliente.Propietario.ToString Then
+                If dr("Tipo").ToString = EmbarcacionCliente.TipoCliente.T.ToString Then
                     ' Each owner row costs one lookup by CodigoCliente, which must parse as an
                     ' Integer.
                     Dim c As Entidades.Cliente = New Brivitia.CysaBex.Cliente.Clientes().GetUnoPorCodigo(Integer.Parse(dr(Entidades.Cliente.Columnas.CodigoCliente.ToString).ToString()))

@@ -596,7 +596,7 @@ Public Class GenerarFacturasDeCargosHistoricos
         _colAMostrar.Add(Brivitia.CysaBex.Entidades.Cliente.Columnas.IdCliente.ToString, "")
         _colAMostrar.Add(Categoria.Columnas.Nombre.ToString, "")
         _colAMostrar.Add(Embarcacion.Columnas.IdEmbarcacion.ToString, "")
-        _colAMostrar.Add(CategoriaEmbarcacion.Columnas.Nombre.ToString, "")
+        _colAMostrar.Add(CategoriaEmbarcacion.Columnas.NombreCategoriaEmbarcacion.ToString, "")
 
         _colAMostrar.Add(Cargo.Columnas.ImporteExpensas.ToString, "")
         _colAMostrar.Add(Brivitia.CysaBex.Entidades.Cargo.Columnas.ImporteVarios.ToString, "")

@@ -367,7 +367,7 @@ Public Class ImpresionCargos
         retener.Add(Entidades.Cliente.Columnas.CodigoCliente.ToString, "")
         retener.Add(Categoria.Columnas.Nombre.ToString, "")
         retener.Add(Embarcacion.Columnas.CodigoEmbarcacion.ToString, "")
-        retener.Add(Global.Brivitia.Entidades.CategoriaEmbarcacion.Columnas.Nombre.ToString, "")
+        retener.Add(Global.Brivitia.Entidades.CategoriaEmbarcacion.Columnas.NombreCategoriaEmbarcacion.ToString, "")
         retener.Add(Cargo.Columnas.Eslora.ToString, "")
         retener.Add(Cargo.Columnas.Manga.ToString, "")
         retener.Add(Cargo.Columnas.Puntaje.ToString, "")

@@ -208,7 +208,7 @@ Public Class InfEmbarcaciones
         dtPivot.Columns.Add(Embarcacion.Columnas.Categoria.ToString, Type.GetType("System.String"))
         dtPivot.Columns.Add(Embarcacion.Columnas.ClaseId.ToString, Type.GetType("System.String"))
         dtPivot.Columns.Add(Embarcacion.Columnas.CamaId.ToString, Type.GetType("System.String"))
-        dtPivot.Columns.Add(Nave.Columnas.Nombre.ToString, Type.GetType("System.String"))
+        dtPivot.Columns.Add(Nave.Columnas.NombreNave.ToString, Type.GetType("System.String"))
         dtPivot.Columns.Add(Embarcacion.Columnas.Marca.ToString, Type.GetType("System.String"))
         dtPivot.Columns.Add(Embarcacion.Columnas.Modelo.ToString, Type.GetType("System.String"))
         dtPivot.Columns.Add(Embarcacion.Columnas.Color.ToString, Type.GetType("System.String"))
@@ -301,7 +301,7 @@ Public Class InfEmbarcaciones
                 dr(Embarcacion.Columnas.Categoria.ToString) = row(Embarcacion.Columnas.Categoria.ToString)
                 dr(Embarcacion.Columnas.ClaseId.ToString) = row(Embarcacion.Columnas.ClaseId.ToString)
                 dr(Embarcacion.Columnas.CamaId.ToString) = row(Embarcacion.Columnas.CamaId.ToString)
-                dr(Nave.Columnas.Nombre.ToString) = row(Nave.Columnas.Nombre.ToString)
+                dr(Nave.Columnas.NombreNave.ToString) = row(Nave.Columnas.NombreNave.ToString)
                 dr(Embarcacion.Columnas.Marca.ToString) = row(Embarcacion.Columnas.Marca.ToString)
                 dr(Embarcacion.Columnas.Modelo.ToString) = row(Embarcacion.Columnas.Modelo.ToString)
                 dr(Embarcacion.Columnas.Color.ToString) = row(Embarcacion.Columnas.Color.ToString)
@@ -358,7 +358,7 @@ Public Class InfEmbarcaciones
                     dr(Embarcacion.Columnas.Categoria.ToString) = row(Embarcacion.Columnas.Categoria.ToString)
                     dr(Embarcacion.Columnas.ClaseId.ToString) = row(Embarcacion.Columnas.ClaseId.ToString)
                     dr(Embarcacion.Columnas.CamaId.ToString) = row(Embarcacion.Columnas.CamaId.ToString)
-                    dr(Nave.Columnas.Nombre.ToString) = row(Nave.Columnas.Nombre.ToString)
+                    dr(Nave.Columnas.NombreNave.ToString) = row(Nave.Columnas.NombreNave.ToString)
                     dr(Embarcacion.Columnas.Marca.ToString) = row(Embarcacion.Columnas.Marca.ToString)
                     dr(Embarcacion.Columnas.Modelo.ToString) = row(Embarcacion.Columnas.Modelo.ToString)
                     dr(Embarcacion.Columnas.Color.ToString) = row(Embarcacion.Columnas.Color.ToString)
@@ -460,8 +460,8 @@ Public Class InfEmbarcaciones
             .Columns(Embarcacion.Columnas.CamaId.ToString).Header.Caption = "Cama"
             .Columns(Embarcacion.Columnas.CamaId.ToString).Width = 80
             .Columns(Embarcacion.Columnas.CamaId.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-            .Columns(Nave.Columnas.Nombre.ToString).Header.Caption = "Nave"
-            .Columns(Nave.Columnas.Nombre.ToString).Width = 70
+            .Columns(Nave.Columnas.NombreNave.ToString).Header.Caption = "Nave"
+            .Columns(Nave.Columnas.NombreNave.ToString).Width = 70
 
             .Columns(Embarcacion.Columnas.Marca.ToString).Header.Caption = "Marca"
             .Columns(Embarcacion.Columnas.Marca.ToString).Width = 200

@@ -230,7 +230,7 @@ Public Class IngresoAlComplejo
         tituloColumnas.Add(Reserva.Columnas.CantidadPasajeros.ToString, "Pasajeros")
         tituloColumnas.Add(Reserva.Columnas.FechaHoraSalida.ToString, "Salida")
         tituloColumnas.Add(Reserva.Columnas.FechaHoraLlegada.ToString, "Llegada")
-        tituloColumnas.Add(Brivitia.Entidades.Destino.Columnas.Nombre.ToString, "Destino")
+        tituloColumnas.Add(Brivitia.Entidades.Destino.Columnas.NombreDestino.ToString, "Destino")
         tituloColumnas.Add(Reserva.Columnas.DestinoLibre.ToString, "Destino Libre")
         tituloColumnas.Add(Reserva.Columnas.Estado.ToString, "Estado")
         tituloColumnas.Add("NombreTimonel", "Timonel")

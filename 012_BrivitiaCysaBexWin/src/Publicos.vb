@@ -94,11 +94,11 @@ Public Class Publicos
         Select Case e
             Case Entidades.Embarcacion.Estados.ALTA.ToString()
                 Return "Alta"
-            Case Entidades.Embarcacion.Estados.EN_GUARDERIA.ToString()
+            Case Entidades.Embarcacion.Estados.ENGUARDERIA.ToString()
                 Return "En Guardería"
-            Case Entidades.Embarcacion.Estados.RESERVADA.ToString()
+            Case Entidades.Embarcacion.Estados.RESERVADO.ToString()
                 Return "Reservada"
-            Case Entidades.Embarcacion.Estados.BOTADA.ToString()
+            Case Entidades.Embarcacion.Estados.BOTADO.ToString()
                 Return "Botado"
             Case Entidades.Embarcacion.Estados.SALIDA.ToString()
                 Return "Salida"
@@ -117,7 +117,7 @@ Public Class Publicos
         Select Case e
             Case Entidades.Embarcacion.Situaciones.ALTA.ToString()
                 Return "Alta"
-            Case Entidades.Embarcacion.Situaciones.EN_GUARDERIA.ToString()
+            Case Entidades.Embarcacion.Situaciones.ENGUARDERIA.ToString()
                 Return "En Guardería"
             Case Entidades.Embarcacion.Situaciones.SALIDA.ToString()
                 Return "Salida"
@@ -449,8 +449,8 @@ Public Class Publicos
     ''' </summary>
     Sub CargaComboModelosMotores(ByVal combo As Controles.ComboBox, ByVal idMarcaMotor As Int32)
         With combo
-            .DisplayMember = Brivitia.Entidades.ModeloMotor.Columnas.Nombre.ToString
-            .ValueMember = Brivitia.Entidades.ModeloMotor.Columnas.Id.ToString
+            .DisplayMember = Brivitia.Entidades.ModeloMotor.Columnas.NombreModeloMotor.ToString
+            .ValueMember = Brivitia.Entidades.ModeloMotor.Columnas.IdModeloMotor.ToString
             .DataSource = New Brivitia.Reglas.ModelosMotores().GetAll(idMarcaMotor)
             .SelectedIndex = -1
         End With
@@ -467,8 +467,8 @@ Public Class Publicos
 
     Sub CargaComboAreaComun(ByVal combo As Controles.ComboBox, Optional ByVal esNave As Boolean? = Nothing)
         With combo
-            .DisplayMember = Brivitia.Entidades.AreaComun.Columnas.Nombre.ToString
-            .ValueMember = Brivitia.Entidades.AreaComun.Columnas.Id.ToString
+            .DisplayMember = Brivitia.Entidades.AreaComun.Columnas.NombreAreaComun.ToString
+            .ValueMember = Brivitia.Entidades.AreaComun.Columnas.IdAreaComun.ToString
             .DataSource = New Brivitia.Reglas.AreasComunes().GetAll(esNave)
             .SelectedIndex = -1
         End With
@@ -476,8 +476,8 @@ Public Class Publicos
     End Sub
     Sub CargaComboTiposMotores(ByVal combo As Controles.ComboBox)
         With combo
-            .DisplayMember = Brivitia.Entidades.TipoMotor.Columnas.Nombre.ToString
-            .ValueMember = Brivitia.Entidades.TipoMotor.Columnas.Id.ToString
+            .DisplayMember = Brivitia.Entidades.TipoMotor.Columnas.NombreTipoMotor.ToString
+            .ValueMember = Brivitia.Entidades.TipoMotor.Columnas.IdTipoMotor.ToString
             .DataSource = New Brivitia.Reglas.TiposMotores().GetTodas()
             .SelectedIndex = -1
         End With
@@ -523,8 +523,8 @@ Public Class Publicos
 
     Sub CargaComboGrupoCama(combo As Controles.ComboBox)
         With combo
-            .DisplayMember = Brivitia.Entidades.GrupoCama.Columnas.Nombre.ToString
-            .ValueMember = Brivitia.Entidades.GrupoCama.Columnas.Id.ToString
+            .DisplayMember = Brivitia.Entidades.GrupoCama.Columnas.NombreGrupoCama.ToString
+            .ValueMember = Brivitia.Entidades.GrupoCama.Columnas.IdGrupoCama.ToString
             .DataSource = New Brivitia.Reglas.GruposCamas().GetTodas()
             .SelectedIndex = -1
         End With
@@ -571,12 +571,12 @@ Public Class Publicos
             r(1) = EstadoEmbarcacion(Entidades.Embarcacion.Estados.ALTA.ToString)
             t.Rows.Add(r)
             r = t.NewRow
-            r(0) = Entidades.Embarcacion.Estados.EN_GUARDERIA
-            r(1) = EstadoEmbarcacion(Entidades.Embarcacion.Estados.EN_GUARDERIA.ToString)
+            r(0) = Entidades.Embarcacion.Estados.ENGUARDERIA
+            r(1) = EstadoEmbarcacion(Entidades.Embarcacion.Estados.ENGUARDERIA.ToString)
             t.Rows.Add(r)
             r = t.NewRow
-            r(0) = Entidades.Embarcacion.Estados.BOTADA
-            r(1) = EstadoEmbarcacion(Entidades.Embarcacion.Estados.BOTADA.ToString)
+            r(0) = Entidades.Embarcacion.Estados.BOTADO
+            r(1) = EstadoEmbarcacion(Entidades.Embarcacion.Estados.BOTADO.ToString)
             t.Rows.Add(r)
             r = t.NewRow
             r(0) = Entidades.Embarcacion.Estados.SALIDA
@@ -605,8 +605,8 @@ Public Class Publicos
             r(1) = SituacionEmbarcacion(Entidades.Embarcacion.Situaciones.ALTA.ToString)
             t.Rows.Add(r)
             r = t.NewRow
-            r(0) = Entidades.Embarcacion.Situaciones.EN_GUARDERIA
-            r(1) = SituacionEmbarcacion(Entidades.Embarcacion.Situaciones.EN_GUARDERIA.ToString)
+            r(0) = Entidades.Embarcacion.Situaciones.ENGUARDERIA
+            r(1) = SituacionEmbarcacion(Entidades.Embarcacion.Situaciones.ENGUARDERIA.ToString)
             t.Rows.Add(r)
             r = t.NewRow
             r(0) = Entidades.Embarcacion.Situaciones.SALIDA
@@ -632,12 +632,12 @@ Public Class Publicos
             t.Columns.Add("NombreTipo")
 
             r = t.NewRow
-            r(0) = Entidades.EmbarcacionCliente.TipoCliente.TITULAR.ToString
-            r(1) = Entidades.General.getTipoResponsabilidad(Entidades.EmbarcacionCliente.TipoCliente.TITULAR.ToString)
+            r(0) = Entidades.EmbarcacionCliente.TipoCliente.T.ToString
+            r(1) = Entidades.General.getTipoResponsabilidad(Entidades.EmbarcacionCliente.TipoCliente.T.ToString)
             t.Rows.Add(r)
             r = t.NewRow
-            r(0) = Entidades.EmbarcacionCliente.TipoCliente.RESPONSABLE_DE_PAGO.ToString
-            r(1) = Entidades.General.getTipoResponsabilidad(Entidades.EmbarcacionCliente.TipoCliente.RESPONSABLE_DE_PAGO.ToString)
+            r(0) = Entidades.EmbarcacionCliente.TipoCliente.A.ToString
+            r(1) = Entidades.General.getTipoResponsabilidad(Entidades.EmbarcacionCliente.TipoCliente.A.ToString)
             t.Rows.Add(r)
 
             .DataSource = t
@@ -680,11 +680,11 @@ Public Class Publicos
 
             r = t.NewRow
             r(0) = Entidades.CamaCliente.TipoCliente.TITULAR.ToString
-            r(1) = Entidades.CamaCliente.getTipoResponsabilidad(Entidades.CamaCliente.TipoCliente.TITULAR.ToString)
+            r(1) = Entidades.AccionCliente.getTipoResponsabilidad(Entidades.CamaCliente.TipoCliente.TITULAR.ToString)
             t.Rows.Add(r)
             r = t.NewRow
             r(0) = Entidades.CamaCliente.TipoCliente.RESPONSABLE_DE_PAGO.ToString
-            r(1) = Entidades.CamaCliente.getTipoResponsabilidad(Entidades.CamaCliente.TipoCliente.RESPONSABLE_DE_PAGO.ToString)
+            r(1) = Entidades.AccionCliente.getTipoResponsabilidad(Entidades.CamaCliente.TipoCliente.RESPONSABLE_DE_PAGO.ToString)
             t.Rows.Add(r)
 
             .DataSource = t
@@ -696,8 +696,8 @@ Public Class Publicos
 
     Sub CargaComboNaves(ByVal combo As Controles.ComboBox, ByVal MiraPC As Boolean)
         With combo
-            .DisplayMember = Brivitia.Entidades.Nave.Columnas.Nombre.ToString
-            .ValueMember = Brivitia.Entidades.Nave.Columnas.Id.ToString
+            .DisplayMember = Brivitia.Entidades.Nave.Columnas.NombreNave.ToString
+            .ValueMember = Brivitia.Entidades.Nave.Columnas.IdNave.ToString
             ' When MiraPC is True, the enabled list is requested for this computer's name;
             ' otherwise an empty string is passed.
             .DataSource = New Brivitia.Reglas.Naves().GetHabilitadas(IIf(MiraPC, My.Computer.Name, "").ToString())
@@ -707,8 +707,8 @@ Public Class Publicos
 
     Sub CargaComboSector(ByVal combo As Controles.ComboBox)
         With combo
-            .DisplayMember = Brivitia.Entidades.Sector.Columnas.Nombre.ToString
-            .ValueMember = Brivitia.Entidades.Sector.Columnas.Id.ToString
+            .DisplayMember = Brivitia.Entidades.Sector.Columnas.NombreSector.ToString
+            .ValueMember = Brivitia.Entidades.Sector.Columnas.IdSector.ToString
             .DataSource = New Brivitia.Reglas.Sectores().GetTodas()
             .SelectedIndex = -1
         End With
@@ -717,8 +717,8 @@ Public Class Publicos
 
     Sub CargaComboTipoNave(combo As Controles.ComboBox)
         With combo
-            .DisplayMember = Brivitia.Entidades.TipoNave.Columnas.Nombre.ToString
-            .ValueMember = Brivitia.Entidades.TipoNave.Columnas.Id.ToString
+            .DisplayMember = Brivitia.Entidades.TipoNave.Columnas.NombreTipoNave.ToString
+            .ValueMember = Brivitia.Entidades.TipoNave.Columnas.IdTipoNave.ToString
             .DataSource = New Brivitia.Reglas.TiposNaves().GetTodas()
             .SelectedIndex = -1
         End With
@@ -727,9 +727,9 @@ Public Class Publicos
 
     Sub CargaComboDestinos(combo As Controles.ComboBox)
         With combo
-            .DisplayMember = Brivitia.Entidades.Destino.Columnas.Nombre.ToString
-            .ValueMember = Brivitia.Entidades.Destino.Columnas.Id.ToString
-            .DataSource = New Brivitia.Reglas.Destinos().GetTodas()
+            .DisplayMember = Brivitia.Entidades.Destino.Columnas.NombreDestino.ToString
+            .ValueMember = Brivitia.Entidades.Destino.Columnas.IdDestino.ToString
+            .DataSource = New Brivitia.CysaBex.Reglas.Destinos().GetTodas()
             .SelectedIndex = -1
         End With
     End Sub
@@ -739,7 +739,7 @@ Public Class Publicos
     ''' </summary>
     Sub CargaComboEmbarcaciones(ByVal combo As Controles.ComboBox, ByVal codigoCliente As Long, ByVal Situacion As String, ByVal activo As Boolean?)
         With combo
-            .DisplayMember = Entidades.Embarcacion.Columnas.Nombre.ToString
+            .DisplayMember = Entidades.Embarcacion.Columnas.NombreEmbarcacion.ToString
             .ValueMember = Entidades.Embarcacion.Columnas.IdEmbarcacion.ToString
             .DataSource = New Cliente.Embarcaciones().GetPorCodigoCliente(codigoCliente, Situacion, activo)
             .SelectedIndex = -1
@@ -799,8 +799,8 @@ Public Class Publicos
 
     Sub CargaComboNovedadesEstados(ByVal combo As Controles.ComboBox)
         With combo
-            .DisplayMember = Entidades.NovedadEstado.Columnas.Nombre.ToString
-            .ValueMember = Entidades.NovedadEstado.Columnas.IdNovedadEstado.ToString
+            .DisplayMember = Entidades.NovedadEstado.Columnas.NombreEstadoNovedad.ToString
+            .ValueMember = Entidades.NovedadEstado.Columnas.IdEstadoNovedad.ToString
             .DataSource = New Cliente.NovedadesEstados().GetTodos()
             .SelectedIndex = -1
         End With
@@ -896,8 +896,8 @@ Public Class Publicos
     End Sub
     Sub CargaComboCategoriasEmbarcaciones(combo As Controles.ComboBox)
         With combo
-            .DisplayMember = Brivitia.Entidades.CategoriaEmbarcacion.Columnas.Nombre.ToString
-            .ValueMember = Brivitia.Entidades.CategoriaEmbarcacion.Columnas.Id.ToString
+            .DisplayMember = Brivitia.Entidades.CategoriaEmbarcacion.Columnas.NombreCategoriaEmbarcacion.ToString
+            .ValueMember = Brivitia.Entidades.CategoriaEmbarcacion.Columnas.IdCategoriaEmbarcacion.ToString
             .DataSource = New Brivitia.Reglas.CategoriasEmbarcaciones().GetAll()
             .SelectedIndex = -1
         End With
@@ -1081,9 +1081,9 @@ Public Class Publicos
 
     Public Shared ReadOnly Property ExpensasRegistraComprasPor() As String
         Get
-            ' The default is the member name ARTICULO of
+            ' The default is the member name AreaComun of
             ' Reglas.Publicos.ExpensasRegistraComprasPorEnum.
-            Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.ExpensasRegistraComprasPor, Reglas.Publicos.ExpensasRegistraComprasPorEnum.ARTICULO.ToString)
+            Return New Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.ExpensasRegistraComprasPor, Reglas.Publicos.ExpensasRegistraComprasPorEnum.AreaComun.ToString)
         End Get
     End Property
 
@@ -1732,8 +1732,8 @@ Public Class Publicos
         ' Here the data source is bound before the member names, unlike the other loaders.
         cmb.DataSource = New Reglas.MotivosRetiros().GetAll()
         With cmb
-            .DisplayMember = Entidades.MotivoRetiro.Columnas.Nombre.ToString
-            .ValueMember = Entidades.MotivoRetiro.Columnas.Id.ToString
+            .DisplayMember = Entidades.MotivoRetiro.Columnas.NombreMotivoRetiro.ToString
+            .ValueMember = Entidades.MotivoRetiro.Columnas.IdMotivoRetiro.ToString
             ' Index 0 preselects the first motive and needs at least one row in the list.
             .SelectedIndex = 0
         End With
@@ -1790,7 +1790,7 @@ Public Class Publicos
     ''' <remarks>16-12-2010</remarks>
     Sub CargaComboCuentasBancariasClase(ByVal combo As Controles.ComboBox)
         With combo
-            .DisplayMember = Brivitia.Entidades.CuentaBancariaClase.Columnas.Nombre.ToString
+            .DisplayMember = Brivitia.Entidades.CuentaBancariaClase.Columnas.NombreCuentaBancariaClase.ToString
             .ValueMember = Brivitia.Entidades.CuentaBancariaClase.Columnas.IdCuentaBancariaClase.ToString
             .DataSource = New Brivitia.Reglas.CuentasBancariasClase().GetTodos()
             .SelectedIndex = -1
