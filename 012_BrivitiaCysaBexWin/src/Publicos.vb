@@ -370,7 +370,7 @@ Public Class Publicos
 
     Sub CargaComboCategoriaAccion(ByVal combo As Controles.ComboBox)
         With combo
-            .DisplayMember = Brivitia.Entidades.CategoriaAccion.Columnas.Nombre.ToString
+            .DisplayMember = Brivitia.Entidades.CategoriaAccion.Columnas.NombreCategoriaAccion.ToString
             .ValueMember = Brivitia.Entidades.CategoriaAccion.Columnas.IdCategoriaAccion.ToString
             .DataSource = New Brivitia.Reglas.CategoriasAcciones().GetTodas()
             .SelectedIndex = -1
@@ -655,12 +655,12 @@ Public Class Publicos
             t.Columns.Add("NombreTipo")
 
             r = t.NewRow
-            r(0) = Entidades.AccionCliente.TipoCliente.TITULAR.ToString
-            r(1) = Entidades.AccionCliente.getTipoResponsabilidad(Entidades.AccionCliente.TipoCliente.TITULAR.ToString)
+            r(0) = Entidades.AccionCliente.TipoCliente.T.ToString
+            r(1) = Entidades.AccionCliente.getTipoResponsabilidad(Entidades.AccionCliente.TipoCliente.T.ToString)
             t.Rows.Add(r)
             r = t.NewRow
-            r(0) = Entidades.AccionCliente.TipoCliente.RESPONSABLE_DE_PAGO.ToString
-            r(1) = Entidades.AccionCliente.getTipoResponsabilidad(Entidades.AccionCliente.TipoCliente.RESPONSABLE_DE_PAGO.ToString)
+            r(0) = Entidades.AccionCliente.TipoCliente.A.ToString
+            r(1) = Entidades.AccionCliente.getTipoResponsabilidad(Entidades.AccionCliente.TipoCliente.A.ToString)
             t.Rows.Add(r)
 
             .DataSource = t
@@ -680,11 +680,11 @@ Public Class Publicos
 
             r = t.NewRow
             r(0) = Entidades.CamaCliente.TipoCliente.TITULAR.ToString
-            r(1) = Entidades.AccionCliente.getTipoResponsabilidad(Entidades.CamaCliente.TipoCliente.TITULAR.ToString)
+            r(1) = Entidades.CamaCliente.getTipoResponsabilidad(Entidades.CamaCliente.TipoCliente.TITULAR.ToString)
             t.Rows.Add(r)
             r = t.NewRow
             r(0) = Entidades.CamaCliente.TipoCliente.RESPONSABLE_DE_PAGO.ToString
-            r(1) = Entidades.AccionCliente.getTipoResponsabilidad(Entidades.CamaCliente.TipoCliente.RESPONSABLE_DE_PAGO.ToString)
+            r(1) = Entidades.CamaCliente.getTipoResponsabilidad(Entidades.CamaCliente.TipoCliente.RESPONSABLE_DE_PAGO.ToString)
             t.Rows.Add(r)
 
             .DataSource = t
