@@ -59,9 +59,9 @@ Public Class AccionesABM
             .Columns(Entidades.Accion.Columnas.CodigoAccion.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
             .Columns(Entidades.Accion.Columnas.NombreAccion.ToString).Width = 100
             .Columns(Entidades.Accion.Columnas.IdCategoria.ToString).Hidden = True
-            .Columns(Brivitia.Entidades.CategoriaAccion.Columnas.Nombre.ToString).Hidden = True
-            .Columns(Brivitia.Entidades.CategoriaAccion.Columnas.Pies.ToString).Width = 50
-            .Columns(Brivitia.Entidades.CategoriaAccion.Columnas.Pies.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+            .Columns(Brivitia.Entidades.CategoriaAccion.Columnas.NombreCategoriaAccion.ToString).Hidden = True
+            .Columns(Entidades.Accion.Columnas.Pies.ToString).Width = 50
+            .Columns(Entidades.Accion.Columnas.Pies.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
             .Columns(Entidades.Accion.Columnas.SeUtilizaEnCargos.ToString).Header.Caption = "En Cargos"
             .Columns(Entidades.Accion.Columnas.SeUtilizaEnCargos.ToString).Width = 70
 

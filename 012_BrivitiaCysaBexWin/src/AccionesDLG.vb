@@ -82,7 +82,7 @@ Public Class AccionesDLG
                 _accionCliente.Accion.CodigoAccion = Integer.Parse(e.FilaDevuelta.Cells(Entidades.Accion.Columnas.CodigoAccion.ToString).Value.ToString())
                 _accionCliente.Accion.SeUtilizaEnCargos = Boolean.Parse(e.FilaDevuelta.Cells(Entidades.Accion.Columnas.SeUtilizaEnCargos.ToString).Value.ToString())
 
-                _accionCliente.NombreCategoriaAccion = e.FilaDevuelta.Cells(Brivitia.Entidades.CategoriaAccion.Columnas.Nombre.ToString).Value.ToString()
+                _accionCliente.NombreCategoriaAccion = e.FilaDevuelta.Cells(Brivitia.Entidades.CategoriaAccion.Columnas.NombreCategoriaAccion.ToString).Value.ToString()
 
                 Me.bscAccion.Text = _accionCliente.Accion.CodigoAccion.ToString()
                 Me.chbSeUtilizaEnCargos.Checked = _accionCliente.Accion.SeUtilizaEnCargos

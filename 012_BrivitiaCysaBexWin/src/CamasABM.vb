@@ -62,10 +62,10 @@ Public Class CamasABM
             Dim pos As Integer = 0
             ' Hidden but kept in the band, because GetEntidad reads IdCama from the active row.
             Grilla.OcultoPosicion(.Columns(Entidades.Cama.Columnas.IdCama.ToString), True, pos)
-            Grilla.FormatearColumna(.Columns(Entidades.Cama.Columnas.nombre_corto.ToString), "Código", pos, 85, HAlign.Center, , , )
+            Grilla.FormatearColumna(.Columns(Entidades.Cama.Columnas.CodigoCama.ToString), "Código", pos, 85, HAlign.Center, , , )
             Grilla.OcultoPosicion(.Columns(Entidades.Cama.Columnas.IdNave.ToString), True, pos)
 
-            Grilla.FormatearColumna(.Columns(Brivitia.Entidades.Nave.Columnas.NombreNave.ToString), "Nave", pos, 100, HAlign.Left, , , )
+            Grilla.FormatearColumna(.Columns(Brivitia.Entidades.Nave.Columnas.CodigoNave.ToString), "Nave", pos, 100, HAlign.Left, , , )
             Grilla.FormatearColumna(.Columns(Entidades.Cama.Columnas.Lado.ToString), "Lado", pos, 50, HAlign.Center, , , )
             Grilla.FormatearColumna(.Columns(Entidades.Cama.Columnas.Fila.ToString), "Fila", pos, 50, HAlign.Center, , , )
             Grilla.FormatearColumna(.Columns(Entidades.Cama.Columnas.Columna.ToString), "Columna", pos, 50, HAlign.Center, , , )
@@ -73,18 +73,18 @@ Public Class CamasABM
 
             Grilla.FormatearColumna(.Columns(Entidades.Cama.Columnas.m3.ToString), "m3", pos, 50, HAlign.Center, , , )
             Grilla.FormatearColumna(.Columns(Entidades.Cama.Columnas.Estado.ToString), "Estado", pos, 70, HAlign.Left, , , , )
-            Grilla.OcultoPosicion(.Columns(Entidades.Cama.Columnas.deposito_categoria_camara_cama.ToString), True, pos)
-            Grilla.FormatearColumna(.Columns(Entidades.CategoriaCama.Columnas.deposito_categoria_camara_nombre.ToString), "Categoria", pos, 140, HAlign.Left, , , )
-            Grilla.FormatearColumna(.Columns(Entidades.Cama.Columnas.coeficiente_ocupacion.ToString), "Coeficiente", pos, 80, HAlign.Center, , , )
+            Grilla.OcultoPosicion(.Columns(Entidades.Cama.Columnas.IdCategoriaCama.ToString), True, pos)
+            Grilla.FormatearColumna(.Columns(Brivitia.Entidades.CategoriaCama.Columnas.NombreCategoriaCama.ToString), "Categoria", pos, 140, HAlign.Left, , , )
+            Grilla.FormatearColumna(.Columns(Entidades.Cama.Columnas.Coeficiente.ToString), "Coeficiente", pos, 80, HAlign.Center, , , )
             ' The "MM/yyyy" format shows only month and year and drops the day.
-            Grilla.FormatearColumna(.Columns(Entidades.Cama.Columnas.VigenciaDesde.ToString), "F. Posesión", pos, 70, HAlign.Center, , "MM/yyyy", )
-            Grilla.FormatearColumna(.Columns(Entidades.Cama.Columnas.UtilizarCargos.ToString), "Se Utiliza En Cargos", pos, 70, HAlign.Left, , , )
+            Grilla.FormatearColumna(.Columns(Entidades.Cama.Columnas.FechaPosesion.ToString), "F. Posesión", pos, 70, HAlign.Center, , "MM/yyyy", )
+            Grilla.FormatearColumna(.Columns(Entidades.Cama.Columnas.SeUtilizaEnCargos.ToString), "Se Utiliza En Cargos", pos, 70, HAlign.Left, , , )
             ' This key is the IdCategoriaCama name plus the suffix "Categoria", so the data source
             ' must provide a column with that exact name.
-            Grilla.FormatearColumna(.Columns(Entidades.Cama.Columnas.IdCategoriaCama.ToString & "Categoria"), "Alquiler Categoria", pos, 95, HAlign.Center, , , )
-            Grilla.FormatearColumna(.Columns(Entidades.Cama.Columnas.IdCategoriaCama.ToString), "Importe Alquiler", pos, 95, HAlign.Center, , , )
-            Grilla.FormatearColumna(.Columns(Entidades.Cama.Columnas.VigenciaDesdeAlquilerCama.ToString), "Alquiler Desde", pos, 95, HAlign.Center, , , )
-            Grilla.FormatearColumna(.Columns(Entidades.Cama.Columnas.VigenciaHastaAlquilerCama.ToString), "Alquiler Hasta", pos, 95, HAlign.Center, , , )
+            Grilla.FormatearColumna(.Columns(Entidades.Cama.Columnas.ImporteAlquiler.ToString & "Categoria"), "Alquiler Categoria", pos, 95, HAlign.Center, , , )
+            Grilla.FormatearColumna(.Columns(Entidades.Cama.Columnas.ImporteAlquiler.ToString), "Importe Alquiler", pos, 95, HAlign.Center, , , )
+            Grilla.FormatearColumna(.Columns(Entidades.Cama.Columnas.PeriodoDesdeImpAlquiler.ToString), "Alquiler Desde", pos, 95, HAlign.Center, , , )
+            Grilla.FormatearColumna(.Columns(Entidades.Cama.Columnas.PeriodoHastaImpAlquiler.ToString), "Alquiler Hasta", pos, 95, HAlign.Center, , , )
 
             Grilla.OcultoPosicion(.Columns(Entidades.Cama.Columnas.IdGrupoCama.ToString), True, pos)
             Grilla.FormatearColumna(.Columns(Brivitia.Entidades.GrupoCama.Columnas.NombreGrupoCama.ToString), "Grupo de Camas", pos, 140, HAlign.Left, , , )

@@ -152,8 +152,8 @@ Public Class ClienteAccionDLG
         bscCodigoCliente.Text = dr.Cells(Brivitia.CysaBex.Entidades.Cliente.Columnas.CodigoCliente.ToString).Value.ToString
         bscNombreCliente.Text = dr.Cells(Brivitia.CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString).Value.ToString
         txtDireccion.Text = dr.Cells(Brivitia.CysaBex.Entidades.Cliente.Columnas.Direccion.ToString).Value.ToString
-        cmbTipoDocumento.Text = dr.Cells(Brivitia.CysaBex.Entidades.Cliente.Columnas.TipoDocumento.ToString).Value.ToString
-        bscNroDoc.Text = dr.Cells(Brivitia.CysaBex.Entidades.Cliente.Columnas.NumeroDocumento.ToString).Value.ToString
+        cmbTipoDocumento.Text = dr.Cells(Brivitia.CysaBex.Entidades.Cliente.Columnas.TipoDocCliente.ToString).Value.ToString
+        bscNroDoc.Text = dr.Cells(Brivitia.CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString).Value.ToString
         ' A second lookup by id fetches the full entity to get the photo bytes.
         Me.CargarFotoCliente(_accionCliente.IdCliente)
 

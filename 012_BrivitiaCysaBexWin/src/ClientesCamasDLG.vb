@@ -180,10 +180,10 @@ Public Class ClientesCamasDLG
         End If
         _camaCliente.Cliente = New Reglas.Clientes().GetUno(Long.Parse(dr.Cells(Entidades.Cliente.Columnas.IdCliente.ToString()).Value.ToString()))
         Me.bscCodigoCliente.Text = dr.Cells(Entidades.Cliente.Columnas.CodigoCliente.ToString()).Value.ToString()
-        Me.bscNombreCliente.Text = dr.Cells(Entidades.Cliente.Columnas.NombreCompleto.ToString()).Value.ToString()
+        Me.bscNombreCliente.Text = dr.Cells(Entidades.Cliente.Columnas.NombreCliente.ToString()).Value.ToString()
         Me.txtDireccion.Text = dr.Cells(Entidades.Cliente.Columnas.Direccion.ToString()).Value.ToString()
-        Me.cmbTipoDocumento.Text = dr.Cells(Entidades.Cliente.Columnas.TipoDocumento.ToString()).Value.ToString()
-        Me.bscNroDoc.Text = dr.Cells(Entidades.Cliente.Columnas.NroDocumento.ToString()).Value.ToString()
+        Me.cmbTipoDocumento.Text = dr.Cells(Entidades.Cliente.Columnas.TipoDocCliente.ToString()).Value.ToString()
+        Me.bscNroDoc.Text = dr.Cells(Entidades.Cliente.Columnas.NroDocCliente.ToString()).Value.ToString()
 
         Me.CargarFotoCliente(_camaCliente.IdCliente)
 

@@ -118,7 +118,7 @@ Public Class ClientesDLG
 
 
                     'Habilita el chk Activo
-                    If cmbTipo.SelectedValue.ToString = EmbarcacionCliente.TipoCliente.Referente.ToString Then
+                    If cmbTipo.SelectedValue.ToString = "Referente" Then
                         chbActivo.Enabled = False
                         chbActivo.Checked = True
                     Else
@@ -218,8 +218,8 @@ Public Class ClientesDLG
 
         txtDireccion.Text = dr.Cells(Entidades.Cliente.Columnas.Direccion.ToString).Value.ToString
 
-        cmbTipoDocumento.Text = dr.Cells(Entidades.Cliente.Columnas.TipoDocumento.ToString).Value.ToString
-        bscNroDoc.Text = dr.Cells(Entidades.Cliente.Columnas.NumeroDocumento.ToString).Value.ToString
+        cmbTipoDocumento.Text = dr.Cells(Entidades.Cliente.Columnas.TipoDocCliente.ToString).Value.ToString
+        bscNroDoc.Text = dr.Cells(Entidades.Cliente.Columnas.NroDocCliente.ToString).Value.ToString
 
         Me.CargarFotoCliente(_embarcacionCliente.IdCliente)
 

@@ -226,7 +226,7 @@ Public Class IngresoAlComplejo
 
         Dim tituloColumnas As New Dictionary(Of String, String)
 
-        tituloColumnas.Add(Embarcacion.Columnas.Nombre.ToString, "Embarcación")
+        tituloColumnas.Add(Embarcacion.Columnas.NombreEmbarcacion.ToString, "Embarcación")
         tituloColumnas.Add(Reserva.Columnas.CantidadPasajeros.ToString, "Pasajeros")
         tituloColumnas.Add(Reserva.Columnas.FechaHoraSalida.ToString, "Salida")
         tituloColumnas.Add(Reserva.Columnas.FechaHoraLlegada.ToString, "Llegada")
@@ -332,7 +332,7 @@ Public Class IngresoAlComplejo
                 ' ACTIVA.
                 oReserva.Estado = "ALTA"
                 oReserva.EsEfectiva = True
-                oReserva.Timonel.IdCliente = Long.Parse(Reserva.Cells(Brivitia.CysaBex.Entidades.Reserva.Columnas.Timonel.ToString()).Value.ToString())
+                oReserva.Timonel.IdCliente = Long.Parse(Reserva.Cells(Brivitia.CysaBex.Entidades.Reserva.Columnas.IdTimonel.ToString()).Value.ToString())
 
                 oReserva.Activo = True
                 oReserva.Usuario = Brivitia.Entidades.Usuario.Actual.Nombre

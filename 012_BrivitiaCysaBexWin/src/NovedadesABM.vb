@@ -63,7 +63,7 @@ Public Class NovedadesABM
         ' An active cell is required. Only its row's Id is read, and the record is reloaded
         ' through GetUna, so the detail form gets the stored record rather than the grid values.
         Dim row As UltraGridRow = dgvDatos.ActiveCell.Row
-        l = Cont.GetUna(Integer.Parse(row.Cells(Brivitia.CysaBex.Entidades.Novedad.Columnas.Id.ToString()).Value.ToString))
+        l = Cont.GetUna(Integer.Parse(row.Cells(Brivitia.CysaBex.Entidades.Novedad.Columnas.IdNovedad.ToString()).Value.ToString))
         row = Nothing
         Return l
     End Function
@@ -74,9 +74,9 @@ Public Class NovedadesABM
         Dim b As UltraGridBand = dgvDatos.DisplayLayout.Bands(0)
 
         'ID
-        b.Columns(Brivitia.CysaBex.Entidades.Novedad.Columnas.Id.ToString).Header.Caption = "Numero"
-        b.Columns(Brivitia.CysaBex.Entidades.Novedad.Columnas.Id.ToString).Width = 70
-        b.Columns(Brivitia.CysaBex.Entidades.Novedad.Columnas.Id.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        b.Columns(Brivitia.CysaBex.Entidades.Novedad.Columnas.IdNovedad.ToString).Header.Caption = "Numero"
+        b.Columns(Brivitia.CysaBex.Entidades.Novedad.Columnas.IdNovedad.ToString).Width = 70
+        b.Columns(Brivitia.CysaBex.Entidades.Novedad.Columnas.IdNovedad.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
         b.Columns(Brivitia.CysaBex.Entidades.Novedad.Columnas.FechaNovedad.ToString).Header.Caption = "Fec. Novedad"
         b.Columns(Brivitia.CysaBex.Entidades.Novedad.Columnas.FechaNovedad.ToString).Width = 100
@@ -93,14 +93,14 @@ Public Class NovedadesABM
         b.Columns(Brivitia.CysaBex.Entidades.Novedad.Columnas.FechaAlta.ToString).Format = "dd/MM/yyyy HH:mm"
         b.Columns(Brivitia.CysaBex.Entidades.Novedad.Columnas.FechaAlta.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-        b.Columns(Brivitia.CysaBex.Entidades.Novedad.Columnas.UsuarioAlta.ToString).Header.Caption = "Usuario"
-        b.Columns(Brivitia.CysaBex.Entidades.Novedad.Columnas.UsuarioAlta.ToString).Width = 100
+        b.Columns(Brivitia.CysaBex.Entidades.Novedad.Columnas.Usuario.ToString).Header.Caption = "Usuario"
+        b.Columns(Brivitia.CysaBex.Entidades.Novedad.Columnas.Usuario.ToString).Width = 100
         ' The column stays in the band but is hidden, and its width applies only if it is shown
         ' again.
-        b.Columns(Brivitia.CysaBex.Entidades.Novedad.Columnas.UsuarioAlta.ToString).Hidden = True
+        b.Columns(Brivitia.CysaBex.Entidades.Novedad.Columnas.Usuario.ToString).Hidden = True
 
-        b.Columns(Brivitia.CysaBex.Entidades.Novedad.Columnas.IdEstado.ToString).Header.Caption = "Estado"
-        b.Columns(Brivitia.CysaBex.Entidades.Novedad.Columnas.IdEstado.ToString).Width = 120
+        b.Columns(Brivitia.CysaBex.Entidades.Novedad.Columnas.IdEstadoNovedad.ToString).Header.Caption = "Estado"
+        b.Columns(Brivitia.CysaBex.Entidades.Novedad.Columnas.IdEstadoNovedad.ToString).Width = 120
 
         b.Columns(Brivitia.CysaBex.Entidades.Novedad.Columnas.FechaEstado.ToString).Header.Caption = "Fec. Estado"
         b.Columns(Brivitia.CysaBex.Entidades.Novedad.Columnas.FechaEstado.ToString).Width = 100

@@ -332,7 +332,7 @@ Public Class RecepcionDeEmbarcaciones
 
         ' A previous reception is loaded only when the boat is not Libre; a Libre boat starts with
         ' whatever the damage fields already hold.
-        If txtEstado.Text <> Embarcacion.Estados.Libre.ToString Then
+        If txtEstado.Text <> "Libre" Then
             CargarRecepcionAnterior(_idEmbarcacion)
         End If
 
@@ -376,7 +376,7 @@ Public Class RecepcionDeEmbarcaciones
         ' The stored date replaces the picker only when it is not the default Date and the state
         ' is not Varadero; otherwise the picker keeps its current value. Both sides of And are
         ' always evaluated.
-        If RecepcionAnterior.Fecha <> Nothing And txtEstado.Text <> Embarcacion.Estados.Varadero.ToString Then dtpFecha.Value = RecepcionAnterior.Fecha
+        If RecepcionAnterior.Fecha <> Nothing And txtEstado.Text <> "Varadero" Then dtpFecha.Value = RecepcionAnterior.Fecha
         txtRayones.Text = RecepcionAnterior.Rayones
         ' Text is assigned before Checked, and the CheckedChanged handler clears text only on
         ' uncheck, so the loaded text survives.

@@ -374,7 +374,7 @@ Public Class ReservasDeBotado
         Try
             Dim daoEmbarcaciones As New Reglas.Embarcaciones
             grbCliente.Enabled = False
-            dgvEmbarcaciones.DataSource = daoEmbarcaciones.GetPorCodigoCliente(Long.Parse(bscCodigoCliente.Text), Embarcacion.Situaciones.ACTIVA.ToString, True)
+            dgvEmbarcaciones.DataSource = daoEmbarcaciones.GetPorCodigoCliente(Long.Parse(bscCodigoCliente.Text), Embarcacion.Situaciones.ENGUARDERIA.ToString, True)
             Dim columnasVisibles As New Dictionary(Of String, String)
             columnasVisibles.Add("CodigoEmbarcacion", "Código")
             columnasVisibles.Add("NombreEmbarcacion", "Nombre")
@@ -393,7 +393,7 @@ Public Class ReservasDeBotado
                 ' The first row is made active because validation and saving read
                 ' dgvEmbarcaciones.ActiveRow. Its boat's reservations are then loaded.
                 dgvEmbarcaciones.ActiveCell = dgvEmbarcaciones.Rows(0).Cells(0)
-                _embarcacionCliente.IdEmbarcacion = Long.Parse(dgvEmbarcaciones.ActiveCell.Row.Cells(Reserva.Columnas.Embarcacion.ToString).Value.ToString)
+                _embarcacionCliente.IdEmbarcacion = Long.Parse(dgvEmbarcaciones.ActiveCell.Row.Cells(Reserva.Columnas.IdEmbarcacion.ToString).Value.ToString)
                 CargarReservas()
                 grbEmbarcaciones.Enabled = True
             End If
@@ -667,7 +667,7 @@ Public Class ReservasDeBotado
             Dim reservaEstado As New ReservaEstado
             reservaBotado.IdReserva = Long.Parse(fila.Cells(Reserva.Columnas.IdReserva.ToString).Value.ToString)
             reservaBotado.Estado = "CANCELADA"
-            reservaBotado.Embarcacion.IdEmbarcacion = Long.Parse(fila.Cells(Reserva.Columnas.Embarcacion.ToString).Value.ToString)
+            reservaBotado.Embarcacion.IdEmbarcacion = Long.Parse(fila.Cells(Reserva.Columnas.IdEmbarcacion.ToString).Value.ToString)
 
             reservaEstado.IdReserva = reservaBotado.IdReserva
             reservaEstado.IdClienteOperacion = Me._embarcacionCliente.IdCliente
@@ -740,7 +740,7 @@ Public Class ReservasDeBotado
             ' Only the loaded client's own reservation is copied into the form. For another
             ' client's reservation on a TITULAR boat, only cancelling is allowed. Otherwise
             ' neither action is allowed.
-            If _embarcacionCliente.IdCliente = Long.Parse(e.Row.Cells(Reserva.Columnas.Cliente.ToString).Value.ToString) Then
+            If _embarcacionCliente.IdCliente = Long.Parse(e.Row.Cells(Reserva.Columnas.IdCliente.ToString).Value.ToString) Then
                 txtCantidadPasajeros.Text = e.Row.Cells(Reserva.Columnas.CantidadPasajeros.ToString).Value.ToString
                 dtpFechaHoraSalida.Value = Date.Parse(e.Row.Cells(Reserva.Columnas.FechaHoraSalida.ToString).Value.ToString)
                 dtpFechaHoraLlegada.Value = Date.Parse(e.Row.Cells(Reserva.Columnas.FechaHoraLlegada.ToString).Value.ToString)
@@ -794,7 +794,7 @@ Public Class ReservasDeBotado
             Dim reservaBotado As New Reserva
             reservaBotado.IdReserva = Long.Parse(fila.Cells(Reserva.Columnas.IdReserva.ToString).Value.ToString)
             reservaBotado.Estado = "INACTIVA"
-            reservaBotado.Embarcacion.IdEmbarcacion = Long.Parse(fila.Cells(Reserva.Columnas.Embarcacion.ToString).Value.ToString)
+            reservaBotado.Embarcacion.IdEmbarcacion = Long.Parse(fila.Cells(Reserva.Columnas.IdEmbarcacion.ToString).Value.ToString)
 
             reservaBotado.Usuario = Usuario.Actual.Nombre
             daoReservas.Borrar(reservaBotado)
@@ -827,7 +827,7 @@ Public Class ReservasDeBotado
     Private Sub dgvEmbarcaciones_ClickCellButton(sender As Object, e As UltraWinGrid.CellEventArgs) Handles dgvEmbarcaciones.ClickCellButton
         If Not (e.Cell.Row.Index = -1) Then
             ' This only updates the boat id. The reservation grid is not reloaded here.
-            _embarcacionCliente.IdEmbarcacion = Long.Parse(dgvEmbarcaciones.Rows(e.Cell.Row.Index).Cells(Reserva.Columnas.Embarcacion.ToString).Value.ToString)
+            _embarcacionCliente.IdEmbarcacion = Long.Parse(dgvEmbarcaciones.Rows(e.Cell.Row.Index).Cells(Reserva.Columnas.IdEmbarcacion.ToString).Value.ToString)
         End If
     End Sub
 

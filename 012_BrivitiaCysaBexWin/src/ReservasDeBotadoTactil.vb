@@ -674,7 +674,7 @@ Public Class ReservasDeBotadoTactil
             _cargandoPantalla = True
             ' The client code from txtCodigoCliente is passed here, not IdCliente. The Long.Parse
             ' fails if that field is empty.
-            _publicos.CargaComboEmbarcaciones(Me.cmbEmbarcaciones, Long.Parse(Me.txtCodigoCliente.Text), Embarcacion.Situaciones.Habilitada.ToString(), True)
+            _publicos.CargaComboEmbarcaciones(Me.cmbEmbarcaciones, Long.Parse(Me.txtCodigoCliente.Text), Embarcacion.Situaciones.ENGUARDERIA.ToString(), True)
             _cargandoPantalla = False
 
             If Me.cmbEmbarcaciones.Items.Count > 0 AndAlso Me.cmbEmbarcaciones.Items.Count = 1 Then
@@ -910,7 +910,7 @@ Public Class ReservasDeBotadoTactil
 
             ' Only reservations in these states block the new one. Rows in any other state are
             ' ignored.
-            Select Case _rRes(Reserva.Columnas.DescEstado.ToString()).ToString()
+            Select Case _rRes(Reserva.Columnas.Estado.ToString()).ToString()
                 Case "ALTA", "ACTIVA", "BOTADO", "FINALIZADA"
                     If Me.dtpFechaHoraSalida.Value >= DateTime.Parse(_rRes(Reserva.Columnas.FechaHoraSalida.ToString()).ToString()) And Me.dtpFechaHoraSalida.Value <= DateTime.Parse(_rRes(Reserva.Columnas.FechaHoraLlegada.ToString()).ToString()) Or
                         Me.dtpFechaHoraLlegada.Value >= DateTime.Parse(_rRes(Reserva.Columnas.FechaHoraSalida.ToString()).ToString()) And Me.dtpFechaHoraLlegada.Value <= DateTime.Parse(_rRes(Reserva.Columnas.FechaHoraLlegada.ToString()).ToString()) Then

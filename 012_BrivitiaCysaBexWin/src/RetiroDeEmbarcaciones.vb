@@ -261,7 +261,7 @@ Public Class RetiroDeEmbarcaciones
 
         ' This compares against the enum name as text, so Estado must hold exactly that name.
         ' Rented boats get no pre-filled checklist, type or motive.
-        If txtEstado.Text <> Embarcacion.Estados.Alquilada.ToString Then
+        If txtEstado.Text <> "Alquilada" Then
             CargarRetiroAnterior(Long.Parse(bscCodigoEmbarcacion.Tag.ToString))
         End If
 

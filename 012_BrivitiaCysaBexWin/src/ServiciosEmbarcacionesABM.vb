@@ -52,9 +52,9 @@ Public Class ServiciosEmbarcacionesABM
         MyBase.GetEntidad()
         Dim o As Brivitia.CysaBex.Entidades.ServicioEmbarcacion = New Brivitia.CysaBex.Entidades.ServicioEmbarcacion
         Dim row As UltraGridRow = Me.dgvDatos.ActiveCell.Row
-        ' The grid column IdServicioTipoEmbarcacion holds the key that GetUno expects. An
+        ' The grid column IdServicioEmbarcacion holds the key that GetUno expects. An
         ' empty cell fails the Int32 conversion.
-        o.IdServicioEmbarcacion = CType(row.Cells(Entidades.ServicioEmbarcacion.Columnas.IdServicioTipoEmbarcacion.ToString).Value, Int32)
+        o.IdServicioEmbarcacion = CType(row.Cells(Entidades.ServicioEmbarcacion.Columnas.IdServicioEmbarcacion.ToString).Value, Int32)
         o = CType(New Brivitia.CysaBex.Cliente.ServiciosEmbarcaciones().GetUno(o.IdServicioEmbarcacion), Brivitia.CysaBex.Entidades.ServicioEmbarcacion)
         row = Nothing
         Return o
@@ -62,15 +62,15 @@ Public Class ServiciosEmbarcacionesABM
 
     Protected Overrides Sub FormatearGrilla()
         Dim band As UltraGridBand = Me.dgvDatos.DisplayLayout.Bands(0)
-        band.Columns(Entidades.ServicioEmbarcacion.Columnas.IdServicioTipoEmbarcacion.ToString).Header.Caption = "Código"
-        band.Columns(Entidades.ServicioEmbarcacion.Columnas.IdServicioTipoEmbarcacion.ToString).Width = 50
-        band.Columns(Entidades.ServicioEmbarcacion.Columnas.IdServicioTipoEmbarcacion.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        band.Columns(Entidades.ServicioEmbarcacion.Columnas.IdServicioEmbarcacion.ToString).Header.Caption = "Código"
+        band.Columns(Entidades.ServicioEmbarcacion.Columnas.IdServicioEmbarcacion.ToString).Width = 50
+        band.Columns(Entidades.ServicioEmbarcacion.Columnas.IdServicioEmbarcacion.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
         ' This column is kept in the band but hidden from the user.
-        band.Columns(Entidades.ServicioEmbarcacion.Columnas.IdTipoEmbarcacion.ToString).Hidden = True
-        band.Columns(Entidades.ServicioEmbarcacion.Columnas.Servicio.ToString).Header.Caption = "Nombre Servicio"
-        band.Columns(Entidades.ServicioEmbarcacion.Columnas.Servicio.ToString).Width = 200
-        band.Columns(Entidades.ServicioEmbarcacion.Columnas.Rubro.ToString).Header.Caption = "Rubro"
-        band.Columns(Entidades.ServicioEmbarcacion.Columnas.Rubro.ToString).Width = 200
+        band.Columns(Entidades.ServicioEmbarcacion.Columnas.IdRubroServicioEmbarcacion.ToString).Hidden = True
+        band.Columns(Entidades.ServicioEmbarcacion.Columnas.NombreServicioEmbarcacion.ToString).Header.Caption = "Nombre Servicio"
+        band.Columns(Entidades.ServicioEmbarcacion.Columnas.NombreServicioEmbarcacion.ToString).Width = 200
+        band.Columns("NombreRubroServicioEmbarcacion").Header.Caption = "Rubro"
+        band.Columns("NombreRubroServicioEmbarcacion").Width = 200
         band.Columns(Entidades.ServicioEmbarcacion.Columnas.Precio.ToString).Header.Caption = "Precio"
         band.Columns(Entidades.ServicioEmbarcacion.Columnas.Precio.ToString).Width = 70
         ' N2 shows the price with two decimals, so 1234.5 displays as 1,234.50 under the

@@ -10,7 +10,7 @@ Public Class TiposCombustiblesABM : Inherits BaseABM2
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
         MyBase.OnLoad(e)
         ' The inline filter row is added only for the description column.
-        Ayudante.Grilla.AgregarFiltroEnLinea(dgvDatos, New String() {TipoCombustible.Columnas.DESC_TIPO_COMBUSTIBLE.ToString})
+        Ayudante.Grilla.AgregarFiltroEnLinea(dgvDatos, New String() {TipoCombustible.Columnas.DescripcionTipoCombustible.ToString})
     End Sub
 
     Protected Overrides Function GetReglas() As Cliente.BaseCliente
@@ -21,7 +21,7 @@ Public Class TiposCombustiblesABM : Inherits BaseABM2
         dr = dgvDatos.ActiveRow
         ' Needs an active row in the grid. The entity is reloaded through the rules class by the
         ' row's ID.
-        Return DirectCast(GetReglas(), TiposCombustibles).GetUno(Int32.Parse(dr.Cells(TipoCombustible.Columnas.ID_TIPO_COMBUSTIBLE.ToString).Value.ToString))
+        Return DirectCast(GetReglas(), TiposCombustibles).GetUno(Int32.Parse(dr.Cells(TipoCombustible.Columnas.IdTipoCombustible.ToString).Value.ToString))
     End Function
 
     Protected Overrides Function GetDetalle(ByVal estado As StateForm) As BaseDetalle
@@ -53,12 +53,12 @@ Public Class TiposCombustiblesABM : Inherits BaseABM2
 
         ' Column keys are the enum member names, so they must match the data source's column
         ' names.
-        oBand.Columns(TipoCombustible.Columnas.ID_TIPO_COMBUSTIBLE.ToString()).Header.Caption = "Código"
-        oBand.Columns(TipoCombustible.Columnas.ID_TIPO_COMBUSTIBLE.ToString()).Width = 80
-        oBand.Columns(TipoCombustible.Columnas.ID_TIPO_COMBUSTIBLE.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        oBand.Columns(TipoCombustible.Columnas.IdTipoCombustible.ToString()).Header.Caption = "Código"
+        oBand.Columns(TipoCombustible.Columnas.IdTipoCombustible.ToString()).Width = 80
+        oBand.Columns(TipoCombustible.Columnas.IdTipoCombustible.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-        oBand.Columns(TipoCombustible.Columnas.DESC_TIPO_COMBUSTIBLE.ToString()).Header.Caption = "Descripción"
-        oBand.Columns(TipoCombustible.Columnas.DESC_TIPO_COMBUSTIBLE.ToString()).Width = 250
+        oBand.Columns(TipoCombustible.Columnas.DescripcionTipoCombustible.ToString()).Header.Caption = "Descripción"
+        oBand.Columns(TipoCombustible.Columnas.DescripcionTipoCombustible.ToString()).Width = 250
 
         oBand = Nothing
         enumerador = Nothing

@@ -151,15 +151,15 @@ Public Class TurnosDLG
                 ' Reception is allowed only when Estado is OutputCliente or OutputSinaladd. The
                 ' cell's text is compared with the enum names, so the data source must return
                 ' those names.
-                If (dgvEmbarcaciones.ActiveRow.Cells(Entidades.Embarcacion.Columnas.Estado.ToString).Value.ToString() <> Entidades.Embarcacion.Estados.OutputCliente.ToString()) And
-                    (dgvEmbarcaciones.ActiveRow.Cells(Entidades.Embarcacion.Columnas.Estado.ToString).Value.ToString() <> Entidades.Embarcacion.Estados.OutputSinaladd.ToString()) Then
+                If (dgvEmbarcaciones.ActiveRow.Cells(Entidades.Embarcacion.Columnas.Estado.ToString).Value.ToString() <> "OutputCliente") And
+                    (dgvEmbarcaciones.ActiveRow.Cells(Entidades.Embarcacion.Columnas.Estado.ToString).Value.ToString() <> "OutputSinaladd") Then
                     MessageBox.Show("ATENCION: El Estado de la Embarcación NO Permite la Recepción.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Me.dgvEmbarcaciones.Focus()
                     Exit Sub
                 End If
             Else
                 ' Departure is allowed only when Situacion is EnPuerto, compared by enum name.
-                If (dgvEmbarcaciones.ActiveRow.Cells(Entidades.Embarcacion.Columnas.Situacion.ToString).Value.ToString() <> Entidades.Embarcacion.Situaciones.EnPuerto.ToString()) Then
+                If (dgvEmbarcaciones.ActiveRow.Cells(Entidades.Embarcacion.Columnas.Situacion.ToString).Value.ToString() <> Entidades.Embarcacion.Situaciones.ENGUARDERIA.ToString()) Then
                     MessageBox.Show("ATENCION: La Situacion de la Embarcación NO Permite la Salida.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Me.dgvEmbarcaciones.Focus()
                     Exit Sub

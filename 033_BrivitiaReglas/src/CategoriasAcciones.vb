@@ -12,7 +12,7 @@ Public Class CategoriasAcciones
     End Sub
 
     Public Sub New(ByVal accesoDatos As DataAccess)
-        MyBase.New(accesoDatos, "CategoriasAcciones", "IdCategoriaAccion", "Nombre")
+        MyBase.New(accesoDatos, "CategoriasAcciones", "IdCategoriaAccion", "NombreCategoriaAccion")
     End Sub
 
 End Class
