@@ -38,9 +38,9 @@ Public Class AdicionalesLiquidacionABM
         Dim ad As New Entidades.AdicionalLiquidacion()
         With Me.dgvDatos.ActiveRow
             ' Requires an active row. The item is reloaded through the rules layer by its
-            ' AdicionalID cell rather than built from the grid values, so the detail sees the
+            ' IdAdicionalLiquidacion cell rather than built from the grid values, so the detail sees the
             ' stored data.
-            ad = (New Brivitia.CysaBex.Reglas.AdicionalesLiquidacion()).GetUno(Integer.Parse(.Cells(AdicionalLiquidacion.Columnas.AdicionalID.ToString()).Value.ToString()))
+            ad = (New Brivitia.CysaBex.Reglas.AdicionalesLiquidacion()).GetUno(Integer.Parse(.Cells(AdicionalLiquidacion.Columnas.IdAdicionalLiquidacion.ToString()).Value.ToString()))
             ' Stamps the item with the user of the current user's branch before it is returned.
             ad.Usuario = Brivitia.Entidades.Usuario.Actual.Sucursal.Usuario
         End With
@@ -57,12 +57,12 @@ Public Class AdicionalesLiquidacionABM
                 c.CellActivation = Activation.NoEdit
             End While
 
-            .Columns(AdicionalLiquidacion.Columnas.AdicionalID.ToString()).Header.Caption = "Código"
-            .Columns(AdicionalLiquidacion.Columnas.AdicionalID.ToString()).Width = 80
-            .Columns(AdicionalLiquidacion.Columnas.AdicionalID.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+            .Columns(AdicionalLiquidacion.Columnas.IdAdicionalLiquidacion.ToString()).Header.Caption = "Código"
+            .Columns(AdicionalLiquidacion.Columnas.IdAdicionalLiquidacion.ToString()).Width = 80
+            .Columns(AdicionalLiquidacion.Columnas.IdAdicionalLiquidacion.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-            .Columns(AdicionalLiquidacion.Columnas.Nombre.ToString()).Header.Caption = "Nombre"
-            .Columns(AdicionalLiquidacion.Columnas.Nombre.ToString()).Width = 340
+            .Columns(AdicionalLiquidacion.Columnas.NombreAdicionalLiquidacion.ToString()).Header.Caption = "Nombre"
+            .Columns(AdicionalLiquidacion.Columnas.NombreAdicionalLiquidacion.ToString()).Width = 340
 
             .Columns(AdicionalLiquidacion.Columnas.Monto.ToString()).Header.Caption = "Monto"
             .Columns(AdicionalLiquidacion.Columnas.Monto.ToString()).Width = 80
@@ -78,32 +78,30 @@ Public Class AdicionalesLiquidacionABM
             .Columns(AdicionalLiquidacion.Columnas.CantidadMeses.ToString()).Width = 60
             .Columns(AdicionalLiquidacion.Columnas.CantidadMeses.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-            .Columns(AdicionalLiquidacion.Columnas.modficaimporte.ToString()).Header.Caption = "Modifica Importe"
-            .Columns(AdicionalLiquidacion.Columnas.modficaimporte.ToString()).Width = 60
+            .Columns(AdicionalLiquidacion.Columnas.ModificaImporte.ToString()).Header.Caption = "Modifica Importe"
+            .Columns(AdicionalLiquidacion.Columnas.ModificaImporte.ToString()).Width = 60
 
-            .Columns(AdicionalLiquidacion.Columnas.modficacantidad.ToString()).Header.Caption = "Modifica Cantidad"
-            .Columns(AdicionalLiquidacion.Columnas.modficacantidad.ToString()).Width = 60
+            .Columns(AdicionalLiquidacion.Columnas.ModificaCantidad.ToString()).Header.Caption = "Modifica Cantidad"
+            .Columns(AdicionalLiquidacion.Columnas.ModificaCantidad.ToString()).Width = 60
             ' Only this column gets an explicit position (index 7). The rest keep the order the
             ' data source gives them.
-            .Columns(AdicionalLiquidacion.Columnas.modficacantidad.ToString()).Header.VisiblePosition = 7
+            .Columns(AdicionalLiquidacion.Columnas.ModificaCantidad.ToString()).Header.VisiblePosition = 7
 
 
             .Columns(AdicionalLiquidacion.Columnas.CantidadCuotas.ToString()).Header.Caption = "Cantidad Cuotas"
             .Columns(AdicionalLiquidacion.Columnas.CantidadCuotas.ToString()).Width = 60
             .Columns(AdicionalLiquidacion.Columnas.CantidadCuotas.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-            .Columns(AdicionalLiquidacion.Columnas.CuotasActual.ToString()).Header.Caption = "Cuota Actual"
-            .Columns(AdicionalLiquidacion.Columnas.CuotasActual.ToString()).Width = 60
-            .Columns(AdicionalLiquidacion.Columnas.CuotasActual.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+            .Columns(AdicionalLiquidacion.Columnas.CuotaActual.ToString()).Header.Caption = "Cuota Actual"
+            .Columns(AdicionalLiquidacion.Columnas.CuotaActual.ToString()).Width = 60
+            .Columns(AdicionalLiquidacion.Columnas.CuotaActual.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-            ' PeriodoInicio stays in the bound data but is not shown.
-            .Columns(AdicionalLiquidacion.ColumnasAdicionales.PeriodoInicio.ToString()).Hidden = True
 
-            .Columns(AdicionalLiquidacion.Columnas.Producto.ToString()).Header.Caption = "Concepto"
-            .Columns(AdicionalLiquidacion.Columnas.Producto.ToString()).Width = 80
+            .Columns(AdicionalLiquidacion.Columnas.IdProducto.ToString()).Header.Caption = "Concepto"
+            .Columns(AdicionalLiquidacion.Columnas.IdProducto.ToString()).Width = 80
 
-            .Columns(Brivitia.Entidades.Producto.Columnas.Nombre.ToString()).Header.Caption = "Nombre Concepto"
-            .Columns(Brivitia.Entidades.Producto.Columnas.Nombre.ToString()).Width = 150
+            .Columns(Brivitia.Entidades.Producto.Columnas.NombreProducto.ToString()).Header.Caption = "Nombre Concepto"
+            .Columns(Brivitia.Entidades.Producto.Columnas.NombreProducto.ToString()).Width = 150
 
         End With
     End Sub

@@ -102,30 +102,29 @@ Public Class TurnosABM
         ' before the first DataSource is set.
         If grdTurnos.DisplayLayout.Bands(0).Columns.Count Then
             'ID
-            grdTurnos.DisplayLayout.Bands(0).Columns(Turno.Columnas.IdTurno.ToString).Hidden = True
             'HORA
             grdTurnos.DisplayLayout.Bands(0).Columns(Turno.Columnas.Hora.ToString).Width = 60
             'ID EMBARCACIÓN 
             grdTurnos.DisplayLayout.Bands(0).Columns(Turno.Columnas.IdEmbarcacion.ToString).Hidden = True
             'NOMBRE EMBARCACIÓN
-            grdTurnos.DisplayLayout.Bands(0).Columns(Embarcacion.Columnas.Nombre.ToString).Header.Caption = "Embarcación"
-            grdTurnos.DisplayLayout.Bands(0).Columns(Embarcacion.Columnas.Nombre.ToString).Width = 150
+            grdTurnos.DisplayLayout.Bands(0).Columns(Embarcacion.Columnas.NombreEmbarcacion.ToString).Header.Caption = "Embarcación"
+            grdTurnos.DisplayLayout.Bands(0).Columns(Embarcacion.Columnas.NombreEmbarcacion.ToString).Width = 150
             'ID CLIENTE
             grdTurnos.DisplayLayout.Bands(0).Columns(Turno.Columnas.IdCliente.ToString).Hidden = True
             'NOMBRE CLIENTE
-            grdTurnos.DisplayLayout.Bands(0).Columns(Entidades.Cliente.Columnas.Nombre.ToString).Header.Caption = "Cliente"
-            grdTurnos.DisplayLayout.Bands(0).Columns(Entidades.Cliente.Columnas.Nombre.ToString).Width = 200
+            grdTurnos.DisplayLayout.Bands(0).Columns(Entidades.Cliente.Columnas.NombreCliente.ToString).Header.Caption = "Cliente"
+            grdTurnos.DisplayLayout.Bands(0).Columns(Entidades.Cliente.Columnas.NombreCliente.ToString).Width = 200
             'EFECTIVO
-            grdTurnos.DisplayLayout.Bands(0).Columns(Turno.Columnas.Efectivo.ToString).Header.Caption = "Tipo"
-            grdTurnos.DisplayLayout.Bands(0).Columns(Turno.Columnas.Efectivo.ToString).Width = 40
-            grdTurnos.DisplayLayout.Bands(0).Columns(Turno.Columnas.Efectivo.ToString).CellAppearance.TextHAlign = HAlign.Center
+            grdTurnos.DisplayLayout.Bands(0).Columns(Turno.Columnas.IdTipoTurno.ToString).Header.Caption = "Tipo"
+            grdTurnos.DisplayLayout.Bands(0).Columns(Turno.Columnas.IdTipoTurno.ToString).Width = 40
+            grdTurnos.DisplayLayout.Bands(0).Columns(Turno.Columnas.IdTipoTurno.ToString).CellAppearance.TextHAlign = HAlign.Center
             'TARIFA
-            grdTurnos.DisplayLayout.Bands(0).Columns(Turno.Columnas.Tarifa.ToString).Header.Caption = "Efect."
-            grdTurnos.DisplayLayout.Bands(0).Columns(Turno.Columnas.Tarifa.ToString).Width = 40
-            grdTurnos.DisplayLayout.Bands(0).Columns(Turno.Columnas.Tarifa.ToString).CellAppearance.TextHAlign = HAlign.Center
+            grdTurnos.DisplayLayout.Bands(0).Columns(Turno.Columnas.EsEfectivo.ToString).Header.Caption = "Efect."
+            grdTurnos.DisplayLayout.Bands(0).Columns(Turno.Columnas.EsEfectivo.ToString).Width = 40
+            grdTurnos.DisplayLayout.Bands(0).Columns(Turno.Columnas.EsEfectivo.ToString).CellAppearance.TextHAlign = HAlign.Center
             'OBSERVACION
-            grdTurnos.DisplayLayout.Bands(0).Columns(Turno.Columnas.Observaciones.ToString).Header.Caption = "Observación"
-            grdTurnos.DisplayLayout.Bands(0).Columns(Turno.Columnas.Observaciones.ToString).Width = 200
+            grdTurnos.DisplayLayout.Bands(0).Columns(Turno.Columnas.Observacion.ToString).Header.Caption = "Observación"
+            grdTurnos.DisplayLayout.Bands(0).Columns(Turno.Columnas.Observacion.ToString).Width = 200
         End If
     End Sub
 
@@ -144,8 +143,8 @@ Public Class TurnosABM
                 ' The hour is parsed back from the cell's text with CDate, so the text must be a
                 ' date or time in the current culture.
                 turnoBorrar.Hora = CDate(fila.Cells(Turno.Columnas.Hora.ToString).Value.ToString)
-                turnoBorrar.Embarcacion.NombreEmbarcacion = fila.Cells(Embarcacion.Columnas.Nombre.ToString).Value.ToString
-                turnoBorrar.Cliente.NombreCliente = fila.Cells(Entidades.Cliente.Columnas.Nombre.ToString).Value.ToString
+                turnoBorrar.Embarcacion.NombreEmbarcacion = fila.Cells(Embarcacion.Columnas.NombreEmbarcacion.ToString).Value.ToString
+                turnoBorrar.Cliente.NombreCliente = fila.Cells(Entidades.Cliente.Columnas.NombreCliente.ToString).Value.ToString
 
                 ' Only Yes or No can come back, so anything but No goes on to delete.
                 If MessageBox.Show("Está Seguro de Borrar el Turno: " & vbNewLine & vbNewLine & _
