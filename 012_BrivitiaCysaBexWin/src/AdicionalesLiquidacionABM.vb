@@ -38,9 +38,9 @@ Public Class AdicionalesLiquidacionABM
         Dim ad As New Entidades.AdicionalLiquidacion()
         With Me.dgvDatos.ActiveRow
             ' Requires an active row. The item is reloaded through the rules layer by its
-            ' IdAdicionalLiquidacion cell rather than built from the grid values, so the detail sees the
+            ' IdAdicional cell rather than built from the grid values, so the detail sees the
             ' stored data.
-            ad = (New Brivitia.CysaBex.Reglas.AdicionalesLiquidacion()).GetUno(Integer.Parse(.Cells(AdicionalLiquidacion.Columnas.IdAdicionalLiquidacion.ToString()).Value.ToString()))
+            ad = (New Brivitia.CysaBex.Reglas.AdicionalesLiquidacion()).GetUno(Integer.Parse(.Cells(AdicionalLiquidacion.Columnas.IdAdicional.ToString()).Value.ToString()))
             ' Stamps the item with the user of the current user's branch before it is returned.
             ad.Usuario = Brivitia.Entidades.Usuario.Actual.Sucursal.Usuario
         End With
@@ -57,12 +57,12 @@ Public Class AdicionalesLiquidacionABM
                 c.CellActivation = Activation.NoEdit
             End While
 
-            .Columns(AdicionalLiquidacion.Columnas.IdAdicionalLiquidacion.ToString()).Header.Caption = "Código"
-            .Columns(AdicionalLiquidacion.Columnas.IdAdicionalLiquidacion.ToString()).Width = 80
-            .Columns(AdicionalLiquidacion.Columnas.IdAdicionalLiquidacion.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+            .Columns(AdicionalLiquidacion.Columnas.IdAdicional.ToString()).Header.Caption = "Código"
+            .Columns(AdicionalLiquidacion.Columnas.IdAdicional.ToString()).Width = 80
+            .Columns(AdicionalLiquidacion.Columnas.IdAdicional.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-            .Columns(AdicionalLiquidacion.Columnas.NombreAdicionalLiquidacion.ToString()).Header.Caption = "Nombre"
-            .Columns(AdicionalLiquidacion.Columnas.NombreAdicionalLiquidacion.ToString()).Width = 340
+            .Columns(AdicionalLiquidacion.Columnas.Nombre.ToString()).Header.Caption = "Nombre"
+            .Columns(AdicionalLiquidacion.Columnas.Nombre.ToString()).Width = 340
 
             .Columns(AdicionalLiquidacion.Columnas.Monto.ToString()).Header.Caption = "Monto"
             .Columns(AdicionalLiquidacion.Columnas.Monto.ToString()).Width = 80
@@ -97,8 +97,8 @@ Public Class AdicionalesLiquidacionABM
             .Columns(AdicionalLiquidacion.Columnas.CuotaActual.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
 
-            .Columns(AdicionalLiquidacion.Columnas.IdProducto.ToString()).Header.Caption = "Concepto"
-            .Columns(AdicionalLiquidacion.Columnas.IdProducto.ToString()).Width = 80
+            .Columns(AdicionalLiquidacion.Columnas.Producto.ToString()).Header.Caption = "Concepto"
+            .Columns(AdicionalLiquidacion.Columnas.Producto.ToString()).Width = 80
 
             .Columns(Brivitia.Entidades.Producto.Columnas.NombreProducto.ToString()).Header.Caption = "Nombre Concepto"
             .Columns(Brivitia.Entidades.Producto.Columnas.NombreProducto.ToString()).Width = 150

@@ -37,15 +37,16 @@ Public Class AdicionalesLiquidacionDetalle
             Me.Controls.Add(chk)
             fila += 24
         Next
-        chkActivo.Text = "Activo" : chkActivo.BindearPropiedadEntidad = "Activo"
-        chkImprimeVoucher.Text = "Imprime Voucher" : chkImprimeVoucher.BindearPropiedadEntidad = "ImprimeVoucher"
-        chkModificaCantidad.Text = "Modifica Cantidad" : chkModificaCantidad.BindearPropiedadEntidad = "ModificaCantidad"
-        chkModificaImporte.Text = "Modifica Importe" : chkModificaImporte.BindearPropiedadEntidad = "ModificaImporte"
+        chkActivo.Text = "Activo" : chkActivo.BindearPropiedadEntidad = "Activo" : chkActivo.Name = "chkActivo"
+        chkImprimeVoucher.Text = "Imprime Voucher" : chkImprimeVoucher.BindearPropiedadEntidad = "ImprimeVoucher" : chkImprimeVoucher.Name = "chkImprimeVoucher"
+        chkModificaCantidad.Text = "Modifica Cantidad" : chkModificaCantidad.BindearPropiedadEntidad = "ModificaCantidad" : chkModificaCantidad.Name = "chkModificaCantidad"
+        chkModificaImporte.Text = "Modifica Importe" : chkModificaImporte.BindearPropiedadEntidad = "ModificaImporte" : chkModificaImporte.Name = "chkModificaImporte"
         _entidad = entidad
     End Sub
 
     Private Sub Campo(ByVal txt As Brivitia.Controles.TextBox, ByVal titulo As String, ByVal propiedad As String, ByRef fila As Integer, ByVal numero As Boolean, ByVal requerido As Boolean)
         Dim lbl As New Label With {.Text = titulo, .Location = New Point(12, fila + 3), .AutoSize = True}
+        txt.Name = "txt" & propiedad
         txt.BindearPropiedadControl = "Text"
         txt.BindearPropiedadEntidad = propiedad
         txt.IsNumber = numero

@@ -1,0 +1,74 @@
+Imports Brivitia.CysaBex.Win
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>
+''' The catalogs as their menu entries open them: a record typed in the detail is saved and shows in the list.
+''' </summary>
+<Collection("cysabexwin_win")>
+Public Class CatalogosTests
+
+    Private Shared Sub Nuevo(Of TDetalle As Form)(ByVal abm As Form, ByVal campos As Dictionary(Of String, String))
+        AlAbrir(Of TDetalle)(Sub(det)
+                                 For Each c In campos
+                                     Ctl(Of Control)(det, c.Key).Text = c.Value
+                                 Next
+                                 Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                             End Sub)
+        Ctl(Of ToolStrip)(abm, "tstBarra").Items("tsbNuevo").PerformClick()
+    End Sub
+
+    Private Shared Function Lista(ByVal abm As Form, ByVal columna As String) As List(Of String)
+        Return Ctl(Of UltraGrid)(abm, "dgvDatos").Rows.Cast(Of UltraGridRow)().Select(Function(r) r.Cells(columna).Value.ToString()).ToList()
+    End Function
+
+    <Fact>
+    Public Sub UnTipoDeCombustibleNuevoApareceEnLaLista()
+        Using mensajes As New Mensajes(), abm = Abrir(Of TiposCombustiblesABM)("TiposCombustiblesABM")
+            Nuevo(Of TiposCombustiblesDetalle)(abm, New Dictionary(Of String, String) From {{"txtIdTipoCombustible", "7"}, {"txtDescripcionTipoCombustible", "Nafta"}})
+            Assert.Contains("Nafta", Lista(abm, "DescripcionTipoCombustible"))
+            Assert.Equal("Nafta", Consultar("SELECT DescripcionTipoCombustible FROM TiposCombustibles WHERE IdTipoCombustible = 7").Rows(0)(0))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnaCondicionDeGananciasNuevaApareceEnLaLista()
+        Using mensajes As New Mensajes(), abm = Abrir(Of CondicionesGananciasABM)("CondicionesGananciasABM")
+            Nuevo(Of CondicionesGananciasDetalle)(abm, New Dictionary(Of String, String) From {{"txtIdCondicionGanancias", "8"}, {"txtNombreCondicionGanancias", "Inscripto"}, {"txtNombreCondicionGananciasAbrev", "INS"}})
+            Assert.Contains("Inscripto", Lista(abm, "NombreCondicionGanancias"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnaCondicionDeIngresosBrutosNuevaApareceEnLaLista()
+        Using mensajes As New Mensajes(), abm = Abrir(Of CondicionesIngresosBrutosABM)("CondicionesIngresosBrutosABM")
+            Nuevo(Of CondicionesIngresosBrutosDetalle)(abm, New Dictionary(Of String, String) From {{"txtIdCondicionIngresosBrutos", "9"}, {"txtNombreCondicionIngresosBrutos", "Convenio Multilateral"}, {"txtNombreCondicionIngresosBrutosAbrev", "CM"}})
+            Assert.Contains("Convenio Multilateral", Lista(abm, "NombreCondicionIngresosBrutos"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnMotivoDeRetiroNuevoApareceEnLaLista()
+        Using mensajes As New Mensajes(), abm = Abrir(Of MotivosRetirosABM)("MotivosRetirosABM")
+            Nuevo(Of MotivosRetirosDetalle)(abm, New Dictionary(Of String, String) From {{"txtIdMotivoRetiro", "4"}, {"txtNombreMotivoRetiro", "Venta"}})
+            Assert.Contains("Venta", Lista(abm, "NombreMotivoRetiro"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnEstadoDeNovedadNuevoApareceEnLaLista()
+        Using mensajes As New Mensajes(), abm = Abrir(Of NovedadesEstadosABM)("NovedadesEstadosABM")
+            Nuevo(Of NovedadesEstadosDetalle)(abm, New Dictionary(Of String, String) From {{"txtIdEstadoNovedad", "5"}, {"txtNombreEstadoNovedad", "Resuelta"}, {"TextBox1", "5"}})
+            Assert.Contains("Resuelta", Lista(abm, "NombreEstadoNovedad"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnAdicionalNuevoSeGrabaConSuMonto()
+        Using mensajes As New Mensajes(), abm = Abrir(Of AdicionalesLiquidacionABM)("AdicionalesLiquidacionABM")
+            Nuevo(Of AdicionalesLiquidacionDetalle)(abm, New Dictionary(Of String, String) From {{"txtIdAdicionalLiquidacion", "3"}, {"txtNombreAdicionalLiquidacion", "Guardia nocturna"}, {"txtMonto", "1500"}})
+            Assert.Contains("Guardia nocturna", Lista(abm, "Nombre"))
+            Assert.Equal(1500D, CDec(Consultar("SELECT Monto FROM AdicionalesLiquidacion WHERE IdAdicionalLiquidacion = 3").Rows(0)(0)))
+        End Using
+    End Sub
+
+End Class
