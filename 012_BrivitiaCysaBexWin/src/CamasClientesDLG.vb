@@ -82,9 +82,9 @@ Public Class CamasClientesDLG
                 If _camaCliente Is Nothing Then _camaCliente = New CamaCliente
                 If _camaCliente.Cama Is Nothing Then _camaCliente.Cama = New Cama
                 Reglas.Camas.CargarUno(_camaCliente.Cama, DirectCast(e.FilaDevuelta.DataBoundItem, DataRowView).Row)
-                ' The grid set up by PreparaGrillaCamas must include the Nave Detalle and
+                ' The grid set up by PreparaGrillaCamas must include the Nave CodigoNave and
                 ' CodigoCama columns.
-                _camaCliente.NombreNave = e.FilaDevuelta.Cells(Brivitia.Entidades.Nave.Columnas.Detalle.ToString).Value.ToString
+                _camaCliente.Cama.NombreNave = e.FilaDevuelta.Cells(Brivitia.Entidades.Nave.Columnas.CodigoNave.ToString).Value.ToString
                 Me.bscCama.Text = e.FilaDevuelta.Cells(Cama.Columnas.CodigoCama.ToString()).Value.ToString
             Else
                 _camaCliente = Nothing

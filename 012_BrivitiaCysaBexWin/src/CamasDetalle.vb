@@ -309,8 +309,8 @@ Public Class CamasDetalle
 
                 dr(Entidades.CamaCliente.Columnas.IdCama.ToString) = EntidadCama.IdCama
                 dr(Entidades.CamaCliente.Columnas.IdCliente.ToString) = dlg.CamaCliente.IdCliente
-                dr(Entidades.Cliente.Columnas.CodigoCliente.ToString) = dlg.CamaCliente.CodigoCliente
-                dr(Entidades.Cliente.Columnas.NombreCliente.ToString) = dlg.CamaCliente.NombreCliente
+                dr(Entidades.Cliente.Columnas.CodigoCliente.ToString) = dlg.CamaCliente.Cliente.CodigoCliente
+                dr(Entidades.Cliente.Columnas.NombreCliente.ToString) = dlg.CamaCliente.Cliente.NombreCliente
                 dr(Entidades.CamaCliente.Columnas.Tipo.ToString) = dlg.CamaCliente.Tipo
                 dr(Entidades.CamaCliente.Columnas.Cargos.ToString) = dlg.CamaCliente.Cargos
                 dr(Entidades.CamaCliente.Columnas.UsuarioEmbarcacion.ToString) = dlg.CamaCliente.UsuarioEmbarcacion

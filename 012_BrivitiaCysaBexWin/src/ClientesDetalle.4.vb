@@ -46,7 +46,7 @@ Partial Public Class ClientesDetalle
                             errHayMasDeUnResponsableCargos &= "La embarcacion " & nombreEmbarcacion & " tiene asignado mas de un titular responsable de los cargos. "
                         Else
                             If responsableCargos Then
-                                If Long.Parse(drResponsables.Rows(0)("IdCliente").ToString()) <> Me._entidad.IdCliente Then
+                                If Long.Parse(drResponsables.Rows(0)("IdCliente").ToString()) <> Me.Cliente.IdCliente Then
                                     errHayMasDeUnResponsableCargos &= "La embarcacion " & nombreEmbarcacion & " tiene asignado mas de un titular responsable de los cargos. "
                                 End If
                             End If
@@ -70,8 +70,8 @@ Partial Public Class ClientesDetalle
                 retorno = "Debe ingresar un Nro. Tarjeta para el cobrador seleccionado"
                 Return retorno
             End If
-            Me._entidad.IdTarjeta = CInt(Me.cmbTarTarjeta.SelectedValue)
-            Me._entidad.NroTarjeta = Convert.ToInt64(Me.txtNroTarjeta.Text)
+            Me.Cliente.IdTarjeta = CInt(Me.cmbTarTarjeta.SelectedValue)
+            Me.Cliente.NroTarjeta = Convert.ToInt64(Me.txtNroTarjeta.Text)
         End If
 
         ' Charge-holder problems are gathered for every boat instead of stopping at the first one.
@@ -212,13 +212,13 @@ Partial Public Class ClientesDetalle
                     Dim drAcc As DataTable
                     Dim idAccion As Int64
                     Dim codigoAccion As String
-                    Dim accTit As New Brivitia.CysaBex.Cliente.AccionesClientes
+                    Dim accTit As New Brivitia.CysaBex.Reglas.AccionesClientes
                     For Each r As Infragistics.Win.UltraWinGrid.UltraGridRow In dgvAcciones.Rows
                         idAccion = Int64.Parse(r.Cells("IdAccion").Value.ToString())
                         codigoAccion = r.Cells("CodigoAccion").Value.ToString()
                         drAcc = accTit.BuscaTitular(idAccion, 0)
                         If drAcc.Rows.Count > 0 Then
-                            If Long.Parse(drAcc.Rows(0)("IdCliente").ToString()) <> Me._entidad.IdCliente And _
+                            If Long.Parse(drAcc.Rows(0)("IdCliente").ToString()) <> Me.Cliente.IdCliente And _
                             r.Cells("Tipo").Value.ToString = Brivitia.CysaBex.Entidades.AccionCliente.TipoCliente.Titular.ToString Then
                                 retorno = "La Accion " & codigoAccion & " ya tiene asignado un Titular, es '" & drAcc.Rows(0)("NombreCliente").ToString & "'."
                                 Return retorno
@@ -368,7 +368,7 @@ Partial Public Class ClientesDetalle
         If Not Me.chbTimonel.Checked Then
             Me.cmbTipoTimonel.SelectedIndex = -1
             Me.txtNumeroCarnet.Text = ""
-            Me._entidad.TipoTimonel.IdTipoTimonel = 0
+            Me.Cliente.TipoTimonel.IdTipoTimonel = 0
         End If
     End Sub
 
@@ -385,7 +385,7 @@ Partial Public Class ClientesDetalle
             Me.bscCodigoClienteConyuge.Text = ""
             Me.bscCodigoClienteConyuge.Tag = Nothing
             Me.bscNombreClienteConyuge.Text = ""
-            Me._entidad.IdClienteConyuge = 0
+            Me.Cliente.IdClienteConyuge = 0
         End If
     End Sub
 
@@ -524,7 +524,7 @@ Partial Public Class ClientesDetalle
         Try
             ' The entity and the picture box are cleared together so that what is saved matches
             ' what is shown.
-            Me._entidad.Foto = Nothing
+            Me.Cliente.Foto = Nothing
             Me.pcbFoto.Image = Nothing
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -537,14 +537,14 @@ Partial Public Class ClientesDetalle
                 ' The limit is compared with the file size in bytes, before the image is decoded.
                 ' The message shows it in KB using floating division, so 102400 shows "100" and
                 ' 150000 shows "146.484375".
-                If IO.File.ReadAllBytes(Me.ofdArchivos.FileName).Length > Brivitia.CysaBex.Reglas.Publicos.MaximoTamanioFoto Then
-                    MessageBox.Show("El tamaño de la imagen no puede ser mayor a " & (Brivitia.CysaBex.Reglas.Publicos.MaximoTamanioFoto / 1024).ToString & "KB", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                If IO.File.ReadAllBytes(Me.ofdArchivos.FileName).Length > Publicos.MaximoTamanioFoto Then
+                    MessageBox.Show("El tamaño de la imagen no puede ser mayor a " & (Publicos.MaximoTamanioFoto / 1024).ToString & "KB", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
                     ' The file stays open for as long as this Bitmap lives.
                     Me.pcbFoto.Image = New Bitmap(Me.ofdArchivos.FileName)
                     ' The stored photo is built from the image on screen, not from the bytes read
                     ' for the size check.
-                    Me._entidad.Foto = Brivitia.CysaBex.Entidades.Publicos.GetFotoFromImage(Me.pcbFoto.Image, IO.Path.GetExtension(Me.ofdArchivos.FileName))
+                    Me.Cliente.Foto = Brivitia.CysaBex.Entidades.Publicos.GetFotoFromImage(Me.pcbFoto.Image, IO.Path.GetExtension(Me.ofdArchivos.FileName))
                 End If
             End If
         Catch ex As Exception

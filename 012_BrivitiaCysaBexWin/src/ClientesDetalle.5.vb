@@ -221,7 +221,7 @@ Partial Public Class ClientesDetalle
                     .Tipo = _camaCliente.Cells(CamaCliente.Columnas.Tipo.ToString()).Value.ToString()
                     .Cargos = CBool(_camaCliente.Cells(CamaCliente.Columnas.Cargos.ToString()).Value)
                     .UsuarioEmbarcacion = CBool(_camaCliente.Cells(CamaCliente.Columnas.UsuarioEmbarcacion.ToString()).Value)
-                    .NombreNave = _camaCliente.Cells(Brivitia.Entidades.Nave.Columnas.NombreNave.ToString()).Value.ToString()
+                    .Cama.NombreNave = _camaCliente.Cells(Brivitia.Entidades.Nave.Columnas.NombreNave.ToString()).Value.ToString()
                 End With
                 _camaCliente = Nothing
                 camasClienteDLG.CamaCliente = camClienteGrilla
@@ -239,17 +239,17 @@ Partial Public Class ClientesDetalle
                     row("Tipo") = camClienteGrilla.Tipo
                     row(CamaCliente.Columnas.Cargos.ToString()) = camClienteGrilla.Cargos
                     row(CamaCliente.Columnas.UsuarioEmbarcacion.ToString()) = camClienteGrilla.UsuarioEmbarcacion
-                    row("CodigoCama") = camClienteGrilla.CodigoCama
-                    row("IdNave") = camClienteGrilla.IdNave
-                    row("Lado") = camClienteGrilla.Lado
-                    row("Columna") = camClienteGrilla.Columna
-                    row("Fila") = camClienteGrilla.Fila
-                    row("Posicion") = camClienteGrilla.Posicion
-                    row("m3") = camClienteGrilla.m3
-                    row("Estado") = camClienteGrilla.Estado
-                    row(CategoriaCama.Columnas.Id.ToString()) = camClienteGrilla.CategoriaCama.IdCategoriaCama
-                    row("NombreCategoriaCama") = camClienteGrilla.NombreCategoriaCama
-                    row("NombreNave") = camClienteGrilla.NombreNave
+                    row("CodigoCama") = camClienteGrilla.Cama.CodigoCama
+                    row("IdNave") = camClienteGrilla.Cama.IdNave
+                    row("Lado") = camClienteGrilla.Cama.Lado
+                    row("Columna") = camClienteGrilla.Cama.Columna
+                    row("Fila") = camClienteGrilla.Cama.Fila
+                    row("Posicion") = camClienteGrilla.Cama.Posicion
+                    row("m3") = camClienteGrilla.Cama.m3
+                    row("Estado") = camClienteGrilla.Cama.Estado
+                    row(CategoriaCama.Columnas.Id.ToString()) = camClienteGrilla.Cama.CategoriaCama.IdCategoriaCama
+                    row("NombreCategoriaCama") = camClienteGrilla.Cama.NombreCategoriaCama
+                    row("NombreNave") = camClienteGrilla.Cama.NombreNave
                     CType(dgvCamas.DataSource, DataTable).Rows.Add(row)
                 End If
             End Using

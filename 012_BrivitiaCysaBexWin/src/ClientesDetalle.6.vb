@@ -34,16 +34,16 @@ Partial Public Class ClientesDetalle
                 dr.Item("Tipo") = camasDlg.CamaCliente.Tipo
                 dr.Item(CamaCliente.Columnas.Cargos.ToString) = camasDlg.CamaCliente.Cargos
                 dr.Item(CamaCliente.Columnas.UsuarioEmbarcacion.ToString()) = camasDlg.CamaCliente.UsuarioEmbarcacion
-                dr.Item("CodigoCama") = camasDlg.CamaCliente.CodigoCama
-                dr.Item("IdNave") = camasDlg.CamaCliente.IdNave
-                dr.Item("Lado") = camasDlg.CamaCliente.Lado
-                dr.Item("Fila") = camasDlg.CamaCliente.Fila
-                dr.Item("Columna") = camasDlg.CamaCliente.Columna
-                dr.Item("Posicion") = camasDlg.CamaCliente.Posicion
-                dr.Item("m3") = camasDlg.CamaCliente.m3
-                dr.Item("Estado") = camasDlg.CamaCliente.Estado
-                dr.Item("NombreCategoriaCama") = camasDlg.CamaCliente.NombreCategoriaCama
-                dr.Item("NombreNave") = camasDlg.CamaCliente.NombreNave
+                dr.Item("CodigoCama") = camasDlg.CamaCliente.Cama.CodigoCama
+                dr.Item("IdNave") = camasDlg.CamaCliente.Cama.IdNave
+                dr.Item("Lado") = camasDlg.CamaCliente.Cama.Lado
+                dr.Item("Fila") = camasDlg.CamaCliente.Cama.Fila
+                dr.Item("Columna") = camasDlg.CamaCliente.Cama.Columna
+                dr.Item("Posicion") = camasDlg.CamaCliente.Cama.Posicion
+                dr.Item("m3") = camasDlg.CamaCliente.Cama.m3
+                dr.Item("Estado") = camasDlg.CamaCliente.Cama.Estado
+                dr.Item("NombreCategoriaCama") = camasDlg.CamaCliente.Cama.NombreCategoriaCama
+                dr.Item("NombreNave") = camasDlg.CamaCliente.Cama.NombreNave
 
                 CType(dgvCamas.DataSource, DataTable).Rows.Add(dr)
             End If

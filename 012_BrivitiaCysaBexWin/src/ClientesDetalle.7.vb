@@ -51,7 +51,7 @@ Partial Public Class ClientesDetalle
 
     Private Sub RecuperarAcciones(ByVal clienteId As Long)
         Try
-            Dim c As New Brivitia.CysaBex.Cliente.AccionesClientes
+            Dim c As New Brivitia.CysaBex.Reglas.AccionesClientes
             dgvAcciones.DataSource = c.GetPorCliente(clienteId)
             FormatearGrillaAcciones()
         Catch ex As Exception
@@ -173,7 +173,7 @@ Partial Public Class ClientesDetalle
         ' state are left out.
         For Each dri As UltraGridRow In dgvEmbarcaciones.Rows
             If dri.Cells("Tipo").Value.ToString = AccionCliente.TipoCliente.Titular.ToString _
-            And dri.Cells("Situacion").Value.ToString <> Embarcacion.Estados.Dada_de_Baja.ToString Then
+            And dri.Cells("Situacion").Value.ToString <> Embarcacion.Situaciones.BAJA.ToString Then
                 cant += 1
             End If
         Next
