@@ -28,7 +28,7 @@ Partial Public Class ClientesDetalle
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
         MyBase.OnLoad(e)
         Me.TryCatched(AddressOf CargarPantalla,
-                      Sub()
+                      Sub(f As Form)
                           MuestraCantidadCaracteres()
                       End Sub)
     End Sub

@@ -219,12 +219,12 @@ Partial Public Class ClientesDetalle
                         drAcc = accTit.BuscaTitular(idAccion, 0)
                         If drAcc.Rows.Count > 0 Then
                             If Long.Parse(drAcc.Rows(0)("IdCliente").ToString()) <> Me.Cliente.IdCliente And _
-                            r.Cells("Tipo").Value.ToString = Brivitia.CysaBex.Entidades.AccionCliente.TipoCliente.Titular.ToString Then
+                            r.Cells("Tipo").Value.ToString = Brivitia.CysaBex.Entidades.AccionCliente.TipoCliente.T.ToString Then
                                 retorno = "La Accion " & codigoAccion & " ya tiene asignado un Titular, es '" & drAcc.Rows(0)("NombreCliente").ToString & "'."
                                 Return retorno
                             End If
                         Else
-                            If r.Cells("Tipo").Value.ToString <> Brivitia.CysaBex.Entidades.AccionCliente.TipoCliente.Titular.ToString Then
+                            If r.Cells("Tipo").Value.ToString <> Brivitia.CysaBex.Entidades.AccionCliente.TipoCliente.T.ToString Then
                                 retorno = "La Accion " & codigoAccion & " no tiene asignado un Titular."
                                 Return retorno
                             End If
@@ -261,7 +261,7 @@ Partial Public Class ClientesDetalle
                     If Me.cmbCategoriaFiscal.SelectedItem IsNot Nothing AndAlso Brivitia.CysaBex.Reglas.Publicos.RetieneIIBB AndAlso CType(Me.cmbCategoriaFiscal.SelectedItem, Brivitia.Entidades.CategoriaFiscal).EsPasiblePercIIBB AndAlso _soloProvinciasClienteEmpresa Then
 
                         'obtengo control de actividades requeridas por las provincias del clientes y la sucursal actual
-                        Dim dt = New Brivitia.Reglas.ClientesActividades().GetClientesActividades(_entidad.IdCliente, _idProvinciaCliente, DirectCast(cmbCategoriaFiscal.SelectedItem, Brivitia.Entidades.CategoriaFiscal).IdCategoriaFiscal)
+                        Dim dt = New Brivitia.Reglas.ClientesActividades().GetClientesActividades(Me.Cliente.IdCliente, _idProvinciaCliente, DirectCast(cmbCategoriaFiscal.SelectedItem, Brivitia.Entidades.CategoriaFiscal).IdCategoriaFiscal)
                         ' A row for the customer's province in dt means that province requires an
                         ' activity, so _actividades must contain at least one row for it.
                         Dim drs = dt.Select(String.Format("IdProvincia = '{0}'", _idProvinciaCliente))

@@ -247,7 +247,7 @@ Partial Public Class ClientesDetalle
                     row("Posicion") = camClienteGrilla.Cama.Posicion
                     row("m3") = camClienteGrilla.Cama.m3
                     row("Estado") = camClienteGrilla.Cama.Estado
-                    row(CategoriaCama.Columnas.Id.ToString()) = camClienteGrilla.Cama.CategoriaCama.IdCategoriaCama
+                    row(Brivitia.Entidades.CategoriaCama.Columnas.IdCategoriaCama.ToString()) = camClienteGrilla.Cama.CategoriaCama.IdCategoriaCama
                     row("NombreCategoriaCama") = camClienteGrilla.Cama.NombreCategoriaCama
                     row("NombreNave") = camClienteGrilla.Cama.NombreNave
                     CType(dgvCamas.DataSource, DataTable).Rows.Add(row)

@@ -458,31 +458,21 @@ Partial Public Class ClientesDetalle
         Next
 
         ' Every column key used below must exist in the table from GetPorCliente.
-        band.Columns(CamaCliente.Columnas.IdRegistro.ToString).Hidden = True
         band.Columns(Entidades.Cliente.Columnas.IdCliente.ToString).Hidden = True
         band.Columns(Entidades.Cliente.Columnas.CodigoCliente.ToString).Hidden = True
-        band.Columns(Entidades.Cliente.Columnas.EmbarcacionSeleccionada.ToString).Hidden = True
-        band.Columns(Entidades.Cliente.Columnas.NombreUsuarioEmbarcacionSeleccionada.ToString).Hidden = True
         band.Columns(CamaCliente.Columnas.Tipo.ToString).Hidden = True
         band.Columns(Brivitia.Entidades.Nave.Columnas.IdNave.ToString).Hidden = True
 
-        band.Columns(Cama.Columnas.CodigoCama.ToString).Hidden = True
 
-        band.Columns(Cama.Columnas.NumeroCama.ToString).Header.Caption = "Cama"
-        band.Columns(Cama.Columnas.NumeroCama.ToString).Width = 50
+        band.Columns(Cama.Columnas.NroCama.ToString).Header.Caption = "Cama"
+        band.Columns(Cama.Columnas.NroCama.ToString).Width = 50
         band.Columns(Brivitia.Entidades.Nave.Columnas.NombreNave.ToString).Header.Caption = "Nave"
         band.Columns(Brivitia.Entidades.Nave.Columnas.NombreNave.ToString).Width = 120
 
-        band.Columns(CategoriaCama.Columnas.Nombre.ToString).Header.Caption = "Categoría"
-        band.Columns(CategoriaCama.Columnas.Nombre.ToString).Width = 120
+        band.Columns(Brivitia.Entidades.CategoriaCama.Columnas.NombreCategoria.ToString).Header.Caption = "Categoría"
+        band.Columns(Brivitia.Entidades.CategoriaCama.Columnas.NombreCategoria.ToString).Width = 120
 
         band.Columns(CamaCliente.Columnas.UsuarioEmbarcacion.ToString()).Header.Caption = "Usuario"
-        band.Columns(Cama.Columnas.Lado.ToString).Width = 50
-        band.Columns(Cama.Columnas.Fila.ToString).Width = 50
-        band.Columns(Cama.Columnas.Columna.ToString).Width = 50
-        band.Columns(Cama.Columnas.Posicion.ToString).Header.Caption = "Posición"
-        band.Columns(Cama.Columnas.Posicion.ToString).Width = 60
-        band.Columns(Cama.Columnas.M3.ToString).Width = 50
 
 
     End Sub

@@ -72,8 +72,8 @@ Partial Public Class ClientesDetalle
         b.Columns("NombreTipo").Header.Caption = "Tipo"
         b.Columns("NombreTipo").Width = 100
 
-        b.Columns(CategoriaAccion.Columnas.Pies.ToString).Header.Caption = "Pies"
-        b.Columns(CategoriaAccion.Columnas.Pies.ToString).Width = 70
+        b.Columns(Accion.Columnas.Pies.ToString).Header.Caption = "Pies"
+        b.Columns(Accion.Columnas.Pies.ToString).Width = 70
 
         ' Only these four keys stay visible. Any other column is hidden, even if it got a caption
         ' above.
@@ -151,7 +151,7 @@ Partial Public Class ClientesDetalle
         ' Only shares held as holder are counted as bought. The balance is then recalculated from
         ' the current berth count.
         For Each drac As UltraGridRow In dgvAcciones.Rows
-            If drac.Cells("Tipo").Value.ToString = AccionCliente.TipoCliente.Titular.ToString Then
+            If drac.Cells("Tipo").Value.ToString = AccionCliente.TipoCliente.T.ToString Then
                 cant += 1
             End If
         Next
@@ -172,7 +172,7 @@ Partial Public Class ClientesDetalle
         ' Only rows where the customer is holder count as berths, and boats in the Dada_de_Baja
         ' state are left out.
         For Each dri As UltraGridRow In dgvEmbarcaciones.Rows
-            If dri.Cells("Tipo").Value.ToString = AccionCliente.TipoCliente.Titular.ToString _
+            If dri.Cells("Tipo").Value.ToString = AccionCliente.TipoCliente.T.ToString _
             And dri.Cells("Situacion").Value.ToString <> Embarcacion.Situaciones.BAJA.ToString Then
                 cant += 1
             End If

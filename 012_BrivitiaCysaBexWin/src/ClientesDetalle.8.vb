@@ -297,7 +297,7 @@ Partial Public Class ClientesDetalle
         If Cliente.Direcciones IsNot Nothing Then
             If Cliente.Direcciones.Rows.Count > 0 Then
                 Dim fila As DataRow = CType(_entidad, Brivitia.CysaBex.Entidades.Cliente).Direcciones.Rows(0)
-                txtDireccion0.Text = fila(Brivitia.CysaBex.Entidades.ClienteDireccion.Columnas.Direccion.ToString).ToString
+                txtDireccion0.Text = fila(Brivitia.CysaBex.Entidades.ClienteDireccion.Columnas.Calle.ToString).ToString
                 bscCodigoLocalidad0.Text = fila(Brivitia.CysaBex.Entidades.ClienteDireccion.Columnas.IdLocalidad.ToString).ToString
                 bscCodigoLocalidad0.PresionarBoton()
             End If

@@ -264,7 +264,7 @@ Public Class ImpresionCredencial
         Try
             Dim bmp As System.Drawing.Bitmap = Nothing
             If imagen IsNot Nothing Then
-                bmp = New System.Drawing.Bitmap(Publicos.GetFotoFromBites(imagen))
+                bmp = New System.Drawing.Bitmap(Entidades.Publicos.GetFotoFromBites(imagen))
             End If
 
             If bmp Is Nothing Then

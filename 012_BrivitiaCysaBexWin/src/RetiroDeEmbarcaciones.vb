@@ -357,7 +357,7 @@ Public Class RetiroDeEmbarcaciones
 
         If oEmbarcacion.Fotos.Count > 0 Then
             ' Only the first stored photo is shown.
-            pcbFoto.Image = Publicos.GetFotoFromBites(oEmbarcacion.Fotos.Item(0).Foto)
+            pcbFoto.Image = Entidades.Publicos.GetFotoFromBites(oEmbarcacion.Fotos.Item(0).Foto)
         Else
             pcbFoto.Image = Nothing
         End If
