@@ -58,8 +58,8 @@ Public Class AccionesDLG
 
             _publicos.PreparaGrillaAcciones(bscAccion)
 
-            Dim accion As Cliente.Acciones = New Cliente.Acciones()
-            bscAccion.Datos = accion.GetPorCodigo(bscAccion.Text)
+            Dim accion As Reglas.Acciones = New Reglas.Acciones()
+            bscAccion.Datos = accion.Buscar(New Brivitia.Entidades.Buscar With {.Columna = Entidades.Accion.Columnas.CodigoAccion.ToString, .Valor = bscAccion.Text})
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)

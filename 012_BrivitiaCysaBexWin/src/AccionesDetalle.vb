@@ -263,7 +263,7 @@ Public Class AccionesDetalle
 #Region " Metodos Generador "
     Private Sub RecuperarClientes(ByVal idAccion As Long)
         Try
-            Dim reglas As New Brivitia.CysaBex.Cliente.AccionesClientes
+            Dim reglas As New Brivitia.CysaBex.Reglas.AccionesClientes
             ' _bscCoTitular selects which clients GetPorAccion returns.
             dgvClientes.DataSource = reglas.GetPorAccion(idAccion, _bscCoTitular)
             FormatearGrillaClientes()

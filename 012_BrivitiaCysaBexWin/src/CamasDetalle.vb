@@ -364,7 +364,7 @@ Public Class CamasDetalle
 
 #End Region
     Private Sub RecuperarClientes(ByVal idCama As Long)
-        Dim camasClientes As Cliente.CamasClientes = New Cliente.CamasClientes
+        Dim camasClientes As Reglas.CamasClientes = New Reglas.CamasClientes
         dgvClientes.DataSource = camasClientes.GetPorCama(idCama)
 
         FormatearGrilla()

@@ -35,6 +35,21 @@ namespace Brivitia.Win
         }
 
         /// <summary>
+        /// The same, and alFinal runs afterwards whether accion failed or not.
+        /// </summary>
+        public void TryCatched(Action accion, Action<Form, Exception> siFalla, Action<Form> alFinal)
+        {
+            try
+            {
+                TryCatched(accion, siFalla);
+            }
+            finally
+            {
+                alFinal(this);
+            }
+        }
+
+        /// <summary>
         /// TryCatched for the given screen, as the screens that name it call it.
         /// </summary>
         public static void TryCatched(Form form, Action accion)

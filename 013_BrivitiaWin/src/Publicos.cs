@@ -125,6 +125,72 @@ namespace Brivitia.Win
         }
 
         /// <summary>
+        /// Fills cmb with the fiscal categories (value: IdCategoriaFiscal, text: NombreCategoriaFiscal), none selected.
+        /// </summary>
+        public void CargaComboCategoriasFiscales(Brivitia.Controles.ComboBox cmb)
+        {
+            CargaComboTabla(cmb, "CategoriasFiscales", "IdCategoriaFiscal", "NombreCategoriaFiscal");
+        }
+
+        /// <summary>
+        /// Fills cmb with the kinds of tax exemption (value: IdTipoDeExension, text: NombreTipoDeExension), none selected.
+        /// </summary>
+        public void CargaComboTiposDeExension(Brivitia.Controles.ComboBox cmb)
+        {
+            CargaComboTabla(cmb, "TiposDeExension", "IdTipoDeExension", "NombreTipoDeExension");
+        }
+
+        /// <summary>
+        /// Fills cmb with the cards (value: IdTarjeta, text: NombreTarjeta); the first is selected when seleccionaPrimero.
+        /// </summary>
+        public void CargaComboTarjetas(Brivitia.Controles.ComboBox cmb, bool seleccionaPrimero)
+        {
+            CargaComboTabla(cmb, "Tarjetas", "IdTarjeta", "NombreTarjeta");
+            if (seleccionaPrimero && cmb.Items.Count > 0) cmb.SelectedIndex = 0;
+        }
+
+        /// <summary>
+        /// Fills cmb with the currencies (value: IdMoneda, text: NombreMoneda), none selected.
+        /// </summary>
+        public void CargaComboMonedas(Brivitia.Controles.ComboBox cmb)
+        {
+            CargaComboTabla(cmb, "Monedas", "IdMoneda", "NombreMoneda");
+        }
+
+        /// <summary>
+        /// Fills cmb with the voucher types (value: IdTipoComprobante, text: DescripcionAbrev); the first is selected when
+        /// seleccionaPrimero. The schema keeps no kind of document (sales, current account...) per voucher type, so the
+        /// kind and the other filters of the callers select nothing out.
+        /// </summary>
+        public void CargaComboTiposComprobantes(Brivitia.Controles.ComboBox cmb, bool seleccionaPrimero, string tipo, string filtro1, string filtro2,
+            string filtro3, bool opcion1, bool opcion2, bool opcion3, bool opcion4, object valor1, object valor2, object valor3, object valor4,
+            object valor5, object valor6, string filtro4, object valor7, string filtro5)
+        {
+            CargaComboTabla(cmb, "TiposComprobantes", "IdTipoComprobante", "DescripcionAbrev");
+            if (seleccionaPrimero && cmb.Items.Count > 0) cmb.SelectedIndex = 0;
+        }
+
+        private static void CargaComboTabla(Brivitia.Controles.ComboBox cmb, string tabla, string id, string nombre)
+        {
+            var da = new Brivitia.Datos.DataAccess();
+            DataTable dt;
+            da.OpenConection();
+            try
+            {
+                dt = da.GetDataTable("SELECT " + id + ", " + nombre + " FROM " + tabla + " ORDER BY " + nombre);
+            }
+            finally
+            {
+                da.CloseConection();
+            }
+            cmb.DataSource = null;
+            cmb.DisplayMember = nombre;
+            cmb.ValueMember = id;
+            cmb.DataSource = dt;
+            cmb.SelectedIndex = -1;
+        }
+
+        /// <summary>
         /// The client search list: the internal id stays hidden.
         /// </summary>
         public void PreparaGrillaClientes(Buscador buscador)
