@@ -396,17 +396,10 @@ Public Class CamasDetalle
         With ultraBand.Columns
             ' Each key must be a column of the table that GetPorCama returns.
             .Item("IdCama").Hidden = True
-            .Item("CodigoCama").Hidden = True
             .Item("IdNave").Hidden = True
             .Item("NombreNave").Hidden = True
-            .Item("Lado").Hidden = True
-            .Item("Fila").Hidden = True
-            .Item("Columna").Hidden = True
-            .Item("Posicion").Hidden = True
-            .Item("m3").Hidden = True
             .Item("Estado").Hidden = True
             .Item("IdCategoriaCama").Hidden = True
-            .Item("NombreCategoriaCama").Hidden = True
             .Item("IdCliente").Hidden = True
             .Item("TipoDocCliente").Hidden = True
             .Item("NroDocCliente").Hidden = True
