@@ -57,8 +57,8 @@ Public Class AccionesABM
             .Columns(Entidades.Accion.Columnas.CodigoAccion.ToString).Header.Caption = "Código"
             .Columns(Entidades.Accion.Columnas.CodigoAccion.ToString).Width = 80
             .Columns(Entidades.Accion.Columnas.CodigoAccion.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-            .Columns(Entidades.Accion.Columnas.NombreAccion.ToString).Width = 100
-            .Columns(Entidades.Accion.Columnas.IdCategoria.ToString).Hidden = True
+            .Columns(Entidades.Accion.Columnas.Nombre.ToString).Width = 100
+            .Columns(Entidades.Accion.Columnas.IdCategoriaAccion.ToString).Hidden = True
             .Columns(Brivitia.Entidades.CategoriaAccion.Columnas.NombreCategoriaAccion.ToString).Hidden = True
             .Columns(Entidades.Accion.Columnas.Pies.ToString).Width = 50
             .Columns(Entidades.Accion.Columnas.Pies.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center

@@ -71,4 +71,18 @@ Public Class CatalogosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub UnaAccionNuevaSeGrabaConSuCategoria()
+        Using mensajes As New Mensajes(), abm = Abrir(Of AccionesABM)("AccionesABM")
+            AlAbrir(Of AccionesDetalle)(Sub(det)
+                                            Ctl(Of Control)(det, "txtCodigoAccion").Text = "501"
+                                            Ctl(Of ComboBox)(det, "cmbPies").SelectedIndex = 0
+                                            Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                                        End Sub)
+            Ctl(Of ToolStrip)(abm, "tstBarra").Items("tsbNuevo").PerformClick()
+            Assert.Equal(1, CInt(Consultar("SELECT IdCategoriaAccion FROM Acciones WHERE CodigoAccion = '501'").Rows(0)(0)))
+            Assert.Contains("501", Lista(abm, "CodigoAccion"))
+        End Using
+    End Sub
+
 End Class
