@@ -257,6 +257,7 @@ namespace SqlServerStandIn
             public void Range(List<Tok> t, int start, int end, bool statementLevel)
             {
                 string pendingLimit = null;
+                bool sawUnion = false, orderAfterUnion = false;
                 for (int i = start; i < end; i++)
                 {
                     var k = t[i];
@@ -268,6 +269,7 @@ namespace SqlServerStandIn
                     if (starts || k.Kind == K.Semi)
                     {
                         if (pendingLimit != null) { Sb.Append(" LIMIT ").Append(pendingLimit); pendingLimit = null; }
+                        sawUnion = orderAfterUnion = false;
                         Sb.Append(';');
                         if (k.Kind == K.Semi) continue;
                         Sb.Append('\n');
@@ -282,6 +284,10 @@ namespace SqlServerStandIn
                         continue;
                     }
                     if (k.Kind == K.Str) { Sb.Append('\'').Append(k.Value.Substring(1)); continue; }
+                    // after UNION, ORDER BY names the result's columns: a table qualifier (R.Estado) is dropped, as PostgreSQL refuses it
+                    if (k.Is("UNION")) sawUnion = true;
+                    if (sawUnion && k.Is("ORDER")) orderAfterUnion = true;
+                    if (orderAfterUnion && (k.Kind == K.Ident || k.Kind == K.QIdent) && nx < end && t[nx].Kind == K.Dot) { i = nx; continue; }
                     // dbo.X -> X
                     if ((k.Kind == K.Ident || k.Kind == K.QIdent) && k.Value.Equals("dbo", StringComparison.OrdinalIgnoreCase) && nx < end && t[nx].Kind == K.Dot) { i = nx; continue; }
                     if (k.Kind == K.QIdent) { Sb.Append(Name(k.Value)); continue; }
