@@ -14,7 +14,7 @@ Partial Public Class ParametrosAplicacion
     ''' </summary>
     Protected Overrides Sub OnLoad(ByVal e As EventArgs)
         MyBase.OnLoad(e)
-        _publicos = New Brivitia.CysaBex.Reglas.Publicos
+        _publicos = New Publicos
         _BrivitiaPublicos = New Brivitia.Win.Publicos
 
         ' This is the only combo filled with "CTACTECLIE" types. CargasParametros selects

@@ -21,7 +21,7 @@ Partial Public Class ParametrosAplicacion
                                     ByVal categoriaParametro As String, _
                                     ByVal descripcionParametro As String)
 
-        Dim parametro As New Parametro
+        Dim parametro As New Brivitia.Entidades.Parametro
         parametro.IdParametro = idParametro
         parametro.ValorParametro = valorParametro
         parametro.CategoriaParametro = categoriaParametro
@@ -40,7 +40,7 @@ Partial Public Class ParametrosAplicacion
                                     ByVal categoriaParametro As String, _
                                     ByVal descripcionParametro As String)
 
-        Dim parametro As New Parametro
+        Dim parametro As New Brivitia.Entidades.Parametro
         parametro.IdParametro = idParametro
         parametro.ValorParametro = valorParametro
         parametro.CategoriaParametro = categoriaParametro

@@ -1091,6 +1091,8 @@ Partial Public Class Publicos
     ''' Permite obtener los valores de los parametros para la generación de Cargos.
     ''' </summary>
     Public Class CargosConceptos
+        ' The rules' charge-concept accessors and enums are read through this class too.
+        Inherits Brivitia.CysaBex.Reglas.Publicos.CargosConceptos
 
 
         ''' <summary>

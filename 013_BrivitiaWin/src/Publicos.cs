@@ -75,6 +75,17 @@ namespace Brivitia.Win
         }
 
         /// <summary>
+        /// Fills cmb with the forms of payment (value: IdFormasPago, text: NombreFormasPago) and selects seleccionado when
+        /// given, else the first. The schema keeps no kind of document per form of payment, so tipo selects none out.
+        /// </summary>
+        public void CargaComboFormasDePago(Brivitia.Controles.ComboBox cmb, string tipo, object seleccionado)
+        {
+            CargaComboTabla(cmb, "VentasFormasPago", "IdFormasPago", "NombreFormasPago");
+            if (seleccionado != null) cmb.SelectedValue = seleccionado;
+            else cmb.SelectedIndex = cmb.Items.Count > 0 ? 0 : -1;
+        }
+
+        /// <summary>
         /// Fills cmb with the document types (value and text: the type code), none selected. TODOS adds a
         /// first entry "TODOS"; SI and NO list the types alone.
         /// </summary>
