@@ -1,5 +1,5 @@
 ''' <summary>
-''' A kind of tax on a voucher (IdTipoImpuesto of VentasImpuestos).
+''' A kind of tax on a voucher (IdTipoImpuesto of VentasImpuestos); Tipos names the ones the code picks by kind.
 ''' </summary>
 <Serializable()>
 Public Class TipoImpuesto

@@ -13,6 +13,8 @@ Public Class Venta
     Public Property Cliente As Cliente = New Cliente
     Public Property ImporteTotal As Decimal
     Public Property Anulado As Boolean
+    Public Property CAE As String
+    Public Property CAEVencimiento As Date?
 
     ' The data that a sale posted by a process carries (client, taxes, lines, payment, and the boat and rack it is for).
     Public Property CategoriaFiscal As CategoriaFiscal

@@ -7,10 +7,15 @@ Public Class Empleados
         MyBase.New(da)
     End Sub
 
-    Private Const SelectTexto As String = "SELECT E.IdEmpleado, E.NombreEmpleado, E.IdBanco, B.NombreBanco FROM Empleados E LEFT JOIN Bancos B ON B.IdBanco = E.IdBanco"
+    Private Const SelectTexto As String = "SELECT E.*, B.NombreBanco FROM Empleados E LEFT JOIN Bancos B ON B.IdBanco = E.IdBanco"
 
     Public Function Empleados_G1(ByVal idEmpleado As Integer) As DataTable
         Return Consultar(_da, SelectTexto & " WHERE E.IdEmpleado = @id", "@id", idEmpleado)
+    End Function
+
+    Public Function Empleados_G(ByVal tipoDocEmpleado As String, ByVal nroDocEmpleado As Long) As DataTable
+        Return Consultar(_da, "SELECT E.*, B.NombreBanco FROM Empleados E LEFT JOIN Bancos B ON B.IdBanco = E.IdBanco WHERE E.TipoDocEmpleado = @tipoDoc AND E.NroDocEmpleado = @nroDoc",
+                         "@tipoDoc", tipoDocEmpleado, "@nroDoc", nroDocEmpleado)
     End Function
 
     Public Function Empleados_GA() As DataTable

@@ -19,12 +19,17 @@ Public Class CategoriasFiscales
                                                 Sub(o, dr)
                                                     o.IdCategoriaFiscal = CInt(dr(CategoriaFiscal.Columnas.IdCategoriaFiscal.ToString))
                                                     o.NombreCategoriaFiscal = dr(CategoriaFiscal.Columnas.NombreCategoriaFiscal.ToString).ToString
+                                                    If dr.Table.Columns.Contains("IvaDiscriminado") Then o.IvaDiscriminado = CBool(dr("IvaDiscriminado"))
                                                 End Sub, Function() New CategoriaFiscal, AccionesSiNoExisteRegistro.Excepcion,
                                                 Function() String.Format("No existe la categoría fiscal {0}", idCategoriaFiscal))
     End Function
 
+    ''' <summary>The category with all it says about invoicing (letter, VAT, perceptions); an unknown one throws.</summary>
     Public Function GetUno(ByVal idCategoriaFiscal As Integer) As CategoriaFiscal
-        Return EjecutaConConexion(Function() _GetUno(idCategoriaFiscal))
+        Return EjecutaConConexion(Function() CargaEntidad(Of CategoriaFiscal)(
+            SqlServer.ConsultarConParametros(da, "SELECT * FROM CategoriasFiscales WHERE IdCategoriaFiscal = @id", "@id", idCategoriaFiscal),
+            AddressOf TablaSimple(Of CategoriaFiscal).Cargar, Function() New CategoriaFiscal, AccionesSiNoExisteRegistro.Excepcion,
+            Function() String.Format("No existe la categoría fiscal {0}", idCategoriaFiscal)))
     End Function
 
     Public Function GetTodos() As List(Of CategoriaFiscal)

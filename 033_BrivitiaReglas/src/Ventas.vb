@@ -92,6 +92,70 @@ Public Class Ventas
     End Sub
 
     ''' <summary>
+    ''' Records the CAE that the tax authority gave a document, in one transaction: the sale keeps it and
+    ''' ActualizarCAEProceso updates what the vertical keeps of that document.
+    ''' </summary>
+    Public Sub GrabarCAE(ByVal vtaActual As Venta, ByVal cae As String, ByVal vencimiento As Date)
+        EjecutaConTransaccion(Sub()
+                                  Dim vtaNueva As New Venta With {.IdSucursal = vtaActual.IdSucursal, .TipoComprobante = vtaActual.TipoComprobante,
+                                      .LetraComprobante = vtaActual.LetraComprobante, .CentroEmisor = vtaActual.CentroEmisor,
+                                      .NumeroComprobante = vtaActual.NumeroComprobante, .Fecha = vtaActual.Fecha, .Cliente = vtaActual.Cliente,
+                                      .ImporteTotal = vtaActual.ImporteTotal, .CAE = cae, .CAEVencimiento = vencimiento}
+                                  Call New Brivitia.SqlServer.Ventas(da).Ventas_UCAE(vtaNueva.IdSucursal, vtaNueva.IdTipoComprobante, vtaNueva.LetraComprobante,
+                                                                                    vtaNueva.CentroEmisor, vtaNueva.NumeroComprobante, cae, vencimiento)
+                                  ActualizarCAEProceso(vtaActual, vtaNueva)
+                              End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Updates what a vertical keeps of a document whose CAE was just recorded (vtaActual as it was,
+    ''' vtaNueva with its CAE); runs inside GrabarCAE's transaction. The framework keeps nothing more.
+    ''' </summary>
+    Public Overridable Sub ActualizarCAEProceso(ByVal vtaActual As Venta, ByVal vtaNueva As Venta)
+    End Sub
+
+    ''' <summary>
+    ''' Runs before a document (origen) is cancelled by another (destino), for what a vertical keeps of it.
+    ''' </summary>
+    Protected Overridable Sub OnBeforeAnulaEliminaComprobantes(ByVal idSucursal As Integer, ByVal idTipoComprobanteOrigen As String,
+                                                               ByVal letraOrigen As String, ByVal centroEmisorOrigen As Integer, ByVal numeroComprobanteOrigen As Long,
+                                                               ByVal idTipoComprobanteDestino As String, ByVal letraDestino As String,
+                                                               ByVal centroEmisorDestino As Integer, ByVal numeroComprobanteDestino As Long)
+    End Sub
+
+    ''' <summary>
+    ''' The documents of the deliveries (repartos) in the range that have no CAE yet, each with the
+    ''' customer's document and the VAT that the CAE request needs.
+    ''' </summary>
+    Public Function GetComprobantesSinCAE(ByVal numeroRepartoDesde As Integer, ByVal numeroRepartoHasta As Integer) As DataTable
+        Return EjecutaConConexion(Function() New Brivitia.SqlServer.RepartosComprobantes(da).GetSinCAE(numeroRepartoDesde, numeroRepartoHasta))
+    End Function
+
+    ''' <summary>
+    ''' Asks the tax authority for the CAE of each document of the deliveries in the range that has none and
+    ''' records it (GrabarCAE). Returns one line per document: its number and its CAE, or why it was refused.
+    ''' </summary>
+    Public Function SolicitarCAE(ByVal numeroRepartoDesde As Integer, ByVal numeroRepartoHasta As Integer) As List(Of String)
+        Dim resultado As New List(Of String)
+        Dim afip As New FacturaElectronica(New Parametros(da))
+        For Each dr As DataRow In GetComprobantesSinCAE(numeroRepartoDesde, numeroRepartoHasta).Rows
+            Dim v As Venta = GetUna(CInt(dr(Venta.Columnas.IdSucursal.ToString)), dr(Venta.Columnas.IdTipoComprobante.ToString).ToString,
+                                    dr(Venta.Columnas.LetraComprobante.ToString).ToString, CShort(dr(Venta.Columnas.CentroEmisor.ToString)),
+                                    CLng(dr(Venta.Columnas.NumeroComprobante.ToString)))
+            Dim nombre As String = String.Format("{0} {1} {2:0000}-{3:00000000}", v.IdTipoComprobante, v.LetraComprobante, v.CentroEmisor, v.NumeroComprobante)
+            Try
+                Dim cae As KeyValuePair(Of String, Date) = afip.SolicitarCAE(v, dr("TipoDocCliente").ToString, If(IsDBNull(dr("NroDocCliente")), 0, CLng(dr("NroDocCliente"))),
+                                                                             CDec(dr("ImporteIva")))
+                GrabarCAE(v, cae.Key, cae.Value)
+                resultado.Add(nombre & ": CAE " & cae.Key)
+            Catch ex As Exception
+                resultado.Add(nombre & ": " & ex.Message)
+            End Try
+        Next
+        Return resultado
+    End Function
+
+    ''' <summary>
     ''' The gross-income perceptions of a sale: one per activity of the client (dtJurisdiccion, with
     ''' IdProvincia and Alicuota) whose rate is not zero, on the sale's subtotal.
     ''' </summary>

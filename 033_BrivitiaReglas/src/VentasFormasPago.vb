@@ -15,4 +15,8 @@ Public Class VentasFormasPago
         MyBase.New(accesoDatos, "VentasFormasPago", "IdFormasPago", "NombreFormasPago")
     End Sub
 
+    Public Function GetPorTipo(ByVal tipo As String) As DataTable
+        Return EjecutaConConexion(Function() New Brivitia.SqlServer.VentasFormasPago(da).VentasFormasPago_G(tipo))
+    End Function
+
 End Class
