@@ -14,7 +14,7 @@ Public Class AccionesABM
     Protected Overrides Function GetDetalle(ByVal estado As StateForm) As BaseDetalle
         GetDetalle = Nothing
 
-        If estado = Win.StateForm.Actualizar Then
+        If estado = Brivitia.Win.StateForm.Actualizar Then
             Return New AccionesDetalle(DirectCast(Me.GetEntidad(), Entidades.Accion))
         Else
             Return New AccionesDetalle(New Entidades.Accion())
@@ -57,11 +57,11 @@ Public Class AccionesABM
             .Columns(Entidades.Accion.Columnas.CodigoAccion.ToString).Header.Caption = "Código"
             .Columns(Entidades.Accion.Columnas.CodigoAccion.ToString).Width = 80
             .Columns(Entidades.Accion.Columnas.CodigoAccion.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-            .Columns(Entidades.Accion.Columnas.NombreAccion.ToString).Width = 100
-            .Columns(Entidades.Accion.Columnas.IdCategoria.ToString).Hidden = True
-            .Columns(Brivitia.Entidades.CategoriaAccion.Columnas.Nombre.ToString).Hidden = True
-            .Columns(Brivitia.Entidades.CategoriaAccion.Columnas.Pies.ToString).Width = 50
-            .Columns(Brivitia.Entidades.CategoriaAccion.Columnas.Pies.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+            .Columns(Entidades.Accion.Columnas.Nombre.ToString).Width = 100
+            .Columns(Entidades.Accion.Columnas.IdCategoriaAccion.ToString).Hidden = True
+            .Columns(Brivitia.Entidades.CategoriaAccion.Columnas.NombreCategoriaAccion.ToString).Hidden = True
+            .Columns(Entidades.Accion.Columnas.Pies.ToString).Width = 50
+            .Columns(Entidades.Accion.Columnas.Pies.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
             .Columns(Entidades.Accion.Columnas.SeUtilizaEnCargos.ToString).Header.Caption = "En Cargos"
             .Columns(Entidades.Accion.Columnas.SeUtilizaEnCargos.ToString).Width = 70
 

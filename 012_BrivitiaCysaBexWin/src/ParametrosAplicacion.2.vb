@@ -14,7 +14,7 @@ Partial Public Class ParametrosAplicacion
     ''' </summary>
     Protected Overrides Sub OnLoad(ByVal e As EventArgs)
         MyBase.OnLoad(e)
-        _publicos = New Brivitia.CysaBex.Reglas.Publicos
+        _publicos = New Publicos
         _BrivitiaPublicos = New Brivitia.Win.Publicos
 
         ' This is the only combo filled with "CTACTECLIE" types. CargasParametros selects
@@ -99,7 +99,7 @@ Partial Public Class ParametrosAplicacion
     ''' keep their designer values.
     ''' </summary>
     Private Sub CargasParametros()
-        Dim p As New Parametros
+        Dim p As New Reglas.Parametros
         Try
             txtReservaTiempoAntesDeVencer.Text = p.GetValorPD(txtReservaTiempoAntesDeVencer.Tag.ToString, "60")
             txtReservaTiempoEntreSalidas.Text = p.GetValorPD(txtReservaTiempoEntreSalidas.Tag.ToString, "45")
