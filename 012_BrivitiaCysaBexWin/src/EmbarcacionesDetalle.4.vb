@@ -47,7 +47,7 @@ Partial Public Class EmbarcacionesDetalle
     End Sub
 
     Private Sub tsbEliminarCliente_Click(sender As System.Object, e As System.EventArgs) Handles tsbEliminarCliente.Click
-        Me.TryCatched(AddressOf eb)
+        Me.TryCatched(AddressOf EliminarCliente)
     End Sub
 
     Private Sub txtMatricula_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtMatricula.TextChanged
@@ -144,7 +144,7 @@ Partial Public Class EmbarcacionesDetalle
 
 
     Private Sub cmbTipoMatricula_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cmbTipoMatricula.SelectedIndexChanged
-        Me.TryCatched(AddressOf ed)
+        Me.TryCatched(AddressOf CambioTipoMatricula)
     End Sub
 
     Private Sub txtObservacion_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtObservacion.TextChanged, txtObservacionesTurno.TextChanged
@@ -330,7 +330,7 @@ Partial Public Class EmbarcacionesDetalle
             ' Deleted rows stay in the DataTable until changes are accepted, and reading their
             ' fields throws, so they are skipped.
             If dr.RowState <> DataRowState.Deleted Then
-                If dr("Tipo").ToString = EmbarcacionCliente.TipoCliente.Propietario.ToString Then
+                If dr("Tipo").ToString = EmbarcacionCliente.TipoCliente.T.ToString Then
                     ' Each owner row costs one lookup by CodigoCliente, which must parse as an
                     ' Integer.
                     Dim c As Entidades.Cliente = New Brivitia.CysaBex.Cliente.Clientes().GetUnoPorCodigo(Integer.Parse(dr(Entidades.Cliente.Columnas.CodigoCliente.ToString).ToString()))

@@ -70,14 +70,14 @@ Public Class RetiroDeEmbarcaciones
         Me.TryCatched(
             Sub()
                 _publicos.PreparaGrillaEmbarcaciones(bscCodigoEmbarcacion)
-                bscCodigoEmbarcacion.Datos = New Embarcaciones().GetPorCodigo(bscCodigoEmbarcacion.Text)
+                bscCodigoEmbarcacion.Datos = New Reglas.Embarcaciones().GetPorCodigo(bscCodigoEmbarcacion.Text)
             End Sub)
     End Sub
     Private Sub bscNombreEmbarcacion_BuscadorClick() Handles bscNombreEmbarcacion.BuscadorClick
         Me.TryCatched(
             Sub()
                 _publicos.PreparaGrillaEmbarcaciones(bscNombreEmbarcacion)
-                bscNombreEmbarcacion.Datos = New Embarcaciones().GetFiltradoPorNombre(bscNombreEmbarcacion.Text)
+                bscNombreEmbarcacion.Datos = New Reglas.Embarcaciones().GetFiltradoPorNombre(bscNombreEmbarcacion.Text)
             End Sub)
     End Sub
     ''' <summary>
@@ -95,7 +95,7 @@ Public Class RetiroDeEmbarcaciones
         Me.TryCatched(
             Sub()
                 _publicos.PreparaGrillaEmbarcaciones(bscMatriculaEmbarcacion)
-                bscMatriculaEmbarcacion.Datos = New Embarcaciones().GetPorMatricula(bscMatriculaEmbarcacion.Text)
+                bscMatriculaEmbarcacion.Datos = New Reglas.Embarcaciones().GetPorMatricula(bscMatriculaEmbarcacion.Text)
             End Sub)
     End Sub
 
@@ -261,11 +261,11 @@ Public Class RetiroDeEmbarcaciones
 
         ' This compares against the enum name as text, so Estado must hold exactly that name.
         ' Rented boats get no pre-filled checklist, type or motive.
-        If txtEstado.Text <> Embarcacion.Estados.Alquilada.ToString Then
+        If txtEstado.Text <> "Alquilada" Then
             CargarRetiroAnterior(Long.Parse(bscCodigoEmbarcacion.Tag.ToString))
         End If
 
-        cmbClientes.DataSource = New EmbarcacionesClientes().GetPorEmbarcacionClienteCombo(Long.Parse(dr.Cells("IdEmbarcacion").Value.ToString))
+        cmbClientes.DataSource = New Reglas.EmbarcacionesClientes().GetPorEmbarcacionClienteCombo(Long.Parse(dr.Cells("IdEmbarcacion").Value.ToString))
         cmbClientes.DisplayMember = "Nombre"
         cmbClientes.ValueMember = "IdCliente"
         ' Binding a DataSource selects the first row. Clearing it first means a client ends up
@@ -274,7 +274,7 @@ Public Class RetiroDeEmbarcaciones
 
         ' The last withdrawal is fetched for every boat, rented ones included, only to preselect
         ' its client.
-        Dim retiro As Retiro = (New Embarcaciones()).GetRetiroPorEmbarcacion(Long.Parse(dr.Cells("IdEmbarcacion").Value.ToString))
+        Dim retiro As Retiro = (New Reglas.Embarcaciones()).GetRetiroPorEmbarcacion(Long.Parse(dr.Cells("IdEmbarcacion").Value.ToString))
 
         cmbClientes.SelectedValue = retiro.IdCliente
         cmbClientes.Enabled = True
@@ -284,7 +284,7 @@ Public Class RetiroDeEmbarcaciones
     End Sub
 
     Private Sub CargarRetiroAnterior(ByVal IdEmbarcacion As Long)
-        Dim emb As New Embarcaciones
+        Dim emb As New Reglas.Embarcaciones
         Dim ingreso = emb.GetRecepcionPorEmbarcacion(IdEmbarcacion)
         Dim retiro = emb.GetRetiroPorEmbarcacion(IdEmbarcacion)
 
@@ -353,11 +353,11 @@ Public Class RetiroDeEmbarcaciones
 
     Private Sub CargarFotoEmbarcacion(ByVal IdEmbarcacion As Long)
         Dim oEmbarcacion As Embarcacion
-        oEmbarcacion = (New Embarcaciones).GetUno(IdEmbarcacion)
+        oEmbarcacion = (New Reglas.Embarcaciones).GetUno(IdEmbarcacion)
 
         If oEmbarcacion.Fotos.Count > 0 Then
             ' Only the first stored photo is shown.
-            pcbFoto.Image = Publicos.GetFotoFromBites(oEmbarcacion.Fotos.Item(0).Foto)
+            pcbFoto.Image = Entidades.Publicos.GetFotoFromBites(oEmbarcacion.Fotos.Item(0).Foto)
         Else
             pcbFoto.Image = Nothing
         End If
@@ -418,7 +418,7 @@ Public Class RetiroDeEmbarcaciones
         ' TryCatched.
         tsbGrabar.Enabled = False
 
-        Dim bllEmb As New Embarcaciones
+        Dim bllEmb As New Reglas.Embarcaciones
         Dim oRetiro As New Retiro
 
         With oRetiro
