@@ -91,7 +91,7 @@ Public Class Liquidaciones
     ''' <summary>
     ''' The charges that the period would settle, one row per boat of its paying holder and one per
     ''' investor: rent only or expenses only when they are settled apart (the expenses from the
-    ''' period's snapshot when tomaFoto and the snapshot exists), both otherwise. The boat's own rent
+    ''' period's snapshot when tomaFoto, taken then when the period has none yet), both otherwise. The boat's own rent
     ''' replaces the category's inside its period, and the rent and expenses discounts of the boat
     ''' apply inside theirs (the category's rent discount always). The operating expenses are kept
     ''' with the settlement when it is saved (GrabarLiquidacionYCargos).
@@ -104,7 +104,8 @@ Public Class Liquidaciones
                 Dim hasta As Date = PrimerDia(periodo).AddMonths(1).AddSeconds(-1)
                 Dim dt As DataTable
                 If tipo.HasValue AndAlso tipo.Value = Liquidacion.TipoLiquidacion.Expensas Then
-                    dt = sql.GetLiquidacionExpensas(hasta, periodo, tomaFoto AndAlso _ExisteFoto(periodo, tipo))
+                    If tomaFoto Then EjecutaConTransaccion(Sub() TomarFoto(periodo))
+                    dt = sql.GetLiquidacionExpensas(hasta, periodo, tomaFoto)
                 ElseIf tipo.HasValue AndAlso tipo.Value = Liquidacion.TipoLiquidacion.Alquiler Then
                     dt = sql.GetLiquidacionAlquiler(hasta, periodo, tipo)
                 Else
@@ -114,6 +115,18 @@ Public Class Liquidaciones
                 Return dt
             End Function)
     End Function
+
+    ''' <summary>The tables whose rows a settlement's snapshot copies (into Liquidaciones + the name).</summary>
+    Private Shared ReadOnly TablasFoto As String() = {"Clientes", "Embarcaciones", "EmbarcacionesClientes", "Acciones", "AccionesClientes", "Categorias",
+                                                      "CategoriasAcciones", "CategoriasEmbarcaciones"}
+
+    ''' <summary>The expenses settlement's snapshot ('E') of the period, of each table that does not hold it yet.</summary>
+    Private Sub TomarFoto(ByVal periodo As Integer)
+        Dim clientes As New Clientes(da)
+        For Each tabla As String In TablasFoto
+            If Not clientes.LiquidacionesTablas_Existe(tabla, periodo, "'E'") Then clientes.GrabarLiquidacionesTablas(tabla, periodo, "E")
+        Next
+    End Sub
 
     Private Shared Sub AplicarDescuentos(ByVal dt As DataTable, ByVal periodo As Integer)
         For Each col As String In {"ImporteExpensas", "ImporteAlquiler", "ImporteTotal"}
@@ -314,8 +327,8 @@ Public Class Liquidaciones
     ''' <summary>
     ''' Deletes the period's settlement (of the kind, when rent and expenses are settled apart) in
     ''' one transaction: the current-account vouchers that it wrote, its charges, the detail of the
-    ''' purchases it settled, the settling of its services, and the header (only the kind's mark while
-    ''' the other kind stays settled).
+    ''' purchases it settled, the settling of its services, the expenses' snapshot, and the header (only
+    ''' the kind's mark while the other kind stays settled).
     ''' </summary>
     Public Sub EliminarLiquidacionYCargos(ByVal periodo As Integer, ByVal tipo As Liquidacion.TipoLiquidacion?)
         EjecutaConTransaccion(
@@ -329,6 +342,11 @@ Public Class Liquidaciones
                 Call New SqlServer.Cargos(da).Cargos_D(periodo, tipo)
                 Call New SqlServer.LiquidacionesDetalles(da).LiquidacionesDetalles_D(periodo, tipo)
                 Call New SqlServer.MovimientosServicios(da).LiberarPeriodoLiquidacion(periodo)
+                If tipo.HasValue AndAlso tipo.Value = Liquidacion.TipoLiquidacion.Expensas Then
+                    For Each tabla As String In TablasFoto
+                        Call New Clientes(da).EliminarLiquidacionesTablas(tabla, periodo, "'E'")
+                    Next
+                End If
 
                 Dim sqlLiq As New SqlServer.Liquidaciones(da)
                 Dim l As Liquidacion = _GetUno(periodo)

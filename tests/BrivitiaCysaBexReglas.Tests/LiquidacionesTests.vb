@@ -121,11 +121,12 @@ Public Class LiquidacionesTests
         Next
         Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(inversor)
         Dim liquidaciones As New Brivitia.CysaBex.Cliente.Liquidaciones()
-        Dim nueva As DataTable = liquidaciones.GetNuevaLiquidacion(periodo, Liquidacion.TipoLiquidacion.Expensas, 500D, False)
+        Dim nueva As DataTable = liquidaciones.GetNuevaLiquidacion(periodo, Liquidacion.TipoLiquidacion.Expensas, 500D, True)
         liquidaciones.GrabarLiquidacionYCargos(periodo, nueva, 500D, 3000D, 0D, 0D, Liquidacion.TipoLiquidacion.Expensas)
+        Assert.True(liquidaciones.ExisteFoto(periodo, Liquidacion.TipoLiquidacion.InversionistaPeriodo))
 
-        Dim detalle As DataTable = liquidaciones.GetLiquidacionParaInversionistas(periodo, False)
-        Dim pagos As Brivitia.CysaBex.Reglas.Liquidaciones.GetPagoInversionistaPorAccionResult = liquidaciones.GetPagoInversionistaPorAccion(periodo, False, detalle)
+        Dim detalle As DataTable = liquidaciones.GetLiquidacionParaInversionistas(periodo, True)
+        Dim pagos As Brivitia.CysaBex.Reglas.Liquidaciones.GetPagoInversionistaPorAccionResult = liquidaciones.GetPagoInversionistaPorAccion(periodo, True, detalle)
         Assert.False(pagos.Existe)
         Dim por22 As DataRow = pagos.Datos.Select("Pies = 22")(0)
         Dim por30 As DataRow = pagos.Datos.Select("Pies = 30")(0)
@@ -152,6 +153,9 @@ Public Class LiquidacionesTests
                    Sub(r) Assert.True(IsDBNull(r("IdTipoComprobanteInversionista"))))
         Assert.False(liquidaciones.GetPagoInversionistaPorAccion(periodo, False, detalle).Existe)
         Assert.Equal(0, BaseCysaBex.Consultar("SELECT * FROM Ventas WHERE IdTipoComprobante = 'LIQUIDO' AND IdCliente = " & inversor.IdCliente).Rows.Count)
+
+        liquidaciones.EliminarLiquidacionYCargos(periodo, Liquidacion.TipoLiquidacion.Expensas)
+        Assert.False(liquidaciones.ExisteFoto(periodo, Liquidacion.TipoLiquidacion.InversionistaPeriodo))
     End Sub
 
     <Fact>
