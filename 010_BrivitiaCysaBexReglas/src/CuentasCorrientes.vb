@@ -3,7 +3,7 @@
 ''' the DataAccess held in da.
 ''' </summary>
 Public Class CuentasCorrientes
-    Inherits Brivitia.Reglas.Base
+    Inherits Brivitia.Reglas.CuentasCorrientes
 
     Public Sub New()
         Me.New(New Datos.DataAccess())

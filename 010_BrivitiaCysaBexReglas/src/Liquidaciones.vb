@@ -278,7 +278,6 @@ Public Class Liquidaciones
         End If
 
         Dim sqlCargos As New SqlServer.Cargos(da)
-        Dim sqlCC As New SqlServer.CuentasCorrientes(da)
         Dim sqlServicios As New SqlServer.MovimientosServicios(da)
         Dim numeros As New Brivitia.Reglas.VentasNumeros(da)
         Dim numerosSql As New Brivitia.SqlServer.VentasNumeros(da)
@@ -304,24 +303,38 @@ Public Class Liquidaciones
 
             If Importe(r("ImporteExpensas")) > 0 Then
                 Dim numero As Long = numeros.GetProximoNumero(idSucursal, "RECUPERO", "X", 1S)
-                sqlCC.CuentasCorrientes_I(idSucursal, "RECUPERO", "X", 1S, numero, idCliente, fechaCargo, vencimiento,
-                                          Importe(r("ImporteExpensas")) + Importe(r("ImporteGastosAdmin")) + Columna(r, "PorcentajeInteresDescubierto"), periodo)
+                Asentar(idSucursal, "RECUPERO", numero, idCliente, fechaCargo, vencimiento,
+                        Importe(r("ImporteExpensas")) + Importe(r("ImporteGastosAdmin")) + Columna(r, "PorcentajeInteresDescubierto"), periodo)
                 numerosSql.VentasNumeros_U(idSucursal, "RECUPERO", "X", 1S, numero, Now)
                 sqlCargos.ActualizarComprobante(idCargo, periodo, idCliente, idEmbarcacion, "Expensa", idSucursal, "RECUPERO", "X", 1, numero)
             End If
             If Importe(r("ImporteAlquiler")) > 0 Then
                 Dim numero As Long = numeros.GetProximoNumero(idSucursal, "ALQUILER", "X", 1S)
-                sqlCC.CuentasCorrientes_I(idSucursal, "ALQUILER", "X", 1S, numero, idCliente, fechaCargo, vencimiento, Importe(r("ImporteAlquiler")), 1)
+                Asentar(idSucursal, "ALQUILER", numero, idCliente, fechaCargo, vencimiento, Importe(r("ImporteAlquiler")), 1)
                 numerosSql.VentasNumeros_U(idSucursal, "ALQUILER", "X", 1S, numero, Now)
                 sqlCargos.ActualizarComprobante(idCargo, periodo, idCliente, idEmbarcacion, "Alquiler", idSucursal, "ALQUILER", "X", 1, numero)
             End If
             If Importe(r("ImporteServicios")) > 0 Then
                 Dim numero As Long = numeros.GetProximoNumero(idSucursal, "SERVICIO", "X", 1S)
-                sqlCC.CuentasCorrientes_I(idSucursal, "SERVICIO", "X", 1S, numero, idCliente, inicio, fechaCargo.AddDays(-1), Importe(r("ImporteServicios")), 1)
+                Asentar(idSucursal, "SERVICIO", numero, idCliente, inicio, fechaCargo.AddDays(-1), Importe(r("ImporteServicios")), 1)
                 numerosSql.VentasNumeros_U(idSucursal, "SERVICIO", "X", 1S, numero, Now)
                 sqlServicios.AsignarPeriodoLiquidacion(periodo, fechaCargo.AddSeconds(-1), idEmbarcacion)
             End If
         Next
+    End Sub
+
+    ''' <summary>A settlement voucher (letter X, issuing point 1) on the client's current account, with its one installment.</summary>
+    Private Sub Asentar(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal numero As Long, ByVal idCliente As Long, ByVal fecha As Date,
+                        ByVal vencimiento As Date, ByVal importe As Decimal, ByVal cuota As Integer)
+        Dim cc As New Brivitia.Entidades.CuentaCorriente With {.IdSucursal = idSucursal, .Letra = "X", .CentroEmisor = 1S, .NumeroComprobante = numero, .Fecha = fecha,
+                                                               .FechaVencimiento = vencimiento, .ImporteTotal = importe, .Saldo = importe, .ImportePesos = importe,
+                                                               .CantidadCuotas = 1, .Observacion = String.Empty}
+        cc.TipoComprobante.IdTipoComprobante = idTipoComprobante
+        cc.Cliente.IdCliente = idCliente
+        Dim pago As New Brivitia.Entidades.CuentaCorrientePago With {.IdSucursal = idSucursal, .Letra = "X", .CentroEmisor = 1S, .NumeroComprobante = numero, .Cuota = cuota,
+                                                                     .FechaVencimiento = vencimiento, .ImporteCuota = importe, .SaldoCuota = importe, .CuentaCorriente = cc}
+        pago.TipoComprobante.IdTipoComprobante = idTipoComprobante
+        Call New Brivitia.Reglas.CuentasCorrientes(da).GrabaCtaCte(cc, pago, Brivitia.Entidades.Entidad.MetodoGrabacion.Nuevo, NombreEntidad)
     End Sub
 
     ''' <summary>

@@ -173,19 +173,6 @@ Public Class CuentasCorrientes
         If idEmbarcacion.HasValue Then sql.Append(" AND V.IdEmbarcacion = @IdEmbarcacion") : pares.AddRange({"@IdEmbarcacion", idEmbarcacion.Value})
         Return Brivitia.SqlServer.ConsultarConParametros(_da, sql.ToString(), pares.ToArray())
     End Function
-    ''' <summary>A voucher of the settlement in the client's current account, with its one installment.</summary>
-    Public Sub CuentasCorrientes_I(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String, ByVal centroEmisor As Short,
-                                   ByVal numero As Long, ByVal idCliente As Long, ByVal fecha As Date, ByVal fechaVencimiento As Date,
-                                   ByVal importe As Decimal, ByVal cuota As Integer)
-        Dim clave As Object() = {"@sucursal", idSucursal, "@tipo", idTipoComprobante, "@letra", letra, "@centro", centroEmisor, "@numero", numero}
-        Brivitia.SqlServer.EjecutarConParametros(_da, "INSERT INTO CuentasCorrientes (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, IdCliente, Fecha, FechaVencimiento, ImporteTotal, Saldo)" &
-                                                      " VALUES (@sucursal, @tipo, @letra, @centro, @numero, @cliente, @fecha, @vto, @importe, @importe)",
-                                                 clave.Concat({"@cliente", idCliente, "@fecha", fecha, "@vto", fechaVencimiento, "@importe", importe}).ToArray())
-        Brivitia.SqlServer.EjecutarConParametros(_da, "INSERT INTO CuentasCorrientesCuotas (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, Cuota, FechaVencimiento, ImporteCuota, SaldoCuota)" &
-                                                      " VALUES (@sucursal, @tipo, @letra, @centro, @numero, @cuota, @vto, @importe, @importe)",
-                                                 clave.Concat({"@cuota", cuota, "@vto", fechaVencimiento, "@importe", importe}).ToArray())
-    End Sub
-
     ''' <summary>Takes a voucher out of the current account (its installments too) and out of the sales taxes that the sale rows leave.</summary>
     Public Sub Comprobante_D(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String, ByVal centroEmisor As Short, ByVal numero As Long)
         Dim clave As Object() = {"@sucursal", idSucursal, "@tipo", idTipoComprobante, "@letra", letra, "@centro", centroEmisor, "@numero", numero}

@@ -9,4 +9,10 @@ Public Class CuentaCorrientePago
     Public Property ImporteCuota As Decimal
     Public Property SaldoCuota As Decimal
     Public Property FechaVencimiento As Date
+    Public Property IdSucursal As Integer
+    Public Property TipoComprobante As New TipoComprobante
+    Public Property Letra As String
+    Public Property CentroEmisor As Short
+    Public Property NumeroComprobante As Long
+    Public Property CuentaCorriente As CuentaCorriente
 End Class

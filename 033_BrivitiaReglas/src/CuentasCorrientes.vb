@@ -16,6 +16,19 @@ Public Class CuentasCorrientes
     End Sub
 
     ''' <summary>
+    ''' Records a voucher on the client's current account with its installment, in one transaction (the
+    ''' caller's when one is open on da).
+    ''' </summary>
+    Public Sub GrabaCtaCte(ByVal ctaCte As Entidades.CuentaCorriente, ByVal pago As Entidades.CuentaCorrientePago, ByVal metodo As Entidades.Entidad.MetodoGrabacion,
+                           ByVal idFuncion As String)
+        EjecutaConTransaccion(Sub()
+                                  Dim sql As New SqlServer.CuentasCorrientes(da)
+                                  sql.CuentasCorrientes_I(ctaCte)
+                                  sql.CuentasCorrientesCuotas_I(pago)
+                              End Sub)
+    End Sub
+
+    ''' <summary>
     ''' The client's balance: the sum of the balances of its vouchers in the branch (in every branch
     ''' when the accounts are not kept apart), up to fechaHasta when given and, when soloVencido, only
     ''' of the vouchers already due. The other filters of the account screens (grupo, vendor, zone,
