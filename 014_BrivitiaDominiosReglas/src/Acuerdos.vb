@@ -32,7 +32,7 @@ Public Class Acuerdos
     ''' <summary>
     ''' MotivoQuiebre selects the logged reason text and the reason code stored on the promise.
     ''' </summary>
-    Public Sub Borrar(ByVal entidad As Brivitia.Entidades.Entidad, ByVal MotivoQuiebre As Integer)
+    Public Overloads Sub Borrar(ByVal entidad As Brivitia.Entidades.Entidad, ByVal MotivoQuiebre As Integer)
         Me.EjecutaSP(entidad, Reglas.Base.TipoSP.Borrar, MotivoQuiebre)
     End Sub
 

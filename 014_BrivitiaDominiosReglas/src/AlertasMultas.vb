@@ -16,14 +16,14 @@ Public Class AlertasMultas
     ''' </summary>
     Public Sub New()
         Me.NombreEntidad = "AlertasMultas"
-        Me.da = New Datos.DataAccess
+        Me.da = New Brivitia.Datos.DataAccess
     End Sub
 
     ''' <summary>
     ''' Shares the caller's DataAccess, so this instance works on the same connection object as
     ''' the caller.
     ''' </summary>
-    Friend Sub New(ByVal accesoDatos As Datos.DataAccess)
+    Friend Sub New(ByVal accesoDatos As Brivitia.Datos.DataAccess)
         Me.NombreEntidad = "AlertasMultas"
         Me.da = accesoDatos
     End Sub

@@ -73,7 +73,7 @@ Public Class CartasMultas
     End Sub
 
     Public Overrides Function Buscar(ByVal entidad As Brivitia.Entidades.Buscar) As System.Data.DataTable
-        Dim sqlCartas As New Cartas(da)
+        Dim sqlCartas As New Dominios.SqlServer.Cartas(da)
 
         Dim dt As New Data.DataSet
 
@@ -100,7 +100,7 @@ Public Class CartasMultas
     ''' </summary>
     Private Sub EjecutaSP(ByVal entidad As Brivitia.Entidades.Entidad, ByVal tipo As Brivitia.Reglas.Base.TipoSP)
         Dim o As Brivitia.Dominios.Entidades.Carta = entidad
-        Dim sp As New Cartas(da)
+        Dim sp As New Dominios.SqlServer.Cartas(da)
 
         ' Administra Transacciones según el tipo de metodo
         Dim killDbNetTrace As Brivitia.Reglas.Base.TipoSP = tipo

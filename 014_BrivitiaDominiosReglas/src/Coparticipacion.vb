@@ -13,14 +13,14 @@ Public Class Coparticipacion
 
 	Public Sub New()
 		NombreEntidad = "Coparticipacion"
-		da = New Datos.DataAccess
+		da = New Brivitia.Datos.DataAccess
 	End Sub
 
 	''' <summary>
 	''' Me.New() runs first to set NombreEntidad, then its own DataAccess is replaced by the one
 	''' passed in, so the caller and this object share a connection.
 	''' </summary>
-	Friend Sub New(ByVal accesoDatos As Datos.DataAccess)
+	Friend Sub New(ByVal accesoDatos As Brivitia.Datos.DataAccess)
 		Me.New()
 		da = accesoDatos
 	End Sub

@@ -10,14 +10,14 @@ Public Class Cuentas
 #Region "Constructores"
     Public Sub New()
         NombreEntidad = "Cuentas"
-        da = New Datos.DataAccess
+        da = New Brivitia.Datos.DataAccess
     End Sub
     ''' <summary>
     ''' Reuses the caller's data access object instead of creating one, so work done through this
     ''' instance joins the caller's open connection and transaction. The bulk imports rely on this
     ''' so that every row commits or rolls back together.
     ''' </summary>
-    Friend Sub New(ByVal accesoDatos As Datos.DataAccess)
+    Friend Sub New(ByVal accesoDatos As Brivitia.Datos.DataAccess)
         NombreEntidad = "Cuentas"
         da = accesoDatos
     End Sub

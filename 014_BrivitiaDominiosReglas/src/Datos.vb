@@ -40,7 +40,7 @@ Public Class Datos
     ''' </summary>
     ''' <param name="entidad">Entidad</param>
     ''' --------------------------------------------------------------------------------
-    Public Overrides Sub Insertar(ByVal entidad As Entidad)
+    Public Overrides Sub Insertar(ByVal entidad As Brivitia.Entidades.Entidad)
         ' The open, begin, commit and close steps wrap a single EjecutaSP call. For updates, the
         ' payment locality sync also falls inside that transaction.
         Try
@@ -64,7 +64,7 @@ Public Class Datos
     ''' </summary>
     ''' <param name="entidad">Entidad</param>
     ''' --------------------------------------------------------------------------------
-    Public Overrides Sub Borrar(ByVal entidad As Entidad)
+    Public Overrides Sub Borrar(ByVal entidad As Brivitia.Entidades.Entidad)
         ' For deletes, EjecutaSP only calls Datos_D and does not touch the payments.
         Try
             da.OpenConection()
@@ -86,7 +86,7 @@ Public Class Datos
     ''' </summary>
     ''' <param name="entidad">Entidad</param>
     ''' --------------------------------------------------------------------------------
-    Public Overrides Sub Actualizar(ByVal entidad As Entidad)
+    Public Overrides Sub Actualizar(ByVal entidad As Brivitia.Entidades.Entidad)
         ' The update also rewrites the localities on the related payments in this same
         ' transaction.
         Try
@@ -139,7 +139,7 @@ Public Class Datos
     ''' </summary>
     ''' <param name="entidad">Entidad</param>
     ''' --------------------------------------------------------------------------------
-    Private Sub EjecutaSP(ByVal entidad As Entidad, ByVal tipo As Base.TipoSP)
+    Private Sub EjecutaSP(ByVal entidad As Brivitia.Entidades.Entidad, ByVal tipo As Base.TipoSP)
         ' DirectCast throws InvalidCastException if the entity is not a Dato.
         Dim o As Dominios.Entidades.Dato = DirectCast(entidad, Dominios.Entidades.Dato)
         Dim dao As New Dominios.SqlServer.Datos(da)

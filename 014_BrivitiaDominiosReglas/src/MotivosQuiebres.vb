@@ -11,14 +11,14 @@ Public Class MotivosQuiebres
     Sub New()
         MyBase.New()
         NombreEntidad = "MotivosQuiebres"
-        da = New Datos.DataAccess()
+        da = New Brivitia.Datos.DataAccess()
     End Sub
     ''' <summary>
     ''' Constructor de uso interno. Permite compartir la transacción abierta de la clase llamante.
     ''' </summary>
     ''' <param name="accesoDatos"></param>
     ''' <remarks></remarks>
-    Friend Sub New(ByVal accesoDatos As Datos.DataAccess)
+    Friend Sub New(ByVal accesoDatos As Brivitia.Datos.DataAccess)
         ' Me.New runs the default constructor first, which sets NombreEntidad. The DataAccess it
         ' creates is then replaced by the caller's.
         Me.New()

@@ -11,11 +11,11 @@ Public Class Multas
 
     Public Sub New()
         Me.NombreEntidad = "Multas"
-        Me.da = New Datos.DataAccess
+        Me.da = New Brivitia.Datos.DataAccess
     End Sub
 
     'sobrecargar
-    Friend Sub New(ByVal accesoDatos As Datos.DataAccess)
+    Friend Sub New(ByVal accesoDatos As Brivitia.Datos.DataAccess)
         ' Shares the caller's DataAccess so this instance works on the caller's open connection
         ' and transaction instead of its own.
         Me.NombreEntidad = "Multas"

@@ -21,7 +21,7 @@ Public Class MultasOrigenes
 	End Sub
 
 
-	Public Overrides Sub Insertar(ByVal entidad As Entidad)
+	Public Overrides Sub Insertar(ByVal entidad As Brivitia.Entidades.Entidad)
 		' The connection is closed in Finally whether the commit succeeds or the rollback runs.
 		Try
 			da.OpenConection()
@@ -42,7 +42,7 @@ Public Class MultasOrigenes
 	''' This opens no connection or transaction, so it relies on one already open on the shared
 	''' DataAccess.
 	''' </summary>
-	Public Sub Inserta(ByVal entidad As Entidad)
+	Public Sub Inserta(ByVal entidad As Brivitia.Entidades.Entidad)
 		Try
 
 			EjecutaSP(entidad, TipoSP.Insert)
@@ -52,7 +52,7 @@ Public Class MultasOrigenes
 		End Try
 	End Sub
 
-	Public Overrides Sub Borrar(ByVal entidad As Entidad)
+	Public Overrides Sub Borrar(ByVal entidad As Brivitia.Entidades.Entidad)
 		Try
 			da.OpenConection()
 			da.BeginTransaction()
@@ -68,7 +68,7 @@ Public Class MultasOrigenes
 		End Try
 	End Sub
 
-	Public Overrides Sub Actualizar(ByVal entidad As Entidad)
+	Public Overrides Sub Actualizar(ByVal entidad As Brivitia.Entidades.Entidad)
 		Try
 			da.OpenConection()
 			da.BeginTransaction()
@@ -117,7 +117,7 @@ Public Class MultasOrigenes
 		Return (New Brivitia.Dominios.SqlServer.MultasOrigenes(da)).MultasOrigenes_GA()
 	End Function
 
-	Private Sub EjecutaSP(ByVal entidad As Entidad, ByVal tipo As TipoSP)
+	Private Sub EjecutaSP(ByVal entidad As Brivitia.Entidades.Entidad, ByVal tipo As TipoSP)
 		Dim miEntidad As MultaOrigen
 		' An entity that is not a MultaOrigen throws InvalidCastException here.
 		miEntidad = CType(entidad, MultaOrigen)

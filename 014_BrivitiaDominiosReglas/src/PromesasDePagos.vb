@@ -13,13 +13,13 @@ Public Class PromesasDePagos
   Public Sub New()
     MyBase.new()
     Me.NombreEntidad = "PromesasDePagos"
-    da = New Datos.DataAccess
+    da = New Brivitia.Datos.DataAccess
   End Sub
   ''' <summary>
   ''' Uses the given DataAccess instead of creating a new one, so this instance shares that
   ''' object's connection and transaction state.
   ''' </summary>
-  Friend Sub New(ByVal accesoDatos As Datos.DataAccess)
+  Friend Sub New(ByVal accesoDatos As Brivitia.Datos.DataAccess)
     MyBase.new()
     Me.NombreEntidad = "PromesasDePagos"
     da = accesoDatos

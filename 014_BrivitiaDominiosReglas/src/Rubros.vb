@@ -8,14 +8,14 @@ Public Class Rubros
     Public Sub New()
         MyBase.New()
         NombreEntidad = "Rubros"
-        da = New Datos.DataAccess
+        da = New Brivitia.Datos.DataAccess
     End Sub
 
     ''' <summary>
     ''' Sets NombreEntidad itself instead of chaining to New(), so no default DataAccess is created
     ''' first.
     ''' </summary>
-    Friend Sub New(ByVal accesoDatos As Datos.DataAccess)
+    Friend Sub New(ByVal accesoDatos As Brivitia.Datos.DataAccess)
         MyBase.New()
         NombreEntidad = "Rubros"
         da = accesoDatos

@@ -106,7 +106,7 @@ Public Class Sucursales
     ''' <remarks></remarks>
     Public Function EstoyEn() As Sucursal
         Dim Sql As StringBuilder = New StringBuilder("")
-        Dim servidor As Datos.DataAccess = Me.DataServer("CadenaSegura")
+        Dim servidor As Brivitia.Datos.DataAccess = Me.DataServer("CadenaSegura")
         Dim dt As DataTable
         Dim o As Sucursal = New Sucursal
 
@@ -148,7 +148,7 @@ Public Class Sucursales
     Public Function GetUna(ByVal id As Integer) As Sucursal
 
         Dim Sql As StringBuilder = New StringBuilder("")
-        Dim servidor As Datos.DataAccess = Me.DataServer("CadenaSegura")
+        Dim servidor As Brivitia.Datos.DataAccess = Me.DataServer("CadenaSegura")
         Dim dt As DataTable
         Dim o As Sucursal = New Sucursal
 
@@ -185,7 +185,7 @@ Public Class Sucursales
     Public Function GetTodas() As List(Of Sucursal)
 
         Dim Sql As StringBuilder = New StringBuilder("")
-        Dim servidor As Datos.DataAccess = Me.DataServer("CadenaSegura")
+        Dim servidor As Brivitia.Datos.DataAccess = Me.DataServer("CadenaSegura")
         Dim dt As DataTable
 
         Sql.Length = 0
@@ -241,7 +241,7 @@ Public Class Sucursales
         ' Uses the default DataServer rather than "CadenaSegura", and drops sacarLaSucursal in
         ' memory after reading every row.
         Dim Sql As StringBuilder = New StringBuilder("")
-        Dim servidor As Datos.DataAccess = Me.DataServer()
+        Dim servidor As Brivitia.Datos.DataAccess = Me.DataServer()
         Dim dt As DataTable
 
         Sql.Length = 0
@@ -302,7 +302,7 @@ Public Class Sucursales
     Public Function GetEstoyAca() As Sucursal
 
         Dim Sql As StringBuilder = New StringBuilder("")
-        Dim servidor As Datos.DataAccess = Me.DataServer
+        Dim servidor As Brivitia.Datos.DataAccess = Me.DataServer
 
         Sql.Append(" SELECT * FROM Sucursales WHERE EstoyAca = 'True' ")
 
@@ -330,7 +330,7 @@ Public Class Sucursales
     End Function
     Public Function GetCodigoMaximo() As Integer
         Dim Sql As StringBuilder = New StringBuilder("")
-        Dim servidor As Datos.DataAccess = Me.DataServer
+        Dim servidor As Brivitia.Datos.DataAccess = Me.DataServer
         Dim dt As DataTable
         Sql.Length = 0
         With Sql
@@ -357,7 +357,7 @@ Public Class Sucursales
     ''' TiposImpuestos. Any failure rolls back and rethrows, and the connection is closed in every
     ''' case.
     ''' </summary>
-    Private Sub EjecutaSP(ByVal entidad As Entidad, ByVal tipo As TipoSP)
+    Private Sub EjecutaSP(ByVal entidad As Brivitia.Entidades.Entidad, ByVal tipo As TipoSP)
         ' CType throws InvalidCastException for anything that is not a Sucursal, before the
         ' connection is opened.
         Dim o As Sucursal = CType(entidad, Sucursal)

@@ -7,7 +7,7 @@ Imports System.Text
 Public Class Coparticipacion
 Inherits Comunes
 
-    Public Sub New(ByVal da As Datos.DataAccess)
+    Public Sub New(ByVal da As Brivitia.Datos.DataAccess)
         MyBase.New(da)
     End Sub
     

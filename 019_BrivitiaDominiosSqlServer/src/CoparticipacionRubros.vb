@@ -1,7 +1,7 @@
 Imports System.Text
 Public Class CoparticipacionRubros
     Inherits Comunes
-    Public Sub New(ByVal da As Datos.DataAccess)
+    Public Sub New(ByVal da As Brivitia.Datos.DataAccess)
         MyBase.New(da)
     End Sub
     ''' <summary>

@@ -10,7 +10,7 @@ Public Class Gestiones
     ''' <summary>
     ''' Inicia un nuevo objeto de tipo Gestiones
     ''' </summary>
-    Public Sub New(ByVal da As Datos.DataAccess)
+    Public Sub New(ByVal da As Brivitia.Datos.DataAccess)
         MyBase.New(da)
     End Sub
 

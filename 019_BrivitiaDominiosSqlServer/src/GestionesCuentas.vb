@@ -9,7 +9,7 @@ Public Class GestionesCuentas : Inherits Comunes
     ''' Data access for follow-up actions on accounts in table GestionesCuentas. Statements are
     ''' built as SQL text like the other action tables.
     ''' </summary>
-    Public Sub New(ByVal da As Datos.DataAccess)
+    Public Sub New(ByVal da As Brivitia.Datos.DataAccess)
         MyBase.New(da)
     End Sub
 

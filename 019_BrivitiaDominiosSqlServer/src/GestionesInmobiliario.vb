@@ -10,7 +10,7 @@ Public Class GestionesInmobiliario : Inherits Comunes
     ''' Every statement is built as SQL text and run through the inherited Execute or
     ''' GetDataTable.
     ''' </summary>
-    Public Sub New(ByVal da As Datos.DataAccess)
+    Public Sub New(ByVal da As Brivitia.Datos.DataAccess)
         MyBase.New(da)
     End Sub
 

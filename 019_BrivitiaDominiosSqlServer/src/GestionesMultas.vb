@@ -8,7 +8,7 @@ Public Class GestionesMultas : Inherits Comunes
     ''' <summary>
     ''' Data access for follow-up actions on fines in table GestionesMultas, keyed by IdMulta.
     ''' </summary>
-    Public Sub New(ByVal da As Datos.DataAccess)
+    Public Sub New(ByVal da As Brivitia.Datos.DataAccess)
         MyBase.New(da)
     End Sub
 

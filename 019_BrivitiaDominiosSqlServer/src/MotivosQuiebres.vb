@@ -8,7 +8,7 @@ Public Class MotivosQuiebres : Inherits Comunes
     ''' <summary>
     ''' Reasons for breaking a payment plan, each with its DiasAlerta, in table MotivosQuiebres.
     ''' </summary>
-    Public Sub New(ByVal da As Datos.DataAccess)
+    Public Sub New(ByVal da As Brivitia.Datos.DataAccess)
         MyBase.New(da)
     End Sub
 

@@ -11,7 +11,7 @@ Public Class Municipios
     ''' <summary>
     ''' Inicia un nuevo objeto de tipo Municipios
     ''' </summary>
-    Public Sub New(ByVal da As Datos.DataAccess)
+    Public Sub New(ByVal da As Brivitia.Datos.DataAccess)
         MyBase.New(da)
     End Sub
 

@@ -1,0 +1,27 @@
+using System;
+
+namespace Brivitia.Dominios.Entidades
+{
+    [Serializable()]
+    public class Alerta : Entidad
+    {
+        public Dato Dato { get; set; }
+        public bool Desactivar { get; set; }
+        public DateTime FechaAlerta { get; set; }
+        public int IdAlerta { get; set; }
+        public string MotivoAlerta { get; set; }
+        public bool PrioridadAlta { get; set; }
+        public TipoNotificacion TipoNotificacion { get; set; }
+
+        public new enum Columnas
+        {
+            Desactivar,
+            FechaAlerta,
+            IdAlerta,
+            IdDato,
+            IdTipoNotificacion,
+            MotivoAlerta,
+            PrioridadAlta
+        }
+    }
+}

@@ -1,0 +1,27 @@
+using System;
+
+namespace Brivitia.Dominios.Entidades
+{
+    [Serializable()]
+    public class AlertaInmobiliario : Entidad
+    {
+        public bool Desactivar { get; set; }
+        public DateTime FechaAlerta { get; set; }
+        public int IdAlerta { get; set; }
+        public Inmobiliario Inmobiliario { get; set; }
+        public string MotivoAlerta { get; set; }
+        public bool PrioridadAlta { get; set; }
+        public TipoNotificacion TipoNotificacion { get; set; }
+
+        public new enum Columnas
+        {
+            Desactivar,
+            FechaAlerta,
+            IdAlerta,
+            Inmobiliario,
+            MotivoAlerta,
+            PrioridadAlta,
+            TipoNotificacion
+        }
+    }
+}

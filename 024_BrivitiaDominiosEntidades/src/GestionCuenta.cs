@@ -1,0 +1,24 @@
+using System;
+
+namespace Brivitia.Dominios.Entidades
+{
+    [Serializable()]
+    public class GestionCuenta : Entidad
+    {
+        public Cuenta Cuenta { get; set; }
+        public string DescripcionGestion { get; set; }
+        public DateTime FechaRealizado { get; set; }
+        public DateTime FechaUltimaModificacion { get; set; }
+        public long IdGestion { get; set; }
+        public int IdSucursal { get; set; }
+        public TipoNotificacion TipoNotificacion { get; set; }
+        public string Usuario { get; set; }
+
+        public new enum Columnas
+        {
+            Cuenta,
+            Municipio_idMunicipio,
+            TipoImpuesto_idTipoImpuesto
+        }
+    }
+}

@@ -1,0 +1,23 @@
+using System;
+
+namespace Brivitia.Dominios.Entidades
+{
+    [Serializable()]
+    public class GestionInmobiliario : Entidad
+    {
+        public string DescripcionGestion { get; set; }
+        public DateTime FechaRealizado { get; set; }
+        public DateTime FechaUltimaModificacion { get; set; }
+        public long IdGestion { get; set; }
+        public Inmobiliario Inmobiliario { get; set; }
+        public TipoNotificacion TipoNotificacion { get; set; }
+        public string Usuario { get; set; }
+
+        public new enum Columnas
+        {
+            Municipio_idMunicipio,
+            Partida,
+            TipoImpuesto_idTipoImpuesto
+        }
+    }
+}

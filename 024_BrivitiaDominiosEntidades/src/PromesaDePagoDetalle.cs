@@ -1,0 +1,27 @@
+using System;
+
+namespace Brivitia.Dominios.Entidades
+{
+    [Serializable()]
+    public class PromesaDePagoDetalle : Entidad
+    {
+        public DateTime FechaCuota { get; set; }
+        public DateTime FechaPago { get; set; }
+        public long? IdAlerta { get; set; }
+        public string IdUsuario { get; set; }
+        public short NumeroCuota { get; set; }
+        public string Periodo { get; set; }
+        public decimal importe { get; set; }
+
+        public new enum Columnas
+        {
+            FechaCuota,
+            FechaPago,
+            IdAlerta,
+            IdUsuario,
+            Importe,
+            NumeroCuota,
+            Periodo
+        }
+    }
+}

@@ -1,0 +1,17 @@
+using System;
+
+namespace Brivitia.Dominios.Entidades
+{
+    [Serializable()]
+    public class TipoVehiculo : Entidad
+    {
+        public int IdTipoVehiculo { get; set; }
+        public string Nombre { get; set; }
+
+        public new enum Columnas
+        {
+            IdTipoVehiculo,
+            nombre
+        }
+    }
+}
