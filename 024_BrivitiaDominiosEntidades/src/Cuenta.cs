@@ -6,6 +6,31 @@ namespace Brivitia.Dominios.Entidades
     [Serializable()]
     public class Cuenta : CuentaNumerada
     {
+        public Cuenta()
+        {
+        }
+
+        /// <summary>
+        /// An account of a "Titulares" import line: Cuenta 10, Nombre 40, Doc 3, NroDoc 11,
+        /// Calle 30, Nro 6, Piso 3, Dp 3, CP 4, NombreLocalidad 25.
+        /// </summary>
+        public Cuenta(string linea, int idTipoImpuesto, int idMunicipio)
+        {
+            var l = new LineaFija(linea);
+            Cuenta = l.Numero(10);
+            Nombre = l.Texto(40);
+            Doc = l.Texto(3);
+            NroDoc = l.Numero(11);
+            Calle = l.Texto(30);
+            Nro = (int)l.Numero(6);
+            Piso = l.Texto(3);
+            Dp = l.Texto(3);
+            CP = (int)l.Numero(4);
+            NombreLocalidad = l.Texto(25);
+            IdTipoImpuesto = idTipoImpuesto;
+            IdMunicipio = idMunicipio;
+        }
+
         public string Accion { get; set; }
         public List<AlertaCuenta> Alertas { get; set; } = new List<AlertaCuenta>();
         public string Bis { get; set; }

@@ -5,6 +5,47 @@ namespace Brivitia.Dominios.Entidades
     [Serializable()]
     public class Deuda : Entidad
     {
+        public Deuda()
+        {
+        }
+
+        /// <summary>
+        /// A period of a "Deudas" import line: Cuenta 10, Periodo 8 (yyyy/nnn), then up to twelve
+        /// updates, each a date 8 and an amount 12.
+        /// </summary>
+        public Deuda(string linea, int idTipoImpuesto, int idMunicipio)
+        {
+            var l = new LineaFija(linea);
+            Cuenta = l.Numero(10);
+            Periodo = l.Texto(8);
+            IdTipoImpuesto = idTipoImpuesto;
+            IdMunicipio = idMunicipio;
+            FechaUltimaModificacion = DateTime.Now;
+            for (int i = 1; i <= 12; i++)
+            {
+                GetType().GetProperty("Actualizacion" + i).SetValue(this, l.Fecha(8), null);
+                GetType().GetProperty("Importe" + i).SetValue(this, l.Importe(12), null);
+            }
+        }
+
+        /// <summary>
+        /// A payment of an "Informe-Fecha" line: Cuenta 10, Periodo 7 (yyyynnn, or CONV. for an
+        /// agreement), amount 12, date 8. The amount is what was collected; the date is the
+        /// payment date, and for a collection (pago) also the collection date.
+        /// </summary>
+        public Deuda(string linea, int idTipoImpuesto, int idMunicipio, bool pago)
+        {
+            var l = new LineaFija(linea);
+            Cuenta = l.Numero(10);
+            Periodo = l.Campo(7);
+            ImporteCobrado = l.Importe(12);
+            FechaPago = l.Fecha(8);
+            if (pago) FechaCobro = FechaPago;
+            IdTipoImpuesto = idTipoImpuesto;
+            IdMunicipio = idMunicipio;
+            FechaUltimaModificacion = DateTime.Now;
+        }
+
         public string Accion { get; set; }
         public DateTime Actualizacion1 { get; set; }
         public DateTime Actualizacion10 { get; set; }

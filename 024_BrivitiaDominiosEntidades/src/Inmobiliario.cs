@@ -5,6 +5,36 @@ namespace Brivitia.Dominios.Entidades
     [Serializable()]
     public class Inmobiliario : Entidad
     {
+        public Inmobiliario()
+        {
+        }
+
+        /// <summary>
+        /// A property of a real-estate import line: Partida 10, Contribuyente 40, DomicilioPostal 40,
+        /// CodigoPostal 8, Localidad 25, Provincia 20, Ubicacion 40, CUIT 11, Zona 5, Comuna 5,
+        /// CantidadCuotasMorosas 3, Desde 7, Hasta 7, Deuda 12.
+        /// </summary>
+        public Inmobiliario(string linea, int idTipoImpuesto, int idMunicipio)
+        {
+            var l = new LineaFija(linea);
+            Partida = l.Numero(10);
+            Contribuyente = l.Texto(40);
+            DomicilioPostal = l.Texto(40);
+            CodigoPostal = l.Texto(8);
+            Localidad = l.Texto(25);
+            Provincia = l.Texto(20);
+            Ubicacion = l.Texto(40);
+            CUIT = l.Texto(11);
+            Zona = l.Texto(5);
+            Comuna = l.Texto(5);
+            CantidadCuotasMorosas = (int)l.Numero(3);
+            Desde = l.Texto(7);
+            Hasta = l.Texto(7);
+            Deuda = l.Importe(12);
+            IdTipoImpuesto = idTipoImpuesto;
+            IdMunicipio = idMunicipio;
+        }
+
         public string Accion { get; set; }
         public string CUIT { get; set; }
         public int CantidadCuotasMorosas { get; set; }

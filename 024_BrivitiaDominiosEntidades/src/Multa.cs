@@ -5,6 +5,27 @@ namespace Brivitia.Dominios.Entidades
     [Serializable()]
     public class Multa : Entidad
     {
+        public Multa()
+        {
+        }
+
+        /// <summary>
+        /// A fine of a payments file line (pago, 34 characters: IdOrigen 2, NumeroActa 8, Tipo 1,
+        /// Cuota 2, ImporteMulta 13, FechaPago 8) or of a payments report line (10 characters:
+        /// IdOrigen 2, NumeroActa 8).
+        /// </summary>
+        public Multa(string linea, bool pago)
+        {
+            var l = new LineaFija(linea);
+            IdOrigen = l.Texto(2);
+            NumeroActa = (int)l.Numero(8);
+            if (!pago) return;
+            Tipo = l.Texto(1);
+            Cuota = (short)l.Numero(2);
+            ImporteMulta = l.Importe(13);
+            FechaPago = l.Fecha(8);
+        }
+
         public string Accion { get; set; }
         public string Articulo1 { get; set; }
         public string Articulo2 { get; set; }

@@ -3,7 +3,7 @@
 // [names] and "names", dbo., N'..', TOP n, LIKE (case-insensitive as SQL Server's default
 // collation), AS 'alias', ISNULL, GETDATE, LEN, CHARINDEX, IIF, CHAR, NEWID, CONVERT(type, x[, style]),
 // CAST(x AS type), DATEADD/DATEDIFF/DATEPART, YEAR/MONTH/DAY, SCOPE_IDENTITY/@@IDENTITY,
-// table hints (NOLOCK), SET NOCOUNT/IDENTITY_INSERT/DATEFORMAT and the CREATE TABLE dialect.
+// table hints (NOLOCK), SET NOCOUNT/IDENTITY_INSERT/DATEFORMAT, UPDATE alias ... FROM a join, and the CREATE TABLE dialect.
 // String "+", bit compared with integers and ROUND(x, n, 1) are served by the functions and
 // operators that StandInDatabase installs in every database.
 using System;
@@ -107,10 +107,27 @@ namespace SqlServerStandIn
         /// <summary>Rewrites a batch; CREATE TABLE statements are reported to <paramref name="created"/>.</summary>
         public static string Rewrite(string sql, List<CreatedTable> created)
         {
+            sql = UpdateAliasFrom(sql);
             var toks = Tokenize(sql);
             var w = new Writer { Created = created };
             w.Range(toks, 0, toks.Count, true);
             return w.Sb.ToString();
+        }
+
+        static readonly Regex UpdateAlias = new Regex(@"^\s*UPDATE\s+(\w+)\s+SET\s+(.*?)\s+FROM\s+(\w+)\s+(?:AS\s+)?\1\b(.*?)\bWHERE\b(.*)$",
+            RegexOptions.IgnoreCase | RegexOptions.Singleline);
+
+        /// <summary>
+        /// UPDATE alias SET ... FROM table alias JOIN ... WHERE ... (T-SQL's update through a join) becomes an
+        /// update of the table whose rows are those the join selects.
+        /// </summary>
+        static string UpdateAliasFrom(string sql)
+        {
+            var m = UpdateAlias.Match(sql);
+            if (!m.Success || sql.IndexOf(';') >= 0) return sql;
+            string alias = m.Groups[1].Value, tabla = m.Groups[3].Value;
+            return "UPDATE " + tabla + " AS " + alias + " SET " + m.Groups[2].Value + " WHERE " + alias + ".ctid IN (SELECT " + alias + ".ctid FROM " +
+                   tabla + " " + alias + " " + m.Groups[4].Value + " WHERE " + m.Groups[5].Value + ")";
         }
 
         /// <summary>Every identifier written in the text, lower case -> first spelling.</summary>
