@@ -32,21 +32,21 @@ CREATE TABLE AcuerdosMultasDetalle (
 );
 CREATE TABLE Alertas (
   IdAlerta bigint NULL, IdDato bigint NULL, IdTipoNotificacion int NULL, Desactivar bit NULL,
-  FechaAlerta datetime NULL, MotivoAlerta varchar(max) NULL, PrioridadAlta bit NULL
+  FechaAlerta datetime NULL, MotivoAlerta varchar(250) NULL, PrioridadAlta bit NULL
 );
 CREATE TABLE AlertasCuentas (
   IdAlerta bigint NULL, IdMunicipio int NULL, IdTipoImpuesto int NULL, IdTipoNotificacion int NULL,
-  Cuenta bigint NULL, Desactivar bit NULL, FechaAlerta datetime NULL, MotivoAlerta varchar(max) NULL,
+  Cuenta bigint NULL, Desactivar bit NULL, FechaAlerta datetime NULL, MotivoAlerta varchar(250) NULL,
   PrioridadAlta bit NULL
 );
 CREATE TABLE AlertasInmobiliario (
   IdAlerta bigint NULL, IdMunicipio int NULL, IdTipoImpuesto int NULL, IdTipoNotificacion int NULL,
-  Desactivar bit NULL, FechaAlerta datetime NULL, MotivoAlerta varchar(max) NULL, Partida bigint NULL,
+  Desactivar bit NULL, FechaAlerta datetime NULL, MotivoAlerta varchar(250) NULL, Partida bigint NULL,
   PrioridadAlta bit NULL
 );
 CREATE TABLE AlertasMultas (
   IdAlerta bigint NULL, IdMulta int NULL, IdTipoNotificacion int NULL, Desactivar bit NULL,
-  FechaAlerta datetime NULL, MotivoAlerta varchar(max) NULL, PrioridadAlta bit NULL
+  FechaAlerta datetime NULL, MotivoAlerta varchar(250) NULL, PrioridadAlta bit NULL
 );
 CREATE TABLE Cartas (
   IdCarta int NULL, IdEstadoCambiar int NULL, DiasDefault int NULL, EsHTML bit NULL, Firma varchar(max) NULL,
@@ -88,7 +88,7 @@ CREATE TABLE Cuentas (
   Piso varchar(200) NULL, Piso2 varchar(200) NULL, Seccion varchar(200) NULL, Telefono varchar(200) NULL,
   Telefono2 varchar(200) NULL, Tipo varchar(200) NULL, TipoSepultura varchar(200) NULL,
   TipoTelefono varchar(200) NULL, TipoTelefono2 varchar(200) NULL, Titular2 varchar(200) NULL, Vigente bit NULL,
-  NombreLocalidad varchar(200) NULL, FechaUltimaModificacion datetime NULL, Importa bit NULL
+  FechaUltimaModificacion datetime NULL, Importa bit NULL
 );
 CREATE TABLE Datos (
   IdDAto bigint NULL, IdEstadoRegistro int NULL, IdLocalidad int NULL, IdLocalidad2 int NULL,
@@ -129,21 +129,21 @@ CREATE TABLE EstadosRegistros (
 );
 CREATE TABLE Gestiones (
   IdCarta int NULL, IdDato bigint NULL, IdGestion bigint NULL, IdTipoNotificacion int NULL,
-  DescripcionGestion varchar(max) NULL, FechaRealizado datetime NULL, FechaUltimaModificacion datetime NULL,
+  DescripcionGestion varchar(500) NULL, FechaRealizado datetime NULL, FechaUltimaModificacion datetime NULL,
   ImporteReclamado decimal(18,2) NULL, Usuario varchar(200) NULL
 );
 CREATE TABLE GestionesCuentas (
   IdGestion bigint NULL, IdMunicipio int NULL, IdTipoImpuesto int NULL, IdTipoNotificacion int NULL,
-  Cuenta bigint NULL, DescripcionGestion varchar(max) NULL, FechaRealizado datetime NULL,
+  Cuenta bigint NULL, DescripcionGestion varchar(500) NULL, FechaRealizado datetime NULL,
   FechaUltimaModificacion datetime NULL, Usuario varchar(200) NULL
 );
 CREATE TABLE GestionesInmobiliario (
   IdGestion bigint NULL, IdMunicipio int NULL, IdTipoImpuesto int NULL, IdTipoNotificacion int NULL,
-  DescripcionGestion varchar(max) NULL, FechaRealizado datetime NULL, FechaUltimaModificacion datetime NULL,
+  DescripcionGestion varchar(500) NULL, FechaRealizado datetime NULL, FechaUltimaModificacion datetime NULL,
   Partida bigint NULL, Usuario varchar(200) NULL
 );
 CREATE TABLE GestionesMultas (
-  IdGestion bigint NULL, IdMulta int NULL, IdTipoNotificacion int NULL, DescripcionGestion varchar(max) NULL,
+  IdGestion bigint NULL, IdMulta int NULL, IdTipoNotificacion int NULL, DescripcionGestion varchar(500) NULL,
   FechaRealizado datetime NULL, FechaUltimaModificacion datetime NULL, Usuario varchar(200) NULL
 );
 CREATE TABLE Inmobiliario (
@@ -269,12 +269,12 @@ INSERT INTO EstadosRegistros (IdEstadoRegistro, DescripcionEstadoRegistro) VALUE
 INSERT INTO MultasOrigenes (IdOrigen, DescripcionOrigen) VALUES ('01', 'TRANSITO MUNICIPAL');
 INSERT INTO TiposDocumento (TipoDocumento, NombreTipoDocumento) VALUES ('DNI', 'Documento Nacional de Identidad');
 INSERT INTO TiposDocumento (TipoDocumento, NombreTipoDocumento) VALUES ('CUIT', 'Clave Unica de Identificacion Tributaria');
-INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CantidadDiasParaAlertaCaidaPromesaDePago', 'Dias tras el vencimiento de una cuota para la alerta', '5');
-INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CantidadDiasParaAlertaReclamarPagoPromesaCaida', 'Dias para volver a llamar tras quebrar una promesa', '3');
-INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'DiasAlertMotivoQuiebreCP', 'Dias de la alerta de un quiebre con motivo', '5');
-INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'DiasAlertaPostVencimientoCP', 'Dias de la alerta tras el vencimiento', '5');
-INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'MAilRequiereAuth', 'El correo pide usuario', 'False');
-INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'MAilRequiereSSL', 'El correo va cifrado', 'False');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CANTIDADDIASPARAALERTACAIDAPROMESADEPAGO', 'Dias tras el vencimiento de una cuota para la alerta', '5');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CANTIDADDIASPARAALERTARECLAMARPAGOPROMESACAIDA', 'Dias para volver a llamar tras quebrar una promesa', '3');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'DIASALERTMOTIVOQUIEBRECP', 'Dias de la alerta de un quiebre con motivo', '5');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'DIASALERTAPOSTVENCIMIENTOCP', 'Dias de la alerta tras el vencimiento', '5');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'MAILREQUIEREAUTH', 'El correo pide usuario', 'False');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'MAILREQUIERESSL', 'El correo va cifrado', 'False');
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'TAMANIOMAXIMOIMAGENES', 'Tamanio maximo de una imagen (KB)', '1024');
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'DIASAVISOPROXIMACARTA', 'Dias hasta la proxima carta', '30');
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'IMPORTARCANTIDADANOSELIMINAR', 'Anios de periodos que se borran al importar', '5');

@@ -265,8 +265,8 @@ Public Class Cuentas
                 .Mnbl = dr(Dominios.Entidades.Cuenta.Columnas.Mnbl.ToString()).ToString
             End If
             .CP = Integer.Parse(dr(Dominios.Entidades.Cuenta.Columnas.CP.ToString()).ToString)
-            If (Not String.IsNullOrEmpty(dr(Dominios.Entidades.Cuenta.Columnas.NombreLocalidad.ToString()).ToString())) Then
-                .NombreLocalidad = dr(Dominios.Entidades.Cuenta.Columnas.NombreLocalidad.ToString()).ToString
+            If (Not String.IsNullOrEmpty(dr(Dominios.Entidades.Cuenta.Columnas.Localidad.ToString()).ToString())) Then
+                .NombreLocalidad = dr(Dominios.Entidades.Cuenta.Columnas.Localidad.ToString()).ToString
             End If
             ' Boolean.Parse accepts only True or False text, ignoring case. A bit column read
             ' through ToString yields exactly that.

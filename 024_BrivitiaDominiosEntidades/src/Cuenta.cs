@@ -103,6 +103,7 @@ namespace Brivitia.Dominios.Entidades
             Fila,
             IdMunicipio,
             IdTipoImpuesto,
+            Localidad,
             Localidad2,
             Mnbl,
             Mnbl2,

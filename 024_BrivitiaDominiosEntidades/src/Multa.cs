@@ -10,17 +10,21 @@ namespace Brivitia.Dominios.Entidades
         }
 
         /// <summary>
-        /// A fine of a payments file line (pago, 34 characters: IdOrigen 2, NumeroActa 8, Tipo 1,
+        /// A fine of a payments file line (pago, 34 characters: Tipo 1, IdOrigen 2, NumeroActa 8,
         /// Cuota 2, ImporteMulta 13, FechaPago 8) or of a payments report line (10 characters:
-        /// IdOrigen 2, NumeroActa 8).
+        /// Tipo 1, IdOrigen 2, NumeroActa 7; the report's date is that of its file).
         /// </summary>
         public Multa(string linea, bool pago)
         {
             var l = new LineaFija(linea);
-            IdOrigen = l.Texto(2);
-            NumeroActa = (int)l.Numero(8);
-            if (!pago) return;
             Tipo = l.Texto(1);
+            IdOrigen = l.Texto(2);
+            if (!pago)
+            {
+                NumeroActa = (int)l.Numero(7);
+                return;
+            }
+            NumeroActa = (int)l.Numero(8);
             Cuota = (short)l.Numero(2);
             ImporteMulta = l.Importe(13);
             FechaPago = l.Fecha(8);
