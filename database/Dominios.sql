@@ -241,7 +241,7 @@ CREATE TABLE TiposNotificaciones (
   IdTipoNotificacion int NULL, NombreTipoNotificacion varchar(200) NULL, Tipo varchar(200) NULL
 );
 CREATE TABLE TiposVehiculos (
-  IdTipoVehiculo int NULL, Nombre varchar(200) NULL
+  IdTipoVehiculo int NULL, NombreTipoVehiculo varchar(200) NULL
 );
 
 -- Reference data the screens and rules start from: a town with its municipality, the tax types
@@ -260,10 +260,11 @@ INSERT INTO TiposNotificaciones (IdTipoNotificacion, NombreTipoNotificacion, Tip
 INSERT INTO TiposNotificaciones (IdTipoNotificacion, NombreTipoNotificacion, Tipo) VALUES (2, 'LLAMADA', 'D');
 INSERT INTO TiposNotificaciones (IdTipoNotificacion, NombreTipoNotificacion, Tipo) VALUES (10, 'PLAN DE PAGO', 'D');
 INSERT INTO TiposNotificaciones (IdTipoNotificacion, NombreTipoNotificacion, Tipo) VALUES (11, 'PROMESA DE PAGO', 'D');
+INSERT INTO TiposNotificaciones (IdTipoNotificacion, NombreTipoNotificacion, Tipo) VALUES (12, 'RECIBO SIN ACUERDO', 'D');
 INSERT INTO MotivosQuiebres (IdMotivoQuiebre, NombreMotivoQuiebre, DiasAlerta) VALUES (1, 'SIN FONDOS', 5);
 INSERT INTO MotivosQuiebres (IdMotivoQuiebre, NombreMotivoQuiebre, DiasAlerta) VALUES (100, 'FALTA DE PAGO', 3);
-INSERT INTO TiposVehiculos (IdTipoVehiculo, Nombre) VALUES (1, 'AUTOMOVIL');
-INSERT INTO TiposVehiculos (IdTipoVehiculo, Nombre) VALUES (2, 'MOTOCICLETA');
+INSERT INTO TiposVehiculos (IdTipoVehiculo, NombreTipoVehiculo) VALUES (1, 'AUTOMOVIL');
+INSERT INTO TiposVehiculos (IdTipoVehiculo, NombreTipoVehiculo) VALUES (2, 'MOTOCICLETA');
 INSERT INTO EstadosRegistros (IdEstadoRegistro, DescripcionEstadoRegistro) VALUES (1, 'ACTIVO');
 INSERT INTO EstadosRegistros (IdEstadoRegistro, DescripcionEstadoRegistro) VALUES (2, 'BAJA');
 INSERT INTO MultasOrigenes (IdOrigen, DescripcionOrigen) VALUES ('01', 'TRANSITO MUNICIPAL');
@@ -297,3 +298,108 @@ INSERT INTO Cartas (IdCarta, Codigo, NombreCarta, DiasDefault, ProximaCarta, Tex
 INSERT INTO Cartas (IdCarta, Codigo, NombreCarta, DiasDefault, ProximaCarta, Texto, Firma, MiraAnoEnCurso, EsHTML, Tipo, EsLiquidacionParcial, EnvioSIAPMails, ConMetodosPago) VALUES (52, 'CEM 3', 'Carta 3 cementerio', 0, NULL, 'Ultimo aviso de la tasa de cementerio.', 'Administracion', 0, 0, 'CEMENTERIO', 0, 0, 0);
 INSERT INTO Cartas (IdCarta, Codigo, NombreCarta, DiasDefault, ProximaCarta, Texto, Firma, MiraAnoEnCurso, EsHTML, Tipo, EsLiquidacionParcial, EnvioSIAPMails, ConMetodosPago) VALUES (705, 'TASA 1', 'Carta tasa', 30, NULL, 'Adeuda la tasa.', 'Administracion', 0, 0, 'TASA', 0, 0, 0);
 INSERT INTO Cartas (IdCarta, Codigo, NombreCarta, DiasDefault, ProximaCarta, Texto, Firma, MiraAnoEnCurso, EsHTML, Tipo, EsLiquidacionParcial, EnvioSIAPMails, ConMetodosPago) VALUES (2000, 'GENERICA', 'Carta generica', 30, NULL, 'Adeuda los periodos detallados.', 'Administracion', 0, 0, 'GENERICA', 0, 0, 0);
+
+-- The menu of the Dominios program: one row per screen that no other screen opens, grouped as their captions
+-- suggest, each granted to the ADMIN role. Tables: Funciones and RolesFunciones of database/Brivitia.sql.
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('mnuVehiculos', 'Vehiculos', 'Vehiculos', 1, 0, 1, 1, NULL, 100, NULL, NULL);
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.DominiosBuscar', 'Buscar dominios', 'Buscar dominios', 1, 0, 1, 1, 'mnuVehiculos', 101, 'Brivitia.Dominios.Win', 'DominiosBuscar');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.DatosABM', 'Datos', 'Datos', 1, 0, 1, 1, 'mnuVehiculos', 102, 'Brivitia.Dominios.Win', 'DatosABM');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.PromesasDePagosABM', 'Promesas de Pagos', 'Promesas de Pagos', 1, 0, 1, 1, 'mnuVehiculos', 103, 'Brivitia.Dominios.Win', 'PromesasDePagosABM');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.Cartas', 'Envio de Cartas', 'Envio de Cartas', 1, 0, 1, 1, 'mnuVehiculos', 104, 'Brivitia.Dominios.Win', 'Cartas');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.ImportarMunicipio', 'Importar Municipio', 'Importar Municipio', 1, 0, 1, 1, 'mnuVehiculos', 105, 'Brivitia.Dominios.Win', 'ImportarMunicipio');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.ValidarPadron', 'Validar Padrón', 'Validar Padrón', 1, 0, 1, 1, 'mnuVehiculos', 106, 'Brivitia.Dominios.Win', 'ValidarPadron');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.AlertasInforme', 'Informe de Alertas', 'Informe de Alertas', 1, 0, 1, 1, 'mnuVehiculos', 107, 'Brivitia.Dominios.Win', 'AlertasInforme');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.InformeDeudaVehiculos', 'Informe de Deuda de Vehiculos', 'Informe de Deuda de Vehiculos', 1, 0, 1, 1, 'mnuVehiculos', 108, 'Brivitia.Dominios.Win', 'InformeDeudaVehiculos');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.InformeEstadoVehiculos', 'Informe de Deuda por Estado de Vehiculos', 'Informe de Deuda por Estado de Vehiculos', 1, 0, 1, 1, 'mnuVehiculos', 109, 'Brivitia.Dominios.Win', 'InformeEstadoVehiculos');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.InformeIntimados', 'Informe de Intimados / No Intimados', 'Informe de Intimados / No Intimados', 1, 0, 1, 1, 'mnuVehiculos', 110, 'Brivitia.Dominios.Win', 'InformeIntimados');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.InformeLiquidaciones', 'Informe de Liquidaciones Comprometidas', 'Informe de Liquidaciones Comprometidas', 1, 0, 1, 1, 'mnuVehiculos', 111, 'Brivitia.Dominios.Win', 'InformeLiquidaciones');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.InformePorCartaEnviada', 'Informe de Deuda por Carta Enviada', 'Informe de Deuda por Carta Enviada', 1, 0, 1, 1, 'mnuVehiculos', 112, 'Brivitia.Dominios.Win', 'InformePorCartaEnviada');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.InformePorTipoVehiculos', 'Informe de Deuda por Tipo de Vehiculos', 'Informe de Deuda por Tipo de Vehiculos', 1, 0, 1, 1, 'mnuVehiculos', 113, 'Brivitia.Dominios.Win', 'InformePorTipoVehiculos');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.InfPromesasDePagos', 'Informe de Promesas De Pagos', 'Informe de Promesas De Pagos', 1, 0, 1, 1, 'mnuVehiculos', 114, 'Brivitia.Dominios.Win', 'InfPromesasDePagos');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.InfPromesasDePagosPeriodos', 'Informe de Promesas De Pagos Activas por Periodos', 'Informe de Promesas De Pagos Activas por Periodos', 1, 0, 1, 1, 'mnuVehiculos', 115, 'Brivitia.Dominios.Win', 'InfPromesasDePagosPeriodos');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('mnuCuentas', 'Cuentas', 'Cuentas', 1, 0, 1, 1, NULL, 200, NULL, NULL);
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.ImportarArchivos', 'Importar Archivos', 'Importar Archivos', 1, 0, 1, 1, 'mnuCuentas', 201, 'Brivitia.Dominios.Win', 'ImportarArchivos');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.ConsultarArchivos', 'Consultar Archivos', 'Consultar Archivos', 1, 0, 1, 1, 'mnuCuentas', 202, 'Brivitia.Dominios.Win', 'ConsultarArchivos');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.CartasCuentas', 'Emitir Cartas de Cuentas', 'Emitir Cartas de Cuentas', 1, 0, 1, 1, 'mnuCuentas', 203, 'Brivitia.Dominios.Win', 'CartasCuentas');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.ExportacionArchivos', 'Exportación de Archivos', 'Exportación de Archivos', 1, 0, 1, 1, 'mnuCuentas', 204, 'Brivitia.Dominios.Win', 'ExportacionArchivos');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('mnuMultas', 'Multas', 'Multas', 1, 0, 1, 1, NULL, 300, NULL, NULL);
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.GestionMultas', 'Gestionar Multas', 'Gestionar Multas', 1, 0, 1, 1, 'mnuMultas', 301, 'Brivitia.Dominios.Win', 'GestionMultas');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.ConsultarPadronMultas', 'Consultar Padrón Multas', 'Consultar Padrón Multas', 1, 0, 1, 1, 'mnuMultas', 302, 'Brivitia.Dominios.Win', 'ConsultarPadronMultas');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.CartasMultas', 'Emitir Cartas de Multas', 'Emitir Cartas de Multas', 1, 0, 1, 1, 'mnuMultas', 303, 'Brivitia.Dominios.Win', 'CartasMultas');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.RecepcionPagoMultas', 'Recepción Informe de Multas', 'Recepción Informe de Multas', 1, 0, 1, 1, 'mnuMultas', 304, 'Brivitia.Dominios.Win', 'RecepcionPagoMultas');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.ExportacionArchivosMultas', 'Exportación de Archivos de Multas', 'Exportación de Archivos de Multas', 1, 0, 1, 1, 'mnuMultas', 305, 'Brivitia.Dominios.Win', 'ExportacionArchivosMultas');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('mnuAdministracion', 'Administración', 'Administración', 1, 0, 1, 1, NULL, 400, NULL, NULL);
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.MunicipiosABM', 'Municipios', 'Municipios', 1, 0, 1, 1, 'mnuAdministracion', 401, 'Brivitia.Dominios.Win', 'MunicipiosABM');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.InfFaltantesCoparticipacion', 'Informe de faltantes de carga de Coparticipación', 'Informe de faltantes de carga de Coparticipación', 1, 0, 1, 1, 'mnuAdministracion', 402, 'Brivitia.Dominios.Win', 'InfFaltantesCoparticipacion');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.SeguimientoDeRecupero', 'Seguimiento de Recupero', 'Seguimiento de Recupero', 1, 0, 1, 1, 'mnuAdministracion', 403, 'Brivitia.Dominios.Win', 'SeguimientoDeRecupero');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.InformeRecaudacionYGestiones', 'Informe de Recaudación y Gestiones', 'Informe de Recaudación y Gestiones', 1, 0, 1, 1, 'mnuAdministracion', 404, 'Brivitia.Dominios.Win', 'InformeRecaudacionYGestiones');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.InformeResumenGestiones', 'Informe Resumen de Gestiones', 'Informe Resumen de Gestiones', 1, 0, 1, 1, 'mnuAdministracion', 405, 'Brivitia.Dominios.Win', 'InformeResumenGestiones');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('Dominios.MotivosQuiebresABM', 'Motivos de Quiebres de Promesas de Pagos', 'Motivos de Quiebres de Promesas de Pagos', 1, 0, 1, 1, 'mnuAdministracion', 406, 'Brivitia.Dominios.Win', 'MotivosQuiebresABM');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'mnuVehiculos');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.DominiosBuscar');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.DatosABM');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.PromesasDePagosABM');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.Cartas');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.ImportarMunicipio');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.ValidarPadron');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.AlertasInforme');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.InformeDeudaVehiculos');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.InformeEstadoVehiculos');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.InformeIntimados');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.InformeLiquidaciones');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.InformePorCartaEnviada');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.InformePorTipoVehiculos');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.InfPromesasDePagos');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.InfPromesasDePagosPeriodos');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'mnuCuentas');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.ImportarArchivos');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.ConsultarArchivos');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.CartasCuentas');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.ExportacionArchivos');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'mnuMultas');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.GestionMultas');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.ConsultarPadronMultas');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.CartasMultas');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.RecepcionPagoMultas');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.ExportacionArchivosMultas');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'mnuAdministracion');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.MunicipiosABM');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.InfFaltantesCoparticipacion');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.SeguimientoDeRecupero');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.InformeRecaudacionYGestiones');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.InformeResumenGestiones');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Dominios.MotivosQuiebresABM');

@@ -40,7 +40,7 @@ Public Class AcuerdosDePagosMultasDetalle
             Call New Brivitia.Reglas.Localidades().GetAll()
             Dim parametros As New Brivitia.Reglas.Parametros
             ' The percentage comes from the parameter whose key is the text box's Tag.
-            txtPromesaPagoPorcCalculoPorMonto.Text = parametros.GetValor2(txtPromesaPagoPorcCalculoPorMonto.Tag.ToString)
+            txtPromesaPagoPorcCalculoPorMonto.Text = parametros.GetValor(txtPromesaPagoPorcCalculoPorMonto.Tag.ToString)
 
             Dim multa As Brivitia.Dominios.Entidades.Multa = mycomponent.Multa
             txtInfractor.Text = multa.Infractor

@@ -29,7 +29,7 @@ Public Class AcuerdosDetalle
             Me.Cursor = Cursors.WaitCursor
             Dim prm As New Brivitia.Reglas.Parametros
             ' The default percentage is read from the parameter whose key is the textbox Tag.
-            txtPromesaPagoPorcCalculoPorMonto.Text = prm.GetValor2(txtPromesaPagoPorcCalculoPorMonto.Tag.ToString)
+            txtPromesaPagoPorcCalculoPorMonto.Text = prm.GetValor(txtPromesaPagoPorcCalculoPorMonto.Tag.ToString)
             With acuerdoActual.Cuenta
                 txtNombre.Text = .Nombre
                 txtTelefono2.Text = .Telefono2

@@ -4,7 +4,7 @@ Imports Brivitia.Entidades
 Imports Infragistics.Win.UltraWinGrid
 Imports System.Text
 Imports Microsoft.Reporting.WinForms
-Imports Brivitia.Dominios.Win.Extensiones
+Imports Brivitia.Entidades.Extensiones
 
 Namespace Brivitia.Dominios.Win
 ''' <summary>
@@ -335,7 +335,7 @@ Public Class CartasCuentas
         Dim _dt As DataTable
 
         Dim cue As New Cuentas
-        Dim inm As New Inmobiliario
+        Dim inm As New Reglas.Inmobiliario
 
 
         ' Order matters here. Types 1 and 3, and any type with CartaGenerica, take the accounts

@@ -1,7 +1,7 @@
 Namespace Brivitia.Dominios.Win
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class DatosABM
-    Inherits Brivitia.Win.BaseABM
+    Inherits BaseABM
 
     'Descripta por el Diseñador de Windows Forms
     Private components As System.ComponentModel.IContainer

@@ -22,7 +22,7 @@ Public Class DatosABM
 
 #Region " Métodos Generales "
 
-    Protected Overrides Function GetDetalle(ByVal estado As StateForm) As BaseDetalle
+    Protected Overrides Function GetDetalle(ByVal estado As StateForm) As Brivitia.Win.BaseDetalle
         ' Only the update state edits the selected record; every other state opens the editor on a
         ' new, empty Dato.
         If estado = StateForm.Actualizacion Then
@@ -33,7 +33,7 @@ Public Class DatosABM
     End Function
 
     Protected Overrides Function GetReglas() As Brivitia.Dominios.Reglas.Base
-        Return New Datos
+        Return New Dominios.Reglas.Datos
     End Function
 
 #End Region

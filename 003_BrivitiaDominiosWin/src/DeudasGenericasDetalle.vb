@@ -92,7 +92,7 @@ Public Class DeudasGenericasDetalle
                 idcuenta = datos.IdCobroExpress
 
                 Dim fechavencimiento As DateTime
-                fechavencimiento = New Reglas.DeudasGenericas().GetVencimiento(datos.Cuenta, datos.IdTipoImpuesto, datos.IdMunicipio, marcamodelo)
+                fechavencimiento = New Reglas.Acuerdos().GetVencimiento(datos.Cuenta, datos.IdTipoImpuesto, datos.IdMunicipio, marcamodelo)
 
                 ' GetVencimiento returns a DateTime, so Nothing here is DateTime.MinValue and
                 ' means no due date was found. The payment date then falls back to today.

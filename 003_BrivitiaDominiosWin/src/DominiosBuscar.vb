@@ -7,7 +7,7 @@ Public Class DominiosBuscar
     Protected Overrides Sub OnLoad(ByVal e As EventArgs)
         MyBase.OnLoad(e)
         Try
-            Dim localidadesDT As DataTable = (New Datos()).GetLocalidadesImplicadas()
+            Dim localidadesDT As DataTable = (New Dominios.Reglas.Datos()).GetLocalidadesImplicadas()
             Me.cmbLocalidades.DisplayMember = "NombreLocalidad"
             Me.cmbLocalidades.ValueMember = "IdLocalidad"
             Me.cmbLocalidades.DataSource = localidadesDT
@@ -59,7 +59,7 @@ Public Class DominiosBuscar
             patente = Me.txtPatente.Text
         End If
 
-        Dim dato As New Datos()
+        Dim dato As New Dominios.Reglas.Datos()
         Me.dgvDatos.DataSource = dato.GetFiltradoPor(idTipoVehiculo, idLocalidad, titular, documento, patente)
 
         ' formateo la grilla

@@ -6,7 +6,7 @@ Imports Brivitia.Reglas
 
 Namespace Brivitia.Dominios.Win
 Partial Public Class GestionCuentasDetalle
-    Inherits Brivitia.Win.BaseDetalle
+    Inherits BaseDetalle
 
     ''' <summary>
     ''' Stays True until OnLoad has bound and loaded everything; if loading throws, it is never

@@ -46,7 +46,7 @@ Public Class ImportarMunicipio
         MyBase.OnLoad(e)
 
         Try
-            txtCantAños.Text = CantidadAñosEliminar
+            txtCantAños.Text = Publicos.CantidadAñosEliminar
 
             Call CalcularRangoDeAnios()
 

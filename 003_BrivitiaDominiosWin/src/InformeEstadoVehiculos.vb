@@ -14,7 +14,7 @@ Public Class InformeEstadoVehiculos
     Protected Overrides Sub OnLoad(ByVal e As EventArgs)
         MyBase.OnLoad(e)
         Try
-            Dim objDatos As New Datos
+            Dim objDatos As New Dominios.Reglas.Datos
 
             'Localidades
             cmbLocalidades.DisplayMember = "NombreLocalidad"
@@ -124,7 +124,7 @@ Public Class InformeEstadoVehiculos
         Try
             Cursor = Cursors.WaitCursor
             Dim objDato As New Dato
-            Dim objDatos As New Datos
+            Dim objDatos As New Dominios.Reglas.Datos
             Dim nroDato As Long
             Dim Forma As DatosDetalle
 
@@ -218,7 +218,7 @@ Public Class InformeEstadoVehiculos
             Dim tipoVehiculo As Integer = 0
             Dim total As Decimal = 0
             Dim txtPeriodoLimpio As String = String.Empty
-            Dim objDatos As New Datos
+            Dim objDatos As New Dominios.Reglas.Datos
 
             ' The letter is optional: "2023" with "U" is sent as "2023-U", and with no letter only
             ' "2023" is sent.

@@ -16,7 +16,7 @@ Public Class InformeIntimados
 
         Try
 
-            Dim un As Datos = New Datos
+            Dim un As Dominios.Reglas.Datos = New Dominios.Reglas.Datos
 
             cmbLocalidades.DisplayMember = "NombreLocalidad"
             cmbLocalidades.ValueMember = "IdLocalidad"
@@ -174,7 +174,7 @@ Public Class InformeIntimados
 
             Me.Cursor = Cursors.WaitCursor
 
-            Dim dato As New Datos
+            Dim dato As New Dominios.Reglas.Datos
             Dim idDato As Long = dato.Existe(Me.dgvDatos.SelectedRows(0).Cells.Item("gPatenteVehiculo").Value.ToString, Integer.Parse(Me.cmbLocalidades.SelectedValue.ToString))
             Dim datoAsoc As Dato = dato.GetUno(idDato)
             datoAsoc.Pagos = (New Pagos).GetDeUnDato(idDato)
@@ -224,7 +224,7 @@ Public Class InformeIntimados
             Dim suma As Decimal = 0
             Dim periodo As String = String.Empty
 
-            Dim objBusiness As New Datos
+            Dim objBusiness As New Dominios.Reglas.Datos
 
             If txtLetra.Text = "" Then
                 periodo = txtPeriodo.Text

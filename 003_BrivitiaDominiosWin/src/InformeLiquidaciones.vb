@@ -12,7 +12,7 @@ Public Class InformeLiquidaciones
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
         MyBase.OnLoad(e)
         Try
-            Dim reglas As New Datos
+            Dim reglas As New Dominios.Reglas.Datos
             With cmbLocalidades
                 .DisplayMember = "NombreLocalidad"
                 .ValueMember = "IdLocalidad"
@@ -117,7 +117,7 @@ Public Class InformeLiquidaciones
     Private Sub dgvDatos_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvDatos.CellDoubleClick
         Try
             Cursor = Cursors.WaitCursor
-            Dim reglas As New Datos
+            Dim reglas As New Dominios.Reglas.Datos
             ' The record is looked up by the row's plate together with the locality currently
             ' selected in the combo, so a locality must be selected.
             Dim id As Long = reglas.Existe(dgvDatos.SelectedRows(0).Cells("gPatenteVehiculo").Value.ToString, Integer.Parse(cmbLocalidades.SelectedValue.ToString))
@@ -190,7 +190,7 @@ Public Class InformeLiquidaciones
             Dim paramTipoVehiculo As Integer = 0
             Dim Total As Decimal = 0
 
-            Dim reglas As New Datos
+            Dim reglas As New Dominios.Reglas.Datos
             If cmbLocalidades.SelectedIndex >= 0 Then
                 paramLocalidad = Integer.Parse(cmbLocalidades.SelectedValue.ToString)
             End If

@@ -146,7 +146,7 @@ Public Class InformePorCartaEnviada
 
             ' The embedded report name and the dataset name must match those defined in the .rdlc
             ' file.
-            Dim visor As New Win.VisorReportes("Brivitia.Dominios.Win.InformePorCartaEnviada.rdlc", "DominiosDS_PorCartaEnviada", informe, rpParams)
+            Dim visor As New Brivitia.Win.VisorReportes("Brivitia.Dominios.Win.InformePorCartaEnviada.rdlc", "DominiosDS_PorCartaEnviada", informe, rpParams)
             visor.Text = Me.Text
             visor.WindowState = FormWindowState.Maximized
             visor.Show()

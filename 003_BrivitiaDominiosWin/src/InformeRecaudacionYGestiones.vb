@@ -4,7 +4,7 @@ Imports Infragistics.Documents.Excel
 Imports Infragistics.Documents.Reports.Report
 Imports System.Text
 Imports Infragistics.Win.Printing
-Imports Brivitia.Dominios.Win.Extensiones
+Imports Brivitia.Entidades.Extensiones
 Imports System.IO
 Imports Brivitia.Dominios.Reglas
 Imports Brivitia.Win
@@ -56,7 +56,7 @@ Public Class InformeRecaudacionYGestiones
         MyBase.OnLoad(e)
         Try
             Dim r As New Brivitia.Reglas.Usuarios()
-            Dim p As New Brivitia.Win.Publicos()
+            Dim p As New Publicos()
             p.CargaComboMunicipiosFacturacion(cmbLocalidades)
             ' Desde is one month after the same day a year ago. In June, Desde shows July of the
             ' previous year and Hasta shows June, so the MM/yyyy pickers span twelve months

@@ -36,10 +36,10 @@ Namespace Brivitia.Dominios.Win
         ''' </summary>
         Protected Overrides Function GetDetalle(ByVal estado As StateForm) As Brivitia.Win.BaseDetalle
             If (estado = Brivitia.Win.StateForm.EditarRegistro) Then
-                Return New MotivosQuiebresDetalle(DirectCast(Me.GetEntidad(), MotivoQuiebre))
+                Return New MotivosQuiebresDetalle(DirectCast(Me.GetEntidad(), Dominios.Entidades.MotivoQuiebre))
 
             Else
-                Return New MotivosQuiebresDetalle(New MotivoQuiebre())
+                Return New MotivosQuiebresDetalle(New Dominios.Entidades.MotivoQuiebre())
 
             End If
         End Function
@@ -53,15 +53,15 @@ Namespace Brivitia.Dominios.Win
         ''' be selected. A blank or non-numeric Id or DiasAlerta cell makes Int32.Parse throw.
         ''' </summary>
         Protected Overrides Function GetEntidad() As Brivitia.Dominios.Entidades.Entidad
-            Dim m As New MotivoQuiebre()
+            Dim m As New Dominios.Entidades.MotivoQuiebre()
             Dim d As DataGridViewRow
             d = Me.dgvDatos.SelectedCells().Item(0).OwningRow()
-            m.IdMotivoQuiebre = Int32.Parse(d.Cells(MotivoQuiebre.Columnas.IdMotivoQuiebre.ToString).Value.ToString())
+            m.IdMotivoQuiebre = Int32.Parse(d.Cells(Dominios.Entidades.MotivoQuiebre.Columnas.IdMotivoQuiebre.ToString).Value.ToString())
             ' An empty name leaves NombreMotivoQuiebre at its default value.
-            If Not String.IsNullOrEmpty(d.Cells(MotivoQuiebre.Columnas.NombreMotivoQuiebre.ToString).Value.ToString()) Then
-                m.NombreMotivoQuiebre = d.Cells(MotivoQuiebre.Columnas.NombreMotivoQuiebre.ToString).Value.ToString()
+            If Not String.IsNullOrEmpty(d.Cells(Dominios.Entidades.MotivoQuiebre.Columnas.NombreMotivoQuiebre.ToString).Value.ToString()) Then
+                m.NombreMotivoQuiebre = d.Cells(Dominios.Entidades.MotivoQuiebre.Columnas.NombreMotivoQuiebre.ToString).Value.ToString()
             End If
-            m.DiasAlerta = Int32.Parse(d.Cells(MotivoQuiebre.Columnas.DiasAlerta.ToString).Value.ToString())
+            m.DiasAlerta = Int32.Parse(d.Cells(Dominios.Entidades.MotivoQuiebre.Columnas.DiasAlerta.ToString).Value.ToString())
             d = Nothing
             Return m
         End Function
@@ -78,19 +78,19 @@ Namespace Brivitia.Dominios.Win
             Dim grid As Brivitia.Controles.DataGridView
             grid = Me.dgvDatos
             With grid
-                .Columns(MotivoQuiebre.Columnas.IdMotivoQuiebre.ToString).HeaderText = "Codigo"
-                .Columns(MotivoQuiebre.Columnas.IdMotivoQuiebre.ToString).Width = 45
-                .Columns(MotivoQuiebre.Columnas.IdMotivoQuiebre.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                .Columns(Dominios.Entidades.MotivoQuiebre.Columnas.IdMotivoQuiebre.ToString).HeaderText = "Codigo"
+                .Columns(Dominios.Entidades.MotivoQuiebre.Columnas.IdMotivoQuiebre.ToString).Width = 45
+                .Columns(Dominios.Entidades.MotivoQuiebre.Columnas.IdMotivoQuiebre.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
-                .Columns(MotivoQuiebre.Columnas.NombreMotivoQuiebre.ToString).HeaderText = "Nombre"
-                .Columns(MotivoQuiebre.Columnas.NombreMotivoQuiebre.ToString).Width = 70
+                .Columns(Dominios.Entidades.MotivoQuiebre.Columnas.NombreMotivoQuiebre.ToString).HeaderText = "Nombre"
+                .Columns(Dominios.Entidades.MotivoQuiebre.Columnas.NombreMotivoQuiebre.ToString).Width = 70
                 ' Nombre fills the remaining width, while Codigo and Dias Alerta keep their fixed
                 ' widths.
-                .Columns(MotivoQuiebre.Columnas.NombreMotivoQuiebre.ToString).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+                .Columns(Dominios.Entidades.MotivoQuiebre.Columnas.NombreMotivoQuiebre.ToString).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
 
-                .Columns(MotivoQuiebre.Columnas.DiasAlerta.ToString).HeaderText = "Dias Alerta"
-                .Columns(MotivoQuiebre.Columnas.DiasAlerta.ToString).Width = 60
-                .Columns(MotivoQuiebre.Columnas.DiasAlerta.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                .Columns(Dominios.Entidades.MotivoQuiebre.Columnas.DiasAlerta.ToString).HeaderText = "Dias Alerta"
+                .Columns(Dominios.Entidades.MotivoQuiebre.Columnas.DiasAlerta.ToString).Width = 60
+                .Columns(Dominios.Entidades.MotivoQuiebre.Columnas.DiasAlerta.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
             End With
         End Sub

@@ -15,7 +15,7 @@ Namespace Brivitia.Dominios.Win
             Me.InitializeComponent()
         End Sub
 
-        Public Sub New(ByVal entidad As MotivoQuiebre)
+        Public Sub New(ByVal entidad As Dominios.Entidades.MotivoQuiebre)
             MyBase.New()
             Me.InitializeComponent()
             Me._entidad = entidad

@@ -18,7 +18,7 @@ Public Class MunicipiosABM
 
     End Sub
 
-    Protected Overrides Function GetDetalle(ByVal estado As StateForm) As BaseDetalle
+    Protected Overrides Function GetDetalle(ByVal estado As StateForm) As Brivitia.Win.BaseDetalle
         If estado = StateForm.Edit Then
             ' Only Edit passes the selected municipality. Every other state opens an empty detail
             ' form for a new one.

@@ -1,6 +1,6 @@
 Imports Brivitia.Dominios.Reglas
 Imports Brivitia.Dominios.Entidades
-Imports Brivitia.Dominios.Win.Extensiones
+Imports Brivitia.Entidades.Extensiones
 Imports Microsoft.Reporting.WinForms
 
 

@@ -54,13 +54,13 @@ Public Class PromesasDePagosDetalle
 
             Dim listaTiposVehiculos As New Reglas.TiposVehiculos
             cmbTipoVehiculo.ValueMember = Dominios.Entidades.TipoVehiculo.Columnas.IdTipoVehiculo.ToString
-            cmbTipoVehiculo.DisplayMember = Dominios.Entidades.TipoVehiculo.Columnas.nombre.ToString
+            cmbTipoVehiculo.DisplayMember = Dominios.Entidades.TipoVehiculo.Columnas.NombreTipoVehiculo.ToString
             cmbTipoVehiculo.DataSource = listaTiposVehiculos.GetTodos
 
             'Levanto la Configuracion Interna para calculo Promesas de Pago por Porcentaje del Monto Total
             Dim r As New Brivitia.Reglas.Parametros
             ' The Tag holds the parameter key under which the Monto percentage is stored.
-            txtPromesaPagoPorcCalculoPorMonto.Text = r.GetValor2(txtPromesaPagoPorcCalculoPorMonto.Tag.ToString())
+            txtPromesaPagoPorcCalculoPorMonto.Text = r.GetValor(txtPromesaPagoPorcCalculoPorMonto.Tag.ToString())
 
 
             Dim _Dato As Dominios.Entidades.Dato = promesa.Dato

@@ -126,7 +126,7 @@ Public Class Publicos
         'Bindeo el combo con todos los tipos
         combo.DataSource = (tn.GetTodosxTipo(Tipo))
         With combo
-            .DisplayMember = Brivitia.Dominios.Entidades.TipoNotificacion.Columnas.Nombre.ToString
+            .DisplayMember = Brivitia.Dominios.Entidades.TipoNotificacion.Columnas.NombreTipoNotificacion.ToString
             .ValueMember = Brivitia.Dominios.Entidades.TipoNotificacion.Columnas.IdTipoNotificacion.ToString
         End With
     End Sub
@@ -138,7 +138,7 @@ Public Class Publicos
         'Bindeo el combo con todos los tipos
         combo.DataSource = (tn.GetAll)
         With combo
-            .DisplayMember = Brivitia.Dominios.Entidades.TipoImpuesto.Columnas.Descripcion.ToString
+            .DisplayMember = Brivitia.Dominios.Entidades.TipoImpuesto.Columnas.NombreTipoImpuesto.ToString
             .ValueMember = Brivitia.Dominios.Entidades.TipoImpuesto.Columnas.IdTipoImpuesto.ToString
         End With
     End Sub
@@ -150,7 +150,7 @@ Public Class Publicos
         'Bindeo el combo con todos los tipos
         combo.DataSource = (tn.GetCartaGenerica)
         With combo
-            .DisplayMember = Brivitia.Dominios.Entidades.TipoImpuesto.Columnas.Descripcion.ToString
+            .DisplayMember = Brivitia.Dominios.Entidades.TipoImpuesto.Columnas.NombreTipoImpuesto.ToString
             .ValueMember = Brivitia.Dominios.Entidades.TipoImpuesto.Columnas.IdTipoImpuesto.ToString
         End With
     End Sub

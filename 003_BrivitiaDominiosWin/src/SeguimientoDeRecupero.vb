@@ -452,7 +452,7 @@ Public Class SeguimientoDeRecupero
     End Sub
 
     Private Sub CargaGrillaDetalle()
-        Dim coparticipacion As New Coparticipacion()
+        Dim coparticipacion As New Reglas.Coparticipacion()
         Dim municipio As New Municipios()
 
         ' With the matching box unchecked, 0 and DateTime.MinValue are what the query receives.

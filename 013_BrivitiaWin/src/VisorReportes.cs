@@ -149,9 +149,13 @@ namespace Brivitia.Win
             }
         }
 
+        /// <summary>How the viewer shows the report when it opens (normal, or the print layout).</summary>
+        public DisplayMode DisplayModeInicial { get; set; } = DisplayMode.Normal;
+
         protected override void OnLoad(System.EventArgs e)
         {
             base.OnLoad(e);
+            rvReporte.SetDisplayMode(DisplayModeInicial);
             rvReporte.RefreshReport();
         }
     }

@@ -100,7 +100,7 @@ Public Class AcuerdosMultas
                     Case TipoSP.Insertar
                         Dim codigo As Long = daoAcuerdos.GetProximoCodigoPromesaDePago(idMulta)
                         o.IdPromesaDePago = codigo
-                        daoAcuerdos.AcuerdosMultas_I(codigo, o.FechaCreacion, o.IdUsuario, idMulta, o.Multa.Dominio, o.Estado, o.CantidadCuotas, o.CantidadPeriodos,
+                        daoAcuerdos.AcuerdosMultas_I(codigo, o.FechaCreacion, o.IdUsuario, idMulta, o.PatenteVehiculo, o.Estado, o.CantidadCuotas, o.CantidadPeriodos,
                                                      o.FormaVencimiento, o.importeTotal, o.TipoPromesa, o.PrimerVencimiento)
                         For Each det As AcuerdoMultaDetalle In o.Detalle
                             daoDetalles.AcuerdosMultasDetalles_I(codigo, idMulta, det.Periodo, det.importe, det.NumeroCuota, det.FechaCuota, det.FechaPago, det.IdUsuario, det.NumeroCuota)
@@ -116,7 +116,7 @@ Public Class AcuerdosMultas
                         Next
                         texto = "GENERACION PROMESA DE PAGO."
                     Case TipoSP.Actualizar
-                        daoAcuerdos.AcuerdosMultas_U(o.IdPromesaDePago, o.FechaCreacion, o.IdUsuario, idMulta, o.Multa.Dominio, o.Estado, o.CantidadCuotas, o.CantidadPeriodos,
+                        daoAcuerdos.AcuerdosMultas_U(o.IdPromesaDePago, o.FechaCreacion, o.IdUsuario, idMulta, o.PatenteVehiculo, o.Estado, o.CantidadCuotas, o.CantidadPeriodos,
                                                      o.FormaVencimiento, o.importeTotal, o.TipoPromesa, o.PrimerVencimiento)
                         Return
                     Case TipoSP.Borrar

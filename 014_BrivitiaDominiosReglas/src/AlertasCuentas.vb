@@ -9,6 +9,14 @@ Imports Brivitia.Dominios.Entidades
 Public Class AlertasCuentas
     Inherits Base
 
+    ''' <summary>
+    ''' The notification type (IdTipoNotificacion) of the alerts that a screen creates for an
+    ''' account: a broken agreement leaves a receipt without agreement.
+    ''' </summary>
+    Public Enum TipoModulo
+        ReciboSinAcuerdo = 12
+    End Enum
+
 
 #Region "Constructores"
     ''' <summary>

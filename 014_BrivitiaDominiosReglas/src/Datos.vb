@@ -200,15 +200,15 @@ Public Class Datos
 
             ' DATO_ID is parsed without an empty check, so the column must be present and numeric
             ' in every row.
-            .IdDato = Int32.Parse(dr(Dominios.Entidades.Dato.Columnas.DATO_ID.ToString).ToString)
+            .IdDato = Int32.Parse(dr(Dominios.Entidades.Dato.Columnas.IdDato.ToString).ToString)
             If Not String.IsNullOrEmpty((dr(Dominios.Entidades.Dato.Columnas.TITULAR.ToString).ToString)) Then  _
             .Titular = dr(Dominios.Entidades.Dato.Columnas.TITULAR.ToString).ToString
             If Not String.IsNullOrEmpty((dr(Dominios.Entidades.Dato.Columnas.DOMICILIO.ToString).ToString)) Then  _
             .Domicilio = dr(Dominios.Entidades.Dato.Columnas.DOMICILIO.ToString).ToString
-            If Not String.IsNullOrEmpty((dr(Dominios.Entidades.Dato.Columnas.LOCALIDAD_ID.ToString).ToString)) Then
+            If Not String.IsNullOrEmpty((dr(Dominios.Entidades.Dato.Columnas.IdLocalidad.ToString).ToString)) Then
                 ' Each foreign key costs a separate lookup on the same da. Those lookups share the
                 ' connection state of the query that produced the row.
-                .Localidad = New Brivitia.Reglas.Localidades(Me.da).GetUna(Int32.Parse(dr(Dominios.Entidades.Dato.Columnas.LOCALIDAD_ID.ToString).ToString))
+                .Localidad = New Brivitia.Reglas.Localidades(Me.da).GetUna(Int32.Parse(dr(Dominios.Entidades.Dato.Columnas.IdLocalidad.ToString).ToString))
             Else
                 .Localidad = New Brivitia.Entidades.Localidad
             End If
@@ -224,8 +224,8 @@ Public Class Datos
             .MotorVehiculo = dr(Dominios.Entidades.Dato.Columnas.MotorVehiculo.ToString).ToString
             If Not String.IsNullOrEmpty((dr(Dominios.Entidades.Dato.Columnas.ChasisVehiculo.ToString).ToString)) Then  _
             .ChasisVehiculo = dr(Dominios.Entidades.Dato.Columnas.ChasisVehiculo.ToString).ToString
-            If Not String.IsNullOrEmpty((dr(Dominios.Entidades.Dato.Columnas.EstadoRegistro_Id.ToString).ToString)) Then  _
-            .EstadoRegistro = New Reglas.EstadosRegistros(Me.da).GetUno(Int32.Parse(dr(Dominios.Entidades.Dato.Columnas.EstadoRegistro_Id.ToString).ToString))
+            If Not String.IsNullOrEmpty((dr(Dominios.Entidades.Dato.Columnas.IdEstadoRegistro.ToString).ToString)) Then  _
+            .EstadoRegistro = New Reglas.EstadosRegistros(Me.da).GetUno(Int32.Parse(dr(Dominios.Entidades.Dato.Columnas.IdEstadoRegistro.ToString).ToString))
             If Not String.IsNullOrEmpty((dr(Dominios.Entidades.Dato.Columnas.FechaUltimaModificacion.ToString).ToString)) Then  _
             .FechaUltimaModificacion = Date.Parse(dr(Dominios.Entidades.Dato.Columnas.FechaUltimaModificacion.ToString).ToString)
             If Not String.IsNullOrEmpty((dr(Dominios.Entidades.Dato.Columnas.TipoDocumento.ToString).ToString)) Then  _
@@ -240,12 +240,12 @@ Public Class Datos
             .Titular2 = dr(Dominios.Entidades.Dato.Columnas.Titular2.ToString).ToString
             If Not String.IsNullOrEmpty((dr(Dominios.Entidades.Dato.Columnas.Domicilio2.ToString).ToString)) Then  _
             .Domicilio2 = dr(Dominios.Entidades.Dato.Columnas.Domicilio2.ToString).ToString
-            If Not String.IsNullOrEmpty((dr(Dominios.Entidades.Dato.Columnas.LocalidadTenedor_Id.ToString).ToString)) Then  _
-            .Localidad2 = New Brivitia.Reglas.Localidades(Me.da).GetUna(Int32.Parse(dr(Dominios.Entidades.Dato.Columnas.LocalidadTenedor_Id.ToString).ToString))
+            If Not String.IsNullOrEmpty((dr(Dominios.Entidades.Dato.Columnas.IdLocalidad2.ToString).ToString)) Then  _
+            .Localidad2 = New Brivitia.Reglas.Localidades(Me.da).GetUna(Int32.Parse(dr(Dominios.Entidades.Dato.Columnas.IdLocalidad2.ToString).ToString))
             If Not String.IsNullOrEmpty((dr(Dominios.Entidades.Dato.Columnas.Telefono2.ToString).ToString)) Then  _
             .Telefono2 = dr(Dominios.Entidades.Dato.Columnas.Telefono2.ToString).ToString
-            If Not String.IsNullOrEmpty((dr(Dominios.Entidades.Dato.Columnas.TipoVehiculo_Id.ToString).ToString)) Then  _
-            .TipoVehiculo = New Reglas.TiposVehiculos(Me.da).GetUno(Int32.Parse(dr(Dominios.Entidades.Dato.Columnas.TipoVehiculo_Id.ToString).ToString))
+            If Not String.IsNullOrEmpty((dr(Dominios.Entidades.Dato.Columnas.IdTipoVehiculo.ToString).ToString)) Then  _
+            .TipoVehiculo = New Reglas.TiposVehiculos(Me.da).GetUno(Int32.Parse(dr(Dominios.Entidades.Dato.Columnas.IdTipoVehiculo.ToString).ToString))
             If Not String.IsNullOrEmpty((dr(Dominios.Entidades.Dato.Columnas.CorreoElectronicoTenedor.ToString).ToString)) Then  _
             .CorreoElectronicoTenedor = dr(Dominios.Entidades.Dato.Columnas.CorreoElectronicoTenedor.ToString).ToString
             If Not String.IsNullOrEmpty((dr(Dominios.Entidades.Dato.Columnas.Telefono2Tenedor.ToString).ToString)) Then  _

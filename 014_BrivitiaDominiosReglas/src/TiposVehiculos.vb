@@ -7,7 +7,7 @@ Imports Brivitia.SqlServer
 Public Class TiposVehiculos
     Inherits Base
 
-    Private Const SelectTexto As String = "SELECT IdTipoVehiculo, Nombre FROM TiposVehiculos"
+    Private Const SelectTexto As String = "SELECT IdTipoVehiculo, NombreTipoVehiculo FROM TiposVehiculos"
 
     Public Sub New()
         Me.New(New Brivitia.Datos.DataAccess)
@@ -19,7 +19,7 @@ Public Class TiposVehiculos
     End Sub
 
     Public Overrides Function GetAll() As DataTable
-        Return EjecutaConConexion(Function() da.GetDataTable(SelectTexto & " ORDER BY Nombre"))
+        Return EjecutaConConexion(Function() da.GetDataTable(SelectTexto & " ORDER BY NombreTipoVehiculo"))
     End Function
 
     Public Function GetTodos() As List(Of TipoVehiculo)
@@ -34,7 +34,7 @@ Public Class TiposVehiculos
 
     Private Sub CargarUno(ByVal o As TipoVehiculo, ByVal dr As DataRow)
         o.IdTipoVehiculo = CInt(dr(TipoVehiculo.Columnas.IdTipoVehiculo.ToString))
-        o.Nombre = dr(TipoVehiculo.Columnas.nombre.ToString).ToString
+        o.NombreTipoVehiculo = dr(TipoVehiculo.Columnas.NombreTipoVehiculo.ToString).ToString
     End Sub
 
 End Class

@@ -8,7 +8,7 @@ namespace Brivitia.Dominios.Entidades
     {
         public short CantidadCuotas { get; set; }
         public short CantidadPeriodos { get; set; }
-        public Cuenta Cuenta { get; set; }
+        public Cuenta Cuenta { get; set; } = new Cuenta();
         public List<AcuerdoDetalle> Detalle { get; set; } = new List<AcuerdoDetalle>();
         public string Estado { get; set; }
         public DateTime FechaCreacion { get; set; }

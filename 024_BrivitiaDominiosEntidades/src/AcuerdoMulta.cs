@@ -14,7 +14,8 @@ namespace Brivitia.Dominios.Entidades
         public string FormaVencimiento { get; set; }
         public long IdPromesaDePago { get; set; }
         public string IdUsuario { get; set; }
-        public Multa Multa { get; set; }
+        public Multa Multa { get; set; } = new Multa();
+        public string PatenteVehiculo { get; set; }
         public DateTime PrimerVencimiento { get; set; }
         public string TipoPromesa { get; set; }
         public decimal importeTotal { get; set; }

@@ -8,10 +8,10 @@ namespace Brivitia.Dominios.Entidades
         public bool Desactivar { get; set; }
         public DateTime FechaAlerta { get; set; }
         public int IdAlerta { get; set; }
-        public Inmobiliario Inmobiliario { get; set; }
+        public Inmobiliario Inmobiliario { get; set; } = new Inmobiliario();
         public string MotivoAlerta { get; set; }
         public bool PrioridadAlta { get; set; }
-        public TipoNotificacion TipoNotificacion { get; set; }
+        public TipoNotificacion TipoNotificacion { get; set; } = new TipoNotificacion();
 
         public new enum Columnas
         {

@@ -9,9 +9,9 @@ namespace Brivitia.Dominios.Entidades
         public DateTime FechaAlerta { get; set; }
         public int IdAlerta { get; set; }
         public string MotivoAlerta { get; set; }
-        public Multa Multa { get; set; }
+        public Multa Multa { get; set; } = new Multa();
         public bool PrioridadAlta { get; set; }
-        public TipoNotificacion TipoNotificacion { get; set; }
+        public TipoNotificacion TipoNotificacion { get; set; } = new TipoNotificacion();
 
         public new enum Columnas
         {

@@ -6,7 +6,7 @@ namespace Brivitia.Dominios.Entidades
     [Serializable()]
     public class Dato : Entidad
     {
-        public List<Alerta> Alertas { get; set; } = new List<Alerta>();
+        public System.Data.DataTable Alertas { get; set; }
         public int AnioVehiculo { get; set; }
         public string ChasisVehiculo { get; set; }
         public string CorreoElectronicoTenedor { get; set; }
@@ -14,19 +14,19 @@ namespace Brivitia.Dominios.Entidades
         public string Documento2 { get; set; }
         public string Domicilio { get; set; }
         public string Domicilio2 { get; set; }
-        public EstadoRegistro EstadoRegistro { get; set; }
+        public EstadoRegistro EstadoRegistro { get; set; } = new EstadoRegistro();
         public DateTime FechaUltimaModificacion { get; set; }
-        public List<Gestion> Gestiones { get; set; } = new List<Gestion>();
+        public System.Data.DataTable Gestiones { get; set; }
         public int IdDato { get; set; }
-        public Brivitia.Entidades.Localidad Localidad { get; set; }
-        public Brivitia.Entidades.Localidad Localidad2 { get; set; }
+        public Brivitia.Entidades.Localidad Localidad { get; set; } = new Brivitia.Entidades.Localidad();
+        public Brivitia.Entidades.Localidad Localidad2 { get; set; } = new Brivitia.Entidades.Localidad();
         public string MarcaVehiculo { get; set; }
         public string MotorVehiculo { get; set; }
         public string Observacion1 { get; set; }
         public string Observacion2 { get; set; }
         public string ObservacionTelefonoTenedor { get; set; }
         public string ObservacionTelefonoTenedor2 { get; set; }
-        public List<Pago> Pagos { get; set; } = new List<Pago>();
+        public System.Data.DataTable Pagos { get; set; }
         public string PatenteVehiculo { get; set; }
         public string Telefono { get; set; }
         public string Telefono2 { get; set; }
@@ -35,7 +35,7 @@ namespace Brivitia.Dominios.Entidades
         public string TipoDocumento2 { get; set; }
         public string TipoTelefonoTenedor { get; set; }
         public string TipoTelefonoTenedor2 { get; set; }
-        public TipoVehiculo TipoVehiculo { get; set; }
+        public TipoVehiculo TipoVehiculo { get; set; } = new TipoVehiculo();
         public string Titular { get; set; }
         public string Titular2 { get; set; }
         public decimal totalDeuda { get; set; }
@@ -45,15 +45,15 @@ namespace Brivitia.Dominios.Entidades
             AnioVehiculo,
             ChasisVehiculo,
             CorreoElectronicoTenedor,
-            DATO_ID,
+            IdDato,
             DOMICILIO,
             Documento,
             Documento2,
             Domicilio2,
-            EstadoRegistro_Id,
+            IdEstadoRegistro,
             FechaUltimaModificacion,
-            LOCALIDAD_ID,
-            LocalidadTenedor_Id,
+            IdLocalidad,
+            IdLocalidad2,
             MarcaVehiculo,
             MotorVehiculo,
             Observacion1,
@@ -69,7 +69,7 @@ namespace Brivitia.Dominios.Entidades
             TipoDocumento2,
             TipoTelefonoTenedor,
             TipoTelefonoTenedor2,
-            TipoVehiculo_Id,
+            IdTipoVehiculo,
             Titular2,
             TotalDeuda
         }

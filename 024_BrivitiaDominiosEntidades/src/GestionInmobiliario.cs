@@ -9,8 +9,8 @@ namespace Brivitia.Dominios.Entidades
         public DateTime FechaRealizado { get; set; }
         public DateTime FechaUltimaModificacion { get; set; }
         public long IdGestion { get; set; }
-        public Inmobiliario Inmobiliario { get; set; }
-        public TipoNotificacion TipoNotificacion { get; set; }
+        public Inmobiliario Inmobiliario { get; set; } = new Inmobiliario();
+        public TipoNotificacion TipoNotificacion { get; set; } = new TipoNotificacion();
         public string Usuario { get; set; }
 
         public new enum Columnas

@@ -9,8 +9,8 @@ namespace Brivitia.Dominios.Entidades
         public DateTime FechaRealizado { get; set; }
         public DateTime FechaUltimaModificacion { get; set; }
         public long IdGestion { get; set; }
-        public Multa Multa { get; set; }
-        public TipoNotificacion TipoNotificacion { get; set; }
+        public Multa Multa { get; set; } = new Multa();
+        public TipoNotificacion TipoNotificacion { get; set; } = new TipoNotificacion();
 
         public new enum Columnas
         {

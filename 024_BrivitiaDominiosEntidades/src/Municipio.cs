@@ -11,7 +11,7 @@ namespace Brivitia.Dominios.Entidades
         public bool HabilitadoParaCuentas { get; set; }
         public bool HabilitadoParaFacturacion { get; set; }
         public int IdMunicipio { get; set; }
-        public Brivitia.Entidades.Localidad Localidad { get; set; }
+        public Brivitia.Entidades.Localidad Localidad { get; set; } = new Brivitia.Entidades.Localidad();
         public System.Drawing.Image Logo { get; set; }
         public string MailContacto { get; set; }
         public string NombreContacto { get; set; }

@@ -6,7 +6,7 @@ namespace Brivitia.Dominios.Entidades
     public class Pago : Entidad
     {
         public bool DarDeBaja { get; set; }
-        public Dato Dato { get; set; }
+        public Dato Dato { get; set; } = new Dato();
         public string Documento { get; set; }
         public DateTime FechaActualizadoAl { get; set; }
         public DateTime FechaCarta1 { get; set; }
@@ -21,8 +21,8 @@ namespace Brivitia.Dominios.Entidades
         public long IdPago { get; set; }
         public decimal ImporteAproximado { get; set; }
         public decimal ImporteCobrado { get; set; }
-        public Brivitia.Entidades.Localidad Localidad { get; set; }
-        public Brivitia.Entidades.Localidad Localidad2 { get; set; }
+        public Brivitia.Entidades.Localidad Localidad { get; set; } = new Brivitia.Entidades.Localidad();
+        public Brivitia.Entidades.Localidad Localidad2 { get; set; } = new Brivitia.Entidades.Localidad();
         public string Periodo { get; set; }
 
         public new enum Columnas

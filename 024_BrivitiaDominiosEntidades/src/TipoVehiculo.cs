@@ -6,12 +6,12 @@ namespace Brivitia.Dominios.Entidades
     public class TipoVehiculo : Entidad
     {
         public int IdTipoVehiculo { get; set; }
-        public string Nombre { get; set; }
+        public string NombreTipoVehiculo { get; set; }
 
         public new enum Columnas
         {
             IdTipoVehiculo,
-            nombre
+            NombreTipoVehiculo
         }
     }
 }
