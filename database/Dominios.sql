@@ -258,6 +258,7 @@ INSERT INTO TiposImpuestos (IdTipoImpuesto, NombreTipoImpuesto, EsGenerico, Cart
 INSERT INTO TiposImpuestos (IdTipoImpuesto, NombreTipoImpuesto, EsGenerico, CartaGenerica) VALUES (5, 'CARTA GENERICA', 0, 1);
 INSERT INTO TiposNotificaciones (IdTipoNotificacion, NombreTipoNotificacion, Tipo) VALUES (1, 'CARTA', 'D');
 INSERT INTO TiposNotificaciones (IdTipoNotificacion, NombreTipoNotificacion, Tipo) VALUES (2, 'LLAMADA', 'D');
+INSERT INTO TiposNotificaciones (IdTipoNotificacion, NombreTipoNotificacion, Tipo) VALUES (9, 'ACUERDOS DE MULTAS', 'D');
 INSERT INTO TiposNotificaciones (IdTipoNotificacion, NombreTipoNotificacion, Tipo) VALUES (10, 'PLAN DE PAGO', 'D');
 INSERT INTO TiposNotificaciones (IdTipoNotificacion, NombreTipoNotificacion, Tipo) VALUES (11, 'PROMESA DE PAGO', 'D');
 INSERT INTO TiposNotificaciones (IdTipoNotificacion, NombreTipoNotificacion, Tipo) VALUES (12, 'RECIBO SIN ACUERDO', 'D');

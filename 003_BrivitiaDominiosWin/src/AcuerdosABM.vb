@@ -127,7 +127,7 @@ Public Class AcuerdosABM
             While rowsEnum.MoveNext()
                 Dim rowActual As Infragistics.Win.UltraWinGrid.UltraGridRow = rowsEnum.Current()
                 If rowActual.Cells(Dominios.Entidades.Acuerdo.Columnas.IdPromesaDePago.ToString()).Value.ToString() = idPromesa.ToString() Then
-                    estado = rowActual.Cells(Dominios.Entidades.Acuerdo.Columnas.EstadoPromesaPago.ToString()).Value.ToString()
+                    estado = rowActual.Cells(Dominios.Entidades.Acuerdo.Columnas.Estado.ToString()).Value.ToString()
                     Return estado
                 End If
             End While
@@ -196,35 +196,35 @@ Public Class AcuerdosABM
         bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.IdPromesaDePago.ToString()).Header.Caption = "Acuerdo"
         bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.IdPromesaDePago.ToString()).Width = 80
         bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.IdPromesaDePago.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.Fecha.ToString()).Header.Caption = "Creado"
-        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.Fecha.ToString()).Width = 80
-        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.Fecha.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
-        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.Usuario.ToString()).Header.Caption = "Usuario"
-        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.Usuario.ToString()).Width = 80
+        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.FechaCreacion.ToString()).Header.Caption = "Creado"
+        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.FechaCreacion.ToString()).Width = 80
+        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.FechaCreacion.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.IdUsuario.ToString()).Header.Caption = "Usuario"
+        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.IdUsuario.ToString()).Width = 80
         bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.Cuenta.ToString()).Hidden = True
         bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.IdMunicipio.ToString()).Hidden = True
-        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.EstadoPromesaPago.ToString()).Header.Caption = "Estado"
-        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.EstadoPromesaPago.ToString()).Width = 80
-        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.Cuotas.ToString()).Header.Caption = "Cuotas"
-        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.Cuotas.ToString()).Width = 60
-        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.Cuotas.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.Periodos.ToString()).Header.Caption = "Periodos"
-        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.Periodos.ToString()).Width = 60
-        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.Periodos.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.FormaDeVencimiento.ToString()).Header.Caption = "FormaVenc."
-        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.FormaDeVencimiento.ToString()).Width = 40
-        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.Importe.ToString()).Header.Caption = "Importe"
-        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.Importe.ToString()).Width = 80
-        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.Importe.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.Estado.ToString()).Header.Caption = "Estado"
+        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.Estado.ToString()).Width = 80
+        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.CantidadCuotas.ToString()).Header.Caption = "Cuotas"
+        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.CantidadCuotas.ToString()).Width = 60
+        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.CantidadCuotas.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.CantidadPeriodos.ToString()).Header.Caption = "Periodos"
+        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.CantidadPeriodos.ToString()).Width = 60
+        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.CantidadPeriodos.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.FormaVencimiento.ToString()).Header.Caption = "FormaVenc."
+        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.FormaVencimiento.ToString()).Width = 40
+        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.importeTotal.ToString()).Header.Caption = "Importe"
+        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.importeTotal.ToString()).Width = 80
+        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.importeTotal.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
         ' N2 shows two decimals, for example 1234.5 as 1,234.50 where the culture groups digits
         ' with commas.
-        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.Importe.ToString()).Format = "N2"
-        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.Tipo.ToString()).Header.Caption = "Tipo"
-        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.Tipo.ToString()).Width = 40
-        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.Tipo.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
-        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.FechaDeVencimiento.ToString()).Header.Caption = "P.Vencimiento"
-        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.FechaDeVencimiento.ToString()).Width = 80
-        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.FechaDeVencimiento.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.importeTotal.ToString()).Format = "N2"
+        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.TipoPromesa.ToString()).Header.Caption = "Tipo"
+        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.TipoPromesa.ToString()).Width = 40
+        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.TipoPromesa.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.PrimerVencimiento.ToString()).Header.Caption = "P.Vencimiento"
+        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.PrimerVencimiento.ToString()).Width = 80
+        bndTitulares.Columns(Dominios.Entidades.Acuerdo.Columnas.PrimerVencimiento.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
         bndTitulares.Columns(Dominios.Entidades.MotivoQuiebre.Columnas.NombreMotivoQuiebre.ToString()).Header.Caption = "Motivo Quiebre"
         bndTitulares.Columns(Dominios.Entidades.MotivoQuiebre.Columnas.NombreMotivoQuiebre.ToString()).Width = 150
     End Sub

@@ -67,7 +67,7 @@ Public Class AcuerdosDePagosMultasABM : Inherits BaseABM2
                     ' it is due five days from now, at the current time of day.
                     If aa.DiasAlerta > 0 Then
                         'enviamos 9 => 9- Acuerdos de multas
-                        Call New Dominios.Reglas.Alertas().Crear(Now.AddDays(aa.DiasAlerta), aa.NombreMotivoQuiebre, False, DirectCast(Me._entidad, Dominios.Entidades.AcuerdoMulta).Multa.IdMulta, False, 9)
+                        Call New Dominios.Reglas.AlertasMultas().Crear(Now.AddDays(aa.DiasAlerta), aa.NombreMotivoQuiebre, False, DirectCast(Me._entidad, Dominios.Entidades.AcuerdoMulta).Multa.IdMulta, False, 9)
                     End If
                     Me.RefreshGrid()
                 End If
@@ -162,32 +162,30 @@ Public Class AcuerdosDePagosMultasABM : Inherits BaseABM2
         Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.IdPromesaDePago.ToString).Header.Caption = "Código"
         Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.IdPromesaDePago.ToString).Width = 80
         Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.IdPromesaDePago.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
-        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.FechaHoraCreacion.ToString).Header.Caption = "Creado"
-        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.FechaHoraCreacion.ToString).Width = 80
-        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.FechaHoraCreacion.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.UsuarioCreacion.ToString).Header.Caption = "Usuario"
-        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.UsuarioCreacion.ToString).Width = 80
+        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.FechaCreacion.ToString).Header.Caption = "Creado"
+        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.FechaCreacion.ToString).Width = 80
+        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.FechaCreacion.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.IdUsuario.ToString).Header.Caption = "Usuario"
+        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.IdUsuario.ToString).Width = 80
         Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.Estado.ToString).Header.Caption = "Estado"
         Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.Estado.ToString).Width = 80
-        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.Cuotas.ToString).Header.Caption = "Cuotas"
-        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.Cuotas.ToString).Width = 60
-        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.Cuotas.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
-        ' The code is hidden and its text is shown through FormaPagoAsString.
-        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.FormaPago.ToString).Hidden = True
-        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.FormaPagoAsString.ToString).Header.Caption = "FormaVenc."
-        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.FormaPagoAsString.ToString).Width = 40
-        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.MontoTotal.ToString).Header.Caption = "Importe"
-        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.MontoTotal.ToString).Width = 80
-        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.MontoTotal.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
-        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.MontoTotal.ToString).Format = "N2"
-        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.Tipo.ToString).Header.Caption = "Tipo"
+        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.CantidadCuotas.ToString).Header.Caption = "Cuotas"
+        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.CantidadCuotas.ToString).Width = 60
+        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.CantidadCuotas.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.FormaVencimiento.ToString).Header.Caption = "FormaVenc."
+        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.FormaVencimiento.ToString).Width = 40
+        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.importeTotal.ToString).Header.Caption = "Importe"
+        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.importeTotal.ToString).Width = 80
+        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.importeTotal.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.importeTotal.ToString).Format = "N2"
+        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.TipoPromesa.ToString).Header.Caption = "Tipo"
 
-        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.Tipo.ToString).Width = 40
-        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.Tipo.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Left
+        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.TipoPromesa.ToString).Width = 40
+        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.TipoPromesa.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Left
 
-        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.ProximoVencimiento.ToString).Header.Caption = "P.Vencimiento"
-        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.ProximoVencimiento.ToString).Width = 80
-        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.ProximoVencimiento.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.PrimerVencimiento.ToString).Header.Caption = "P.Vencimiento"
+        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.PrimerVencimiento.ToString).Width = 80
+        Band.Columns(Dominios.Entidades.AcuerdoMulta.Columnas.PrimerVencimiento.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
         ' The grid data must include this reason-name column, or the lookup throws.
         Band.Columns(Dominios.Entidades.MotivoQuiebre.Columnas.NombreMotivoQuiebre.ToString).Header.Caption = "Motivo Quiebre"

@@ -811,11 +811,11 @@ Public Class CartasCuentas
                 ' the partial-liquidation template.
                 Select Case _tipoCartaId
                     Case 50
-                        frm = New VisorReportes("Brivitia.Dominios.Win.CartaCuenta1.rdlc", "DominioDS_Cuentas", dt)
+                        frm = New VisorReportes("Brivitia.Dominios.Win.CartaCuenta1.rdlc", "DominiosDS_Cuentas", dt)
                     Case 51
-                        frm = New VisorReportes("Brivitia.Dominios.Win.CartaCuenta2.rdlc", "DominioDS_Cuentas", dt)
+                        frm = New VisorReportes("Brivitia.Dominios.Win.CartaCuenta2.rdlc", "DominiosDS_Cuentas", dt)
                     Case Else
-                        frm = New VisorReportes("Brivitia.Dominios.Win.CartaCuentaLiqParcial.rdlc", "DominioDS_Cuentas", dt)
+                        frm = New VisorReportes("Brivitia.Dominios.Win.CartaCuentaLiqParcial.rdlc", "DominiosDS_Cuentas", dt)
                 End Select
                 frm.DisplayModeInicial = DisplayMode.PrintLayout
                 frm.Text = Me.cmbTipoCarta.Text

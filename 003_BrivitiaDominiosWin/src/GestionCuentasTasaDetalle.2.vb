@@ -336,7 +336,7 @@ Partial Public Class GestionCuentasTasaDetalle
 
 
     Private _sortColumn As New Publicos.sortColumnClass
-    Private Sub dgvGestiones_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub dgvGestiones_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgvGestiones.ColumnHeaderMouseClick
 
     End Sub
 

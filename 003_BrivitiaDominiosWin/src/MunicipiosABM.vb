@@ -71,16 +71,16 @@ Public Class MunicipiosABM
         _banda.Columns(Municipio.Columnas.IdMunicipio.ToString()).Width = 45
         _banda.Columns(Municipio.Columnas.IdMunicipio.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-        _banda.Columns(Municipio.Columnas.Cp.ToString()).Header.Caption = "CP"
-        _banda.Columns(Municipio.Columnas.Cp.ToString()).Width = 70
-        _banda.Columns(Municipio.Columnas.Cp.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        _banda.Columns(Municipio.Columnas.IdLocalidad.ToString()).Header.Caption = "CP"
+        _banda.Columns(Municipio.Columnas.IdLocalidad.ToString()).Width = 70
+        _banda.Columns(Municipio.Columnas.IdLocalidad.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
         _banda.Columns(Municipio.Columnas.NombreLocalidad.ToString()).Header.Caption = "Localidad"
         _banda.Columns(Municipio.Columnas.NombreLocalidad.ToString()).Width = 130
 
-        _banda.Columns(Municipio.Columnas.Cuit.ToString()).Header.Caption = "C.U.I.T."
-        _banda.Columns(Municipio.Columnas.Cuit.ToString()).Width = 90
-        _banda.Columns(Municipio.Columnas.Cuit.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        _banda.Columns(Municipio.Columnas.CuitMunicipio.ToString()).Header.Caption = "C.U.I.T."
+        _banda.Columns(Municipio.Columnas.CuitMunicipio.ToString()).Width = 90
+        _banda.Columns(Municipio.Columnas.CuitMunicipio.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
         _banda.Columns(Municipio.Columnas.NombreIntendente.ToString()).Header.Caption = "Intendente"
         _banda.Columns(Municipio.Columnas.NombreIntendente.ToString()).Width = 120
@@ -88,8 +88,8 @@ Public Class MunicipiosABM
         _banda.Columns(Municipio.Columnas.NombreContacto.ToString()).Header.Caption = "Contacto"
         _banda.Columns(Municipio.Columnas.NombreContacto.ToString()).Width = 120
 
-        _banda.Columns(Municipio.Columnas.EmailContacto.ToString()).Header.Caption = "Mail"
-        _banda.Columns(Municipio.Columnas.EmailContacto.ToString()).Width = 120
+        _banda.Columns(Municipio.Columnas.MailContacto.ToString()).Header.Caption = "Mail"
+        _banda.Columns(Municipio.Columnas.MailContacto.ToString()).Width = 120
 
         _banda.Columns(Municipio.Columnas.TelefonoContacto.ToString()).Header.Caption = "Telefono Contacto"
         _banda.Columns(Municipio.Columnas.TelefonoContacto.ToString()).Width = 120
@@ -103,9 +103,9 @@ Public Class MunicipiosABM
         _banda.Columns(Municipio.Columnas.FechaInicioContrato.ToString()).Width = 120
         _banda.Columns(Municipio.Columnas.FechaInicioContrato.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-        _banda.Columns(Municipio.Columnas.ProrrogaMeses.ToString()).Header.Caption = "Prórroga Meses"
-        _banda.Columns(Municipio.Columnas.ProrrogaMeses.ToString()).Width = 90
-        _banda.Columns(Municipio.Columnas.ProrrogaMeses.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        _banda.Columns(Municipio.Columnas.Prorroga.ToString()).Header.Caption = "Prórroga Meses"
+        _banda.Columns(Municipio.Columnas.Prorroga.ToString()).Width = 90
+        _banda.Columns(Municipio.Columnas.Prorroga.ToString()).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
         _banda.Columns(Municipio.Columnas.PorcentajeFacturacion.ToString()).Header.Caption = "% Facturación"
         _banda.Columns(Municipio.Columnas.PorcentajeFacturacion.ToString()).Width = 90

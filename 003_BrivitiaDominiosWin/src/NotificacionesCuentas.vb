@@ -797,11 +797,11 @@ Public Class NotificacionesCuentas
                 ' uses the partial-liquidation layout.
                 Select Case idCarta
                     Case 50
-                        visor = New VisorReportes("Brivitia.Dominios.Win.CartaCuenta1.rdlc", "DominioDS_Cuentas", ds)
+                        visor = New VisorReportes("Brivitia.Dominios.Win.CartaCuenta1.rdlc", "DominiosDS_Cuentas", ds)
                     Case 51
-                        visor = New VisorReportes("Brivitia.Dominios.Win.CartaCuenta2.rdlc", "DominioDS_Cuentas", ds)
+                        visor = New VisorReportes("Brivitia.Dominios.Win.CartaCuenta2.rdlc", "DominiosDS_Cuentas", ds)
                     Case Else
-                        visor = New VisorReportes("Brivitia.Dominios.Win.CartaCuentaLiqParcial.rdlc", "DominioDS_Cuentas", ds)
+                        visor = New VisorReportes("Brivitia.Dominios.Win.CartaCuentaLiqParcial.rdlc", "DominiosDS_Cuentas", ds)
                 End Select
 
                 visor.DisplayModeInicial = Microsoft.Reporting.WinForms.DisplayMode.PrintLayout
@@ -1028,11 +1028,11 @@ Public Class NotificacionesCuentas
 
                 Select Case idCarta
                     Case 50
-                        visor = New VisorReportes("Brivitia.Dominios.Win.CartaCuenta1.rdlc", "DominioDS_Cuentas", ds)
+                        visor = New VisorReportes("Brivitia.Dominios.Win.CartaCuenta1.rdlc", "DominiosDS_Cuentas", ds)
                     Case 51
-                        visor = New VisorReportes("Brivitia.Dominios.Win.CartaCuenta2.rdlc", "DominioDS_Cuentas", ds)
+                        visor = New VisorReportes("Brivitia.Dominios.Win.CartaCuenta2.rdlc", "DominiosDS_Cuentas", ds)
                     Case Else
-                        visor = New VisorReportes("Brivitia.Dominios.Win.CartaCuentaLiqParcial.rdlc", "DominioDS_Cuentas", ds)
+                        visor = New VisorReportes("Brivitia.Dominios.Win.CartaCuentaLiqParcial.rdlc", "DominiosDS_Cuentas", ds)
                 End Select
 
                 visor.DisplayModeInicial = Microsoft.Reporting.WinForms.DisplayMode.PrintLayout

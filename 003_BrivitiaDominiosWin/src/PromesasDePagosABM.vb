@@ -158,7 +158,7 @@ Public Class PromesasDePagosABM
             For Each row In Me.dgvDatos.Rows
                 If row.Cells(PromesaDePago.Columnas.IdPromesaDePago.ToString).Value.ToString = idPromesa.ToString Then
                     'Retorno el estado
-                    estado = row.Cells(PromesaDePago.Columnas.EstadoPromesa.ToString).Value.ToString
+                    estado = row.Cells(PromesaDePago.Columnas.Estado.ToString).Value.ToString
                     Return estado
                 End If
             Next
@@ -177,7 +177,7 @@ Public Class PromesasDePagosABM
         If estado = StateForm.Alta Then
             Dim row As Infragistics.Win.UltraWinGrid.UltraGridRow
             For Each row In Me.dgvDatos.Rows
-                If row.Cells(PromesaDePago.Columnas.EstadoPromesa).Value.ToString = "ACTIVA" Then
+                If row.Cells(PromesaDePago.Columnas.Estado).Value.ToString = "ACTIVA" Then
                     Throw New Exception("Solo puede haber una promesa de pago activa.")
                 End If
             Next
@@ -222,12 +222,12 @@ Public Class PromesasDePagosABM
         band.Columns(PromesaDePago.Columnas.IdPromesaDePago.ToString).Width = 80
         band.Columns(PromesaDePago.Columnas.IdPromesaDePago.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-        band.Columns(PromesaDePago.Columnas.Creado.ToString).Header.Caption = "Creado"
-        band.Columns(PromesaDePago.Columnas.Creado.ToString).Width = 80
-        band.Columns(PromesaDePago.Columnas.Creado.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        band.Columns(PromesaDePago.Columnas.FechaCreacion.ToString).Header.Caption = "Creado"
+        band.Columns(PromesaDePago.Columnas.FechaCreacion.ToString).Width = 80
+        band.Columns(PromesaDePago.Columnas.FechaCreacion.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-        band.Columns(PromesaDePago.Columnas.Usuario.ToString).Header.Caption = "Usuario"
-        band.Columns(PromesaDePago.Columnas.Usuario.ToString).Width = 80
+        band.Columns(PromesaDePago.Columnas.IdUsuario.ToString).Header.Caption = "Usuario"
+        band.Columns(PromesaDePago.Columnas.IdUsuario.ToString).Width = 80
 
 
         band.Columns(PromesaDePago.Columnas.IdDato.ToString).Hidden = True
@@ -235,30 +235,30 @@ Public Class PromesasDePagosABM
         band.Columns(PromesaDePago.Columnas.PatenteVehiculo.ToString).Header.Caption = "Patente"
         band.Columns(PromesaDePago.Columnas.PatenteVehiculo.ToString).Width = 80
 
-        band.Columns(PromesaDePago.Columnas.EstadoPromesa.ToString).Header.Caption = "Estado"
-        band.Columns(PromesaDePago.Columnas.EstadoPromesa.ToString).Width = 80
+        band.Columns(PromesaDePago.Columnas.Estado.ToString).Header.Caption = "Estado"
+        band.Columns(PromesaDePago.Columnas.Estado.ToString).Width = 80
 
-        band.Columns(PromesaDePago.Columnas.Cuotas.ToString).Header.Caption = "Cuotas"
-        band.Columns(PromesaDePago.Columnas.Cuotas.ToString).Width = 60
-        band.Columns(PromesaDePago.Columnas.Cuotas.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        band.Columns(PromesaDePago.Columnas.CantidadCuotas.ToString).Header.Caption = "Cuotas"
+        band.Columns(PromesaDePago.Columnas.CantidadCuotas.ToString).Width = 60
+        band.Columns(PromesaDePago.Columnas.CantidadCuotas.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-        band.Columns(PromesaDePago.Columnas.Periodos.ToString).Header.Caption = "Periodos"
-        band.Columns(PromesaDePago.Columnas.Periodos.ToString).Width = 60
-        band.Columns(PromesaDePago.Columnas.Periodos.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        band.Columns(PromesaDePago.Columnas.CantidadPeriodos.ToString).Header.Caption = "Periodos"
+        band.Columns(PromesaDePago.Columnas.CantidadPeriodos.ToString).Width = 60
+        band.Columns(PromesaDePago.Columnas.CantidadPeriodos.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
         band.Columns(PromesaDePago.Columnas.FormaVencimiento.ToString).Header.Caption = "FormaVenc."
         band.Columns(PromesaDePago.Columnas.FormaVencimiento.ToString).Width = 40
 
-        band.Columns(PromesaDePago.Columnas.Importe.ToString).Header.Caption = "Importe"
-        band.Columns(PromesaDePago.Columnas.Importe.ToString).Width = 80
-        band.Columns(PromesaDePago.Columnas.Importe.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        band.Columns(PromesaDePago.Columnas.importeTotal.ToString).Header.Caption = "Importe"
+        band.Columns(PromesaDePago.Columnas.importeTotal.ToString).Width = 80
+        band.Columns(PromesaDePago.Columnas.importeTotal.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
         ' N2 shows two decimals in the current culture, for example 1234.5 as 1,234.50 in an
         ' English culture.
-        band.Columns(PromesaDePago.Columnas.Importe.ToString).Format = "N2"
+        band.Columns(PromesaDePago.Columnas.importeTotal.ToString).Format = "N2"
 
-        band.Columns(PromesaDePago.Columnas.Tipo.ToString).Header.Caption = "Tipo"
-        band.Columns(PromesaDePago.Columnas.Tipo.ToString).Width = 40
-        band.Columns(PromesaDePago.Columnas.Tipo.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        band.Columns(PromesaDePago.Columnas.TipoPromesa.ToString).Header.Caption = "Tipo"
+        band.Columns(PromesaDePago.Columnas.TipoPromesa.ToString).Width = 40
+        band.Columns(PromesaDePago.Columnas.TipoPromesa.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
         band.Columns(PromesaDePago.Columnas.PrimerVencimiento.ToString).Header.Caption = "P.Vencimiento"
         band.Columns(PromesaDePago.Columnas.PrimerVencimiento.ToString).Width = 80

@@ -162,8 +162,8 @@ Public Class Publicos
         'Bindeo el combo con todos los tipos
         combo.DataSource = (tn.GetHabilitadosParaFacturacion)
         With combo
-            .DisplayMember = Brivitia.Dominios.Entidades.Municipio.Columnas.Municipio.ToString
-            .ValueMember = Brivitia.Dominios.Entidades.Municipio.Columnas.CodigoMunicipio.ToString
+            .DisplayMember = Brivitia.Dominios.Entidades.Municipio.Columnas.NombreLocalidad.ToString
+            .ValueMember = Brivitia.Dominios.Entidades.Municipio.Columnas.IdMunicipio.ToString
         End With
     End Sub
 
@@ -174,8 +174,8 @@ Public Class Publicos
         'Bindeo el combo con todos los tipos
         combo.DataSource = (tn.GetAll)
         With combo
-            .DisplayMember = Brivitia.Dominios.Entidades.Municipio.Columnas.Municipio.ToString
-            .ValueMember = Brivitia.Dominios.Entidades.Municipio.Columnas.CodigoMunicipio.ToString
+            .DisplayMember = Brivitia.Dominios.Entidades.Municipio.Columnas.NombreLocalidad.ToString
+            .ValueMember = Brivitia.Dominios.Entidades.Municipio.Columnas.IdMunicipio.ToString
         End With
     End Sub
 
@@ -186,8 +186,8 @@ Public Class Publicos
         'Bindeo el combo con todos los tipos
         combo.DataSource = (tn.GetHabilitadosParaCuentas)
         With combo
-            .DisplayMember = Brivitia.Dominios.Entidades.Municipio.Columnas.Municipio.ToString
-            .ValueMember = Brivitia.Dominios.Entidades.Municipio.Columnas.CodigoMunicipio.ToString
+            .DisplayMember = Brivitia.Dominios.Entidades.Municipio.Columnas.NombreLocalidad.ToString
+            .ValueMember = Brivitia.Dominios.Entidades.Municipio.Columnas.IdMunicipio.ToString
         End With
     End Sub
 

@@ -22,16 +22,15 @@ namespace Brivitia.Dominios.Entidades
 
         public new enum Columnas
         {
-            Cuotas,
             Estado,
-            FechaHoraCreacion,
-            FormaPago,
-            FormaPagoAsString,
             IdPromesaDePago,
-            MontoTotal,
-            ProximoVencimiento,
-            Tipo,
-            UsuarioCreacion
+            FechaCreacion,
+            IdUsuario,
+            CantidadCuotas,
+            importeTotal,
+            PrimerVencimiento,
+            TipoPromesa,
+            FormaVencimiento
         }
     }
 }

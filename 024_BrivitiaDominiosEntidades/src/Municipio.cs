@@ -23,11 +23,7 @@ namespace Brivitia.Dominios.Entidades
 
         public new enum Columnas
         {
-            CodigoMunicipio,
-            Cp,
-            Cuit,
             CuitMunicipio,
-            EmailContacto,
             FechaInicioContrato,
             FechaVencimientoContrato,
             HabilitadoParaCuentas,
@@ -35,14 +31,12 @@ namespace Brivitia.Dominios.Entidades
             IdLocalidad,
             IdMunicipio,
             MailContacto,
-            Municipio,
             NombreContacto,
             NombreIntendente,
             NombreLocalidad,
             PorcentajeFacturacion,
             PromedioFacturacion,
             Prorroga,
-            ProrrogaMeses,
             TelefonoContacto
         }
     }

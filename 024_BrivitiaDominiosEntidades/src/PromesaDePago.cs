@@ -28,22 +28,15 @@ namespace Brivitia.Dominios.Entidades
         {
             CantidadCuotas,
             CantidadPeriodos,
-            Creado,
-            Cuotas,
             Estado,
-            EstadoPromesa,
             FechaCreacion,
             FormaVencimiento,
             IdDato,
             IdPromesaDePago,
             IdUsuario,
-            Importe,
             PatenteVehiculo,
-            Periodos,
             PrimerVencimiento,
-            Tipo,
             TipoPromesa,
-            Usuario,
             importeTotal
         }
     }
