@@ -1,0 +1,10 @@
+''' <summary>
+''' The rest of Localidades: every locality.
+''' </summary>
+Partial Public Class Localidades
+
+    Public Function Localidades_GA() As DataTable
+        Return GetDataTable(SelectTexto & " ORDER BY NombreLocalidad")
+    End Function
+
+End Class

@@ -1,0 +1,47 @@
+Imports System.Reflection
+Imports Brivitia.Entidades
+
+''' <summary>
+''' Creates the dominios_win database once (database/Brivitia.sql + Dominios.sql) through the stand-in's command and
+''' signs in the shipped user admin at the first branch, as the login does.
+''' </summary>
+Public Class BaseDominiosWin
+    Public Sub New()
+        Dim carpeta As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "database")
+        SqlServerStandIn.StandInDatabase.CreateDatabase("dominios_win", Path.Combine(carpeta, "Brivitia.sql"), Path.Combine(carpeta, "Dominios.sql"))
+        Usuario.Actual = New Brivitia.Reglas.Usuarios().GetUno("admin")
+    End Sub
+
+    Public Shared Function Consultar(ByVal sql As String) As DataTable
+        Dim da As New Brivitia.Datos.DataAccess()
+        da.OpenConection()
+        Try
+            Return da.GetDataTable(sql)
+        Finally
+            da.CloseConection()
+        End Try
+    End Function
+End Class
+
+<CollectionDefinition("dominios_win")>
+Public Class ColeccionDominiosWin
+    Implements ICollectionFixture(Of BaseDominiosWin)
+End Class
+
+''' <summary>
+''' Creates a screen the way a menu entry does: Archivo.Pantalla from StartupPath\Brivitia.Dominios.Win.exe.
+''' </summary>
+Public Module PantallaMenu
+    Public Function Abrir(Of T As Form)(ByVal pantalla As String) As T
+        Dim archivo As String = Path.Combine(Application.StartupPath, "Brivitia.Dominios.Win.exe")
+        Dim f = CType(Activator.CreateInstanceFrom(archivo, "Brivitia.Dominios.Win." & pantalla).Unwrap(), T)
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    ''' <summary>The control of a screen by its name (the designers' fields are Friend to 003).</summary>
+    Public Function Ctl(Of T As Control)(ByVal f As Control, ByVal nombre As String) As T
+        Return f.Controls.Find(nombre, True).OfType(Of T)().Single()
+    End Function
+End Module

@@ -1,0 +1,49 @@
+Imports System.Reflection
+
+''' <summary>
+''' Answers the message boxes a screen shows while a test presses its buttons: each one is recorded by its text and
+''' closed with the given answer (Yes unless told).
+''' </summary>
+Public Class Dialogos
+    Implements IDisposable
+
+    Public ReadOnly Mensajes As New List(Of String)
+    Private ReadOnly _timer As New Timer With {.Interval = 50}
+
+    Public Sub New(Optional ByVal respuesta As DialogResult = DialogResult.Yes)
+        AddHandler _timer.Tick, Sub()
+                                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                        If f.GetType().Name = "MessageBoxForm" Then
+                                            Dim campo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                                            Mensajes.Add(If(campo Is Nothing, f.Text, CStr(campo.GetValue(f))))
+                                            f.DialogResult = respuesta
+                                        End If
+                                    Next
+                                End Sub
+        _timer.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Runs accion on the form of type T that a button opens with ShowDialog, once it has been shown and no message
+    ''' box is up, and closes it if still open.
+    ''' </summary>
+    Public Shared Sub AlAbrir(Of T As Form)(ByVal accion As Action(Of T))
+        Dim mostrada = GetType(Form).GetField("shown_raised", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Dim timer As New Timer With {.Interval = 20}
+        AddHandler timer.Tick, Sub()
+                                   Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+                                   If f Is Nothing OrElse Not f.Visible OrElse (mostrada IsNot Nothing AndAlso Not CBool(mostrada.GetValue(f))) Then Return
+                                   If Application.OpenForms.Cast(Of Form)().Any(Function(m) m.GetType().Name = "MessageBoxForm") Then Return
+                                   timer.Stop()
+                                   timer.Dispose()
+                                   accion(f)
+                                   If f.Visible Then f.Close()
+                               End Sub
+        timer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _timer.Stop()
+        _timer.Dispose()
+    End Sub
+End Class
