@@ -3,7 +3,7 @@
 // [names] and "names", dbo., N'..', TOP n, LIKE (case-insensitive as SQL Server's default
 // collation), AS 'alias', ISNULL, GETDATE, LEN, CHARINDEX, IIF, CHAR, NEWID, CONVERT(type, x[, style]),
 // CAST(x AS type), DATEADD/DATEDIFF/DATEPART, YEAR/MONTH/DAY, SCOPE_IDENTITY/@@IDENTITY,
-// table hints (NOLOCK), SET NOCOUNT/IDENTITY_INSERT/DATEFORMAT, UPDATE alias ... FROM a join, and the CREATE TABLE dialect.
+// table hints (NOLOCK), SET NOCOUNT/IDENTITY_INSERT/DATEFORMAT, UPDATE alias ... FROM a join, UPDATE t SET t.column, and the CREATE TABLE dialect.
 // String "+", bit compared with integers and ROUND(x, n, 1) are served by the functions and
 // operators that StandInDatabase installs in every database.
 using System;
@@ -108,6 +108,7 @@ namespace SqlServerStandIn
         public static string Rewrite(string sql, List<CreatedTable> created)
         {
             sql = UpdateAliasFrom(sql);
+            sql = UpdateSetQualified(sql);
             var toks = Tokenize(sql);
             var w = new Writer { Created = created };
             w.Range(toks, 0, toks.Count, true);
@@ -128,6 +129,51 @@ namespace SqlServerStandIn
             string alias = m.Groups[1].Value, tabla = m.Groups[3].Value;
             return "UPDATE " + tabla + " AS " + alias + " SET " + m.Groups[2].Value + " WHERE " + alias + ".ctid IN (SELECT " + alias + ".ctid FROM " +
                    tabla + " " + alias + " " + m.Groups[4].Value + " WHERE " + m.Groups[5].Value + ")";
+        }
+
+        static readonly Regex UpdateSet = new Regex(@"^\s*UPDATE\s+(\w+)\s+SET\s", RegexOptions.IgnoreCase);
+
+        /// <summary>
+        /// UPDATE table SET table.column = ... (T-SQL lets the column be qualified by its table): the qualifier
+        /// of each column the SET list assigns is dropped.
+        /// </summary>
+        static string UpdateSetQualified(string sql)
+        {
+            var m = UpdateSet.Match(sql);
+            if (!m.Success) return sql;
+            string prefijo = m.Groups[1].Value + ".";
+            var sb = new StringBuilder(sql.Substring(0, m.Length));
+            int depth = 0;
+            bool inicio = true;
+            for (int i = m.Length; i < sql.Length; i++)
+            {
+                char c = sql[i];
+                if (c == '\'')
+                {
+                    int e = i + 1;
+                    while (e < sql.Length && (sql[e] != '\'' || (e + 1 < sql.Length && sql[e + 1] == '\'' && ++e > 0))) e++;
+                    sb.Append(sql, i, Math.Min(e + 1, sql.Length) - i);
+                    i = e;
+                    inicio = false;
+                    continue;
+                }
+                if (inicio && !char.IsWhiteSpace(c))
+                {
+                    if (string.Compare(sql, i, prefijo, 0, prefijo.Length, StringComparison.OrdinalIgnoreCase) == 0) i += prefijo.Length;
+                    inicio = false;
+                    c = sql[i];
+                }
+                if (c == '(') depth++;
+                else if (c == ')') depth--;
+                else if (c == ',' && depth == 0) inicio = true;
+                if (depth == 0 && "WwFf".IndexOf(c) >= 0 && Regex.IsMatch(sql.Substring(i), @"^(WHERE|FROM)\b", RegexOptions.IgnoreCase) && (i == 0 || !char.IsLetterOrDigit(sql[i - 1])))
+                {
+                    sb.Append(sql, i, sql.Length - i);
+                    return sb.ToString();
+                }
+                sb.Append(c);
+            }
+            return sb.ToString();
         }
 
         /// <summary>Every identifier written in the text, lower case -> first spelling.</summary>

@@ -6,10 +6,11 @@ Public Class AdministracionTests
 
     <Fact>
     Public Sub UnMunicipioNuevoSeGrabaYApareceEnLaLista()
+        BaseDominiosWin.Consultar("DELETE FROM Localidades WHERE IdLocalidad = 2132; INSERT INTO Localidades (IdLocalidad, NombreLocalidad, IdProvincia) VALUES (2132, 'Funes', 'SF')")
         Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of Form)("MunicipiosABM")
             Dialogos.AlAbrir(Of Brivitia.Dominios.Win.MunicipiosDetalle)(Sub(det)
                                           Ctl(Of Brivitia.Controles.TextBox)(det, "txtIdMunicipio").Text = "7"
-                                          Ctl(Of Brivitia.Controles.ComboBox)(det, "cmbLocalidad").SelectedValue = 1
+                                          Ctl(Of Brivitia.Controles.ComboBox)(det, "cmbLocalidad").SelectedValue = 2132
                                           Ctl(Of Brivitia.Controles.TextBox)(det, "txtCuitMunicipio").Text = "30711111115"
                                           Ctl(Of Brivitia.Controles.TextBox)(det, "txtNombreIntendente").Text = "Intendenta Siete"
                                           Ctl(Of Button)(det, "btnAceptar").PerformClick()

@@ -45,3 +45,15 @@ Public Module PantallaMenu
         Return f.Controls.Find(nombre, True).OfType(Of T)().Single()
     End Function
 End Module
+
+Public Module Botones
+    ''' <summary>Presses the toolbar button of a screen by its name, whichever of its tool strips holds it.</summary>
+    Public Sub Presionar(ByVal f As Control, ByVal boton As String)
+        Todos(f).OfType(Of ToolStrip)().SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)()).First(Function(i) i.Name = boton).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Private Function Todos(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(h) {h}.Concat(Todos(h)))
+    End Function
+End Module

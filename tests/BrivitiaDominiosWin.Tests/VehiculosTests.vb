@@ -1,0 +1,71 @@
+''' <summary>The vehicles' padrón (validation and import) as their menu entries open them.</summary>
+<Collection("dominios_win")>
+Public Class VehiculosTests
+
+    ''' <summary>A municipal padrón line: 183 fields split by ';' with the plate, year, holder, document, address, make, town and periods.</summary>
+    Friend Shared Function LineaPadron(ByVal patente As String, ByVal titular As String, ByVal ParamArray periodos() As String) As String
+        Dim campos(182) As String
+        For i As Integer = 0 To 182
+            campos(i) = "0"
+        Next
+        campos(1) = patente & "00"
+        campos(3) = "2015"
+        campos(7) = titular
+        campos(9) = "D30111222"
+        campos(13) = "SAN JUAN 100"
+        campos(14) = "FIAT"
+        campos(18) = "Rosario"
+        campos(21) = periodos.Length.ToString
+        For p As Integer = 1 To periodos.Length
+            Dim partes = periodos(p - 1).Split("/"c)
+            campos(18 + 4 * p) = partes(0)
+            campos(19 + 4 * p) = partes(1)
+            campos(20 + 4 * p) = partes(2)
+            campos(21 + 4 * p) = "0"
+        Next
+        Return String.Join(";", campos)
+    End Function
+
+    <Fact>
+    Public Sub ElPadronValidadoCorrigeUnaLineaConElEditorYSeEscribe()
+        Dim origen As String = Path.Combine(Path.GetTempPath(), "dominios_padron.txt")
+        Dim destino As String = Path.Combine(Path.GetTempPath(), "dominios_padron_Validado.TXT")
+        If File.Exists(destino) Then File.Delete(destino)
+        Dim buena As String = LineaPadron("AB123", "GARCIA LUIS", "2024/01/150000")
+        File.WriteAllLines(origen, {buena, buena.Substring(0, buena.LastIndexOf(";"c))})
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("ValidarPadron")
+            Ctl(Of TextBox)(f, "txtArchivoOrigen").Text = origen
+            Ctl(Of TextBox)(f, "txtArchivoDestino").Text = destino
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.EditarRegistro)(Sub(ed)
+                                                                         Dim t = Ctl(Of TextBox)(ed, "txtRegistroActual")
+                                                                         t.Text = t.Text & ";0"
+                                                                         Ctl(Of Button)(ed, "btnAceptar").PerformClick()
+                                                                     End Sub)
+            Presionar(f, "tsbIniciar")
+            Assert.Contains("!!! Proceso Finalizado EXITOSAMENTE !!!", dialogos.Mensajes)
+        End Using
+        Dim lineas = File.ReadAllLines(destino)
+        Assert.Equal(2, lineas.Length)
+        Assert.All(lineas, Sub(l) Assert.Equal(183, l.Split(";"c).Length))
+    End Sub
+
+    <Fact>
+    Public Sub UnaLineaDelPadronSeImportaEnDatosYPagos()
+        Dim origen As String = Path.Combine(Path.GetTempPath(), "dominios_importar.txt")
+        File.WriteAllLines(origen, {LineaPadron("XY987", "MORALES ANA", "2024/01/120050", "2024/02/130000")})
+        ' The padrón numbers new rows after the highest ones there (a town already imported once).
+        BaseDominiosWin.Consultar("DELETE FROM Datos WHERE IdDato = 900; INSERT INTO Datos (IdDato, Titular, PatenteVehiculo, IdLocalidad, IdTipoVehiculo, IdEstadoRegistro, TotalDeuda) VALUES (900, 'PREVIO', 'PP000', 2, 1, 1, 0)")
+        BaseDominiosWin.Consultar("DELETE FROM Pagos WHERE IdPago = 900; INSERT INTO Pagos (IdPago, IdDato, Periodo, ImporteAproximado, ImporteCobrado, IdLocalidad) VALUES (900, 900, '2023-12', 0, 0, 2)")
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("ImportarMunicipio")
+            Ctl(Of TextBox)(f, "txtArchivoOrigen").Text = origen
+            Presionar(f, "tsbIniciar")
+            Assert.Contains("!!! Proceso Finalizado EXITOSAMENTE !!!", dialogos.Mensajes)
+        End Using
+        Dim dato = BaseDominiosWin.Consultar("SELECT IdDato, Titular, TotalDeuda FROM Datos WHERE PatenteVehiculo = 'XY987'").Rows(0)
+        Assert.Equal("MORALES ANA", dato("Titular"))
+        Assert.Equal(2500.5D, CDec(dato("TotalDeuda")))
+        Dim pagos = BaseDominiosWin.Consultar("SELECT Periodo, ImporteAproximado FROM Pagos WHERE IdDato = " & dato("IdDato").ToString & " ORDER BY Periodo")
+        Assert.Equal({"2024-01", "2024-02"}, pagos.Rows.Cast(Of DataRow)().Select(Function(r) r("Periodo").ToString()).ToArray())
+    End Sub
+
+End Class
