@@ -17,4 +17,6 @@ if ! PGPASSWORD=postgres psql -h 127.0.0.1 -U postgres -lqt | cut -d'|' -f1 | gr
 fi
 cd bin/Release
 export MONO_IOMAP=all
+# Dominios dials through the click-to-dial stand-in on this machine (parameter URLTELEPROM).
+if [ "$db" = dominios ]; then mono TelepromStandIn.exe 8089 teleprom.log >/dev/null 2>&1 & fi
 if [ -n "${DISPLAY:-}" ]; then exec mono "$exe"; else exec xvfb-run -a mono "$exe"; fi

@@ -284,6 +284,7 @@ INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParam
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'FOTOGUARDADOANCHO', 'Ancho del logo guardado', '800');
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'FOTOGUARDADOALTO', 'Alto del logo guardado', '600');
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'PORCENTAJECALIDADFOTO', 'Calidad del logo guardado', '70');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'URLTELEPROM', 'Llamada por click (stand-in local de stubs/Teleprom)', 'http://127.0.0.1:8089/llamar?numero=');
 
 -- Letters: the vehicle letters (DOMINIOS), the fines' letters 21 to 23 and the rebellion sentence
 -- 10 (MULTAS), the accounts' letters 50 to 52 (CEMENTERIO), 705 (TASA) and 2000 (GENERICA).
