@@ -237,7 +237,7 @@ Public Class Cartas
                     linea.AppendLine(fila.Cells("ccPatenteVehiculo").Value.ToString())
                     linea.AppendLine(fila.Cells("ccMarcaVehiculo").Value.ToString())
                     row.Referencia = linea.ToString()
-                    row.Texto = DirectCast(cmbTipoCarta.SelectedItem, DataRowView).Row(Carta.Columnas.Texto1.ToString()).ToString()
+                    row.Texto = DirectCast(cmbTipoCarta.SelectedItem, DataRowView).Row(Carta.Columnas.Texto.ToString()).ToString()
 
 
                     ' Only letter types 1 and 4 set the plate as the highlighted text.
