@@ -133,6 +133,8 @@ Public Class RecepcionPagoMultas
                             ' installment check.
                             If stp.Length = 10 Then
                                 Dim reg As New Multa(stp, False)
+                                ' The report's payment date is the one its file is named after.
+                                reg.FechaPago = Date.ParseExact(fecha, "dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)
                                 ' Obtengo el Id de Multa
                                 Dim oMO As New Brivitia.Dominios.Reglas.MultasOrigenes
                                 reg.DescripcionOrigen = oMO.GetUno(reg.IdOrigen).DescripcionOrigen

@@ -178,7 +178,7 @@ Public Class Multas
     ''' </summary>
     Private Sub CargarUno(ByVal o As Dominios.Entidades.Multa, ByVal dr As System.Data.DataRow)
         With o
-            .IdMulta = Integer.Parse(dr.Item(Dominios.Entidades.Multa.Columnas.Id.ToString).ToString)
+            .IdMulta = Integer.Parse(dr.Item(Dominios.Entidades.Multa.Columnas.IdMulta.ToString).ToString)
             If Not String.IsNullOrEmpty(dr.Item(Dominios.Entidades.Multa.Columnas.IdOrigen.ToString).ToString) Then
                 .IdOrigen = dr.Item(Dominios.Entidades.Multa.Columnas.IdOrigen.ToString).ToString
                 ' Each row with an origin creates a new MultasOrigenes and does one extra lookup.

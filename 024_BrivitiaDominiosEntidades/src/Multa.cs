@@ -118,7 +118,7 @@ namespace Brivitia.Dominios.Entidades
             FechaHasta,
             FechaPago,
             FechaRecepcion,
-            Id,
+            IdMulta,
             IdOrigen,
             ImporteMulta,
             Infractor,

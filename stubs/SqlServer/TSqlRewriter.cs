@@ -110,6 +110,9 @@ namespace SqlServerStandIn
             sql = UpdateAliasFrom(sql);
             sql = UpdateSetQualified(sql);
             var toks = Tokenize(sql);
+            // T-SQL reads a number written against the next word ("= 7402ORDER BY") as two tokens.
+            for (int i = toks.Count - 1; i > 0; i--)
+                if (toks[i - 1].Kind == K.Num && toks[i].Kind == K.Ident) toks.Insert(i, new Tok(K.Ws, " "));
             var w = new Writer { Created = created };
             w.Range(toks, 0, toks.Count, true);
             return w.Sb.ToString();

@@ -47,3 +47,23 @@ Public Class Dialogos
         _timer.Dispose()
     End Sub
 End Class
+
+Public Module Archivos
+    ''' <summary>Answers the next file dialog of a screen (Mono's own) with the given path.</summary>
+    Public Function ElegirArchivo(ByVal ruta As String) As Timer
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                       If f.GetType().Name <> "DialogForm" Then Continue For
+                                       Dim dialogo = f.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)
+                                       If Not TypeOf dialogo Is FileDialog Then Continue For
+                                       timer.Stop()
+                                       Dim campo = Function(n As String) GetType(FileDialog).GetField(n, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialogo)
+                                       CType(campo("fileNameComboBox"), ComboBox).Text = ruta
+                                       CType(campo("openSaveButton"), Button).PerformClick()
+                                   Next
+                               End Sub
+        timer.Start()
+        Return timer
+    End Function
+End Module

@@ -1,0 +1,54 @@
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>The fines' payment files and the fine's file, as their menu entries open them.</summary>
+<Collection("dominios_win")>
+Public Class MultasTests
+
+    Private Shared Sub Multa(ByVal id As Integer, ByVal acta As Integer)
+        BaseDominiosWin.Consultar("DELETE FROM Multas WHERE IdMulta = " & id & "; INSERT INTO Multas (IdMulta, IdOrigen, NumeroActa, Dominio, Infractor, ImporteMulta, Pago, EsConstancia, FechaEmision) " &
+                                  "VALUES (" & id & ", '01', " & acta & ", 'AB" & id & "', 'INFRACTOR " & id & "', 4000, 0, 0, '20240110')")
+    End Sub
+
+    <Fact>
+    Public Sub ElInformeDePagosMarcaPagaLaMultaConLaFechaDelArchivo()
+        Multa(401, 7401)
+        Dim archivo As String = Path.Combine(Path.GetTempPath(), "INFORME20240320.txt")
+        File.WriteAllLines(archivo, {"INFORME DE PAGOS", "----------", "C010007401"})
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("RecepcionPagoMultas")
+            Ctl(Of ComboBox)(f, "cmbArchivos").SelectedIndex = 1
+            Using ElegirArchivo(archivo)
+                Presionar(f, "tsbLeerArchivo")
+            End Using
+            Assert.Equal(1, Ctl(Of UltraGrid)(f, "ugDetalle").Rows.Count)
+            Presionar(f, "tsbGrabarArchivo")
+            Assert.Contains("Se grabaron exitosamente los registros.", dialogos.Mensajes)
+        End Using
+        Dim m = BaseDominiosWin.Consultar("SELECT Pago, FechaPago FROM Multas WHERE IdMulta = 401").Rows(0)
+        Assert.True(CBool(m("Pago")))
+        Assert.Equal(#3/20/2024#, CDate(m("FechaPago")))
+    End Sub
+
+    <Fact>
+    Public Sub UnaMultaSeAbreDesdeLaBusquedaYMuestraSusAcuerdos()
+        Multa(402, 7402)
+        BaseDominiosWin.Consultar("DELETE FROM AcuerdosMultas WHERE IdMulta = 402; INSERT INTO AcuerdosMultas (IdPromesaDePago, IdMulta, FechaCreacion, IdUsuario, Estado, CantidadCuotas, CantidadPeriodos, FormaVencimiento, ImporteTotal, TipoPromesa, PrimerVencimiento) VALUES (1, 402, '20240201', 'admin', 'ACTIVA', 2, 1, 'MENSUAL', 4000, 'O', '20240301')")
+        Dim acuerdos As Integer = -1
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("GestionMultas")
+            Ctl(Of CheckBox)(f, "chbNroActa").Checked = True
+            Ctl(Of TextBox)(f, "txtNroActa").Text = "7402"
+            Ctl(Of Button)(f, "btnConsultar").PerformClick()
+            Assert.Empty(dialogos.Mensajes)
+            Dim grilla = Ctl(Of UltraGrid)(f, "ugDetalle")
+            grilla.ActiveRow = grilla.Rows.Cast(Of UltraGridRow)().Single(Function(r) r.Cells("IdMulta").Value.ToString() = "402")
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.GestionMultasDetalle)(
+                Sub(det)
+                    Assert.Equal("INFRACTOR 402", Ctl(Of Brivitia.Controles.TextBox)(det, "txtInfractor").Text)
+                    Dialogos.AlAbrir(Of Brivitia.Dominios.Win.AcuerdosDePagosMultasABM)(Sub(abm) acuerdos = Ctl(Of UltraGrid)(abm, "dgvDatos").Rows.Count)
+                    Ctl(Of Button)(det, "btnAcuerdos").PerformClick()
+                End Sub)
+            Presionar(f, "tsbGestion")
+        End Using
+        Assert.Equal(1, acuerdos)
+    End Sub
+
+End Class
