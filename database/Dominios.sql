@@ -53,7 +53,7 @@ CREATE TABLE Cartas (
   MiraAnoEnCurso bit NULL, NombreCarta varchar(200) NULL, ProximaCarta int NULL, Texto varchar(max) NULL,
   Texto2 varchar(max) NULL, Texto2RTF varchar(max) NULL, TextoRTF varchar(max) NULL, Tipo varchar(200) NULL,
   Codigo varchar(200) NULL, EsLiquidacionParcial bit NULL, EnvioSIAPMails bit NULL, ConMetodosPago bit NULL,
-  EnlazaAIdCarta varchar(200) NULL, EsTasa bit NULL
+  EnlazaAIdCarta int NULL, EsTasa bit NULL
 );
 CREATE TABLE CartasTiposImpuestosMunicipios (
   IdCarta int NULL, IdMunicipio int NULL, IdTipoImpuesto int NULL, DiasDefault int NULL,
@@ -100,7 +100,7 @@ CREATE TABLE Datos (
   Telefono2 varchar(200) NULL, Telefono2Tenedor varchar(200) NULL, TipoDocumento varchar(200) NULL,
   TipoDocumento2 varchar(200) NULL, TipoTelefonoTenedor varchar(200) NULL, TipoTelefonoTenedor2 varchar(200) NULL,
   Titular varchar(200) NULL, Titular2 varchar(200) NULL, correoElectronicoTenedor varchar(200) NULL,
-  totalDeuda varchar(200) NULL
+  TotalDeuda decimal(18,2) NULL
 );
 CREATE TABLE Deudas (
   IdMunicipio int NULL, IdTipoImpuesto int NULL, Actualizacion1 datetime NULL, Actualizacion10 datetime NULL,
@@ -215,7 +215,7 @@ CREATE TABLE ParametrosImagenes (
   IdParametroImagen varchar(200) NULL, Imagen varbinary(max) NULL
 );
 CREATE TABLE Plantillas (
-  IdPlantilla int NULL, IdProveedor int NULL, FilaInicial varchar(200) NULL, NombrePlantilla varchar(200) NULL,
+  IdPlantilla int NULL, IdProveedor int NULL, FilaInicial int NULL, NombrePlantilla varchar(200) NULL,
   Sistema varchar(200) NULL
 );
 CREATE TABLE PromesasDePagos (

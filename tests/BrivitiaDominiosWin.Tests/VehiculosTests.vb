@@ -59,7 +59,7 @@ Public Class VehiculosTests
         Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("ImportarMunicipio")
             Ctl(Of TextBox)(f, "txtArchivoOrigen").Text = origen
             Presionar(f, "tsbIniciar")
-            Assert.Contains("!!! Proceso Finalizado EXITOSAMENTE !!!", dialogos.Mensajes)
+            Assert.Equal("!!! Proceso Finalizado EXITOSAMENTE !!!", dialogos.Mensajes.Last())
         End Using
         Dim dato = BaseDominiosWin.Consultar("SELECT IdDato, Titular, TotalDeuda FROM Datos WHERE PatenteVehiculo = 'XY987'").Rows(0)
         Assert.Equal("MORALES ANA", dato("Titular"))
