@@ -18,6 +18,8 @@ Public Class CuentasTests
             Ctl(Of ComboBox)(f, "cmbLocalidades").SelectedValue = 1
             Ctl(Of ComboBox)(f, "cmbArchivos").SelectedIndex = 0
             Ctl(Of TextBox)(f, "txtArchivoDestino").Text = destino
+            Ctl(Of CheckBox)(f, "chbRebeldia").Checked = True
+            Ctl(Of TextBox)(f, "txtCuenta").Text = "8101"
             Ctl(Of Button)(f, "btnConsultar").PerformClick()
             Assert.Equal(2, Ctl(Of UltraGrid)(f, "ugDetalle").Rows.Count)
             Presionar(f, "tsbGestion")
@@ -25,6 +27,37 @@ Public Class CuentasTests
         End Using
         ' Account 7, agreement 3, period yyyy + its last two, due date 8, amount in cents 8.
         Assert.Equal({"00081010412023112024021000020000", "00081010422023122024031000015050"}, File.ReadAllLines(destino))
+    End Sub
+
+    <Fact>
+    Public Sub LaFichaDeLaCuentaSeAbreDesdeLaExportacionYRegistraUnaGestion()
+        BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8102; DELETE FROM Acuerdos WHERE Cuenta = 8102; DELETE FROM AcuerdosDetalle WHERE Cuenta = 8102; " &
+            "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno) VALUES (8102, 5, 1, 'SOSA RAUL', 20444555, 10, 2000, 0, 1, 0); " &
+            "INSERT INTO Acuerdos (IdPromesaDePago, Cuenta, IdTipoImpuesto, IdMunicipio, FechaCreacion, IdUsuario, Estado, CantidadCuotas, CantidadPeriodos, FormaVencimiento, ImporteTotal, TipoPromesa, PrimerVencimiento) " &
+            "VALUES (1, 8102, 5, 1, '20240105', 'admin', 'ACTIVA', 1, 1, 'MENSUAL', 100, 'O', '20240210'); " &
+            "INSERT INTO AcuerdosDetalle (IdPromesaDePago, Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe, NumeroCuota, FechaCuota, IdUsuario, NumeroAcuerdoExterno) VALUES (1, 8102, 5, 1, '2023/010', 100, 1, '20240210', 'admin', 1)")
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("ExportacionArchivos")
+            Ctl(Of ComboBox)(f, "cmbTipoCuenta").SelectedIndex = 0
+            Ctl(Of ComboBox)(f, "cmbLocalidades").SelectedValue = 1
+            Ctl(Of CheckBox)(f, "chbRebeldia").Checked = True
+            Ctl(Of TextBox)(f, "txtCuenta").Text = "8102"
+            Ctl(Of Button)(f, "btnConsultar").PerformClick()
+            Dim grilla = Ctl(Of UltraGrid)(f, "ugDetalle")
+            grilla.ActiveRow = grilla.Rows(0)
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.GestionCuentasDetalle)(
+                Sub(ficha)
+                    Assert.Equal("SOSA RAUL", Ctl(Of Brivitia.Controles.TextBox)(ficha, "txtInfractor").Text)
+                    Dialogos.AlAbrir(Of Brivitia.Dominios.Win.GestionesCuentasDetalles)(
+                        Sub(g)
+                            Ctl(Of Brivitia.Controles.ComboBox)(g, "cmbTipoNotificacion").SelectedValue = 2
+                            Ctl(Of Brivitia.Controles.TextBox)(g, "txtDescripcionGestion").Text = "LLAMADO AL TITULAR"
+                            Ctl(Of Button)(g, "btnAceptar").PerformClick()
+                        End Sub)
+                    Ctl(Of Button)(ficha, "btnInsertarGestion").PerformClick()
+                End Sub)
+            grilla.GetType().GetMethod("RaiseDoubleClickCell", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grilla, {grilla.Rows(0).Cells(0)})
+        End Using
+        Assert.Equal("LLAMADO AL TITULAR", BaseDominiosWin.Consultar("SELECT DescripcionGestion FROM GestionesCuentas WHERE Cuenta = 8102").Rows(0)(0))
     End Sub
 
 End Class

@@ -37,6 +37,8 @@ Public Class Dialogos
                                    timer.Stop()
                                    timer.Dispose()
                                    accion(f)
+                                   ' A dialog the screen never disposes would leave its owner at finalization, after the owner is gone.
+                                   f.Owner = Nothing
                                    If f.Visible Then f.Close()
                                End Sub
         timer.Start()
