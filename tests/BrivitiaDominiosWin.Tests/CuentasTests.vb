@@ -60,4 +60,27 @@ Public Class CuentasTests
         Assert.Equal("LLAMADO AL TITULAR", BaseDominiosWin.Consultar("SELECT DescripcionGestion FROM GestionesCuentas WHERE Cuenta = 8102").Rows(0)(0))
     End Sub
 
+    <Fact>
+    Public Sub LosTitularesDeUnArchivoTxtSeImportanParaElTipoYElMunicipio()
+        Dim campo = Function(v As Object, ancho As Integer, numero As Boolean) If(numero, v.ToString().PadLeft(ancho, "0"c), v.ToString().PadRight(ancho))
+        Dim linea As String = campo(8201, 10, True) & campo("BENITEZ CARLA", 40, False) & campo("DNI", 3, False) & campo(27111222, 11, True) &
+                              campo("OROÑO", 30, False) & campo(250, 6, True) & campo("", 6, False) & campo(2000, 4, True) & campo("ROSARIO", 25, False)
+        Dim archivo As String = Path.Combine(Path.GetTempPath(), "dominios_titulares.txt")
+        File.WriteAllLines(archivo, {"TITULARES", "CUENTA NOMBRE ...", linea})
+        BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8201")
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("ImportarArchivos")
+            Ctl(Of ComboBox)(f, "cmbTipoCuenta").SelectedValue = 1
+            Ctl(Of ComboBox)(f, "cmbLocalidades").SelectedValue = 1
+            Ctl(Of ComboBox)(f, "cmbArchivos").SelectedIndex = 0
+            Using ElegirArchivo(archivo)
+                Presionar(f, "tsbLeerArchivo")
+            End Using
+            Assert.Equal(1, Ctl(Of Infragistics.Win.UltraWinGrid.UltraGrid)(f, "ugDetalle").Rows.Count)
+            Presionar(f, "tsbGrabarArchivo")
+            Assert.Contains("Se grabaron exitosamente los registros.", dialogos.Mensajes)
+        End Using
+        Dim c = BaseDominiosWin.Consultar("SELECT Nombre, Calle, Nro, IdTipoImpuesto, IdMunicipio FROM Cuentas WHERE Cuenta = 8201").Rows(0)
+        Assert.Equal({"BENITEZ CARLA", "OROÑO", "250", "1", "1"}, c.ItemArray.Select(Function(v) v.ToString()).ToArray())
+    End Sub
+
 End Class

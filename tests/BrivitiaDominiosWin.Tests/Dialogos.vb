@@ -61,6 +61,8 @@ Public Module Archivos
                                        If Not TypeOf dialogo Is FileDialog Then Continue For
                                        timer.Stop()
                                        Dim campo = Function(n As String) GetType(FileDialog).GetField(n, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialogo)
+                                       ' The screens never dispose their file dialogs: freed from the screen, it can go after it.
+                                       f.Owner = Nothing
                                        CType(campo("fileNameComboBox"), ComboBox).Text = ruta
                                        CType(campo("openSaveButton"), Button).PerformClick()
                                    Next
