@@ -35,6 +35,8 @@ Public Module PantallaMenu
     Public Function Abrir(Of T As Form)(ByVal pantalla As String) As T
         Dim archivo As String = Path.Combine(Application.StartupPath, "Brivitia.Dominios.Win.exe")
         Dim f = CType(Activator.CreateInstanceFrom(archivo, "Brivitia.Dominios.Win." & pantalla).Unwrap(), T)
+        ' The dialogs a screen opens and never disposes stay owned by it: they are let go before the screen goes.
+        AddHandler f.HandleDestroyed, Sub() Array.ForEach(f.OwnedForms, Sub(o) o.Owner = Nothing)
         f.Show()
         Application.DoEvents()
         Return f
