@@ -68,4 +68,27 @@ Public Class VehiculosTests
         Assert.Equal({"2024-01", "2024-02"}, pagos.Rows.Cast(Of DataRow)().Select(Function(r) r("Periodo").ToString()).ToArray())
     End Sub
 
+    <Fact>
+    Public Sub UnVehiculoBuscadoPorDominioSeAbreYSuTitularSeCorrige()
+        BaseDominiosWin.Consultar("DELETE FROM Datos WHERE IdDato = 701; INSERT INTO Datos (IdDato, Titular, Domicilio, IdLocalidad, IdLocalidad2, PatenteVehiculo, MarcaVehiculo, AnioVehiculo, IdTipoVehiculo, IdEstadoRegistro, TotalDeuda, FechaUltimaModificacion, TipoDocumento, Documento) " &
+                                  "VALUES (701, 'PAZ OMAR', 'ITALIA 5', 1, 1, 'BB701BB', 'VW', 2019, 1, 1, 1500, '20240101', 'DNI', '25111222')")
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("DominiosBuscar")
+            Ctl(Of TextBox)(f, "txtPatente").Text = "BB701BB"
+            Ctl(Of Button)(f, "btnBuscar2").PerformClick()
+            Dim grilla = Ctl(Of DataGridView)(f, "dgvDatos")
+            Assert.Equal(1, grilla.Rows.Count)
+            grilla.CurrentCell = grilla.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.DatosDetalle)(
+                Sub(det)
+                    Dim titular = Ctl(Of Brivitia.Controles.TextBox)(det, "txtTitular")
+                    Assert.Equal("PAZ OMAR", titular.Text)
+                    titular.Text = "PAZ OMAR ALBERTO"
+                    Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                End Sub)
+            grilla.GetType().GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grilla, {New DataGridViewCellEventArgs(grilla.CurrentCell.ColumnIndex, 0)})
+            Assert.Contains("Se actualizo el registro.", dialogos.Mensajes)
+        End Using
+        Assert.Equal("PAZ OMAR ALBERTO", BaseDominiosWin.Consultar("SELECT Titular FROM Datos WHERE IdDato = 701").Rows(0)(0))
+    End Sub
+
 End Class
