@@ -51,4 +51,30 @@ Public Class MultasTests
         Assert.Equal(1, acuerdos)
     End Sub
 
+    <Fact>
+    Public Sub LaCarta1DeUnaMultaLlevaSuCodigoDeBarrasSIAPYSeRegistra()
+        BaseDominiosWin.Consultar("DELETE FROM Multas WHERE IdMulta = 403; INSERT INTO Multas (IdMulta, IdOrigen, NumeroActa, Dominio, Infractor, ImporteMulta, Pago, EsConstancia, FechaEmision, FechaHasta, Rebeldia, Localidad, Calle) " &
+                                  "VALUES (403, '01', 7403, 'AB403', 'INFRACTOR 403', 4000, 0, 0, '20240110', '20240415', 12, 'Rosario', 'ALEM')")
+        Dim codigo As String = Nothing
+        Dim imagen As Byte() = Nothing
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("CartasMultas")
+            Ctl(Of ComboBox)(f, "cmbTipoCarta").SelectedValue = 21
+            Ctl(Of CheckBox)(f, "chbNroActa").Checked = True
+            Ctl(Of TextBox)(f, "txtNroActa").Text = "7403"
+            Ctl(Of Button)(f, "btnConsultar").PerformClick()
+            Dim grilla = Ctl(Of Infragistics.Win.UltraWinGrid.UltraGrid)(f, "ugDetalle")
+            grilla.Rows(0).Cells("Check").Value = True
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.CartasFechas)(Sub(c) Ctl(Of Button)(c, "btnAceptar").PerformClick())
+            Dialogos.AlAbrir(Of Brivitia.Win.VisorReportes)(Sub(v)
+                                                             Dim fila = CType(v.rvReporte.LocalReport.DataSources(0).Value, DataTable).Rows(0)
+                                                             codigo = fila("CodigoBarra").ToString()
+                                                             imagen = CType(fila("CB"), Byte())
+                                                         End Sub)
+            Presionar(f, "tsbEmitirCartas")
+        End Using
+        Assert.Matches("^00004811000000011000001290001[0-9]+$", codigo)
+        Assert.Equal({CByte(&H89), CByte(&H50), CByte(&H4E), CByte(&H47)}, imagen.Take(4).ToArray())
+        Assert.Equal("ENVIO CARTA 1", BaseDominiosWin.Consultar("SELECT DescripcionGestion FROM GestionesMultas WHERE IdMulta = 403").Rows(0)(0))
+    End Sub
+
 End Class
