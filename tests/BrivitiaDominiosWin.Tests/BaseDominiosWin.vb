@@ -49,9 +49,9 @@ Public Module PantallaMenu
 End Module
 
 Public Module Botones
-    ''' <summary>Presses the toolbar button of a screen by its name, whichever of its tool strips holds it.</summary>
+    ''' <summary>Presses the toolbar button of a screen by its name (or its text, for one added in code), whichever of its tool strips holds it.</summary>
     Public Sub Presionar(ByVal f As Control, ByVal boton As String)
-        Todos(f).OfType(Of ToolStrip)().SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)()).First(Function(i) i.Name = boton).PerformClick()
+        Todos(f).OfType(Of ToolStrip)().SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)()).First(Function(i) i.Name = boton OrElse (i.Name = "" AndAlso i.Text = boton)).PerformClick()
         Application.DoEvents()
     End Sub
 

@@ -83,4 +83,43 @@ Public Class CuentasTests
         Assert.Equal({"BENITEZ CARLA", "OROÑO", "250", "1", "1"}, c.ItemArray.Select(Function(v) v.ToString()).ToArray())
     End Sub
 
+    <Fact>
+    Public Sub UnAcuerdoSeArmaConLosPeriodosElegidosYLuegoSeQuiebraConSuMotivo()
+        BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8301; DELETE FROM Deudas WHERE Cuenta = 8301; DELETE FROM Acuerdos WHERE Cuenta = 8301; DELETE FROM AcuerdosDetalle WHERE Cuenta = 8301; " &
+            "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno, Calle) VALUES (8301, 1, 1, 'VEGA LIA', 20555666, 12, 2000, 0, 1, 10, 'JUNIN'); " &
+            "INSERT INTO Deudas (Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe1, Actualizacion1, DarDeBaja) VALUES (8301, 1, 1, '2023/011', 300, '20231110', 0), (8301, 1, 1, '2023/012', 200, '20231210', 0)")
+        Dim cuenta = New Brivitia.Dominios.Reglas.Cuentas().GetUno(8301, 1, 1)
+        Using dialogos As New Dialogos(), abm As New Brivitia.Dominios.Win.AcuerdosABM(New Brivitia.Dominios.Entidades.Acuerdo With {.Cuenta = cuenta})
+            abm.Show()
+            Application.DoEvents()
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.AcuerdosDetalle)(
+                Sub(det)
+                    For Each fila As DataGridViewRow In Ctl(Of Brivitia.Controles.DataGridView)(det, "dgvPeriodosAdeudados").Rows
+                        fila.Cells("CheckBox").Value = True
+                    Next
+                    Ctl(Of Brivitia.Controles.TextBox)(det, "txtNroCuotas").Text = "2"
+                    Ctl(Of RadioButton)(det, "rabUnidad").Checked = True
+                    Ctl(Of RadioButton)(det, "rabOnline").Checked = True
+                    Ctl(Of Button)(det, "btnInsertar").PerformClick()
+                    Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                End Sub)
+            Presionar(abm, "tsbNuevo")
+            Assert.Contains("Se ingreso el registro.", dialogos.Mensajes)
+            Dim cuotas = BaseDominiosWin.Consultar("SELECT Periodo, NumeroCuota, NumeroAcuerdoExterno FROM AcuerdosDetalle WHERE Cuenta = 8301 ORDER BY Periodo")
+            Assert.Equal({"2023/011 1 11", "2023/012 2 12"}, cuotas.Rows.Cast(Of DataRow)().Select(Function(r) String.Join(" ", r.ItemArray)).ToArray())
+
+            Dim grilla = Ctl(Of Infragistics.Win.UltraWinGrid.UltraGrid)(abm, "dgvDatos")
+            grilla.ActiveRow = grilla.Rows(0)
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.MotivoQuiebre)(Sub(m)
+                                                                         Ctl(Of Brivitia.Controles.ComboBox)(m, "cmbMotivoQuiebre").SelectedValue = 1
+                                                                         Ctl(Of Button)(m, "btnAceptar").PerformClick()
+                                                                     End Sub)
+            Presionar(abm, "Quebrar")
+        End Using
+        Dim acuerdo = BaseDominiosWin.Consultar("SELECT Estado, IdMotivoQuiebre FROM Acuerdos WHERE Cuenta = 8301").Rows(0)
+        Assert.Equal("QUEBRADA", acuerdo("Estado"))
+        Assert.Equal(1, CInt(acuerdo("IdMotivoQuiebre")))
+        Assert.Equal(1, BaseDominiosWin.Consultar("SELECT * FROM AlertasCuentas WHERE Cuenta = 8301 AND MotivoAlerta = 'SIN FONDOS' AND IdTipoNotificacion = 12").Rows.Count)
+    End Sub
+
 End Class
