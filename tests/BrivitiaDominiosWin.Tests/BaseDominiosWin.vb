@@ -34,13 +34,25 @@ End Class
 Public Module PantallaMenu
     Public Function Abrir(Of T As Form)(ByVal pantalla As String) As T
         Dim archivo As String = Path.Combine(Application.StartupPath, "Brivitia.Dominios.Win.exe")
-        Dim f = CType(Activator.CreateInstanceFrom(archivo, "Brivitia.Dominios.Win." & pantalla).Unwrap(), T)
+        Return Mostrar(CType(Activator.CreateInstanceFrom(archivo, "Brivitia.Dominios.Win." & pantalla).Unwrap(), T))
+    End Function
+
+    ''' <summary>Shows a screen created the way the screen that opens it does.</summary>
+    Public Function Mostrar(Of T As Form)(ByVal f As T) As T
         ' The dialogs a screen opens and never disposes stay owned by it: they are let go before the screen goes.
-        AddHandler f.HandleDestroyed, Sub() Array.ForEach(f.OwnedForms, Sub(o) o.Owner = Nothing)
+        AddHandler f.HandleDestroyed, Sub() Soltar(f)
         f.Show()
         Application.DoEvents()
         Return f
     End Function
+
+    ''' <summary>Lets go of the dialogs a form owns, and of theirs.</summary>
+    Public Sub Soltar(ByVal f As Form)
+        For Each o In f.OwnedForms
+            Soltar(o)
+            o.Owner = Nothing
+        Next
+    End Sub
 
     ''' <summary>The control of a screen by its name (the designers' fields are Friend to 003).</summary>
     Public Function Ctl(Of T As Control)(ByVal f As Control, ByVal nombre As String) As T

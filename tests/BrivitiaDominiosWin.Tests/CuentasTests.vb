@@ -89,9 +89,8 @@ Public Class CuentasTests
             "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno, Calle) VALUES (8301, 1, 1, 'VEGA LIA', 20555666, 12, 2000, 0, 1, 10, 'JUNIN'); " &
             "INSERT INTO Deudas (Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe1, Actualizacion1, DarDeBaja) VALUES (8301, 1, 1, '2023/011', 300, '20231110', 0), (8301, 1, 1, '2023/012', 200, '20231210', 0)")
         Dim cuenta = New Brivitia.Dominios.Reglas.Cuentas().GetUno(8301, 1, 1)
-        Using dialogos As New Dialogos(), abm As New Brivitia.Dominios.Win.AcuerdosABM(New Brivitia.Dominios.Entidades.Acuerdo With {.Cuenta = cuenta})
-            abm.Show()
-            Application.DoEvents()
+        ' The account's file opens the agreements of its account this way (Nuevo acuerdo).
+        Using dialogos As New Dialogos(), abm = Mostrar(New Brivitia.Dominios.Win.AcuerdosABM(New Brivitia.Dominios.Entidades.Acuerdo With {.Cuenta = cuenta}))
             Dialogos.AlAbrir(Of Brivitia.Dominios.Win.AcuerdosDetalle)(
                 Sub(det)
                     For Each fila As DataGridViewRow In Ctl(Of Brivitia.Controles.DataGridView)(det, "dgvPeriodosAdeudados").Rows

@@ -38,6 +38,7 @@ Public Class Dialogos
                                    timer.Dispose()
                                    accion(f)
                                    ' A dialog the screen never disposes would leave its owner at finalization, after the owner is gone.
+                                   Soltar(f)
                                    f.Owner = Nothing
                                    If f.Visible Then f.Close()
                                End Sub
