@@ -4,12 +4,12 @@ Imports Brivitia.SqlServer
 ''' <summary>
 ''' The letter templates (table Cartas) of vehicles, fines and accounts, listed by Tipo (DOMINIOS,
 ''' MULTAS, CEMENTERIO, TASA, GENERICA). The lists also give each letter's id, name, days and next
-''' letter under the names the letter screens read (Id, Nombre, Dias, CartaSiguienteId, IdCartaProx).
+''' letter under the names the letter screens read (Id, Nombre, Dias, DiasParaSiguienteCarta, CartaSiguienteId, IdCartaProx).
 ''' </summary>
 Public Class Cartas
     Inherits Comunes
 
-    Private Const SelectTexto As String = "SELECT C.*, C.IdCarta AS Id, C.NombreCarta AS Nombre, C.DiasDefault AS Dias, C.ProximaCarta AS CartaSiguienteId, C.ProximaCarta AS IdCartaProx FROM Cartas C"
+    Private Const SelectTexto As String = "SELECT C.*, C.IdCarta AS Id, C.NombreCarta AS Nombre, C.DiasDefault AS Dias, C.DiasDefault AS DiasParaSiguienteCarta, C.ProximaCarta AS CartaSiguienteId, C.ProximaCarta AS IdCartaProx FROM Cartas C"
 
     Public Sub New(ByVal da As DataAccess)
         MyBase.New(da)

@@ -121,4 +121,24 @@ Public Class CuentasTests
         Assert.Equal(1, BaseDominiosWin.Consultar("SELECT * FROM AlertasCuentas WHERE Cuenta = 8301 AND MotivoAlerta = 'SIN FONDOS' AND IdTipoNotificacion = 12").Rows.Count)
     End Sub
 
+    <Fact>
+    Public Sub LaNotificacionDeUnaCuentaLlevaSuCodigoDeBarrasYQuedaRegistrada()
+        BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8401; DELETE FROM Deudas WHERE Cuenta = 8401; " &
+            "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, Titular2, Calle2, NroDoc, Nro, Nro2, CP, CP2, Vigente, NumeroAcuerdoExterno, Localidad2) VALUES (8401, 2, 1, 'RIOS ANA', 'RIOS ANA', 'SALTA', 20666777, 1, 15, 2000, 2000, 1, 0, 'ROSARIO'); " &
+            "INSERT INTO Deudas (Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe1, Actualizacion1, DarDeBaja) VALUES (8401, 2, 1, '2023/012', 500, @hasta, 0)".Replace("@hasta", "'" & Date.Today.AddDays(30).ToString("yyyyMMdd") & "'"))
+        Dim cuenta = New Brivitia.Dominios.Reglas.Cuentas().GetUno(8401, 2, 1)
+        Dim codigo As String = Nothing
+        ' The account's file opens its notifications this way (Notificaciones), with the debts it shows.
+        cuenta.Deudas = New Brivitia.Dominios.Reglas.Deudas().GetDeUnDato(8401, 2, 1)
+        Using dialogos As New Dialogos(), f = Mostrar(New Brivitia.Dominios.Win.NotificacionesCuentas(cuenta))
+            Ctl(Of ComboBox)(f, "cmbTipoCarta").SelectedValue = 50
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.CartasFechas)(Sub(c) Ctl(Of Button)(c, "btnAceptar").PerformClick())
+            Dialogos.AlAbrir(Of Brivitia.Win.VisorReportes)(Sub(v) codigo = CType(v.rvReporte.LocalReport.DataSources(0).Value, DataTable).Rows(0)("CodigoBarra").ToString())
+            Presionar(f, "tsbEmitirCarta")
+            Assert.Empty(dialogos.Mensajes)
+        End Using
+        Assert.StartsWith("00004811000000002" & "0008401" & "8000" & "1", codigo)
+        Assert.Equal(Date.Today, CDate(BaseDominiosWin.Consultar("SELECT FechaCarta1 FROM Deudas WHERE Cuenta = 8401").Rows(0)(0)).Date)
+    End Sub
+
 End Class
