@@ -141,4 +141,24 @@ Public Class CuentasTests
         Assert.Equal(Date.Today, CDate(BaseDominiosWin.Consultar("SELECT FechaCarta1 FROM Deudas WHERE Cuenta = 8401").Rows(0)(0)).Date)
     End Sub
 
+    <Fact>
+    Public Sub ElBotonDeTelefonoDeLaCuentaDeTasaLlamaPorElServidorDeLlamadas()
+        BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8501; " &
+            "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno, Telefono) VALUES (8501, 3, 1, 'DIAZ LEO', 20777888, 1, 2000, 0, 1, 0, '3415551234')")
+        Dim registro As String = Path.Combine(Path.GetTempPath(), "dominios_teleprom.log")
+        If File.Exists(registro) Then File.Delete(registro)
+        Dim numero As String = Nothing
+        Using servidor As New TelepromStandIn.Servidor(8089, registro)
+            servidor.Iniciar()
+            Dim atencion = Threading.Tasks.Task.Run(Function() servidor.AtenderUno())
+            Using dialogos As New Dialogos(), f = Mostrar(New Brivitia.Dominios.Win.GestionCuentasTasaDetalle(New Brivitia.Dominios.Reglas.Cuentas().GetUno(8501, 3, 1)))
+                Assert.Equal("3415551234", Ctl(Of Brivitia.Controles.TextBox)(f, "txtTelefono2").Text)
+                Ctl(Of Button)(f, "btnTelefono").PerformClick()
+                Assert.True(atencion.Wait(10000))
+                numero = atencion.Result
+            End Using
+        End Using
+        Assert.Equal("3415551234", numero)
+    End Sub
+
 End Class
