@@ -77,4 +77,24 @@ Public Class MultasTests
         Assert.Equal("ENVIO CARTA 1", BaseDominiosWin.Consultar("SELECT DescripcionGestion FROM GestionesMultas WHERE IdMulta = 403").Rows(0)(0))
     End Sub
 
+    <Fact>
+    Public Sub LasCuotasDeLosAcuerdosDeMultasSeExportanAlArchivoSIAP()
+        Multa(404, 7404)
+        BaseDominiosWin.Consultar("UPDATE Multas SET Rebeldia = 321 WHERE IdMulta = 404; DELETE FROM AcuerdosMultas WHERE IdMulta = 404; DELETE FROM AcuerdosMultasDetalle WHERE IdMulta = 404; " &
+            "INSERT INTO AcuerdosMultas (IdPromesaDePago, IdMulta, FechaCreacion, IdUsuario, Estado, CantidadCuotas, CantidadPeriodos, FormaVencimiento, ImporteTotal, TipoPromesa, PrimerVencimiento) VALUES (1, 404, '20240201', 'admin', 'ACTIVA', 1, 1, 'MENSUAL', 1250.5, 'P', '20240310'); " &
+            "INSERT INTO AcuerdosMultasDetalle (IdPromesaDePago, IdMulta, Periodo, Importe, NumeroCuota, FechaCuota, IdUsuario, NumeroAcuerdoExterno) VALUES (1, 404, '1', 1250.5, 1, '20240310', 'admin', 1)")
+        Dim destino As String = Path.Combine(Path.GetTempPath(), "PLANSIAP-dominios.txt")
+        If File.Exists(destino) Then File.Delete(destino)
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("ExportacionArchivosMultas")
+            Ctl(Of TextBox)(f, "txtArchivoDestino").Text = destino
+            Ctl(Of CheckBox)(f, "chbRebeldia").Checked = True
+            Ctl(Of TextBox)(f, "txtCuenta").Text = "404"
+            Ctl(Of Button)(f, "btnConsultar").PerformClick()
+            Presionar(f, "tsbGestion")
+            Assert.Contains("Se Exportaron 1 registros EXITOSAMENTE !!!", dialogos.Mensajes)
+        End Using
+        ' Rebeldía 6, instalment 1, due date 8, amount in cents 8.
+        Assert.Equal({"00032112024031000125050"}, File.ReadAllLines(destino))
+    End Sub
+
 End Class
