@@ -27,4 +27,29 @@ Public Class InformesTests
         Assert.Contains(filas.Rows.Cast(Of DataRow)(), Function(r) r("PatenteVehiculo").ToString() = "CC801CC")
     End Sub
 
+    <Fact>
+    Public Sub ElInformeDeRecaudacionYGestionesImprimeSusGraficosYTotales()
+        BaseDominiosWin.Consultar(("DELETE FROM Datos WHERE IdDato = 602; DELETE FROM Gestiones WHERE IdDato = 602; " &
+            "INSERT INTO Datos (IdDato, Titular, IdLocalidad, PatenteVehiculo, IdTipoVehiculo, IdEstadoRegistro, TotalDeuda) VALUES (602, 'MORA IVAN', 1, 'DD602DD', 1, 1, 0); " &
+            "INSERT INTO Gestiones (IdGestion, IdDato, FechaRealizado, Usuario, DescripcionGestion, FechaUltimaModificacion, IdTipoNotificacion) VALUES (6021, 602, @hoy, 'admin', 'LLAMADO', @hoy, 2); " &
+            "DELETE FROM Coparticipacion WHERE IdMunicipio = 1; DELETE FROM CoparticipacionRubros WHERE IdMunicipio = 1; " &
+            "INSERT INTO Coparticipacion (IdMunicipio, Periodo, MontoFacturacion, NetoFacturacion, TotalAbonado, ImporteTotal, Usuario) VALUES (1, @periodo, 10000, 9000, 9000, 10000, 'admin'); " &
+            "INSERT INTO CoparticipacionRubros (IdMunicipio, Periodo, IdRubro, CantidadBoletas, Coparticipacion) VALUES (1, @periodo, 4, 25, 1000)").Replace("@hoy", "'" & Date.Today.ToString("yyyyMMdd") & "'").Replace("@periodo", "'" & Date.Today.ToString("yyyyMM") & "'"))
+        Dim parametros As List(Of String) = Nothing
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("InformeRecaudacionYGestiones")
+            Ctl(Of ComboBox)(f, "cmbLocalidades").SelectedValue = 1
+            Ctl(Of Button)(f, "btnBuscar").PerformClick()
+            Assert.Empty(dialogos.Mensajes)
+            Presionar(f, "tsbImprimir")
+            Assert.Empty(dialogos.Mensajes)
+            Dim visor = Application.OpenForms.OfType(Of Brivitia.Win.VisorReportes)().Last()
+            Dim dados = CType(GetType(Microsoft.Reporting.WinForms.LocalReport).GetField("_parameters", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(visor.rvReporte.LocalReport), IEnumerable(Of Microsoft.Reporting.WinForms.ReportParameter))
+            parametros = dados.Select(Function(p) p.Name & "=" & String.Join(",", p.Values.Cast(Of String)())).ToList()
+            visor.Close()
+        End Using
+        Assert.Contains("LogoMime=image/png", parametros)
+        Assert.Contains(parametros, Function(p) p.StartsWith("Logo2=") AndAlso p.Length > 100)
+        Assert.Contains("Municipalidad=Rosario", parametros)
+    End Sub
+
 End Class
