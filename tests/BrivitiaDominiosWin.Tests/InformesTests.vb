@@ -52,4 +52,46 @@ Public Class InformesTests
         Assert.Contains("Municipalidad=Rosario", parametros)
     End Sub
 
+    <Fact>
+    Public Sub ElPadronDeMultasListaLaMultaBuscadaYSeExportaAExcel()
+        BaseDominiosWin.Consultar("DELETE FROM Multas WHERE IdMulta = 405; INSERT INTO Multas (IdMulta, IdOrigen, NumeroActa, Dominio, Infractor, ImporteMulta, Pago, EsConstancia, FechaEmision) VALUES (405, '01', 7405, 'AB405', 'INFRACTOR 405', 3000, 0, 0, '20240110')")
+        Dim archivo As String = Path.Combine(Path.GetTempPath(), "dominios_padron_multas.xls")
+        If File.Exists(archivo) Then File.Delete(archivo)
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("ConsultarPadronMultas")
+            Ctl(Of CheckBox)(f, "chbNroActa").Checked = True
+            Ctl(Of TextBox)(f, "txtNroActa").Text = "7405"
+            Ctl(Of Button)(f, "btnConsultar").PerformClick()
+            Assert.Empty(dialogos.Mensajes)
+            Assert.Equal("INFRACTOR 405", Ctl(Of UltraGrid)(f, "ugDetalle").Rows(0).Cells("Infractor").Value.ToString())
+            Using ElegirArchivo(archivo)
+                Dim exportar = CType(Ctl(Of ToolStrip)(f, "tstBarra").Items("tsddExportar"), ToolStripDropDownButton)
+                exportar.DropDownItems("tsmiAExcel").PerformClick()
+                Application.DoEvents()
+            End Using
+        End Using
+        Assert.True(New FileInfo(archivo).Length > 0)
+    End Sub
+
+    <Fact>
+    Public Sub ElResumenDeGestionesListaPorUsuarioYSusPreferenciasOcultanColumnas()
+        BaseDominiosWin.Consultar(("DELETE FROM GestionesCuentas WHERE Cuenta = 8701; " &
+            "INSERT INTO GestionesCuentas (IdGestion, Cuenta, IdTipoImpuesto, IdMunicipio, FechaRealizado, Usuario, DescripcionGestion, FechaUltimaModificacion, IdTipoNotificacion) VALUES (87011, 8701, 1, 1, @hoy, 'admin', 'LLAMADO', @hoy, 2)").Replace("@hoy", "'" & Date.Today.ToString("yyyyMMdd") & "'"))
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("InformeResumenGestiones")
+            Ctl(Of Button)(f, "btnBuscar").PerformClick()
+            Assert.Empty(dialogos.Mensajes)
+            Dim grilla = Ctl(Of UltraGrid)(f, "ugDatos")
+            Assert.True(grilla.Rows.Count > 0)
+            Dim columna = grilla.DisplayLayout.Bands(0).Columns.Cast(Of UltraGridColumn)().First(Function(c) Not c.Hidden)
+            Dialogos.AlAbrir(Of Brivitia.Win.Preferencias)(Sub(p)
+                                                            Dim lista = Ctl(Of CheckedListBox)(p, "clbColumnas")
+                                                            For i As Integer = 0 To lista.Items.Count - 1
+                                                                If lista.Items(i).ToString() = If(String.IsNullOrEmpty(columna.Header.Caption), columna.Key, columna.Header.Caption) Then lista.SetItemChecked(i, False)
+                                                            Next
+                                                            Ctl(Of Button)(p, "btnAceptar").PerformClick()
+                                                        End Sub)
+            Presionar(f, "tsbPreferencias")
+            Assert.True(columna.Hidden)
+        End Using
+    End Sub
+
 End Class
