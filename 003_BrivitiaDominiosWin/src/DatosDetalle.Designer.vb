@@ -193,6 +193,11 @@ Namespace Brivitia.Dominios.Win
             Me.tpAlertas.Controls.Add(Me.dgvAlertas)
             Me.tabDato.TabPages.AddRange(New System.Windows.Forms.TabPage() {Me.tpPagos, Me.tpGestiones, Me.tpAlertas})
             Me.Controls.Add(Me.tabDato)
+            Me.btnPromesas = New System.Windows.Forms.Button
+            Me.btnPromesas.Name = "btnPromesas"
+            Me.btnPromesas.Text = "&Promesas de pago"
+            Me.btnPromesas.SetBounds(10, 540, 130, 35)
+            Me.Controls.Add(Me.btnPromesas)
             Me.btnAceptar.Location = New System.Drawing.Point(390, 540)
             Me.btnCancelar.Location = New System.Drawing.Point(483, 540)
             Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -259,5 +264,6 @@ Namespace Brivitia.Dominios.Win
         Friend WithEvents dgvPagos As System.Windows.Forms.DataGridView
         Friend WithEvents dgvGestiones As System.Windows.Forms.DataGridView
         Friend WithEvents dgvAlertas As System.Windows.Forms.DataGridView
+        Friend WithEvents btnPromesas As System.Windows.Forms.Button
     End Class
 End Namespace

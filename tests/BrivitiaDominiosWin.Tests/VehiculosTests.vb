@@ -91,4 +91,35 @@ Public Class VehiculosTests
         Assert.Equal("PAZ OMAR ALBERTO", BaseDominiosWin.Consultar("SELECT Titular FROM Datos WHERE IdDato = 701").Rows(0)(0))
     End Sub
 
+    <Fact>
+    Public Sub UnaPromesaDePagoSeArmaDesdeLaFichaDelVehiculoConSusPeriodos()
+        BaseDominiosWin.Consultar("DELETE FROM Datos WHERE IdDato = 901; DELETE FROM Pagos WHERE IdDato = 901; DELETE FROM PromesasDePagos WHERE IdDato = 901; DELETE FROM PromesasDePagosDetalles WHERE IdPromesaDePago IN (SELECT IdPromesaDePago FROM PromesasDePagos WHERE IdDato = 901); " &
+            "INSERT INTO Datos (IdDato, Titular, Titular2, Domicilio, IdLocalidad, IdLocalidad2, PatenteVehiculo, MarcaVehiculo, AnioVehiculo, IdTipoVehiculo, IdEstadoRegistro, TotalDeuda, FechaUltimaModificacion) " &
+            "VALUES (901, 'SUAREZ NOE', 'SUAREZ NOE', 'CHILE 9', 1, 1, 'EE901EE', 'RENAULT', 2016, 1, 1, 700, '20240101'); " &
+            "INSERT INTO Pagos (IdPago, IdDato, Periodo, ImporteAproximado, ImporteCobrado, DarDeBaja, IdLocalidad, FechaVencimiento) VALUES (9011, 901, '2023-11', 400, 0, 0, 1, '20231110'), (9012, 901, '2023-12', 300, 0, 0, 1, '20231210')")
+        Dim dato = New Brivitia.Dominios.Reglas.Datos().GetUno(901)
+        Dim cuotas As DataTable = Nothing
+        Using dialogos As New Dialogos(), ficha = Mostrar(New Brivitia.Dominios.Win.DatosDetalle(dato))
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.PromesasDePagosABM)(
+                Sub(abm)
+                    Dialogos.AlAbrir(Of Brivitia.Dominios.Win.PromesasDePagosDetalle)(
+                        Sub(det)
+                            For Each fila As DataGridViewRow In Ctl(Of Brivitia.Controles.DataGridView)(det, "dgvPeriodosAdeudados").Rows
+                                fila.Cells("CheckBox").Value = True
+                            Next
+                            Ctl(Of Brivitia.Controles.TextBox)(det, "txtNroCuotas").Text = "1"
+                            Ctl(Of RadioButton)(det, "rabUnidad").Checked = True
+                            Ctl(Of RadioButton)(det, "rabOnline").Checked = True
+                            Ctl(Of Button)(det, "btnInsertar").PerformClick()
+                            Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                        End Sub)
+                    Presionar(abm, "tsbNuevo")
+                    cuotas = BaseDominiosWin.Consultar("SELECT D.Periodo, D.NumeroCuota FROM PromesasDePagosDetalles D INNER JOIN PromesasDePagos P ON P.IdPromesaDePago = D.IdPromesaDePago WHERE P.IdDato = 901 ORDER BY D.Periodo")
+                End Sub)
+            Ctl(Of Button)(ficha, "btnPromesas").PerformClick()
+            Assert.Contains("Se ingreso el registro.", dialogos.Mensajes)
+        End Using
+        Assert.Equal({"2023-11 1", "2023-12 1"}, cuotas.Rows.Cast(Of DataRow)().Select(Function(r) String.Join(" ", r.ItemArray)).ToArray())
+    End Sub
+
 End Class
