@@ -245,14 +245,14 @@ CREATE TABLE TiposVehiculos (
 );
 
 -- Reference data the screens and rules start from: a town with its municipality, the tax types
--- (type 1 imports TXT accounts, debts and payment reports; 2 real estate; 3 tasa from Excel; the
+-- (type 1, cemetery, imports TXT accounts, debts and payment reports; 2 real estate; 3 tasa from Excel; the
 -- generic ones), notification types (1 letter, 2 call, 10 and 11 the payment plans), break reasons,
 -- vehicle types and states, fine origins, document types and the parameters the code reads.
 INSERT INTO Localidades (IdLocalidad, NombreLocalidad, IdProvincia) VALUES (1, 'Rosario', 'SF');
 INSERT INTO Municipios (IdMunicipio, IdLocalidad, CuitMunicipio, NombreIntendente, NombreContacto, MailContacto, TelefonoContacto, HabilitadoParaCuentas, HabilitadoParaFacturacion, FechaInicioContrato, FechaVencimientoContrato, Prorroga, PorcentajeFacturacion, PromedioFacturacion)
 VALUES (1, 1, 30999999991, 'Intendente', 'Contacto', 'municipio@example.org', '341-4000000', 1, 1, '20200101', '20301231', 0, 10, 0);
-INSERT INTO TiposImpuestos (IdTipoImpuesto, NombreTipoImpuesto, EsGenerico, CartaGenerica) VALUES (1, 'CUENTAS', 0, 0);
-INSERT INTO TiposImpuestos (IdTipoImpuesto, NombreTipoImpuesto, EsGenerico, CartaGenerica) VALUES (2, 'CEMENTERIO', 0, 0);
+INSERT INTO TiposImpuestos (IdTipoImpuesto, NombreTipoImpuesto, EsGenerico, CartaGenerica) VALUES (1, 'CEMENTERIO', 0, 0);
+INSERT INTO TiposImpuestos (IdTipoImpuesto, NombreTipoImpuesto, EsGenerico, CartaGenerica) VALUES (2, 'INMOBILIARIO', 0, 0);
 INSERT INTO TiposImpuestos (IdTipoImpuesto, NombreTipoImpuesto, EsGenerico, CartaGenerica) VALUES (3, 'TASA', 0, 0);
 INSERT INTO TiposImpuestos (IdTipoImpuesto, NombreTipoImpuesto, EsGenerico, CartaGenerica) VALUES (4, 'GENERICO', 1, 0);
 INSERT INTO TiposImpuestos (IdTipoImpuesto, NombreTipoImpuesto, EsGenerico, CartaGenerica) VALUES (5, 'CARTA GENERICA', 0, 1);

@@ -161,4 +161,29 @@ Public Class CuentasTests
         Assert.Equal("3415551234", numero)
     End Sub
 
+    <Fact>
+    Public Sub LasCartasDeCementerioSeEmitenEnLoteConSuCodigoDeBarras()
+        BaseDominiosWin.Consultar(("DELETE FROM Cuentas WHERE Cuenta = 8801; DELETE FROM Deudas WHERE Cuenta = 8801; " &
+            "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, Titular2, Calle2, NroDoc, Nro, Nro2, CP, CP2, Vigente, NumeroAcuerdoExterno, Localidad2, Seccion, Fila, Numero, TipoSepultura) " &
+            "VALUES (8801, 1, 1, 'CRUZ EMA', 'CRUZ EMA', 'TUCUMAN', 20888999, 1, 30, 2000, 2000, 1, 0, 'ROSARIO', 'A', '3', '12', 'NICHO'); " &
+            "INSERT INTO Deudas (Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe1, Actualizacion1, DarDeBaja) VALUES (8801, 1, 1, '2023/012', 750, @hasta, 0)").Replace("@hasta", "'" & Date.Today.AddDays(30).ToString("yyyyMMdd") & "'"))
+        Dim codigo As String = Nothing
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("CartasCuentas")
+            Ctl(Of ComboBox)(f, "cmbTipoCuenta").SelectedValue = 1
+            Ctl(Of ComboBox)(f, "cmbLocalidades").SelectedValue = 1
+            Ctl(Of ComboBox)(f, "cmbTipoCarta").SelectedValue = 50
+            Ctl(Of CheckBox)(f, "chbRebeldia").Checked = True
+            Ctl(Of TextBox)(f, "txtCuenta").Text = "8801"
+            Ctl(Of Button)(f, "btnConsultar").PerformClick()
+            Assert.Empty(dialogos.Mensajes)
+            Ctl(Of UltraGrid)(f, "ugDetalle").Rows(0).Cells("Check").Value = True
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.CartasFechas)(Sub(c) Ctl(Of Button)(c, "btnAceptar").PerformClick())
+            Dialogos.AlAbrir(Of Brivitia.Win.VisorReportes)(Sub(v) codigo = CType(v.rvReporte.LocalReport.DataSources(0).Value, DataTable).Rows(0)("CodigoBarra").ToString())
+            Presionar(f, "tsbEmitirCartas")
+            Assert.Empty(dialogos.Mensajes)
+        End Using
+        Assert.Matches("^[0-9]+$", codigo)
+        Assert.Equal(Date.Today, CDate(BaseDominiosWin.Consultar("SELECT FechaCarta1 FROM Deudas WHERE Cuenta = 8801").Rows(0)(0)).Date)
+    End Sub
+
 End Class
