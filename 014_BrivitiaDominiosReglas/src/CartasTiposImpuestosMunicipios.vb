@@ -163,8 +163,8 @@ Public Class CartasTiposImpuestosMunicipios
             End If
             ' Boolean.Parse accepts the "True" or "False" text of a bit column. A null value
             ' gives an empty string and throws FormatException.
-            .MiraAnoEnCurso = Boolean.Parse(dr(Entidades.CartaTipoImpuestoMunicipio.Columnas.mira_anio_en_curso.ToString).ToString)
-            .EsHTML = Boolean.Parse(dr(Entidades.CartaTipoImpuestoMunicipio.Columnas.ES_HTML.ToString).ToString)
+            .MiraAnoEnCurso = Boolean.Parse(dr(Entidades.CartaTipoImpuestoMunicipio.Columnas.MiraAnoEnCurso.ToString).ToString)
+            .EsHTML = Boolean.Parse(dr(Entidades.CartaTipoImpuestoMunicipio.Columnas.EsHTML.ToString).ToString)
             If Not String.IsNullOrEmpty(dr(Entidades.CartaTipoImpuestoMunicipio.Columnas.NumeroCuenta.ToString).ToString) Then
                 .NumeroCuenta = dr(Entidades.CartaTipoImpuestoMunicipio.Columnas.NumeroCuenta.ToString).ToString
             End If

@@ -138,7 +138,7 @@ Public Class GestionesCuentas
             .IdGestion = Long.Parse(dr(Dominios.Entidades.Gestion.Columnas.idGestion.ToString).ToString)
             ' The account is loaded through another lookup on the same da. With the
             ' notification type, each row can cost two further queries.
-            .Cuenta = New Cuentas(da).GetUno(Long.Parse(dr(Dominios.Entidades.GestionCuenta.Columnas.Cuenta.ToString).ToString), Integer.Parse(dr(Dominios.Entidades.GestionCuenta.Columnas.TipoImpuesto_idTipoImpuesto.ToString).ToString), Integer.Parse(dr(Dominios.Entidades.GestionCuenta.Columnas.Municipio_idMunicipio.ToString).ToString))
+            .Cuenta = New Cuentas(da).GetUno(Long.Parse(dr(Dominios.Entidades.GestionCuenta.Columnas.Cuenta.ToString).ToString), Integer.Parse(dr(Dominios.Entidades.GestionCuenta.Columnas.IdTipoImpuesto.ToString).ToString), Integer.Parse(dr(Dominios.Entidades.GestionCuenta.Columnas.IdMunicipio.ToString).ToString))
             .FechaRealizado = DateTime.Parse(dr(Dominios.Entidades.Gestion.Columnas.FechaRealizado.ToString).ToString)
             .Usuario = dr(Dominios.Entidades.Gestion.Columnas.Usuario.ToString).ToString
             .DescripcionGestion = dr(Dominios.Entidades.Gestion.Columnas.DescripcionGestion.ToString).ToString
@@ -147,8 +147,8 @@ Public Class GestionesCuentas
             If Not String.IsNullOrEmpty(dr(Dominios.Entidades.Gestion.Columnas.FechaUltimaModificacion.ToString).ToString) Then
                 .FechaUltimaModificacion = DateTime.Parse(dr(Dominios.Entidades.Gestion.Columnas.FechaUltimaModificacion.ToString).ToString)
             End If
-            If Not String.IsNullOrEmpty(dr(Dominios.Entidades.Gestion.Columnas.TipoNotificacion_idTipoNotificacion.ToString).ToString) Then
-                .TipoNotificacion = New TiposNotificaciones(da).GetUno(Integer.Parse(dr(Dominios.Entidades.Gestion.Columnas.TipoNotificacion_idTipoNotificacion.ToString).ToString))
+            If Not String.IsNullOrEmpty(dr(Dominios.Entidades.Gestion.Columnas.IdTipoNotificacion.ToString).ToString) Then
+                .TipoNotificacion = New TiposNotificaciones(da).GetUno(Integer.Parse(dr(Dominios.Entidades.Gestion.Columnas.IdTipoNotificacion.ToString).ToString))
             End If
         End With
     End Sub

@@ -137,7 +137,7 @@ Public Class GestionesInmobiliario
             ' Each row triggers a further lookup of its property record through the same da,
             ' and possibly one of its notification type. For example, 50 rows mean up to 100
             ' extra queries.
-            .Inmobiliario = New Inmobiliario(da).GetUno(Long.Parse(dr(Dominios.Entidades.GestionInmobiliario.Columnas.Partida.ToString).ToString), Integer.Parse(dr(Dominios.Entidades.GestionInmobiliario.Columnas.TipoImpuesto_idTipoImpuesto.ToString).ToString), Integer.Parse(dr(Dominios.Entidades.GestionInmobiliario.Columnas.Municipio_idMunicipio.ToString).ToString))
+            .Inmobiliario = New Inmobiliario(da).GetUno(Long.Parse(dr(Dominios.Entidades.GestionInmobiliario.Columnas.Partida.ToString).ToString), Integer.Parse(dr(Dominios.Entidades.GestionInmobiliario.Columnas.IdTipoImpuesto.ToString).ToString), Integer.Parse(dr(Dominios.Entidades.GestionInmobiliario.Columnas.IdMunicipio.ToString).ToString))
             .FechaRealizado = DateTime.Parse(dr(Dominios.Entidades.Gestion.Columnas.FechaRealizado.ToString).ToString)
             .Usuario = dr(Dominios.Entidades.Gestion.Columnas.Usuario.ToString).ToString
             .DescripcionGestion = dr(Dominios.Entidades.Gestion.Columnas.DescripcionGestion.ToString).ToString
@@ -146,8 +146,8 @@ Public Class GestionesInmobiliario
             If Not String.IsNullOrEmpty(dr(Dominios.Entidades.Gestion.Columnas.FechaUltimaModificacion.ToString).ToString) Then
                 .FechaUltimaModificacion = DateTime.Parse(dr(Dominios.Entidades.Gestion.Columnas.FechaUltimaModificacion.ToString).ToString)
             End If
-            If Not String.IsNullOrEmpty(dr(Dominios.Entidades.Gestion.Columnas.TipoNotificacion_idTipoNotificacion.ToString).ToString) Then
-                .TipoNotificacion = New TiposNotificaciones(da).GetUno(Integer.Parse(dr(Dominios.Entidades.Gestion.Columnas.TipoNotificacion_idTipoNotificacion.ToString).ToString))
+            If Not String.IsNullOrEmpty(dr(Dominios.Entidades.Gestion.Columnas.IdTipoNotificacion.ToString).ToString) Then
+                .TipoNotificacion = New TiposNotificaciones(da).GetUno(Integer.Parse(dr(Dominios.Entidades.Gestion.Columnas.IdTipoNotificacion.ToString).ToString))
             End If
         End With
     End Sub

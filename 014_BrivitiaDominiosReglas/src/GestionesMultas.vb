@@ -140,8 +140,8 @@ Public Class GestionesMultas
             If Not String.IsNullOrEmpty(dr(Dominios.Entidades.Gestion.Columnas.FechaUltimaModificacion.ToString).ToString) Then
                 .FechaUltimaModificacion = DateTime.Parse(dr(Dominios.Entidades.Gestion.Columnas.FechaUltimaModificacion.ToString).ToString)
             End If
-            If Not String.IsNullOrEmpty(dr(Dominios.Entidades.Gestion.Columnas.TipoNotificacion_idTipoNotificacion.ToString).ToString) Then
-                .TipoNotificacion = New TiposNotificaciones(da).GetUno(Integer.Parse(dr(Dominios.Entidades.Gestion.Columnas.TipoNotificacion_idTipoNotificacion.ToString).ToString))
+            If Not String.IsNullOrEmpty(dr(Dominios.Entidades.Gestion.Columnas.IdTipoNotificacion.ToString).ToString) Then
+                .TipoNotificacion = New TiposNotificaciones(da).GetUno(Integer.Parse(dr(Dominios.Entidades.Gestion.Columnas.IdTipoNotificacion.ToString).ToString))
             End If
         End With
     End Sub

@@ -36,7 +36,7 @@ namespace Brivitia.Dominios.Entidades
         public new enum Columnas
         {
             DiasDefault,
-            ES_HTML,
+            EsHTML,
             Idcarta,
             LocalidadCuenta,
             MuestraLogoMunicipio,
@@ -54,7 +54,7 @@ namespace Brivitia.Dominios.Entidades
             labellocalidaddeudor,
             labelnomcatastral,
             lugarescobro,
-            mira_anio_en_curso,
+            MiraAnoEnCurso,
             nombrecarta,
             piepagina,
             texto,

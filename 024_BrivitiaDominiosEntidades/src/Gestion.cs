@@ -23,7 +23,6 @@ namespace Brivitia.Dominios.Entidades
             IdDato,
             IdGestion,
             IdTipoNotificacion,
-            TipoNotificacion_idTipoNotificacion,
             Usuario
         }
     }

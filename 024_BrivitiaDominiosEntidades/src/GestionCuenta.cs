@@ -17,8 +17,8 @@ namespace Brivitia.Dominios.Entidades
         public new enum Columnas
         {
             Cuenta,
-            Municipio_idMunicipio,
-            TipoImpuesto_idTipoImpuesto
+            IdMunicipio,
+            IdTipoImpuesto
         }
     }
 }

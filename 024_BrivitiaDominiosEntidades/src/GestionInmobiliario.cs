@@ -15,9 +15,9 @@ namespace Brivitia.Dominios.Entidades
 
         public new enum Columnas
         {
-            Municipio_idMunicipio,
+            IdMunicipio,
             Partida,
-            TipoImpuesto_idTipoImpuesto
+            IdTipoImpuesto
         }
     }
 }

@@ -186,4 +186,32 @@ Public Class CuentasTests
         Assert.Equal(Date.Today, CDate(BaseDominiosWin.Consultar("SELECT FechaCarta1 FROM Deudas WHERE Cuenta = 8801").Rows(0)(0)).Date)
     End Sub
 
+    <Fact>
+    Public Sub ElCorreoDeLaFichaDeLaCuentaLlegaAlServidorYQuedaComoGestion()
+        BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8901; DELETE FROM GestionesCuentas WHERE Cuenta = 8901; " &
+            "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno, CorreoElectronico) VALUES (8901, 1, 1, 'PEREYRA SOL', 20999000, 1, 2000, 0, 1, 0, 'sol@example.org')")
+        Dim carpeta As String = Path.Combine(Path.GetTempPath(), "dominios_correo")
+        If Directory.Exists(carpeta) Then Directory.Delete(carpeta, True)
+        Dim recibidos As List(Of String) = Nothing
+        Using servidor As New SmtpStandIn.Servidor(2525, carpeta)
+            servidor.Iniciar()
+            Dim atencion = Threading.Tasks.Task.Run(Function() servidor.AtenderUno())
+            ' The export screen opens the account's file this way (a double-click on its row).
+            Using dialogos As New Dialogos(), ficha = Mostrar(New Brivitia.Dominios.Win.GestionCuentasDetalle(New Brivitia.Dominios.Reglas.Cuentas().GetUno(8901, 1, 1)))
+                Dialogos.AlAbrir(Of Brivitia.Dominios.Win.EnvioDeCorreo)(Sub(c)
+                                                                            Assert.Equal("sol@example.org", Ctl(Of Brivitia.Controles.TextBox)(c, "txtPara").Text)
+                                                                            Ctl(Of Button)(c, "btnAceptar").PerformClick()
+                                                                        End Sub)
+                Presionar(ficha, "tsbMail")
+                Assert.Empty(dialogos.Mensajes)
+                Assert.True(atencion.Wait(10000))
+                recibidos = atencion.Result
+            End Using
+        End Using
+        Dim correo As String = File.ReadAllText(Assert.Single(recibidos))
+        Assert.Contains("X-Destinatarios: <sol@example.org>", correo)
+        Assert.Contains("Subject: Ultimo aviso de la tasa de cementerio.", correo)
+        Assert.Equal(1, BaseDominiosWin.Consultar("SELECT * FROM GestionesCuentas WHERE Cuenta = 8901 AND DescripcionGestion LIKE 'ENVIO DE CORREO%'").Rows.Count)
+    End Sub
+
 End Class
