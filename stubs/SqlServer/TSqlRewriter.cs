@@ -3,7 +3,7 @@
 // [names] and "names", dbo., N'..', TOP n, LIKE (case-insensitive as SQL Server's default
 // collation), AS 'alias', ISNULL, GETDATE, LEN, CHARINDEX, IIF, CHAR, NEWID, CONVERT(type, x[, style]),
 // CAST(x AS type), DATEADD/DATEDIFF/DATEPART, YEAR/MONTH/DAY, SCOPE_IDENTITY/@@IDENTITY,
-// table hints (NOLOCK), SET NOCOUNT/IDENTITY_INSERT/DATEFORMAT, UPDATE alias ... FROM a join, UPDATE t SET t.column, and the CREATE TABLE dialect.
+// table hints (NOLOCK), SET NOCOUNT/IDENTITY_INSERT/DATEFORMAT, UPDATE alias ... FROM a join, UPDATE t SET t.column, PIVOT, and the CREATE TABLE dialect.
 // String "+", bit compared with integers and ROUND(x, n, 1) are served by the functions and
 // operators that StandInDatabase installs in every database.
 using System;
@@ -109,6 +109,7 @@ namespace SqlServerStandIn
         {
             sql = UpdateAliasFrom(sql);
             sql = UpdateSetQualified(sql);
+            sql = Pivot(sql);
             var toks = Tokenize(sql);
             // T-SQL reads a number written against the next word ("= 7402ORDER BY") as two tokens.
             for (int i = toks.Count - 1; i > 0; i--)
@@ -177,6 +178,55 @@ namespace SqlServerStandIn
                 sb.Append(c);
             }
             return sb.ToString();
+        }
+
+        static readonly Regex PivotForm = new Regex(@"^\s*SELECT\s+\*\s+FROM\s*\((.*)\)\s*AS\s+(\w+)\s+PIVOT\s*\(\s*(\w+)\s*\(\s*(\w+)\s*\)\s*FOR\s+(\w+)\s+IN\s*\(([^)]*)\)\s*\)\s*AS\s+\w+\s*;?\s*$",
+            RegexOptions.IgnoreCase | RegexOptions.Singleline);
+
+        /// <summary>
+        /// SELECT * FROM (source) AS s PIVOT (AGG(value) FOR column IN ([a], [b]...)) AS p: one row per group of the
+        /// source's other columns, with AGG(CASE WHEN column = a THEN value END) AS [a] for each value listed.
+        /// </summary>
+        static string Pivot(string sql)
+        {
+            var m = PivotForm.Match(sql);
+            if (!m.Success) return sql;
+            string fuente = m.Groups[1].Value, alias = m.Groups[2].Value, agregado = m.Groups[3].Value, valor = m.Groups[4].Value, columna = m.Groups[5].Value;
+            var sel = Regex.Match(fuente, @"^\s*SELECT\s+(.*?)\s+FROM\s", RegexOptions.IgnoreCase | RegexOptions.Singleline);
+            if (!sel.Success) return sql;
+            var grupos = new List<string>();
+            foreach (string item in PartirNivelCero(sel.Groups[1].Value))
+            {
+                var nombre = Regex.Match(item.Trim(), @"(?:\bAS\s+)?\[?(\w+)\]?\s*$", RegexOptions.IgnoreCase).Groups[1].Value;
+                if (!nombre.Equals(columna, StringComparison.OrdinalIgnoreCase) && !nombre.Equals(valor, StringComparison.OrdinalIgnoreCase)) grupos.Add(nombre);
+            }
+            var sb = new StringBuilder("SELECT " + string.Join(", ", grupos.Select(g => alias + "." + g)));
+            foreach (string v in m.Groups[6].Value.Split(','))
+            {
+                string clave = v.Trim().Trim('[', ']');
+                sb.Append(", " + agregado + "(CASE WHEN " + alias + "." + columna + " = " + clave + " THEN " + alias + "." + valor + " END) AS [" + clave + "]");
+            }
+            sb.Append(" FROM (" + fuente + ") AS " + alias + " GROUP BY " + string.Join(", ", grupos.Select(g => alias + "." + g)));
+            return sb.ToString();
+        }
+
+        /// <summary>The items of a list split at its top-level commas (not inside parentheses or quotes).</summary>
+        static List<string> PartirNivelCero(string lista)
+        {
+            var items = new List<string>();
+            int depth = 0, inicio = 0;
+            bool comillas = false;
+            for (int i = 0; i < lista.Length; i++)
+            {
+                char c = lista[i];
+                if (c == '\'') comillas = !comillas;
+                else if (comillas) continue;
+                else if (c == '(') depth++;
+                else if (c == ')') depth--;
+                else if (c == ',' && depth == 0) { items.Add(lista.Substring(inicio, i - inicio)); inicio = i + 1; }
+            }
+            items.Add(lista.Substring(inicio));
+            return items;
         }
 
         /// <summary>Every identifier written in the text, lower case -> first spelling.</summary>

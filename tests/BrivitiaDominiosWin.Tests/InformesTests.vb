@@ -94,4 +94,44 @@ Public Class InformesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ElInformeDeAlertasListaLasActivasConDosFiltrosYAbreElVehiculo()
+        BaseDominiosWin.Consultar(("DELETE FROM Datos WHERE IdDato = 603; DELETE FROM Alertas WHERE IdDato = 603; " &
+            "INSERT INTO Datos (IdDato, Titular, IdLocalidad, IdLocalidad2, PatenteVehiculo, IdTipoVehiculo, IdEstadoRegistro, TotalDeuda, FechaUltimaModificacion, AnioVehiculo) VALUES (603, 'OJEDA RITA', 1, 1, 'FF603FF', 2, 1, 950, '20240101', 2012); " &
+            "INSERT INTO Alertas (IdAlerta, IdDato, FechaAlerta, MotivoAlerta, Desactivar, PrioridadAlta, IdTipoNotificacion) VALUES (6031, 603, @hoy, 'LLAMAR AL TITULAR', 0, 1, 2)").Replace("@hoy", "'" & Date.Today.ToString("yyyyMMdd") & "'"))
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("AlertasInforme")
+            Ctl(Of CheckBox)(f, "chbTipoDeVehiculo").Checked = True
+            Ctl(Of ComboBox)(f, "cmbTipoDeVehiculo").SelectedValue = 2
+            Ctl(Of CheckBox)(f, "chbPorLocalidad").Checked = True
+            Ctl(Of ComboBox)(f, "cmbLocalidades").SelectedValue = 1
+            Ctl(Of Button)(f, "btnBuscar2").PerformClick()
+            Assert.Empty(dialogos.Mensajes)
+            Dim grilla = Ctl(Of DataGridView)(f, "dgvDatos")
+            Dim fila = grilla.Rows.Cast(Of DataGridViewRow)().Single(Function(r) r.Cells("gPatenteVehiculo").Value.ToString() = "FF603FF")
+            Assert.Equal("LLAMAR AL TITULAR", fila.Cells("gMotivoAlerta").Value.ToString())
+            Dim abierto As String = Nothing
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.DatosDetalle)(Sub(d) abierto = Ctl(Of Brivitia.Controles.TextBox)(d, "txtTitular").Text)
+            grilla.CurrentCell = fila.Cells("gPatenteVehiculo")
+            fila.Selected = True
+            grilla.GetType().GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grilla, {New DataGridViewCellEventArgs(grilla.CurrentCell.ColumnIndex, fila.Index)})
+            Assert.Equal("OJEDA RITA", abierto)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ElSeguimientoDeRecuperoMuestraLaCoparticipacionDelMunicipio()
+        BaseDominiosWin.Consultar(("DELETE FROM Coparticipacion WHERE IdMunicipio = 1; DELETE FROM CoparticipacionRubros WHERE IdMunicipio = 1; " &
+            "INSERT INTO Coparticipacion (IdMunicipio, Periodo, MontoFacturacion, NetoFacturacion, TotalAbonado, ImporteTotal, BaseFacturacion, PorcentajeFacturacion, Usuario, FechaFactura, Factura) VALUES (1, @periodo, 12000, 11000, 11000, 12000, 10000, 10, 'admin', @hoy, 'A-0001'); " &
+            "INSERT INTO CoparticipacionRubros (IdMunicipio, Periodo, IdRubro, CantidadBoletas, Coparticipacion) VALUES (1, @periodo, 408, 30, 1500), (1, @periodo, 722, 5, 250)").Replace("@periodo", "'" & Date.Today.ToString("yyyyMM") & "'").Replace("@hoy", "'" & Date.Today.ToString("yyyyMMdd") & "'"))
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("SeguimientoDeRecupero")
+            Ctl(Of CheckBox)(f, "chbMunicipio").Checked = True
+            Ctl(Of ComboBox)(f, "cmbLocalidades").SelectedValue = 1
+            Ctl(Of Button)(f, "btnConsultar").PerformClick()
+            Assert.Empty(dialogos.Mensajes)
+            Dim fila = Ctl(Of UltraGrid)(f, "ugDetalle").Rows(0)
+            Assert.Equal(1500D, CDec(fila.Cells("408").Value))
+            Assert.Equal(250D, CDec(fila.Cells("722").Value))
+        End Using
+    End Sub
+
 End Class
