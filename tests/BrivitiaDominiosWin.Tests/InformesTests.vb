@@ -134,4 +134,58 @@ Public Class InformesTests
         End Using
     End Sub
 
+    ''' <summary>A vehicle of type 2 in town 1 owing one period of 2020, for the vehicle reports.</summary>
+    Private Shared Sub VehiculoConDeuda(ByVal id As Integer, ByVal patente As String)
+        BaseDominiosWin.Consultar("DELETE FROM Datos WHERE IdDato = " & id & "; DELETE FROM Pagos WHERE IdDato = " & id & "; " &
+            "INSERT INTO Datos (IdDato, Titular, Domicilio, IdLocalidad, IdLocalidad2, PatenteVehiculo, MarcaVehiculo, AnioVehiculo, IdTipoVehiculo, IdEstadoRegistro, TotalDeuda) " &
+            "VALUES (" & id & ", 'TITULAR " & id & "', 'CALLE 1', 1, 1, '" & patente & "', 'FIAT', 2010, 2, 1, 600); " &
+            "INSERT INTO Pagos (IdPago, IdDato, Periodo, ImporteAproximado, ImporteCobrado, DarDeBaja, IdLocalidad) VALUES (" & id & "1, " & id & ", '2020-01', 600, 0, 0, 1)")
+    End Sub
+
+    ''' <summary>Searches with the report's combos set, prints, and gives the report viewer's first data source.</summary>
+    Private Shared Function Imprimir(ByVal f As Form, ByVal combos As Dictionary(Of String, Object)) As DataTable
+        For Each c In combos
+            Ctl(Of ComboBox)(f, c.Key).SelectedValue = c.Value
+        Next
+        Ctl(Of TextBox)(f, "txtPeriodo").Text = "2099"
+        Ctl(Of Button)(f, "btnBuscar2").PerformClick()
+        Presionar(f, "tsbImprimir")
+        Dim visor = Application.OpenForms.OfType(Of Brivitia.Win.VisorReportes)().Last()
+        Dim tabla = CType(visor.rvReporte.LocalReport.DataSources(0).Value, DataTable)
+        visor.Close()
+        Return tabla
+    End Function
+
+    <Fact>
+    Public Sub ElInformePorTipoDeVehiculoImprimeLaDeudaDelTipo()
+        VehiculoConDeuda(804, "GG804GG")
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("InformePorTipoVehiculos")
+            Dim tabla = Imprimir(f, New Dictionary(Of String, Object) From {{"cmbLocalidades", 1}, {"cmbTipoDeVehiculo", 2}})
+            Assert.Empty(dialogos.Mensajes)
+            Assert.True(tabla.Rows.Count > 0)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ElInformePorEstadoDeVehiculoImprimeLosDelEstado()
+        VehiculoConDeuda(805, "HH805HH")
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("InformeEstadoVehiculos")
+            Dim tabla = Imprimir(f, New Dictionary(Of String, Object) From {{"cmbLocalidades", 1}, {"cmbEstadoVehiculo", 1}, {"cmbTipoDeVehiculo", 2}})
+            Assert.Empty(dialogos.Mensajes)
+            Assert.Contains(tabla.Rows.Cast(Of DataRow)(), Function(r) r.ItemArray.Contains("HH805HH"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ElInformeDeIntimadosImprimeLosVehiculosSinCarta()
+        VehiculoConDeuda(806, "JJ806JJ")
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("InformeIntimados")
+            Ctl(Of ComboBox)(f, "cmbDeuda").SelectedIndex = 0
+            Ctl(Of RadioButton)(f, "optNunca").Checked = True
+            Dim tabla = Imprimir(f, New Dictionary(Of String, Object) From {{"cmbLocalidades", 1}, {"cmbTipoDeVehiculo", 2}})
+            Assert.Empty(dialogos.Mensajes)
+            Assert.Contains(tabla.Rows.Cast(Of DataRow)(), Function(r) r.ItemArray.Contains("JJ806JJ"))
+        End Using
+    End Sub
+
 End Class
