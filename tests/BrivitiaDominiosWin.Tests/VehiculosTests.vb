@@ -1,3 +1,5 @@
+Imports Infragistics.Win.UltraWinGrid
+
 ''' <summary>The vehicles' padrón (validation and import) as their menu entries open them.</summary>
 <Collection("dominios_win")>
 Public Class VehiculosTests
@@ -120,6 +122,48 @@ Public Class VehiculosTests
             Assert.Contains("Se ingreso el registro.", dialogos.Mensajes)
         End Using
         Assert.Equal({"2023-11 1", "2023-12 1"}, cuotas.Rows.Cast(Of DataRow)().Select(Function(r) String.Join(" ", r.ItemArray)).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub LaListaDeVehiculosFiltraPorPatenteYAbreLaFichaDelElegido()
+        BaseDominiosWin.Consultar("DELETE FROM Datos WHERE IdDato = 902; " &
+            "INSERT INTO Datos (IdDato, Titular, Domicilio, IdLocalidad, IdLocalidad2, PatenteVehiculo, MarcaVehiculo, AnioVehiculo, IdTipoVehiculo, IdEstadoRegistro, TotalDeuda) " &
+            "VALUES (902, 'ROJAS IRMA', 'SALTA 2', 1, 1, 'KK902KK', 'FORD', 2012, 1, 1, 0)")
+        Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of Form)("DatosABM")
+            Dim barra = Ctl(Of ToolStrip)(abm, "tstBarra")
+            CType(barra.Items("tstColumnas"), ToolStripComboBox).SelectedItem = "PatenteVehiculo"
+            CType(barra.Items("tstBuscar"), ToolStripTextBox).Text = "KK902KK"
+            Presionar(abm, "tsbFiltrar")
+            Dim grilla = Ctl(Of DataGridView)(abm, "dgvDatos")
+            Assert.Equal(1, grilla.Rows.Count)
+            grilla.CurrentCell = grilla.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+            Dim titular As String = Nothing
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.DatosDetalle)(
+                Sub(det)
+                    titular = Ctl(Of Brivitia.Controles.TextBox)(det, "txtTitular").Text
+                    det.Close()
+                End Sub)
+            Presionar(abm, "tsbEditar")
+            Assert.Empty(dialogos.Mensajes)
+            Assert.Equal("ROJAS IRMA", titular)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LaListaDePromesasMuestraLaPromesaDeLaPatenteBuscada()
+        BaseDominiosWin.Consultar("DELETE FROM PromesasDePagos WHERE IdPromesaDePago = 9030; " &
+            "INSERT INTO PromesasDePagos (IdPromesaDePago, IdDato, IdUsuario, CantidadCuotas, CantidadPeriodos, Estado, FechaCreacion, FormaVencimiento, ImporteTotal, PatenteVehiculo, PrimerVencimiento, TipoPromesa) " &
+            "VALUES (9030, 903, 'admin', 2, 3, 'A', '20240105', 'M', 900, 'LL903LL', '20240205', 'U')")
+        Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of Form)("PromesasDePagosABM")
+            Dim barra = Ctl(Of ToolStrip)(abm, "tstBarra")
+            CType(barra.Items("tstColumnas"), ToolStripComboBox).SelectedItem = "PatenteVehiculo"
+            CType(barra.Items("tstBuscar"), ToolStripTextBox).Text = "LL903LL"
+            Presionar(abm, "tsbFiltrar")
+            Assert.Empty(dialogos.Mensajes)
+            Dim filas = Ctl(Of UltraGrid)(abm, "dgvDatos").Rows.Cast(Of UltraGridRow)().ToList()
+            Assert.Single(filas)
+            Assert.Equal(900D, CDec(filas(0).Cells("ImporteTotal").Value))
+        End Using
     End Sub
 
 End Class
