@@ -188,4 +188,40 @@ Public Class InformesTests
         End Using
     End Sub
 
+    ''' <summary>An active promise of vehicle 807 made today, with one installment falling due today for period 2021-03.</summary>
+    Private Shared Sub PromesaDeHoy()
+        VehiculoConDeuda(807, "MM807MM")
+        Dim hoy = "'" & Date.Today.ToString("yyyyMMdd") & " 12:00:00'"
+        BaseDominiosWin.Consultar("DELETE FROM PromesasDePagos WHERE IdPromesaDePago = 8070; DELETE FROM PromesasDePagosDetalles WHERE IdPromesaDePago = 8070; " &
+            "INSERT INTO PromesasDePagos (IdPromesaDePago, IdDato, IdUsuario, CantidadCuotas, CantidadPeriodos, Estado, FechaCreacion, FormaVencimiento, ImporteTotal, PatenteVehiculo, PrimerVencimiento, TipoPromesa) " &
+            "VALUES (8070, 807, 'admin', 1, 1, 'ACTIVA', " & hoy & ", 'M', 600, 'MM807MM', " & hoy & ", 'U'); " &
+            "INSERT INTO PromesasDePagosDetalles (IdPromesaDePago, IdUsuario, FechaCuota, Importe, NumeroCuota, Periodo) VALUES (8070, 'admin', " & hoy & ", 600, 1, '2021-03')")
+    End Sub
+
+    <Fact>
+    Public Sub ElInformeDePromesasListaLasCreadasEnElRango()
+        PromesaDeHoy()
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("InfPromesasDePagos")
+            Ctl(Of RadioButton)(f, "rbPromesa").Checked = True
+            Ctl(Of Button)(f, "btnConsultar").PerformClick()
+            Assert.Empty(dialogos.Mensajes)
+            Dim fila = Ctl(Of UltraGrid)(f, "ugDetalle").Rows.Cast(Of UltraGridRow)().Single(Function(r) r.Cells("IdPromesaDePago").Value.ToString() = "8070")
+            Assert.Equal("MM807MM", fila.Cells("PatenteVehiculo").Value)
+            Assert.Equal("TITULAR 807", fila.Cells("Titular").Value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ElInformeDePromesasPorPeriodosJuntaLosPeriodosDeLasCuotasDelRango()
+        PromesaDeHoy()
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("InfPromesasDePagosPeriodos")
+            Ctl(Of Button)(f, "btnConsultar").PerformClick()
+            Assert.Empty(dialogos.Mensajes)
+            Dim fila = Ctl(Of UltraGrid)(f, "ugDetalle").Rows.Cast(Of UltraGridRow)().Single(Function(r) r.Cells("IdPromesaDePago").Value.ToString() = "8070")
+            Assert.Equal("MM807MM", fila.Cells("Patente").Value)
+            Assert.Equal("2021-03, ", fila.Cells("Periodos").Value)
+            Assert.Equal("Rosario", fila.Cells("Localidad").Value.ToString(), ignoreCase:=True)
+        End Using
+    End Sub
+
 End Class
