@@ -224,4 +224,24 @@ Public Class InformesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ElInformeDeLiquidacionesImprimeLosPeriodosLiquidadosEnElRango()
+        VehiculoConDeuda(808, "NN808NN")
+        BaseDominiosWin.Consultar("UPDATE Pagos SET FechaLiquidacion = '" & Date.Today.ToString("yyyyMMdd") & " 10:00:00' WHERE IdDato = 808")
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("InformeLiquidaciones")
+            Ctl(Of ComboBox)(f, "cmbLocalidades").SelectedValue = 1
+            Ctl(Of ComboBox)(f, "cmbTipoDeVehiculo").SelectedValue = 2
+            Ctl(Of TextBox)(f, "txtPatente").Text = "NN808NN"
+            Ctl(Of Button)(f, "btnBuscar2").PerformClick()
+            Presionar(f, "tsbImprimir")
+            Assert.Empty(dialogos.Mensajes)
+            Dim visor = Application.OpenForms.OfType(Of Brivitia.Win.VisorReportes)().Last()
+            Dim fila = CType(visor.rvReporte.LocalReport.DataSources(0).Value, DataTable).Rows.Cast(Of DataRow)().Single()
+            visor.Close()
+            Assert.Equal("2020-01", fila("Periodo"))
+            Assert.Equal(600D, CDec(fila("ImporteAproximado")))
+            Assert.True(CBool(fila("Pagar")))
+        End Using
+    End Sub
+
 End Class
