@@ -244,4 +244,26 @@ Public Class InformesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ElInformePorCartaEnviadaImprimeLosVehiculosConLaCarta2DelRango()
+        VehiculoConDeuda(809, "OO809OO")
+        BaseDominiosWin.Consultar("UPDATE Pagos SET FechaCarta2 = '" & Date.Today.ToString("yyyyMMdd") & " 09:00:00' WHERE IdDato = 809")
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("InformePorCartaEnviada")
+            Ctl(Of ComboBox)(f, "cmbLocalidades").SelectedValue = 1
+            Ctl(Of ComboBox)(f, "cmbTipoCarta").SelectedIndex = 1
+            Ctl(Of ComboBox)(f, "cmbEstadoVehiculo").SelectedValue = 1
+            Ctl(Of ComboBox)(f, "cmbTipoDeVehiculo").SelectedValue = 2
+            Ctl(Of DateTimePicker)(f, "dtpFechaDesde").Value = Date.Today
+            Ctl(Of DateTimePicker)(f, "dtpFechaHasta").Value = Date.Today.AddHours(23)
+            Ctl(Of Button)(f, "btnBuscar2").PerformClick()
+            Presionar(f, "tsbImprimir")
+            Assert.Empty(dialogos.Mensajes)
+            Dim visor = Application.OpenForms.OfType(Of Brivitia.Win.VisorReportes)().Last()
+            Dim fila = CType(visor.rvReporte.LocalReport.DataSources(0).Value, DataTable).Rows.Cast(Of DataRow)().Single(Function(r) r("PatenteVehiculo").ToString() = "OO809OO")
+            visor.Close()
+            Assert.Equal("TITULAR 809", fila("Titular"))
+            Assert.Equal(600D, CDec(fila("ImporteAproximado")))
+        End Using
+    End Sub
+
 End Class
