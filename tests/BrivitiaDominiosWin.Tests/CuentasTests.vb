@@ -214,4 +214,26 @@ Public Class CuentasTests
         Assert.Equal(1, BaseDominiosWin.Consultar("SELECT * FROM GestionesCuentas WHERE Cuenta = 8901 AND DescripcionGestion LIKE 'ENVIO DE CORREO%'").Rows.Count)
     End Sub
 
+    <Fact>
+    Public Sub LaConsultaDeArchivosMuestraLosTitularesYLasDeudasImportadasDeLaTasa()
+        BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8601; DELETE FROM Deudas WHERE Cuenta = 8601; " &
+            "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno) VALUES (8601, 3, 1, 'LUNA EVA', 20123123, 4, 2000, 0, 1, 0); " &
+            "INSERT INTO Deudas (Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe1, Actualizacion1, DarDeBaja) VALUES (8601, 3, 1, '2022/005', 410, '20220510', 0)")
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("ConsultarArchivos")
+            Ctl(Of ComboBox)(f, "cmbTipoCuenta").SelectedValue = 3
+            Ctl(Of ComboBox)(f, "cmbLocalidades").SelectedValue = 1
+            Dim archivos = Ctl(Of ComboBox)(f, "cmbArchivos")
+            archivos.SelectedIndex = archivos.Items.IndexOf("Titulares")
+            Ctl(Of Button)(f, "btnConsultar").PerformClick()
+            Dim grilla = Ctl(Of UltraGrid)(f, "ugDetalle")
+            Assert.Contains(grilla.Rows.Cast(Of UltraGridRow)(), Function(r) r.Cells("Cuenta").Value.ToString() = "8601")
+            archivos.SelectedIndex = archivos.Items.IndexOf("Deudas")
+            Ctl(Of Button)(f, "btnConsultar").PerformClick()
+            Assert.Empty(dialogos.Mensajes)
+            Dim deuda = grilla.Rows.Cast(Of UltraGridRow)().Single(Function(r) r.Cells("Cuenta").Value.ToString() = "8601")
+            Assert.Equal("2022/005", deuda.Cells("Periodo").Value.ToString())
+            Assert.Equal(410D, CDec(deuda.Cells("Importe1").Value))
+        End Using
+    End Sub
+
 End Class
