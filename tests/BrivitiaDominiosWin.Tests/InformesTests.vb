@@ -266,4 +266,18 @@ Public Class InformesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub LosFaltantesDeCoparticipacionMuestranElImporteDelMesFacturadoDelMunicipio()
+        BaseDominiosWin.Consultar(("DELETE FROM Coparticipacion WHERE IdMunicipio = 1; " &
+            "INSERT INTO Coparticipacion (IdMunicipio, Periodo, MontoFacturacion, NetoFacturacion, TotalAbonado, ImporteTotal, BaseFacturacion, PorcentajeFacturacion, Usuario, FechaFactura, Factura) VALUES (1, @periodo, 12000, 11000, 11000, 12000, 10000, 10, 'admin', @hoy, 'A-0001')").Replace("@periodo", "'" & Date.Today.ToString("yyyyMM") & "'").Replace("@hoy", "'" & Date.Today.ToString("yyyyMMdd") & "'"))
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("InfFaltantesCoparticipacion")
+            Ctl(Of CheckBox)(f, "chbMunicipio").Checked = True
+            Ctl(Of ComboBox)(f, "cmbLocalidades").SelectedValue = 1
+            Ctl(Of Button)(f, "btnConsultar").PerformClick()
+            Assert.Empty(dialogos.Mensajes)
+            Dim fila = Ctl(Of UltraGrid)(f, "ugDetalle").Rows.Cast(Of UltraGridRow)().Single(Function(r) r.Cells("IdMunicipio").Value.ToString() = "1")
+            Assert.Equal(12000D, CDec(fila.Cells(Date.Today.ToString("yyyy-MM")).Value))
+        End Using
+    End Sub
+
 End Class
