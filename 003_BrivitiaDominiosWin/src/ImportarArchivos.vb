@@ -1,6 +1,7 @@
 Imports Brivitia.Dominios.Entidades
 Imports Brivitia.Dominios.Reglas
 Imports Brivitia.Win
+Imports System.Data.OleDb
 
 Namespace Brivitia.Dominios.Win
 ''' <summary>
@@ -26,7 +27,7 @@ Public Class ImportarArchivos
 
     Private RangoExcel As String
     Dim ProductosConError As Integer
-    Dim ConexionExcel As System.Data.OleDb.OleDbConnection
+    Dim ConexionExcel As OleDbConnection
 
 
     ''' <summary>
@@ -1485,7 +1486,7 @@ Public Class ImportarArchivos
         End If
 
         'Creamos la conexion al libro
-        ConexionExcel = New System.Data.OleDb.OleDbConnection(CadenaConexion)
+        ConexionExcel = New OleDbConnection(CadenaConexion)
         'Abrimos el libro
         ConexionExcel.Open()
     End Sub
@@ -1519,13 +1520,13 @@ Public Class ImportarArchivos
             Dt = CrearDT()
             ' Crear el dataset que montarán los adaptadores
             Dim dataSet As New DataSet()
-            Dim dataAdapter As New System.Data.OleDb.OleDbDataAdapter()
+            Dim dataAdapter As New OleDbDataAdapter()
 
             'Abrimos el archivo
             AbrirExcel(txtArchivo.Text)
 
             'Consulta en SQL con el nombre de la Hoja
-            Dim consulta As New System.Data.OleDb.OleDbDataAdapter("Select * From " & RangoExcel, ConexionExcel)
+            Dim consulta As New OleDbDataAdapter("Select * From " & RangoExcel, ConexionExcel)
             'Rellenamos el dataset mengun los resultados de la consulta
             consulta.Fill(dataSet)
 
@@ -1672,13 +1673,13 @@ Public Class ImportarArchivos
             Dt = CrearDTCuentas()
             ' Crear el dataset que montarán los adaptadores
             Dim dataSet As New DataSet()
-            Dim dataAdapter As New System.Data.OleDb.OleDbDataAdapter()
+            Dim dataAdapter As New OleDbDataAdapter()
 
             'Abrimos el archivo
             AbrirExcel(txtArchivo.Text)
 
             'Consulta en SQL con el nombre de la Hoja
-            Dim consulta As New System.Data.OleDb.OleDbDataAdapter("Select * From " & RangoExcel, ConexionExcel)
+            Dim consulta As New OleDbDataAdapter("Select * From " & RangoExcel, ConexionExcel)
             'Rellenamos el dataset mengun los resultados de la consulta
             consulta.Fill(dataSet)
 
@@ -1808,13 +1809,13 @@ Public Class ImportarArchivos
             ' Crear el dataset que montarán los adaptadores
             Dim dataSet As New DataSet()
 
-            Dim dataAdapter As New System.Data.OleDb.OleDbDataAdapter()
+            Dim dataAdapter As New OleDbDataAdapter()
 
             'Abrimos el archivo
             AbrirExcel(txtArchivo.Text)
 
             'Consulta en SQL con el nombre de la Hoja
-            Dim consulta As New System.Data.OleDb.OleDbDataAdapter("Select * From " & RangoExcel, ConexionExcel)
+            Dim consulta As New OleDbDataAdapter("Select * From " & RangoExcel, ConexionExcel)
             'Rellenamos el dataset mengun los resultados de la consulta
             consulta.Fill(dataSet)
 
@@ -1925,13 +1926,13 @@ Public Class ImportarArchivos
             ' Crear el dataset que montarán los adaptadores
             Dim dataSet As New DataSet()
 
-            Dim dataAdapter As New System.Data.OleDb.OleDbDataAdapter()
+            Dim dataAdapter As New OleDbDataAdapter()
 
             'Abrimos el archivo
             AbrirExcel(txtArchivo.Text)
 
             'Consulta en SQL con el nombre de la Hoja
-            Dim consulta As New System.Data.OleDb.OleDbDataAdapter("Select * From " & RangoExcel, ConexionExcel)
+            Dim consulta As New OleDbDataAdapter("Select * From " & RangoExcel, ConexionExcel)
             'Rellenamos el dataset mengun los resultados de la consulta
             consulta.Fill(dataSet)
 
@@ -2035,13 +2036,13 @@ Public Class ImportarArchivos
             ' Crear el dataset que montarán los adaptadores
             Dim dataSet As New DataSet()
 
-            Dim dataAdapter As New System.Data.OleDb.OleDbDataAdapter()
+            Dim dataAdapter As New OleDbDataAdapter()
 
             'Abrimos el archivo
             AbrirExcel(txtArchivo.Text)
 
             'Consulta en SQL con el nombre de la Hoja
-            Dim consulta As New System.Data.OleDb.OleDbDataAdapter("Select * From " & RangoExcel, ConexionExcel)
+            Dim consulta As New OleDbDataAdapter("Select * From " & RangoExcel, ConexionExcel)
             'Rellenamos el dataset mengun los resultados de la consulta
             consulta.Fill(dataSet)
 

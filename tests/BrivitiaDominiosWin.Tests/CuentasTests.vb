@@ -68,17 +68,7 @@ Public Class CuentasTests
         Dim archivo As String = Path.Combine(Path.GetTempPath(), "dominios_titulares.txt")
         File.WriteAllLines(archivo, {"TITULARES", "CUENTA NOMBRE ...", linea})
         BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8201")
-        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("ImportarArchivos")
-            Ctl(Of ComboBox)(f, "cmbTipoCuenta").SelectedValue = 1
-            Ctl(Of ComboBox)(f, "cmbLocalidades").SelectedValue = 1
-            Ctl(Of ComboBox)(f, "cmbArchivos").SelectedIndex = 0
-            Using ElegirArchivo(archivo)
-                Presionar(f, "tsbLeerArchivo")
-            End Using
-            Assert.Equal(1, Ctl(Of Infragistics.Win.UltraWinGrid.UltraGrid)(f, "ugDetalle").Rows.Count)
-            Presionar(f, "tsbGrabarArchivo")
-            Assert.Contains("Se grabaron exitosamente los registros.", dialogos.Mensajes)
-        End Using
+        ImportarTitulares(1, archivo, Nothing)
         Dim c = BaseDominiosWin.Consultar("SELECT Nombre, Calle, Nro, IdTipoImpuesto, IdMunicipio FROM Cuentas WHERE Cuenta = 8201").Rows(0)
         Assert.Equal({"BENITEZ CARLA", "OROÑO", "250", "1", "1"}, c.ItemArray.Select(Function(v) v.ToString()).ToArray())
     End Sub
@@ -233,6 +223,45 @@ Public Class CuentasTests
             Dim deuda = grilla.Rows.Cast(Of UltraGridRow)().Single(Function(r) r.Cells("Cuenta").Value.ToString() = "8601")
             Assert.Equal("2022/005", deuda.Cells("Periodo").Value.ToString())
             Assert.Equal(410D, CDec(deuda.Cells("Importe1").Value))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LosTitularesDeLaTasaSeImportanDeUnRangoDeExcel()
+        Dim archivo As String = Path.Combine(Path.GetTempPath(), "dominios_titulares_tasa.xlsx")
+        Dim libro As New NPOI.XSSF.UserModel.XSSFWorkbook()
+        Dim hoja = libro.CreateSheet("Hoja1")
+        Dim filas = {New String() {"PADRON DE LA TASA"}, New String() {},
+                     New String() {"CUENTA", "TITULAR", "DOMICILIO", "CATASTRO", "ENVIO", "LOCALIDAD"},
+                     New String() {"8701", "GOMEZ ALBA", "MITRE 10", "01-02-003", "MITRE 10", "ROSARIO"}}
+        For i = 0 To filas.Length - 1
+            Dim fila = hoja.CreateRow(i)
+            For j = 0 To filas(i).Length - 1
+                If j = 0 AndAlso i = 3 Then fila.CreateCell(j).SetCellValue(8701.0) Else fila.CreateCell(j).SetCellValue(filas(i)(j))
+            Next
+        Next
+        Using salida = File.Create(archivo)
+            libro.Write(salida)
+        End Using
+        BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8701")
+        ImportarTitulares(3, archivo, "A3:F4")
+        Dim c = BaseDominiosWin.Consultar("SELECT Nombre, Calle, Calle2, IdTipoImpuesto, IdMunicipio FROM Cuentas WHERE Cuenta = 8701").Rows(0)
+        Assert.Equal({"GOMEZ ALBA", "MITRE 10", "MITRE 10", "3", "1"}, c.ItemArray.Select(Function(v) v.ToString()).ToArray())
+    End Sub
+
+    ''' <summary>Reads a holders' file of the tax type for municipality 1 (an Excel file from the given cell range), sees its one row and saves it.</summary>
+    Private Shared Sub ImportarTitulares(ByVal tipo As Integer, ByVal archivo As String, ByVal rango As String)
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("ImportarArchivos")
+            Ctl(Of ComboBox)(f, "cmbTipoCuenta").SelectedValue = tipo
+            Ctl(Of ComboBox)(f, "cmbLocalidades").SelectedValue = 1
+            Ctl(Of ComboBox)(f, "cmbArchivos").SelectedIndex = 0
+            If rango IsNot Nothing Then Ctl(Of TextBox)(f, "txtRangoCeldas").Text = rango
+            Using ElegirArchivo(archivo)
+                Presionar(f, "tsbLeerArchivo")
+            End Using
+            Assert.Equal(1, Ctl(Of Infragistics.Win.UltraWinGrid.UltraGrid)(f, "ugDetalle").Rows.Count)
+            Presionar(f, "tsbGrabarArchivo")
+            Assert.Contains("Se grabaron exitosamente los registros.", dialogos.Mensajes)
         End Using
     End Sub
 
