@@ -202,8 +202,9 @@ Public Class AlertasCuentas
             End If
             If Not String.IsNullOrEmpty(dr(Dominios.Entidades.AlertaCuenta.Columnas.PrioridadAlta.ToString).ToString) Then .PrioridadAlta = Boolean.Parse(dr(Dominios.Entidades.AlertaCuenta.Columnas.PrioridadAlta.ToString).ToString)
             ' Each row triggers further lookups of account and notification type on the same
-            ' DataAccess, so loading N rows makes up to 2N extra calls.
-            If Not String.IsNullOrEmpty(dr(Dominios.Entidades.AlertaCuenta.Columnas.TipoNotificacion.ToString).ToString) Then .TipoNotificacion = New Brivitia.Dominios.Reglas.TiposNotificaciones(Me.da).GetUno(Int32.Parse(dr(Dominios.Entidades.AlertaCuenta.Columnas.TipoNotificacion.ToString).ToString))
+            ' DataAccess, so loading N rows makes up to 2N extra calls. The type's id comes under
+            ' the name the SQL gives it, IdTipoNotificacion.
+            If Not String.IsNullOrEmpty(dr("IdTipoNotificacion").ToString) Then .TipoNotificacion = New Brivitia.Dominios.Reglas.TiposNotificaciones(Me.da).GetUno(Int32.Parse(dr("IdTipoNotificacion").ToString))
         End With
     End Sub
     Public Function GetTodos() As List(Of Dominios.Entidades.AlertaCuenta)

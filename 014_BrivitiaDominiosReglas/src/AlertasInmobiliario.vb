@@ -195,10 +195,11 @@ Public Class AlertasInmobiliario
             If (Not (String.IsNullOrEmpty(dr(AlertaInmobiliario.Columnas.PrioridadAlta.ToString()).ToString()))) Then
                 .PrioridadAlta = Boolean.Parse(dr(AlertaInmobiliario.Columnas.PrioridadAlta.ToString()).ToString())
             End If
-            If (Not (String.IsNullOrEmpty(dr(AlertaInmobiliario.Columnas.TipoNotificacion.ToString()).ToString()))) Then
+            ' The type's id comes under the name the SQL gives it, IdTipoNotificacion.
+            If (Not (String.IsNullOrEmpty(dr("IdTipoNotificacion").ToString()))) Then
                 .TipoNotificacion =
                     (New TiposNotificaciones(da)).GetUno(
-                        Int32.Parse(dr(AlertaInmobiliario.Columnas.TipoNotificacion.ToString()).ToString()))
+                        Int32.Parse(dr("IdTipoNotificacion").ToString()))
             End If
 
         End With

@@ -191,7 +191,8 @@ Public Class AlertasMultas
             If Not String.IsNullOrEmpty(dr(Dominios.Entidades.AlertaMulta.Columnas.PrioridadAlta.ToString).ToString) Then .PrioridadAlta = Boolean.Parse(dr(Dominios.Entidades.AlertaMulta.Columnas.PrioridadAlta.ToString).ToString)
             ' Each row adds lookups of the fine and notification type on the same DataAccess,
             ' up to 2N extra calls for N rows.
-            If Not String.IsNullOrEmpty(dr(Dominios.Entidades.AlertaMulta.Columnas.TipoNotificacion.ToString).ToString) Then .TipoNotificacion = New Brivitia.Dominios.Reglas.TiposNotificaciones(Me.da).GetUno(Int32.Parse(dr(Dominios.Entidades.AlertaMulta.Columnas.TipoNotificacion.ToString).ToString))
+            ' The type's id comes under the name the SQL gives it, IdTipoNotificacion.
+            If Not String.IsNullOrEmpty(dr("IdTipoNotificacion").ToString) Then .TipoNotificacion = New Brivitia.Dominios.Reglas.TiposNotificaciones(Me.da).GetUno(Int32.Parse(dr("IdTipoNotificacion").ToString))
         End With
     End Sub
     Public Function GetTodos() As List(Of Dominios.Entidades.AlertaMulta)

@@ -265,4 +265,27 @@ Public Class CuentasTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub UnaAlertaNuevaDeLaFichaDeLaCuentaSeGrabaYSeLista()
+        BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8902; DELETE FROM AlertasCuentas WHERE Cuenta = 8902; " &
+            "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno) VALUES (8902, 1, 1, 'MOLINA TEO', 20888111, 3, 2000, 0, 1, 0)")
+        Using dialogos As New Dialogos(), ficha = Mostrar(New Brivitia.Dominios.Win.GestionCuentasDetalle(New Brivitia.Dominios.Reglas.Cuentas().GetUno(8902, 1, 1)))
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.AlertasCuentasDetalle)(
+                Sub(det)
+                    Ctl(Of Brivitia.Controles.ComboBox)(det, "cmbTipoNotificacion").SelectedValue = 2
+                    Ctl(Of Brivitia.Controles.TextBox)(det, "txtMotivoAlerta").Text = "VOLVER A LLAMAR"
+                    Ctl(Of Brivitia.Controles.CheckBox)(det, "chkPrioridadAlta").Checked = True
+                    Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                End Sub)
+            Dim solapas = Ctl(Of TabControl)(ficha, "tbcGestAler")
+            solapas.SelectedTab = solapas.TabPages("tbpAlertas")
+            Ctl(Of Button)(ficha, "btnInsertarAlerta").PerformClick()
+            Dim alertas = Ctl(Of DataGridView)(ficha, "dgvAlertas")
+            Assert.Equal({"Se ingreso el registro."}, dialogos.Mensajes)
+            Assert.Equal(1, alertas.Rows.Count)
+        End Using
+        Dim alerta = BaseDominiosWin.Consultar("SELECT MotivoAlerta, PrioridadAlta, IdTipoNotificacion, IdTipoImpuesto, IdMunicipio FROM AlertasCuentas WHERE Cuenta = 8902").Rows(0)
+        Assert.Equal({"VOLVER A LLAMAR", "True", "2", "1", "1"}, alerta.ItemArray.Select(Function(v) v.ToString()).ToArray())
+    End Sub
+
 End Class
