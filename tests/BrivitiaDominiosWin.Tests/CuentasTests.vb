@@ -288,4 +288,33 @@ Public Class CuentasTests
         Assert.Equal({"VOLVER A LLAMAR", "True", "2", "1", "1"}, alerta.ItemArray.Select(Function(v) v.ToString()).ToArray())
     End Sub
 
+    <Fact>
+    Public Sub UnPeriodoDeLaFichaDeLaCuentaSeDaDeBajaComoCobrado()
+        BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8903; DELETE FROM Deudas WHERE Cuenta = 8903; " &
+            "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno) VALUES (8903, 1, 1, 'PAZ NORA', 20888222, 5, 2000, 0, 1, 0); " &
+            ("INSERT INTO Deudas (Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe1, Actualizacion1, Importe2, Actualizacion2, Importe3, Actualizacion3, Importe4, Actualizacion4, DarDeBaja) " &
+             "VALUES (8903, 1, 1, '2023/010', 350, @v1, 360, @v2, 370, @v3, 380, @v4, 0)").Replace("@v1", "'" & Date.Today.AddDays(30).ToString("yyyyMMdd") & "'").Replace("@v2", "'" & Date.Today.AddDays(60).ToString("yyyyMMdd") & "'").Replace("@v3", "'" & Date.Today.AddDays(90).ToString("yyyyMMdd") & "'").Replace("@v4", "'" & Date.Today.AddDays(120).ToString("yyyyMMdd") & "'"))
+        ' The export screen opens the account's file this way, to be updated.
+        Using dialogos As New Dialogos(), ficha = Mostrar(New Brivitia.Dominios.Win.GestionCuentasDetalle(New Brivitia.Dominios.Reglas.Cuentas().GetUno(8903, 1, 1)) With {.StateForm = Brivitia.Win.StateForm.Update})
+            Dim deudas = Ctl(Of DataGridView)(ficha, "dgvPlanPagos")
+            Assert.Equal(1, deudas.Rows.Count)
+            Assert.Empty(dialogos.Mensajes)
+            deudas.CurrentCell = deudas.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.PlanDeCuentasDetalle)(
+                Sub(det)
+                    Assert.Equal("2023/010", Ctl(Of Brivitia.Controles.TextBox)(det, "txtMarcaModelo").Text)
+                    ' A click, which raises the CheckStateChanged the screen watches (Mono's Checked setter does not).
+                    Dim baja = Ctl(Of Brivitia.Controles.CheckBox)(det, "chbDarDeBaja")
+                    baja.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(baja, {EventArgs.Empty})
+                    Assert.Equal("350.00", Ctl(Of Brivitia.Controles.TextBox)(det, "txtImporteCobrado").Text)
+                    Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                End Sub)
+            deudas.GetType().GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(deudas, {New DataGridViewCellEventArgs(deudas.CurrentCell.ColumnIndex, 0)})
+            Assert.Equal({"Se actualizo el registro."}, dialogos.Mensajes)
+        End Using
+        Dim deuda = BaseDominiosWin.Consultar("SELECT DarDeBaja, ImporteCobrado FROM Deudas WHERE Cuenta = 8903").Rows(0)
+        Assert.True(CBool(deuda("DarDeBaja")))
+        Assert.Equal(350D, CDec(deuda("ImporteCobrado")))
+    End Sub
+
 End Class
