@@ -249,12 +249,13 @@ Public Class CuentasTests
         Assert.Equal({"GOMEZ ALBA", "MITRE 10", "MITRE 10", "3", "1"}, c.ItemArray.Select(Function(v) v.ToString()).ToArray())
     End Sub
 
-    ''' <summary>Reads a holders' file of the tax type for municipality 1 (an Excel file from the given cell range), sees its one row and saves it.</summary>
+    ''' <summary>Reads a holders' (or parcels') file of the tax type for municipality 1 (an Excel file from the given cell range), sees its one row and saves it.</summary>
     Private Shared Sub ImportarTitulares(ByVal tipo As Integer, ByVal archivo As String, ByVal rango As String)
         Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("ImportarArchivos")
             Ctl(Of ComboBox)(f, "cmbTipoCuenta").SelectedValue = tipo
             Ctl(Of ComboBox)(f, "cmbLocalidades").SelectedValue = 1
-            Ctl(Of ComboBox)(f, "cmbArchivos").SelectedIndex = 0
+            Dim archivos = Ctl(Of ComboBox)(f, "cmbArchivos")
+            If archivos.Items.Count > 0 Then archivos.SelectedIndex = 0
             If rango IsNot Nothing Then Ctl(Of TextBox)(f, "txtRangoCeldas").Text = rango
             Using ElegirArchivo(archivo)
                 Presionar(f, "tsbLeerArchivo")
@@ -315,6 +316,21 @@ Public Class CuentasTests
         Dim deuda = BaseDominiosWin.Consultar("SELECT DarDeBaja, ImporteCobrado FROM Deudas WHERE Cuenta = 8903").Rows(0)
         Assert.True(CBool(deuda("DarDeBaja")))
         Assert.Equal(350D, CDec(deuda("ImporteCobrado")))
+    End Sub
+
+    <Fact>
+    Public Sub LasPartidasInmobiliariasDeUnArchivoTxtSeImportanConSuDeuda()
+        Dim campo = Function(v As Object, ancho As Integer, numero As Boolean) If(numero, v.ToString().PadLeft(ancho, "0"c), v.ToString().PadRight(ancho))
+        Dim linea As String = campo(5501, 10, True) & campo("SUAREZ IVAN", 40, False) & campo("CORDOBA 1500", 40, False) & campo("2000", 8, False) &
+                              campo("ROSARIO", 25, False) & campo("SANTA FE", 20, False) & campo("CORDOBA 1500", 40, False) & campo("20333444555", 11, False) &
+                              campo("Z1", 5, False) & campo("C2", 5, False) & campo(3, 3, True) & campo("2023-01", 7, False) & campo("2023-03", 7, False) & campo(123456, 12, True)
+        Dim archivo As String = Path.Combine(Path.GetTempPath(), "dominios_inmobiliario.txt")
+        ' The real-estate file has no heading: its first line is already a parcel.
+        File.WriteAllLines(archivo, {linea})
+        BaseDominiosWin.Consultar("DELETE FROM Inmobiliario WHERE Partida = 5501")
+        ImportarTitulares(2, archivo, Nothing)
+        Dim c = BaseDominiosWin.Consultar("SELECT Contribuyente, DomicilioPostal, CantidadCuotasMorosas, Desde, Hasta, Deuda, IdTipoImpuesto, IdMunicipio FROM Inmobiliario WHERE Partida = 5501").Rows(0)
+        Assert.Equal({"SUAREZ IVAN", "CORDOBA 1500", "3", "2023-01", "2023-03", "1234.56", "2", "1"}, c.ItemArray.Select(Function(v) Convert.ToString(v, Globalization.CultureInfo.InvariantCulture)).ToArray())
     End Sub
 
 End Class
