@@ -25,7 +25,7 @@ namespace Brivitia.Dominios.Entidades
         public decimal ImporteActual { get; set; }
         public decimal ImporteAproximado { get; set; }
         public decimal ImporteCobrado { get; set; }
-        public string Observaciones { get; set; }
+        public string Observaciones { get; set; } = ""; // never null: the updates write Observaciones.ToString
         public string Periodo { get; set; }
 
         public new enum Columnas

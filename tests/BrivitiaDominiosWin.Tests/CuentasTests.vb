@@ -297,20 +297,8 @@ Public Class CuentasTests
              "VALUES (8903, 1, 1, '2023/010', 350, @v1, 360, @v2, 370, @v3, 380, @v4, 0)").Replace("@v1", "'" & Date.Today.AddDays(30).ToString("yyyyMMdd") & "'").Replace("@v2", "'" & Date.Today.AddDays(60).ToString("yyyyMMdd") & "'").Replace("@v3", "'" & Date.Today.AddDays(90).ToString("yyyyMMdd") & "'").Replace("@v4", "'" & Date.Today.AddDays(120).ToString("yyyyMMdd") & "'"))
         ' The export screen opens the account's file this way, to be updated.
         Using dialogos As New Dialogos(), ficha = Mostrar(New Brivitia.Dominios.Win.GestionCuentasDetalle(New Brivitia.Dominios.Reglas.Cuentas().GetUno(8903, 1, 1)) With {.StateForm = Brivitia.Win.StateForm.Update})
-            Dim deudas = Ctl(Of DataGridView)(ficha, "dgvPlanPagos")
-            Assert.Equal(1, deudas.Rows.Count)
             Assert.Empty(dialogos.Mensajes)
-            deudas.CurrentCell = deudas.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
-            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.PlanDeCuentasDetalle)(
-                Sub(det)
-                    Assert.Equal("2023/010", Ctl(Of Brivitia.Controles.TextBox)(det, "txtMarcaModelo").Text)
-                    ' A click, which raises the CheckStateChanged the screen watches (Mono's Checked setter does not).
-                    Dim baja = Ctl(Of Brivitia.Controles.CheckBox)(det, "chbDarDeBaja")
-                    baja.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(baja, {EventArgs.Empty})
-                    Assert.Equal("350.00", Ctl(Of Brivitia.Controles.TextBox)(det, "txtImporteCobrado").Text)
-                    Ctl(Of Button)(det, "btnAceptar").PerformClick()
-                End Sub)
-            deudas.GetType().GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(deudas, {New DataGridViewCellEventArgs(deudas.CurrentCell.ColumnIndex, 0)})
+            DarDeBajaElPeriodo(Of Brivitia.Dominios.Win.PlanDeCuentasDetalle)(ficha, "2023/010")
             Assert.Equal({"Se actualizo el registro."}, dialogos.Mensajes)
         End Using
         Dim deuda = BaseDominiosWin.Consultar("SELECT DarDeBaja, ImporteCobrado FROM Deudas WHERE Cuenta = 8903").Rows(0)
@@ -331,6 +319,40 @@ Public Class CuentasTests
         ImportarTitulares(2, archivo, Nothing)
         Dim c = BaseDominiosWin.Consultar("SELECT Contribuyente, DomicilioPostal, CantidadCuotasMorosas, Desde, Hasta, Deuda, IdTipoImpuesto, IdMunicipio FROM Inmobiliario WHERE Partida = 5501").Rows(0)
         Assert.Equal({"SUAREZ IVAN", "CORDOBA 1500", "3", "2023-01", "2023-03", "1234.56", "2", "1"}, c.ItemArray.Select(Function(v) Convert.ToString(v, Globalization.CultureInfo.InvariantCulture)).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub UnaDeudaGenericaDeLaFichaDeTasaSeDaDeBajaComoCobrada()
+        BaseDominiosWin.Consultar(("DELETE FROM Cuentas WHERE Cuenta = 8904; DELETE FROM DeudasGenericas WHERE Cuenta = 8904; " &
+            "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno) VALUES (8904, 4, 1, 'ORTIZ LEA', 20888333, 7, 2000, 0, 1, 0); " &
+            "INSERT INTO DeudasGenericas (IdDeuda, Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe, ImporteActual, FechaVencimiento, DarDeBaja) VALUES (1, 8904, 4, 1, '2023/009', 400, 420, @vence, 0)").Replace("@vence", "'" & Date.Today.AddDays(30).ToString("yyyyMMdd") & "'"))
+        Using dialogos As New Dialogos(), ficha = Mostrar(New Brivitia.Dominios.Win.GestionCuentasTasaDetalle(New Brivitia.Dominios.Reglas.Cuentas().GetUno(8904, 4, 1)) With {.StateForm = Brivitia.Win.StateForm.Update})
+            Assert.Empty(dialogos.Mensajes)
+            DarDeBajaElPeriodo(Of Brivitia.Dominios.Win.DeudasGenericasDetalle)(ficha, "2023/009")
+            Assert.Equal({"Se actualizo el registro."}, dialogos.Mensajes)
+        End Using
+        Dim deuda = BaseDominiosWin.Consultar("SELECT DarDeBaja, ImporteCobrado FROM DeudasGenericas WHERE Cuenta = 8904").Rows(0)
+        Assert.True(CBool(deuda("DarDeBaja")))
+        Assert.Equal(420D, CDec(deuda("ImporteCobrado")))
+    End Sub
+
+    ''' <summary>
+    ''' Double-clicks the file's only debt row and, in the debt's detail, ticks "dar de baja" with a click (which raises the
+    ''' CheckStateChanged the screen watches; Mono's Checked setter does not): the paid amount becomes the amount due. Accepts.
+    ''' </summary>
+    Private Shared Sub DarDeBajaElPeriodo(Of T As Form)(ByVal ficha As Form, ByVal periodo As String)
+        Dim deudas = Ctl(Of DataGridView)(ficha, "dgvPlanPagos")
+        Assert.Equal(1, deudas.Rows.Count)
+        deudas.CurrentCell = deudas.Rows(0).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+        Dialogos.AlAbrir(Of T)(
+            Sub(det)
+                Assert.Equal(periodo, Ctl(Of Brivitia.Controles.TextBox)(det, "txtMarcaModelo").Text)
+                Dim baja = Ctl(Of Brivitia.Controles.CheckBox)(det, "chbDarDeBaja")
+                baja.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(baja, {EventArgs.Empty})
+                Assert.Equal(Ctl(Of Brivitia.Controles.TextBox)(det, "txtImporteAprox").Text, Ctl(Of Brivitia.Controles.TextBox)(det, "txtImporteCobrado").Text)
+                Ctl(Of Button)(det, "btnAceptar").PerformClick()
+            End Sub)
+        deudas.GetType().GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(deudas, {New DataGridViewCellEventArgs(deudas.CurrentCell.ColumnIndex, 0)})
     End Sub
 
 End Class
