@@ -67,6 +67,15 @@ Public Module Botones
         Application.DoEvents()
     End Sub
 
+    ''' <summary>In an agreement's or promise's detail: a plan of the given installments by unit, paid online, inserted and accepted.</summary>
+    Public Sub ArmarPlan(ByVal det As Form, ByVal cuotas As Integer)
+        Ctl(Of Brivitia.Controles.TextBox)(det, "txtNroCuotas").Text = cuotas.ToString()
+        Ctl(Of RadioButton)(det, "rabUnidad").Checked = True
+        Ctl(Of RadioButton)(det, "rabOnline").Checked = True
+        Ctl(Of Button)(det, "btnInsertar").PerformClick()
+        Ctl(Of Button)(det, "btnAceptar").PerformClick()
+    End Sub
+
     Private Function Todos(ByVal c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(h) {h}.Concat(Todos(h)))
     End Function

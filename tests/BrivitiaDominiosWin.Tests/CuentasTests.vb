@@ -86,11 +86,7 @@ Public Class CuentasTests
                     For Each fila As DataGridViewRow In Ctl(Of Brivitia.Controles.DataGridView)(det, "dgvPeriodosAdeudados").Rows
                         fila.Cells("CheckBox").Value = True
                     Next
-                    Ctl(Of Brivitia.Controles.TextBox)(det, "txtNroCuotas").Text = "2"
-                    Ctl(Of RadioButton)(det, "rabUnidad").Checked = True
-                    Ctl(Of RadioButton)(det, "rabOnline").Checked = True
-                    Ctl(Of Button)(det, "btnInsertar").PerformClick()
-                    Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                    ArmarPlan(det, 2)
                 End Sub)
             Presionar(abm, "tsbNuevo")
             Assert.Contains("Se ingreso el registro.", dialogos.Mensajes)

@@ -97,4 +97,26 @@ Public Class MultasTests
         Assert.Equal({"00032112024031000125050"}, File.ReadAllLines(destino))
     End Sub
 
+    <Fact>
+    Public Sub UnAcuerdoNuevoDeUnaMultaSeArmaEnDosCuotas()
+        Multa(405, 7405)
+        ' The fines' file gives each fine its amounts in cash and in 2 to 6 installments.
+        BaseDominiosWin.Consultar("UPDATE Multas SET Contado = 4000, Cuotas2 = 4200, Cuotas3 = 4300, Cuotas4 = 4400, Cuotas5 = 4500, Cuotas6 = 4600, FechaHasta = '20240415' WHERE IdMulta = 405; " &
+                                  "DELETE FROM AcuerdosMultas WHERE IdMulta = 405; DELETE FROM AcuerdosMultasDetalle WHERE IdMulta = 405")
+        ' The fine's file opens its agreements this way (Acuerdos).
+        Using dialogos As New Dialogos(), abm = Mostrar(New Brivitia.Dominios.Win.AcuerdosDePagosMultasABM(New Brivitia.Dominios.Entidades.AcuerdoMulta With {.Multa = New Brivitia.Dominios.Reglas.Multas().GetUno(405)}))
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.AcuerdosDePagosMultasDetalle)(
+                Sub(det)
+                    Assert.Equal("INFRACTOR 405", Ctl(Of Brivitia.Controles.TextBox)(det, "txtInfractor").Text)
+                    ' The fine's owed row gives the installment of each plan (Cuotas2 for two installments).
+                    ArmarPlan(det, 2)
+                End Sub)
+            Presionar(abm, "tsbNuevo")
+            Assert.Contains("Se ingreso el registro.", dialogos.Mensajes)
+            Assert.Contains(Ctl(Of UltraGrid)(abm, "dgvDatos").Rows.Cast(Of UltraGridRow)(), Function(r) r.Cells("IdMulta").Value.ToString() = "405")
+        End Using
+        Dim cuotas = BaseDominiosWin.Consultar("SELECT NumeroCuota, Importe FROM AcuerdosMultasDetalle WHERE IdMulta = 405 ORDER BY NumeroCuota")
+        Assert.Equal({"1 4200", "2 4200"}, cuotas.Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString() & " " & CDec(r(1)).ToString("0", Globalization.CultureInfo.InvariantCulture)).ToArray())
+    End Sub
+
 End Class

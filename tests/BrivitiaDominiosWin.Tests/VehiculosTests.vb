@@ -109,11 +109,7 @@ Public Class VehiculosTests
                             For Each fila As DataGridViewRow In Ctl(Of Brivitia.Controles.DataGridView)(det, "dgvPeriodosAdeudados").Rows
                                 fila.Cells("CheckBox").Value = True
                             Next
-                            Ctl(Of Brivitia.Controles.TextBox)(det, "txtNroCuotas").Text = "1"
-                            Ctl(Of RadioButton)(det, "rabUnidad").Checked = True
-                            Ctl(Of RadioButton)(det, "rabOnline").Checked = True
-                            Ctl(Of Button)(det, "btnInsertar").PerformClick()
-                            Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                            ArmarPlan(det, 1)
                         End Sub)
                     Presionar(abm, "tsbNuevo")
                     cuotas = BaseDominiosWin.Consultar("SELECT D.Periodo, D.NumeroCuota FROM PromesasDePagosDetalles D INNER JOIN PromesasDePagos P ON P.IdPromesaDePago = D.IdPromesaDePago WHERE P.IdDato = 901 ORDER BY D.Periodo")
