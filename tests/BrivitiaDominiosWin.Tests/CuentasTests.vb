@@ -245,13 +245,13 @@ Public Class CuentasTests
         Assert.Equal({"GOMEZ ALBA", "MITRE 10", "MITRE 10", "3", "1"}, c.ItemArray.Select(Function(v) v.ToString()).ToArray())
     End Sub
 
-    ''' <summary>Reads a holders' (or parcels') file of the tax type for municipality 1 (an Excel file from the given cell range), sees its one row and saves it.</summary>
-    Private Shared Sub ImportarTitulares(ByVal tipo As Integer, ByVal archivo As String, ByVal rango As String)
+    ''' <summary>Reads a holders' file (or the file of the given kind) of the tax type for municipality 1 (an Excel file from the given cell range), sees its one row and saves it.</summary>
+    Private Shared Sub ImportarTitulares(ByVal tipo As Integer, ByVal archivo As String, ByVal rango As String, Optional ByVal clase As Integer = 0)
         Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("ImportarArchivos")
             Ctl(Of ComboBox)(f, "cmbTipoCuenta").SelectedValue = tipo
             Ctl(Of ComboBox)(f, "cmbLocalidades").SelectedValue = 1
             Dim archivos = Ctl(Of ComboBox)(f, "cmbArchivos")
-            If archivos.Items.Count > 0 Then archivos.SelectedIndex = 0
+            If archivos.Items.Count > 0 Then archivos.SelectedIndex = clase
             If rango IsNot Nothing Then Ctl(Of TextBox)(f, "txtRangoCeldas").Text = rango
             Using ElegirArchivo(archivo)
                 Presionar(f, "tsbLeerArchivo")
@@ -349,6 +349,21 @@ Public Class CuentasTests
                 Ctl(Of Button)(det, "btnAceptar").PerformClick()
             End Sub)
         deudas.GetType().GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(deudas, {New DataGridViewCellEventArgs(deudas.CurrentCell.ColumnIndex, 0)})
+    End Sub
+
+    <Fact>
+    Public Sub ElInformeDePagosImportadoDaDeBajaElPeriodoCobrado()
+        BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8206; DELETE FROM Deudas WHERE Cuenta = 8206; " &
+            "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno) VALUES (8206, 1, 1, 'RUIZ ALMA', 20777111, 9, 2000, 0, 1, 0); " &
+            "INSERT INTO Deudas (Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe1, Actualizacion1, DarDeBaja) VALUES (8206, 1, 1, '2023/011', 300, '20231110', 0)")
+        ' An "Informe-Fecha" line: account 10, period 7 (yyyynnn), amount collected 12 (cents), payment date 8.
+        Dim archivo As String = Path.Combine(Path.GetTempPath(), "dominios_informe_fecha.txt")
+        File.WriteAllLines(archivo, {"INFORME", "CUENTA PERIODO IMPORTE FECHA", "0000008206" & "2023011" & "000000030000" & "20240315"})
+        ImportarTitulares(1, archivo, Nothing, 2)
+        Dim deuda = BaseDominiosWin.Consultar("SELECT DarDeBaja, ImporteCobrado, FechaPago FROM Deudas WHERE Cuenta = 8206").Rows(0)
+        Assert.True(CBool(deuda("DarDeBaja")))
+        Assert.Equal(300D, CDec(deuda("ImporteCobrado")))
+        Assert.Equal(New Date(2024, 3, 15), CDate(deuda("FechaPago")).Date)
     End Sub
 
 End Class
