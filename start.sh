@@ -18,7 +18,13 @@ fi
 cd bin/Release
 export MONO_IOMAP=all
 # Dominios dials through the click-to-dial stand-in on this machine (parameter URLTELEPROM).
-if [ "$db" = dominios ]; then mono TelepromStandIn.exe 8089 teleprom.log >/dev/null 2>&1 & fi
+if [ "$db" = dominios ]; then mono TelepromStandIn.exe 8089 teleprom.log >/dev/null 2>&1 & standins="$!"; fi
 # and sends its mail through the mail server stand-in (parameters SERVIDORSMTP and PUERTOSMTP); messages go to correo/.
-if [ "$db" = dominios ]; then mono SmtpStandIn.exe 2525 correo >/dev/null 2>&1 & fi
+if [ "$db" = dominios ]; then mono SmtpStandIn.exe 2525 correo >/dev/null 2>&1 & standins="$standins $!"; fi
+# The stand-ins end with the program.
+if [ -n "${standins:-}" ]; then
+  trap 'kill $standins 2>/dev/null' EXIT
+  if [ -n "${DISPLAY:-}" ]; then mono "$exe"; else xvfb-run -a mono "$exe"; fi
+  exit $?
+fi
 if [ -n "${DISPLAY:-}" ]; then exec mono "$exe"; else exec xvfb-run -a mono "$exe"; fi
