@@ -181,10 +181,11 @@ Public Class AlertasInmobiliario
             If (Not (String.IsNullOrEmpty(dr(AlertaInmobiliario.Columnas.Desactivar.ToString()).ToString()))) Then
                 .Desactivar = Boolean.Parse(dr(AlertaInmobiliario.Columnas.Desactivar.ToString()).ToString())
             End If
-            If (Not (String.IsNullOrEmpty(dr(AlertaInmobiliario.Columnas.Inmobiliario.ToString()).ToString()))) Then
+            ' The parcel comes under the name the SQL gives it, Partida.
+            If (Not (String.IsNullOrEmpty(dr("Partida").ToString()))) Then
                 .Inmobiliario =
                     (New Inmobiliario(da)).GetUno(
-                        Long.Parse(dr(AlertaInmobiliario.Columnas.Inmobiliario.ToString()).ToString()),
+                        Long.Parse(dr("Partida").ToString()),
                         Int32.Parse(dr(Entidades.Cuenta.Columnas.IdTipoImpuesto.ToString()).ToString()),
                         Int32.Parse(dr(Entidades.Cuenta.Columnas.IdMunicipio.ToString()).ToString()))
             Else

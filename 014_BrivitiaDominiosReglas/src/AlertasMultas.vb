@@ -182,8 +182,9 @@ Public Class AlertasMultas
             If Not String.IsNullOrEmpty(dr(Dominios.Entidades.AlertaMulta.Columnas.FechaAlerta.ToString).ToString) Then .FechaAlerta = DateTime.Parse(dr(Dominios.Entidades.AlertaMulta.Columnas.FechaAlerta.ToString).ToString)
             If Not String.IsNullOrEmpty(dr(Dominios.Entidades.AlertaMulta.Columnas.MotivoAlerta.ToString).ToString) Then .MotivoAlerta = dr(Dominios.Entidades.AlertaMulta.Columnas.MotivoAlerta.ToString).ToString
             If Not String.IsNullOrEmpty(dr(Dominios.Entidades.AlertaMulta.Columnas.Desactivar.ToString).ToString) Then .Desactivar = Boolean.Parse(dr(Dominios.Entidades.AlertaMulta.Columnas.Desactivar.ToString).ToString)
-            If Not String.IsNullOrEmpty(dr(Dominios.Entidades.AlertaMulta.Columnas.Multa.ToString).ToString) Then
-                .Multa = New Brivitia.Dominios.Reglas.Multas(Me.da).GetUno(Int32.Parse(dr(Dominios.Entidades.AlertaMulta.Columnas.Multa.ToString).ToString))
+            ' The fine's id comes under the name the SQL gives it, IdMulta.
+            If Not String.IsNullOrEmpty(dr("IdMulta").ToString) Then
+                .Multa = New Brivitia.Dominios.Reglas.Multas(Me.da).GetUno(Int32.Parse(dr("IdMulta").ToString))
             Else
                 ' An empty Multa keeps the property from ever being Nothing.
                 .Multa = New Dominios.Entidades.Multa

@@ -1,0 +1,71 @@
+Imports Brivitia.Dominios.Entidades
+Imports Brivitia.Dominios.Reglas
+
+''' <summary>
+''' The rules' own branches and errors: alerts read back with their notification type, a generic
+''' debt paid through its update, an account imported again updates it, and a missing record's error.
+''' </summary>
+<Collection("dominios")>
+Public Class AlertasYDeudasTests
+
+    Public Sub New(ByVal bd As BaseDominios)
+    End Sub
+
+    <Fact>
+    Public Sub LasAlertasDeUnaCuentaUnaMultaYUnaPartidaVuelvenConSuDuenoYSuTipoDeNotificacion()
+        BaseDominios.Ejecutar("INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno) VALUES (7301, 1, 1, 'DIAZ EMA', 20111001, 1, 2000, 0, 1, 0)")
+        Call New AlertasCuentas().Crear(Date.Today.AddDays(2), "LLAMAR AL TITULAR", False, 7301, 1, 1, True, 2)
+        Dim alerta As AlertaCuenta = Assert.Single(New AlertasCuentas().GetDeUnaCuenta(7301, 1, 1))
+        Assert.Equal("LLAMAR AL TITULAR", alerta.MotivoAlerta)
+        Assert.True(alerta.PrioridadAlta)
+        Assert.Equal(2, alerta.TipoNotificacion.IdTipoNotificacion)
+        Assert.Equal("LLAMADA", alerta.TipoNotificacion.NombreTipoNotificacion)
+
+        BaseDominios.Ejecutar("INSERT INTO Multas (IdMulta, IdOrigen, NumeroActa, Dominio, Infractor, ImporteMulta, Pago, EsConstancia) VALUES (7302, '01', 97302, 'AB7302', 'INFRACTOR', 1000, 0, 0)")
+        Call New AlertasMultas().Crear(Date.Today.AddDays(5), "PROMESA DE LA MULTA", False, 7302, False, 11)
+        Dim deMulta As AlertaMulta = Assert.Single(New AlertasMultas().GetDeUnaMulta(7302))
+        Assert.Equal(11, deMulta.TipoNotificacion.IdTipoNotificacion)
+        Assert.Equal(97302, deMulta.Multa.NumeroActa)
+
+        BaseDominios.Ejecutar("INSERT INTO Inmobiliario (Partida, IdTipoImpuesto, IdMunicipio, Contribuyente, Deuda) VALUES (7305, 2, 1, 'CONTRIBUYENTE', 500)")
+        Call New AlertasInmobiliario().Crear(Date.Today.AddDays(1), "VISITAR", False, 7305, 2, 1, False, 1)
+        Dim deInmueble As AlertaInmobiliario = Assert.Single(New AlertasInmobiliario().GetDeUnaCuenta(7305, 2, 1))
+        Assert.Equal("CONTRIBUYENTE", deInmueble.Inmobiliario.Contribuyente)
+        Assert.Equal(1, deInmueble.TipoNotificacion.IdTipoNotificacion)
+    End Sub
+
+    <Fact>
+    Public Sub UnaDeudaGenericaSinObservacionesSeDaDeBajaComoCobrada()
+        BaseDominios.Ejecutar("INSERT INTO DeudasGenericas (IdDeuda, Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe, ImporteActual, DarDeBaja) VALUES (1, 7303, 4, 1, '2023/009', 400, 420, 0)")
+        Dim deuda As DeudaGenerica = New DeudasGenericas().GetUno(7303, 4, 1, 1)
+        deuda.DarDeBaja = True
+        deuda.ImporteCobrado = deuda.ImporteActual
+        deuda.FechaCobro = #3/15/2024#
+        Call New DeudasGenericas().Actualizar(deuda)
+        Dim fila As DataRow = BaseDominios.Consultar("SELECT DarDeBaja, ImporteCobrado, FechaCobro, Observaciones FROM DeudasGenericas WHERE Cuenta = 7303").Rows(0)
+        Assert.True(CBool(fila("DarDeBaja")))
+        Assert.Equal(420D, CDec(fila("ImporteCobrado")))
+        Assert.Equal(#3/15/2024#, CDate(fila("FechaCobro")).Date)
+        Assert.Equal("", fila("Observaciones").ToString())
+    End Sub
+
+    <Fact>
+    Public Sub UnTitularQueYaEstaSeActualizaAlImportarloDeNuevo()
+        BaseDominios.Ejecutar("INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno, Calle) VALUES (7304, 1, 1, 'NOMBRE VIEJO', 20111000, 1, 2000, 0, 1, 0, 'CALLE VIEJA')")
+        Dim cuenta As Cuenta = New Cuentas().GetUno(7304, 1, 1)
+        cuenta.Nombre = "NOMBRE NUEVO"
+        cuenta.Calle = "CALLE NUEVA"
+        cuenta.Accion = "M"
+        Call New Cuentas().GrabarCuentas(New List(Of Cuenta) From {cuenta})
+        Dim fila As DataRow = BaseDominios.Consultar("SELECT Nombre, Calle FROM Cuentas WHERE Cuenta = 7304").Rows(0)
+        Assert.Equal("NOMBRE NUEVO", fila("Nombre"))
+        Assert.Equal("CALLE NUEVA", fila("Calle"))
+    End Sub
+
+    <Fact>
+    Public Sub UnaDeudaOUnaAlertaQueNoEstanDanSuError()
+        Assert.Equal("No existe la Deuda.", Assert.ThrowsAny(Of Exception)(Function() New DeudasGenericas().GetUno(7399, 4, 1, 1)).Message)
+        Assert.Equal("No existe el Alerta.", Assert.ThrowsAny(Of Exception)(Function() New AlertasCuentas().GetUno(987654)).Message)
+    End Sub
+
+End Class
