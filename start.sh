@@ -15,7 +15,8 @@ case "${1:-}" in
   brasavel) exe=Brivitia.BrasaVel.WinExe.exe; db=brasavel; scripts="database/Brivitia.sql database/BrasaVel.sql"; afip=1
     mkdir -p "$HOME/Documentos en Treo/Live/ArchivosFinales" "$HOME/Documentos en Treo/Live/ArchivosDatos" ;;
   correos) exe=Interfases.Ejemplo.exe; db=correos; scripts="database/Brivitia.sql tests/Interfases.Tests/Contactos.sql" ;;
-  *) echo "usage: bash start.sh siclub|sync|fiscal|brasavel|correos|cysabex"; exit 2 ;;
+  dominios) exe=Brivitia.Dominios.Win.exe; db=dominios; scripts="database/Brivitia.sql database/Dominios.sql" ;;
+  *) echo "usage: bash start.sh siclub|sync|fiscal|brasavel|correos|cysabex|dominios"; exit 2 ;;
 esac
 bash .ci/setup.sh || exit 1
 bash .ci/postgres.sh || exit 1
@@ -31,4 +32,14 @@ export MONO_IOMAP=all
 [ "$1" = sync ] && { export PATH="$PWD/../../stubs/adb:$PATH" ADB_DEVICE_STORAGE="$PWD/sync/device"; mkdir -p sync/device/sinergia; cd sync; exe=../Sync2.exe; }
 # BrasaVel asks the AFIP stand-in (stubs/Afip) for CAEs: it is started here when it is not listening yet.
 [ -n "${afip:-}" ] && ! (exec 3<>/dev/tcp/127.0.0.1/8095) 2>/dev/null && { mono AfipStandIn.exe >/dev/null 2>&1 & }
+# Dominios dials through the click-to-dial stand-in on this machine (parameter URLTELEPROM).
+if [ "$db" = dominios ]; then mono TelepromStandIn.exe 8089 teleprom.log >/dev/null 2>&1 & standins="$!"; fi
+# and sends its mail through the mail server stand-in (parameters SERVIDORSMTP and PUERTOSMTP); messages go to correo/.
+if [ "$db" = dominios ]; then mono SmtpStandIn.exe 2525 correo >/dev/null 2>&1 & standins="$standins $!"; fi
+# The stand-ins end with the program.
+if [ -n "${standins:-}" ]; then
+  trap 'kill $standins 2>/dev/null' EXIT
+  if [ -n "${DISPLAY:-}" ]; then mono "$exe"; else xvfb-run -a mono "$exe"; fi
+  exit $?
+fi
 if [ -n "${DISPLAY:-}" ]; then exec mono "$exe"; else exec xvfb-run -a mono "$exe"; fi

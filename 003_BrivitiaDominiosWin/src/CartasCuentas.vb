@@ -4,7 +4,7 @@ Imports Brivitia.Entidades
 Imports Infragistics.Win.UltraWinGrid
 Imports System.Text
 Imports Microsoft.Reporting.WinForms
-Imports Brivitia.Dominios.Win.Extensiones
+Imports Brivitia.Entidades.Extensiones
 
 Namespace Brivitia.Dominios.Win
 ''' <summary>
@@ -335,7 +335,7 @@ Public Class CartasCuentas
         Dim _dt As DataTable
 
         Dim cue As New Cuentas
-        Dim inm As New Inmobiliario
+        Dim inm As New Reglas.Inmobiliario
 
 
         ' Order matters here. Types 1 and 3, and any type with CartaGenerica, take the accounts
@@ -811,11 +811,11 @@ Public Class CartasCuentas
                 ' the partial-liquidation template.
                 Select Case _tipoCartaId
                     Case 50
-                        frm = New VisorReportes("Brivitia.Dominios.Win.CartaCuenta1.rdlc", "DominioDS_Cuentas", dt)
+                        frm = New VisorReportes("Brivitia.Dominios.Win.CartaCuenta1.rdlc", "DominiosDS_Cuentas", dt)
                     Case 51
-                        frm = New VisorReportes("Brivitia.Dominios.Win.CartaCuenta2.rdlc", "DominioDS_Cuentas", dt)
+                        frm = New VisorReportes("Brivitia.Dominios.Win.CartaCuenta2.rdlc", "DominiosDS_Cuentas", dt)
                     Case Else
-                        frm = New VisorReportes("Brivitia.Dominios.Win.CartaCuentaLiqParcial.rdlc", "DominioDS_Cuentas", dt)
+                        frm = New VisorReportes("Brivitia.Dominios.Win.CartaCuentaLiqParcial.rdlc", "DominiosDS_Cuentas", dt)
                 End Select
                 frm.DisplayModeInicial = DisplayMode.PrintLayout
                 frm.Text = Me.cmbTipoCarta.Text

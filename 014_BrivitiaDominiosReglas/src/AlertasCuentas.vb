@@ -9,6 +9,14 @@ Imports Brivitia.Dominios.Entidades
 Public Class AlertasCuentas
     Inherits Base
 
+    ''' <summary>
+    ''' The notification type (IdTipoNotificacion) of the alerts that a screen creates for an
+    ''' account: a broken agreement leaves a receipt without agreement.
+    ''' </summary>
+    Public Enum TipoModulo
+        ReciboSinAcuerdo = 12
+    End Enum
+
 
 #Region "Constructores"
     ''' <summary>
@@ -16,14 +24,14 @@ Public Class AlertasCuentas
     ''' </summary>
     Public Sub New()
         Me.NombreEntidad = "AlertasCuentas"
-        Me.da = New Datos.DataAccess
+        Me.da = New Brivitia.Datos.DataAccess
     End Sub
 
     ''' <summary>
     ''' Shares the caller's DataAccess, so this instance works on the same connection object as
     ''' the caller.
     ''' </summary>
-    Friend Sub New(ByVal accesoDatos As Datos.DataAccess)
+    Friend Sub New(ByVal accesoDatos As Brivitia.Datos.DataAccess)
         Me.NombreEntidad = "AlertasCuentas"
         Me.da = accesoDatos
     End Sub
@@ -194,8 +202,9 @@ Public Class AlertasCuentas
             End If
             If Not String.IsNullOrEmpty(dr(Dominios.Entidades.AlertaCuenta.Columnas.PrioridadAlta.ToString).ToString) Then .PrioridadAlta = Boolean.Parse(dr(Dominios.Entidades.AlertaCuenta.Columnas.PrioridadAlta.ToString).ToString)
             ' Each row triggers further lookups of account and notification type on the same
-            ' DataAccess, so loading N rows makes up to 2N extra calls.
-            If Not String.IsNullOrEmpty(dr(Dominios.Entidades.AlertaCuenta.Columnas.TipoNotificacion.ToString).ToString) Then .TipoNotificacion = New Brivitia.Dominios.Reglas.TiposNotificaciones(Me.da).GetUno(Int32.Parse(dr(Dominios.Entidades.AlertaCuenta.Columnas.TipoNotificacion.ToString).ToString))
+            ' DataAccess, so loading N rows makes up to 2N extra calls. The type's id comes under
+            ' the name the SQL gives it, IdTipoNotificacion.
+            If Not String.IsNullOrEmpty(dr("IdTipoNotificacion").ToString) Then .TipoNotificacion = New Brivitia.Dominios.Reglas.TiposNotificaciones(Me.da).GetUno(Int32.Parse(dr("IdTipoNotificacion").ToString))
         End With
     End Sub
     Public Function GetTodos() As List(Of Dominios.Entidades.AlertaCuenta)

@@ -181,10 +181,11 @@ Public Class AlertasInmobiliario
             If (Not (String.IsNullOrEmpty(dr(AlertaInmobiliario.Columnas.Desactivar.ToString()).ToString()))) Then
                 .Desactivar = Boolean.Parse(dr(AlertaInmobiliario.Columnas.Desactivar.ToString()).ToString())
             End If
-            If (Not (String.IsNullOrEmpty(dr(AlertaInmobiliario.Columnas.Inmobiliario.ToString()).ToString()))) Then
+            ' The parcel comes under the name the SQL gives it, Partida.
+            If (Not (String.IsNullOrEmpty(dr("Partida").ToString()))) Then
                 .Inmobiliario =
                     (New Inmobiliario(da)).GetUno(
-                        Long.Parse(dr(AlertaInmobiliario.Columnas.Inmobiliario.ToString()).ToString()),
+                        Long.Parse(dr("Partida").ToString()),
                         Int32.Parse(dr(Entidades.Cuenta.Columnas.IdTipoImpuesto.ToString()).ToString()),
                         Int32.Parse(dr(Entidades.Cuenta.Columnas.IdMunicipio.ToString()).ToString()))
             Else
@@ -195,10 +196,11 @@ Public Class AlertasInmobiliario
             If (Not (String.IsNullOrEmpty(dr(AlertaInmobiliario.Columnas.PrioridadAlta.ToString()).ToString()))) Then
                 .PrioridadAlta = Boolean.Parse(dr(AlertaInmobiliario.Columnas.PrioridadAlta.ToString()).ToString())
             End If
-            If (Not (String.IsNullOrEmpty(dr(AlertaInmobiliario.Columnas.TipoNotificacion.ToString()).ToString()))) Then
+            ' The type's id comes under the name the SQL gives it, IdTipoNotificacion.
+            If (Not (String.IsNullOrEmpty(dr("IdTipoNotificacion").ToString()))) Then
                 .TipoNotificacion =
                     (New TiposNotificaciones(da)).GetUno(
-                        Int32.Parse(dr(AlertaInmobiliario.Columnas.TipoNotificacion.ToString()).ToString()))
+                        Int32.Parse(dr("IdTipoNotificacion").ToString()))
             End If
 
         End With

@@ -10,14 +10,14 @@ Public Class Cuentas
 #Region "Constructores"
     Public Sub New()
         NombreEntidad = "Cuentas"
-        da = New Datos.DataAccess
+        da = New Brivitia.Datos.DataAccess
     End Sub
     ''' <summary>
     ''' Reuses the caller's data access object instead of creating one, so work done through this
     ''' instance joins the caller's open connection and transaction. The bulk imports rely on this
     ''' so that every row commits or rolls back together.
     ''' </summary>
-    Friend Sub New(ByVal accesoDatos As Datos.DataAccess)
+    Friend Sub New(ByVal accesoDatos As Brivitia.Datos.DataAccess)
         NombreEntidad = "Cuentas"
         da = accesoDatos
     End Sub
@@ -265,8 +265,8 @@ Public Class Cuentas
                 .Mnbl = dr(Dominios.Entidades.Cuenta.Columnas.Mnbl.ToString()).ToString
             End If
             .CP = Integer.Parse(dr(Dominios.Entidades.Cuenta.Columnas.CP.ToString()).ToString)
-            If (Not String.IsNullOrEmpty(dr(Dominios.Entidades.Cuenta.Columnas.NombreLocalidad.ToString()).ToString())) Then
-                .NombreLocalidad = dr(Dominios.Entidades.Cuenta.Columnas.NombreLocalidad.ToString()).ToString
+            If (Not String.IsNullOrEmpty(dr(Dominios.Entidades.Cuenta.Columnas.Localidad.ToString()).ToString())) Then
+                .NombreLocalidad = dr(Dominios.Entidades.Cuenta.Columnas.Localidad.ToString()).ToString
             End If
             ' Boolean.Parse accepts only True or False text, ignoring case. A bit column read
             ' through ToString yields exactly that.
