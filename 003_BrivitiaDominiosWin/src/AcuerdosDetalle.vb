@@ -46,7 +46,7 @@ Public Class AcuerdosDetalle
                 End If
                 txtUbicacion.Text = .Calle.ToString
 
-                Dim tipo As TipoImpuesto = New TiposImpuestos().GetUno(.IdTipoImpuesto)
+                Dim tipo As Entidades.TipoImpuesto = New TiposImpuestos().GetUno(.IdTipoImpuesto)
                 If tipo.EsGenerico Then
                     dgvPeriodosAdeudados.DataSource = New DeudasGenericas().GetDeUnDato(.Cuenta, .IdTipoImpuesto, .IdMunicipio)
                 Else

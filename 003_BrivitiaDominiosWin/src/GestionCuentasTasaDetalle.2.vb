@@ -67,7 +67,7 @@ Partial Public Class GestionCuentasTasaDetalle
             ' Binding must come before the tooltips below, which are seeded with the bound text.
             MyBase.BindearControles(Me._entidad, Me._liSources)
 
-            Dim rTiposImpuestos2 As New TiposImpuestos
+            Dim rTiposImpuestos2 As New Reglas.TiposImpuestos
             Dim tipoImp2 = rTiposImpuestos2.GetUno(_entidad.IdTipoImpuesto)
 
             ' Grids and the total are only loaded when editing an existing account.
@@ -137,7 +137,7 @@ Partial Public Class GestionCuentasTasaDetalle
             Dim idti As Integer = Integer.Parse(dgvPlanPagos.SelectedCells(0).OwningRow.Cells("IdTipoImpuesto").Value.ToString())
             Dim idmuni As Integer = Integer.Parse(dgvPlanPagos.SelectedCells(0).OwningRow.Cells("IdMunicipio").Value.ToString())
             Dim ppPeriodo As String = dgvPlanPagos.SelectedCells(0).OwningRow.Cells("ppPeriodo").Value.ToString()
-            Dim rTiposImpuestos2 As New TiposImpuestos
+            Dim rTiposImpuestos2 As New Reglas.TiposImpuestos
             ' The debt kind comes from the account's tax type, not from the clicked row.
             Dim tipoImp2 = rTiposImpuestos2.GetUno(_entidad.IdTipoImpuesto)
 
@@ -314,7 +314,7 @@ Partial Public Class GestionCuentasTasaDetalle
 
     Private Sub tsbMail_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsbMail.Click
         Dim cartaSel As Carta
-        Dim rTiposImpuestos2 As New TiposImpuestos
+        Dim rTiposImpuestos2 As New Reglas.TiposImpuestos
         Dim tipoImp2 = rTiposImpuestos2.GetUno(_entidad.IdTipoImpuesto)
         ' The letter depends only on whether the tax type is generic.
         If tipoImp2.EsGenerico = True Then

@@ -202,7 +202,7 @@ Partial Public Class GestionCuentasTasaDetalle
     Private Sub TotalDeuda()
 
         Dim ReglasTipoImp As TiposImpuestos = New TiposImpuestos
-        Dim EntidadTipoImp As TipoImpuesto = ReglasTipoImp.GetUno(_entidad.IdTipoImpuesto)
+        Dim EntidadTipoImp As Entidades.TipoImpuesto = ReglasTipoImp.GetUno(_entidad.IdTipoImpuesto)
         Dim dt As New DataTable
 
         If EntidadTipoImp.EsGenerico = True Then

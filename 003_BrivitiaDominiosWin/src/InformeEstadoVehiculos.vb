@@ -136,7 +136,7 @@ Public Class InformeEstadoVehiculos
 
             Dim objPagos As New Pagos
             Dim objGestiones As New Gestiones
-            Dim objAlertas As New Alertas
+            Dim objAlertas As New Reglas.Alertas
 
             objDato.Pagos = objPagos.GetDeUnDato(nroDato)
             objDato.Gestiones = objGestiones.GetDeUnDato(nroDato)

@@ -94,7 +94,7 @@ Public Class PromesasDePagosABM
                         ' and time.
                         If motivo.DiasAlerta > 0 Then
                             Dim FechaAlerta As DateTime = Now.AddDays(motivo.DiasAlerta)
-                            Call New Alertas().Crear(FechaAlerta, motivo.NombreMotivoQuiebre, False, CType(Me._entidad, PromesaDePago).IdDato, False, 9)
+                            Call New Reglas.Alertas().Crear(FechaAlerta, motivo.NombreMotivoQuiebre, False, CType(Me._entidad, PromesaDePago).IdDato, False, 9)
                         End If
 
                         Me.RefreshGrid()
