@@ -159,7 +159,7 @@ Public Class Expensas
 
 
             Dim ctacte As New Brivitia.Reglas.CuentasCorrientesPagos(da)
-            Dim ctp As New Pasar_a_SIGA(da)
+            Dim ctp As New SqlServer.Pasar_a_SIGA(da)
 
             'revisamos que no  Hayan pagos
             If ctp.GetPagos(periodo).Rows.Count > 0 Then
@@ -173,7 +173,7 @@ Public Class Expensas
             ' Each returned row names an account document by IdSucursal, IdTipoComprobante,
             ' Letra, CentroEmisor and NumeroComprobante. That document is loaded and removed
             ' through the account rules on the same da.
-            Dim rta As DataTable = ctp.BorraCtaCtePagos(periodo)
+            Dim rta As DataTable = ctp.CtaCtePagosaBorrar(periodo)
             For Each dr As DataRow In rta.Rows
                 ' The values are parsed from ToString. A DBNull becomes an empty string, Parse
                 ' throws, and the whole undo rolls back.

@@ -146,7 +146,7 @@ Public Class PersonasTarjetas
 
     Public Function GetTodos(tipoDocPersona As String, nroDocPersona As Long, activas As Boolean?) As System.Collections.Generic.List(Of Entidades.PersonasTarjetas)
 
-        Dim dt As DataTable = New SqlServer.PersonasTarjetas(da).PersonasTarjetas_GetAll(tipoDocPersona, nroDocPersona)
+        Dim dt As DataTable = New SqlServer.PersonasTarjetas(da).PersonasTarjetas_GetAll(tipoDocPersona, nroDocPersona, Nothing, Nothing, False, activas)
 
         Return CargaLista(dt, AddressOf CargarUno, AddressOf NewEntidad)
 
@@ -173,7 +173,7 @@ Public Class PersonasTarjetas
     End Function
 
     Public Function PersonasTarjetas_GetAll(tipoDocPersona As String, nroDocPersona As Long, FechaValidaDesde As Date, FechaValidaHasta As Date, Rango As Boolean) As System.Data.DataTable
-        Return NewSql(da).PersonasTarjetas_GetAll(tipoDocPersona, nroDocPersona, FechaValidaDesde, FechaValidaHasta, Rango)
+        Return NewSql(da).PersonasTarjetas_GetAll(tipoDocPersona, nroDocPersona, FechaValidaDesde, FechaValidaHasta, Rango, Nothing)
     End Function
 
     ''' <summary>

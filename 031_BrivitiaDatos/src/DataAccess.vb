@@ -150,6 +150,19 @@ Public Class DataAccess
         End Try
     End Function
 
+    ''' <summary>Runs a command of that type (a stored procedure by name, or text) with the values as its parameters, in order.</summary>
+    Public Function ExecuteNonQuery(ByVal texto As String, ByVal tipo As CommandType, ByVal valores() As Object) As Integer
+        Using cmd As DbCommand = CrearComando(texto)
+            cmd.CommandType = tipo
+            For Each valor As Object In valores
+                Dim parametro As DbParameter = cmd.CreateParameter()
+                parametro.Value = If(valor, DBNull.Value)
+                cmd.Parameters.Add(parametro)
+            Next
+            Return ExecuteNonQuery(cmd)
+        End Using
+    End Function
+
     Private Function CrearComando(ByVal sql As String) As DbCommand
         Dim cmd As DbCommand = _connection.CreateCommand()
         cmd.CommandText = sql

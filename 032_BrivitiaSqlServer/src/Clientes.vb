@@ -48,4 +48,21 @@ Partial Public Class Clientes
         Return Consultar(_da, SelectBuscador & " AND C.IdCliente = @id", "@todos", 1, "@id", idCliente)
     End Function
 
+    ''' <summary>Los builders que distinguen clientes de prospectos leen sólo clientes; éste no guarda el modo.</summary>
+    Public Sub New(ByVal da As DataAccess, ByVal modo As Brivitia.Entidades.Cliente.ModoClienteProspecto)
+        MyBase.New(da)
+    End Sub
+
+    ''' <summary>The columns of one client's data: code, name, document, address, phones, category and seller.</summary>
+    Private Const SelectUno As String = "SELECT C.IdCliente, C.CodigoCliente, C.NombreCliente, C.TipoDocCliente, C.NroDocCliente, C.Direccion," &
+        " C.Telefono, C.Celular, C.IdCategoria, C.IdVendedor FROM Clientes C"
+
+    Public Function Clientes_GUno(ByVal idCliente As Long) As DataTable
+        Return Consultar(_da, SelectUno & " WHERE C.IdCliente = @id", "@id", idCliente)
+    End Function
+
+    Public Function Clientes_GPorTipoYNroDocumento(ByVal tipoDoc As String, ByVal nroDoc As Long) As DataTable
+        Return Consultar(_da, SelectUno & " WHERE C.TipoDocCliente = @tipo AND C.NroDocCliente = @nro", "@tipo", tipoDoc, "@nro", nroDoc)
+    End Function
+
 End Class

@@ -20,4 +20,9 @@ Partial Public Class Proveedores
         Return Consultar(_da, "SELECT TOP 1 P.IdProveedor FROM Proveedores P WHERE P.CorreoElectronico = @correo ORDER BY P.IdProveedor", "@correo", correo)
     End Function
 
+    ''' <summary>The provider with that id: code, name and document.</summary>
+    Public Function Proveedores_G1(ByVal idProveedor As Long) As DataTable
+        Return Consultar(_da, "SELECT P.IdProveedor, P.CodigoProveedor, P.NombreProveedor, P.TipoDocProveedor, P.NroDocProveedor FROM Proveedores P WHERE P.IdProveedor = @id", "@id", idProveedor)
+    End Function
+
 End Class

@@ -67,4 +67,44 @@ Partial Public Class Clientes
         Return EjecutaConConexion(Function() New SqlServer.Clientes(da).GetCodigoMaximo(columna, "Clientes"))
     End Function
 
+    ''' <summary>The client with that id (code, name, document, address, phones, category), or an empty one.</summary>
+    Public Function GetUno(ByVal idCliente As Long) As Cliente
+        Return GetUno(idCliente, True, ModoCargaAdjunto.Ninguno)
+    End Function
+
+    ''' <summary>
+    ''' As GetUno(idCliente); conConexion False runs on the caller's open connection. Every mode loads the client's
+    ''' own data (no attachment is kept in this table).
+    ''' </summary>
+    Public Function GetUno(ByVal idCliente As Long, ByVal conConexion As Boolean, ByVal modo As ModoCargaAdjunto) As Cliente
+        Return CargaCliente(Function() New SqlServer.Clientes(da).Clientes_GUno(idCliente), conConexion)
+    End Function
+
+    Public Function _GetUno(ByVal idCliente As Long, ByVal conConexion As Boolean, ByVal modo As ModoCargaAdjunto) As Cliente
+        Return GetUno(idCliente, conConexion, modo)
+    End Function
+
+    ''' <summary>The client with that document, or Nothing when none has it.</summary>
+    Public Function GetUnoPorTipoYNroDocumento(ByVal tipoDoc As String, ByVal nroDoc As Long) As Cliente
+        Dim c As Cliente = CargaCliente(Function() New SqlServer.Clientes(da).Clientes_GPorTipoYNroDocumento(tipoDoc, nroDoc), True)
+        Return If(c.IdCliente = 0, Nothing, c)
+    End Function
+
+    Private Function CargaCliente(ByVal consulta As Func(Of DataTable), ByVal conConexion As Boolean) As Cliente
+        Dim cargar As Func(Of Cliente) = Function() CargaEntidad(Of Cliente)(consulta(),
+                                                    Sub(c, dr)
+                                                        c.IdCliente = CLng(dr("IdCliente"))
+                                                        c.CodigoCliente = If(IsDBNull(dr("CodigoCliente")), 0L, CLng(dr("CodigoCliente")))
+                                                        c.NombreCliente = dr("NombreCliente").ToString()
+                                                        c.TipoDocCliente = dr("TipoDocCliente").ToString()
+                                                        c.NroDocCliente = If(IsDBNull(dr("NroDocCliente")), 0L, CLng(dr("NroDocCliente")))
+                                                        c.Direccion = dr("Direccion").ToString()
+                                                        c.Telefono = dr("Telefono").ToString()
+                                                        c.Celular = dr("Celular").ToString()
+                                                        c.IdCategoria = If(IsDBNull(dr("IdCategoria")), 0, CInt(dr("IdCategoria")))
+                                                        c.Vendedor.IdEmpleado = If(IsDBNull(dr("IdVendedor")), 0, CInt(dr("IdVendedor")))
+                                                    End Sub, Function() New Cliente, AccionesSiNoExisteRegistro.Vacio, Nothing)
+        Return If(conConexion, EjecutaConConexion(cargar), cargar())
+    End Function
+
 End Class

@@ -36,4 +36,20 @@ Partial Public Class Proveedores
         Return ClientesContactos.PrimerId(EjecutaConConexion(Function() New SqlServer.Proveedores(da).Proveedores_GPorCorreo(correo)))
     End Function
 
+    ''' <summary>
+    ''' The provider with that id, or an empty one when it does not exist. conConexion False runs on the caller's open
+    ''' connection.
+    ''' </summary>
+    Public Function GetUno(ByVal idProveedor As Long, ByVal conConexion As Boolean) As Proveedor
+        Dim cargar As Func(Of Proveedor) = Function() CargaEntidad(Of Proveedor)(New SqlServer.Proveedores(da).Proveedores_G1(idProveedor),
+                                                    Sub(p, dr)
+                                                        p.IdProveedor = CLng(dr("IdProveedor"))
+                                                        p.CodigoProveedor = If(IsDBNull(dr("CodigoProveedor")), 0L, CLng(dr("CodigoProveedor")))
+                                                        p.NombreProveedor = dr("NombreProveedor").ToString()
+                                                        p.TipoDocProveedor = dr("TipoDocProveedor").ToString()
+                                                        p.NroDocProveedor = If(IsDBNull(dr("NroDocProveedor")), 0L, CLng(dr("NroDocProveedor")))
+                                                    End Sub, Function() New Proveedor, AccionesSiNoExisteRegistro.Vacio, Nothing)
+        Return If(conConexion, EjecutaConConexion(cargar), cargar())
+    End Function
+
 End Class

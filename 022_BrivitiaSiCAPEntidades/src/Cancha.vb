@@ -1,0 +1,30 @@
+''' <summary>
+''' A court, its type, capacity and the hours it can be used.
+''' </summary>
+<Serializable()>
+Public Class Cancha
+    Inherits Entidad
+
+    Public Enum Columnas
+        idCancha
+        NombreCancha
+        capacidad
+        habilitada
+        idTipoCancha
+        TipoCancha
+        horausoDesde
+        horausoHasta
+        DescripcionCancha
+        TurnosOtorgados
+    End Enum
+
+    Public Property idCancha As Integer
+    Public Property NombreCancha As String
+    Public Property capacidad As Integer
+    Public Property habilitada As Boolean
+    Public Property idTipoCancha As Integer
+    Public Property NombreTipoCancha As String
+    Public Property horausoDesde As String
+    Public Property horausoHasta As String
+
+End Class

@@ -1,0 +1,25 @@
+''' <summary>
+''' An infraction of the site's rules and its price.
+''' </summary>
+<Serializable()>
+Public Class Infraccion
+    Inherits Entidad
+
+    Public Enum Columnas
+        IdInfraccion
+        NombreInfraccion
+        IdTipoInfraccion
+        NombreTipoInfraccion
+        Precio
+        Activo
+        ID_INFRACCION
+        DESCRIPCION_INFRACCION
+    End Enum
+
+    Public Property IdInfraccion As Integer
+    Public Property NombreInfraccion As String
+    Public Property TipoInfraccion As New TipoInfraccion
+    Public Property Precio As Decimal
+    Public Property Activo As Boolean
+
+End Class

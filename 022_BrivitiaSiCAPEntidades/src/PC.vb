@@ -1,0 +1,22 @@
+''' <summary>
+''' A computer (by machine name) bound to a gatehouse.
+''' </summary>
+<Serializable()>
+Public Class PC
+    Inherits Entidad
+
+    Public Enum Columnas
+        NombrePC
+        idPorteria
+        Porteria
+        PermiteConectar
+        ConectaAutmaticamente
+        ConectaAutomticamente
+    End Enum
+
+    Public Property NombrePC As String
+    Public Property Porteria As New Porteria
+    Public Property PermiteConectar As Boolean
+    Public Property ConectaAutmaticamente As Boolean
+
+End Class

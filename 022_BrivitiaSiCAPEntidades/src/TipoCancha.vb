@@ -1,0 +1,17 @@
+''' <summary>
+''' A court type.
+''' </summary>
+<Serializable()>
+Public Class TipoCancha
+    Inherits Entidad
+
+    Public Enum Columnas
+        idTipoCancha
+        NombreTipoCancha
+        descripcion
+    End Enum
+
+    Public Property idTipoCancha As Integer
+    Public Property NombreTipoCancha As String
+
+End Class

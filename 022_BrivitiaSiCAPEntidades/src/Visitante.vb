@@ -1,0 +1,52 @@
+''' <summary>
+''' A visitor: document, contact data, photo and last access.
+''' </summary>
+<Serializable()>
+Public Class Visitante
+    Inherits Entidad
+
+    Public Enum Columnas
+        TipoDocVisitante
+        NroDocVisitante
+        NombreVisitante
+        Direccion
+        IdLocalidad
+        Telefono
+        Celular
+        CorreoElectronico
+        FechaNacimiento
+        FechaAlta
+        Observacion
+        Foto
+        FechaUltimoAcceso
+        Documento
+        ID_VISITANTE
+        NomVisitante
+        DirVisitante
+        CodLocalidad
+        NomLocalidad
+        TelVisitante
+        CelVisitante
+        EMaiVisitante
+        FecNacimiento
+        FecAlta
+        FecUltAcceso
+        CodUsuarioR
+    End Enum
+
+    Public Property TipoDocVisitante As New Brivitia.Entidades.TipoDocumento
+    Public Property NroDocVisitante As Long
+    Public Property NombreVisitante As String
+    Public Property Direccion As String
+    Public Property Localidad As New Brivitia.Entidades.Localidad
+    Public Property Telefono As String
+    Public Property Celular As String
+    Public Property CorreoElectronico As String
+    Public Property FechaNacimiento As Date
+    Public Property FechaAlta As Date
+    Public Property Observacion As String
+    Public Property Foto As System.Drawing.Image
+    Public Property FechaUltimoAcceso As Date
+    Public Property Activo As Boolean
+
+End Class

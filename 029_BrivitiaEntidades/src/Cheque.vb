@@ -1,0 +1,29 @@
+''' <summary>
+''' Cheque propio o de terceros, con su banco, fechas, importe y los movimientos de caja en que entró y salió.
+''' </summary>
+<Serializable()>
+Public Class Cheque
+    Inherits Entidad
+
+    Public Property Banco As New Banco
+    Public Property IdBancoSucursal As Integer
+    Public Property Localidad As New Localidad
+    Public Property NumeroCheque As Long
+    Public Property FechaEmision As Date
+    Public Property FechaCobro As Date
+    Public Property Titular As String
+    Public Property Importe As Decimal
+    Public Property Cliente As Cliente
+    Public Property Proveedor As Proveedor
+    Public Property CuentaBancaria As CuentaBancaria
+    Public Property EsPropio As Boolean
+    Public Property IdCajaIngreso As Integer
+    Public Property NroPlanillaIngreso As Integer
+    Public Property NroMovimientoIngreso As Integer
+    Public Property IdCajaEgreso As Integer
+    Public Property NroPlanillaEgreso As Integer
+    Public Property NroMovimientoEgreso As Integer
+    Public Property IdEstadoCheque As String
+    Public Property IdEstadoChequeAnt As String
+
+End Class

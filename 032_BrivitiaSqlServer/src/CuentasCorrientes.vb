@@ -1,0 +1,65 @@
+Imports Brivitia.Datos
+Imports Brivitia.Entidades
+
+''' <summary>
+''' SQL de la tabla CuentasCorrientes (comprobantes de la cuenta corriente de los clientes) y de las cuotas
+''' de cada comprobante (CuentasCorrientesPagos).
+''' </summary>
+Public Class CuentasCorrientes
+    Inherits Comunes
+
+    Public Sub New(ByVal da As DataAccess)
+        MyBase.New(da)
+    End Sub
+
+    ''' <summary>
+    ''' Graba un comprobante. Se guardan la clave, las fechas, el importe y el saldo, el cliente, vendedor y
+    ''' forma de pago, la observación, la referencia, la categoría y quién lo graba; el resto de los valores
+    ''' (medios de pago, vinculado, datos de exportación) no tiene columna en esta base.
+    ''' </summary>
+    Public Sub CuentasCorrientes_I(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String,
+                                   ByVal centroEmisor As Integer, ByVal numeroComprobante As Long, ByVal fecha As Date,
+                                   ByVal fechaVencimiento As Date, ByVal importeTotal As Decimal, ByVal idCliente As Long,
+                                   ByVal idVendedor As Integer, ByVal idFormasPago As Integer, ByVal observacion As String,
+                                   ByVal saldo As Decimal, ByVal descuentoRecargo As Decimal, ByVal importePesos As Decimal,
+                                   ByVal importeDolares As Decimal, ByVal importeTickets As Decimal, ByVal importeTarjetas As Decimal,
+                                   ByVal importeCheques As Decimal, ByVal importeTransfBancaria As Decimal,
+                                   ByVal idCuentaBancariaTransfBanc As Integer, ByVal importeRetenciones As Decimal,
+                                   ByVal usuario As String, ByVal idEstado As String, ByVal fechaActualizacion As Date,
+                                   ByVal idClienteCtaCte As Long, ByVal idCategoria As Integer, ByVal saldoCtaCte As Decimal,
+                                   ByVal metodoGrabacion As Entidad.MetodoGrabacion, ByVal idFuncion As String,
+                                   ByVal afectaCtaCte As Boolean, ByVal cantidadCuotas As Integer, ByVal cantidadComprobantes As Integer,
+                                   ByVal descuentoRecargoPorc As Decimal, ByVal referencia As String, ByVal idSucursalVinculado As Integer,
+                                   ByVal idTipoComprobanteVinculado As String, ByVal letraVinculado As String,
+                                   ByVal centroEmisorVinculado As Integer, ByVal numeroComprobanteVinculado As Long,
+                                   ByVal cotizacionDolar As Decimal, ByVal fechaTransferencia As Date?, ByVal fechaExportacion As Date?,
+                                   ByVal direccion As String, ByVal idLocalidad As Integer, ByVal ParamArray otros() As Object)
+        Ejecutar(_da, "INSERT INTO CuentasCorrientes (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, Fecha," &
+                 " FechaVencimiento, ImporteTotal, IdCliente, IdVendedor, IdFormasPago, Observacion, Saldo, Usuario, FechaActualizacion," &
+                 " IdCategoria, Referencia) VALUES (@suc, @tipo, @letra, @centro, @numero, @fecha, @vto, @importe, @cliente, @vendedor," &
+                 " @forma, @obs, @saldo, @usuario, @actualizacion, @categoria, @referencia)",
+                 "@suc", idSucursal, "@tipo", idTipoComprobante, "@letra", letra, "@centro", centroEmisor, "@numero", numeroComprobante,
+                 "@fecha", fecha, "@vto", fechaVencimiento, "@importe", importeTotal, "@cliente", idCliente, "@vendedor", idVendedor,
+                 "@forma", idFormasPago, "@obs", observacion, "@saldo", saldo, "@usuario", usuario, "@actualizacion", fechaActualizacion,
+                 "@categoria", idCategoria, "@referencia", referencia)
+    End Sub
+
+    ''' <summary>El comprobante con esa clave.</summary>
+    Public Function CuentasCorrientes_G1(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String,
+                                         ByVal centroEmisor As Integer, ByVal numeroComprobante As Long) As DataTable
+        Return Consultar(_da, "SELECT * FROM CuentasCorrientes WHERE IdSucursal = @suc AND IdTipoComprobante = @tipo AND Letra = @letra" &
+                         " AND CentroEmisor = @centro AND NumeroComprobante = @numero",
+                         "@suc", idSucursal, "@tipo", idTipoComprobante, "@letra", letra, "@centro", centroEmisor, "@numero", numeroComprobante)
+    End Function
+
+    ''' <summary>Borra el comprobante con esa clave y sus cuotas.</summary>
+    Public Sub CuentasCorrientes_D(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String,
+                                   ByVal centroEmisor As Integer, ByVal numeroComprobante As Long)
+        Dim pares() As Object = {"@suc", idSucursal, "@tipo", idTipoComprobante, "@letra", letra, "@centro", centroEmisor, "@numero", numeroComprobante}
+        Ejecutar(_da, "DELETE FROM CuentasCorrientesPagos WHERE IdSucursal = @suc AND IdTipoComprobante = @tipo AND Letra = @letra" &
+                 " AND CentroEmisor = @centro AND NumeroComprobante = @numero", pares)
+        Ejecutar(_da, "DELETE FROM CuentasCorrientes WHERE IdSucursal = @suc AND IdTipoComprobante = @tipo AND Letra = @letra" &
+                 " AND CentroEmisor = @centro AND NumeroComprobante = @numero", pares)
+    End Sub
+
+End Class
