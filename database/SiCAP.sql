@@ -3,7 +3,7 @@
 
 CREATE TABLE AccesosVisitantes (
     NrodocVisitante bigint NULL,
-    NumeroAcceso int NULL,
+    NumeroAcceso bigint NULL,
     TipoDocVisitante varchar(10) NULL
 );
 
@@ -20,7 +20,7 @@ CREATE TABLE AdicionalesLiquidacion (
 );
 
 CREATE TABLE AreasComunes (
-    IdAreaComun varchar(50) NULL,
+    IdAreaComun varchar(20) NULL,
     NombreAreaComun varchar(100) NULL
 );
 
@@ -38,17 +38,23 @@ CREATE TABLE Clientes (
     Celular varchar(100) NULL,
     CorreoElectronico varchar(100) NULL,
     Direccion varchar(100) NULL,
-    IdCliente int NULL,
+    IdCliente bigint NULL,
     IdLocalidad int NULL,
-    Nombrecliente varchar(100) NULL,
     NombrePropietario varchar(100) NULL,
+    NombreCliente varchar(100) NULL,
     NroDocCliente bigint NULL,
     NroDocumento bigint NULL,
     NroDocVendedor bigint NULL,
     Telefono varchar(100) NULL,
     TipoDocCliente varchar(10) NULL,
     TipoDocumento varchar(10) NULL,
-    TipoDocVendedor varchar(10) NULL
+    TipoDocVendedor varchar(10) NULL,
+    CodigoCliente bigint NULL,
+    WhatsApp varchar(50) NULL,
+    IdCategoria int NULL,
+    IdVendedor int NULL,
+    Activo bit NULL,
+    IdSucursal int NULL
 );
 
 CREATE TABLE ClientesDescuentosMarcas (
@@ -63,13 +69,13 @@ CREATE TABLE ComprasLiquidaciones (
     CentroEmisor int NULL,
     FechaLiquidacion datetime NULL,
     IdConcepto int NULL,
-    idProveedor int NULL,
+    idProveedor bigint NULL,
     IdSucursal int NULL,
     IdTipoComprobante varchar(50) NULL,
     ImporteALiquidar decimal(18, 2) NULL,
     Letra varchar(100) NULL,
     Liquidado bit NULL,
-    NumeroComprobante int NULL,
+    NumeroComprobante bigint NULL,
     PeriodoLiquidacion int NULL
 );
 
@@ -84,20 +90,50 @@ CREATE TABLE CuentasCorrientes (
     CentroEmisor int NULL,
     Fecha datetime NULL,
     FechaVencimiento datetime NULL,
-    IdCliente int NULL,
+    IdCliente bigint NULL,
     IdSucursal int NULL,
     IdTipoComprobante varchar(50) NULL,
     ImporteTotal decimal(18, 2) NULL,
     Letra varchar(100) NULL,
-    NumeroComprobante int NULL,
-    Saldo decimal(18, 2) NULL
+    NumeroComprobante bigint NULL,
+    Saldo decimal(18, 2) NULL,
+    IdVendedor int NULL,
+    IdFormasPago int NULL,
+    Observacion varchar(max) NULL,
+    Usuario varchar(50) NULL,
+    FechaActualizacion datetime NULL,
+    IdCategoria int NULL,
+    Referencia varchar(50) NULL,
+    IdEstadoComprobante varchar(20) NULL,
+    TipoDocCliente varchar(10) NULL,
+    NroDocCliente bigint NULL
 );
 
 CREATE TABLE CuentasCorrientesPagos (
     IdTipoComprobante varchar(50) NULL,
     IdTipoComprobante2 varchar(50) NULL,
-    NumeroComprobante int NULL,
-    NumeroComprobante2 int NULL
+    NumeroComprobante bigint NULL,
+    NumeroComprobante2 bigint NULL,
+    IdSucursal int NULL,
+    Letra varchar(10) NULL,
+    CentroEmisor int NULL,
+    Cuota int NULL,
+    FechaEmision datetime NULL,
+    FechaVencimiento datetime NULL,
+    ImporteCuota decimal(18, 2) NULL,
+    SaldoCuota decimal(18, 2) NULL,
+    IdFormasPago int NULL,
+    Observacion varchar(max) NULL,
+    Letra2 varchar(10) NULL,
+    CentroEmisor2 int NULL,
+    FechaVencimiento2 datetime NULL,
+    ImporteCuota2 decimal(18, 2) NULL,
+    FechaVencimiento3 datetime NULL,
+    ImporteCuota3 decimal(18, 2) NULL,
+    FechaVencimiento4 datetime NULL,
+    ImporteCuota4 decimal(18, 2) NULL,
+    FechaVencimiento5 datetime NULL,
+    ImporteCuota5 decimal(18, 2) NULL
 );
 
 CREATE TABLE DocumentosEmpresas (
@@ -105,14 +141,14 @@ CREATE TABLE DocumentosEmpresas (
     FechaDesde datetime NULL,
     FechaHasta datetime NULL,
     FechaIngreso datetime NULL,
-    IdDocumentoEmpresa int NULL,
-    IdProveedor int NULL,
+    IdDocumentoEmpresa bigint NULL,
+    IdProveedor bigint NULL,
     IdTipoDocumentoControl int NULL,
     IdUsuario varchar(50) NULL
 );
 
 CREATE TABLE DocumentosEmpresasPersonas (
-    IdDocumentoEmpresa int NULL,
+    IdDocumentoEmpresa bigint NULL,
     IdTipoDocumentoControl int NULL,
     NrodocPersona bigint NULL,
     TipoDocPersona varchar(10) NULL
@@ -123,7 +159,7 @@ CREATE TABLE DocumentosPersonas (
     FechaDesde datetime NULL,
     FechaHasta datetime NULL,
     FechaIngreso datetime NULL,
-    IdDocumentoPersona int NULL,
+    IdDocumentoPersona bigint NULL,
     IdTipoDocumentoControl int NULL,
     IdUsuario varchar(50) NULL,
     NroDocPersona bigint NULL,
@@ -143,10 +179,10 @@ CREATE TABLE Empleados (
 );
 
 CREATE TABLE Expensas (
-    CoefParticipacion decimal(18, 2) NULL,
+    CoefParticipacion decimal(18, 4) NULL,
     CuartoVto datetime NULL,
     ExpensasInmueble decimal(18, 2) NULL,
-    idCliente int NULL,
+    idCliente bigint NULL,
     IdExpensa int NULL,
     IdInmueble int NULL,
     ImporteCuartoVto decimal(18, 2) NULL,
@@ -155,6 +191,7 @@ CREATE TABLE Expensas (
     ImporteSegundoVto decimal(18, 2) NULL,
     ImporteTercerVto decimal(18, 2) NULL,
     NombrePropietario varchar(100) NULL,
+    NombreCliente varchar(100) NULL,
     PeriodoLiquidacion int NULL,
     PrimerVto datetime NULL,
     QuintoVto datetime NULL,
@@ -195,11 +232,11 @@ CREATE TABLE IngresosEgresos (
     Comentarios varchar(max) NULL,
     FechaEgreso datetime NULL,
     FechaIngreso datetime NULL,
-    IdAreaComun varchar(50) NULL,
-    IdCliente int NULL,
-    IdPorteriaEgreso int NULL,
-    IdPorteriaIngreso int NULL,
-    IdTipoAcceso varchar(50) NULL,
+    IdAreaComun varchar(20) NULL,
+    IdCliente bigint NULL,
+    IdPorteriaEgreso varchar(20) NULL,
+    IdPorteriaIngreso varchar(20) NULL,
+    IdTipoAcceso varchar(20) NULL,
     IdUsuario varchar(50) NULL,
     Kilos decimal(18, 2) NULL,
     LogIngreso varchar(max) NULL,
@@ -207,8 +244,8 @@ CREATE TABLE IngresosEgresos (
     NroDocEntrevistante bigint NULL,
     NroDocPersona bigint NULL,
     NroDocResponsable bigint NULL,
-    NroRemito int NULL,
-    NumeroIngresoEgreso int NULL,
+    NroRemito bigint NULL,
+    NumeroIngresoEgreso bigint NULL,
     PatenteVehiculoEgreso varchar(100) NULL,
     PatenteVehiculoIngreso varchar(100) NULL,
     TipoDocAutorizante varchar(10) NULL,
@@ -218,12 +255,12 @@ CREATE TABLE IngresosEgresos (
 );
 
 CREATE TABLE Inmuebles (
-    CoefParticipacion decimal(18, 2) NULL,
+    CoefParticipacion decimal(18, 4) NULL,
     Direccion varchar(100) NULL,
     IdInmueble int NULL,
-    IdSector varchar(50) NULL,
-    IdTipoInmueble varchar(50) NULL,
-    NumeroCatastro int NULL,
+    IdSector varchar(20) NULL,
+    IdTipoInmueble varchar(20) NULL,
+    NumeroCatastro varchar(50) NULL,
     PagaExpensas bit NULL,
     Superficie decimal(18, 2) NULL
 );
@@ -236,7 +273,7 @@ CREATE TABLE InmueblesAdicionales (
 
 CREATE TABLE InmueblesPropietarios (
     Expensas bit NULL,
-    IdCliente int NULL,
+    IdCliente bigint NULL,
     IdInmueble int NULL,
     NombrePropietario varchar(100) NULL
 );
@@ -249,7 +286,7 @@ CREATE TABLE Liquidaciones (
 
 CREATE TABLE LiquidacionesDetalle (
     IdConcepto int NULL,
-    IdProveedor int NULL,
+    IdProveedor bigint NULL,
     IdRubroConcepto int NULL,
     ImporteConcepto decimal(18, 2) NULL,
     ImprimeProveedor bit NULL,
@@ -261,7 +298,7 @@ CREATE TABLE LiquidacionesDetalle (
 
 CREATE TABLE Localidades (
     IdLocalidad int NULL,
-    IdProvincia int NULL,
+    IdProvincia varchar(10) NULL,
     NombreLocalidad varchar(100) NULL
 );
 
@@ -277,7 +314,8 @@ CREATE TABLE MarcasVehiculos (
 
 CREATE TABLE ModelosVehiculos (
     IdModeloVehiculo int NULL,
-    NombreModeloVehiculo varchar(100) NULL
+    NombreModeloVehiculo varchar(100) NULL,
+    IdMarcaVehiculo int NULL
 );
 
 CREATE TABLE MotivosIngreso (
@@ -288,7 +326,7 @@ CREATE TABLE MotivosIngreso (
 
 CREATE TABLE MovimientosInfracciones (
     Fecha datetime NULL,
-    idCliente int NULL,
+    idCliente bigint NULL,
     IdMovimientoInfraccion int NULL,
     ImporteTotal decimal(18, 2) NULL,
     NroDocVisitante bigint NULL,
@@ -300,7 +338,7 @@ CREATE TABLE MovimientosInfracciones (
 );
 
 CREATE TABLE MovimientosInfraccionesDetalles (
-    Cantidad int NULL,
+    Cantidad decimal(18, 2) NULL,
     IdInfraccion int NULL,
     IdMovimientoInfraccion int NULL,
     ImporteTotal decimal(18, 2) NULL,
@@ -317,15 +355,16 @@ CREATE TABLE MovimientosLiquidaciones (
     CentroEmisor int NULL,
     FechaLiquidacion datetime NULL,
     IdConcepto int NULL,
-    idProveedor int NULL,
+    idProveedor bigint NULL,
     IdSucursal int NULL,
     IdTipoComprobante varchar(50) NULL,
     ImporteALiquidar decimal(18, 2) NULL,
     Letra varchar(100) NULL,
     Liquidado bit NULL,
-    NumeroComprobante int NULL,
-    Orden int NULL,
-    PeriodoLiquidacion int NULL
+    NumeroComprobante bigint NULL,
+    Orden bigint NULL,
+    PeriodoLiquidacion int NULL,
+    OrdenLiquidacion int NULL
 );
 
 CREATE TABLE MovimientosServicios (
@@ -342,17 +381,17 @@ CREATE TABLE Novedades (
     FechaAlta datetime NULL,
     FechaEstado datetime NULL,
     FechaNovedad datetime NULL,
-    idAreaComun varchar(50) NULL,
-    IdEstadoNovedad varchar(50) NULL,
+    idAreaComun varchar(20) NULL,
+    IdEstadoNovedad varchar(20) NULL,
     IdNovedad int NULL,
-    IdPorteria int NULL,
+    IdPorteria varchar(20) NULL,
     Observacion varchar(max) NULL,
     Usuario varchar(100) NULL,
     UsuarioAsignado varchar(100) NULL
 );
 
 CREATE TABLE NovedadesEstados (
-    IdEstadoNovedad varchar(50) NULL,
+    IdEstadoNovedad varchar(20) NULL,
     NombreEstadoNovedad varchar(100) NULL,
     Posicion int NULL,
     SolicitaUsuario bit NULL
@@ -360,7 +399,7 @@ CREATE TABLE NovedadesEstados (
 
 CREATE TABLE PCs (
     ConectaAutmaticamente bit NULL,
-    IdPorteria int NULL,
+    IdPorteria varchar(20) NULL,
     NombrePC varchar(100) NULL,
     PermiteConectar bit NULL
 );
@@ -374,10 +413,10 @@ CREATE TABLE Personas (
     FechaNacimiento datetime NULL,
     FechaVtoInduccSeguridad datetime NULL,
     Foto varbinary(max) NULL,
-    IdAreaComun varchar(50) NULL,
+    IdAreaComun varchar(20) NULL,
     IdLocalidad int NULL,
-    IdProveedor int NULL,
-    IdTipoAcceso varchar(50) NULL,
+    IdProveedor bigint NULL,
+    IdTipoAcceso varchar(20) NULL,
     NombrePersona varchar(100) NULL,
     NroDocPersona bigint NULL,
     NroDocProveedor bigint NULL,
@@ -408,27 +447,31 @@ CREATE TABLE PersonasTarjetas (
 );
 
 CREATE TABLE Porterias (
-    IdPorteria int NULL,
+    IdPorteria varchar(20) NULL,
     NombrePorteria varchar(100) NULL
 );
 
 CREATE TABLE Propietarios (
-    Activo bit NULL
+    Activo bit NULL,
+    IdCliente bigint NULL
 );
 
 CREATE TABLE Proveedores (
     Celular varchar(100) NULL,
-    IdProveedor int NULL,
+    IdProveedor bigint NULL,
     NombreProveedor varchar(100) NULL,
     NroDocPersona bigint NULL,
     NroDocProveedor bigint NULL,
     Telefono varchar(100) NULL,
     TipoDocPersona varchar(10) NULL,
-    TipoDocProveedor varchar(10) NULL
+    TipoDocProveedor varchar(10) NULL,
+    CodigoProveedor bigint NULL,
+    WhatsApp varchar(50) NULL,
+    CorreoElectronico varchar(100) NULL
 );
 
 CREATE TABLE Provincias (
-    IdProvincia int NULL,
+    IdProvincia varchar(10) NULL,
     NombreProvincia varchar(100) NULL
 );
 
@@ -443,7 +486,7 @@ CREATE TABLE RubrosServiciosEmbarcaciones (
 );
 
 CREATE TABLE Sectores (
-    IdSector varchar(50) NULL,
+    IdSector varchar(20) NULL,
     NombreSector varchar(100) NULL
 );
 
@@ -472,7 +515,7 @@ CREATE TABLE TipoCancha (
 CREATE TABLE TiposAccesos (
     ControlaVtoInduccSeg bit NULL,
     EsEmpleado bit NULL,
-    IdtipoAcceso varchar(50) NULL,
+    IdtipoAcceso varchar(20) NULL,
     ImprimePaseVisita bit NULL,
     IndicaProveedor bit NULL,
     NecesitaAutorizacion bit NULL,
@@ -482,7 +525,7 @@ CREATE TABLE TiposAccesos (
 );
 
 CREATE TABLE TiposAccesosDocumentos (
-    IdTipoAcceso varchar(50) NULL,
+    IdTipoAcceso varchar(20) NULL,
     IdTipoDocumentoControl int NULL,
     Obligatorio bit NULL
 );
@@ -490,14 +533,18 @@ CREATE TABLE TiposAccesosDocumentos (
 CREATE TABLE TiposAccesosImagenes (
     ColorFuente varchar(100) NULL,
     Foto varbinary(max) NULL,
-    IdTipoAcceso varchar(50) NULL,
+    IdTipoAcceso varchar(20) NULL,
     IdTipoAccesoImagen int NULL
 );
 
 CREATE TABLE TiposComprobantes (
     DescripcionAbrev varchar(100) NULL,
     Grupo varchar(100) NULL,
-    IdTipoComprobante varchar(50) NULL
+    IdTipoComprobante varchar(50) NULL,
+    EsPreElectronico bit NULL,
+    EsAnticipo bit NULL,
+    EsRecibo bit NULL,
+    GrabaLibro bit NULL
 );
 
 CREATE TABLE TiposDocumentosControl (
@@ -512,7 +559,7 @@ CREATE TABLE TiposInfracciones (
 );
 
 CREATE TABLE TiposInmuebles (
-    IdTipoInmueble varchar(50) NULL,
+    IdTipoInmueble varchar(20) NULL,
     NombreTipoInmueble varchar(100) NULL
 );
 
@@ -520,7 +567,7 @@ CREATE TABLE TurnoCancha (
     fechaturno datetime NULL,
     horario varchar(10) NULL,
     idCancha int NULL,
-    idCliente int NULL,
+    idCliente bigint NULL,
     NroDocSocio bigint NULL,
     NroDocVisitante bigint NULL,
     TipoDocSocio varchar(10) NULL,
@@ -534,10 +581,10 @@ CREATE TABLE Vehiculos (
     EstaAdentro bit NULL,
     FechaUltimoEgreso datetime NULL,
     FechaUltimoIngreso datetime NULL,
-    IdCliente int NULL,
+    IdCliente bigint NULL,
     IdMarcaVehiculo int NULL,
     IdModeloVehiculo int NULL,
-    IdTipoAcceso varchar(50) NULL,
+    IdTipoAcceso varchar(20) NULL,
     NroDocPersona bigint NULL,
     NroDocVisitante bigint NULL,
     PatenteVehiculo varchar(100) NULL,
@@ -572,12 +619,74 @@ CREATE TABLE VisitasTrabajos (
     IdMotivoIngreso int NULL,
     IdUsuario varchar(50) NULL,
     NroDocPersona bigint NULL,
-    NumeroVisitaTrabajo int NULL,
+    NumeroVisitaTrabajo bigint NULL,
     TipoDocPersona varchar(10) NULL
 );
 
 CREATE TABLE VisitasTrabajosPersonas (
     NrodocPersona bigint NULL,
-    NumeroVisitaTrabajo int NULL,
+    NumeroVisitaTrabajo bigint NULL,
     TipoDocPersona varchar(10) NULL
 );
+
+-- The vehicle entry log of the vehicle gate (Brivitia.SiCAP.SqlServer.Accesos) and the document types of
+-- people and providers (Brivitia.Reglas.TiposDocumento).
+CREATE TABLE Accesos (
+    NumeroAcceso bigint NOT NULL PRIMARY KEY,
+    PatenteVehiculo varchar(100) NULL,
+    FechaIngreso datetime NULL,
+    FechaEgreso datetime NULL,
+    PorteriaIngreso varchar(20) NULL,
+    IdPorteriaEgreso varchar(20) NULL,
+    Comentarios varchar(max) NULL,
+    IdAreaComun varchar(20) NULL,
+    CantidadPersonas int NULL,
+    TipoAcceso varchar(20) NULL,
+    IdCliente bigint NULL,
+    Carga varchar(100) NULL,
+    NroRemito bigint NULL,
+    Kilos decimal(18, 2) NULL,
+    TipoDocVisitanteEntrevistante varchar(10) NULL,
+    NroDocVisitanteEntrevistante bigint NULL,
+    IdPropietarioAutorizante bigint NULL
+);
+
+CREATE TABLE TiposDocumento (
+    TipoDocumento varchar(10) NOT NULL PRIMARY KEY,
+    NombreTipoDocumento varchar(50) NULL,
+    EsAutoincremental bit NOT NULL DEFAULT 0
+);
+
+-- Reference data a new install starts from: document types, the town, the main gatehouse (the plant gate's
+-- checks name it PRINCIPAL), the common areas, the access types, the lot type and sector, the late-payment
+-- interest that the settlement bills as extra charge 100, and the voucher types of the owners' accounts.
+INSERT INTO TiposDocumento (TipoDocumento, NombreTipoDocumento) VALUES ('DNI', 'Documento Nacional de Identidad');
+INSERT INTO TiposDocumento (TipoDocumento, NombreTipoDocumento) VALUES ('CUIT', 'Clave Única de Identificación Tributaria');
+INSERT INTO TiposDocumento (TipoDocumento, NombreTipoDocumento) VALUES ('PAS', 'Pasaporte');
+INSERT INTO Localidades (IdLocalidad, NombreLocalidad, IdProvincia) VALUES (1, 'Rosario', 'SF');
+INSERT INTO Provincias (IdProvincia, NombreProvincia) VALUES ('SF', 'Santa Fe');
+INSERT INTO Porterias (IdPorteria, NombrePorteria) VALUES ('PRINCIPAL', 'Principal');
+INSERT INTO AreasComunes (IdAreaComun, NombreAreaComun) VALUES ('BARRIO', 'Barrio');
+INSERT INTO AreasComunes (IdAreaComun, NombreAreaComun) VALUES ('PLANTA', 'Planta');
+INSERT INTO TiposAccesos (IdtipoAcceso, NombreTipoAcceso, NecesitaAutorizacion, NecesitaEntrevista, SolicitaDatosCarga, IndicaProveedor, EsEmpleado, ImprimePaseVisita, ControlaVtoInduccSeg)
+VALUES ('PROPIETARIO', 'Propietario', 0, 0, 0, 0, 0, 0, 0);
+INSERT INTO TiposAccesos (IdtipoAcceso, NombreTipoAcceso, NecesitaAutorizacion, NecesitaEntrevista, SolicitaDatosCarga, IndicaProveedor, EsEmpleado, ImprimePaseVisita, ControlaVtoInduccSeg)
+VALUES ('VISITA', 'Visita', 1, 1, 0, 0, 0, 1, 0);
+INSERT INTO TiposAccesos (IdtipoAcceso, NombreTipoAcceso, NecesitaAutorizacion, NecesitaEntrevista, SolicitaDatosCarga, IndicaProveedor, EsEmpleado, ImprimePaseVisita, ControlaVtoInduccSeg)
+VALUES ('CONTRATISTA', 'Contratista', 0, 0, 1, 1, 0, 0, 1);
+INSERT INTO TiposAccesos (IdtipoAcceso, NombreTipoAcceso, NecesitaAutorizacion, NecesitaEntrevista, SolicitaDatosCarga, IndicaProveedor, EsEmpleado, ImprimePaseVisita, ControlaVtoInduccSeg)
+VALUES ('EMPLEADO', 'Empleado', 0, 0, 0, 0, 1, 0, 1);
+INSERT INTO TiposInmuebles (IdTipoInmueble, NombreTipoInmueble) VALUES ('CASA', 'Casa');
+INSERT INTO Sectores (IdSector, NombreSector) VALUES ('NORTE', 'Norte');
+INSERT INTO AdicionalesLiquidacion (IdAdicional, NombreAdicional, Monto, Activo, ImprimeVoucher, CantidadMeses, ModificaImporte, CantidadCuotas, CuotaActual)
+VALUES (100, 'Interés punitorio', 0, 1, 0, 0, 0, NULL, NULL);
+INSERT INTO TiposComprobantes (IdTipoComprobante, DescripcionAbrev, Grupo, EsPreElectronico, EsAnticipo, EsRecibo, GrabaLibro) VALUES ('EXPENSA', 'Expensa', 'EXPENSA', 0, 0, 0, 0);
+INSERT INTO TiposComprobantes (IdTipoComprobante, DescripcionAbrev, Grupo, EsPreElectronico, EsAnticipo, EsRecibo, GrabaLibro) VALUES ('RECIBO', 'Recibo', 'RECIBO', 0, 0, 1, 0);
+INSERT INTO TiposComprobantes (IdTipoComprobante, DescripcionAbrev, Grupo, EsPreElectronico, EsAnticipo, EsRecibo, GrabaLibro) VALUES ('CONVENIO', 'Convenio', 'CONVENIO', 0, 0, 0, 0);
+
+-- The menu of Brivitia.SiCAP.Win: one row per screen that no other screen opens, granted to the role ADMIN.
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla) VALUES ('Expensas', 'Expensas', 'Lotes, propietarios y expensas', 1, 0, 1, 1, NULL, 40, NULL, NULL);
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla) VALUES ('SaldosCtaCteClientes', 'Cuenta corriente de propietarios', 'Saldos de cuenta corriente con el detalle de expensas', 0, 1, 1, 1, 'Expensas', 48, 'Brivitia.SiCAP.Win', 'InfCtaCteDetalleClientesDesgloseExpensas');
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla) VALUES ('Tarjetas', 'Tarjetas', 'Tarjetas y credenciales', 1, 0, 1, 1, NULL, 30, NULL, NULL);
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla) VALUES ('AsociacionTarjetaTemporales', 'Tarjetas temporales', 'Asociación de tarjetas temporales a personas', 0, 1, 1, 1, 'Tarjetas', 31, 'Brivitia.SiCAP.Win', 'AsociacionTarjetaTemporales');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) SELECT 'ADMIN', Id FROM Funciones WHERE Archivo = 'Brivitia.SiCAP.Win' OR EsMenu = 1;

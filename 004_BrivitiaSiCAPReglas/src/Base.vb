@@ -20,8 +20,12 @@ Public Class Base
         End Get
     End Property
 
-    ''' <summary>The DataAccess of this rule (the connection named by cadena is the program's one).</summary>
+    ''' <summary>
+    ''' The DataAccess of this rule (the connection named by cadena is the program's one); a rule made without one gets
+    ''' its own on first use.
+    ''' </summary>
     Protected Function DataServer(Optional ByVal cadena As String = Nothing) As DataAccess
+        If da Is Nothing Then da = New DataAccess()
         Return da
     End Function
 

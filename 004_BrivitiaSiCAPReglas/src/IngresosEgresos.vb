@@ -155,24 +155,24 @@ Public Class IngresosEgresos
             .AccesoPermitido = Boolean.Parse(dr(Entidades.IngresoEgreso.Columnas.AccesoPermitido.ToString()).ToString())
             .LogIngreso = dr(Entidades.IngresoEgreso.Columnas.LogIngreso.ToString()).ToString()
             .IdUsuario = dr(Entidades.IngresoEgreso.Columnas.IdUsuario.ToString()).ToString()
-            .PorteriaIngreso = (New Porterias()).GetUna(dr(Entidades.IngresoEgreso.Columnas.PorteriaIngreso.ToString()).ToString())
-            .IdPorteriaEgreso = dr(Entidades.IngresoEgreso.Columnas.PorteriaEgreso.ToString()).ToString()
+            .PorteriaIngreso = (New Porterias()).GetUna(dr(Entidades.IngresoEgreso.Columnas.IdPorteriaIngreso.ToString()).ToString())
+            .IdPorteriaEgreso = dr(Entidades.IngresoEgreso.Columnas.IdPorteriaEgreso.ToString()).ToString()
 
-            .IdAreaComun = dr(Entidades.IngresoEgreso.Columnas.AreaComun.ToString()).ToString()
+            .IdAreaComun = dr(Entidades.IngresoEgreso.Columnas.IdAreaComun.ToString()).ToString()
 
 
-            If Not String.IsNullOrEmpty(dr(Entidades.IngresoEgreso.Columnas.PorteriaEgreso.ToString()).ToString()) Then
-                .IdPorteriaEgreso = dr(Entidades.Acceso.Columnas.porteriaEgreso.ToString()).ToString()
+            If Not String.IsNullOrEmpty(dr(Entidades.IngresoEgreso.Columnas.IdPorteriaEgreso.ToString()).ToString()) Then
+                .IdPorteriaEgreso = dr(Entidades.IngresoEgreso.Columnas.IdPorteriaEgreso.ToString()).ToString()
             End If
-            .TipoAcceso = (New TiposAccesos()).GetUno(dr(Entidades.IngresoEgreso.Columnas.TipoAcceso.ToString()).ToString())
+            .TipoAcceso = (New TiposAccesos()).GetUno(dr(Entidades.IngresoEgreso.Columnas.IdTipoAcceso.ToString()).ToString())
             .Personas = (New Personas()).GetPersonasPorAcceso(.NumeroIngresoEgreso)
             .Carga = dr(Entidades.IngresoEgreso.Columnas.Carga.ToString()).ToString()
             If Not String.IsNullOrEmpty(dr(Entidades.IngresoEgreso.Columnas.NroRemito.ToString()).ToString()) Then
                 .NroRemito = Long.Parse(dr(Entidades.IngresoEgreso.Columnas.NroRemito.ToString()).ToString())
             End If
-            .IdAreaComun = dr(Entidades.IngresoEgreso.Columnas.AreaComun.ToString()).ToString()
-            If Not String.IsNullOrEmpty(dr(Entidades.IngresoEgreso.Columnas.TipoDocumentoEntrevistante.ToString()).ToString()) Then
-                .Entrevistante = (New Personas()).GetUno(dr(Entidades.IngresoEgreso.Columnas.TipoDocumentoEntrevistante.ToString()).ToString(), Long.Parse(dr(Entidades.IngresoEgreso.Columnas.NroDocPersona.ToString()).ToString()))
+            .IdAreaComun = dr(Entidades.IngresoEgreso.Columnas.IdAreaComun.ToString()).ToString()
+            If Not String.IsNullOrEmpty(dr(Entidades.IngresoEgreso.Columnas.TipoDocEntrevistante.ToString()).ToString()) Then
+                .Entrevistante = (New Personas()).GetUno(dr(Entidades.IngresoEgreso.Columnas.TipoDocEntrevistante.ToString()).ToString(), Long.Parse(dr(Entidades.IngresoEgreso.Columnas.NroDocEntrevistante.ToString()).ToString()))
             End If
 
             If Not String.IsNullOrEmpty(dr(Entidades.IngresoEgreso.Columnas.TipoDocAutorizante.ToString()).ToString()) Then

@@ -44,16 +44,12 @@ Public Class InmueblesPropietarios
         EjecutaSP(entidad, TipoSP._U)
     End Sub
 
-    ''' <summary>
-    ''' Search and listing go through the SqlServer.Novedades class, not through
-    ''' SqlServer.InmueblesPropietarios.
-    ''' </summary>
     Public Overrides Function Buscar(entidad As Entidades.Buscar) As DataTable
-        Return New Brivitia.SiCAP.SqlServer.Novedades(da).Buscar(entidad.Columna, entidad.Valor.ToString)
+        Return New Brivitia.SiCAP.SqlServer.InmueblesPropietarios(da).Buscar(entidad.Columna, entidad.Valor.ToString)
     End Function
 
     Public Overrides Function GetAll() As DataTable
-        Return New Brivitia.SiCAP.SqlServer.Novedades(da).Novedades_GA
+        Return New Brivitia.SiCAP.SqlServer.InmueblesPropietarios(da).InmueblesPropietarios_GA
     End Function
 
 #End Region

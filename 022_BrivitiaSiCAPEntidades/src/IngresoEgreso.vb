@@ -22,17 +22,18 @@ Public Class IngresoEgreso
         AccesoPermitido
         LogIngreso
         IdUsuario
-        PorteriaIngreso
-        PorteriaEgreso
-        AreaComun
-        TipoAcceso
+        IdPorteriaIngreso
+        IdPorteriaEgreso
+        IdAreaComun
+        IdTipoAcceso
         Carga
         NroRemito
         Kilos
-        TipoDocumentoEntrevistante
+        TipoDocEntrevistante
         TipoDocAutorizante
         NroDocAutorizante
         idCliente
+        NroDocEntrevistante
     End Enum
 
     Public Property NumeroIngresoEgreso As Long

@@ -17,7 +17,7 @@ namespace SqlServerStandIn
         const string Server = "Host=127.0.0.1;Port=5432;Username=postgres;Password=postgres;Pooling=false";
 
         // SQL Server's answers that PostgreSQL gives only with these:
-        //  text + text concatenates; text compared with a number converts the text (as SQL Server does); bit compared with or set from 0/1; ROUND(x, n[, truncate]) on
+        //  text + text concatenates; text compared with a number converts the text (as SQL Server does); a number LIKE a pattern compares its digits; bit compared with or set from 0/1; ROUND(x, n[, truncate]) on
         //  float; LEFT/RIGHT of a number; a datetime difference converted to float gives days; INFORMATION_SCHEMA keeps the
         //  names as the scripts wrote them and SQL Server's type names.
         const string Compat = @"
@@ -39,6 +39,14 @@ CREATE FUNCTION standin_textint4eq(text, integer) RETURNS boolean LANGUAGE sql I
 CREATE FUNCTION standin_int4texteq(integer, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1 = $2::bigint';
 CREATE OPERATOR = (LEFTARG = text, RIGHTARG = integer, FUNCTION = standin_textint4eq, COMMUTATOR = =);
 CREATE OPERATOR = (LEFTARG = integer, RIGHTARG = text, FUNCTION = standin_int4texteq, COMMUTATOR = =);
+CREATE FUNCTION standin_numlike(numeric, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1::text ILIKE $2';
+CREATE FUNCTION standin_numnotlike(numeric, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1::text NOT ILIKE $2';
+CREATE OPERATOR ~~* (LEFTARG = numeric, RIGHTARG = text, FUNCTION = standin_numlike);
+CREATE OPERATOR !~~* (LEFTARG = numeric, RIGHTARG = text, FUNCTION = standin_numnotlike);
+CREATE FUNCTION standin_boollike(boolean, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1::integer::text ILIKE $2';
+CREATE OPERATOR ~~* (LEFTARG = boolean, RIGHTARG = text, FUNCTION = standin_boollike);
+CREATE FUNCTION standin_fechalike(timestamp, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1::text ILIKE $2';
+CREATE OPERATOR ~~* (LEFTARG = timestamp, RIGHTARG = text, FUNCTION = standin_fechalike);
 UPDATE pg_cast SET castcontext = 'a' WHERE castsource = 'integer'::regtype AND casttarget = 'boolean'::regtype;
 CREATE FUNCTION round(double precision, integer) RETURNS double precision LANGUAGE sql IMMUTABLE AS 'SELECT round($1::numeric, $2)::double precision';
 CREATE FUNCTION round(double precision, integer, integer) RETURNS double precision LANGUAGE sql IMMUTABLE
