@@ -6,7 +6,8 @@ set -u
 cd "$(dirname "$0")"
 case "${1:-}" in
   siclub) exe=Brivitia.SiClub.Win.exe; db=siclub; scripts="database/Brivitia.sql database/SiClub.sql" ;;
-  *) echo "usage: bash start.sh siclub"; exit 2 ;;
+  sicap) exe=Brivitia.SiCAP.Win.exe; db=sicap; scripts="database/Brivitia.sql database/SiCAP.sql" ;;
+  *) echo "usage: bash start.sh siclub|sicap"; exit 2 ;;
 esac
 bash .ci/setup.sh || exit 1
 bash .ci/postgres.sh || exit 1

@@ -19,11 +19,7 @@ Public Class ModelosVehiculos
 
     Public Overrides Sub Insertar(ByVal entidad As Entidades.Entidad)
         Dim o As ModeloVehiculo = CType(entidad, ModeloVehiculo)
-        EjecutaConTransaccion(Sub()
-                                  Dim sql As New SqlServer.ModelosVehiculos(da)
-                                  o.IdModeloVehiculo = sql.ModelosVehiculos_GetIdMaximo() + 1
-                                  sql.ModelosVehiculos_I(o.IdModeloVehiculo, o.NombreModeloVehiculo, o.MarcaVehiculo.IdMarcaVehiculo)
-                              End Sub)
+        EjecutaConTransaccion(Sub() Call New SqlServer.ModelosVehiculos(da).ModelosVehiculos_I(o.IdModeloVehiculo, o.NombreModeloVehiculo, o.MarcaVehiculo.IdMarcaVehiculo))
     End Sub
 
     Public Overrides Sub Actualizar(ByVal entidad As Entidades.Entidad)
@@ -42,6 +38,11 @@ Public Class ModelosVehiculos
 
     Public Overrides Function GetAll() As DataTable
         Return EjecutaConConexion(Function() New SqlServer.ModelosVehiculos(da).ModelosVehiculos_GA())
+    End Function
+
+    ''' <summary>The highest model number, 0 when there is none (the detail screen numbers a new model with the next one).</summary>
+    Public Function GetIdMaximo() As Integer
+        Return EjecutaConConexion(Function() New SqlServer.ModelosVehiculos(da).ModelosVehiculos_GetIdMaximo())
     End Function
 
     Public Function GetAllPorMarca(ByVal idMarcaVehiculo As Integer) As DataTable

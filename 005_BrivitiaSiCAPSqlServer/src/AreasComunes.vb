@@ -10,7 +10,7 @@ Public Class AreasComunes
         MyBase.New(da)
     End Sub
 
-    Private Const SelectTexto As String = "SELECT AC.IdAreaComun, AC.NombreAreaComun, AC.NombreAreaComun AS Descripcion FROM AreasComunes AC"
+    Private Const SelectTexto As String = "SELECT AC.IdAreaComun, AC.NombreAreaComun FROM AreasComunes AC"
 
     Public Function AreasComunes_GA() As DataTable
         Return Consultar(_da, SelectTexto & " ORDER BY AC.NombreAreaComun")

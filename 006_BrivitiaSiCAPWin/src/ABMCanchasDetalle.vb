@@ -37,7 +37,7 @@ Public Class ABMCanchasDetalle
 #If SICLUB Then
         If Me.StateForm = StateForm.Insertar Then
 #Else
-        If Me.StateForm = Enumeradores.StateForm.Load Then
+        If Me.StateForm = StateForm.Load Then
 #End If
             ' Runs after BindearControles, so new courts get these values over the bound ones.
             CargarValoresIniciales()

@@ -27,7 +27,7 @@ Public Class ABMTipoCanchaDetalle
         BindearControles(_entidad)
 
         ' Only new types get a proposed code; edits keep the bound values.
-        If Me.StateForm = Reglas.StateForm.Insert Then
+        If Me.StateForm = StateForm.Insert Then
             CargarValoresIniciales()
             Me.txtNombreTipoCancha.Focus()
         End If

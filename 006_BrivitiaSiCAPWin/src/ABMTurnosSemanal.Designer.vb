@@ -3,7 +3,7 @@ Namespace Brivitia.SiCAP.Win
 #End If
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ABMTurnosSemanal
-  Inherits Brivitia.Win.BaseDetalle
+  Inherits BaseDetalle
 
   'Form overrides dispose to clean up the component list.
   <System.Diagnostics.DebuggerNonUserCode()> _

@@ -8,7 +8,7 @@ Imports Infragistics.Win.UltraWinGrid
 Namespace Brivitia.SiCAP.Win
 #End If
 Public Class ABMTurnosSemanal
-  Inherits Brivitia.Win.BaseDetalle
+  Inherits BaseDetalle
   Private _publicos As Publicos
   Public idCancha As Integer
   Public fechaDesde As DateTime

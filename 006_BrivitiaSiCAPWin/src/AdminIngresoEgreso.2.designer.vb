@@ -1,6 +1,6 @@
 Namespace Brivitia.SiCAP.Win
 Partial Class AdminIngresoEgreso
-    Inherits Brivitia.Win.BaseDetalle
+    Inherits BaseDetalle
 
     Friend WithEvents Label3 As Brivitia.Controles.Label
     Friend WithEvents cmbTipoDocPersona As Brivitia.Controles.ComboBox

@@ -320,7 +320,7 @@ Partial Public Class AdminIngresoEgreso
             ' the person must then be found with the search.
             Dim obj As New PersonasDetalle(New SiCAP.Entidades.Persona())
 
-            obj.StateForm = Win.StateForm.Insertar
+            obj.StateForm = StateForm.Insertar
 
             obj.ShowDialog()
 
@@ -336,7 +336,7 @@ Partial Public Class AdminIngresoEgreso
             ' the vehicle must then be found with the plate search.
             Dim obj As New VehiculosDetalle(New SiCAP.Entidades.Vehiculo())
 
-            obj.StateForm = Win.StateForm.Insertar
+            obj.StateForm = StateForm.Insertar
 
             obj.ShowDialog()
 

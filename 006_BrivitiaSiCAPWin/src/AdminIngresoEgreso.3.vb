@@ -205,11 +205,11 @@ Partial Public Class AdminIngresoEgreso
 
         Dim parameters As New List(Of ReportParameter)
         parameters.Add(New ReportParameter("NombreEmpresa", Publicos.NombreEmpresa))
-        parameters.Add(New ReportParameter("NombreSucursal", Usuario.Actual.Sucursal.Nombre))
+        parameters.Add(New ReportParameter("NombreSucursal", Brivitia.Entidades.Usuario.Actual.Sucursal.Nombre))
         parameters.Add(New ReportParameter("DiaIngreso", dtpFechaHoraIngreso.Value.ToString("dd/MM/yyyy")))
         parameters.Add(New ReportParameter("Persona", cmbTipoDocPersona.Text & " " & bscNroDocPersona.Text & " - " & bscPersonaNombre.Text))
         parameters.Add(New ReportParameter("LogIngreso", rtbDatos.Text.ToString))
-        parameters.Add(New ReportParameter("Usuario", Usuario.Actual.Nombre.ToString))
+        parameters.Add(New ReportParameter("Usuario", Brivitia.Entidades.Usuario.Actual.Nombre.ToString))
         parameters.Add(New ReportParameter("Proveedor", bscProveedor.Text))
         ' The report reads the logo from a file, so the image is saved to this path before every
         ' print and overwrites the previous file. If no image parameter is stored, the embedded
@@ -249,13 +249,13 @@ Partial Public Class AdminIngresoEgreso
 
         parameters.Add(New ReportParameter("NombreEmpresa", Publicos.NombreEmpresa))
 
-        parameters.Add(New ReportParameter("NombreSucursal", Usuario.Actual.Sucursal.Nombre))
+        parameters.Add(New ReportParameter("NombreSucursal", Brivitia.Entidades.Usuario.Actual.Sucursal.Nombre))
         ' This date uses the default ToString format, while the rejection ticket prints
         ' dd/MM/yyyy.
         parameters.Add(New ReportParameter("DiaIngreso", _ie.FechaIngreso.ToString))
         parameters.Add(New ReportParameter("Persona", _ie.NombrePersona.ToString))
         parameters.Add(New ReportParameter("DNI", _ie.TipoDocPersona.ToString & " " & _ie.NroDocPersona.ToString))
-        parameters.Add(New ReportParameter("Usuario", Usuario.Actual.Nombre.ToString))
+        parameters.Add(New ReportParameter("Usuario", Brivitia.Entidades.Usuario.Actual.Nombre.ToString))
 
         ' Missing provider and responsible names are sent as empty strings, so the parameters are
         ' always present.

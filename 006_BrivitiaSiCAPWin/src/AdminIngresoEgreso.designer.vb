@@ -3,7 +3,7 @@ Imports Infragistics.Win.UltraWinGrid
 
 Namespace Brivitia.SiCAP.Win
 Partial Class AdminIngresoEgreso
-    Inherits Brivitia.Win.BaseDetalle
+    Inherits BaseDetalle
 
     'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
     'Se puede modificar usando el Diseñador de Windows Forms.  

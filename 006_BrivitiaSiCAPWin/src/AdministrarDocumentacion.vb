@@ -56,7 +56,7 @@ Public Class AdministrarDocumentacion
 
             ' A new record starts with entry date and both validity dates set to now, so the
             ' validity range starts out zero-length.
-            If Me.StateForm = Win.StateForm.Insert Then
+            If Me.StateForm = StateForm.Insert Then
                 _entidad.FechaIngreso = DateTime.Now
                 _entidad.FechaDesde = DateTime.Now
                 _entidad.FechaHasta = DateTime.Now
@@ -259,7 +259,7 @@ Public Class AdministrarDocumentacion
     End Sub
 
     Private Function ExistePersona(ByVal pers As Persona) As Boolean
-        Return (From per As Brivitia.SiCAP.Entidades.Persona In _entidad.Personas
+        Return (From per As Brivitia.SiCAP.Entidades.Persona In DirectCast(_entidad, DocumentoEmpresa).Personas
                 Where per.TipoDocPersona.TipoDocumento.ToString() = pers.TipoDocPersona.TipoDocumento.ToString() And
                     per.NroDocPersona = pers.NroDocPersona
                 Select per).Any

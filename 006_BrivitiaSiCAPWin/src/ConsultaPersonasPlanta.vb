@@ -153,10 +153,10 @@ Public Class ConsultaPersonasPlanta
         Dim areascomunesList As New List(Of String)
 
         For Each row As DataRow In dtAreaComun.Rows
-            ' A DBNull description becomes an empty string here.
-            areascomunesList.Add(row(Entidades.AreaComun.Columnas.Descripcion.ToString()).ToString())
+            ' A DBNull id becomes an empty string here.
+            areascomunesList.Add(row(Entidades.AreaComun.Columnas.IdAreaComun.ToString()).ToString())
         Next
-        ugDetalle.DataSource = ingresosEgresos.GetTodosEnElInterior(areascomunesList)
+        ugDetalle.DataSource = ingresosEgresos.GetTodosEnElInterior(areascomunesList, True)
 
         ' Rows(0) exists only when the list is not empty.
         If ugDetalle.Rows.Count <> 0 Then

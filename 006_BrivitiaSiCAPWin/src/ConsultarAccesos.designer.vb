@@ -1,7 +1,7 @@
 Namespace Brivitia.SiCAP.Win
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ConsultarAccesos
-    Inherits Brivitia.Win.BaseForm
+    Inherits BaseForm
 
     'Form reemplaza a Dispose para limpiar la lista de componentes.
     <System.Diagnostics.DebuggerNonUserCode()> _

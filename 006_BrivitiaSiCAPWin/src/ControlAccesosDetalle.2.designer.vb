@@ -1,6 +1,6 @@
 Namespace Brivitia.SiCAP.Win
 Partial Class ControlAccesosDetalle
-    Inherits Brivitia.Win.BaseDetalle
+    Inherits BaseDetalle
 
     Friend WithEvents lblPorteria As Brivitia.Controles.Label
     Friend WithEvents dtpFechaHoraIngreso As Brivitia.Controles.DateTimePicker

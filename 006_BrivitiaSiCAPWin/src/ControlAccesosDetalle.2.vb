@@ -58,7 +58,7 @@ Partial Public Class ControlAccesosDetalle
 
             ' READ_ONLY is handled here as a new entry. Only Aceptar can be used, the entry time
             ' is stamped now, and the gate defaults to the one recorded for this machine's name.
-            If StateForm = FormStateEnum.READ_ONLY Then 'Es Alta
+            If StateForm = StateForm.READ_ONLY Then 'Es Alta
                 btnAceptar.Enabled = True
                 tsbRegistrarSalida.Enabled = False
                 DirectCast(_entidad, Brivitia.SiCAP.Entidades.Acceso).FechaIngreso = DateTime.Now

@@ -82,7 +82,7 @@ Partial Public Class ControlAccesosDetalle
 
     Private Function ExisteVisitante(visi As Visitante) As Boolean
 
-        Dim seek = From unVisitante As Visitante In _entidad.Visitantes Where _
+        Dim seek = From unVisitante As Visitante In DirectCast(_entidad, Acceso).Visitantes Where _
         unVisitante.TipoDocumento = visi.TipoDocumento And _
         unVisitante.NroDocVisitante = visi.NroDocVisitante
 

@@ -299,7 +299,7 @@ Partial Public Class ControlAccesosPersonasDetalle
     End Sub
 
     Private Function ExistePersona(ByVal pers As Brivitia.SiCAP.Entidades.Persona) As Boolean
-        Dim items = From ing In Me._entidad.Personas Where ing.NroDocPersona = pers.NroDocPersona _
+        Dim items = From ing In DirectCast(Me._entidad, IngresoEgreso).Personas Where ing.NroDocPersona = pers.NroDocPersona _
                             And ing.TipoDocPersona.TipoDocumento = pers.TipoDocPersona.TipoDocumento
 
         For Each it As Brivitia.SiCAP.Entidades.Persona In items

@@ -87,7 +87,7 @@ Partial Public Class ControlAccesosPersonasDetalle
 
         ' Only a new entry with no plate typed yet gets a suggested plate, taken from this
         ' person's last entry.
-        If StateForm = Win.StateForm.Insert Then
+        If StateForm = StateForm.Insert Then
 
             If bscPatente.Text = "" Then
 
@@ -167,7 +167,7 @@ Partial Public Class ControlAccesosPersonasDetalle
 
                 DirectCast(_entidad, Brivitia.Entidades.Entidad).Usuario = Brivitia.Entidades.Usuario.Actual.Nombre
 
-                If StateForm = Win.StateForm.Insert Then
+                If StateForm = StateForm.Insert Then
 
 
                     ' objNew and oIngregoEgreso are the same instance as _entidad, so each pass

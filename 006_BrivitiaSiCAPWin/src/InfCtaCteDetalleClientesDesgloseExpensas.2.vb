@@ -6,7 +6,7 @@ Imports Infragistics.Win
 
 Namespace Brivitia.SiCAP.Win
 Partial Public Class InfCtaCteDetalleClientesDesgloseExpensas
-    Inherits Brivitia.Win.BaseForm
+    Inherits BaseForm
 
 #Region " Metodos Privados SiCAP"
 

@@ -10,7 +10,7 @@ Imports Brivitia.Win.Impresion
 
 Namespace Brivitia.SiCAP.Win
 Partial Public Class InfCtaCteDetalleClientesDesgloseExpensas
-    Inherits Brivitia.Win.BaseForm
+    Inherits BaseForm
 
     Friend WithEvents chbGrupo As Brivitia.Controles.CheckBox
     Friend WithEvents chbExcluirAnticipos As Brivitia.Controles.CheckBox
@@ -107,7 +107,7 @@ Partial Public Class InfCtaCteDetalleClientesDesgloseExpensas
                     ' The lookup uses the current user's branch, not a value from the row. A blank
                     ' or non-numeric CentroEmisor or NumeroComprobante makes Parse throw, which
                     ' ends up in the message box below.
-                    Dim vCtaCte As CuentaCorriente = New CuentasCorrientes().GetUna(Usuario.Actual.Sucursal.Id, vIdTipoComprobante,
+                    Dim vCtaCte As CuentaCorriente = New CuentasCorrientes().GetUna(Brivitia.Entidades.Usuario.Actual.Sucursal.Id, vIdTipoComprobante,
                               ugDetalle.Rows(e.Cell.Row.Index).Cells("Letra").Value.ToString,
                               Integer.Parse(ugDetalle.Rows(e.Cell.Row.Index).Cells("CentroEmisor").Value.ToString),
                               Long.Parse(ugDetalle.Rows(e.Cell.Row.Index).Cells("NumeroComprobante").Value.ToString))
@@ -115,7 +115,7 @@ Partial Public Class InfCtaCteDetalleClientesDesgloseExpensas
                     ' Imprimir recibo
                     Call New RecibosImprimir().ImprimirRecibo(vCtaCte, True)
                 Else
-                    Dim vV As Venta = New Ventas().GetUna(Usuario.Actual.Sucursal.Id, ugDetalle.Rows(e.Cell.Row.Index).Cells("IdTipoComprobante").Value.ToString,
+                    Dim vV As Venta = New Ventas().GetUna(Brivitia.Entidades.Usuario.Actual.Sucursal.Id, ugDetalle.Rows(e.Cell.Row.Index).Cells("IdTipoComprobante").Value.ToString,
                               ugDetalle.Rows(e.Cell.Row.Index).Cells("Letra").Value.ToString,
                               Short.Parse(ugDetalle.Rows(e.Cell.Row.Index).Cells("CentroEmisor").Value.ToString),
                               Long.Parse(ugDetalle.Rows(e.Cell.Row.Index).Cells("NumeroComprobante").Value.ToString))
@@ -242,7 +242,7 @@ Partial Public Class InfCtaCteDetalleClientesDesgloseExpensas
             ' every preview shows the filters current when it was opened.
             UltraGridPrintDocument1.DefaultPageSettings.Landscape = True
 
-            UltraGridPrintDocument1.Footer.TextLeft = "Sucursal: " & Usuario.Actual.Sucursal.Nombre
+            UltraGridPrintDocument1.Footer.TextLeft = "Sucursal: " & Brivitia.Entidades.Usuario.Actual.Sucursal.Nombre
             ' The print date is fixed when the preview opens, not when each page is printed.
             UltraGridPrintDocument1.Footer.TextCenter = "Impreso: " & Date.Today.ToString("dd/MM/yyyy")
 
@@ -346,7 +346,7 @@ Partial Public Class InfCtaCteDetalleClientesDesgloseExpensas
 
             Dim lista As New List(Of Microsoft.Reporting.WinForms.ReportParameter)
             lista.Add(New Microsoft.Reporting.WinForms.ReportParameter("NombreEmpresa", Publicos.NombreEmpresa))
-            lista.Add(New Microsoft.Reporting.WinForms.ReportParameter("NombreSucursal", Usuario.Actual.Sucursal.Nombre))
+            lista.Add(New Microsoft.Reporting.WinForms.ReportParameter("NombreSucursal", Brivitia.Entidades.Usuario.Actual.Sucursal.Nombre))
             lista.Add(New Microsoft.Reporting.WinForms.ReportParameter("Filtros", vFiltros))
 
             Dim vReporte As VisorReportes

@@ -1,6 +1,6 @@
 Namespace Brivitia.SiCAP.Win
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Partial Class InfExpensas
-    Inherits Brivitia.Win.BaseForm
+    Inherits BaseForm
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

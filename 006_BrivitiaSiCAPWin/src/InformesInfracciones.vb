@@ -115,7 +115,7 @@ Public Class InformesInfracciones
             UltraGridPrintDocument1.DefaultPageSettings.Margins.Top = 20
             UltraGridPrintDocument1.DefaultPageSettings.Margins.Bottom = 40
             UltraGridPrintDocument1.DefaultPageSettings.Landscape = True
-            UltraGridPrintDocument1.Footer.TextLeft = "Sucursal: " + Usuario.Actual.Sucursal.Nombre
+            UltraGridPrintDocument1.Footer.TextLeft = "Sucursal: " + Brivitia.Entidades.Usuario.Actual.Sucursal.Nombre
             UltraGridPrintDocument1.Footer.TextCenter = "Impreso: " + Today.ToString("dd/MM/yyyy")
             UltraPrintPreviewDialog1.ShowDialog()
         Catch ex As Exception
@@ -275,7 +275,7 @@ Public Class InformesInfracciones
             ' The searcher's grid is prepared before Datos is assigned.
             _publicos.PreparaGrillaPropietarios(bscCodigoPropietario)
 
-            Dim c As New Buscar
+            Dim c As New Brivitia.Entidades.Buscar
             c.Columna = Cliente.Columnas.Documento.ToString
             c.Valor = bscCodigoPropietario.Text
             bscCodigoPropietario.Datos = cliRegl.Buscar(c)
@@ -301,7 +301,7 @@ Public Class InformesInfracciones
 
             _publicos.PreparaGrillaPropietarios(bscNombrePropietario)
 
-            Dim c As New Buscar
+            Dim c As New Brivitia.Entidades.Buscar
             c.Columna = Cliente.Columnas.Nombre.ToString
             c.Valor = bscNombrePropietario.Text
             bscNombrePropietario.Datos = cliRegl.Buscar(c)

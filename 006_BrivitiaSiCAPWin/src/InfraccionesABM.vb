@@ -20,7 +20,7 @@ Public Class InfraccionesABM
     ''' </summary>
     Protected Overloads Overrides Function GetDetalle(ByVal estado As StateForm) As BaseDetalle
         Dim detalle As BaseDetalle
-        If estado = Win.StateForm.Actualizar Then
+        If estado = StateForm.Actualizar Then
             detalle = New InfraccionesDetalle(CType(Me.GetEntidad(), SiCAP.Entidades.Infraccion))
         Else
             detalle = New InfraccionesDetalle(New SiCAP.Entidades.Infraccion())

@@ -20,10 +20,10 @@ Public Class InfraccionesDetalle
         ' TipoInfraccion.IdTipoInfraccion.
         Me._liSources.Add("TipoInfraccion", CType(Me._entidad, SiCAP.Entidades.Infraccion).TipoInfraccion)
         Me.BindearControles(Me._entidad)
-        If Me.StateForm = Win.StateForm.Alta Then
+        If Me.StateForm = StateForm.Alta Then
             Me.chbActivo.Checked = True
             CargarProximoCodigo()
-        ElseIf Me.StateForm = Win.StateForm.Actualizar Then
+        ElseIf Me.StateForm = StateForm.Actualizar Then
             With CType(Me._entidad, SiCAP.Entidades.Infraccion)
                 txtNombreTipoInfraccion.Text = .NombreInfraccion.ToString
                 cmbTipoInfraccion.SelectedValue = .TipoInfraccion.IdTipoInfraccion.ToString

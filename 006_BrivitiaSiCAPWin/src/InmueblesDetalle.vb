@@ -42,7 +42,7 @@ Public Class InmueblesDetalle
         ' Sector.IdSector.
         Me.BindearControles(Me._entidad, _liSources)
 
-        If Me.StateForm = Brivitia.Win.BaseDetalle.State.Nuevo Then
+        If Me.StateForm = StateForm.Nuevo Then
             Me.CargarValoresIniciales()
             Me.txtIdInmueble.Focus()
             ' Set after binding so a new lot starts out paying expenses.

@@ -17,7 +17,7 @@ Public Class MarcasVehiculosABM
         MyBase.OnLoad(e)
     End Sub
 
-    Protected Overrides Function GetDetalle(ByVal estado As Brivitia.SiCAP.Win.StateForm) As Brivitia.SiCAP.Win.BaseDetalle
+    Protected Overrides Function GetDetalle(ByVal estado As StateForm) As Brivitia.SiCAP.Win.BaseDetalle
         Dim frm As BaseDetalle
         If (estado = StateForm.Actualizar) Then
             frm = New MarcasVehiculosDetalle(CType(GetEntidad(), MarcaVehiculo))

@@ -19,7 +19,7 @@ Public Class ModelosVehiculosABM
         Me.tsbImprimir.Visible = False
     End Sub
 
-    Protected Overrides Function GetDetalle(ByVal estado As Brivitia.SiCAP.Win.StateForm) As Brivitia.SiCAP.Win.BaseDetalle
+    Protected Overrides Function GetDetalle(ByVal estado As StateForm) As Brivitia.SiCAP.Win.BaseDetalle
         Dim frm As BaseDetalle
         ' Only an update loads the selected record. Any other state opens the detail with an empty
         ' ModeloVehiculo.

@@ -38,7 +38,7 @@ Public Class ModelosVehiculosDetalle
         Me.BindearControles(_entidad, _liSources)
 
         ' Only new records get a proposed number and start with focus on it.
-        If Me.StateForm = Brivitia.SiCAP.Win.StateForm.Insertar Then
+        If Me.StateForm = StateForm.Insertar Then
             Me.CargarValoresIniciales()
             txtIdModeloVehiculo.Focus()
         End If
@@ -52,7 +52,7 @@ Public Class ModelosVehiculosDetalle
         Try
             Dim frm As BaseDetalle
             frm = New MarcasVehiculosDetalle(New MarcaVehiculo())
-            frm.StateForm = Brivitia.SiCAP.Win.StateForm.Insertar
+            frm.StateForm = StateForm.Insertar
             frm.ShowDialog()
 
             ' The makes are reloaded after the dialog so one just added appears. The selection is

@@ -1,7 +1,7 @@
 Namespace Brivitia.SiCAP.Win
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class MotivosIngresoABM
-    Inherits Brivitia.Win.BaseABM2
+    Inherits BaseABM2
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

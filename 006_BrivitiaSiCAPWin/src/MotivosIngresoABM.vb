@@ -11,7 +11,7 @@ Public Class MotivosIngresoABM
     ''' For Actualizar the detail window edits the record in the active grid row; any other state
     ''' starts from a blank entity.
     ''' </summary>
-    Protected Overrides Function GetDetalle(ByVal estado As StateForm) As Brivitia.Win.BaseDetalle
+    Protected Overrides Function GetDetalle(ByVal estado As StateForm) As BaseDetalle
         If estado = StateForm.Actualizar Then
             Return New MotivosIngresoDetalle(CType(GetEntidad, Entidades.MotivoIngreso))
         Else

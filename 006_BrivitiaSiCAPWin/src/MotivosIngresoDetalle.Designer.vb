@@ -1,7 +1,7 @@
 Namespace Brivitia.SiCAP.Win
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class MotivosIngresoDetalle
-    Inherits Brivitia.Win.BaseDetalle
+    Inherits BaseDetalle
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

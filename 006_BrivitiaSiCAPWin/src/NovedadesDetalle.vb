@@ -52,7 +52,7 @@ Public Class NovedadesDetalle
 
             ' Proposed values are applied only when creating a record; edits keep what the bound
             ' entity holds.
-            If Me.StateForm = Win.BaseDetalle.StateFormDetalle.Alta Then
+            If Me.StateForm = StateForm.Alta Then
                 CargarValoresIniciales()
                 txtIdNovedad.Focus()
             End If

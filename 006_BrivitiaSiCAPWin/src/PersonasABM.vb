@@ -60,9 +60,9 @@ Public Class PersonasABM
     ''' <remarks>
     ''' Se sobrecarga porque esporádicamente usa varios form
     ''' </remarks>
-    Protected Overrides Function GetDetalle(ByVal estado As Comunes.StateForm) As BaseDetalle
+    Protected Overrides Function GetDetalle(ByVal estado As StateForm) As BaseDetalle
         'Devuelve el formulario para realizar los cambios en la entidad
-        If estado = Comunes.StateForm.Actualizar Then
+        If estado = StateForm.Actualizar Then
             ' For an update the detail form gets the person reloaded from the selected grid row.
             Return New PersonasDetalle(Me.GetEntidad)
         Else

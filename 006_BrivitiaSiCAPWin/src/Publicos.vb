@@ -123,7 +123,7 @@ Namespace Brivitia.SiCAP.Win
             ' split fell. "##0.00" always prints two decimals in the current culture, e.g. 1234.5
             ' becomes "1234.50".
             listaParametros.Add(New ReportParameter("TotalGeneralConceptos", tot.ToString("##0.00")))
-            listaParametros.Add(New ReportParameter("Telefonos", Usuario.Actual.Sucursal.Telefono))
+            listaParametros.Add(New ReportParameter("Telefonos", Brivitia.Entidades.Usuario.Actual.Sucursal.Telefono))
 
             Dim l As New TiposComprobantesLetras
             Dim tc As TipoComprobanteLetra = l.GetUno("EXPENSA", "X")

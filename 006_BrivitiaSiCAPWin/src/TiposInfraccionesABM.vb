@@ -13,10 +13,10 @@ Public Class TiposInfraccionesABM
         BotonImprimir.Visible = False
     End Sub
 
-    Protected Overrides Function GetDetalle(ByVal estado As Brivitia.SiCAP.Win.StateForm) As BaseDetalle
+    Protected Overrides Function GetDetalle(ByVal estado As StateForm) As BaseDetalle
         ' Editing loads the record behind the selected row; any other state starts from a blank
         ' entity.
-        If estado = Brivitia.SiCAP.Win.StateForm.Actualizar Then
+        If estado = StateForm.Actualizar Then
             Return New TiposInfraccionesDetalle(DirectCast(Me.GetEntidad(), Entidades.TipoInfraccion))
         Else
             Return New TiposInfraccionesDetalle(New Entidades.TipoInfraccion())

@@ -20,7 +20,7 @@ Public Class TiposInfraccionesDetalle
         Me.BindearControles(_entidad)
 
         ' Runs after binding, so the proposed code is not replaced by the blank entity's value.
-        If Me.StateForm = Brivitia.SiCAP.Win.StateForm.Insertar Then
+        If Me.StateForm = StateForm.Insertar Then
             Me.CargarProximoCodigo()
         End If
     End Sub

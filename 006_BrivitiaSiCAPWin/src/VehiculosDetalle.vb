@@ -81,7 +81,7 @@ Public Class VehiculosDetalle
         BindearControles(_entidad, _liSources)
         _estaCargando = False
 
-        If Me.StateForm = Brivitia.SiCAP.Win.StateForm.Insertar Then
+        If Me.StateForm = StateForm.Insertar Then
             CargarValoresIniciales()
             Me.txtPatenteVehiculo.Focus()
         Else
@@ -137,7 +137,7 @@ Public Class VehiculosDetalle
         End If
     End Sub
 
-    Protected Overrides Function GetReglas() As Base
+    Protected Overrides Function GetReglas() As Brivitia.SiCAP.Reglas.Base
         Return New Vehiculos
     End Function
 
@@ -155,7 +155,7 @@ Public Class VehiculosDetalle
     Private Sub lnkMarcaVehiculo_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkMarcaVehiculo.LinkClicked
         Try
             Dim frmMarcaVehiculo As New MarcasVehiculosDetalle(New MarcaVehiculo)
-            frmMarcaVehiculo.StateForm = Brivitia.SiCAP.Win.StateForm.Insertar
+            frmMarcaVehiculo.StateForm = StateForm.Insertar
             frmMarcaVehiculo.ShowDialog()
             ' Clears the brand selection after the brand dialog closes, so a brand is picked
             ' again.
@@ -180,7 +180,7 @@ Public Class VehiculosDetalle
     Private Sub lnkModeloVehiculo_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkModeloVehiculo.LinkClicked
         Try
             Dim frmModeloVehiculo As New ModelosVehiculosDetalle(New ModeloVehiculo)
-            frmModeloVehiculo.StateForm = Brivitia.SiCAP.Win.StateForm.Insertar
+            frmModeloVehiculo.StateForm = StateForm.Insertar
             frmModeloVehiculo.ShowDialog()
             ' Models are listed per brand, so the list is reloaded only when a brand is selected.
             If Not Me.cmbMarcaVehiculo.SelectedValue Is Nothing Then

@@ -18,7 +18,7 @@ Public Class VisitantesABM
 
     End Sub
 
-    Protected Overrides Function GetDetalle(ByVal estado As Brivitia.Win.BaseDetalle.StateForm) As BaseDetalle
+    Protected Overrides Function GetDetalle(ByVal estado As StateForm) As BaseDetalle
         ' Only Actualizar edits the selected visitor. Every other state opens a blank Visitante.
         If estado = StateForm.Actualizar Then
             Return New VisitantesDetalle(GetEntidad())

@@ -43,5 +43,23 @@ namespace Brivitia.Win
         {
             FormExtensions.AjustarColumnasGrilla(grilla, titulos);
         }
+    
+        /// <summary>The file that keeps this screen's grid layout: FormName + "Grid.xml" in the working folder.</summary>
+        private string ArchivoPreferencias()
+        {
+            return this.Name + "Grid.xml";
+        }
+
+        /// <summary>Applies the grid layout the user saved with PreferenciasCargar, if any.</summary>
+        public void PreferenciasLeer(UltraGrid grilla, ToolStripButton boton)
+        {
+            grilla.DisplayLayout.LoadFromXml(ArchivoPreferencias());
+        }
+
+        /// <summary>Saves the grid's layout (columns' order, width, caption, hidden) as this screen's preference.</summary>
+        public void PreferenciasCargar(UltraGrid grilla, ToolStripButton boton)
+        {
+            grilla.DisplayLayout.SaveAsXml(ArchivoPreferencias());
+        }
     }
 }

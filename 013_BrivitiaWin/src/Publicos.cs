@@ -199,5 +199,26 @@ namespace Brivitia.Win
                 Alineacion = alineacion
             });
         }
+    
+        /// <summary>
+        /// Fills cmb with the towns (value: IdLocalidad, text: NombreLocalidad), none selected.
+        /// </summary>
+        public void CargaComboLocalidades(Brivitia.Controles.ComboBox cmb)
+        {
+            cmb.DataSource = null;
+            cmb.DisplayMember = "NombreLocalidad";
+            cmb.ValueMember = "IdLocalidad";
+            cmb.DataSource = new Brivitia.Reglas.Localidades().GetPorNombre("");
+            cmb.SelectedIndex = -1;
+        }
+
+        /// <summary>
+        /// A search list of a Buscador2 that shows every column of the rows it is given, under that title.
+        /// </summary>
+        public static void PreparaGrillaAutomatico(Buscador2 buscador, string titulo)
+        {
+            buscador.ConfigBuscador = new ConfigBuscador { Titulo = titulo, AnchoAyuda = 900 };
+            buscador.ColumnasVisibles.Clear();
+        }
     }
 }

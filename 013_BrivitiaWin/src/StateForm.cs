@@ -15,6 +15,7 @@ namespace Brivitia.Win
         Nuevo = Insertar,
         Newest = Insertar,
         Agregar = Insertar,
+        READ_ONLY = Insertar,
 
         Actualizar = 1,
         Update = Actualizar,

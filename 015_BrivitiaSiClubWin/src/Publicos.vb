@@ -217,7 +217,7 @@ Public Class Publicos
         combo.DisplayMember = "NombreCategoria"
         combo.ValueMember = "IdCategoria"
 
-        combo.DataSource = New Categorias().GetAll()
+        combo.DataSource = New Brivitia.SiClub.Reglas.Categorias().GetAll()
 
         ' Binding selects the first item. -1 leaves the combo with no selection until the user
         ' picks one.

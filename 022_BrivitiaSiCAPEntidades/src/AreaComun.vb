@@ -8,7 +8,6 @@ Public Class AreaComun
     Public Enum Columnas
         IdAreaComun
         NombreAreaComun
-        Descripcion
     End Enum
 
     Public Property IdAreaComun As String

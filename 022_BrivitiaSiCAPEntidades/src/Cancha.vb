@@ -16,6 +16,8 @@ Public Class Cancha
         horausoHasta
         DescripcionCancha
         TurnosOtorgados
+        HoraDesdeUso
+        HoraHastaUso
     End Enum
 
     Public Property idCancha As Integer

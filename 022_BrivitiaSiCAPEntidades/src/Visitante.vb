@@ -49,4 +49,11 @@ Public Class Visitante
     Public Property FechaUltimoAcceso As Date
     Public Property Activo As Boolean
 
+    ''' <summary>The visitor's document type (of TipoDocVisitante).</summary>
+    Public ReadOnly Property TipoDocumento As String
+        Get
+            Return TipoDocVisitante.TipoDocumento
+        End Get
+    End Property
+
 End Class

@@ -16,11 +16,15 @@ Public Class Cliente
     Public Property Celular As String
     Public Property IdCategoria As Integer
     Public Property Vendedor As New Empleado
+    Public Property Foto As System.Drawing.Image
 
     Public Enum Columnas
         IdCliente
         CodigoCliente
         Activo
+        Documento
+        Nombre
+        NomYApe
     End Enum
 
     ''' <summary>Si un builder lee clientes o prospectos.</summary>

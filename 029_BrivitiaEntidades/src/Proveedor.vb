@@ -11,4 +11,10 @@ Public Class Proveedor
     Public Property TipoDocProveedor As String
     Public Property NroDocProveedor As Long
 
+    ''' <summary>Fechas de presentación de la documentación del proveedor (Nothing: no presentada).</summary>
+    Public Property FechaHigSeg As Date?
+    Public Property FechaRes559 As Date?
+    Public Property FechaIndiceInc As Date?
+    Public Property FechaIndemnidad As Date?
+
 End Class

@@ -65,4 +65,34 @@ Partial Public Class Clientes
         Return Consultar(_da, SelectUno & " WHERE C.TipoDocCliente = @tipo AND C.NroDocCliente = @nro", "@tipo", tipoDoc, "@nro", nroDoc)
     End Function
 
+    ''' <summary>The clients with that code (as Clientes_GPorCodigo), active or not; parcial takes those whose code holds its digits.</summary>
+    Public Function Clientes_GPorCodigoTodos(ByVal codigo As Long, ByVal parcial As Boolean) As DataTable
+        Return Clientes_GPorCodigo(codigo, parcial, False)
+    End Function
+
+    ''' <summary>The searcher columns of the clients with that document.</summary>
+    Public Function Clientes_GPorTipoYNroDocumentoBuscador(ByVal tipoDoc As String, ByVal nroDoc As Long) As DataTable
+        Return Consultar(_da, SelectBuscador & " AND C.TipoDocCliente = @tipo AND C.NroDocCliente = @nro", "@todos", 1, "@tipo", tipoDoc, "@nro", nroDoc)
+    End Function
+
+    Public Function Clientes_GUnoPorCodigo(ByVal codigo As Long) As DataTable
+        Return Consultar(_da, SelectUno & " WHERE C.CodigoCliente = @codigo", "@codigo", codigo)
+    End Function
+
+    ''' <summary>The client's photo.</summary>
+    Public Function Clientes_GFoto(ByVal idCliente As Long) As DataTable
+        Return Consultar(_da, "SELECT C.Foto FROM Clientes C WHERE C.IdCliente = @id", "@id", idCliente)
+    End Function
+
+    ''' <summary>Writes the client's name, address, phones and photo.</summary>
+    Public Sub Clientes_U(ByVal idCliente As Long, ByVal nombre As String, ByVal direccion As String, ByVal telefono As String, ByVal celular As String, ByVal foto As Byte())
+        Ejecutar(_da, "UPDATE Clientes SET NombreCliente = @nombre, Direccion = @direccion, Telefono = @telefono, Celular = @celular, Foto = @foto WHERE IdCliente = @id",
+                 "@nombre", nombre, "@direccion", direccion, "@telefono", telefono, "@celular", celular, "@foto", foto, "@id", idCliente)
+    End Sub
+
+    ''' <summary>The searcher columns of the clients whose document number holds those digits.</summary>
+    Public Function Clientes_GPorDocumento(ByVal nroDoc As Long) As DataTable
+        Return Consultar(_da, SelectBuscador & " AND CAST(C.NroDocCliente AS varchar(20)) LIKE @nro ORDER BY C.NombreCliente", "@todos", 1, "@nro", "%" & nroDoc & "%")
+    End Function
+
 End Class

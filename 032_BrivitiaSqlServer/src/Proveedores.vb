@@ -20,9 +20,28 @@ Partial Public Class Proveedores
         Return Consultar(_da, "SELECT TOP 1 P.IdProveedor FROM Proveedores P WHERE P.CorreoElectronico = @correo ORDER BY P.IdProveedor", "@correo", correo)
     End Function
 
-    ''' <summary>The provider with that id: code, name and document.</summary>
+    ''' <summary>The provider with that id: code, name, document and the dates its documents were presented.</summary>
     Public Function Proveedores_G1(ByVal idProveedor As Long) As DataTable
-        Return Consultar(_da, "SELECT P.IdProveedor, P.CodigoProveedor, P.NombreProveedor, P.TipoDocProveedor, P.NroDocProveedor FROM Proveedores P WHERE P.IdProveedor = @id", "@id", idProveedor)
+        Return Consultar(_da, "SELECT P.IdProveedor, P.CodigoProveedor, P.NombreProveedor, P.TipoDocProveedor, P.NroDocProveedor, P.FechaHigSeg, P.FechaRes559, P.FechaIndiceInc," &
+            " P.FechaIndemnidad FROM Proveedores P WHERE P.IdProveedor = @id", "@id", idProveedor)
+    End Function
+
+    ''' <summary>The columns of the provider searchers: id, code, name, document and phones.</summary>
+    Private Const SelectBuscador As String = "SELECT P.IdProveedor, P.CodigoProveedor, P.NombreProveedor, P.TipoDocProveedor, P.NroDocProveedor, P.Telefono, P.Celular FROM Proveedores P"
+
+    ''' <summary>The providers with that code, or whose code holds its digits when parcial; all when the code is not positive.</summary>
+    Public Function Proveedores_GPorCodigo(ByVal codigo As Long, ByVal parcial As Boolean) As DataTable
+        If codigo <= 0 Then Return Consultar(_da, SelectBuscador & " ORDER BY P.NombreProveedor")
+        If parcial Then Return Consultar(_da, SelectBuscador & " WHERE CAST(P.CodigoProveedor AS varchar(20)) LIKE @codigo ORDER BY P.CodigoProveedor", "@codigo", "%" & codigo & "%")
+        Return Consultar(_da, SelectBuscador & " WHERE P.CodigoProveedor = @codigo", "@codigo", codigo)
+    End Function
+
+    Public Function Proveedores_GPorNombre(ByVal nombre As String) As DataTable
+        Return Consultar(_da, SelectBuscador & " WHERE P.NombreProveedor LIKE @nombre ORDER BY P.NombreProveedor", "@nombre", "%" & nombre & "%")
+    End Function
+
+    Public Function Proveedores_GUnoPorCodigo(ByVal codigo As Long) As DataTable
+        Return Consultar(_da, "SELECT P.IdProveedor FROM Proveedores P WHERE P.CodigoProveedor = @codigo", "@codigo", codigo)
     End Function
 
 End Class

@@ -11,4 +11,10 @@ Public Class TiposComprobantes
         Return Consultar(_da, "SELECT IdTipoComprobante, DescripcionAbrev, UtilizaImpuestos FROM TiposComprobantes WHERE IdTipoComprobante = @id", "@id", idTipoComprobante)
     End Function
 
+    ''' <summary>The voucher types of a group (every one when grupo is empty), by id.</summary>
+    Public Function TiposComprobantes_GPorGrupo(ByVal grupo As String) As DataTable
+        Return Consultar(_da, "SELECT IdTipoComprobante, DescripcionAbrev, UtilizaImpuestos FROM TiposComprobantes WHERE @grupo = '' OR Grupo = @grupo ORDER BY IdTipoComprobante",
+                         "@grupo", If(grupo, ""))
+    End Function
+
 End Class

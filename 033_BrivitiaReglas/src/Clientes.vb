@@ -107,4 +107,61 @@ Partial Public Class Clientes
         Return If(conConexion, EjecutaConConexion(cargar), cargar())
     End Function
 
+    Public Function GetFiltradoPorCodigoTodos(ByVal codigo As Long, ByVal busquedaParcial As Boolean) As DataTable
+        Return EjecutaConConexion(Function() New SqlServer.Clientes(da).Clientes_GPorCodigoTodos(codigo, busquedaParcial))
+    End Function
+
+    ''' <summary>The searcher columns of the clients with that document.</summary>
+    Public Function GetFiltradoPorTipoYNroDocumento(ByVal tipoDoc As String, ByVal nroDoc As Long) As DataTable
+        Return EjecutaConConexion(Function() New SqlServer.Clientes(da).Clientes_GPorTipoYNroDocumentoBuscador(tipoDoc, nroDoc))
+    End Function
+
+    ''' <summary>The client with that code, or an empty one.</summary>
+    Public Function GetUnoPorCodigo(ByVal codigo As Long) As Cliente
+        Return GetUnoPorCodigo(codigo, True, True, ModoCargaAdjunto.Ninguno)
+    End Function
+
+    ''' <summary>As GetUnoPorCodigo(codigo); conConexion False runs on the caller's open connection, and a photo mode loads the photo.</summary>
+    Public Function GetUnoPorCodigo(ByVal codigo As Long, ByVal conConexion As Boolean, ByVal soloActivos As Boolean, ByVal modo As ModoCargaAdjunto) As Cliente
+        Dim c As Cliente = CargaCliente(Function() New SqlServer.Clientes(da).Clientes_GUnoPorCodigo(codigo), conConexion)
+        If c.IdCliente <> 0 AndAlso (modo = ModoCargaAdjunto.Miniatura OrElse modo = ModoCargaAdjunto.SoloDatosClientes) Then
+            Dim dt As DataTable = If(conConexion, EjecutaConConexion(Function() New SqlServer.Clientes(da).Clientes_GFoto(c.IdCliente)),
+                                     New SqlServer.Clientes(da).Clientes_GFoto(c.IdCliente))
+            If dt.Rows.Count > 0 AndAlso Not IsDBNull(dt.Rows(0)("Foto")) Then
+                c.Foto = System.Drawing.Image.FromStream(New IO.MemoryStream(CType(dt.Rows(0)("Foto"), Byte())))
+            End If
+        End If
+        Return c
+    End Function
+
+    ''' <summary>Writes the client's name, address, phones and photo.</summary>
+    Public Sub Actualiza(ByVal cliente As Cliente)
+        Dim foto As Byte() = Nothing
+        If cliente.Foto IsNot Nothing Then
+            Using ms As New IO.MemoryStream()
+                cliente.Foto.Save(ms, System.Drawing.Imaging.ImageFormat.Png)
+                foto = ms.ToArray()
+            End Using
+        End If
+        EjecutaConTransaccion(Sub() Call New SqlServer.Clientes(da).Clientes_U(cliente.IdCliente, cliente.NombreCliente, cliente.Direccion, cliente.Telefono, cliente.Celular, foto))
+    End Sub
+
+    ''' <summary>
+    ''' The clients of a search: Columna Documento searches the document number, Nombre or NomYApe the name, Codigo
+    ''' the code; with the columns of the searchers.
+    ''' </summary>
+    Public Overrides Function Buscar(ByVal entidad As Brivitia.Entidades.Buscar) As DataTable
+        Dim valor As String = If(entidad.Valor, "").ToString().Trim()
+        Select Case entidad.Columna
+            Case Cliente.Columnas.Documento.ToString()
+                Dim nro As Long
+                Return EjecutaConConexion(Function() New SqlServer.Clientes(da).Clientes_GPorDocumento(If(Long.TryParse(valor, nro), nro, -1)))
+            Case Cliente.Columnas.CodigoCliente.ToString()
+                Dim codigo As Long
+                Return GetFiltradoPorCodigo(If(Long.TryParse(valor, codigo), codigo, 0), True, False)
+            Case Else
+                Return GetFiltradoPorNombre(valor, False)
+        End Select
+    End Function
+
 End Class

@@ -48,8 +48,34 @@ Partial Public Class Proveedores
                                                         p.NombreProveedor = dr("NombreProveedor").ToString()
                                                         p.TipoDocProveedor = dr("TipoDocProveedor").ToString()
                                                         p.NroDocProveedor = If(IsDBNull(dr("NroDocProveedor")), 0L, CLng(dr("NroDocProveedor")))
+                                                        p.FechaHigSeg = dr.Field(Of Date?)("FechaHigSeg")
+                                                        p.FechaRes559 = dr.Field(Of Date?)("FechaRes559")
+                                                        p.FechaIndiceInc = dr.Field(Of Date?)("FechaIndiceInc")
+                                                        p.FechaIndemnidad = dr.Field(Of Date?)("FechaIndemnidad")
                                                     End Sub, Function() New Proveedor, AccionesSiNoExisteRegistro.Vacio, Nothing)
         Return If(conConexion, EjecutaConConexion(cargar), cargar())
+    End Function
+
+    ''' <summary>The providers of the code searchers (see SqlServer.Proveedores_GPorCodigo).</summary>
+    Public Function GetFiltradoPorCodigo(ByVal codigo As Long, ByVal busquedaParcial As Boolean) As DataTable
+        Return EjecutaConConexion(Function() New SqlServer.Proveedores(da).Proveedores_GPorCodigo(codigo, busquedaParcial))
+    End Function
+
+    Public Function GetFiltradoPorCodigoTodos(ByVal codigo As Long, ByVal busquedaParcial As Boolean) As DataTable
+        Return GetFiltradoPorCodigo(codigo, busquedaParcial)
+    End Function
+
+    ''' <summary>The providers whose name holds the text.</summary>
+    Public Function GetFiltradoPorNombre(ByVal nombre As String) As DataTable
+        Return EjecutaConConexion(Function() New SqlServer.Proveedores(da).Proveedores_GPorNombre(nombre))
+    End Function
+
+    ''' <summary>The provider with that code, or an empty one; modo is not used (no attachment is loaded).</summary>
+    Public Function GetUnoPorCodigo(ByVal codigo As Long, ByVal modo As Object) As Proveedor
+        Return EjecutaConConexion(Function()
+                                      Dim dt As DataTable = New SqlServer.Proveedores(da).Proveedores_GUnoPorCodigo(codigo)
+                                      Return If(dt.Rows.Count = 0, New Proveedor, GetUno(CLng(dt.Rows(0)("IdProveedor")), False))
+                                  End Function)
     End Function
 
 End Class

@@ -24,4 +24,19 @@ Public Class TiposComprobantes
                                                     Function() String.Format("No existe el tipo de comprobante {0}", idTipoComprobante)))
     End Function
 
+    ''' <summary>
+    ''' The voucher types of the group (every one when grupo is empty); idTipoComprobante and letra, when given, keep
+    ''' only that type and those that have that letter.
+    ''' </summary>
+    Public Function GetTodos(ByVal idTipoComprobante As String, ByVal letra As String, ByVal grupo As String) As List(Of TipoComprobante)
+        Return EjecutaConConexion(Function()
+                                      Dim dt As DataTable = New SqlServer.TiposComprobantes(da).TiposComprobantes_GPorGrupo(grupo)
+                                      Dim letras As New SqlServer.TiposComprobantesLetras(da)
+                                      Dim filas = dt.Rows.Cast(Of DataRow)().Where(Function(r) String.IsNullOrEmpty(idTipoComprobante) OrElse r("IdTipoComprobante").ToString() = idTipoComprobante) _
+                                                  .Where(Function(r) String.IsNullOrEmpty(letra) OrElse letras.TiposComprobantesLetras_G1(r("IdTipoComprobante").ToString(), letra).Rows.Count > 0)
+                                      Return filas.Select(Function(r) New TipoComprobante With {.IdTipoComprobante = r("IdTipoComprobante").ToString(),
+                                                                                                .DescripcionAbrev = r("DescripcionAbrev").ToString()}).ToList()
+                                  End Function)
+    End Function
+
 End Class

@@ -586,6 +586,33 @@ namespace Infragistics.Win.UltraWinGrid
             using (var s = File.OpenRead(fileName)) LoadFromXml(s);
         }
 
+        /// <summary>Saves the layout that LoadFromXml applies: each band's columns with Hidden, Width, VisiblePosition and Caption.</summary>
+        public void SaveAsXml(string fileName)
+        {
+            XmlDocument doc = new XmlDocument();
+            XmlElement raiz = doc.CreateElement("Layout");
+            doc.AppendChild(raiz);
+            for (int i = 0; i < Bands.Count; i++)
+            {
+                UltraGridBand b = Bands[i];
+                XmlElement be = doc.CreateElement("Band");
+                be.SetAttribute("Key", b.Key ?? "");
+                be.SetAttribute("Index", i.ToString());
+                foreach (UltraGridColumn c in b.Columns)
+                {
+                    XmlElement ce = doc.CreateElement("Column");
+                    ce.SetAttribute("Key", c.Key);
+                    ce.SetAttribute("Hidden", c.Hidden.ToString());
+                    ce.SetAttribute("Width", c.Width.ToString());
+                    ce.SetAttribute("VisiblePosition", c.Header.VisiblePosition.ToString());
+                    ce.SetAttribute("Caption", c.Header.Caption ?? "");
+                    be.AppendChild(ce);
+                }
+                raiz.AppendChild(be);
+            }
+            doc.Save(fileName);
+        }
+
         public void LoadFromXml(Stream stream)
         {
             XmlDocument doc = new XmlDocument();

@@ -1,0 +1,17 @@
+Imports Brivitia.Datos
+
+''' <summary>
+''' SQL de las categorías de clientes (tabla Categorias).
+''' </summary>
+Public Class Categorias
+    Inherits Comunes
+
+    Public Sub New(ByVal da As DataAccess)
+        MyBase.New(da)
+    End Sub
+
+    Public Function Categorias_G1(ByVal idCategoria As Integer) As DataTable
+        Return Consultar(_da, "SELECT IdCategoria, NombreCategoria, IdInteres FROM Categorias WHERE IdCategoria = @id", "@id", idCategoria)
+    End Function
+
+End Class
