@@ -54,7 +54,8 @@ CREATE TABLE Clientes (
     IdCategoria int NULL,
     IdVendedor int NULL,
     Activo bit NULL,
-    IdSucursal int NULL
+    IdSucursal int NULL,
+    Foto varbinary(max) NULL
 );
 
 CREATE TABLE ClientesDescuentosMarcas (
@@ -467,7 +468,11 @@ CREATE TABLE Proveedores (
     TipoDocProveedor varchar(10) NULL,
     CodigoProveedor bigint NULL,
     WhatsApp varchar(50) NULL,
-    CorreoElectronico varchar(100) NULL
+    CorreoElectronico varchar(100) NULL,
+    FechaHigSeg datetime NULL,
+    FechaRes559 datetime NULL,
+    FechaIndiceInc datetime NULL,
+    FechaIndemnidad datetime NULL
 );
 
 CREATE TABLE Provincias (
@@ -657,6 +662,37 @@ CREATE TABLE TiposDocumento (
     EsAutoincremental bit NOT NULL DEFAULT 0
 );
 
+-- Client categories with their late-payment interest and its tiers (the settlement's second to fifth due dates), the
+-- report of each voucher type and letter, and the company's images (the logo of the reports).
+CREATE TABLE Categorias (
+    IdCategoria int NOT NULL PRIMARY KEY,
+    NombreCategoria varchar(100) NOT NULL,
+    IdInteres int NULL
+);
+
+CREATE TABLE Intereses (
+    IdInteres int NOT NULL PRIMARY KEY,
+    NombreInteres varchar(100) NOT NULL
+);
+
+CREATE TABLE InteresesDias (
+    IdInteres int NOT NULL,
+    DiasHasta int NOT NULL,
+    Interes decimal(18, 2) NOT NULL
+);
+
+CREATE TABLE TiposComprobantesLetras (
+    IdTipoComprobante varchar(50) NOT NULL,
+    Letra varchar(10) NOT NULL,
+    ArchivoAImprimir varchar(200) NULL,
+    ArchivoAImprimirEmbebido bit NULL
+);
+
+CREATE TABLE ParametrosImagenes (
+    IdParametro varchar(50) NOT NULL PRIMARY KEY,
+    Imagen varbinary(max) NULL
+);
+
 -- Reference data a new install starts from: document types, the town, the main gatehouse (the plant gate's
 -- checks name it PRINCIPAL), the common areas, the access types, the lot type and sector, the late-payment
 -- interest that the settlement bills as extra charge 100, and the voucher types of the owners' accounts.
@@ -678,6 +714,7 @@ INSERT INTO TiposAccesos (IdtipoAcceso, NombreTipoAcceso, NecesitaAutorizacion, 
 VALUES ('EMPLEADO', 'Empleado', 0, 0, 0, 0, 1, 0, 1);
 INSERT INTO TiposInmuebles (IdTipoInmueble, NombreTipoInmueble) VALUES ('CASA', 'Casa');
 INSERT INTO Sectores (IdSector, NombreSector) VALUES ('NORTE', 'Norte');
+INSERT INTO Categorias (IdCategoria, NombreCategoria, IdInteres) VALUES (1, 'Propietario', NULL);
 INSERT INTO AdicionalesLiquidacion (IdAdicional, NombreAdicional, Monto, Activo, ImprimeVoucher, CantidadMeses, ModificaImporte, CantidadCuotas, CuotaActual)
 VALUES (100, 'Interés punitorio', 0, 1, 0, 0, 0, NULL, NULL);
 INSERT INTO TiposComprobantes (IdTipoComprobante, DescripcionAbrev, Grupo, EsPreElectronico, EsAnticipo, EsRecibo, GrabaLibro) VALUES ('EXPENSA', 'Expensa', 'EXPENSA', 0, 0, 0, 0);

@@ -191,7 +191,7 @@ Public Class Publicos
    ''' </summary>
    Public Shared ReadOnly Property AlertaPropietariosSaldoCtaCte As Decimal
       Get
-         Return Decimal.Parse((New Brivitia.Reglas.Parametros).GetValorPD(Brivitia.SiCAP.Entidades.Parametro.Parametros.ALERTA_PROPIETARIOS_SALDO_CTACTE.ToString, "125000"))
+         Return Decimal.Parse((New Brivitia.Reglas.Parametros).GetValorPD(Brivitia.SiCAP.Entidades.Parametro.Parametros.ALERTAPROPIETARIOSSALDOCTACTE.ToString, "125000"))
       End Get
    End Property
 End Class

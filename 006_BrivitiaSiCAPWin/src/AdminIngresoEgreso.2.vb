@@ -97,7 +97,7 @@ Partial Public Class AdminIngresoEgreso
                 txtTipoAcceso.Text = tipoAcceso.NombreTipoAcceso
                 cmbTipoDocProv.Text = persona.Proveedor.TipoDocProveedor
                 bscNroDocProv.Text = persona.Proveedor.NroDocProveedor.ToString
-                bscProveedor.Text = persona.Proveedor.NroDocProveedor.ToString
+                bscProveedor.Text = persona.Proveedor.NombreProveedor
 
                 ' An entry made walking starts with walking preselected for the exit.
                 If CType(_entidad, SiCAP.Entidades.IngresoEgreso).CaminandoIngreso Then

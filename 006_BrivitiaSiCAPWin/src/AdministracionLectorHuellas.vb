@@ -211,6 +211,8 @@ Public Class AdministracionLectorHuellas
                 Me.tsbDesconectar.Enabled = True
                 Me.tsbStart.Enabled = True
                 Me.btnSincronizar.Enabled = True
+                ' The real-time log that Timer1 polls is read through the PullSDK handle of _finger.
+                _finger.Conectar_TCP(Publicos.HuellasIPAddress, Int32.Parse(Publicos.HuellasPort))
             Else
                 MessageBox.Show("NO Conectó", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If

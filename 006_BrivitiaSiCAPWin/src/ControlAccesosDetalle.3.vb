@@ -309,7 +309,7 @@ Partial Public Class ControlAccesosDetalle
 
         cmbTipoDocEntrevistante.Text = dr.Cells("TipoDocVisitante").Value.ToString
         bscNroDocEntrevistante.Text = dr.Cells("NroDocVisitante").Value.ToString
-        _entidad.PropietarioAutorizante.NombreCliente = dr.Cells("NombreVisitante").Value.ToString
+        _entidad.VisitanteEntrevistante.NombreVisitante = dr.Cells("NombreVisitante").Value.ToString
         bscNombreEntrevistante.Text = dr.Cells("NombreVisitante").Value.ToString
 
     End Sub

@@ -449,9 +449,9 @@ Namespace Brivitia.SiCAP.Win
 
         Public Shared ReadOnly Property HuellasModo() As ModoHuellas
             Get
-                '19	HuellasDigitalesModo	1-Usa la del usuario solo para acceder. 2-Usa la del usuario para acceder y la del visitante para ingresar
+                '19	PublicosHuellasModo	1-Usa la del usuario solo para acceder. 2-Usa la del usuario para acceder y la del visitante para ingresar
                 Try
-                    Dim modoHuellaDigital As String = New Brivitia.Reglas.Parametros().GetValorPD(Brivitia.SiCAP.Entidades.Parametro.Parametros.HuellasDigitalesModo.ToString, ModoHuellas.Modo1.ToString)
+                    Dim modoHuellaDigital As String = New Brivitia.Reglas.Parametros().GetValorPD(Brivitia.SiCAP.Entidades.Parametro.Parametros.PublicosHuellasModo.ToString, ModoHuellas.Modo1.ToString)
                     ' The stored value is parsed as a ModoHuellas name, with "Modo1" as the
                     ' default. Any failure, whether reading or parsing, returns Modo1 instead of
                     ' throwing.
@@ -570,11 +570,11 @@ Namespace Brivitia.SiCAP.Win
         Public Function PrincipalLevantaNovedades() As Boolean
             ' Unlike the other flags, this defaults to True, so the main screen raises novedades
             ' unless the parameter says otherwise.
-            Return Boolean.Parse(New Brivitia.Reglas.Parametros().GetValorPD(Brivitia.SiCAP.Entidades.Parametro.Parametros.PrincipalLevantaNovedades.ToString(), "True"))
+            Return Boolean.Parse(New Brivitia.Reglas.Parametros().GetValorPD(Brivitia.SiCAP.Entidades.Parametro.Parametros.LEVANTANOVEDADES.ToString(), "True"))
         End Function
 
         Public Function PrincipalLevantaTareas() As Boolean
-            Return Boolean.Parse(New Brivitia.Reglas.Parametros().GetValorPD(Brivitia.SiCAP.Entidades.Parametro.Parametros.PrincipalLevantaTareas.ToString(), "True"))
+            Return Boolean.Parse(New Brivitia.Reglas.Parametros().GetValorPD(Brivitia.SiCAP.Entidades.Parametro.Parametros.LEVANTATAREAS.ToString(), "True"))
         End Function
 
 
@@ -590,7 +590,7 @@ Namespace Brivitia.SiCAP.Win
         End Property
 
         Public Shared Function ModificarFechaHoraIngreso() As Boolean
-            Return Boolean.Parse(New Brivitia.Reglas.Parametros().GetValorPD(Brivitia.SiCAP.Entidades.Parametro.Parametros.ModificarFechaHoraIngreso.ToString, "False"))
+            Return Boolean.Parse(New Brivitia.Reglas.Parametros().GetValorPD(Brivitia.SiCAP.Entidades.Parametro.Parametros.MODIFICAFECHAHORAINGRESO.ToString, "False"))
         End Function
     End Class
 End Namespace

@@ -125,11 +125,11 @@ namespace Brivitia.Win
         }
 
         /// <summary>
-        /// The client search list: the internal id stays hidden.
+        /// The client search list: the internal id and the photo stay hidden.
         /// </summary>
         public void PreparaGrillaClientes(Buscador buscador)
         {
-            buscador.ColumnasOcultas = new string[] { "IdCliente" };
+            buscador.ColumnasOcultas = new string[] { "IdCliente", "Foto" };
             buscador.Titulo = "Clientes";
             buscador.AyudaAncho = 650;
         }

@@ -1,5 +1,6 @@
 ''' <summary>
-''' A parameter of the company (the shared Parametro), with the ids of SiCAP's own parameters.
+''' A parameter of the company (the shared Parametro), with the ids of SiCAP's own parameters, as the parameters
+''' screen stores them.
 ''' </summary>
 <Serializable()>
 Public Class Parametro
@@ -7,12 +8,11 @@ Public Class Parametro
 
     Public Shadows Enum Parametros
         ACCESOPORBARRIO
-        ALERTA_PROPIETARIOS_SALDO_CTACTE
-        HuellasDigitalesModo
-        ModificarFechaHoraIngreso
+        ALERTAPROPIETARIOSSALDOCTACTE
+        MODIFICAFECHAHORAINGRESO
         NombreAplicacion
-        PrincipalLevantaNovedades
-        PrincipalLevantaTareas
+        LEVANTANOVEDADES
+        LEVANTATAREAS
         ProveedorRequiereFechaHigieneYSeguridad
         ProveedorRequiereFechaIndemnidad
         ProveedorRequiereFechaIndiceIncidencia

@@ -20,9 +20,9 @@ Partial Public Class Clientes
         Return Consultar(_da, "SELECT TOP 1 C.IdCliente FROM Clientes C WHERE C.CorreoElectronico = @correo ORDER BY C.IdCliente", "@correo", correo)
     End Function
 
-    ''' <summary>The columns of the client searchers: code, name, category, document, address, town and phones.</summary>
+    ''' <summary>The columns of the client searchers: code, name, category, document, address, town, phones and photo.</summary>
     Private Const SelectBuscador As String = "SELECT C.IdCliente, C.CodigoCliente, C.NombreCliente, CA.NombreCategoria, C.TipoDocCliente, C.NroDocCliente, C.Direccion," &
-        " L.NombreLocalidad, C.Telefono, C.Celular FROM Clientes C LEFT JOIN Categorias CA ON CA.IdCategoria = C.IdCategoria LEFT JOIN Localidades L ON L.IdLocalidad = C.IdLocalidad" &
+        " L.NombreLocalidad, C.Telefono, C.Celular, C.Foto FROM Clientes C LEFT JOIN Categorias CA ON CA.IdCategoria = C.IdCategoria LEFT JOIN Localidades L ON L.IdLocalidad = C.IdLocalidad" &
         " WHERE (@todos = 1 OR C.Activo = 1)"
 
     ''' <summary>Clients with that code, or whose code holds its digits when parcial; every client when the code is not positive.</summary>

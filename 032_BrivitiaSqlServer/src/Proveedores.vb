@@ -44,4 +44,10 @@ Partial Public Class Proveedores
         Return Consultar(_da, "SELECT P.IdProveedor FROM Proveedores P WHERE P.CodigoProveedor = @codigo", "@codigo", codigo)
     End Function
 
+    ''' <summary>The providers with that document type (any when empty) whose number holds those digits.</summary>
+    Public Function Proveedores_GPorTipoYNroDocumento(ByVal tipoDoc As String, ByVal nroDoc As Long) As DataTable
+        Return Consultar(_da, SelectBuscador & " WHERE (@tipo = '' OR P.TipoDocProveedor = @tipo) AND CAST(P.NroDocProveedor AS varchar(20)) LIKE @nro ORDER BY P.NombreProveedor",
+                         "@tipo", If(tipoDoc, ""), "@nro", "%" & nroDoc & "%")
+    End Function
+
 End Class

@@ -78,4 +78,9 @@ Partial Public Class Proveedores
                                   End Function)
     End Function
 
+    ''' <summary>The providers with that document type (any when empty) whose number holds those digits.</summary>
+    Public Function GetFiltradoPorTipoYNroDocumento(ByVal tipoDoc As String, ByVal nroDoc As Long) As DataTable
+        Return EjecutaConConexion(Function() New SqlServer.Proveedores(da).Proveedores_GPorTipoYNroDocumento(tipoDoc, nroDoc))
+    End Function
+
 End Class
