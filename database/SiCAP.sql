@@ -721,6 +721,35 @@ INSERT INTO TiposComprobantes (IdTipoComprobante, DescripcionAbrev, Grupo, EsPre
 INSERT INTO TiposComprobantes (IdTipoComprobante, DescripcionAbrev, Grupo, EsPreElectronico, EsAnticipo, EsRecibo, GrabaLibro) VALUES ('RECIBO', 'Recibo', 'RECIBO', 0, 0, 1, 0);
 INSERT INTO TiposComprobantes (IdTipoComprobante, DescripcionAbrev, Grupo, EsPreElectronico, EsAnticipo, EsRecibo, GrabaLibro) VALUES ('CONVENIO', 'Convenio', 'CONVENIO', 0, 0, 0, 0);
 
+-- The parameters that the parameters screen edits (it updates existing rows), with the values their readers take
+-- when they are missing.
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'ACCESOSMESESDECONSULTA', 'Meses de consulta de accesos', '1');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'ALERTAPROPIETARIOSSALDOCTACTE', 'Alerta de propietarios con saldo', '125000');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'AREACOMUNACCESOS', 'Área común de los accesos', 'PLANTA');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'DIASVENCSEGUROVEHICULO', 'Días de aviso del vencimiento del seguro', '30');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'HUELLASDIGITALESGROUP', 'Grupo del lector de huellas', '1');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'HUELLASDIGITALESIP', 'Dirección del lector de huellas', '127.0.0.1');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'HUELLASDIGITALESPORT', 'Puerto del lector de huellas', '4370');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'HUELLASDIGITALESTIMEZONE', 'Zona horaria del lector de huellas', '1');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'INDICEMENSUALEXPENSAS', 'Índice mensual de interés de expensas', '1');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'INGRESOSEGRESOSUTILIZAHUELLA', 'Ingresos y egresos con lector de huellas', 'False');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'LEVANTANOVEDADES', 'Al entrar muestra las novedades', 'True');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'LEVANTATAREAS', 'Al entrar muestra las tareas', 'True');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'MODIFICAFECHAHORAINGRESO', 'Permite modificar fecha y hora de ingreso', 'False');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'MOSTRARNOMBREFANTASIAENCOMPROBANTES', 'Nombre de fantasía en comprobantes', 'False');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'POLITICASSEGURIDADCLAVES', 'Políticas de seguridad de claves', 'False');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'PROVEEDORREQUIEREFECHAHIGIENEYSEGURIDAD', 'Proveedor requiere fecha de higiene y seguridad', 'False');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'PROVEEDORREQUIEREFECHAINDEMNIDAD', 'Proveedor requiere fecha de indemnidad', 'False');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'PROVEEDORREQUIEREFECHAINDICEINCIDENCIA', 'Proveedor requiere fecha de índice de incidencia', 'False');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'PROVEEDORREQUIEREFECHARESOLUCION559', 'Proveedor requiere fecha de resolución 559', 'False');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'PUBLICOSHUELLASMODO', 'Modo del lector de huellas', 'Modo1');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'RECIBOSOLICITAFECHA', 'El recibo solicita fecha', 'False');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'SEMAFOROAMARILLO', 'Días del semáforo amarillo de documentos', '30');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'SEMAFOROAMARILLOVTOINDUCCSEG', 'Días del semáforo amarillo de la inducción', '30');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'SEMAFOROROJO', 'Días del semáforo rojo de documentos', '7');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'SEMAFOROROJOVTOINDUCCSEG', 'Días del semáforo rojo de la inducción', '7');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'VISUALIZARECIBO', 'Visualiza el recibo antes de imprimir', 'False');
+
 -- The menu of Brivitia.SiCAP.Win: one row per screen that no other screen opens, grouped under a top row,
 -- all granted to the role ADMIN. The rows SaldosCtaCteClientes and AsociacionTarjetaTemporales are also the
 -- permissions that Reglas.Alertas asks for.

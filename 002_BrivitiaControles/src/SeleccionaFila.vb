@@ -5,10 +5,10 @@
 Public Class SeleccionaFila
     Inherits System.Windows.Forms.Form
 
-    Public WithEvents dgvDatos As System.Windows.Forms.DataGridView
+    Public WithEvents dgvDatos As Brivitia.Controles.DataGridView
 
     Public Sub New()
-        Me.dgvDatos = New System.Windows.Forms.DataGridView
+        Me.dgvDatos = New Brivitia.Controles.DataGridView
         Me.dgvDatos.Dock = DockStyle.Fill
         Me.dgvDatos.ReadOnly = True
         Me.dgvDatos.AllowUserToAddRows = False

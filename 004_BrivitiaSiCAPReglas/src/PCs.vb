@@ -98,7 +98,7 @@ Public Class PCs : Inherits Reglas.Base
             .NombrePC = dr(PC.Columnas.NombrePC.ToString).ToString
             .Porteria = New Brivitia.SiCAP.Reglas.Porterias(da).GetUna(dr(PC.Columnas.idPorteria.ToString).ToString)
             .PermiteConectar = Boolean.Parse(dr(PC.Columnas.PermiteConectar.ToString).ToString)
-            .ConectaAutmaticamente = Boolean.Parse(dr(PC.Columnas.ConectaAutomticamente.ToString).ToString)
+            .ConectaAutmaticamente = Boolean.Parse(dr(PC.Columnas.ConectaAutmaticamente.ToString).ToString)
         End With
     End Sub
 

@@ -60,9 +60,9 @@ Public Class AdicionalesABM
             .Columns(Entidades.Adicional.Columnas.IdAdicional.ToString).Width = 80
             .Columns(Entidades.Adicional.Columnas.IdAdicional.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
-            .Columns(Entidades.Adicional.Columnas.Adicional.ToString).HeaderText = "Nombre"
-            .Columns(Entidades.Adicional.Columnas.Adicional.ToString).Width = 340
-            .Columns(Entidades.Adicional.Columnas.Adicional.ToString).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+            .Columns(Entidades.Adicional.Columnas.NombreAdicional.ToString).HeaderText = "Nombre"
+            .Columns(Entidades.Adicional.Columnas.NombreAdicional.ToString).Width = 340
+            .Columns(Entidades.Adicional.Columnas.NombreAdicional.ToString).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
 
             .Columns(Entidades.Adicional.Columnas.Monto.ToString).HeaderText = "Monto"
             .Columns(Entidades.Adicional.Columnas.Monto.ToString).Width = 80

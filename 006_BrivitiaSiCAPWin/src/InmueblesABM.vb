@@ -65,9 +65,9 @@ Public Class InmueblesABM
 		' Columns are looked up by the Columnas member names, so the bound data must expose each
 		' of them.
 		With Me.dgvDatos
-			.Columns(Inmueble.Columnas.IdPiso.ToString).HeaderText = "Numero"
-			.Columns(Inmueble.Columnas.IdPiso.ToString).Width = 80
-			.Columns(Inmueble.Columnas.IdPiso.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+			.Columns(Inmueble.Columnas.IdInmueble.ToString).HeaderText = "Numero"
+			.Columns(Inmueble.Columnas.IdInmueble.ToString).Width = 80
+			.Columns(Inmueble.Columnas.IdInmueble.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 			.Columns(Inmueble.Columnas.Direccion.ToString).HeaderText = "Dirección"
 			.Columns(Inmueble.Columnas.Direccion.ToString).Width = 200
 			.Columns(Inmueble.Columnas.Superficie.ToString).HeaderText = "Superficie"
@@ -82,8 +82,6 @@ Public Class InmueblesABM
 			.Columns(Inmueble.Columnas.CoefParticipacion.ToString).DefaultCellStyle.Format = "#,##0.000"
 			.Columns(Inmueble.Columnas.CoefParticipacion.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
-			.Columns(Inmueble.Columnas.NumeroCuentaA.ToString).Visible = False
-			.Columns(Inmueble.Columnas.NumeroCuentaB.ToString).Visible = False
 
 			.Columns(Inmueble.Columnas.IdSector.ToString).HeaderText = "Sector"
 			.Columns(Inmueble.Columnas.IdSector.ToString).Width = 80

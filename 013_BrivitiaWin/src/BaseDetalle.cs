@@ -301,7 +301,7 @@ namespace Brivitia.Win
 
         /// <summary>
         /// As the one-source form; a dotted name ("Cliente.Nombre") binds member Nombre of
-        /// dataSources["Cliente"].
+        /// dataSources["Cliente"], and "A.B.C" binds member C of dataSources["A.B"].
         /// </summary>
         public void BindeaControl(Control control, Brivitia.Entidades.Entidad dataSource, Dictionary<string, Brivitia.Entidades.Entidad> dataSources)
         {
@@ -323,9 +323,9 @@ namespace Brivitia.Win
                         string miembro = bindeos.BindearPropiedadEntidad;
                         if (conPunto && miembro.IndexOf(".") != -1)
                         {
-                            string[] partes = miembro.Split('.');
-                            fuente = dataSources[partes[0]];
-                            miembro = partes[1];
+                            int ultimo = miembro.LastIndexOf('.');
+                            fuente = dataSources[miembro.Substring(0, ultimo)];
+                            miembro = miembro.Substring(ultimo + 1);
                         }
                         control.DataBindings.Add(new Binding(PropiedadControl(control, bindeos.BindearPropiedadControl), fuente, miembro, true, DataSourceUpdateMode.OnPropertyChanged, null) { FormattingEnabled = true });
                     }

@@ -31,6 +31,7 @@ Public Class Acceso
     Public Property PatenteVehiculo As String
     Public Property FechaIngreso As Date
     Public Property FechaEgreso As Date
+    Public Property FechaUltimoIngreso As Date
     Public Property PorteriaIngreso As New Porteria
     Public Property IdPorteriaEgreso As String
     Public Property Comentarios As String

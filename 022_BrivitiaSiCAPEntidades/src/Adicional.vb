@@ -8,7 +8,7 @@ Public Class Adicional
     Public Enum Columnas
         IdAdicional
         Nombre
-        Adicional
+        NombreAdicional
         Monto
         Activo
         ImprimeVoucher

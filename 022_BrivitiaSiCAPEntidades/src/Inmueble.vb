@@ -14,9 +14,6 @@ Public Class Inmueble
         IdTipoInmueble
         pagaExpensas
         NumeroCatastro
-        IdPiso
-        NumeroCuentaA
-        NumeroCuentaB
     End Enum
 
     Public Property IdInmueble As Integer

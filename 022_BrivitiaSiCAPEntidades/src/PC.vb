@@ -11,7 +11,6 @@ Public Class PC
         Porteria
         PermiteConectar
         ConectaAutmaticamente
-        ConectaAutomticamente
     End Enum
 
     Public Property NombrePC As String
