@@ -60,8 +60,8 @@ Public Class ABMTipoCancha
             .Columns(TipoCancha.Columnas.idTipoCancha.ToString()).Width = 95
             .Columns(TipoCancha.Columnas.idTipoCancha.ToString()).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
-            .Columns(TipoCancha.Columnas.descripcion.ToString()).HeaderText = "Descripcion Tpo. Cancha"
-            .Columns(TipoCancha.Columnas.descripcion.ToString()).Width = 250
+            .Columns(TipoCancha.Columnas.NombreTipoCancha.ToString()).HeaderText = "Descripcion Tpo. Cancha"
+            .Columns(TipoCancha.Columnas.NombreTipoCancha.ToString()).Width = 250
 
             ' Column index 1 takes the remaining grid width.
             .Columns(1).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill

@@ -7,6 +7,8 @@ Partial Public Class AdminIngresoEgreso
     Sub New()
         ' Llamada necesaria para el diseñador.
         InitializeComponent()
+        ' Opened from the menu it records a new entry.
+        _entidad = New SiCAP.Entidades.IngresoEgreso
     End Sub
 
     ''' <summary>

@@ -61,15 +61,15 @@ Public Class MotivosIngresoABM
         ' reordering the enum changes which column each caption lands on.
         With Me.dgvDatos.DisplayLayout.Bands(0)
 
-            .Columns(CType(Entidades.MotivoIngreso.Columnas.IdMotivoIngreso, Integer).ToString).Header.Caption = "Numero"
-            .Columns(CType(Entidades.MotivoIngreso.Columnas.IdMotivoIngreso, Integer).ToString).Width = 70
-            .Columns(CType(Entidades.MotivoIngreso.Columnas.IdMotivoIngreso, Integer).ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+            .Columns(CType(Entidades.MotivoIngreso.Columnas.IdMotivoIngreso, Integer)).Header.Caption = "Numero"
+            .Columns(CType(Entidades.MotivoIngreso.Columnas.IdMotivoIngreso, Integer)).Width = 70
+            .Columns(CType(Entidades.MotivoIngreso.Columnas.IdMotivoIngreso, Integer)).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-            .Columns(CType(Entidades.MotivoIngreso.Columnas.NombreMotivoIngreso, Integer).ToString).Header.Caption = "Descripcion Marca"
-            .Columns(CType(Entidades.MotivoIngreso.Columnas.NombreMotivoIngreso, Integer).ToString).Width = 150
+            .Columns(CType(Entidades.MotivoIngreso.Columnas.NombreMotivoIngreso, Integer)).Header.Caption = "Descripcion Marca"
+            .Columns(CType(Entidades.MotivoIngreso.Columnas.NombreMotivoIngreso, Integer)).Width = 150
 
-            .Columns(CType(Entidades.MotivoIngreso.Columnas.SolicitaEmpleado, Integer).ToString).Header.Caption = "Solicita Empleado"
-            .Columns(CType(Entidades.MotivoIngreso.Columnas.SolicitaEmpleado, Integer).ToString).Width = 100
+            .Columns(CType(Entidades.MotivoIngreso.Columnas.SolicitaEmpleado, Integer)).Header.Caption = "Solicita Empleado"
+            .Columns(CType(Entidades.MotivoIngreso.Columnas.SolicitaEmpleado, Integer)).Width = 100
 
 
         End With

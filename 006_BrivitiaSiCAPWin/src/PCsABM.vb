@@ -53,7 +53,7 @@ Public Class PCsABM
         unaPC.NombrePC = fila.Cells(PC.Columnas.NombrePC.ToString()).Value.ToString()
         ' The gate is looked up again through its rules by the cell's text rather than taken from
         ' the grid.
-        unaPC.Porteria = New Reglas.Porterias().GetUna(fila.Cells(PC.Columnas.Porteria.ToString()).Value.ToString())
+        unaPC.Porteria = New Reglas.Porterias().GetUna(fila.Cells(PC.Columnas.idPorteria.ToString()).Value.ToString())
         ' Boolean.Parse throws on an empty or non-boolean cell value.
         unaPC.PermiteConectar = Boolean.Parse(fila.Cells(PC.Columnas.PermiteConectar.ToString()).Value.ToString())
         unaPC.ConectaAutmaticamente = Boolean.Parse(fila.Cells(PC.Columnas.ConectaAutmaticamente.ToString()).Value.ToString())
@@ -70,8 +70,8 @@ Public Class PCsABM
             ' names.
             .Columns(PC.Columnas.NombrePC.ToString()).HeaderText = "PC"
             .Columns(PC.Columnas.NombrePC.ToString()).Width = 150
-            .Columns(PC.Columnas.Porteria.ToString()).HeaderText = "Porteria"
-            .Columns(PC.Columnas.Porteria.ToString()).Width = 120
+            .Columns(PC.Columnas.idPorteria.ToString()).HeaderText = "Porteria"
+            .Columns(PC.Columnas.idPorteria.ToString()).Width = 120
             .Columns(PC.Columnas.PermiteConectar.ToString()).HeaderText = "Permite Conectar"
             .Columns(PC.Columnas.PermiteConectar.ToString()).Width = 80
             .Columns(PC.Columnas.ConectaAutmaticamente.ToString()).HeaderText = "Conecta Autamaticamente"

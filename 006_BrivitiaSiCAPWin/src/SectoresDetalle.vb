@@ -10,6 +10,8 @@ Public Class SectoresDetalle
 		' This call is required by the Windows Form Designer.
 		MyBase.New()
 		InitializeComponent()
+		' Opened from the menu it creates a new sector.
+		Me._entidad = New Sector
 	End Sub
 
 	Public Sub New(ByVal entidad As Sector)

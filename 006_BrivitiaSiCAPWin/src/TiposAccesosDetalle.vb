@@ -9,6 +9,8 @@ Public Class TiposAccesosDetalle
 
         ' Llamada necesaria para el Diseñador de Windows Forms.
         InitializeComponent()
+        ' Opened from the menu it creates a new access type.
+        Me._entidad = New Entidades.TipoAcceso
 
     End Sub
 

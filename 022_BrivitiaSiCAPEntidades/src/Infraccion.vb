@@ -8,7 +8,7 @@ Public Class Infraccion
     Public Enum Columnas
         IdInfraccion
         NombreInfraccion
-        IdTipoInfraccion
+        idTipoInfraccion
         NombreTipoInfraccion
         Precio
         Activo

@@ -71,6 +71,8 @@ Public Class IngresoEgreso
     Public Property Autorizante As New Persona
     Public Property IdCliente As Long
     Public Property NombreProveedor As String
+    Public Property VTV As Date
+    Public Property RUTA As Date
     Public Property IdSucursal As Integer
 
 End Class

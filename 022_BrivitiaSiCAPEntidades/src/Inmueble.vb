@@ -12,7 +12,7 @@ Public Class Inmueble
         CoefParticipacion
         IdSector
         IdTipoInmueble
-        pagaExpensas
+        PagaExpensas
         NumeroCatastro
     End Enum
 

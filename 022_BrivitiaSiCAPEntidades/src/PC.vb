@@ -7,10 +7,9 @@ Public Class PC
 
     Public Enum Columnas
         NombrePC
-        idPorteria
-        Porteria
-        PermiteConectar
-        ConectaAutmaticamente
+        IdPorteria
+        permiteConectar
+        conectaAutmaticamente
     End Enum
 
     Public Property NombrePC As String

@@ -6,7 +6,7 @@ Public Class TipoCancha
     Inherits Entidad
 
     Public Enum Columnas
-        idTipoCancha
+        IdTipoCancha
         NombreTipoCancha
         descripcion
     End Enum

@@ -19,7 +19,6 @@ Public Class AccesosVehiculosTests
 
     <Fact>
     Public Sub IngresoConLosOchoBuscadoresSeGraba()
-        BaseSiCAPWin.Ejecutar("INSERT INTO PCs (NombrePC, IdPorteria, PermiteConectar, ConectaAutmaticamente) SELECT @p0, 'PRINCIPAL', 1, 0 WHERE NOT EXISTS (SELECT 1 FROM PCs WHERE NombrePC = @p0)", My.Computer.Name)
         BaseSiCAPWin.Ejecutar("INSERT INTO Vehiculos (PatenteVehiculo, IdMarcaVehiculo, IdModeloVehiculo, Color, VencimientoSeguro, IdTipoAcceso, IdCliente, EstaAdentro, RUTA, VTV, Activo" &
                               ", TipoDocVisitante, NroDocVisitante) VALUES ('ACC001', 1, 1, 'Azul', @p0, 'VISITA', 7, 0, @p0, @p0, 1, 'DNI', 30000004)", Date.Today.AddYears(1))
         Using d As New Dialogos(), f As New ControlAccesosDetalle(New Acceso)

@@ -22,6 +22,8 @@ Public Class BaseSiCAPWin
                  " VALUES ('DNI', 30000003, 'Rita Visita', '', 1, '', '', '', '1990-01-01', '2024-01-01', '', 1)")
         Ejecutar("INSERT INTO Visitantes (TipoDocVisitante, NroDocVisitante, NombreVisitante, Direccion, IdLocalidad, Telefono, Celular, CorreoElectronico, FechaNacimiento, FechaAlta, Observacion, Activo)" &
                  " VALUES ('DNI', 30000004, 'Ernesto Entrevistado', '', 1, '', '', '', '1980-01-01', '2024-01-01', '', 1)")
+        ' This machine is a PC of the main gatehouse (the gate screens take their gatehouse from the machine's name).
+        Ejecutar("INSERT INTO PCs (NombrePC, IdPorteria, PermiteConectar, ConectaAutmaticamente) VALUES (@p0, 'PRINCIPAL', 1, 0)", My.Computer.Name)
         Usuario.Actual = New Brivitia.Reglas.Usuarios().GetUno("admin")
     End Sub
 
