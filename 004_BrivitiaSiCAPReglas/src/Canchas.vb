@@ -127,7 +127,7 @@ Public Class Canchas
             .capacidad = Int32.Parse(dr(Cancha.Columnas.capacidad.ToString).ToString)
             .habilitada = Boolean.Parse(dr(Cancha.Columnas.habilitada.ToString).ToString)
             .idTipoCancha = Int32.Parse(dr(Cancha.Columnas.idTipoCancha.ToString).ToString)
-            .NombreTipoCancha = dr(Cancha.Columnas.TipoCancha.ToString).ToString
+            .NombreTipoCancha = dr(Cancha.Columnas.NombreTipoCancha.ToString).ToString
             ' The hours of use are kept as text, exactly as the row returns them.
             .horausoDesde = dr(Cancha.Columnas.horausoDesde.ToString).ToString
             .horausoHasta = dr(Cancha.Columnas.horausoHasta.ToString).ToString

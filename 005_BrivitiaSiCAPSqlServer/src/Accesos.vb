@@ -17,7 +17,7 @@ Public Class Accesos
     ''' the vehicle's make and model, and the person interviewed.
     ''' </summary>
     Private Const SelectLista As String = "SELECT A.NumeroAcceso, A.PatenteVehiculo, A.FechaIngreso, A.PorteriaIngreso AS IdPorteriaIngreso," &
-        " PI.NombrePorteria AS NombrePorteriaIngreso, A.TipoAcceso AS IdTipoAcceso, TA.NombreTipoAcceso, A.IdCliente AS idCliente, C.CodigoCliente, C.NombreCliente," &
+        " PI.NombrePorteria AS NombrePorteriaIngreso, A.TipoAcceso AS IdTipoAcceso, TA.NombreTipoAcceso, A.IdCliente, C.CodigoCliente, C.NombreCliente," &
         " VI.TipoDocVisitante, VI.NroDocVisitante, VI.NombreVisitante, C.Celular, C.Direccion, C.Telefono, A.CantidadPersonas, A.Comentarios," &
         " A.IdAreaComun, AC.NombreAreaComun, A.IdPorteriaEgreso, PE.NombrePorteria AS NombrePorteriaEgreso, V.Color, V.FechaUltimoIngreso," &
         " V.VencimientoSeguro, MA.NombreMarcaVehiculo, MO.NombreModeloVehiculo, A.Carga, A.NroRemito, A.Kilos, A.TipoDocVisitanteEntrevistante," &

@@ -50,15 +50,13 @@ Public Class ABMCanchas
         ' Columns are looked up by the Cancha.Columnas member names, so those names must match the
         ' grid's column names.
         With Me.dgvDatos
-            ' Columna oculta   
-            .Columns((Cancha.Columnas.TurnosOtorgados).ToString()).Visible = False
             '-- Cód. Cancha
             .Columns((Cancha.Columnas.IdCancha).ToString()).HeaderText = "Cód. Cancha"
             .Columns((Cancha.Columnas.IdCancha).ToString()).Width = 95
             .Columns((Cancha.Columnas.IdCancha).ToString()).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             '-- Descripcion Cancha
-            .Columns((Cancha.Columnas.DescripcionCancha).ToString()).HeaderText = "Descripción Cancha"
-            .Columns((Cancha.Columnas.DescripcionCancha).ToString()).Width = 150
+            .Columns((Cancha.Columnas.NombreCancha).ToString()).HeaderText = "Descripción Cancha"
+            .Columns((Cancha.Columnas.NombreCancha).ToString()).Width = 150
             '-- Capacidad
             .Columns((Cancha.Columnas.Capacidad).ToString()).HeaderText = "Capacidad"
             .Columns((Cancha.Columnas.Capacidad).ToString()).Width = 90
@@ -68,16 +66,16 @@ Public Class ABMCanchas
             .Columns((Cancha.Columnas.Habilitada).ToString()).Width = 90
             .Columns((Cancha.Columnas.Habilitada).ToString()).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             '-- Hora uso desde
-            .Columns((Cancha.Columnas.HoraDesdeUso).ToString()).HeaderText = "Hora Uso Desde"
-            .Columns((Cancha.Columnas.HoraDesdeUso).ToString()).Width = 90
-            .Columns((Cancha.Columnas.HoraDesdeUso).ToString()).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+            .Columns((Cancha.Columnas.horausoDesde).ToString()).HeaderText = "Hora Uso Desde"
+            .Columns((Cancha.Columnas.horausoDesde).ToString()).Width = 90
+            .Columns((Cancha.Columnas.horausoDesde).ToString()).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             '-- Hora uso hasta
-            .Columns((Cancha.Columnas.HoraHastaUso).ToString()).HeaderText = "Hora Uso Hasta"
-            .Columns((Cancha.Columnas.HoraHastaUso).ToString()).Width = 90
-            .Columns((Cancha.Columnas.HoraHastaUso).ToString()).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+            .Columns((Cancha.Columnas.horausoHasta).ToString()).HeaderText = "Hora Uso Hasta"
+            .Columns((Cancha.Columnas.horausoHasta).ToString()).Width = 90
+            .Columns((Cancha.Columnas.horausoHasta).ToString()).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             '-- Tipo Cancha
-            .Columns((Cancha.Columnas.TipoCancha).ToString()).HeaderText = "Tipo Cancha"
-            .Columns((Cancha.Columnas.TipoCancha).ToString()).Width = 150
+            .Columns((Cancha.Columnas.NombreTipoCancha).ToString()).HeaderText = "Tipo Cancha"
+            .Columns((Cancha.Columnas.NombreTipoCancha).ToString()).Width = 150
             ' The column is picked by position, not by name, so reordering the columns changes
             ' which one stretches to fill the leftover width.
             .Columns(5).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill

@@ -47,9 +47,9 @@ Public Class ABMTarifas
             ' the data source keeping its column order.
             .Columns(3).Visible = False
             'Tarifaid
-            .Columns(Entidades.Tarifa.Columnas.tarifa_id.ToString).HeaderText = "Cód Tarifa"
-            .Columns(Entidades.Tarifa.Columnas.tarifa_id.ToString).Width = 95
-            .Columns(Entidades.Tarifa.Columnas.tarifa_id.ToString).DefaultCellStyle.Alignment() = DataGridViewContentAlignment.MiddleLeft
+            .Columns(Entidades.Tarifa.Columnas.idTarifa.ToString).HeaderText = "Cód Tarifa"
+            .Columns(Entidades.Tarifa.Columnas.idTarifa.ToString).Width = 95
+            .Columns(Entidades.Tarifa.Columnas.idTarifa.ToString).DefaultCellStyle.Alignment() = DataGridViewContentAlignment.MiddleLeft
             'Cancha
             .Columns(6).HeaderText = "Cancha"
             .Columns(6).Width = 200
@@ -58,17 +58,17 @@ Public Class ABMTarifas
             ' starting size.
             .Columns(6).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
             'tdesde
-            .Columns(Entidades.Tarifa.Columnas.tarifa_Tdesde.ToString).HeaderText = "Hora Desde"
-            .Columns(Entidades.Tarifa.Columnas.tarifa_Tdesde.ToString).Width = 70
-            .Columns(Entidades.Tarifa.Columnas.tarifa_Tdesde.ToString).DefaultCellStyle.Alignment() = DataGridViewContentAlignment.MiddleRight
+            .Columns(Entidades.Tarifa.Columnas.horaDesde.ToString).HeaderText = "Hora Desde"
+            .Columns(Entidades.Tarifa.Columnas.horaDesde.ToString).Width = 70
+            .Columns(Entidades.Tarifa.Columnas.horaDesde.ToString).DefaultCellStyle.Alignment() = DataGridViewContentAlignment.MiddleRight
             'tHasta
-            .Columns(Entidades.Tarifa.Columnas.tarifa_Thasta.ToString).HeaderText = "Hora Hasta"
-            .Columns(Entidades.Tarifa.Columnas.tarifa_Thasta.ToString).Width = 70
-            .Columns(Entidades.Tarifa.Columnas.tarifa_Thasta.ToString).DefaultCellStyle.Alignment() = DataGridViewContentAlignment.MiddleRight
+            .Columns(Entidades.Tarifa.Columnas.horaHasta.ToString).HeaderText = "Hora Hasta"
+            .Columns(Entidades.Tarifa.Columnas.horaHasta.ToString).Width = 70
+            .Columns(Entidades.Tarifa.Columnas.horaHasta.ToString).DefaultCellStyle.Alignment() = DataGridViewContentAlignment.MiddleRight
             'monto socio
-            .Columns(Entidades.Tarifa.Columnas.tarifa_Monto.ToString).HeaderText = "Monto Socio"
-            .Columns(Entidades.Tarifa.Columnas.tarifa_Monto.ToString).Width = 70
-            .Columns(Entidades.Tarifa.Columnas.tarifa_Monto.ToString).DefaultCellStyle.Alignment() = DataGridViewContentAlignment.MiddleRight
+            .Columns(Entidades.Tarifa.Columnas.Monto.ToString).HeaderText = "Monto Socio"
+            .Columns(Entidades.Tarifa.Columnas.Monto.ToString).Width = 70
+            .Columns(Entidades.Tarifa.Columnas.Monto.ToString).DefaultCellStyle.Alignment() = DataGridViewContentAlignment.MiddleRight
             ' "##0.00" always shows two decimals, e.g. 1234.5 shows as "1234.50" and 0.5 as
             ' "0.50".
             .Columns(4).DefaultCellStyle.Format = "##0.00"

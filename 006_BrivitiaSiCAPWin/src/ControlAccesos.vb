@@ -212,7 +212,7 @@ Public Class ControlAccesos : Inherits BaseForm
             .Columns("NombreTipoAcceso").DisplayIndex = 3
 
 
-            .Columns("idCliente").Visible = False
+            .Columns("IdCliente").Visible = False
             .Columns("NombreCliente").HeaderText = "Propietario"
             .Columns("NombreCliente").Width = 150
             .Columns("NombreCliente").DisplayIndex = 4
@@ -306,7 +306,7 @@ Public Class ControlAccesos : Inherits BaseForm
             .Columns("NombreTipoAcceso").DisplayIndex = 4
 
 
-            .Columns("idCliente").Visible = False
+            .Columns("IdCliente").Visible = False
             .Columns("NombreCliente").HeaderText = "Propietario"
             .Columns("NombreCliente").Width = 150
             .Columns("NombreCliente").DisplayIndex = 5

@@ -6,18 +6,14 @@ Public Class Cancha
     Inherits Entidad
 
     Public Enum Columnas
-        idCancha
+        IdCancha
         NombreCancha
-        capacidad
+        Capacidad
         habilitada
-        idTipoCancha
-        TipoCancha
-        horausoDesde
+        idtipoCancha
+        NombreTipoCancha
+        horaUsoDesde
         horausoHasta
-        DescripcionCancha
-        TurnosOtorgados
-        HoraDesdeUso
-        HoraHastaUso
     End Enum
 
     Public Property idCancha As Integer

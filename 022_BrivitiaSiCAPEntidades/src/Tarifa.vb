@@ -6,10 +6,10 @@ Public Class Tarifa
     Inherits Entidad
 
     Public Enum Columnas
-        tarifa_id
-        tarifa_Tdesde
-        tarifa_Thasta
-        tarifa_Monto
+        idTarifa
+        horaDesde
+        horaHasta
+        Monto
     End Enum
 
     Public Property idtarifa As Integer

@@ -36,7 +36,7 @@ Public Class InicioTests
     End Sub
 
     ''' <summary>Every menu row opens its screen without an error message.</summary>
-    <Fact(Skip:="Some screens still fail to open (see the README): ControlAccesos, ABMCanchas, ABMTarifas, PersonasABM, VisitantesABM, VehiculosABM, NovedadesABM read grid columns under names their queries do not return; the account statement is kept out of the build.")>
+    <Fact(Skip:="PersonasABM, VisitantesABM, VehiculosABM and NovedadesABM still read grid columns under names their queries do not return, and the account statement is kept out of the build (see the README).")>
     Public Sub CadaEntradaDelMenuAbreSuPantalla()
         Dim filas = BaseSiCAPWin.Consultar("SELECT Id, Pantalla FROM Funciones WHERE Archivo = 'Brivitia.SiCAP.Win' ORDER BY Posicion")
         Dim fallas As New List(Of String)
