@@ -86,7 +86,7 @@ Public Class Novedades
             .Observacion = dr(Novedad.Columnas.Observacion.ToString).ToString
             .FechaAlta = Date.Parse(dr(Novedad.Columnas.FechaAlta.ToString).ToString)
             .Usuario = dr(Novedad.Columnas.Usuario.ToString).ToString
-            .NovedadEstado = New Reglas.NovedadesEstados(da).GetUno(dr(Novedad.Columnas.idEstado.ToString).ToString)
+            .NovedadEstado = New Reglas.NovedadesEstados(da).GetUno(dr(Novedad.Columnas.IdEstadoNovedad.ToString).ToString)
             .UsuarioAsignado = dr(Novedad.Columnas.UsuarioAsignado.ToString).ToString
             .FechaEstado = Date.Parse(dr(Novedad.Columnas.FechaEstado.ToString).ToString)
             .Comentario = dr(Novedad.Columnas.Comentario.ToString).ToString

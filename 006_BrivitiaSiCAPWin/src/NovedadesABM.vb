@@ -106,23 +106,23 @@ Public Class NovedadesABM
             .Columns(Novedad.Columnas.IdNovedad.ToString()).Width = 70
             .Columns(Novedad.Columnas.IdNovedad.ToString()).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
-            .Columns(Novedad.Columnas.Fecha.ToString()).HeaderText = "Fec. Novedad"
-            .Columns(Novedad.Columnas.Fecha.ToString()).Width = 100
+            .Columns(Novedad.Columnas.FechaNovedad.ToString()).HeaderText = "Fec. Novedad"
+            .Columns(Novedad.Columnas.FechaNovedad.ToString()).Width = 100
             ' Day first, 24-hour clock, minutes shown, seconds dropped.
-            .Columns(Novedad.Columnas.Fecha.ToString()).DefaultCellStyle.Format = "dd/MM/yyyy HH:mm"
-            .Columns(Novedad.Columnas.Fecha.ToString()).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+            .Columns(Novedad.Columnas.FechaNovedad.ToString()).DefaultCellStyle.Format = "dd/MM/yyyy HH:mm"
+            .Columns(Novedad.Columnas.FechaNovedad.ToString()).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
             ' Id columns stay in the data for lookups but are hidden; the readable name is shown
             ' next to each.
-            .Columns(Novedad.Columnas.IdLugar.ToString()).Visible = False
+            .Columns(Novedad.Columnas.IdAreaComun.ToString()).Visible = False
 
-            .Columns(Novedad.Columnas.Lugar.ToString()).HeaderText = "Area Común"
-            .Columns(Novedad.Columnas.Lugar.ToString()).Width = 120
+            .Columns(Novedad.Columnas.NombreAreaComun.ToString()).HeaderText = "Area Común"
+            .Columns(Novedad.Columnas.NombreAreaComun.ToString()).Width = 120
 
             .Columns(Novedad.Columnas.IdPorteria.ToString()).Visible = False
 
-            .Columns(Novedad.Columnas.Porteria.ToString()).HeaderText = "Porteria"
-            .Columns(Novedad.Columnas.Porteria.ToString()).Width = 120
+            .Columns(Novedad.Columnas.NombrePorteria.ToString()).HeaderText = "Porteria"
+            .Columns(Novedad.Columnas.NombrePorteria.ToString()).Width = 120
 
             .Columns(Novedad.Columnas.Observacion.ToString()).HeaderText = "Observacion"
             .Columns(Novedad.Columnas.Observacion.ToString()).Width = 400
@@ -135,10 +135,10 @@ Public Class NovedadesABM
             .Columns(Novedad.Columnas.Usuario.ToString()).HeaderText = "Usuario"
             .Columns(Novedad.Columnas.Usuario.ToString()).Width = 100
 
-            .Columns(Novedad.Columnas.IdEstado.ToString()).Visible = False
+            .Columns(Novedad.Columnas.IdEstadoNovedad.ToString()).Visible = False
 
-            .Columns(Novedad.Columnas.Estado.ToString()).HeaderText = "Estado"
-            .Columns(Novedad.Columnas.Estado.ToString()).Width = 120
+            .Columns(Novedad.Columnas.NombreEstadoNovedad.ToString()).HeaderText = "Estado"
+            .Columns(Novedad.Columnas.NombreEstadoNovedad.ToString()).Width = 120
 
             .Columns(Novedad.Columnas.FechaEstado.ToString()).HeaderText = "Fec. Estado"
             .Columns(Novedad.Columnas.FechaEstado.ToString()).Width = 100

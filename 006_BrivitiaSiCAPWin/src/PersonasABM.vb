@@ -144,23 +144,23 @@ Public Class PersonasABM
         ' Column keys come from the enum member names, so each Persona.Columnas name must match a
         ' column of the data table or the lookup fails.
         Dim tmp As UltraGridBand = Me.dgvDatos.DisplayLayout.Bands(0)
-        tmp.Columns(Persona.Columnas.TipoDocumento.ToString).Header.Caption = "Tipo"
-        tmp.Columns(Persona.Columnas.TipoDocumento.ToString).Width = 50
+        tmp.Columns(Persona.Columnas.TipoDocPersona.ToString).Header.Caption = "Tipo"
+        tmp.Columns(Persona.Columnas.TipoDocPersona.ToString).Width = 50
 
-        tmp.Columns(Persona.Columnas.NroDocumento.ToString).Header.Caption = "Nro. Doc."
-        tmp.Columns(Persona.Columnas.NroDocumento.ToString).Width = 100
-        tmp.Columns(Persona.Columnas.NroDocumento.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        tmp.Columns(Persona.Columnas.NroDocPersona.ToString).Header.Caption = "Nro. Doc."
+        tmp.Columns(Persona.Columnas.NroDocPersona.ToString).Width = 100
+        tmp.Columns(Persona.Columnas.NroDocPersona.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-        tmp.Columns(Persona.Columnas.Nombre.ToString).Header.Caption = "Nombre"
-        tmp.Columns(Persona.Columnas.Nombre.ToString).Width = 200
+        tmp.Columns(Persona.Columnas.NombrePersona.ToString).Header.Caption = "Nombre"
+        tmp.Columns(Persona.Columnas.NombrePersona.ToString).Width = 200
 
         tmp.Columns(Persona.Columnas.Direccion.ToString).Header.Caption = "Dirección"
         tmp.Columns(Persona.Columnas.Direccion.ToString).Width = 120
 
-        tmp.Columns(Persona.Columnas.CodigoPostal.ToString).Hidden = True 'Se oculta para no perder el dato
+        tmp.Columns(Persona.Columnas.IdLocalidad.ToString).Hidden = True 'Se oculta para no perder el dato
 
-        tmp.Columns(Persona.Columnas.Localidad.ToString).Header.Caption = "Localidad"
-        tmp.Columns(Persona.Columnas.Localidad.ToString).Width = 120
+        tmp.Columns(Persona.Columnas.NombreLocalidad.ToString).Header.Caption = "Localidad"
+        tmp.Columns(Persona.Columnas.NombreLocalidad.ToString).Width = 120
 
         tmp.Columns(Persona.Columnas.Telefono.ToString).Header.Caption = "Teléfono"
         tmp.Columns(Persona.Columnas.Telefono.ToString).Width = 100
@@ -189,8 +189,8 @@ Public Class PersonasABM
         tmp.Columns(Persona.Columnas.Activo.ToString).Header.Caption = "Activo"
         tmp.Columns(Persona.Columnas.Activo.ToString).Width = 40
 
-        tmp.Columns(Persona.Columnas.OFAcceso.ToString).Header.Caption = "Acceso"
-        tmp.Columns(Persona.Columnas.OFAcceso.ToString).Width = 100
+        tmp.Columns(Persona.Columnas.NombreTipoAcceso.ToString).Header.Caption = "Acceso"
+        tmp.Columns(Persona.Columnas.NombreTipoAcceso.ToString).Width = 100
 
         tmp.Columns(Persona.Columnas.TipoDocProveedor.ToString).Header.Caption = "Tipo Doc. Prov."
         tmp.Columns(Persona.Columnas.TipoDocProveedor.ToString).Width = 50
@@ -203,18 +203,18 @@ Public Class PersonasABM
         tmp.Columns("NombreProveedor").Header.Caption = "Proveedor"
         tmp.Columns("NombreProveedor").Width = 200
 
-        tmp.Columns(Persona.Columnas.CodigoAreaComun.ToString).Hidden = True 'Se oculta para no perder el dato
+        tmp.Columns(Persona.Columnas.IdAreaComun.ToString).Hidden = True 'Se oculta para no perder el dato
 
         tmp.Columns("NombreAreaComun").Header.Caption = "Area Común"
         tmp.Columns("NombreAreaComun").Width = 80
 
-        tmp.Columns(Persona.Columnas.FechaVencimientoInduccionSeguridad.ToString).Header.Caption = "Vto. Inducc. Seg."
-        tmp.Columns(Persona.Columnas.FechaVencimientoInduccionSeguridad.ToString).Width = 70
-        tmp.Columns(Persona.Columnas.FechaVencimientoInduccionSeguridad.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        tmp.Columns(Persona.Columnas.FechaVtoInduccSeguridad.ToString).Header.Caption = "Vto. Inducc. Seg."
+        tmp.Columns(Persona.Columnas.FechaVtoInduccSeguridad.ToString).Width = 70
+        tmp.Columns(Persona.Columnas.FechaVtoInduccSeguridad.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
         'Aplica los filtros en linea
-        Ayudante.Grilla.AgregarFiltroEnLinea(dgvDatos, {Persona.Columnas.NroDocumento.ToString, _
-                                                        Persona.Columnas.Nombre.ToString})
+        Ayudante.Grilla.AgregarFiltroEnLinea(dgvDatos, {Persona.Columnas.NroDocPersona.ToString, _
+                                                        Persona.Columnas.NombrePersona.ToString})
     End Sub
 #End Region
 

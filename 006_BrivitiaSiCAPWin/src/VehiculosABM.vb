@@ -59,37 +59,33 @@ Public Class VehiculosABM
         Dim ancho As Int32 = 0
 
         'FORMATEO DE COLUMNAS
-        FormatearColumna(columnas(Vehiculo.Columnas.Patente.ToString), "Patente", ancho, 70)
-        FormatearColumna(columnas(Vehiculo.Columnas.DescripcionMarca.ToString), "Descripcion Marca", ancho, 150)
-        FormatearColumna(columnas(Vehiculo.Columnas.IdMarca.ToString), "ID Marca", ancho, 150, , True)
-        FormatearColumna(columnas(Vehiculo.Columnas.IdModelo.ToString), "ID Modelo", ancho, 150, , True)
-        FormatearColumna(columnas(Vehiculo.Columnas.DescripcionModelo.ToString), "Descripcion Modelo", ancho, 150)
+        FormatearColumna(columnas(Vehiculo.Columnas.PatenteVehiculo.ToString), "Patente", ancho, 70)
+        FormatearColumna(columnas(Vehiculo.Columnas.NombreMarcaVehiculo.ToString), "Descripcion Marca", ancho, 150)
+        FormatearColumna(columnas(Vehiculo.Columnas.IdMarcaVehiculo.ToString), "ID Marca", ancho, 150, , True)
+        FormatearColumna(columnas(Vehiculo.Columnas.IdModeloVehiculo.ToString), "ID Modelo", ancho, 150, , True)
+        FormatearColumna(columnas(Vehiculo.Columnas.NombreModeloVehiculo.ToString), "Descripcion Modelo", ancho, 150)
         FormatearColumna(columnas(Vehiculo.Columnas.Color.ToString), "Color", ancho, 100)
         FormatearColumna(columnas(Vehiculo.Columnas.VencimientoSeguro.ToString), "Venc. Seguro", ancho, 70, HAlign.Center, , "dd/MM/yyyy")
-        FormatearColumna(columnas(Vehiculo.Columnas.IDTipoAcceso.ToString), "T. Acceso", ancho, 100, , True)
-        columnas(Vehiculo.Columnas.Dominio.ToString).Hidden = True
+        FormatearColumna(columnas(Vehiculo.Columnas.IdTipoAcceso.ToString), "T. Acceso", ancho, 100, , True)
         ' The sixth argument is the one passed True for the ID columns, and here it follows
         ' Publicos.ConductorVehiculoPersona, so Propietario and Visitante always get the opposite
         ' value from Último Conductor.
         FormatearColumna(columnas("NombrePropietario"), "Propietario", ancho, 310, , Publicos.ConductorVehiculoPersona)
-        columnas(Vehiculo.Columnas.ID_Propietario.ToString).Hidden = True
-        columnas(Vehiculo.Columnas.ID_TipoPropietario.ToString).Hidden = True
+        columnas(Vehiculo.Columnas.IdCliente.ToString).Hidden = True
         'FORMATEO DE COLUMNAS DE SP DENTRO DE ESTA PARA APRECIACION
-        FormatearColumna(columnas(Visitante.Columnas.Documento.ToString), "Visitante", ancho, 310, , Publicos.ConductorVehiculoPersona)
-        columnas(Vehiculo.Columnas.LegajoEmpleadoCond.ToString).Hidden = True
-        columnas(Vehiculo.Columnas.CodEmpresaCond.ToString).Hidden = True
-        FormatearColumna(columnas(Persona.Columnas.Nombre_Apellido.ToString), "Último Conductor", ancho, 310, , Not Publicos.ConductorVehiculoPersona)
+        FormatearColumna(columnas(Visitante.Columnas.NombreVisitante.ToString), "Visitante", ancho, 310, , Publicos.ConductorVehiculoPersona)
+        FormatearColumna(columnas(Persona.Columnas.NombrePersona.ToString), "Último Conductor", ancho, 310, , Not Publicos.ConductorVehiculoPersona)
         ' Day first with a 24-hour clock, unlike the date-only columns.
-        FormatearColumna(columnas(Vehiculo.Columnas.UltimoIngreso.ToString), "Ult. Ingreso", ancho, 100, HAlign.Center, , "dd/MM/yyyy HH:mm")
-        FormatearColumna(columnas(Vehiculo.Columnas.UltimoEgreso.ToString), "Ult. Egreso", ancho, 100, HAlign.Center, , "dd/MM/yyyy HH:mm")
-        FormatearColumna(columnas(Vehiculo.Columnas.Adentro.ToString), "Está Adentro", ancho, 80, HAlign.Center)
-        FormatearColumna(columnas(Vehiculo.Columnas.Ruta.ToString), "RUTA", ancho, 70, HAlign.Center, , "dd/MM/yyyy")
+        FormatearColumna(columnas(Vehiculo.Columnas.FechaUltimoIngreso.ToString), "Ult. Ingreso", ancho, 100, HAlign.Center, , "dd/MM/yyyy HH:mm")
+        FormatearColumna(columnas(Vehiculo.Columnas.FechaUltimoEgreso.ToString), "Ult. Egreso", ancho, 100, HAlign.Center, , "dd/MM/yyyy HH:mm")
+        FormatearColumna(columnas(Vehiculo.Columnas.EstaAdentro.ToString), "Está Adentro", ancho, 80, HAlign.Center)
+        FormatearColumna(columnas(Vehiculo.Columnas.RUTA.ToString), "RUTA", ancho, 70, HAlign.Center, , "dd/MM/yyyy")
         FormatearColumna(columnas(Vehiculo.Columnas.VTV.ToString), "VTV", ancho, 70, HAlign.Center, , "dd/MM/yyyy")
-        FormatearColumna(columnas(TipoAcceso.Columnas.Nombre.ToString), "Tipo Acceso", ancho, 140)
+        FormatearColumna(columnas(TipoAcceso.Columnas.NombreTipoAcceso.ToString), "Tipo Acceso", ancho, 140)
         FormatearColumna(columnas(Vehiculo.Columnas.Activo.ToString), "Activo", ancho, 70)
 
         'FILTRO EN LINEA
-        AgregarFiltroEnLinea(Me.dgvDatos, New String() {Vehiculo.Columnas.Patente.ToString, Vehiculo.Columnas.DescripcionMarca.ToString, Vehiculo.Columnas.DescripcionModelo.ToString, Vehiculo.Columnas.Color.ToString, "NombrePropietario", Visitante.Columnas.Documento.ToString, Persona.Columnas.Nombre_Apellido.ToString})
+        AgregarFiltroEnLinea(Me.dgvDatos, New String() {Vehiculo.Columnas.PatenteVehiculo.ToString, Vehiculo.Columnas.NombreMarcaVehiculo.ToString, Vehiculo.Columnas.NombreModeloVehiculo.ToString, Vehiculo.Columnas.Color.ToString, "NombrePropietario", Visitante.Columnas.NombreVisitante.ToString, Persona.Columnas.NombrePersona.ToString})
 
     End Sub
 #End Region

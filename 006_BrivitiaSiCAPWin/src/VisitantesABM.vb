@@ -86,38 +86,37 @@ Public Class VisitantesABM
             .Columns(Entidades.Visitante.Columnas.NroDocVisitante.ToString).HeaderText = "Nro. Doc."
             .Columns(Entidades.Visitante.Columnas.NroDocVisitante.ToString).Width = 100
             .Columns(Entidades.Visitante.Columnas.NroDocVisitante.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            .Columns(Entidades.Visitante.Columnas.NomVisitante.ToString).HeaderText = "Nombre"
-            .Columns(Entidades.Visitante.Columnas.NomVisitante.ToString).Width = 200
-            .Columns(Entidades.Visitante.Columnas.DirVisitante.ToString).HeaderText = "Dirección"
-            .Columns(Entidades.Visitante.Columnas.DirVisitante.ToString).Width = 120
+            .Columns(Entidades.Visitante.Columnas.NombreVisitante.ToString).HeaderText = "Nombre"
+            .Columns(Entidades.Visitante.Columnas.NombreVisitante.ToString).Width = 200
+            .Columns(Entidades.Visitante.Columnas.Direccion.ToString).HeaderText = "Dirección"
+            .Columns(Entidades.Visitante.Columnas.Direccion.ToString).Width = 120
             ' Kept in the grid data but not shown.
-            .Columns(Entidades.Visitante.Columnas.CodLocalidad.ToString).Visible = False
-            .Columns(Entidades.Visitante.Columnas.NomLocalidad.ToString).HeaderText = "Localidad"
-            .Columns(Entidades.Visitante.Columnas.NomLocalidad.ToString).Width = 120
-            .Columns(Entidades.Visitante.Columnas.TelVisitante.ToString).HeaderText = "Teléfono"
-            .Columns(Entidades.Visitante.Columnas.TelVisitante.ToString).Width = 100
-            .Columns(Entidades.Visitante.Columnas.TelVisitante.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            .Columns(Entidades.Visitante.Columnas.CelVisitante.ToString).HeaderText = "Celular"
-            .Columns(Entidades.Visitante.Columnas.CelVisitante.ToString).Width = 100
-            .Columns(Entidades.Visitante.Columnas.CelVisitante.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            .Columns(Entidades.Visitante.Columnas.EMaiVisitante.ToString).HeaderText = "Correo Electronico"
-            .Columns(Entidades.Visitante.Columnas.EMaiVisitante.ToString).Width = 120
-            .Columns(Entidades.Visitante.Columnas.FecNacimiento.ToString).HeaderText = "Fecha Nac."
-            .Columns(Entidades.Visitante.Columnas.FecNacimiento.ToString).Width = 90
-            .Columns(Entidades.Visitante.Columnas.FecNacimiento.ToString).DefaultCellStyle.Format = "dd/MM/yyyy"
-            .Columns(Entidades.Visitante.Columnas.FecNacimiento.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-            .Columns(Entidades.Visitante.Columnas.FecAlta.ToString).HeaderText = "Alta"
-            .Columns(Entidades.Visitante.Columnas.FecAlta.ToString).Width = 70
-            .Columns(Entidades.Visitante.Columnas.FecAlta.ToString).DefaultCellStyle.Format = "dd/MM/yyyy"
-            .Columns(Entidades.Visitante.Columnas.FecAlta.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+            .Columns(Entidades.Visitante.Columnas.IdLocalidad.ToString).Visible = False
+            .Columns(Entidades.Visitante.Columnas.NombreLocalidad.ToString).HeaderText = "Localidad"
+            .Columns(Entidades.Visitante.Columnas.NombreLocalidad.ToString).Width = 120
+            .Columns(Entidades.Visitante.Columnas.Telefono.ToString).HeaderText = "Teléfono"
+            .Columns(Entidades.Visitante.Columnas.Telefono.ToString).Width = 100
+            .Columns(Entidades.Visitante.Columnas.Telefono.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            .Columns(Entidades.Visitante.Columnas.Celular.ToString).HeaderText = "Celular"
+            .Columns(Entidades.Visitante.Columnas.Celular.ToString).Width = 100
+            .Columns(Entidades.Visitante.Columnas.Celular.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            .Columns(Entidades.Visitante.Columnas.CorreoElectronico.ToString).HeaderText = "Correo Electronico"
+            .Columns(Entidades.Visitante.Columnas.CorreoElectronico.ToString).Width = 120
+            .Columns(Entidades.Visitante.Columnas.FechaNacimiento.ToString).HeaderText = "Fecha Nac."
+            .Columns(Entidades.Visitante.Columnas.FechaNacimiento.ToString).Width = 90
+            .Columns(Entidades.Visitante.Columnas.FechaNacimiento.ToString).DefaultCellStyle.Format = "dd/MM/yyyy"
+            .Columns(Entidades.Visitante.Columnas.FechaNacimiento.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+            .Columns(Entidades.Visitante.Columnas.FechaAlta.ToString).HeaderText = "Alta"
+            .Columns(Entidades.Visitante.Columnas.FechaAlta.ToString).Width = 70
+            .Columns(Entidades.Visitante.Columnas.FechaAlta.ToString).DefaultCellStyle.Format = "dd/MM/yyyy"
+            .Columns(Entidades.Visitante.Columnas.FechaAlta.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .Columns(Entidades.Visitante.Columnas.Observacion.ToString).HeaderText = "Observacion"
             .Columns(Entidades.Visitante.Columnas.Observacion.ToString).Width = 400
-            .Columns(Entidades.Visitante.Columnas.CodUsuarioR.ToString).Visible = False
-            .Columns(Entidades.Visitante.Columnas.FecUltAcceso.ToString).HeaderText = "Ult. Acceso"
-            .Columns(Entidades.Visitante.Columnas.FecUltAcceso.ToString).Width = 100
+            .Columns(Entidades.Visitante.Columnas.FechaUltimoAcceso.ToString).HeaderText = "Ult. Acceso"
+            .Columns(Entidades.Visitante.Columnas.FechaUltimoAcceso.ToString).Width = 100
             ' Includes the time, unlike the other date columns.
-            .Columns(Entidades.Visitante.Columnas.FecUltAcceso.ToString).DefaultCellStyle.Format = "dd/MM/yyyy HH:mm"
-            .Columns(Entidades.Visitante.Columnas.FecUltAcceso.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+            .Columns(Entidades.Visitante.Columnas.FechaUltimoAcceso.ToString).DefaultCellStyle.Format = "dd/MM/yyyy HH:mm"
+            .Columns(Entidades.Visitante.Columnas.FechaUltimoAcceso.ToString).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         End With
     End Sub
 #End Region

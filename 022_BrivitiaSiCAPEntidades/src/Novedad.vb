@@ -8,20 +8,18 @@ Public Class Novedad
     Public Enum Columnas
         IdNovedad
         FechaNovedad
-        IdAreaComun
+        idAreaComun
+        NombreAreaComun
         IdPorteria
+        NombrePorteria
         Observacion
         FechaAlta
         Usuario
-        idEstado
+        IdEstadoNovedad
+        NombreEstadoNovedad
         FechaEstado
         UsuarioAsignado
         Comentario
-        Estado
-        Fecha
-        Lugar
-        IdLugar
-        Porteria
     End Enum
 
     Public Property IdNovedad As Integer

@@ -7,35 +7,28 @@ Public Class Persona
     Inherits Entidad
 
     Public Enum Columnas
-        TipoDocPersona
-        NroDocPersona
-        NombrePersona
-        Direccion
-        IdLocalidad
-        Localidad
-        CodigoPostal
-        Telefono
+        Activo
         Celular
         CorreoElectronico
-        FechaNacimiento
+        Direccion
         FechaAlta
-        Observacion
-        Activo
-        Foto
-        IdTipoAcceso
-        NombreTipoAcceso
-        TipoDocProveedor
-        NroDocProveedor
-        IdProveedor
-        IdAreaComun
-        CodigoAreaComun
+        FechaNacimiento
         FechaVtoInduccSeguridad
-        FechaVencimientoInduccionSeguridad
-        Nombre
+        Foto
+        IdAreaComun
+        IdLocalidad
+        IdProveedor
+        IdTipoAcceso
         NOMBRE_APELLIDO
-        NroDocumento
-        TipoDocumento
-        OFAcceso
+        NombreLocalidad
+        NombrePersona
+        NombreTipoAcceso
+        NroDocPersona
+        NroDocProveedor
+        Observacion
+        Telefono
+        TipoDocPersona
+        TipoDocProveedor
     End Enum
 
     Public Property TipoDocPersona As New Brivitia.Entidades.TipoDocumento

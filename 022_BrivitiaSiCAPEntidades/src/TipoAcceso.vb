@@ -8,7 +8,6 @@ Public Class TipoAcceso
     Public Enum Columnas
         IdTipoAcceso
         NombreTipoAcceso
-        Nombre
         NecesitaAutorizacion
         NecesitaEntrevista
         SolicitaDatosCarga

@@ -7,36 +7,25 @@ Public Class Vehiculo
     Inherits Entidad
 
     Public Enum Columnas
-        PatenteVehiculo
-        Patente
-        Dominio
-        IdMarca
-        IdMarcaVehiculo
-        IdModelo
-        IdModeloVehiculo
-        DescripcionMarca
-        DescripcionModelo
-        Color
-        VencimientoSeguro
-        IdTipoAcceso
-        IdCliente
-        ID_Propietario
-        ID_TipoPropietario
-        TipoDocVisitante
-        NroDocVisitante
-        TipoDocPersona
-        NroDocPersona
-        FechaUltimoIngreso
-        UltimoIngreso
-        FechaUltimoEgreso
-        UltimoEgreso
-        EstaAdentro
-        Adentro
-        Ruta
-        VTV
         Activo
-        CodEmpresaCond
-        LegajoEmpleadoCond
+        Color
+        EstaAdentro
+        FechaUltimoEgreso
+        FechaUltimoIngreso
+        IdCliente
+        IdMarcaVehiculo
+        IdModeloVehiculo
+        IdTipoAcceso
+        NombreMarcaVehiculo
+        NombreModeloVehiculo
+        NroDocPersona
+        NroDocVisitante
+        PatenteVehiculo
+        RUTA
+        TipoDocPersona
+        TipoDocVisitante
+        VTV
+        VencimientoSeguro
     End Enum
 
     Public Property PatenteVehiculo As String

@@ -11,6 +11,7 @@ Public Class Visitante
         NombreVisitante
         Direccion
         IdLocalidad
+        NombreLocalidad
         Telefono
         Celular
         CorreoElectronico
@@ -21,17 +22,6 @@ Public Class Visitante
         FechaUltimoAcceso
         Documento
         ID_VISITANTE
-        NomVisitante
-        DirVisitante
-        CodLocalidad
-        NomLocalidad
-        TelVisitante
-        CelVisitante
-        EMaiVisitante
-        FecNacimiento
-        FecAlta
-        FecUltAcceso
-        CodUsuarioR
     End Enum
 
     Public Property TipoDocVisitante As New Brivitia.Entidades.TipoDocumento

@@ -35,10 +35,13 @@ Public Class InicioTests
         End Using
     End Sub
 
-    ''' <summary>Every menu row opens its screen without an error message.</summary>
-    <Fact(Skip:="PersonasABM, VisitantesABM, VehiculosABM and NovedadesABM still read grid columns under names their queries do not return, and the account statement is kept out of the build (see the README).")>
+    ''' <summary>
+    ''' Every menu row opens its screen without an error message (but the owners' account statement, whose screen is
+    ''' kept out of the build: see the README).
+    ''' </summary>
+    <Fact>
     Public Sub CadaEntradaDelMenuAbreSuPantalla()
-        Dim filas = BaseSiCAPWin.Consultar("SELECT Id, Pantalla FROM Funciones WHERE Archivo = 'Brivitia.SiCAP.Win' ORDER BY Posicion")
+        Dim filas = BaseSiCAPWin.Consultar("SELECT Id, Pantalla FROM Funciones WHERE Archivo = 'Brivitia.SiCAP.Win' AND Id <> 'SaldosCtaCteClientes' ORDER BY Posicion")
         Dim fallas As New List(Of String)
         For Each fila As DataRow In filas.Rows
             Dim pantalla As String = fila("Pantalla").ToString()
