@@ -1,0 +1,63 @@
+Imports Brivitia.SiCAP.Entidades
+Imports Brivitia.SiCAP.Win
+
+''' <summary>
+''' The detail screens that their list screens open for a new record (as GetDetalle(Insertar) creates them): filled
+''' and accepted, the record is in the database.
+''' </summary>
+<Collection("sicap_win")>
+Public Class DetallesNuevosTests
+
+
+    <Fact>
+    Public Sub UnVisitanteNuevoSeGraba()
+        Using d As New Dialogos(), f As New VisitantesDetalle(New Visitante)
+            f.StateForm = Brivitia.Win.StateForm.Insertar
+            f.Show()
+            Application.DoEvents()
+            Ctl(Of ComboBox)(f, "cmbTipoDocVisitante").SelectedValue = "DNI"
+            Ctl(Of TextBox)(f, "txtNroDocVisitante").Text = "31000031"
+            Ctl(Of TextBox)(f, "txtNombreVisitante").Text = "Vilma Nueva"
+            Ctl(Of ComboBox)(f, "cmbLocalidad").SelectedValue = 1
+            Ctl(Of Button)(f, "btnAceptar").PerformClick()
+            Application.DoEvents()
+            Assert.Contains("Se ingreso el registro.", d.Mensajes)
+        End Using
+        Assert.Equal("Vilma Nueva", New Brivitia.SiCAP.Reglas.Visitantes().GetUno("DNI", 31000031).NombreVisitante)
+    End Sub
+
+    <Fact>
+    Public Sub UnaMarcaNuevaSeGrabaConElNumeroSiguiente()
+        Using d As New Dialogos(), f As New MarcasVehiculosDetalle(New MarcaVehiculo)
+            f.StateForm = Brivitia.Win.StateForm.Insertar
+            f.Show()
+            Application.DoEvents()
+            Assert.Equal("2", Ctl(Of TextBox)(f, "txtIdMarcaVehiculo").Text)
+            Ctl(Of TextBox)(f, "txtNombreMarcaVehiculo").Text = "Renault"
+            Ctl(Of Button)(f, "btnAceptar").PerformClick()
+            Application.DoEvents()
+            Assert.Contains("Se ingreso el registro.", d.Mensajes)
+        End Using
+        Assert.Equal("Renault", New Brivitia.SiCAP.Reglas.MarcasVehiculos().GetUna(2).NombreMarcaVehiculo)
+    End Sub
+
+    <Fact>
+    Public Sub UnAdicionalNuevoSeGraba()
+        Using d As New Dialogos(), f As New AdicionalesDetalle(New Adicional)
+            f.StateForm = Brivitia.Win.StateForm.Insertar
+            f.Show()
+            Application.DoEvents()
+            Ctl(Of TextBox)(f, "txtIdAdicional").Text = "55"
+            Ctl(Of TextBox)(f, "txtNombreAdicional").Text = "Seguridad"
+            Ctl(Of TextBox)(f, "txtMonto").Text = "1500"
+            Ctl(Of Button)(f, "btnAceptar").PerformClick()
+            Application.DoEvents()
+            Assert.Contains("Se ingreso el registro.", d.Mensajes)
+        End Using
+        Dim a = New Brivitia.SiCAP.Reglas.Adicionales().GetUno(55)
+        Assert.Equal("Seguridad", a.NombreAdicional)
+        Assert.Equal(1500D, a.Monto)
+        Assert.True(a.Activo)
+    End Sub
+
+End Class
