@@ -549,7 +549,8 @@ CREATE TABLE TiposComprobantes (
     EsPreElectronico bit NULL,
     EsAnticipo bit NULL,
     EsRecibo bit NULL,
-    GrabaLibro bit NULL
+    GrabaLibro bit NULL,
+    UtilizaImpuestos bit NULL
 );
 
 CREATE TABLE TiposDocumentosControl (

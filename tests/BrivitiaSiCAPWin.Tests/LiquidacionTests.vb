@@ -1,0 +1,48 @@
+''' <summary>
+''' The monthly expenses settlement as its screen runs it: the unsettled purchases of the period are listed, the
+''' generation bills each lot that pays expenses to its owner (an expense and the owner's account entry), and the
+''' deletion of the last settlement takes them back.
+''' </summary>
+<Collection("sicap_win")>
+Public Class LiquidacionTests
+
+    <Fact>
+    Public Sub SeGeneraLaLiquidacionConLasCuentasDeLosPropietariosYSeElimina()
+        BaseSiCAPWin.Ejecutar("INSERT INTO RubrosConceptos (IdRubroConcepto, NombreRubroConcepto) VALUES (1, 'Servicios')")
+        BaseSiCAPWin.Ejecutar("INSERT INTO Conceptos (IdConcepto, IdRubroConcepto, ImprimeProveedor, NombreConcepto) VALUES (1, 1, 1, 'Limpieza')")
+        BaseSiCAPWin.Ejecutar("INSERT INTO ComprasLiquidaciones (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, idProveedor, IdConcepto, ImporteALiquidar, Liquidado)" &
+                              " VALUES (1, 'FACTURA', 'A', 1, 15, 1, 1, 80000, 0)")
+        BaseSiCAPWin.Ejecutar("INSERT INTO Inmuebles (IdInmueble, Direccion, Superficie, CoefParticipacion, IdTipoInmueble, IdSector, PagaExpensas, NumeroCatastro)" &
+                              " VALUES (70, 'Manzana 7', 500, 100, 'CASA', 'NORTE', 1, 'C-70')")
+        BaseSiCAPWin.Ejecutar("INSERT INTO InmueblesPropietarios (IdInmueble, IdCliente, Expensas) VALUES (70, 7, 1)")
+
+        Dim periodo As Integer
+        Using d As New Dialogos()
+            Dim f = PantallaMenu.Abrir(Of Form)("GeneracionLiquidacion")
+            Ctl(Of System.Windows.Forms.Button)(f, "btnConsultar").PerformClick()
+            Application.DoEvents()
+            periodo = Integer.Parse(Ctl(Of DateTimePicker)(f, "dtpPeriodo").Value.ToString("yyyyMM"))
+            Ctl(Of ToolStrip)(f, "tstBarra").Items("tsbGeneracion").PerformClick()
+            Application.DoEvents()
+            Assert.True(d.Mensajes.Contains("La Generación realizó con éxito!!"), String.Join(Environment.NewLine, d.Mensajes))
+            f.Close()
+        End Using
+
+        Dim idExpensa As Long = CLng(periodo & "0070")
+        Assert.Equal(80000D, CDec(BaseSiCAPWin.Consultar("SELECT ExpensasInmueble FROM Expensas WHERE IdExpensa = " & idExpensa).Rows(0)(0)))
+        Assert.Equal(7L, CLng(BaseSiCAPWin.Consultar("SELECT IdCliente FROM CuentasCorrientes WHERE IdTipoComprobante = 'EXPENSA' AND NumeroComprobante = " & idExpensa).Rows(0)(0)))
+
+        Using d As New Dialogos()
+            Dim f = PantallaMenu.Abrir(Of Form)("GeneracionLiquidacion")
+            Ctl(Of RadioButton)(f, "rbLiquidado").Checked = True
+            Ctl(Of System.Windows.Forms.Button)(f, "btnConsultar").PerformClick()
+            Application.DoEvents()
+            Ctl(Of ToolStrip)(f, "tstBarra").Items("tsbEliminarLiquidacion").PerformClick()
+            Application.DoEvents()
+            Assert.True(d.Mensajes.Contains("La eliminación se realizó con éxito!!"), String.Join(Environment.NewLine, d.Mensajes))
+            f.Close()
+        End Using
+        Assert.Equal(0, BaseSiCAPWin.Consultar("SELECT * FROM Expensas WHERE IdExpensa = " & idExpensa).Rows.Count)
+    End Sub
+
+End Class
