@@ -1,0 +1,34 @@
+''' <summary>
+''' The plant gate (Ingreso y Egreso a la planta, as the menu opens it): a contractor whose safety induction has
+''' expired is found by document; the entry is recorded as refused with the reason, and closed at once.
+''' </summary>
+<Collection("sicap_win")>
+Public Class IngresoPlantaTests
+
+    <Fact>
+    Public Sub LaInduccionVencidaRechazaElIngreso()
+        BaseSiCAPWin.Ejecutar("INSERT INTO Personas (TipoDocPersona, NroDocPersona, NombrePersona, Direccion, IdLocalidad, Telefono, Celular, CorreoElectronico, FechaNacimiento," &
+                              " FechaAlta, Observacion, Activo, IdTipoAcceso, IdAreaComun, FechaVtoInduccSeguridad, IdProveedor, TipoDocProveedor, NroDocProveedor)" &
+                              " VALUES ('DNI', 27000002, 'Ramon Vencido', '', 1, '', '', '', '1980-01-01', '2024-01-01', '', 1, 'CONTRATISTA', 'PLANTA', @p0, 1, 'CUIT', 30111111118)",
+                              Date.Today.AddDays(-3))
+        Using d As New Dialogos(DialogResult.No)
+            Dim f = PantallaMenu.Abrir(Of Form)("AdminIngresoEgreso")
+            Ctl(Of ComboBox)(f, "cmbTipoDocPersona").SelectedValue = "DNI"
+            Dim bsc = Ctl(Of Brivitia.Controles.Buscador)(f, "bscNroDocPersona")
+            bsc.Text = "27000002"
+            bsc.PresionarBoton()
+            Application.DoEvents()
+            Assert.False(Ctl(Of Button)(f, "btnAccesoPermitido").Visible)
+            Ctl(Of ToolStrip)(f, "tstBarra").Items("tsbIngreso").PerformClick()
+            Application.DoEvents()
+            f.Close()
+            Assert.Contains("Desea imprimir Ticket de Rechazo?", d.Mensajes)
+        End Using
+
+        Dim fila = BaseSiCAPWin.Consultar("SELECT AccesoPermitido, LogIngreso, FechaEgreso FROM IngresosEgresos WHERE NroDocPersona = 27000002").Rows(0)
+        Assert.False(CBool(fila("AccesoPermitido")))
+        Assert.False(IsDBNull(fila("FechaEgreso")))
+        Assert.NotEqual("", fila("LogIngreso").ToString())
+    End Sub
+
+End Class
