@@ -7,7 +7,7 @@ Public Class AlertasTests
     <Fact>
     Public Sub PropietariosSobreElLimiteYTarjetasVencidas()
         Dim idCliente = NuevoPropietario("Dueño Deudor")
-        BaseSiCAP.Ejecutar("INSERT INTO CuentasCorrientes (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, Fecha, FechaVencimiento, ImporteTotal, IdCliente, Saldo)" &
+        SqlPrueba.Ejecutar("INSERT INTO CuentasCorrientes (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, Fecha, FechaVencimiento, ImporteTotal, IdCliente, Saldo)" &
                            " VALUES (1, 'EXPENSA', 'X', 1, @p0, @p1, @p1, 200000, @p2, 200000)", CLng(Siguiente()), #1/10/2024#, idCliente)
         Dim p = NuevaPersona("Tito Vencido")
         Call New Personas().Insertar(p)

@@ -27,7 +27,7 @@ Friend Module Datos
     ''' <summary>An owner (a client) that lots and vehicles point at; it has no rule of its own here.</summary>
     Friend Function NuevoPropietario(ByVal nombre As String) As Long
         Dim id As Long = Siguiente()
-        BaseSiCAP.Ejecutar("INSERT INTO Clientes (IdCliente, CodigoCliente, NombreCliente, TipoDocCliente, NroDocCliente, Direccion, Telefono, Celular, IdCategoria, Activo, IdLocalidad)" &
+        SqlPrueba.Ejecutar("INSERT INTO Clientes (IdCliente, CodigoCliente, NombreCliente, TipoDocCliente, NroDocCliente, Direccion, Telefono, Celular, IdCategoria, Activo, IdLocalidad)" &
                            " VALUES (@p0, @p0, @p1, 'DNI', @p2, 'Lote', '', '', 1, 1, 1)", id, nombre, 25000000 + id)
         Return id
     End Function

@@ -62,15 +62,15 @@ Public Class ExpensasTests
 
         Assert.Equal(periodo, New Liquidaciones().GetUltimaLiquidacion())
         Assert.Equal(1, New Expensas().GetExpensas(periodo, lote.IdInmueble, idCliente).Rows.Count)
-        Dim saldo = BaseSiCAP.Consultar("SELECT Saldo FROM CuentasCorrientes WHERE IdTipoComprobante = 'EXPENSA' AND NumeroComprobante = " & idExpensa)
+        Dim saldo = SqlPrueba.Consultar("SELECT Saldo FROM CuentasCorrientes WHERE IdTipoComprobante = 'EXPENSA' AND NumeroComprobante = " & idExpensa)
         Assert.Equal(5300D, CDec(saldo.Rows(0)(0)))
 
         Call New Expensas().EliminarExpensasLiquidacionyActMovimientos(periodo, New ExpensasAdicionales().GetAdicionalesBorrar(periodo),
                                                                        New ExpensasInfracciones().GetInfraccionesBorrar(periodo))
 
         Assert.Equal(0, New Expensas().GetExpensas(periodo, lote.IdInmueble, idCliente).Rows.Count)
-        Assert.Equal(0, BaseSiCAP.Consultar("SELECT * FROM CuentasCorrientes WHERE NumeroComprobante = " & idExpensa).Rows.Count)
-        Assert.Equal(0, BaseSiCAP.Consultar("SELECT * FROM Liquidaciones WHERE PeriodoLiquidacion = " & periodo).Rows.Count)
+        Assert.Equal(0, SqlPrueba.Consultar("SELECT * FROM CuentasCorrientes WHERE NumeroComprobante = " & idExpensa).Rows.Count)
+        Assert.Equal(0, SqlPrueba.Consultar("SELECT * FROM Liquidaciones WHERE PeriodoLiquidacion = " & periodo).Rows.Count)
     End Sub
 
     ''' <summary>An infraction charged to an owner, as the infraction screen records it; returns its number.</summary>

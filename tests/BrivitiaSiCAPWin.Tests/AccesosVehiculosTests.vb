@@ -19,7 +19,7 @@ Public Class AccesosVehiculosTests
 
     <Fact>
     Public Sub IngresoConLosOchoBuscadoresSeGraba()
-        BaseSiCAPWin.Ejecutar("INSERT INTO Vehiculos (PatenteVehiculo, IdMarcaVehiculo, IdModeloVehiculo, Color, VencimientoSeguro, IdTipoAcceso, IdCliente, EstaAdentro, RUTA, VTV, Activo" &
+        SqlPrueba.Ejecutar("INSERT INTO Vehiculos (PatenteVehiculo, IdMarcaVehiculo, IdModeloVehiculo, Color, VencimientoSeguro, IdTipoAcceso, IdCliente, EstaAdentro, RUTA, VTV, Activo" &
                               ", TipoDocVisitante, NroDocVisitante) VALUES ('ACC001', 1, 1, 'Azul', @p0, 'VISITA', 7, 0, @p0, @p0, 1, 'DNI', 30000004)", Date.Today.AddYears(1))
         Using d As New Dialogos(), f As New ControlAccesosDetalle(New Acceso)
             f.StateForm = Brivitia.Win.StateForm.Insertar
@@ -57,11 +57,11 @@ Public Class AccesosVehiculosTests
             Assert.Contains("Se ingreso el registro.", d.Mensajes)
         End Using
 
-        Dim fila = BaseSiCAPWin.Consultar("SELECT IdCliente, IdPropietarioAutorizante, NroDocVisitanteEntrevistante FROM Accesos WHERE PatenteVehiculo = 'ACC001'").Rows(0)
+        Dim fila = SqlPrueba.Consultar("SELECT IdCliente, IdPropietarioAutorizante, NroDocVisitanteEntrevistante FROM Accesos WHERE PatenteVehiculo = 'ACC001'").Rows(0)
         Assert.Equal(7L, CLng(fila("IdCliente")))
         Assert.Equal(8L, CLng(fila("IdPropietarioAutorizante")))
         Assert.Equal(30000004L, CLng(fila("NroDocVisitanteEntrevistante")))
-        Assert.Equal(2, BaseSiCAPWin.Consultar("SELECT * FROM AccesosVisitantes AV INNER JOIN Accesos A ON A.NumeroAcceso = AV.NumeroAcceso WHERE A.PatenteVehiculo = 'ACC001'").Rows.Count)
+        Assert.Equal(2, SqlPrueba.Consultar("SELECT * FROM AccesosVisitantes AV INNER JOIN Accesos A ON A.NumeroAcceso = AV.NumeroAcceso WHERE A.PatenteVehiculo = 'ACC001'").Rows.Count)
     End Sub
 
 End Class

@@ -1,4 +1,3 @@
-Imports System.Data.Common
 Imports System.Reflection
 Imports Brivitia.Entidades
 
@@ -26,34 +25,6 @@ Public Class BaseSiCAPWin
         Ejecutar("INSERT INTO PCs (NombrePC, IdPorteria, PermiteConectar, ConectaAutmaticamente) VALUES (@p0, 'PRINCIPAL', 1, 0)", My.Computer.Name)
         Usuario.Actual = New Brivitia.Reglas.Usuarios().GetUno("admin")
     End Sub
-
-    ''' <summary>Runs fixture SQL; values go as @p0, @p1...</summary>
-    Public Shared Sub Ejecutar(ByVal sql As String, ParamArray valores() As Object)
-        Dim da As New Brivitia.Datos.DataAccess()
-        da.Command.CommandText = sql
-        For i As Integer = 0 To valores.Length - 1
-            Dim p As DbParameter = da.Command.CreateParameter()
-            p.ParameterName = "@p" & i
-            p.Value = valores(i)
-            da.Command.Parameters.Add(p)
-        Next
-        da.OpenConection()
-        Try
-            da.ExecuteNonQuery(da.Command)
-        Finally
-            da.CloseConection()
-        End Try
-    End Sub
-
-    Public Shared Function Consultar(ByVal sql As String) As DataTable
-        Dim da As New Brivitia.Datos.DataAccess()
-        da.OpenConection()
-        Try
-            Return da.GetDataTable(sql)
-        Finally
-            da.CloseConection()
-        End Try
-    End Function
 End Class
 
 <CollectionDefinition("sicap_win")>

@@ -7,7 +7,7 @@ Public Class IngresoPlantaTests
 
     <Fact>
     Public Sub LaInduccionVencidaRechazaElIngreso()
-        BaseSiCAPWin.Ejecutar("INSERT INTO Personas (TipoDocPersona, NroDocPersona, NombrePersona, Direccion, IdLocalidad, Telefono, Celular, CorreoElectronico, FechaNacimiento," &
+        SqlPrueba.Ejecutar("INSERT INTO Personas (TipoDocPersona, NroDocPersona, NombrePersona, Direccion, IdLocalidad, Telefono, Celular, CorreoElectronico, FechaNacimiento," &
                               " FechaAlta, Observacion, Activo, IdTipoAcceso, IdAreaComun, FechaVtoInduccSeguridad, IdProveedor, TipoDocProveedor, NroDocProveedor)" &
                               " VALUES ('DNI', 27000002, 'Ramon Vencido', '', 1, '', '', '', '1980-01-01', '2024-01-01', '', 1, 'CONTRATISTA', 'PLANTA', @p0, 1, 'CUIT', 30111111118)",
                               Date.Today.AddDays(-3))
@@ -25,7 +25,7 @@ Public Class IngresoPlantaTests
             Assert.Contains("Desea imprimir Ticket de Rechazo?", d.Mensajes)
         End Using
 
-        Dim fila = BaseSiCAPWin.Consultar("SELECT AccesoPermitido, LogIngreso, FechaEgreso FROM IngresosEgresos WHERE NroDocPersona = 27000002").Rows(0)
+        Dim fila = SqlPrueba.Consultar("SELECT AccesoPermitido, LogIngreso, FechaEgreso FROM IngresosEgresos WHERE NroDocPersona = 27000002").Rows(0)
         Assert.False(CBool(fila("AccesoPermitido")))
         Assert.False(IsDBNull(fila("FechaEgreso")))
         Assert.NotEqual("", fila("LogIngreso").ToString())

@@ -41,7 +41,7 @@ Public Class InicioTests
     ''' </summary>
     <Fact>
     Public Sub CadaEntradaDelMenuAbreSuPantalla()
-        Dim filas = BaseSiCAPWin.Consultar("SELECT Id, Pantalla FROM Funciones WHERE Archivo = 'Brivitia.SiCAP.Win' AND Id <> 'SaldosCtaCteClientes' ORDER BY Posicion")
+        Dim filas = SqlPrueba.Consultar("SELECT Id, Pantalla FROM Funciones WHERE Archivo = 'Brivitia.SiCAP.Win' AND Id <> 'SaldosCtaCteClientes' ORDER BY Posicion")
         Dim fallas As New List(Of String)
         For Each fila As DataRow In filas.Rows
             Dim pantalla As String = fila("Pantalla").ToString()

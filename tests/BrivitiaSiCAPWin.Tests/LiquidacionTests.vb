@@ -8,13 +8,13 @@ Public Class LiquidacionTests
 
     <Fact>
     Public Sub SeGeneraLaLiquidacionConLasCuentasDeLosPropietariosYSeElimina()
-        BaseSiCAPWin.Ejecutar("INSERT INTO RubrosConceptos (IdRubroConcepto, NombreRubroConcepto) VALUES (1, 'Servicios')")
-        BaseSiCAPWin.Ejecutar("INSERT INTO Conceptos (IdConcepto, IdRubroConcepto, ImprimeProveedor, NombreConcepto) VALUES (1, 1, 1, 'Limpieza')")
-        BaseSiCAPWin.Ejecutar("INSERT INTO ComprasLiquidaciones (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, idProveedor, IdConcepto, ImporteALiquidar, Liquidado)" &
+        SqlPrueba.Ejecutar("INSERT INTO RubrosConceptos (IdRubroConcepto, NombreRubroConcepto) VALUES (1, 'Servicios')")
+        SqlPrueba.Ejecutar("INSERT INTO Conceptos (IdConcepto, IdRubroConcepto, ImprimeProveedor, NombreConcepto) VALUES (1, 1, 1, 'Limpieza')")
+        SqlPrueba.Ejecutar("INSERT INTO ComprasLiquidaciones (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, idProveedor, IdConcepto, ImporteALiquidar, Liquidado)" &
                               " VALUES (1, 'FACTURA', 'A', 1, 15, 1, 1, 80000, 0)")
-        BaseSiCAPWin.Ejecutar("INSERT INTO Inmuebles (IdInmueble, Direccion, Superficie, CoefParticipacion, IdTipoInmueble, IdSector, PagaExpensas, NumeroCatastro)" &
+        SqlPrueba.Ejecutar("INSERT INTO Inmuebles (IdInmueble, Direccion, Superficie, CoefParticipacion, IdTipoInmueble, IdSector, PagaExpensas, NumeroCatastro)" &
                               " VALUES (70, 'Manzana 7', 500, 100, 'CASA', 'NORTE', 1, 'C-70')")
-        BaseSiCAPWin.Ejecutar("INSERT INTO InmueblesPropietarios (IdInmueble, IdCliente, Expensas) VALUES (70, 7, 1)")
+        SqlPrueba.Ejecutar("INSERT INTO InmueblesPropietarios (IdInmueble, IdCliente, Expensas) VALUES (70, 7, 1)")
 
         Dim periodo As Integer
         Using d As New Dialogos()
@@ -29,8 +29,8 @@ Public Class LiquidacionTests
         End Using
 
         Dim idExpensa As Long = CLng(periodo & "0070")
-        Assert.Equal(80000D, CDec(BaseSiCAPWin.Consultar("SELECT ExpensasInmueble FROM Expensas WHERE IdExpensa = " & idExpensa).Rows(0)(0)))
-        Assert.Equal(7L, CLng(BaseSiCAPWin.Consultar("SELECT IdCliente FROM CuentasCorrientes WHERE IdTipoComprobante = 'EXPENSA' AND NumeroComprobante = " & idExpensa).Rows(0)(0)))
+        Assert.Equal(80000D, CDec(SqlPrueba.Consultar("SELECT ExpensasInmueble FROM Expensas WHERE IdExpensa = " & idExpensa).Rows(0)(0)))
+        Assert.Equal(7L, CLng(SqlPrueba.Consultar("SELECT IdCliente FROM CuentasCorrientes WHERE IdTipoComprobante = 'EXPENSA' AND NumeroComprobante = " & idExpensa).Rows(0)(0)))
 
         Using d As New Dialogos()
             Dim f = PantallaMenu.Abrir(Of Form)("GeneracionLiquidacion")
@@ -42,7 +42,7 @@ Public Class LiquidacionTests
             Assert.True(d.Mensajes.Contains("La eliminación se realizó con éxito!!"), String.Join(Environment.NewLine, d.Mensajes))
             f.Close()
         End Using
-        Assert.Equal(0, BaseSiCAPWin.Consultar("SELECT * FROM Expensas WHERE IdExpensa = " & idExpensa).Rows.Count)
+        Assert.Equal(0, SqlPrueba.Consultar("SELECT * FROM Expensas WHERE IdExpensa = " & idExpensa).Rows.Count)
     End Sub
 
 End Class

@@ -29,10 +29,10 @@ Public Class ParametrosYHuellasTests
     ''' </summary>
     <Fact>
     Public Sub ElLectorRecibeLasPersonasActivas()
-        BaseSiCAPWin.Ejecutar("INSERT INTO Personas (TipoDocPersona, NroDocPersona, NombrePersona, Direccion, IdLocalidad, Telefono, Celular, CorreoElectronico, FechaNacimiento," &
+        SqlPrueba.Ejecutar("INSERT INTO Personas (TipoDocPersona, NroDocPersona, NombrePersona, Direccion, IdLocalidad, Telefono, Celular, CorreoElectronico, FechaNacimiento," &
                               " FechaAlta, Observacion, Activo, IdTipoAcceso, IdAreaComun, FechaVtoInduccSeguridad, IdProveedor) VALUES ('DNI', 26000001, 'Hugo Huella', '', 1, '', '', ''," &
                               " '1980-01-01', '2024-01-01', '', 1, 'EMPLEADO', 'PLANTA', '2099-01-01', 1)")
-        BaseSiCAPWin.Ejecutar("INSERT INTO PersonasTarjetas (TipoDocPersona, NroDocPersona, IdTarjetaIdentificacion, FechaValidaDesde, FechaValidaHasta, Activa, IdUsuarioAlta)" &
+        SqlPrueba.Ejecutar("INSERT INTO PersonasTarjetas (TipoDocPersona, NroDocPersona, IdTarjetaIdentificacion, FechaValidaDesde, FechaValidaHasta, Activa, IdUsuarioAlta)" &
                               " VALUES ('DNI', 26000001, 'C-26', '2024-01-01', '2099-01-01', 1, 'admin')")
         Using d As New Dialogos()
             Dim f = PantallaMenu.Abrir(Of Form)("AdministracionLectorHuellas")
