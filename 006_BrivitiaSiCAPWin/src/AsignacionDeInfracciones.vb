@@ -277,7 +277,7 @@ Public Class AsignacionDeInfracciones
             Dim repInfracciones As New Reglas.Infracciones
             _publicos.PreparaGrillaInfracciones(bscCodigoInfraccion)
             Dim data As New Brivitia.SiCAP.Entidades.Buscar
-            data.Columna = Brivitia.SiCAP.Entidades.Infraccion.Columnas.ID_INFRACCION.ToString()
+            data.Columna = Brivitia.SiCAP.Entidades.Infraccion.Columnas.IdInfraccion.ToString()
             data.Valor = bscCodigoInfraccion.Text
             bscCodigoInfraccion.Datos = repInfracciones.BuscarActivosDT(data)
 
@@ -301,7 +301,7 @@ Public Class AsignacionDeInfracciones
             Dim repInfraccion As New Reglas.Infracciones
             _publicos.PreparaGrillaInfracciones(bscNombreInfraccion)
             Dim data As New Brivitia.SiCAP.Entidades.Buscar
-            data.Columna = Brivitia.SiCAP.Entidades.Infraccion.Columnas.DESCRIPCION_INFRACCION.ToString()
+            data.Columna = Brivitia.SiCAP.Entidades.Infraccion.Columnas.NombreInfraccion.ToString()
             data.Valor = bscNombreInfraccion.Text
             bscNombreInfraccion.Datos = repInfraccion.BuscarActivosDT(data)
 

@@ -12,8 +12,6 @@ Public Class Infraccion
         NombreTipoInfraccion
         Precio
         Activo
-        ID_INFRACCION
-        DESCRIPCION_INFRACCION
     End Enum
 
     Public Property IdInfraccion As Integer

@@ -147,8 +147,8 @@ Partial Public Class Clientes
     End Sub
 
     ''' <summary>
-    ''' The clients of a search: Columna Documento searches the document number, Nombre or NomYApe the name, Codigo
-    ''' the code; with the columns of the searchers.
+    ''' The clients of a search: Columna Documento searches the document number, IdCliente the id, CodigoCliente the
+    ''' code, any other (Nombre, NomYApe) the name; with the columns of the searchers.
     ''' </summary>
     Public Overrides Function Buscar(ByVal entidad As Brivitia.Entidades.Buscar) As DataTable
         Dim valor As String = If(entidad.Valor, "").ToString().Trim()
@@ -156,6 +156,9 @@ Partial Public Class Clientes
             Case Cliente.Columnas.Documento.ToString()
                 Dim nro As Long
                 Return EjecutaConConexion(Function() New SqlServer.Clientes(da).Clientes_GPorDocumento(If(Long.TryParse(valor, nro), nro, -1)))
+            Case Cliente.Columnas.IdCliente.ToString()
+                Dim id As Long
+                Return EjecutaConConexion(Function() New SqlServer.Clientes(da).Clientes_G1(If(Long.TryParse(valor, id), id, -1)))
             Case Cliente.Columnas.CodigoCliente.ToString()
                 Dim codigo As Long
                 Return GetFiltradoPorCodigo(If(Long.TryParse(valor, codigo), codigo, 0), True, False)
