@@ -31,6 +31,11 @@ Partial Public Class Clientes
                                   End Sub, Function() New ClienteLiviano))
     End Function
 
+    ''' <summary>Every client, by name, with its code and contact numbers (the lot owners screen lists them to choose from).</summary>
+    Public Overrides Function GetAll() As DataTable
+        Return EjecutaConConexion(Function() New SqlServer.Clientes(da).Clientes_GLivianos())
+    End Function
+
     ''' <summary>El IdCliente del cliente con ese correo, o 0 si ninguno lo tiene.</summary>
     Public Function GetFiltradoPorCorreo(ByVal correo As String) As Long
         Return ClientesContactos.PrimerId(EjecutaConConexion(Function() New SqlServer.Clientes(da).Clientes_GPorCorreo(correo)))

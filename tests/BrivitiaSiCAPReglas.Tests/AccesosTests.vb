@@ -36,7 +36,7 @@ Public Class AccesosTests
         Dim fila = adentro.Rows.Cast(Of DataRow).Single(Function(r) r("PatenteVehiculo").ToString = patente)
         Assert.Equal("Propietario Acceso", fila("NombreCliente"))
         Assert.Empty(reglas.GetTodosEnElInterior(New List(Of String) From {"PLANTA"}).Rows.Cast(Of DataRow).Where(Function(r) r("PatenteVehiculo").ToString = patente))
-        Assert.Equal(Date.Today, New Vehiculos().GetUno(patente).FechaUltimoIngreso.Date)
+        Assert.Equal(a.FechaIngreso.Date, New Vehiculos().GetUno(patente).FechaUltimoIngreso.Date)
 
         Dim leido = reglas.GetUno(a.NumeroAcceso)
         Assert.Equal("PRINCIPAL", leido.PorteriaIngreso.IdPorteria)
