@@ -1,0 +1,70 @@
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>
+''' Court bookings (Turnos, as the menu opens it): court 40 open from 8 to 10 with its rates; an owner chosen by name in
+''' the owner booking dialog books the selected slot, which the grid shows with the owner's name, and the booking is
+''' removed again.
+''' </summary>
+<Collection("sicap_win")>
+Public Class TurnosTests
+
+    ''' <summary>Runs the action on the dialog of type T as soon as it shows (ShowDialog blocks the caller), then closes it.</summary>
+    Private Class Dialogo(Of T As Form)
+        Implements IDisposable
+        Private ReadOnly _timer As New Timer With {.Interval = 100}
+
+        Public Sub New(ByVal accion As Action(Of T))
+            AddHandler _timer.Tick, Sub()
+                                        Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                                        If f Is Nothing Then Return
+                                        _timer.Stop()
+                                        accion(f)
+                                        If f.Visible Then f.Close()
+                                    End Sub
+            _timer.Start()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            _timer.Dispose()
+        End Sub
+    End Class
+
+    Private Shared Function Slot(ByVal f As Form, ByVal horario As String) As UltraGridRow
+        Return Ctl(Of UltraGrid)(f, "grdTurnos").Rows.Cast(Of UltraGridRow)().Single(Function(r) r.Cells("horarioGrabar").Value.ToString() = horario)
+    End Function
+
+    <Fact>
+    Public Sub UnPropietarioReservaUnTurnoQueLaGrillaMuestraYSeQuita()
+        SqlPrueba.Ejecutar("INSERT INTO TipoCancha (idTipoCancha, NombreTipoCancha) VALUES (40, 'Tenis')")
+        SqlPrueba.Ejecutar("INSERT INTO Canchas (IdCancha, NombreCancha, Capacidad, habilitada, IdTipoCancha, horaUsoDesde, horausoHasta) VALUES (40, 'Cancha Central', 4, 1, 40, '8:00', '10:00')")
+        SqlPrueba.Ejecutar("INSERT INTO tarifaCancha (idTarifa, horaDesde, horaHasta, idCancha, monto, MontoVisitante) VALUES (400, '8:00', '10:00', 40, 100, 150)")
+        Using d As New Dialogos()
+            Dim f = PantallaMenu.Abrir(Of Form)("ABMTurnos")
+            Ctl(Of ComboBox)(f, "cmbCancha").SelectedValue = 40
+            Ctl(Of MonthCalendar)(f, "dtpFEcha").SetDate(#3/10/2025#)
+            Application.DoEvents()
+            Slot(f, "9:30").Selected = True
+            Using New Dialogo(Of Brivitia.SiCAP.Win.ReservaPropietario)(Sub(r)
+                                                                          Dim b = Ctl(Of Brivitia.Controles.Buscador)(r, "bscDescripcion")
+                                                                          b.Text = "Perez"
+                                                                          b.PresionarBoton()
+                                                                          Ctl(Of Button)(r, "btnAceptar").PerformClick()
+                                                                      End Sub)
+                Ctl(Of ToolStrip)(f, "tstBarra").Items("tsbReservaPropietario").PerformClick()
+            End Using
+            Dim t = SqlPrueba.Consultar("SELECT idCliente, horario, fechaturno FROM TurnoCancha WHERE idCancha = 40")
+            Assert.True(1 = t.Rows.Count, String.Join(" | ", d.Mensajes))
+            Assert.Equal(7L, CLng(t.Rows(0)("idCliente")))
+            Assert.Equal("9:30", t.Rows(0)("horario").ToString())
+            Assert.Equal(#3/10/2025#, CDate(t.Rows(0)("fechaturno")).Date)
+            Assert.StartsWith("Perez Dueño", Slot(f, "9:30").Cells("cancha").Value.ToString())
+
+            Slot(f, "9:30").Selected = True
+            Ctl(Of ToolStrip)(f, "tstBarra").Items("tsbQuitarReserva").PerformClick()
+            Application.DoEvents()
+            f.Close()
+        End Using
+        Assert.Equal(0, SqlPrueba.Consultar("SELECT * FROM TurnoCancha WHERE idCancha = 40").Rows.Count)
+    End Sub
+
+End Class
