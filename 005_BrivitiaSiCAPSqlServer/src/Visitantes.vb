@@ -309,9 +309,11 @@ Public Class Visitantes
                 ' NroDocVisitante, NombreVisitante". valores becomes ", 'X', 200,
                 ' NombreVisitante". where becomes " 1=1  AND TipoDocVisitante = 'X' AND
                 ' NroDocVisitante = 100".
+                ' Column names are matched without regard to case, as SQL Server matches them (AccesosVisitantes
+                ' spells its number column NrodocVisitante).
                 For Each columna In columnas
                     campos &= ", " & columna
-                    If columna = "TipoDocVisitante" Then
+                    If String.Equals(columna, "TipoDocVisitante", StringComparison.OrdinalIgnoreCase) Then
                         'tambien lleno la columna de valores, reemplazando el valor nuevo
                         valores &= ", " & "'" & Escapar(tipoDocVisitanteDestino) & "'"
                         'cargo el nombre de la primera clave
@@ -334,7 +336,7 @@ Public Class Visitantes
                         Else
                             datosTablas(i, 4) = "NO"
                         End If
-                    ElseIf columna = "NroDocVisitante" Then
+                    ElseIf String.Equals(columna, "NroDocVisitante", StringComparison.OrdinalIgnoreCase) Then
                         'tambien lleno la columna de valores, reemplazando el valor nuevo
                         valores &= ", " & nroDocVisitanteDestino
                         'cargo el nombre de la segunda clave
