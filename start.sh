@@ -16,7 +16,8 @@ case "${1:-}" in
     mkdir -p "$HOME/Documentos en Treo/Live/ArchivosFinales" "$HOME/Documentos en Treo/Live/ArchivosDatos" ;;
   correos) exe=Interfases.Ejemplo.exe; db=correos; scripts="database/Brivitia.sql tests/Interfases.Tests/Contactos.sql" ;;
   dominios) exe=Brivitia.Dominios.Win.exe; db=dominios; scripts="database/Brivitia.sql database/Dominios.sql" ;;
-  *) echo "usage: bash start.sh siclub|sync|fiscal|brasavel|correos|cysabex|dominios"; exit 2 ;;
+  sicap) exe=Brivitia.SiCAP.Win.exe; db=sicap; scripts="database/Brivitia.sql database/SiCAP.sql" ;;
+  *) echo "usage: bash start.sh siclub|sicap|dominios|cysabex|brasavel|sync|fiscal|correos"; exit 2 ;;
 esac
 bash .ci/setup.sh || exit 1
 bash .ci/postgres.sh || exit 1

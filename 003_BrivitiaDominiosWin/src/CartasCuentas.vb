@@ -1189,7 +1189,7 @@ Public Class CartasCuentas
 
                 ' Logos go to the report as Base64 text with their MIME type, since report
                 ' parameter values are strings.
-                Dim imageSiap As Image = bgParam.GetValor(ParametroImagen.Parametros.LogoSIAP)
+                Dim imageSiap As Image = bgParam.GetValor(Entidades.ParametroImagen.Parametros.LogoSIAP)
                 lstP.Add(New ReportParameter("LogoSIAP", imageSiap.ConvertImageToBase64))
                 lstP.Add(New ReportParameter("LogoSIAPMime", imageSiap.MimeType))
 

@@ -7,6 +7,8 @@ Partial Public Class AdminIngresoEgreso
     Sub New()
         ' Llamada necesaria para el diseñador.
         InitializeComponent()
+        ' Opened from the menu it records a new entry.
+        _entidad = New SiCAP.Entidades.IngresoEgreso
     End Sub
 
     ''' <summary>
@@ -97,7 +99,7 @@ Partial Public Class AdminIngresoEgreso
                 txtTipoAcceso.Text = tipoAcceso.NombreTipoAcceso
                 cmbTipoDocProv.Text = persona.Proveedor.TipoDocProveedor
                 bscNroDocProv.Text = persona.Proveedor.NroDocProveedor.ToString
-                bscProveedor.Text = persona.Proveedor.NroDocProveedor.ToString
+                bscProveedor.Text = persona.Proveedor.NombreProveedor
 
                 ' An entry made walking starts with walking preselected for the exit.
                 If CType(_entidad, SiCAP.Entidades.IngresoEgreso).CaminandoIngreso Then
@@ -320,7 +322,7 @@ Partial Public Class AdminIngresoEgreso
             ' the person must then be found with the search.
             Dim obj As New PersonasDetalle(New SiCAP.Entidades.Persona())
 
-            obj.StateForm = Win.StateForm.Insertar
+            obj.StateForm = StateForm.Insertar
 
             obj.ShowDialog()
 
@@ -336,7 +338,7 @@ Partial Public Class AdminIngresoEgreso
             ' the vehicle must then be found with the plate search.
             Dim obj As New VehiculosDetalle(New SiCAP.Entidades.Vehiculo())
 
-            obj.StateForm = Win.StateForm.Insertar
+            obj.StateForm = StateForm.Insertar
 
             obj.ShowDialog()
 

@@ -82,7 +82,7 @@ Partial Public Class ControlAccesosDetalle
 
     Private Function ExisteVisitante(visi As Visitante) As Boolean
 
-        Dim seek = From unVisitante As Visitante In _entidad.Visitantes Where _
+        Dim seek = From unVisitante As Visitante In DirectCast(_entidad, Acceso).Visitantes Where _
         unVisitante.TipoDocumento = visi.TipoDocumento And _
         unVisitante.NroDocVisitante = visi.NroDocVisitante
 
@@ -309,7 +309,7 @@ Partial Public Class ControlAccesosDetalle
 
         cmbTipoDocEntrevistante.Text = dr.Cells("TipoDocVisitante").Value.ToString
         bscNroDocEntrevistante.Text = dr.Cells("NroDocVisitante").Value.ToString
-        _entidad.PropietarioAutorizante.NombreCliente = dr.Cells("NombreVisitante").Value.ToString
+        _entidad.VisitanteEntrevistante.NombreVisitante = dr.Cells("NombreVisitante").Value.ToString
         bscNombreEntrevistante.Text = dr.Cells("NombreVisitante").Value.ToString
 
     End Sub

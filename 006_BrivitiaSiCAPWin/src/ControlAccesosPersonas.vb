@@ -171,7 +171,7 @@ Public Class ControlAccesosPersonas
         Dim AreaComunDr As DataRowView
 
         For Each AreaComunDr In lsbAreasComunes.SelectedItems
-            listaAreas.Add(AreaComunDr.Item(AreaComun.Columnas.IdAreaComun.ToString()).ToString())
+            listaAreas.Add(AreaComunDr.Item(Entidades.AreaComun.Columnas.IdAreaComun.ToString()).ToString())
         Next
 
         'Toda las personas dentro de la empresa

@@ -56,10 +56,21 @@ Public Class Cliente
     Public Property SiMovilIdUsuario As String
     Public Property SiMovilClave As String
     Public Property PublicarEnWeb As Boolean
+    Public Property Foto As System.Drawing.Image
 
     Public Enum Columnas
         IdCliente
         CodigoCliente
+        Activo
+        Documento
+        Nombre
+        NomYApe
+    End Enum
+
+    ''' <summary>Si un builder lee clientes o prospectos.</summary>
+    Public Enum ModoClienteProspecto
+        Cliente
+        Prospecto
     End Enum
 
     ''' <summary>Which of the client's addresses the mails go to.</summary>

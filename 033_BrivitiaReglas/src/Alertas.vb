@@ -23,6 +23,11 @@ Public Class Alertas
         Return lista
     End Function
 
+    ''' <summary>The same alerts under the name SiCAP's screens call.</summary>
+    Public Function GetAlertas(ByVal idUsuario As String, ByVal idSucursal As Integer) As List(Of Alerta)
+        Return GetPorSucursal(idUsuario, idSucursal)
+    End Function
+
     Protected Overridable Sub CargaAlertas(ByVal idUsuario As String, ByVal idSucursal As Integer, ByVal oLis As List(Of Alerta))
     End Sub
 
