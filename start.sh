@@ -20,7 +20,7 @@ case "${1:-}" in
 esac
 bash .ci/setup.sh || exit 1
 bash .ci/postgres.sh || exit 1
-if [ "$1" = correos ]; then bash .ci/mail.sh || exit 1; fi
+if [ "$1" = correos ] || [ "$1" = dominios ]; then bash .ci/mail.sh || exit 1; fi
 [ -f "bin/Release/$exe" ] || dotnet build Brivitia.sln -c Release -v q -nologo || exit 1
 if ! PGPASSWORD=postgres psql -h 127.0.0.1 -U postgres -lqt | cut -d'|' -f1 | grep -qw "$db"; then
   mono bin/Release/SqlServerStandIn.exe createdb "$db" $scripts || exit 1
@@ -34,9 +34,7 @@ export MONO_IOMAP=all
 [ -n "${afip:-}" ] && ! (exec 3<>/dev/tcp/127.0.0.1/8095) 2>/dev/null && { mono AfipStandIn.exe >/dev/null 2>&1 & }
 # Dominios dials through the click-to-dial stand-in on this machine (parameter URLTELEPROM).
 if [ "$db" = dominios ]; then mono TelepromStandIn.exe 8089 teleprom.log >/dev/null 2>&1 & standins="$!"; fi
-# and sends its mail through the mail server stand-in (parameters SERVIDORSMTP and PUERTOSMTP); messages go to correo/.
-if [ "$db" = dominios ]; then mono SmtpStandIn.exe 2525 correo >/dev/null 2>&1 & standins="$standins $!"; fi
-# The stand-ins end with the program.
+# The stand-in ends with the program.
 if [ -n "${standins:-}" ]; then
   trap 'kill $standins 2>/dev/null' EXIT
   if [ -n "${DISPLAY:-}" ]; then mono "$exe"; else xvfb-run -a mono "$exe"; fi

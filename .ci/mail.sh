@@ -1,13 +1,14 @@
 #!/usr/bin/env bash
 # The local mail server that 028's mail jobs (Correos.Imap, Pop3, Smtp) talk to, from Debian's packages, on 127.0.0.1
 # only: dovecot (IMAP with SSL on 993, POP3 with SSL on 995) with the mailboxes prueba/prueba (the README's example)
-# and pruebas/pruebas (the tests), each with an inbox and a Sent folder, and postfix (SMTP on 25, STARTTLS, logins
-# checked by dovecot). The certificate is a self-signed one made here for localhost/127.0.0.1 and added to the
+# and pruebas/pruebas (the tests), each with an inbox and a Sent folder, dominios/dominios (Dominios' mail), and
+# postfix (SMTP on 25, STARTTLS, logins checked by dovecot, mail to <mailbox>@localhost handed to dovecot's LMTP).
+# The certificate is a self-signed one made here for localhost/127.0.0.1 and added to the
 # machine's and Mono's trusted certificates. The example's new mailbox gets two mails (one with an attachment).
 # Installs what is missing, configures and (re)starts both.
 set -u
 need=()
-for p in dovecot-imapd dovecot-pop3d postfix openssl ca-certificates-mono; do
+for p in dovecot-imapd dovecot-pop3d dovecot-lmtpd postfix openssl ca-certificates-mono; do
   dpkg -s "$p" >/dev/null 2>&1 || need+=("$p")
 done
 if [ ${#need[@]} -gt 0 ]; then
@@ -29,13 +30,13 @@ if [ ! -f "$crt" ]; then
 fi
 
 # The mailboxes: a password file read by dovecot, mails kept as Maildir under /var/mail/brivitia (user mail).
-printf 'prueba:{PLAIN}prueba\npruebas:{PLAIN}pruebas\n' > /etc/dovecot/brivitia-users
+printf 'prueba:{PLAIN}prueba\npruebas:{PLAIN}pruebas\ndominios:{PLAIN}dominios\n' > /etc/dovecot/brivitia-users
 # Only that file: the system users' passdb (PAM) is left out, as 10-auth.conf offers (its failures wait 2 seconds).
 sed -i 's/^!include auth-system.conf.ext/#!include auth-system.conf.ext/' /etc/dovecot/conf.d/10-auth.conf
 mkdir -p /var/mail/brivitia && chown mail:mail /var/mail/brivitia
 cat > /etc/dovecot/local.conf <<EOF
 listen = 127.0.0.1
-protocols = imap pop3
+protocols = imap pop3 lmtp
 ssl = required
 ssl_cert = <$crt
 ssl_key = <$key
@@ -56,6 +57,13 @@ namespace inbox {
     auto = subscribe
   }
 }
+service lmtp {
+  unix_listener /var/spool/postfix/private/dovecot-lmtp {
+    mode = 0600
+    user = postfix
+    group = postfix
+  }
+}
 service auth {
   unix_listener /var/spool/postfix/private/auth {
     mode = 0660
@@ -67,7 +75,8 @@ EOF
 
 postconf -e "inet_interfaces = 127.0.0.1" "inet_protocols = ipv4" "myhostname = localhost" "mydestination = localhost" \
   "smtpd_tls_cert_file = $crt" "smtpd_tls_key_file = $key" "smtpd_tls_security_level = may" \
-  "smtpd_sasl_type = dovecot" "smtpd_sasl_path = private/auth" "smtpd_sasl_auth_enable = yes" || exit 1
+  "smtpd_sasl_type = dovecot" "smtpd_sasl_path = private/auth" "smtpd_sasl_auth_enable = yes" \
+  "mailbox_transport = lmtp:unix:private/dovecot-lmtp" "local_recipient_maps =" || exit 1
 [ -f /etc/aliases.db ] || newaliases
 
 doveadm reload >/dev/null 2>&1 || dovecot </dev/null >/dev/null 2>&1 || exit 1

@@ -285,8 +285,8 @@ INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParam
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'FOTOGUARDADOALTO', 'Alto del logo guardado', '600');
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'PORCENTAJECALIDADFOTO', 'Calidad del logo guardado', '70');
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'URLTELEPROM', 'Llamada por click (stand-in local de stubs/Teleprom)', 'http://127.0.0.1:8089/llamar?numero=');
-INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'SERVIDORSMTP', 'Servidor de correo saliente (stand-in local de stubs/Smtp)', '127.0.0.1');
-INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'PUERTOSMTP', 'Puerto del servidor de correo saliente', '2525');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'SERVIDORSMTP', 'Servidor de correo saliente (el servidor de correo local de .ci/mail.sh)', '127.0.0.1');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'PUERTOSMTP', 'Puerto del servidor de correo saliente', '25');
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'USUARIOSMTP', 'Usuario del correo saliente', '');
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CLAVESMTP', 'Clave del correo saliente', '');
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CORREOREMITENTE', 'Remitente de los correos a los titulares', 'cobranzas@example.org');

@@ -1,3 +1,4 @@
+Imports MailKit
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>The accounts' screens, as their menu entries open them.</summary>
@@ -173,30 +174,37 @@ Public Class CuentasTests
     End Sub
 
     <Fact>
-    Public Sub ElCorreoDeLaFichaDeLaCuentaLlegaAlServidorYQuedaComoGestion()
+    Public Sub ElCorreoDeLaFichaDeLaCuentaLlegaAlBuzonYQuedaComoGestion()
         BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8901; DELETE FROM GestionesCuentas WHERE Cuenta = 8901; " &
-            "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno, CorreoElectronico) VALUES (8901, 1, 1, 'PEREYRA SOL', 20999000, 1, 2000, 0, 1, 0, 'sol@example.org')")
-        Dim carpeta As String = Path.Combine(Path.GetTempPath(), "dominios_correo")
-        If Directory.Exists(carpeta) Then Directory.Delete(carpeta, True)
-        Dim recibidos As List(Of String) = Nothing
-        Using servidor As New SmtpStandIn.Servidor(2525, carpeta)
-            servidor.Iniciar()
-            Dim atencion = Threading.Tasks.Task.Run(Function() servidor.AtenderUno())
+            "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno, CorreoElectronico) VALUES (8901, 1, 1, 'PEREYRA SOL', 20999000, 1, 2000, 0, 1, 0, 'dominios@localhost')")
+        ' The shipped SERVIDORSMTP/PUERTOSMTP point at the local mail server (.ci/mail.sh), which delivers to the dominios mailbox.
+        Using buzon As New MailKit.Net.Imap.ImapClient()
+            buzon.Connect("localhost", 993, True)
+            buzon.Authenticate("dominios", "dominios")
+            buzon.Inbox.Open(FolderAccess.ReadWrite)
+            buzon.Inbox.AddFlags(buzon.Inbox.Search(Search.SearchQuery.All), MessageFlags.Deleted, True)
+            buzon.Inbox.Expunge()
             ' The export screen opens the account's file this way (a double-click on its row).
             Using dialogos As New Dialogos(), ficha = Mostrar(New Brivitia.Dominios.Win.GestionCuentasDetalle(New Brivitia.Dominios.Reglas.Cuentas().GetUno(8901, 1, 1)))
                 Dialogos.AlAbrir(Of Brivitia.Dominios.Win.EnvioDeCorreo)(Sub(c)
-                                                                            Assert.Equal("sol@example.org", Ctl(Of Brivitia.Controles.TextBox)(c, "txtPara").Text)
+                                                                            Assert.Equal("dominios@localhost", Ctl(Of Brivitia.Controles.TextBox)(c, "txtPara").Text)
                                                                             Ctl(Of Button)(c, "btnAceptar").PerformClick()
                                                                         End Sub)
                 Presionar(ficha, "tsbMail")
                 Assert.Empty(dialogos.Mensajes)
-                Assert.True(atencion.Wait(10000))
-                recibidos = atencion.Result
             End Using
+            ' postfix delivers from its queue: the mail arrives within seconds.
+            Dim limite As Date = Date.Now.AddSeconds(10)
+            Do While buzon.Inbox.Count = 0 AndAlso Date.Now < limite
+                Threading.Thread.Sleep(200)
+                buzon.NoOp()
+            Loop
+            Assert.Equal(1, buzon.Inbox.Count)
+            Dim correo = buzon.Inbox.GetMessage(0)
+            Assert.Equal("cobranzas@example.org", correo.From.Mailboxes.Single().Address)
+            Assert.Equal("dominios@localhost", correo.To.Mailboxes.Single().Address)
+            Assert.Equal("Ultimo aviso de la tasa de cementerio.", correo.Subject)
         End Using
-        Dim correo As String = File.ReadAllText(Assert.Single(recibidos))
-        Assert.Contains("X-Destinatarios: <sol@example.org>", correo)
-        Assert.Contains("Subject: Ultimo aviso de la tasa de cementerio.", correo)
         Assert.Equal(1, BaseDominiosWin.Consultar("SELECT * FROM GestionesCuentas WHERE Cuenta = 8901 AND DescripcionGestion LIKE 'ENVIO DE CORREO%'").Rows.Count)
     End Sub
 
