@@ -40,10 +40,6 @@ CREATE FUNCTION standin_textint4eq(text, integer) RETURNS boolean LANGUAGE sql I
 CREATE FUNCTION standin_int4texteq(integer, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1 = $2::bigint';
 CREATE OPERATOR = (LEFTARG = text, RIGHTARG = integer, FUNCTION = standin_textint4eq, COMMUTATOR = =);
 CREATE OPERATOR = (LEFTARG = integer, RIGHTARG = text, FUNCTION = standin_int4texteq, COMMUTATOR = =);
-CREATE FUNCTION standin_intilike(bigint, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1::text ILIKE $2';
-CREATE FUNCTION standin_intnotilike(bigint, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1::text NOT ILIKE $2';
-CREATE OPERATOR ~~* (LEFTARG = bigint, RIGHTARG = text, FUNCTION = standin_intilike);
-CREATE OPERATOR !~~* (LEFTARG = bigint, RIGHTARG = text, FUNCTION = standin_intnotilike);
 CREATE FUNCTION standin_numlike(numeric, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1::text ILIKE $2';
 CREATE FUNCTION standin_numnotlike(numeric, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1::text NOT ILIKE $2';
 CREATE OPERATOR ~~* (LEFTARG = numeric, RIGHTARG = text, FUNCTION = standin_numlike);
