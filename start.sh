@@ -6,8 +6,15 @@ set -u
 cd "$(dirname "$0")"
 case "${1:-}" in
   siclub) exe=Brivitia.SiClub.Win.exe; db=siclub; scripts="database/Brivitia.sql database/SiClub.sql" ;;
+  sync) exe=Sync2.exe; db=sync_simovil; scripts="database/Brivitia.sql" ;;
+  fiscal) # the fiscal library's example on the stand-in printer (no database, no display); a model may follow
+    bash .ci/setup.sh || exit 1
+    [ -f bin/Release/EjemploFiscal.exe ] || dotnet build Brivitia.sln -c Release -v q -nologo || exit 1
+    exec mono bin/Release/EjemploFiscal.exe "${@:2}" ;;
+  brasavel) exe=Brivitia.BrasaVel.WinExe.exe; db=brasavel; scripts="database/Brivitia.sql database/BrasaVel.sql"; afip=1
+    mkdir -p "$HOME/Documentos en Treo/Live/ArchivosFinales" "$HOME/Documentos en Treo/Live/ArchivosDatos" ;;
   cysabex) exe=Brivitia.CysaBex.Win.exe; db=cysabex; scripts="database/Brivitia.sql database/CysaBex.sql" ;;
-  *) echo "usage: bash start.sh siclub"; exit 2 ;;
+  *) echo "usage: bash start.sh siclub|sync|fiscal|brasavel|cysabex"; exit 2 ;;
 esac
 bash .ci/setup.sh || exit 1
 bash .ci/postgres.sh || exit 1
@@ -17,4 +24,9 @@ if ! PGPASSWORD=postgres psql -h 127.0.0.1 -U postgres -lqt | cut -d'|' -f1 | gr
 fi
 cd bin/Release
 export MONO_IOMAP=all
+# Sync works in a folder of its own (SiClub's Servidor.txt here is no "server\instance"), and its handheld is the adb
+# stand-in (stubs/adb) keeping the device's storage in bin/Release/sync/device.
+[ "$1" = sync ] && { export PATH="$PWD/../../stubs/adb:$PATH" ADB_DEVICE_STORAGE="$PWD/sync/device"; mkdir -p sync/device/sinergia; cd sync; exe=../Sync2.exe; }
+# BrasaVel asks the AFIP stand-in (stubs/Afip) for CAEs: it is started here when it is not listening yet.
+[ -n "${afip:-}" ] && ! (exec 3<>/dev/tcp/127.0.0.1/8095) 2>/dev/null && { mono AfipStandIn.exe >/dev/null 2>&1 & }
 if [ -n "${DISPLAY:-}" ]; then exec mono "$exe"; else exec xvfb-run -a mono "$exe"; fi

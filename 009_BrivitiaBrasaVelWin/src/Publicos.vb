@@ -8,7 +8,7 @@ Public Class Publicos
         Get
             ' Integer.Parse throws if the stored value is not a whole number; "3" is used only
             ' when the parameter is unset.
-            Return Integer.Parse(New Brivitia.Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.OrganizarEntregaFormaDePago.ToString(), "3"))
+            Return Integer.Parse(New Brivitia.Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.OrganizarEntregasFormaDePago.ToString(), "3"))
         End Get
     End Property
     Public Shared ReadOnly Property ConsolidadoCargaOrdenIdProducto() As Boolean
@@ -96,7 +96,7 @@ Public Class Publicos
     End Sub
     Public Sub CargaComboRutas(ByVal combo As Brivitia.Controles.ComboBox)
         With combo
-            .DisplayMember = BrasaVel.Entidades.Ruta.Columnas.Descripcion.ToString
+            .DisplayMember = BrasaVel.Entidades.Ruta.Columnas.NombreRuta.ToString
             .ValueMember = BrasaVel.Entidades.Ruta.Columnas.IdRuta.ToString
 
             .DataSource = New Brivitia.BrasaVel.Reglas.Rutas().GetTodos()
@@ -122,7 +122,7 @@ Public Class Publicos
         End With
     End Sub
 
-    Public Sub CargaComboDesdeEnum(ByVal combo As Brivitia.Controles.ComboBox, ByVal valores As Type, Optional ByVal ordenar As Boolean = False)
+    Public Overloads Sub CargaComboDesdeEnum(ByVal combo As Brivitia.Controles.ComboBox, ByVal valores As Type, Optional ByVal ordenar As Boolean = False)
         Dim enumValues As Array = [Enum].GetValues(valores)
         If ordenar Then
             ' Sorts the names and reorders the values in step, so values come out alphabetical by

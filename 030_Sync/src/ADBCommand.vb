@@ -82,6 +82,7 @@ Class ADBCommand
                 external = ext.Substring(0, ext.IndexOf(vbCrLf) - 1)
             End If
         End If
+        comando("push """ & file & """ " & external & "/sinergia/" & destino)
         Return external
     End Function
 
@@ -90,6 +91,8 @@ Class ADBCommand
     ''' and adb_ls and nombre_archivo each run their own ls.
     ''' </summary>
     Function Pull(ByVal path As String) As String() Implements ICommand.Pull
+        ' An empty listing gives no file, so that Extraer Ventas asks the device for its export.
+        If nombre_archivo() = "" Then Return New String() {}
         Dim argumentos As String = "pull " & adb_ls() & " """ & path & "\backup\" & nombre_archivo() & """"
         Dim salida As String = comando(argumentos)
         Return New String() {nombre_archivo()}

@@ -32,6 +32,11 @@ Namespace Ayudante
         End Sub
 
         Protected Overridable Sub Verifica_Clientes_Prospectos(ByVal result As StringBuilder)
+            VerificaClientesProspectos(result)
+        End Sub
+
+        ''' <summary>The same pair under the name that BrasaVel overrides.</summary>
+        Protected Overridable Sub VerificaClientesProspectos(ByVal result As StringBuilder)
             ControlaErrores(VerificaTablasEspejo("Clientes", "Prospectos"), result)
         End Sub
 
