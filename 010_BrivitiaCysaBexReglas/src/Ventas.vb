@@ -35,7 +35,7 @@ Public Class Ventas
     Public Overloads Function GrabarComprobanteAutomatico(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, _
                                                ByVal _clienteE As Brivitia.CysaBex.Entidades.Cliente, ByVal fecha As Date, ByVal idVendedor As Integer, _
                                                ByVal idFormasPago As Integer, ByVal observacion As String, _
-                                               ByVal numeroCuota As Integer, ByVal categoriaCliente As Categoria, _
+                                               ByVal numeroCuota As Integer, ByVal categoriaCliente As Brivitia.CysaBex.Entidades.Categoria, _
                                                ByVal itemsProductos As List(Of Brivitia.Entidades.VentaProducto), _
                                                ByVal observacionDetalladas As List(Of Brivitia.Entidades.VentaObservacion), _
                                                ByVal metodoGrabacion As Brivitia.Entidades.Entidad.MetodoGrabacion, _

@@ -7,7 +7,6 @@ Public Class CategoriaFiscal
 
     Public Property IdCategoriaFiscal As Integer
     Public Property NombreCategoriaFiscal As String
-    Public Property IvaDiscriminado As Boolean
 
     ' How sales to the category are invoiced.
     Public Property IvaDiscriminado As Boolean

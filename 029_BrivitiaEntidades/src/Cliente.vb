@@ -32,22 +32,10 @@ Public Class Cliente
 
     ' The customer's data that a vertical hands to the shared customer (CysaBex's GetEntidadClienteDelSiGA).
     Public Property Actividades As DataTable
-    Public Property Activo As Boolean
-    Public Property CategoriaFiscal As CategoriaFiscal
     Public Property IdCategoria As Integer
-    Public Property Celular As String
-    Public Property CodigoCliente As Long
     Public Property InscriptoIBStaFe As Boolean
-    Public Property ConvMultilateralIB As Boolean
-    Public Property CorreoElectronico As String
-    Public Property Cuit As String
-    Public Property Direccion As String
-    Public Property FechaAlta As Date
     Public Property FechaNacimiento As Date
     Public Property IdClienteCtaCte As Long
-    Public Property IngresosBrutos As String
-    Public Property LocalIB As Boolean
-    Public Property Localidad As Localidad
 
     ''' <summary>The id of the client's locality (0 without one).</summary>
     Public ReadOnly Property IdLocalidad As Integer
@@ -55,11 +43,6 @@ Public Class Cliente
             Return If(Localidad Is Nothing, 0, Localidad.IdLocalidad)
         End Get
     End Property
-    Public Property NombreCliente As String
-    Public Property NroDocCliente As Long
-    Public Property Observacion As String
-    Public Property Telefono As String
-    Public Property TipoDocCliente As String
     Public Property IdTipoComprobante As String
     Public Property IdTipoDeExension As Short
     Public Property AnioExension As Integer
@@ -67,9 +50,7 @@ Public Class Cliente
     Public Property NroCertPropio As String
     Public Property Vendedor As Empleado
     Public Property IdListaPrecios As Integer
-    Public Property ZonaGeografica As ZonaGeografica
     Public Property LimiteDeCredito As Decimal
-    Public Property DescuentoRecargoPorc As Decimal
     Public Property DescuentoRecargoPorc2 As Decimal
     Public Property EsClienteGenerico As Boolean
     Public Property SiMovilIdUsuario As String
