@@ -6,7 +6,7 @@ Public Class DebitosDirectosProcesoCredicocop
 
     Private _add As ArchivoDebitoPresentacionCredicocop
 
-    Public Sub CrearDD(dt As System.Data.DataTable, banco As Brivitia.Entidades.Banco, nombreArchivo As String, fechaVencimiento As Date) Implements IDebitosDirectosProceso.CrearDD
+    Public Sub CrearDD(dt As System.Data.DataTable, banco As Brivitia.Entidades.Banco, nombreArchivo As String, fechaVencimiento As Date, Optional nroRefinanciacion As Integer = 0) Implements IDebitosDirectosProceso.CrearDD
         Dim contador As Integer = 0
         Try
             Me._add = New ArchivoDebitoPresentacionCredicocop()

@@ -2,7 +2,7 @@ Public Class PagoMisCuentasProceso
     Implements IDebitosDirectosProceso
     Dim _add As ArchivoFacturaPMC
 
-    Sub CrearDD(ByVal dt As DataTable, ByVal banco As Brivitia.Entidades.Banco, ByVal nombreArchivo As String, ByVal fechaVencimiento As Date) Implements IDebitosDirectosProceso.CrearDD
+    Sub CrearDD(ByVal dt As DataTable, ByVal banco As Brivitia.Entidades.Banco, ByVal nombreArchivo As String, ByVal fechaVencimiento As Date, Optional ByVal nroRefinanciacion As Integer = 0) Implements IDebitosDirectosProceso.CrearDD
         Dim i As Integer = 0
         Try
             _add = New ArchivoFacturaPMC

@@ -9,7 +9,7 @@ namespace Brivitia.Win
     /// </summary>
     public interface IDebitosDirectosProceso
     {
-        void CrearDD(DataTable dt, Brivitia.Entidades.Banco banco, string nombreArchivo, DateTime fechaVencimiento, int NroRefinanciacion);
+        void CrearDD(DataTable dt, Brivitia.Entidades.Banco banco, string nombreArchivo, DateTime fechaVencimiento, int NroRefinanciacion = 0);
         /// <summary>
         /// Record count written by the last CrearDD call.
         /// </summary>
