@@ -749,7 +749,7 @@ Public Class Publicos
     Public Shared ReadOnly Property NumeroEmpresaCrediccop As Integer
         Get
             ' The default is 0.
-            Return Integer.Parse(New Parametros().GetValorPD(Entidades.Parametro.Parametros.NUMEROEMPRESACREDICOOP, "0"))
+            Return Integer.Parse(New Parametros().GetValorPD(Entidades.Parametro.Parametros.NUMEROEMPRESACREDICOOP.ToString, "0"))
         End Get
     End Property
     Public Shared ReadOnly Property DiasAlertaVencimientoPolizaTramite As Integer
