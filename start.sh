@@ -14,10 +14,12 @@ case "${1:-}" in
   brasavel) exe=Brivitia.BrasaVel.WinExe.exe; db=brasavel; scripts="database/Brivitia.sql database/BrasaVel.sql"; afip=1
     mkdir -p "$HOME/Documentos en Treo/Live/ArchivosFinales" "$HOME/Documentos en Treo/Live/ArchivosDatos" ;;
   cysabex) exe=Brivitia.CysaBex.Win.exe; db=cysabex; scripts="database/Brivitia.sql database/CysaBex.sql" ;;
-  *) echo "usage: bash start.sh siclub|sync|fiscal|brasavel|cysabex"; exit 2 ;;
+  correos) exe=Interfases.Ejemplo.exe; db=correos; scripts="database/Brivitia.sql tests/Interfases.Tests/Contactos.sql" ;;
+  *) echo "usage: bash start.sh siclub|sync|fiscal|brasavel|cysabex|correos"; exit 2 ;;
 esac
 bash .ci/setup.sh || exit 1
 bash .ci/postgres.sh || exit 1
+if [ "$1" = correos ]; then bash .ci/mail.sh || exit 1; fi
 [ -f "bin/Release/$exe" ] || dotnet build Brivitia.sln -c Release -v q -nologo || exit 1
 if ! PGPASSWORD=postgres psql -h 127.0.0.1 -U postgres -lqt | cut -d'|' -f1 | grep -qw "$db"; then
   mono bin/Release/SqlServerStandIn.exe createdb "$db" $scripts || exit 1
