@@ -381,3 +381,9 @@ INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'CysaBex.CRMTipos
 INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'CysaBex.ParametrosAplicacion');
 INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Clientes-ImprimirCredencial');
 INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Clientes-NivelAutorizacion');
+
+-- Menu rows of issue 22's jobs that the block above does not hold: the menu command that mails the document-expiry
+-- notices (CmdEnvioMasivoDocumentosAVencer, an IComandoMenu that BasePrincipal2 runs instead of showing it).
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('CysaBex.CmdEnvioMasivoDocumentosAVencer', 'Envío Masivo de Documentos a Vencer', 'Envío Masivo de Documentos a Vencer', 1, 0, 1, 1, 'Administracion', 112, 'Brivitia.CysaBex.Win', 'CmdEnvioMasivoDocumentosAVencer');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'CysaBex.CmdEnvioMasivoDocumentosAVencer');

@@ -50,16 +50,22 @@ Partial Public Class BasePrincipal2
             Dim PantallaLevantar As String = dr(usrArchivo).ToString + "." + dr(usrPantalla).ToString
             Dim file As String = GetNombreAssembly(dr(usrArchivo).ToString)
 
-            LevantaPantalla(file, PantallaLevantar)
+            LevantaPantalla(file, PantallaLevantar, dr(usrId).ToString)
 
         End If
 
     End Sub
-    Private Sub LevantaPantalla(ByVal assemblyFile As String, ByVal typeName As String)
+    Private Sub LevantaPantalla(ByVal assemblyFile As String, ByVal typeName As String, ByVal idFuncion As String)
         Try
             Cursor.Current = Cursors.WaitCursor
             ' Load, construction and cast errors all end in the message box below.
-            Dim f As Form = DirectCast(Activator.CreateInstanceFrom(assemblyFile, typeName).Unwrap, Form)
+            Dim pantalla As Object = Activator.CreateInstanceFrom(assemblyFile, typeName).Unwrap
+            ' A menu command runs with this window, as the framework's main window runs it.
+            If TypeOf pantalla Is IComandoMenu Then
+                DirectCast(pantalla, IComandoMenu).Ejecutar(Me, idFuncion)
+                Return
+            End If
+            Dim f As Form = DirectCast(pantalla, Form)
             f.MdiParent = Me
             f.Show()
         Catch ex As Exception

@@ -23,6 +23,15 @@ namespace Brivitia.Win
             get { return Brivitia.Entidades.Publicos.CarpetaBrivitia + "LOGOEMPRESA.jpeg"; }
         }
 
+        /// <summary>
+        /// Which of a client's addresses the mails go to (a Brivitia.Entidades.Cliente.ConfiguracionMail name, stored as
+        /// the parameter ConfiguracionMail; by default CorreoElectronico).
+        /// </summary>
+        public static string ConfiguraciónMail
+        {
+            get { return new Brivitia.Reglas.Parametros().GetValorPD("ConfiguracionMail", Brivitia.Entidades.Cliente.ConfiguracionMail.CorreoElectronico.ToString()); }
+        }
+
         public static bool PasajeComprasIncluyeImpuestos
         {
             get { return Brivitia.Reglas.Publicos.PasajeComprasIncluyeImpuestos; }

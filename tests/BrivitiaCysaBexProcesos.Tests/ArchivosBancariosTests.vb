@@ -43,7 +43,8 @@ Public Class ArchivosBancariosTests
     <Fact>
     Public Sub LasCobranzasDePagoMisCuentasSeLeenConElClienteDeSuDocumento()
         BaseProcesos.Parametro("NROEMPRESABANELCO", "1234")
-        Dim cliente = BaseProcesos.NuevoCliente("Gomez Ana")
+        Dim cliente = Datos.NuevoCliente("Gomez Ana")
+        Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(cliente)
         Dim detalle = "5" & cliente.NroDocCliente.ToString().PadRight(19) & "FACT    B00500001234".PadRight(20) & "20261220" & "0" & "20261215" &
                       "00000150050" & "0" & "20261216" & "01" & "0007" & "082"
         Dim archivo = Path.GetTempFileName()
