@@ -7,9 +7,9 @@ Public Class CategoriaFiscal
 
     Public Property IdCategoriaFiscal As Integer
     Public Property NombreCategoriaFiscal As String
+    Public Property IvaDiscriminado As Boolean
 
     ' How sales to the category are invoiced.
-    Public Property IvaDiscriminado As Boolean
     Public Property UtilizaImpuestos As Boolean
     Public Property SolicitaCUIT As Boolean
     Public Property LetraFiscal As String
