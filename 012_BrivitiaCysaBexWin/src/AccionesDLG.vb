@@ -58,8 +58,8 @@ Public Class AccionesDLG
 
             _publicos.PreparaGrillaAcciones(bscAccion)
 
-            Dim accion As Cliente.Acciones = New Cliente.Acciones()
-            bscAccion.Datos = accion.GetPorCodigo(bscAccion.Text)
+            Dim accion As Reglas.Acciones = New Reglas.Acciones()
+            bscAccion.Datos = accion.Buscar(New Brivitia.Entidades.Buscar With {.Columna = Entidades.Accion.Columnas.CodigoAccion.ToString, .Valor = bscAccion.Text})
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -82,7 +82,7 @@ Public Class AccionesDLG
                 _accionCliente.Accion.CodigoAccion = Integer.Parse(e.FilaDevuelta.Cells(Entidades.Accion.Columnas.CodigoAccion.ToString).Value.ToString())
                 _accionCliente.Accion.SeUtilizaEnCargos = Boolean.Parse(e.FilaDevuelta.Cells(Entidades.Accion.Columnas.SeUtilizaEnCargos.ToString).Value.ToString())
 
-                _accionCliente.NombreCategoriaAccion = e.FilaDevuelta.Cells(Brivitia.Entidades.CategoriaAccion.Columnas.Nombre.ToString).Value.ToString()
+                _accionCliente.NombreCategoriaAccion = e.FilaDevuelta.Cells(Brivitia.Entidades.CategoriaAccion.Columnas.NombreCategoriaAccion.ToString).Value.ToString()
 
                 Me.bscAccion.Text = _accionCliente.Accion.CodigoAccion.ToString()
                 Me.chbSeUtilizaEnCargos.Checked = _accionCliente.Accion.SeUtilizaEnCargos

@@ -117,12 +117,12 @@ Public Class CamasDetalle
 
                           'Visibilidad del GrupoCama
                           cmbGrupoCama.Visible = chbSeUtilizaEnCargos.Checked _
-                                                 And Publicos.ExpensasRegistraComprasPor = Publicos.ExpensasRegistraComprasPorEnum.Grupos.ToString()
+                                                 And Publicos.ExpensasRegistraComprasPor = Publicos.ExpensasRegistraComprasPorEnum.GrupoCama.ToString()
                           cmbGrupoCama.LabelAsoc.Visible = chbSeUtilizaEnCargos.Checked _
-                                                           And Publicos.ExpensasRegistraComprasPor = Publicos.ExpensasRegistraComprasPorEnum.Grupos.ToString()
+                                                           And Publicos.ExpensasRegistraComprasPor = Publicos.ExpensasRegistraComprasPorEnum.GrupoCama.ToString()
 
                           If chbSeUtilizaEnCargos.Checked _
-                              And Publicos.ExpensasRegistraComprasPor = Publicos.ExpensasRegistraComprasPorEnum.Grupos.ToString() Then
+                              And Publicos.ExpensasRegistraComprasPor = Publicos.ExpensasRegistraComprasPorEnum.GrupoCama.ToString() Then
                               cmbGrupoCama.SelectedValue = EntidadCama.GrupoCama.IdGrupoCama
                           End If
 
@@ -199,7 +199,7 @@ Public Class CamasDetalle
 
         ' When purchases are registered by groups, a berth used in charges must have a berth
         ' group.
-        If Publicos.ExpensasRegistraComprasPor = Publicos.ExpensasRegistraComprasPorEnum.Grupos.ToString() _
+        If Publicos.ExpensasRegistraComprasPor = Publicos.ExpensasRegistraComprasPorEnum.GrupoCama.ToString() _
             And chbSeUtilizaEnCargos.Checked _
             And cmbGrupoCama.SelectedItem Is Nothing Then
             cmbGrupoCama.Focus()
@@ -251,7 +251,7 @@ Public Class CamasDetalle
 
         ' The group is kept only under the same conditions that make its combo visible. Otherwise
         ' it is cleared, so a hidden selection is never saved.
-        If Publicos.ExpensasRegistraComprasPor = Publicos.ExpensasRegistraComprasPorEnum.Grupos.ToString() _
+        If Publicos.ExpensasRegistraComprasPor = Publicos.ExpensasRegistraComprasPorEnum.GrupoCama.ToString() _
             And chbSeUtilizaEnCargos.Checked _
             And cmbGrupoCama.SelectedItem IsNot Nothing Then
             EntidadCama.GrupoCama = DirectCast(cmbGrupoCama.SelectedItem, Brivitia.Entidades.GrupoCama)
@@ -309,8 +309,8 @@ Public Class CamasDetalle
 
                 dr(Entidades.CamaCliente.Columnas.IdCama.ToString) = EntidadCama.IdCama
                 dr(Entidades.CamaCliente.Columnas.IdCliente.ToString) = dlg.CamaCliente.IdCliente
-                dr(Entidades.Cliente.Columnas.CodigoCliente.ToString) = dlg.CamaCliente.CodigoCliente
-                dr(Entidades.Cliente.Columnas.Nombre.ToString) = dlg.CamaCliente.NombreCliente
+                dr(Entidades.Cliente.Columnas.CodigoCliente.ToString) = dlg.CamaCliente.Cliente.CodigoCliente
+                dr(Entidades.Cliente.Columnas.NombreCliente.ToString) = dlg.CamaCliente.Cliente.NombreCliente
                 dr(Entidades.CamaCliente.Columnas.Tipo.ToString) = dlg.CamaCliente.Tipo
                 dr(Entidades.CamaCliente.Columnas.Cargos.ToString) = dlg.CamaCliente.Cargos
                 dr(Entidades.CamaCliente.Columnas.UsuarioEmbarcacion.ToString) = dlg.CamaCliente.UsuarioEmbarcacion
@@ -364,7 +364,7 @@ Public Class CamasDetalle
 
 #End Region
     Private Sub RecuperarClientes(ByVal idCama As Long)
-        Dim camasClientes As Cliente.CamasClientes = New Cliente.CamasClientes
+        Dim camasClientes As Reglas.CamasClientes = New Reglas.CamasClientes
         dgvClientes.DataSource = camasClientes.GetPorCama(idCama)
 
         FormatearGrilla()
@@ -429,7 +429,7 @@ Public Class CamasDetalle
             ' Uses the same visibility rule as in OnLoad, applied again when the check box
             ' changes.
             cmbGrupoCama.Visible = chbSeUtilizaEnCargos.Checked _
-                And Publicos.ExpensasRegistraComprasPor = Publicos.ExpensasRegistraComprasPorEnum.Grupos.ToString()
+                And Publicos.ExpensasRegistraComprasPor = Publicos.ExpensasRegistraComprasPorEnum.GrupoCama.ToString()
         Catch ex As Exception
             MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
         End Try

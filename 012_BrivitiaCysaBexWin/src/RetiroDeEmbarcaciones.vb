@@ -261,7 +261,7 @@ Public Class RetiroDeEmbarcaciones
 
         ' This compares against the enum name as text, so Estado must hold exactly that name.
         ' Rented boats get no pre-filled checklist, type or motive.
-        If txtEstado.Text <> Embarcacion.Estados.Alquilada.ToString Then
+        If txtEstado.Text <> "Alquilada" Then
             CargarRetiroAnterior(Long.Parse(bscCodigoEmbarcacion.Tag.ToString))
         End If
 
@@ -357,7 +357,7 @@ Public Class RetiroDeEmbarcaciones
 
         If oEmbarcacion.Fotos.Count > 0 Then
             ' Only the first stored photo is shown.
-            pcbFoto.Image = Publicos.GetFotoFromBites(oEmbarcacion.Fotos.Item(0).Foto)
+            pcbFoto.Image = Entidades.Publicos.GetFotoFromBites(oEmbarcacion.Fotos.Item(0).Foto)
         Else
             pcbFoto.Image = Nothing
         End If
