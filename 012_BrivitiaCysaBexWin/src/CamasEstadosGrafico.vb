@@ -36,7 +36,7 @@ Public Class CamasEstadosGrafico
             Dim fila As DataRow = tabla.NewRow
             ' Only the code column is filled; the added row is always the last item, which later
             ' code selects as "all states".
-            fila(Cama.Columnas.CodigoEstado.ToString) = "TODOS"
+            fila(Cama.Columnas.Estado.ToString) = "TODOS"
             tabla.Rows.Add(fila)
 
             cmbEstados.DataSource = tabla
@@ -105,7 +105,7 @@ Public Class CamasEstadosGrafico
     Private Sub chbSituacion_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chbEstado.CheckedChanged
         cmbEstados.Enabled = chbEstado.Checked
         If cmbEstados.Enabled Then
-            cmbEstados.SelectedValue = Embarcacion.Situaciones.Activa
+            cmbEstados.SelectedValue = Cama.Estados.ALTA.ToString
             cmbEstados.Focus()
         Else
             cmbEstados.SelectedIndex = -1

@@ -48,10 +48,10 @@ Public Class EmbarcacionesEstadosGrafico
     Handles tsbRefrescar.Click
         Try
             Me.Cursor = Cursors.WaitCursor
-            ' Refresh always resets the filter to the Vigente status.
+            ' Refresh always resets the filter to the ALTA situation.
             chbSituacion.Checked = True
             cmbSituaciones.Enabled = True
-            cmbSituaciones.SelectedValue = Entidades.Embarcacion.Situaciones.Vigente
+            cmbSituaciones.SelectedValue = Entidades.Embarcacion.Situaciones.ALTA.ToString
 
             CargarDatosGrafico()
         Catch ex As Exception
@@ -79,7 +79,7 @@ Public Class EmbarcacionesEstadosGrafico
     Handles chbSituacion.CheckedChanged
         Me.cmbSituaciones.Enabled = chbSituacion.Checked
         If cmbSituaciones.Enabled Then
-            Me.cmbSituaciones.SelectedValue = Entidades.Embarcacion.Situaciones.Vigente
+            Me.cmbSituaciones.SelectedValue = Entidades.Embarcacion.Situaciones.ALTA.ToString
             Me.cmbSituaciones.Focus()
         Else
             Me.cmbSituaciones.SelectedIndex = -1

@@ -318,7 +318,7 @@ Public Class InfVencimientoDocumentacion
 
     Private Sub CargaGrillaDetalle()
         Try
-            Dim objEmbarcacion As New Embarcaciones
+            Dim objEmbarcacion As New Cliente.Embarcaciones
             ' These ids stay 0 when their filter is unchecked.
             Dim IdCliente As Long = 0
             Dim IdEmbarcacion As Long = 0

@@ -13,19 +13,14 @@ Public Class PagoAInversionistasOrdPagoMacro
         Dim i As Integer = 0
         Try
             _add = New ArchivoPagoAInversionistasOrdPagoMacro
-            ' The debit branch and account are the parameters that Publicos.vb's SucursalBancoPagoAInversionistas and
-            ' CuentaPagoAInversionistas read (Publicos.vb is not in the build yet).
-            Dim parametros As New Reglas.Parametros()
-            Dim sucursal As Integer = Integer.Parse(parametros.GetValorPD(Entidades.Parametro.Parametros.SucursalBancoPagoAInversionistas.ToString, "0"))
-            Dim cuenta As Double = Double.Parse(parametros.GetValorPD(Entidades.Parametro.Parametros.CuentaPagoAInversionistas.ToString, "0"))
             For Each dr As DataRow In dt.Select("Selec = True")
                 i += 1
                 Dim importe As Object = dr("ImporteAPagar")
                 If IsDBNull(importe) Then importe = If(usaSaldoCtaCte, dr("SaldoCtaCte"), dr("Saldo"))
                 Dim cbu As String = dr("CBU").ToString
                 _add.Datos.Add(New ArchivoPagoAInversionistasOrdPagoMacroDatos With {
-                    .SucursalDebito = sucursal,
-                    .CuentaDebito = cuenta,
+                    .SucursalDebito = Publicos.SucursalBancoPagoAInversionistas,
+                    .CuentaDebito = Publicos.CuentaPagoAInversionistas,
                     .TipoDocumento = dr("TipoDocCliente").ToString,
                     .NroDocumento = PagoAInversionistasBnfMacro.Numero(dr("NroDocCliente")),
                     .CodigoOrden = "Cargo " & dr("IdCargo").ToString,

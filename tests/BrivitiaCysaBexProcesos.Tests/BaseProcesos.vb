@@ -15,6 +15,29 @@ Public Class BaseProcesos
     Public Shared Sub Parametro(ByVal id As String, ByVal valor As String)
         Call New Brivitia.Reglas.Parametros().SetValor(id, valor)
     End Sub
+
+    ''' <summary>
+    ''' A client with a share, holder of a boat in a rack, saved as the client and boat screens save them; datos fills in
+    ''' what a job reads of the client before it is saved.
+    ''' </summary>
+    Public Shared Function NuevaEmbarcacion(ByVal nombre As String, Optional ByVal datos As Action(Of Brivitia.CysaBex.Entidades.Cliente) = Nothing) As Brivitia.CysaBex.Entidades.Embarcacion
+        Dim cliente = BrivitiaCysaBexProcesos.Tests.Datos.NuevoCliente(nombre)
+        cliente.Acciones.Add(New Brivitia.CysaBex.Entidades.AccionCliente With {.IdAccion = BrivitiaCysaBexProcesos.Tests.Datos.NuevaAccion().IdAccion,
+                                                                              .Tipo = Brivitia.CysaBex.Entidades.AccionCliente.TipoCliente.T.ToString})
+        If datos IsNot Nothing Then datos(cliente)
+        Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(cliente)
+        Dim emb = BrivitiaCysaBexProcesos.Tests.Datos.NuevaEmbarcacion("Barco de " & nombre, cliente, BrivitiaCysaBexProcesos.Tests.Datos.NuevaCama("N1"))
+        emb.FechaVtoPoliza = Today.AddDays(200)
+        emb.FechaVtoElemSeguridad = Today.AddDays(200)
+        Call New Brivitia.CysaBex.Cliente.Embarcaciones().Insertar(emb)
+        Return emb
+    End Function
+
+    ''' <summary>A helmsman's licence class for the clients that carry a licence.</summary>
+    Public Shared Sub TipoTimonel()
+        Dim timoneles As New Brivitia.Reglas.TiposTimoneles()
+        If timoneles.GetTodas().Count = 0 Then timoneles._Insertar(New Brivitia.Entidades.TipoTimonel With {.IdTipoTimonel = 1, .NombreTipoTimonel = "Timonel"})
+    End Sub
 End Class
 
 <CollectionDefinition("cysabex22_procesos")>

@@ -16,20 +16,14 @@ Public Class EnvioMasivoTests
         BaseProcesos.Parametro("MailRequiereSSL", "False")
         BaseProcesos.Parametro("MailRequiereAutenticacion", "False")
         Dim nombre As String = "Aviso " & Guid.NewGuid().ToString("N").Substring(0, 8)
-        Dim cliente As Cliente = Datos.NuevoCliente(nombre)
-        cliente.CorreoElectronico = "root@localhost"
-        Dim timoneles As New Brivitia.Reglas.TiposTimoneles()
-        If timoneles.GetTodas().Count = 0 Then timoneles._Insertar(New Brivitia.Entidades.TipoTimonel With {.IdTipoTimonel = 1, .NombreTipoTimonel = "Timonel"})
-        cliente.TipoTimonel.IdTipoTimonel = 1
-        cliente.NumeroCarnetTimonel = "T-1"
-        cliente.RecibeNotificaciones = True
-        cliente.FechaVtoCarnet = Today.AddDays(10)
-        cliente.Acciones.Add(New AccionCliente With {.IdAccion = Datos.NuevaAccion().IdAccion, .Tipo = AccionCliente.TipoCliente.T.ToString})
-        Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(cliente)
-        Dim emb As Embarcacion = Datos.NuevaEmbarcacion("Gaviota", cliente, Datos.NuevaCama("N1"))
-        emb.FechaVtoPoliza = Today.AddDays(200)
-        emb.FechaVtoElemSeguridad = Today.AddDays(200)
-        Call New Brivitia.CysaBex.Cliente.Embarcaciones().Insertar(emb)
+        BaseProcesos.TipoTimonel()
+        BaseProcesos.NuevaEmbarcacion(nombre, Sub(c)
+                                                  c.CorreoElectronico = "root@localhost"
+                                                  c.TipoTimonel.IdTipoTimonel = 1
+                                                  c.NumeroCarnetTimonel = "T-1"
+                                                  c.RecibeNotificaciones = True
+                                                  c.FechaVtoCarnet = Today.AddDays(10)
+                                              End Sub)
 
         Dim comando As Brivitia.Win.IComandoMenu = New CmdEnvioMasivoDocumentosAVencer()
         comando.Ejecutar(Nothing, "CysaBex.CmdEnvioMasivoDocumentosAVencer")

@@ -1,0 +1,58 @@
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>
+''' The charts and reports as their menu rows open them: what their chart or grid holds.
+''' </summary>
+<Collection("cysabex22_procesos")>
+Public Class InformesTests
+
+    Private Shared Function DatosDelGrafico(ByVal pantalla As Form) As DataTable
+        Return DirectCast(Ctl(Of Infragistics.Win.UltraWinChart.UltraChart)(pantalla, "ucGrafico").Data.DataSource, DataTable)
+    End Function
+
+    <Fact>
+    Public Sub ElGraficoDeEstadosDeEmbarcacionesCuentaLasDeLaSituacionAlta()
+        BaseProcesos.NuevaEmbarcacion("Grafico " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        Dim esperadas = CInt(New Brivitia.CysaBex.Cliente.Embarcaciones().GetPorEstados("ALTA").Compute("SUM(Cantidad)", ""))
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("EmbarcacionesEstadosGrafico")
+            Assert.True(esperadas > 0)
+            Assert.Equal(esperadas, CInt(DatosDelGrafico(pantalla).Compute("SUM(Cantidad)", "")))
+            Assert.Empty(mensajes.Textos)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ElGraficoDeEstadosDeCamasCuentaLasOcupadas()
+        BaseProcesos.NuevaEmbarcacion("Camas " & Guid.NewGuid().ToString("N").Substring(0, 6))
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("CamasEstadosGrafico")
+            Dim ocupadas = Assert.Single(DatosDelGrafico(pantalla).Select("Estado = 'OCUPADO'"))
+            Assert.True(CInt(ocupadas("Cantidad")) > 0)
+            Assert.Empty(mensajes.Textos)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ElInformeDeVencimientosMuestraLaDocumentacionVencida()
+        Dim nombre = "Vence " & Guid.NewGuid().ToString("N").Substring(0, 6)
+        BaseProcesos.TipoTimonel()
+        Dim emb = BaseProcesos.NuevaEmbarcacion(nombre, Sub(c)
+                                                           c.NumeroCarnetTimonel = "T-2"
+                                                           c.TipoTimonel.IdTipoTimonel = 1
+                                                           c.FechaVtoCarnet = Today.AddDays(-3)
+                                                       End Sub)
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("InfVencimientoDocumentacion")
+            Ctl(Of ComboBox)(pantalla, "cmbVencidos").SelectedItem = "VENCIDOS"
+            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Application.DoEvents()
+
+            Dim grilla = Ctl(Of UltraGrid)(pantalla, "ugDetalle")
+            Dim fila = grilla.Rows.Cast(Of UltraGridRow)().Single(Function(r) r.Cells("NombreCliente").Value.ToString() = nombre)
+            Assert.Equal(emb.NombreEmbarcacion, fila.Cells("NombreEmbarcacion").Value.ToString())
+            Assert.Equal(Today.AddDays(-3), CDate(fila.Cells("FechaVtoCarnet").Value).Date)
+        End Using
+    End Sub
+
+End Class
