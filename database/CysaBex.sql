@@ -388,6 +388,9 @@ INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'CysaBex.Parametr
 INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Clientes-ImprimirCredencial');
 INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Clientes-NivelAutorizacion');
 
+-- Columns that issue 22's jobs read and the tables above lack: the rent of a boat category (the add-on racks' grid).
+ALTER TABLE CategoriasEmbarcaciones ADD ImporteAlquiler decimal(18,2) NULL;
+
 -- Menu rows of issue 22's jobs that the block above does not hold: the menu command that mails the document-expiry
 -- notices (CmdEnvioMasivoDocumentosAVencer, an IComandoMenu that BasePrincipal2 runs instead of showing it).
 INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)

@@ -229,7 +229,7 @@ Public Class ModificarImporteAdicional
     ''' </summary>
     Private Sub CargarDatosAdicional(ByVal dr As DataGridViewRow)
 
-        Me.bscNombreAdicional.Text = dr.Cells(Brivitia.CysaBex.Entidades.AdicionalLiquidacion.Columnas.Nombre.ToString).Value.ToString
+        Me.bscNombreAdicional.Text = dr.Cells(Brivitia.CysaBex.Entidades.AdicionalLiquidacion.Columnas.NombreAdicionalLiquidacion.ToString).Value.ToString
         Me.bscNombreAdicional.Enabled = False
         Me.bscIdAdicional.Text = dr.Cells(Brivitia.CysaBex.Entidades.AdicionalLiquidacion.Columnas.IdAdicionalLiquidacion.ToString).Value.ToString
         Me.bscIdAdicional.Enabled = False

@@ -216,7 +216,7 @@ Public Class ModificarImporteAdicionalPorCliente
     End Sub
     Private Sub CargarDatosAdicional(ByVal dr As DataGridViewRow)
         'CARGA DATOS DEL ADICIONAL
-        bscNombreAdicional.Text = dr.Cells(AdicionalLiquidacion.Columnas.Nombre.ToString).Value.ToString
+        bscNombreAdicional.Text = dr.Cells(AdicionalLiquidacion.Columnas.NombreAdicionalLiquidacion.ToString).Value.ToString
         ' Both searchers stay locked while clients are listed, so the grid always matches the
         ' concept in bscIdAdicional.
         bscNombreAdicional.Enabled = False
