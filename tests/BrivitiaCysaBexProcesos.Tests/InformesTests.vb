@@ -56,3 +56,26 @@ Public Class InformesTests
     End Sub
 
 End Class
+
+''' <summary>
+''' The audit of boat-client links: the link that saving a boat with its holder records.
+''' </summary>
+<Collection("cysabex22_procesos")>
+Public Class AuditoriaTests
+
+    <Fact>
+    Public Sub LaAuditoriaDeEmbarcacionesYClientesMuestraElAltaDelDia()
+        Dim emb = BaseProcesos.NuevaEmbarcacion("Auditado " & Guid.NewGuid().ToString("N").Substring(0, 6))
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("InfAuditoEmbarcacionesClientes")
+            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Application.DoEvents()
+
+            Dim filas = DirectCast(Ctl(Of UltraGrid)(pantalla, "ugDetalle").DataSource, DataTable).Select("NombreEmbarcacion = '" & emb.NombreEmbarcacion & "'")
+            Dim fila = Assert.Single(filas)
+            Assert.Equal(emb.Clientes.Single().Cliente.NombreCliente, fila("NombreCliente").ToString())
+            Assert.Equal("A", fila("OperacionAuditoria").ToString())
+        End Using
+    End Sub
+
+End Class
