@@ -20,7 +20,7 @@ CREATE TABLE BitacoraLecturasDNI (IdBitacoraLecturaDNI bigint NULL, CodigoBarraE
 CREATE TABLE Novedades (IdNovedad int NULL, FechaNovedad datetime NULL, IdAreaComun bigint NULL, NombreAreaComun varchar(200) NULL, IdPorteria bigint NULL, NombrePorteria varchar(200) NULL, Observacion varchar(200) NULL, FechaAlta datetime NULL, Usuario varchar(200) NULL, IdEstadoNovedad bigint NULL, NombreEstadoNovedad varchar(200) NULL, FechaEstado datetime NULL, UsuarioAsignado varchar(200) NULL, Comentario varchar(200) NULL);
 CREATE TABLE NovedadesEstados (IdEstadoNovedad varchar(200) NULL, NombreEstadoNovedad varchar(200) NULL, Posicion int NULL, SolicitaUsuario bit NOT NULL DEFAULT 0);
 CREATE TABLE MotivosRetiros (IdMotivoRetiro int NULL, NombreMotivoRetiro varchar(200) NULL);
-CREATE TABLE Cargos (IdCargo int NULL, PeriodoLiquidacion varchar(200) NULL, IdEmbarcacion bigint NULL, IdCliente bigint NULL, CantAcciones int NULL, FechaFirmaMandato datetime NULL, ImporteExpensas decimal(18,4) NULL, ImporteServicios decimal(18,4) NULL, ImporteExpensaAdicionalEslora decimal(18,4) NULL, ImporteExpensaAdicionalAlturaTotal decimal(18,4) NULL, ImporteGastosAdmin decimal(18,4) NULL, ImporteVarios decimal(18,4) NULL, ImporteAlquiler decimal(18,4) NULL, ImporteGastosIntermAlq decimal(18,4) NULL, ImporteTotal decimal(18,4) NULL, PrimerVto datetime NULL, ImportePrimerVto decimal(18,4) NULL, SegundoVto datetime NULL, ImporteSegundoVto decimal(18,4) NULL, SaldoAnterior decimal(18,4) NULL, IdSucursal bigint NULL, IdTipoComprobanteExpensa bigint NULL, LetraExpensa varchar(200) NULL, CentroEmisorExpensa varchar(200) NULL, NumeroComprobanteExpensa bigint NULL, IdTipoComprobanteAlquiler bigint NULL, LetraAlquiler varchar(200) NULL, CentroEmisorAlquiler varchar(200) NULL, NumeroComprobanteAlquiler bigint NULL, IdTipoComprobanteInversionista bigint NULL, LetraInversionista varchar(200) NULL, CentroEmisorInversionista varchar(200) NULL, NumeroComprobanteInversionista bigint NULL, ImporteAlquilerExpensas decimal(18,4) NULL, IdGrupoCama int NULL, TipoLiquidacion varchar(200) NULL, IdCategoria int NULL, IdCategoriaEmbarcacion int NULL, CodigoCliente bigint NULL, NombreCliente varchar(200) NULL, CodigoEmbarcacion bigint NULL, NombreEmbarcacion varchar(200) NULL, LargoAccion decimal(18,4) NULL);
+CREATE TABLE Cargos (IdCargo int NULL, PeriodoLiquidacion int NULL, IdEmbarcacion bigint NULL, IdCliente bigint NULL, CantAcciones int NULL, FechaFirmaMandato datetime NULL, ImporteExpensas decimal(18,4) NULL, ImporteServicios decimal(18,4) NULL, ImporteExpensaAdicionalEslora decimal(18,4) NULL, ImporteExpensaAdicionalAlturaTotal decimal(18,4) NULL, ImporteGastosAdmin decimal(18,4) NULL, ImporteVarios decimal(18,4) NULL, ImporteAlquiler decimal(18,4) NULL, ImporteGastosIntermAlq decimal(18,4) NULL, ImporteTotal decimal(18,4) NULL, PrimerVto datetime NULL, ImportePrimerVto decimal(18,4) NULL, SegundoVto datetime NULL, ImporteSegundoVto decimal(18,4) NULL, SaldoAnterior decimal(18,4) NULL, IdSucursal int NULL, IdTipoComprobanteExpensa varchar(10) NULL, LetraExpensa varchar(1) NULL, CentroEmisorExpensa smallint NULL, NumeroComprobanteExpensa bigint NULL, IdTipoComprobanteAlquiler varchar(10) NULL, LetraAlquiler varchar(1) NULL, CentroEmisorAlquiler smallint NULL, NumeroComprobanteAlquiler bigint NULL, IdTipoComprobanteInversionista varchar(10) NULL, LetraInversionista varchar(1) NULL, CentroEmisorInversionista smallint NULL, NumeroComprobanteInversionista bigint NULL, ImporteAlquilerExpensas decimal(18,4) NULL, NombreCategoria varchar(200) NULL, NombreCategoriaEmbarcacion varchar(200) NULL, IdCama bigint NULL, CodigoCama varchar(200) NULL, ImporteTotalAdicionales decimal(18,4) NULL, IdGrupoCama int NULL, TipoLiquidacion varchar(1) NULL, IdCategoria int NULL, IdCategoriaEmbarcacion int NULL, CodigoCliente bigint NULL, NombreCliente varchar(200) NULL, CodigoEmbarcacion bigint NULL, NombreEmbarcacion varchar(200) NULL, LargoAccion decimal(18,4) NULL);
 CREATE TABLE ClientesEstados (IdCliente bigint NULL, Fecha datetime NULL, Estado varchar(200) NULL, IdUsuario varchar(200) NULL);
 CREATE TABLE EmbarcacionesEstados (IdEmbarcacion bigint NULL, Fecha datetime NULL, Estado varchar(200) NULL, Situacion varchar(200) NULL, IdUsuario varchar(200) NULL);
 CREATE TABLE EmbarcacionesVencimientos (IdEmbarcacion bigint NULL, IdTipoVencimientoEmbarcacion int NULL, FechaVencimiento datetime NULL, Pagado bit NOT NULL DEFAULT 0, FechaPagado datetime NULL, IdUsuarioPagado varchar(200) NULL);
@@ -51,8 +51,8 @@ CREATE TABLE MarcasMotores (IdMarcaMotor int NULL, NombreMarcaMotor varchar(200)
 CREATE TABLE ModelosMotores (IdModeloMotor int NULL, NombreModeloMotor varchar(200) NULL, IdMarcaMotor int NULL);
 CREATE TABLE TiposMotores (IdTipoMotor int NULL, NombreTipoMotor varchar(200) NULL, DescripcionTipoMotor varchar(200) NULL);
 CREATE TABLE TiposMatriculas (IdTipoMatricula int NULL, NombreTipoMatricula varchar(200) NULL, TieneNumeros bit NOT NULL DEFAULT 0);
-CREATE TABLE CategoriasEmbarcaciones (IdCategoriaEmbarcacion int NULL, NombreCategoriaEmbarcacion varchar(200) NULL, ImporteGastosAdmin decimal(18,4) NULL);
-CREATE TABLE CategoriasAcciones (IdCategoriaAccion int NULL, NombreCategoriaAccion varchar(200) NULL);
+CREATE TABLE CategoriasEmbarcaciones (IdCategoriaEmbarcacion int NULL, NombreCategoriaEmbarcacion varchar(200) NULL, ImporteGastosAdmin decimal(18,4) NULL, ImporteExpensas decimal(18,2) NULL, ImporteAlquiler decimal(18,2) NULL, ImporteGastosIntermAlq decimal(18,2) NULL, PorcDescAlquiler decimal(18,2) NULL, ExpensasRelacionCategoria decimal(18,4) NULL, Largo decimal(18,2) NULL);
+CREATE TABLE CategoriasAcciones (IdCategoriaAccion int NULL, NombreCategoriaAccion varchar(200) NULL, Pies decimal(18,2) NULL, CoeficienteDistribucionExpensas decimal(18,4) NULL);
 CREATE TABLE TiposSociedades (IdTipoSociedad int NULL, NombreTipoSociedad varchar(200) NULL);
 CREATE TABLE TiposTimoneles (IdTipoTimonel int NULL, NombreTipoTimonel varchar(200) NULL);
 CREATE TABLE Tarjetas (IdTarjeta int NULL, NombreTarjeta varchar(200) NULL);
@@ -74,7 +74,7 @@ CREATE TABLE CategoriasFiscales (IdCategoriaFiscal int NOT NULL PRIMARY KEY, Nom
 CREATE TABLE CuentasBancariasClase (IdCuentaBancariaClase int NOT NULL PRIMARY KEY, NombreCuentaBancariaClase varchar(50) NOT NULL);
 CREATE TABLE ContabilidadCuentas (IdCuenta bigint NOT NULL PRIMARY KEY, NombreCuenta varchar(100) NOT NULL);
 CREATE TABLE ZonasGeograficas (IdZonaGeografica varchar(20) NOT NULL PRIMARY KEY, NombreZonaGeografica varchar(100) NOT NULL);
-CREATE TABLE Productos (IdProducto varchar(20) NOT NULL PRIMARY KEY, NombreProducto varchar(200) NOT NULL, Alicuota decimal(10,2) NOT NULL DEFAULT 0,
+CREATE TABLE Productos (IdProducto varchar(40) NOT NULL PRIMARY KEY, NombreProducto varchar(200) NOT NULL, Alicuota decimal(10,2) NOT NULL DEFAULT 0,
   EsObservacion bit NOT NULL DEFAULT 0, Kilos decimal(18,3) NOT NULL DEFAULT 0, IdMoneda int NULL);
 CREATE TABLE TiposComprobantes (IdTipoComprobante varchar(10) NOT NULL PRIMARY KEY, DescripcionAbrev varchar(30) NULL, UtilizaImpuestos bit NOT NULL DEFAULT 0,
   GrabaLibro bit NOT NULL DEFAULT 0, EsComercial bit NOT NULL DEFAULT 0, EsPreElectronico bit NOT NULL DEFAULT 0, LetrasHabilitadas varchar(10) NULL,
@@ -87,7 +87,7 @@ CREATE TABLE Ventas (IdSucursal int NOT NULL, IdTipoComprobante varchar(10) NOT 
   Fecha datetime NOT NULL, IdCliente bigint NOT NULL, ImporteTotal decimal(18,2) NOT NULL, Periodo int NULL, Observacion varchar(500) NULL, Usuario varchar(50) NULL, Anulado bit NOT NULL DEFAULT 0,
   IdEmbarcacion bigint NULL, CodigoEmbarcacion bigint NULL, NombreEmbarcacion varchar(100) NULL, IdCategoriaEmbarcacion int NULL, NombreCategoriaEmbarcacion varchar(100) NULL);
 CREATE TABLE VentasProductos (IdSucursal int NOT NULL, IdTipoComprobante varchar(10) NOT NULL, LetraComprobante varchar(1) NOT NULL, CentroEmisor smallint NOT NULL, NumeroComprobante bigint NOT NULL,
-  Orden int NOT NULL, IdProducto varchar(20) NOT NULL, NombreProducto varchar(200) NULL, Cantidad decimal(18,2) NOT NULL, Precio decimal(18,2) NOT NULL, Alicuota decimal(10,2) NOT NULL);
+  Orden int NOT NULL, IdProducto varchar(40) NOT NULL, NombreProducto varchar(200) NULL, Cantidad decimal(18,2) NOT NULL, Precio decimal(18,2) NOT NULL, Alicuota decimal(10,2) NOT NULL);
 CREATE TABLE VentasObservaciones (IdSucursal int NOT NULL, IdTipoComprobante varchar(10) NOT NULL, LetraComprobante varchar(1) NOT NULL, CentroEmisor smallint NOT NULL, NumeroComprobante bigint NOT NULL,
   Linea int NOT NULL, Observacion varchar(500) NULL);
 CREATE TABLE VentasImpuestos (IdSucursal int NOT NULL, IdTipoComprobante varchar(10) NOT NULL, LetraComprobante varchar(1) NOT NULL, CentroEmisor smallint NOT NULL, NumeroComprobante bigint NOT NULL,
@@ -98,7 +98,8 @@ CREATE TABLE CuentasCorrientes (IdSucursal int NOT NULL, IdTipoComprobante varch
   Largo decimal(18,2) NULL, Cargos bit NOT NULL DEFAULT 0, UsuarioEmbarcacion bit NOT NULL DEFAULT 0);
 CREATE TABLE CuentasCorrientesCuotas (IdSucursal int NOT NULL, IdTipoComprobante varchar(10) NOT NULL, Letra varchar(1) NOT NULL, CentroEmisor smallint NOT NULL, NumeroComprobante bigint NOT NULL,
   Cuota int NOT NULL, FechaVencimiento datetime NULL, ImporteCuota decimal(18,2) NOT NULL, SaldoCuota decimal(18,2) NOT NULL);
-CREATE TABLE CuentasCorrientesPagos (IdSucursal int NOT NULL, Periodo int NOT NULL, IdCliente bigint NOT NULL, Fecha datetime NOT NULL, Importe decimal(18,2) NOT NULL, TipoLiquidacion varchar(20) NULL);
+CREATE TABLE CuentasCorrientesPagos (IdSucursal int NOT NULL, Periodo int NOT NULL, IdCliente bigint NOT NULL, Fecha datetime NOT NULL, Importe decimal(18,2) NOT NULL, TipoLiquidacion varchar(20) NULL,
+  IdTipoComprobante varchar(10) NULL, Letra varchar(1) NULL, CentroEmisor smallint NULL, NumeroComprobante bigint NULL, IdTipoComprobante2 varchar(10) NULL, Letra2 varchar(1) NULL, CentroEmisor2 smallint NULL, NumeroComprobante2 bigint NULL);
 CREATE TABLE ClientesActividades (IdCliente bigint NOT NULL, IdProvincia varchar(10) NOT NULL, IdActividad int NOT NULL, Alicuota decimal(10,2) NULL);
 CREATE TABLE Bitacora (IdBitacora serial, Tipo varchar(20) NOT NULL, Origen varchar(100) NULL, Texto varchar(2000) NULL, Fecha datetime NOT NULL, Usuario varchar(50) NULL);
 CREATE TABLE TurnosCalendarios (IdTurnoUnico varchar(50) NOT NULL PRIMARY KEY, IdAplicacion int NULL, IdCliente bigint NULL, NombreCliente varchar(100) NULL, IdEmbarcacion bigint NULL,
@@ -108,13 +109,38 @@ CREATE TABLE CRMNovedades (IdTipoNovedad varchar(20) NOT NULL, IdNovedad bigint 
   Fecha datetime NULL, IdEstadoNovedad int NULL, FechaEstadoNovedad datetime NULL, Interlocutor varchar(100) NULL, IdCliente bigint NULL, IdEmbarcacion bigint NULL);
 CREATE TABLE CRMNovedadesSeguimiento (IdTipoNovedad varchar(20) NOT NULL, IdNovedad bigint NOT NULL, FechaSeguimiento datetime NOT NULL, Comentario varchar(2000) NULL,
   Interlocutor varchar(100) NULL, EsComentarioPrivado bit NOT NULL DEFAULT 0, IdEstadoNovedad int NULL, Usuario varchar(50) NULL);
-CREATE TABLE Numeradores (IdNumerador varchar(30) NOT NULL PRIMARY KEY, Numero bigint NOT NULL);
-CREATE TABLE MovimientosServicios (IdMovimientoServicio int NOT NULL PRIMARY KEY, Fecha datetime NOT NULL, IdEmbarcacion bigint NOT NULL, ImporteTotal decimal(18,2) NOT NULL, Usuario varchar(50) NULL);
+CREATE TABLE Numeradores (IdNumerador varchar(30) NOT NULL PRIMARY KEY, Numero bigint NOT NULL, Descripcion varchar(100) NULL);
+CREATE TABLE MovimientosServicios (IdMovimientoServicio int NOT NULL PRIMARY KEY, Fecha datetime NOT NULL, IdEmbarcacion bigint NOT NULL, ImporteTotal decimal(18,2) NOT NULL, Usuario varchar(50) NULL, PeriodoLiquidacion int NULL);
 CREATE TABLE MovimientosServiciosDetalles (IdMovimientoServicio int NOT NULL, Item int NOT NULL, IdServicio int NOT NULL, Cantidad decimal(18,2) NOT NULL, Precio decimal(18,2) NOT NULL, ImporteTotal decimal(18,2) NOT NULL);
+-- The purchases passed to the settlements and how they are shared out (ComprasLiquidacion, LiquidacionesDetalle).
+CREATE TABLE Proveedores (IdProveedor bigint NOT NULL PRIMARY KEY, NombreProveedor varchar(100) NOT NULL, TipoDocProveedor varchar(10) NULL, NroDocProveedor bigint NULL);
+CREATE TABLE RubrosConceptos (IdRubroConcepto int NOT NULL PRIMARY KEY, NombreRubroConcepto varchar(100) NOT NULL);
+CREATE TABLE Conceptos (IdConcepto int NOT NULL PRIMARY KEY, IdRubroConcepto int NOT NULL, NombreConcepto varchar(100) NOT NULL, ImprimeProveedor bit NOT NULL DEFAULT 0,
+  EsNogravado bit NOT NULL DEFAULT 0);
+CREATE TABLE ComprasProductos (IdSucursal int NOT NULL, IdTipoComprobante varchar(10) NOT NULL, Letra varchar(1) NOT NULL, CentroEmisor int NOT NULL, NumeroComprobante bigint NOT NULL,
+  IdProveedor bigint NOT NULL, Orden bigint NOT NULL, IdConcepto int NOT NULL, Importe decimal(18,2) NOT NULL, Alicuota decimal(10,2) NULL, MontoAplicado decimal(18,2) NOT NULL DEFAULT 0,
+  MontoSaldo decimal(18,2) NOT NULL DEFAULT 0, PasajeMovimiento bit NOT NULL DEFAULT 0);
+CREATE TABLE ComprasDistribucionExpensas (IdSucursal int NOT NULL, IdTipoComprobante varchar(10) NOT NULL, Letra varchar(1) NOT NULL, CentroEmisor int NOT NULL,
+  NumeroComprobante bigint NOT NULL, IdProveedor bigint NOT NULL, IdAreaComun varchar(200) NOT NULL, Importe decimal(18,2) NOT NULL);
+CREATE TABLE ComprasLiquidaciones (IdSucursal int NOT NULL, IdTipoComprobante varchar(10) NOT NULL, Letra varchar(1) NOT NULL, CentroEmisor int NOT NULL, NumeroComprobante bigint NOT NULL,
+  IdProveedor bigint NOT NULL, IdConcepto int NOT NULL, Orden bigint NOT NULL, OrdenLiquidacion int NOT NULL, ImporteALiquidar decimal(18,2) NOT NULL, Liquidado bit NOT NULL DEFAULT 0,
+  PeriodoLiquidacion int NULL, FechaLiquidacion datetime NULL);
+CREATE TABLE LiquidacionesDetalle (PeriodoLiquidacion int NOT NULL, IdRubroConcepto int NOT NULL, IdConcepto int NOT NULL, IdProveedor bigint NOT NULL, ImporteConcepto decimal(18,2) NULL,
+  NombreConcepto varchar(100) NULL, NombreRubroConcepto varchar(100) NULL, NombreProveedor varchar(100) NULL, ImprimeProveedor bit NOT NULL DEFAULT 0, ImporteDistribuido decimal(18,2) NULL);
+CREATE TABLE LiquidacionesDetallesClientes (PeriodoLiquidacion int NOT NULL, IdLiquidacionDetalleCliente int NOT NULL, IdCliente bigint NOT NULL, IdEmbarcacion bigint NULL, IdCama bigint NULL,
+  IdEmbarcacionAdherente bigint NULL, IdCategoria int NULL, CodigoCliente bigint NULL, NombreCliente varchar(200) NULL, IdCategoriaEmbarcacion int NULL,
+  NombreCategoriaEmbarcacion varchar(200) NULL, CodigoEmbarcacion bigint NULL, NombreClienteAdherente varchar(200) NULL, CodigoCama int NULL, NombreCama varchar(200) NULL,
+  NombreCategoria varchar(200) NULL, NombreEmbarcacion varchar(200) NULL, NombreEmbarcacionAdherente varchar(200) NULL, Importe decimal(18,2) NULL, ImporteAlquiler decimal(18,2) NULL,
+  ImporteExpensaAdicionalEslora decimal(18,2) NULL, ImporteExpensaAdicionalAlturaTotal decimal(18,2) NULL, ImporteAdicionalCategoria decimal(18,2) NULL,
+  ImporteExpensaAdicionalAlquileres decimal(18,2) NULL);
+CREATE TABLE LiquidacionesClientes (PeriodoLiquidacion int NOT NULL, TipoLiquidacion varchar(1) NOT NULL, IdCliente bigint NULL, CodigoCliente bigint NULL, NombreCliente varchar(200) NULL, IdCategoria int NULL, NombreCategoria varchar(200) NULL, IdTipoPersona varchar(200) NULL, AccionesAdquiridas int NULL, SaldoAcciones int NULL, CamasAsignadas int NULL, FechaFirmaMandato datetime NULL, ApellidoMaterno varchar(200) NULL, IdCategoriaFiscal bigint NULL, NombreCategoriaFiscal varchar(200) NULL, IdTipoSociedad bigint NULL, NombreTipoSociedad varchar(200) NULL, NombreDeFantasia varchar(200) NULL, Direccion varchar(200) NULL, IdLocalidad bigint NULL, Telefono varchar(200) NULL, Celular varchar(200) NULL, CorreoElectronico varchar(200) NULL, FechaNacimiento datetime NULL, TipoDocCliente varchar(200) NULL, NroDocCliente bigint NULL, CUIT bigint NULL, IdEstadoCivil bigint NULL, NombreEstadoCivil varchar(200) NULL, IdNacionalidad bigint NULL, NombreNacionalidad varchar(200) NULL, IdClienteConyuge bigint NULL, CodigoClienteConyuge bigint NULL, NombreClienteConyuge varchar(200) NULL, IdTipoTimonel bigint NULL, NombreTipoTimonel varchar(200) NULL, NumeroCarnetTimonel varchar(200) NULL, FechaEstatuto datetime NULL, FechaActaDistribucionCargos datetime NULL, FechaPoder datetime NULL, FechaContratoSocial datetime NULL, FechaDesignacionGerente datetime NULL, Foto varbinary(max) NULL, Observacion varchar(200) NULL, Notificacion varchar(200) NULL, FechaAlta datetime NULL, Estado varchar(200) NULL, Activo bit NOT NULL DEFAULT 0, ClaveWeb varchar(200) NULL, CBU varchar(200) NULL, IdBanco bigint NULL, NombreBanco varchar(200) NULL, IdCuentaBancariaClase bigint NULL, NombreCuentaBancariaClase varchar(200) NULL, NumeroCuentaBancaria varchar(200) NULL, IdCobrador int NULL, IngresosBrutos varchar(200) NULL, IdCondicionIngresosBrutos smallint NULL, IdCondicionGanancias smallint NULL, InscriptoIBStaFe bit NOT NULL DEFAULT 0, LocalIB bit NOT NULL DEFAULT 0, ConvMultilateralIB bit NOT NULL DEFAULT 0, IdTarjeta int NULL, NroTarjeta bigint NULL, IdTipoComprobante varchar(200) NULL, RecibeNotificaciones bit NOT NULL DEFAULT 0, SiMovilIdUsuario varchar(200) NULL, SiMovilClave varchar(200) NULL, PublicarEnWeb bit NOT NULL DEFAULT 0, IdVendedor bigint NULL, NombreVendedor varchar(200) NULL, IdListaPrecios int NULL, IdZonaGeografica bigint NULL, NombreZonaGeografica varchar(200) NULL, LimiteDeCredito decimal(18,4) NULL, DescuentoRecargoPorc decimal(18,4) NULL, IdClienteCtaCte bigint NULL, CuitCtaBancaria bigint NULL, FechaVtoCarnet datetime NULL, IdentificacionCred varchar(200) NULL, NivelAutorizacion smallint NULL, IdCuentaContable bigint NULL, EsClienteGenerico bit NOT NULL DEFAULT 0, FechaVtoCredencial datetime NULL, RazonSocial varchar(200) NULL, Calle varchar(200) NULL, NumeroCalle bigint NULL, Barrio varchar(200) NULL, Localidad varchar(200) NULL, CodigoPostal bigint NULL, NroNavegacionCliente bigint NULL, DescuentoRecargoPorc2 decimal(18,2) NULL, IdEstadoCliente int NULL, IdTipoDeExension smallint NULL, AnioExension int NULL, NroCertExension varchar(200) NULL, NroCertPropio varchar(200) NULL, CorreoAdministrativo varchar(200) NULL, IdConyuge bigint NULL, ActualizadorAptoParaInstalar bit NOT NULL DEFAULT 0, Alicuota2deProducto varchar(50) NULL, Altura int NULL, Altura2 int NULL, CertificadoMiPyme bit NOT NULL DEFAULT 0, CodigoClienteLetras varchar(50) NULL, Direccion2 varchar(200) NULL, EsExentoPercIVARes53292023 bit NOT NULL DEFAULT 0, HabilitarVisita bit NOT NULL DEFAULT 0, IdCalle int NULL, IdCalle2 int NULL, IdDadoAltaPor int NULL, IdEstado int NULL, IdLocalidad2 int NULL, IdTipoCliente int NULL, RepartoIndependiente bit NOT NULL DEFAULT 0, SaldoLimiteDeCredito decimal(18,2) NULL, Sexo varchar(10) NULL, UtilizaAppSoporte bit NOT NULL DEFAULT 0, ValorizacionCliente decimal(18,4) NULL, ValorizacionCoeficienteDeuda decimal(18,4) NULL, ValorizacionCoeficienteFacturacion decimal(18,4) NULL, ValorizacionDeuda decimal(18,4) NULL, ValorizacionEstrellas int NULL, ValorizacionFacturacion decimal(18,4) NULL, ValorizacionFacturacionMensual decimal(18,4) NULL, ValorizacionImporteAdeudado decimal(18,4) NULL, ValorizacionProyecto decimal(18,4) NULL, ValorizacionProyectoObservacion varchar(500) NULL, VerEnConsultas bit NOT NULL DEFAULT 0);
 CREATE TABLE Liquidaciones (PeriodoLiquidacion int NOT NULL, FechaLiquidacion datetime NULL, TotalExpensas decimal(18,2) NULL, TotalAlquiler decimal(18,2) NULL, TotalServicios decimal(18,2) NULL,
   TotalGastosAdmin decimal(18,2) NULL, TotalLiquidacion decimal(18,2) NULL, FechaFacturado datetime NULL, TotalGastosNoGravado decimal(18,2) NULL, TotalGastosIVA105 decimal(18,2) NULL,
   TotalGastosIVA210 decimal(18,2) NULL, TotalGastosIVA270 decimal(18,2) NULL, TotalGastosNeto105 decimal(18,2) NULL, TotalGastosNeto210 decimal(18,2) NULL, TotalGastosNeto270 decimal(18,2) NULL,
-  TotalAlquilerAnterior decimal(18,2) NULL, TotalGastosOperativos decimal(18,2) NULL, ProcesoAlquileres bit NOT NULL DEFAULT 0, ProcesoExpensas bit NOT NULL DEFAULT 0);
+  TotalAlquilerAnterior decimal(18,2) NULL, TotalGastosOperativos decimal(18,2) NULL, ProcesoAlquileres bit NOT NULL DEFAULT 0, ProcesoExpensas bit NOT NULL DEFAULT 0,
+  TotalExpensaAdicionalEslora decimal(18,2) NULL, TotalExpensaAdicionalAlturaTotal decimal(18,2) NULL, TotalGastosIntermAlq decimal(18,2) NULL, FechaFacturadoExpensas datetime NULL,
+  TotalAlquilerAnteriorCalculos decimal(18,2) NULL, CantAcciones int NULL, CantAccionesExpensas int NULL, CantAccionesAlquileres int NULL, CantAccionesInversionistas int NULL,
+  FechaPagoGanancias datetime NULL, ImporteGananciasAdicPorAccion decimal(18,2) NULL, ImporteAdicionalPorAccionOtros decimal(18,2) NULL);
 
 -- What a new install needs to offer its jobs: a collector, the client and boat catalogues' first rows
 -- (the "A DEFINIR" rows that the imports fall back on), a shed, a destination for free-text launches.
@@ -161,6 +187,26 @@ INSERT INTO TiposComprobantes (IdTipoComprobante, DescripcionAbrev, UtilizaImpue
 INSERT INTO Impresoras (IdImpresora, IdSucursal, NombrePC, IdTipoComprobante, CentroEmisor) VALUES (1, 1, NULL, 'FACTCARGOS', 1);
 INSERT INTO Productos (IdProducto, NombreProducto, Alicuota) VALUES ('EXPENSAS', 'Expensas', 21);
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'MODULOCUENTACORRIENTECLIENTES', 'Cuenta corriente de clientes', 'True');
+-- The settlement's charges are invoiced with the kinds and concepts of the charges' parameters (their defaults).
+INSERT INTO TiposComprobantes (IdTipoComprobante, DescripcionAbrev, UtilizaImpuestos, GrabaLibro, EsComercial, EsPreElectronico, LetrasHabilitadas, ActualizaCtaCte)
+  VALUES ('FACT-CYO', 'Factura de expensas', 1, 1, 1, 0, 'A,B', 1);
+INSERT INTO TiposComprobantes (IdTipoComprobante, DescripcionAbrev, UtilizaImpuestos, GrabaLibro, EsComercial, EsPreElectronico, LetrasHabilitadas, ActualizaCtaCte)
+  VALUES ('ePRE-FACT', 'Factura de alquiler', 1, 1, 1, 0, 'A,B', 1);
+INSERT INTO TiposComprobantes (IdTipoComprobante, DescripcionAbrev, UtilizaImpuestos, GrabaLibro, EsComercial, EsPreElectronico, LetrasHabilitadas, ActualizaCtaCte)
+  VALUES ('FACT-INV', 'Factura a inversionistas', 1, 1, 1, 0, 'A,B', 1);
+INSERT INTO TiposComprobantes (IdTipoComprobante, DescripcionAbrev, UtilizaImpuestos, GrabaLibro, EsComercial, EsPreElectronico, LetrasHabilitadas, ActualizaCtaCte)
+  VALUES ('LIQUIDO', 'Liquidación a inversionistas', 0, 0, 0, 0, 'X', 1);
+INSERT INTO Impresoras (IdImpresora, IdSucursal, NombrePC, IdTipoComprobante, CentroEmisor) VALUES (2, 1, NULL, 'FACT-CYO', 1);
+INSERT INTO Impresoras (IdImpresora, IdSucursal, NombrePC, IdTipoComprobante, CentroEmisor) VALUES (3, 1, NULL, 'ePRE-FACT', 1);
+INSERT INTO Impresoras (IdImpresora, IdSucursal, NombrePC, IdTipoComprobante, CentroEmisor) VALUES (4, 1, NULL, 'FACT-INV', 1);
+INSERT INTO Impresoras (IdImpresora, IdSucursal, NombrePC, IdTipoComprobante, CentroEmisor) VALUES (5, 1, NULL, 'LIQUIDO', 1);
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CARGOSINVERSIONISTASTIPOCOMPROBANTE', 'Tipo de comprobante de los cargos de inversionistas', 'FACT-INV');
+INSERT INTO Productos (IdProducto, NombreProducto, Alicuota) VALUES ('EXPENSAS_ADICIONAL_ESLORA', 'Expensas adicional eslora', 21);
+INSERT INTO Productos (IdProducto, NombreProducto, Alicuota) VALUES ('EXPENSAS_ADICIONAL_ALTURA_TOTAL', 'Expensas adicional altura total', 21);
+INSERT INTO Productos (IdProducto, NombreProducto, Alicuota) VALUES ('EXPENSAS_SERVICIOS', 'Servicios', 21);
+INSERT INTO Productos (IdProducto, NombreProducto, Alicuota) VALUES ('GTOS_ADMIN_EXPENSAS_SECO', 'Gastos administrativos', 21);
+INSERT INTO Productos (IdProducto, NombreProducto, Alicuota) VALUES ('UTI_AMARRE', 'Alquiler de amarre', 21);
+INSERT INTO Productos (IdProducto, NombreProducto, Alicuota) VALUES ('LIQUIDO', 'Líquido a inversionistas', 0);
 
 -- Menu rows of the CysaBex program (012): one per screen that nothing else opens, under the main window's
 -- ribbon tabs (the Id of a top row is the key of a tab its designer holds), granted to the role ADMIN.
@@ -387,9 +433,6 @@ INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'CysaBex.CRMTipos
 INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'CysaBex.ParametrosAplicacion');
 INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Clientes-ImprimirCredencial');
 INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Clientes-NivelAutorizacion');
-
--- Columns that issue 22's jobs read and the tables above lack: the rent of a boat category (the add-on racks' grid).
-ALTER TABLE CategoriasEmbarcaciones ADD ImporteAlquiler decimal(18,2) NULL;
 
 -- Menu rows of issue 22's jobs that the block above does not hold: the menu command that mails the document-expiry
 -- notices (CmdEnvioMasivoDocumentosAVencer, an IComandoMenu that BasePrincipal2 runs instead of showing it).
