@@ -6,6 +6,7 @@ set -u
 cd "$(dirname "$0")"
 case "${1:-}" in
   siclub) exe=Brivitia.SiClub.Win.exe; db=siclub; scripts="database/Brivitia.sql database/SiClub.sql" ;;
+  cysabex) exe=Brivitia.CysaBex.Win.exe; db=cysabex; scripts="database/Brivitia.sql database/CysaBex.sql" ;;
   sync) exe=Sync2.exe; db=sync_simovil; scripts="database/Brivitia.sql" ;;
   fiscal) # the fiscal library's example on the stand-in printer (no database, no display); a model may follow
     bash .ci/setup.sh || exit 1
@@ -13,7 +14,6 @@ case "${1:-}" in
     exec mono bin/Release/EjemploFiscal.exe "${@:2}" ;;
   brasavel) exe=Brivitia.BrasaVel.WinExe.exe; db=brasavel; scripts="database/Brivitia.sql database/BrasaVel.sql"; afip=1
     mkdir -p "$HOME/Documentos en Treo/Live/ArchivosFinales" "$HOME/Documentos en Treo/Live/ArchivosDatos" ;;
-  cysabex) exe=Brivitia.CysaBex.Win.exe; db=cysabex; scripts="database/Brivitia.sql database/CysaBex.sql" ;;
   correos) exe=Interfases.Ejemplo.exe; db=correos; scripts="database/Brivitia.sql tests/Interfases.Tests/Contactos.sql" ;;
   *) echo "usage: bash start.sh siclub|sync|fiscal|brasavel|cysabex|correos"; exit 2 ;;
 esac
