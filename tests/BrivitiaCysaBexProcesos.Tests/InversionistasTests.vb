@@ -1,0 +1,76 @@
+Imports System.Reflection
+Imports Brivitia.CysaBex.Entidades
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>
+''' The investors' jobs as their menu rows open them, over a period settled with an investor's shares.
+''' </summary>
+<Collection("cysabex22_procesos")>
+Public Class InversionistasTests
+
+    ''' <summary>Answers the screen's next file dialogs (Mono's own), one path each, in order.</summary>
+    Private Shared Function GuardarEn(ParamArray rutas() As String) As Timer
+        Dim pendientes As New Queue(Of String)(rutas)
+        Dim reloj As New Timer With {.Interval = 100}
+        AddHandler reloj.Tick, Sub()
+                                   Dim dialogo = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible).
+                                       Select(Function(f) f.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)).OfType(Of FileDialog)().FirstOrDefault()
+                                   If dialogo Is Nothing OrElse pendientes.Count = 0 Then Return
+                                   Dim campo = Function(n As String) GetType(FileDialog).GetField(n, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialogo)
+                                   CType(campo("fileNameComboBox"), ComboBox).Text = pendientes.Dequeue()
+                                   CType(campo("openSaveButton"), Button).PerformClick()
+                               End Sub
+        reloj.Start()
+        Return reloj
+    End Function
+
+    ''' <summary>An investor with two 22-foot shares, a Banco Macro CBU, and the period's expenses settled.</summary>
+    Private Shared Function Inversor(ByVal periodo As Integer) As Cliente
+        If BaseCysaBex.Consultar("SELECT * FROM CategoriasAcciones WHERE IdCategoriaAccion = 122").Rows.Count = 0 Then
+            BaseCysaBex.Ejecutar("INSERT INTO CategoriasAcciones (IdCategoriaAccion, NombreCategoriaAccion, Pies, CoeficienteDistribucionExpensas) VALUES (122, 'Cama 22 pies', 22, 1)")
+        End If
+        Dim c As Cliente = Datos.NuevoCliente("Inversor " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        c.SaldoAcciones = 2
+        c.FechaFirmaMandato = New Date(2029, 1, 1)
+        c.CBU = "2850590940090418135201"
+        For i As Integer = 1 To 2
+            c.Acciones.Add(New AccionCliente With {.IdAccion = Datos.NuevaAccion(122).IdAccion, .Tipo = AccionCliente.TipoCliente.T.ToString})
+        Next
+        Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(c)
+        Dim liquidaciones As New Brivitia.CysaBex.Cliente.Liquidaciones()
+        Dim nueva As DataTable = liquidaciones.GetNuevaLiquidacion(periodo, Liquidacion.TipoLiquidacion.Expensas, 500D, False)
+        liquidaciones.GrabarLiquidacionYCargos(periodo, nueva, 500D, 3000D, 0D, 0D, Liquidacion.TipoLiquidacion.Expensas)
+        Return c
+    End Function
+
+    <Fact>
+    Public Sub LosPagosAInversionistasEscribenLosArchivosDelMacroDesdeLaPantalla()
+        Const periodo As Integer = 203301
+        Dim c = Inversor(periodo)
+        Dim liquidaciones As New Brivitia.CysaBex.Cliente.Liquidaciones()
+        Dim detalle As DataTable = liquidaciones.GetLiquidacionParaInversionistas(periodo, False)
+        Dim pagos = liquidaciones.GetPagoInversionistaPorAccion(periodo, False, detalle)
+        For Each r As DataRow In detalle.Rows
+            r("ImporteTotalInversionista") = CDec(r("CantAcciones")) * CDec(pagos.Datos.Select("Pies = " & CDec(r("LargoAccion")))(0)("LiquidoPorAccion"))
+        Next
+        liquidaciones.GrabarGananciasAInversionistas(periodo, detalle, pagos.Datos, Brivitia.Entidades.Entidad.MetodoGrabacion.Automatica, "GenerarGananciasAInversionistas")
+        Dim bnf = Path.GetTempFileName(), opg = Path.GetTempFileName()
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("GenerarPagosAInversionistas")
+            Ctl(Of DateTimePicker)(pantalla, "dtpPeriodo").Value = New Date(2033, 1, 1)
+            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Ctl(Of CheckBox)(pantalla, "chbTodosClientes").Checked = True
+            Ctl(Of CheckBox)(pantalla, "chbTodosPagos").Checked = True
+            Using GuardarEn(bnf, opg)
+                Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbGenerar").PerformClick()
+            End Using
+        End Using
+
+        Dim beneficiario = Assert.Single(File.ReadAllLines(bnf).Where(Function(l) l.Contains(c.NombreCliente)))
+        Assert.Equal(222, beneficiario.Length)
+        Assert.EndsWith("2850590940090418135201", beneficiario)
+        Dim orden = Assert.Single(File.ReadAllLines(opg).Where(Function(l) l.Contains("2850590940090418135201")))
+        Assert.Equal(141, orden.Length)
+    End Sub
+
+End Class
