@@ -73,4 +73,26 @@ Public Class InversionistasTests
         Assert.Equal(141, orden.Length)
     End Sub
 
+    <Fact>
+    Public Sub LasGananciasDeInversionistasSeGeneranDesdeLaPantalla()
+        Const periodo As Integer = 203401
+        Dim c = Inversor(periodo)
+        Dim liquidaciones As New Brivitia.CysaBex.Cliente.Liquidaciones()
+        liquidaciones.GrabarFacturasDeCargos(periodo, 0D, 0D, 0D, 0D, 0D, 0D, 0D, liquidaciones.GetLiquidacionParaFacturar(periodo),
+                                             Brivitia.Entidades.Entidad.MetodoGrabacion.Facturar, "GenerarFacturasDeCargos")
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("GenerarGananciasAInversionistas")
+            Ctl(Of DateTimePicker)(pantalla, "dtpPeriodo").Value = New Date(2034, 1, 1)
+            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbGenerarGanancias").PerformClick()
+            Application.DoEvents()
+            Assert.Contains(mensajes.Textos, Function(t) t.Contains("GANANCIAS se Realiz"))
+        End Using
+
+        Dim ganancias = liquidaciones.GetLiquidacionParaInversionistas(periodo, False).Select("IdCliente = " & c.IdCliente)
+        ' (3000 collected - 500 of operating expenses) over the investor's two shares.
+        Assert.Equal(2500D, ganancias.Sum(Function(r) CDec(r("ImporteTotalInversionista"))))
+        Assert.All(ganancias, Sub(r) Assert.Equal("LIQUIDO", r("IdTipoComprobanteInversionista").ToString()))
+    End Sub
+
 End Class
