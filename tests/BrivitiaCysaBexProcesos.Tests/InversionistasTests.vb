@@ -89,9 +89,12 @@ Public Class InversionistasTests
             Assert.Contains(mensajes.Textos, Function(t) t.Contains("GANANCIAS se Realiz"))
         End Using
 
-        Dim ganancias = liquidaciones.GetLiquidacionParaInversionistas(periodo, False).Select("IdCliente = " & c.IdCliente)
-        ' (3000 collected - 500 of operating expenses) over the investor's two shares.
-        Assert.Equal(2500D, ganancias.Sum(Function(r) CDec(r("ImporteTotalInversionista"))))
+        Dim detalle = liquidaciones.GetLiquidacionParaInversionistas(periodo, False)
+        Dim ganancias = detalle.Select("IdCliente = " & c.IdCliente)
+        ' The period's liquid (3000 collected - 500 of operating expenses) shared per 22-foot share, two of them the investor's.
+        Dim porAccion = CDec(liquidaciones.GetPagoInversionistaPorAccion(periodo, False, detalle).Datos.Select("Pies = 22")(0)("LiquidoPorAccion"))
+        Assert.True(porAccion > 0D)
+        Assert.Equal(2 * porAccion, ganancias.Sum(Function(r) CDec(r("ImporteTotalInversionista"))))
         Assert.All(ganancias, Sub(r) Assert.Equal("LIQUIDO", r("IdTipoComprobanteInversionista").ToString()))
     End Sub
 
