@@ -460,7 +460,7 @@ Public Class GenerarFacturasDeCargos
             Throw New Exception("Nunca se Liquido por Primera Vez. NO Puede Generar Facturas")
         End If
 
-        Dim liquidacion As New Liquidacion
+        Dim liquidacion As New Brivitia.CysaBex.Entidades.Liquidacion
 
         'Obtengo el periodo a facturar, donde se calculan las facturas
         Dim periodo As Integer = Integer.Parse(dtpPeriodo.Value.ToString("yyyyMM"))
@@ -587,17 +587,12 @@ Public Class GenerarFacturasDeCargos
         Dim LayoutInicial As New Dictionary(Of String, String)
 
         LayoutInicial.Add(Entidades.Cliente.Columnas.NombreCliente.ToString(), "")
-        LayoutInicial.Add(Categoria.Columnas.NombreCategoria.ToString(), "")
+        LayoutInicial.Add(Brivitia.CysaBex.Entidades.Categoria.Columnas.NombreCategoria.ToString(), "")
         LayoutInicial.Add(Embarcacion.Columnas.NombreEmbarcacion.ToString(), "")
         LayoutInicial.Add(CategoriaEmbarcacion.Columnas.NombreCategoriaEmbarcacion.ToString(), "")
 
-        LayoutInicial.Add(Cargo.Columnas.Importe.ToString(), "")
 
         LayoutInicial.Add(Cargo.Columnas.ImporteVarios.ToString(), "")
-        LayoutInicial.Add(Cargo.Columnas.IdTipoComprobanteVarios.ToString(), "")
-        LayoutInicial.Add(Cargo.Columnas.LetraVarios.ToString(), "")
-        LayoutInicial.Add(Cargo.Columnas.CentroEmisorVarios.ToString(), "")
-        LayoutInicial.Add(Cargo.Columnas.NumeroComprobanteVarios.ToString(), "")
 
         LayoutInicial.Add("ImporteTotalExpensas", "")
         LayoutInicial.Add(Cargo.Columnas.ImporteExpensas.ToString(), "")
@@ -614,7 +609,6 @@ Public Class GenerarFacturasDeCargos
         LayoutInicial.Add(Cargo.Columnas.NumeroComprobanteAlquiler.ToString(), "")
 
         LayoutInicial.Add("ImporteTotalInversionista", "")
-        LayoutInicial.Add(Cargo.Columnas.ImporteInversionista.ToString(), "")
         LayoutInicial.Add(Cargo.Columnas.IdTipoComprobanteInversionista.ToString(), "")
         LayoutInicial.Add(Cargo.Columnas.LetraInversionista.ToString(), "")
         LayoutInicial.Add(Cargo.Columnas.CentroEmisorInversionista.ToString(), "")
@@ -749,7 +743,7 @@ Public Class GenerarFacturasDeCargos
                                            CDec(txtTotalGastosIVA210.Text), CDec(txtTotalGastosNeto210.Text), _
                                            CDec(txtTotalGastosIVA270.Text), CDec(txtTotalGastosNeto270.Text), _
                                            DirectCast(Me.ugDetalle.DataSource, DataTable), _
-                                           Liquidacion.MetodoGrabacion.Facturar, Me.IdFuncion, _
+                                           Brivitia.Entidades.Entidad.MetodoGrabacion.Facturar, Me.IdFuncion, _
                                            dtRecupero)
 
                 Dim runTime = Now.Subtract(startTime)
@@ -837,7 +831,7 @@ Public Class GenerarFacturasDeCargos
 
         Dim periodo As Integer = Integer.Parse(dtpPeriodo.Value.ToString("yyyyMM"))
 
-        ent.EliminarFacturasDeCargos(periodo, Liquidacion.MetodoGrabacion.Eliminar, Me.IdFuncion)
+        ent.EliminarFacturasDeCargos(periodo, Brivitia.Entidades.Entidad.MetodoGrabacion.Eliminar, Me.IdFuncion)
     End Sub
 
 #End Region

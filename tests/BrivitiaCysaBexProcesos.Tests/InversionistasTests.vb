@@ -98,4 +98,23 @@ Public Class InversionistasTests
         Assert.All(ganancias, Sub(r) Assert.Equal("LIQUIDO", r("IdTipoComprobanteInversionista").ToString()))
     End Sub
 
+    <Fact>
+    Public Sub LasFacturasDeCargosSeGeneranDesdeLaPantalla()
+        Const periodo As Integer = 203501
+        Inversor(periodo)
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("GenerarFacturasDeCargos")
+            Ctl(Of DateTimePicker)(pantalla, "dtpPeriodo").Value = New Date(2035, 1, 1)
+            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Ctl(Of TextBox)(pantalla, "txtTotalGastosNeto210").Text = "500"
+            Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbGenerarFacturas").PerformClick()
+            Application.DoEvents()
+            Assert.Contains(mensajes.Textos, Function(t) t.Contains("FACTURAS se Realiz"))
+        End Using
+
+        ' The period's expenses are marked invoiced today.
+        Dim liquidaciones As New Brivitia.CysaBex.Cliente.Liquidaciones()
+        Assert.Equal(Today, liquidaciones.GetUno(periodo).FechaFacturadoExpensas.Date)
+    End Sub
+
 End Class

@@ -33,5 +33,25 @@ namespace Brivitia.Win.Extensiones
             }
             return (T)item;
         }
+
+        /// <summary>The filter row on the named columns, as Ayudante.Grilla.AgregarFiltroEnLinea sets it.</summary>
+        public static void AgregarFiltroEnLinea(this UltraGrid grilla, params string[] columnas)
+        {
+            Ayudante.Grilla.AgregarFiltroEnLinea(grilla, columnas);
+        }
+
+        /// <summary>A sum under each named column, as Ayudante.Grilla.AgregarTotalesSuma sets it.</summary>
+        public static void AgregarTotalesSuma(this UltraGrid grilla, params string[] columnas)
+        {
+            Ayudante.Grilla.AgregarTotalesSuma(grilla, columnas);
+        }
+
+        /// <summary>Empties the grid: the rows of its table, keeping the table and its columns bound.</summary>
+        public static void ClearFilas(this UltraGrid grilla)
+        {
+            DataTable tabla = grilla.DataSource as DataTable;
+            if (tabla == null && grilla.DataSource is DataView) tabla = ((DataView)grilla.DataSource).Table;
+            if (tabla != null) tabla.Rows.Clear();
+        }
     }
 }
