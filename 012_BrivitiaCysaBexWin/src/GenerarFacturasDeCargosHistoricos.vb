@@ -594,9 +594,9 @@ Public Class GenerarFacturasDeCargosHistoricos
         Dim _colAMostrar As New Dictionary(Of String, String)
 
         _colAMostrar.Add(Brivitia.CysaBex.Entidades.Cliente.Columnas.IdCliente.ToString, "")
-        _colAMostrar.Add(Categoria.Columnas.Nombre.ToString, "")
-        _colAMostrar.Add(Embarcacion.Columnas.IdEmbarcacion.ToString, "")
-        _colAMostrar.Add(CategoriaEmbarcacion.Columnas.NombreCategoriaEmbarcacion.ToString, "")
+        _colAMostrar.Add(Brivitia.CysaBex.Entidades.Categoria.Columnas.NombreCategoria.ToString, "")
+        _colAMostrar.Add(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.IdEmbarcacion.ToString, "")
+        _colAMostrar.Add(Global.Brivitia.Entidades.CategoriaEmbarcacion.Columnas.NombreCategoriaEmbarcacion.ToString, "")
 
         _colAMostrar.Add(Cargo.Columnas.ImporteExpensas.ToString, "")
         _colAMostrar.Add(Brivitia.CysaBex.Entidades.Cargo.Columnas.ImporteVarios.ToString, "")

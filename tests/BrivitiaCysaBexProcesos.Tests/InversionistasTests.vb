@@ -117,4 +117,21 @@ Public Class InversionistasTests
         Assert.Equal(Today, liquidaciones.GetUno(periodo).FechaFacturadoExpensas.Date)
     End Sub
 
+    <Fact>
+    Public Sub LasFacturasDeCargosDelUltimoPeriodoLiquidadoSeGeneranDesdeLaPantallaDeHistoricos()
+        Const periodo As Integer = 203601
+        Inversor(periodo)
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("GenerarFacturasDeCargosHistoricos")
+            Ctl(Of DateTimePicker)(pantalla, "dtpPeriodo").Value = New Date(2036, 1, 1)
+            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Ctl(Of TextBox)(pantalla, "txtTotalGastosNeto210").Text = "500"
+            Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbGenerarFacturas").PerformClick()
+            Application.DoEvents()
+            Assert.Contains(mensajes.Textos, Function(t) t.Contains("FACTURAS se Realiz"))
+        End Using
+
+        Assert.Equal(Today, New Brivitia.CysaBex.Cliente.Liquidaciones().GetUno(periodo).FechaFacturadoExpensas.Date)
+    End Sub
+
 End Class
