@@ -443,3 +443,7 @@ ALTER TABLE CategoriasFiscales ADD IdCondicionIVAMacro int NULL;
 INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
 VALUES ('CysaBex.CmdEnvioMasivoDocumentosAVencer', 'Envío Masivo de Documentos a Vencer', 'Envío Masivo de Documentos a Vencer', 1, 0, 1, 1, 'Administracion', 112, 'Brivitia.CysaBex.Win', 'CmdEnvioMasivoDocumentosAVencer');
 INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'CysaBex.CmdEnvioMasivoDocumentosAVencer');
+
+-- The voucher kinds' print layouts per letter (the charges' print reads RECUPERO/X; none is shipped, so the embedded
+-- layout is used).
+CREATE TABLE TiposComprobantesLetras (IdTipoComprobante varchar(10) NOT NULL, Letra varchar(1) NOT NULL, ArchivoAImprimir varchar(100) NULL, ArchivoAImprimirEmbebido bit NOT NULL DEFAULT 0);

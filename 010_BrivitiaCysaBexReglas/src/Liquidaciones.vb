@@ -190,7 +190,7 @@ Public Class Liquidaciones
     ''' Whether the period's snapshot of the clients of the kind exists ('A', 'E' or 'U'; of any kind
     ''' when tipo is Nothing).
     ''' </summary>
-    Public Function ExisteFoto(ByVal periodo As Integer, ByVal tipo As Liquidacion.TipoLiquidacion?) As Boolean
+    Public Function ExisteFoto(ByVal periodo As Integer, Optional ByVal tipo As Liquidacion.TipoLiquidacion? = Nothing) As Boolean
         Return EjecutaConConexion(Function() _ExisteFoto(periodo, tipo))
     End Function
 

@@ -365,17 +365,9 @@ Public Class ImpresionCargos
         Dim retener As New Dictionary(Of String, String)
 
         retener.Add(Entidades.Cliente.Columnas.CodigoCliente.ToString, "")
-        retener.Add(Categoria.Columnas.Nombre.ToString, "")
+        retener.Add(Brivitia.CysaBex.Entidades.Categoria.Columnas.NombreCategoria.ToString, "")
         retener.Add(Embarcacion.Columnas.CodigoEmbarcacion.ToString, "")
         retener.Add(Global.Brivitia.Entidades.CategoriaEmbarcacion.Columnas.NombreCategoriaEmbarcacion.ToString, "")
-        retener.Add(Cargo.Columnas.Eslora.ToString, "")
-        retener.Add(Cargo.Columnas.Manga.ToString, "")
-        retener.Add(Cargo.Columnas.Puntaje.ToString, "")
-        retener.Add(Cargo.Columnas.CoefParticipacion.ToString, "")
-        retener.Add(Cargo.Columnas.SuperficieOcupada.ToString, "")
-        retener.Add(Cargo.Columnas.AlturaTotal.ToString, "")
-        retener.Add(Cargo.Columnas.Superficie.ToString, "")
-        retener.Add(Cargo.Columnas.ExpensasInmueble.ToString, "")
 
         ' Every band-0 column whose key is not in retener is hidden. Nothing is ever unhidden
         ' here, so a column hidden once stays hidden for the form's life.

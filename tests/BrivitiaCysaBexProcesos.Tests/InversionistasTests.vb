@@ -3,7 +3,8 @@ Imports Brivitia.CysaBex.Entidades
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' The investors' jobs as their menu rows open them, over a period settled with an investor's shares.
+''' The settlement's jobs as their menu rows open them (invoices, charges print, investors' earnings and payment files), over
+''' a period settled with an investor's shares.
 ''' </summary>
 <Collection("cysabex22_procesos")>
 Public Class InversionistasTests
@@ -132,6 +133,25 @@ Public Class InversionistasTests
         End Using
 
         Assert.Equal(Today, New Brivitia.CysaBex.Cliente.Liquidaciones().GetUno(periodo).FechaFacturadoExpensas.Date)
+    End Sub
+
+    <Fact>
+    Public Sub LosCargosDelPeriodoSeMuestranEnElVisorDeReportes()
+        Const periodo As Integer = 203701
+        Dim c = Inversor(periodo)
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("ImpresionCargos")
+            Ctl(Of DateTimePicker)(pantalla, "dtpPeriodo").Value = New Date(2037, 1, 1)
+            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbImpresion").PerformClick()
+            Application.DoEvents()
+
+            Dim visor = Application.OpenForms.OfType(Of Brivitia.Win.VisorReportes)().Last()
+            Dim datos = DirectCast(visor.rvReporte.LocalReport.DataSources(0).Value, DataTable)
+            visor.Close()
+            Assert.Equal("Brivitia.CysaBex.Win.Cargos.rdlc", visor.rvReporte.LocalReport.ReportEmbeddedResource)
+            Assert.Single(datos.Select("IdCliente = " & c.IdCliente))
+        End Using
     End Sub
 
 End Class
