@@ -351,9 +351,9 @@ Public Class GenerarGananciasPropietarios
                 .Columns(Cama.Columnas.IdCama.ToString()).Header.VisiblePosition = 0
                 .Columns(Cama.Columnas.IdCama.ToString()).Width = 60
 
-                .Columns(CategoriaCama.Columnas.NombreCategoriaCama.ToString()).Hidden = False
-                .Columns(CategoriaCama.Columnas.NombreCategoriaCama.ToString()).Header.Caption = "Categoría"
-                .Columns(CategoriaCama.Columnas.NombreCategoriaCama.ToString()).Header.VisiblePosition = 1
+                .Columns(Brivitia.Entidades.CategoriaCama.Columnas.NombreCategoriaCama.ToString()).Hidden = False
+                .Columns(Brivitia.Entidades.CategoriaCama.Columnas.NombreCategoriaCama.ToString()).Header.Caption = "Categoría"
+                .Columns(Brivitia.Entidades.CategoriaCama.Columnas.NombreCategoriaCama.ToString()).Header.VisiblePosition = 1
 
                 .Columns(Brivitia.Entidades.GrupoCama.Columnas.NombreGrupoCama.ToString()).Hidden = False
                 .Columns(Brivitia.Entidades.GrupoCama.Columnas.NombreGrupoCama.ToString()).Header.Caption = "Grupo"
@@ -402,28 +402,28 @@ Public Class GenerarGananciasPropietarios
                 .Columns("ImporteDistribuir").MaskInput = "{double:-12.2}"
                 .Columns("ImporteDistribuir").CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-                .Columns(Cargo.Columnas.IdTipoComprobante.ToString()).Hidden = False
-                .Columns(Cargo.Columnas.IdTipoComprobante.ToString()).Header.Caption = "Tipo"
-                .Columns(Cargo.Columnas.IdTipoComprobante.ToString()).Header.VisiblePosition = 12
-                .Columns(Cargo.Columnas.IdTipoComprobante.ToString()).Width = 90
+                .Columns(Cargo.Columnas.IdTipoComprobanteInversionista.ToString()).Hidden = False
+                .Columns(Cargo.Columnas.IdTipoComprobanteInversionista.ToString()).Header.Caption = "Tipo"
+                .Columns(Cargo.Columnas.IdTipoComprobanteInversionista.ToString()).Header.VisiblePosition = 12
+                .Columns(Cargo.Columnas.IdTipoComprobanteInversionista.ToString()).Width = 90
 
                 'Letras de Facturas
-                .Columns(Cargo.Columnas.LetraComprobante.ToString()).Hidden = False
-                .Columns(Cargo.Columnas.LetraComprobante.ToString()).Header.Caption = "L"
-                .Columns(Cargo.Columnas.LetraComprobante.ToString()).Header.VisiblePosition = 13
-                .Columns(Cargo.Columnas.LetraComprobante.ToString()).Width = 25
+                .Columns(Cargo.Columnas.LetraInversionista.ToString()).Hidden = False
+                .Columns(Cargo.Columnas.LetraInversionista.ToString()).Header.Caption = "L"
+                .Columns(Cargo.Columnas.LetraInversionista.ToString()).Header.VisiblePosition = 13
+                .Columns(Cargo.Columnas.LetraInversionista.ToString()).Width = 25
 
                 'Emisor de Facturas
-                .Columns(Cargo.Columnas.SerieComprobante.ToString()).Hidden = False
-                .Columns(Cargo.Columnas.SerieComprobante.ToString()).Header.Caption = "Emisor"
-                .Columns(Cargo.Columnas.SerieComprobante.ToString()).Header.VisiblePosition = 14
-                .Columns(Cargo.Columnas.SerieComprobante.ToString()).Width = 50
+                .Columns(Cargo.Columnas.CentroEmisorInversionista.ToString()).Hidden = False
+                .Columns(Cargo.Columnas.CentroEmisorInversionista.ToString()).Header.Caption = "Emisor"
+                .Columns(Cargo.Columnas.CentroEmisorInversionista.ToString()).Header.VisiblePosition = 14
+                .Columns(Cargo.Columnas.CentroEmisorInversionista.ToString()).Width = 50
 
                 'Número de Facturas
-                .Columns(Cargo.Columnas.NumeroComprobante.ToString()).Hidden = False
-                .Columns(Cargo.Columnas.NumeroComprobante.ToString()).Header.Caption = "Nro."
-                .Columns(Cargo.Columnas.NumeroComprobante.ToString()).Header.VisiblePosition = 15
-                .Columns(Cargo.Columnas.NumeroComprobante.ToString()).Width = 60
+                .Columns(Cargo.Columnas.NumeroComprobanteInversionista.ToString()).Hidden = False
+                .Columns(Cargo.Columnas.NumeroComprobanteInversionista.ToString()).Header.Caption = "Nro."
+                .Columns(Cargo.Columnas.NumeroComprobanteInversionista.ToString()).Header.VisiblePosition = 15
+                .Columns(Cargo.Columnas.NumeroComprobanteInversionista.ToString()).Width = 60
 
                 'Sumarizar las columnas importe a distribuir y cantidad de camas
                 .Summaries.Clear()
