@@ -151,19 +151,19 @@ Partial Public Class GeneracionLiquidacionPorCama
         FechaLiquidacion()
         If rbSinLiquidar.Checked = True Then ' Pregunta siempre por el proximo a Liquidar
             Dim periodo As Integer = dtpPeriodo.Value.ToPeriodo
-            Dim tipoLiq As Liquidacion.TipoLiquidacion? = Nothing
-            If Publicos.LiquidaAlquilerExpensasSeparado = True Then tipoLiq = Liquidacion.TipoLiquidacion.Alquiler
+            Dim tipoLiq As Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion? = Nothing
+            If Publicos.LiquidaAlquilerExpensasSeparado = True Then tipoLiq = Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion.Alquiler
             tsbEliminarLiquidacion.Enabled = False
 
-            Dim clq As New ComprasLiquidacion
+            Dim clq As New Brivitia.CysaBex.Reglas.ComprasLiquidacion
             Me._conceptos = clq.GetMovimientosLiquidacion(periodo, tipoLiq)
             Me.ugDetalleClientes.DataSource = Me._conceptos.Tables("CargosClientes")
             Me.ugDetalleProveedores.DataSource = Me._conceptos.Tables("LiquidacionDetalle")
             ugDetalleCamas.DataSource = _conceptos.Tables("CargosClientesCamas")
         Else
             Dim peridoUltimaLiq As Integer
-            Dim tipoLiq2 As Liquidacion.TipoLiquidacion? = Nothing
-            If Publicos.LiquidaAlquilerExpensasSeparado = True Then tipoLiq2 = Liquidacion.TipoLiquidacion.Alquiler
+            Dim tipoLiq2 As Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion? = Nothing
+            If Publicos.LiquidaAlquilerExpensasSeparado = True Then tipoLiq2 = Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion.Alquiler
             peridoUltimaLiq = (New Liquidaciones).GetUltimoPeriodoLiquidacion(tipoLiq2)
             ' A period of 1 or less is treated as no settlement ever made, which leaves nothing to
             ' show or delete.
@@ -173,7 +173,7 @@ Partial Public Class GeneracionLiquidacionPorCama
             Dim periodo As Integer = peridoUltimaLiq
             Me.tsbGeneracion.Enabled = False
             tsbEliminarLiquidacion.Enabled = True
-            Dim clq As New ComprasLiquidacion
+            Dim clq As New Brivitia.CysaBex.Reglas.ComprasLiquidacion
             Me._conceptos = clq.GetUltimaLiquidacion(periodo)
             Me.ugDetalleClientes.DataSource = Me._conceptos.Tables("CargosClientes")
             Me.ugDetalleProveedores.DataSource = Me._conceptos.Tables("LiquidacionDetalle")
@@ -195,7 +195,7 @@ Partial Public Class GeneracionLiquidacionPorCama
             Next
             Dim i As Integer = 0
             Ayudante.Grilla.FormatearColumna(.Columns(Entidades.Cliente.Columnas.IdCliente.ToString), "Código", i, 70, HAlign.Right, False, "", "", Activation.NoEdit, " ")
-            Ayudante.Grilla.FormatearColumna(.Columns(Entidades.Cliente.Columnas.Nombre.ToString), "Cliente", i, 300, HAlign.Default, False, "", "", Activation.NoEdit, " ")
+            Ayudante.Grilla.FormatearColumna(.Columns(Entidades.Cliente.Columnas.NombreCliente.ToString), "Cliente", i, 300, HAlign.Default, False, "", "", Activation.NoEdit, " ")
             Ayudante.Grilla.FormatearColumna(.Columns("CantidadCamas"), "Camas", i, 70, HAlign.Right, False, "", "", Activation.NoEdit, " ")
             Ayudante.Grilla.FormatearColumna(.Columns("importe"), "Importe", i, 120, HAlign.Right, False, "N2", "{double:-9.2}", Activation.NoEdit, " ")
             Ayudante.Grilla.FormatearColumna(.Columns("importeTasaMunicipal"), "Tasa Municipal", i, 120, HAlign.Right, False, "N2", "{double:-9.2}", Activation.NoEdit, " ")
@@ -203,11 +203,11 @@ Partial Public Class GeneracionLiquidacionPorCama
 
             ' A sort already on the band is kept. Otherwise the rows are ordered by client name.
             If .SortedColumns.Count = 0 Then
-                .SortedColumns.Add(.Columns(Entidades.Cliente.Columnas.Nombre.ToString), False)
+                .SortedColumns.Add(.Columns(Entidades.Cliente.Columnas.NombreCliente.ToString), False)
             End If
         End With
         Ayudante.Grilla.AgregarTotalesSuma(ugDetalleClientes, New String() {"importe", "importeTasaMunicipal"})
-        Ayudante.Grilla.AgregarFiltroEnLinea(Me.ugDetalleClientes, New String() {Entidades.Cliente.Columnas.Nombre.ToString})
+        Ayudante.Grilla.AgregarFiltroEnLinea(Me.ugDetalleClientes, New String() {Entidades.Cliente.Columnas.NombreCliente.ToString})
         ugDetalleClientes.DisplayLayout.AutoFitStyle = AutoFitStyle.ResizeAllColumns
     End Sub
 
@@ -219,25 +219,25 @@ Partial Public Class GeneracionLiquidacionPorCama
             Next
             Dim i As Integer = 0
             Ayudante.Grilla.FormatearColumna(.Columns(Entidades.Cliente.Columnas.IdCliente.ToString), "Código", i, 70, HAlign.Right, False, "", "", Activation.NoEdit, " ")
-            Ayudante.Grilla.FormatearColumna(.Columns(Entidades.Cliente.Columnas.Nombre.ToString), "Cliente", i, 300, HAlign.Default, False, "", "", Activation.NoEdit, " ")
+            Ayudante.Grilla.FormatearColumna(.Columns(Entidades.Cliente.Columnas.NombreCliente.ToString), "Cliente", i, 300, HAlign.Default, False, "", "", Activation.NoEdit, " ")
             Ayudante.Grilla.FormatearColumna(.Columns(Cama.Columnas.IdCama.ToString), "Cama", i, 70, HAlign.Right, False, "", "", Activation.NoEdit, " ")
             Ayudante.Grilla.FormatearColumna(.Columns("importe"), "Importe", i, 120, HAlign.Right, False, "N2", "{double:-9.2}", Activation.NoEdit, " ")
             Ayudante.Grilla.FormatearColumna(.Columns("importeTasaMunicipal"), "Tasa Municipal", i, 120, HAlign.Right, False, "N2", "{double:-9.2}", Activation.NoEdit, " ")
 
 
             If .SortedColumns.Count = 0 Then
-                .SortedColumns.Add(.Columns(Entidades.Cliente.Columnas.Nombre.ToString), False)
+                .SortedColumns.Add(.Columns(Entidades.Cliente.Columnas.NombreCliente.ToString), False)
             End If
         End With
         Ayudante.Grilla.AgregarTotalesSuma(ugDetalleCamas, New String() {"importe", "importeTasaMunicipal"})
-        Ayudante.Grilla.AgregarFiltroEnLinea(Me.ugDetalleCamas, New String() {Entidades.Cliente.Columnas.Nombre.ToString})
+        Ayudante.Grilla.AgregarFiltroEnLinea(Me.ugDetalleCamas, New String() {Entidades.Cliente.Columnas.NombreCliente.ToString})
         ugDetalleCamas.DisplayLayout.AutoFitStyle = AutoFitStyle.ResizeAllColumns
     End Sub
 
     Private Sub GeneracionLiquidacion()
-        Dim clq As New ComprasLiquidacion
-        Dim tipoLiq As Liquidacion.TipoLiquidacion? = Nothing
-        If Publicos.LiquidaAlquilerExpensasSeparado = True Then tipoLiq = Liquidacion.TipoLiquidacion.Alquiler
+        Dim clq As New Brivitia.CysaBex.Reglas.ComprasLiquidacion
+        Dim tipoLiq As Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion? = Nothing
+        If Publicos.LiquidaAlquilerExpensasSeparado = True Then tipoLiq = Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion.Alquiler
         ' The period comes from the picker. Refreshing afterwards moves the picker to the month
         ' after the new settlement.
         clq.GuardarLiquidacion(Me._conceptos, dtpPeriodo.Value.ToPeriodo, tipoLiq)
@@ -246,9 +246,9 @@ Partial Public Class GeneracionLiquidacionPorCama
 
     Private Sub EliminarLiquidacion()
         Dim periodo As Integer = dtpPeriodo.Value.ToPeriodo
-        Dim clq As New ComprasLiquidacion
-        Dim tipoLiq As Liquidacion.TipoLiquidacion? = Nothing
-        If Publicos.LiquidaAlquilerExpensasSeparado = True Then tipoLiq = Liquidacion.TipoLiquidacion.Alquiler
+        Dim clq As New Brivitia.CysaBex.Reglas.ComprasLiquidacion
+        Dim tipoLiq As Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion? = Nothing
+        If Publicos.LiquidaAlquilerExpensasSeparado = True Then tipoLiq = Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion.Alquiler
         ' This button is enabled only in the last-settlement view, where the picker holds that
         ' settlement's period.
         clq.EliminarLiquidacion(dtpPeriodo.Value.ToPeriodo, tipoLiq)
@@ -264,9 +264,9 @@ Partial Public Class GeneracionLiquidacionPorCama
         Dim periodo As Integer
         Dim fechalq As New Liquidaciones
         If Brivitia.CysaBex.Win.Publicos.LiquidaAlquilerExpensasSeparado = True Then
-            periodo = fechalq.GetUltimoPeriodoLiquidacion(Liquidacion.TipoLiquidacion.Alquiler)
+            periodo = fechalq.GetUltimoPeriodoLiquidacion(Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion.Alquiler)
         Else
-            periodo = fechalq.GetUltimoPeriodoLiquidacion(Liquidacion.TipoLiquidacion.Expensas)
+            periodo = fechalq.GetUltimoPeriodoLiquidacion(Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion.Expensas)
         End If
         Dim fechaAux As Date
         If periodo > 1 Then

@@ -53,5 +53,11 @@ namespace Brivitia.Win.Extensiones
             if (tabla == null && grilla.DataSource is DataView) tabla = ((DataView)grilla.DataSource).Table;
             if (tabla != null) tabla.Rows.Clear();
         }
+
+        /// <summary>Expands (or collapses) every row of the grid with its child rows.</summary>
+        public static void ColapsarExpandir(this UltraGrid grilla, bool expandir)
+        {
+            if (expandir) grilla.Rows.ExpandAll(true); else grilla.Rows.CollapseAll(true);
+        }
     }
 }
