@@ -91,7 +91,7 @@ Public Class Liquidaciones
     ''' <summary>
     ''' The charges that the period would settle, one row per boat of its paying holder and one per
     ''' investor: rent only or expenses only when they are settled apart (the expenses from the
-    ''' period's snapshot when tomaFoto and the snapshot exists), both otherwise. The boat's own rent
+    ''' period's snapshot when tomaFoto, taken then when the period has none yet), both otherwise. The boat's own rent
     ''' replaces the category's inside its period, and the rent and expenses discounts of the boat
     ''' apply inside theirs (the category's rent discount always). The operating expenses are kept
     ''' with the settlement when it is saved (GrabarLiquidacionYCargos).
@@ -104,7 +104,8 @@ Public Class Liquidaciones
                 Dim hasta As Date = PrimerDia(periodo).AddMonths(1).AddSeconds(-1)
                 Dim dt As DataTable
                 If tipo.HasValue AndAlso tipo.Value = Liquidacion.TipoLiquidacion.Expensas Then
-                    dt = sql.GetLiquidacionExpensas(hasta, periodo, tomaFoto AndAlso _ExisteFoto(periodo, tipo))
+                    If tomaFoto Then EjecutaConTransaccion(Sub() TomarFoto(periodo))
+                    dt = sql.GetLiquidacionExpensas(hasta, periodo, tomaFoto)
                 ElseIf tipo.HasValue AndAlso tipo.Value = Liquidacion.TipoLiquidacion.Alquiler Then
                     dt = sql.GetLiquidacionAlquiler(hasta, periodo, tipo)
                 Else
@@ -114,6 +115,18 @@ Public Class Liquidaciones
                 Return dt
             End Function)
     End Function
+
+    ''' <summary>The tables whose rows a settlement's snapshot copies (into Liquidaciones + the name).</summary>
+    Private Shared ReadOnly TablasFoto As String() = {"Clientes", "Embarcaciones", "EmbarcacionesClientes", "Acciones", "AccionesClientes", "Categorias",
+                                                      "CategoriasAcciones", "CategoriasEmbarcaciones"}
+
+    ''' <summary>The expenses settlement's snapshot ('E') of the period, of each table that does not hold it yet.</summary>
+    Private Sub TomarFoto(ByVal periodo As Integer)
+        Dim clientes As New Clientes(da)
+        For Each tabla As String In TablasFoto
+            If Not clientes.LiquidacionesTablas_Existe(tabla, periodo, "'E'") Then clientes.GrabarLiquidacionesTablas(tabla, periodo, "E")
+        Next
+    End Sub
 
     Private Shared Sub AplicarDescuentos(ByVal dt As DataTable, ByVal periodo As Integer)
         For Each col As String In {"ImporteExpensas", "ImporteAlquiler", "ImporteTotal"}
@@ -265,7 +278,6 @@ Public Class Liquidaciones
         End If
 
         Dim sqlCargos As New SqlServer.Cargos(da)
-        Dim sqlCC As New SqlServer.CuentasCorrientes(da)
         Dim sqlServicios As New SqlServer.MovimientosServicios(da)
         Dim numeros As New Brivitia.Reglas.VentasNumeros(da)
         Dim numerosSql As New Brivitia.SqlServer.VentasNumeros(da)
@@ -291,30 +303,45 @@ Public Class Liquidaciones
 
             If Importe(r("ImporteExpensas")) > 0 Then
                 Dim numero As Long = numeros.GetProximoNumero(idSucursal, "RECUPERO", "X", 1S)
-                sqlCC.CuentasCorrientes_I(idSucursal, "RECUPERO", "X", 1S, numero, idCliente, fechaCargo, vencimiento,
-                                          Importe(r("ImporteExpensas")) + Importe(r("ImporteGastosAdmin")) + Columna(r, "PorcentajeInteresDescubierto"), periodo)
+                Asentar(idSucursal, "RECUPERO", numero, idCliente, fechaCargo, vencimiento,
+                        Importe(r("ImporteExpensas")) + Importe(r("ImporteGastosAdmin")) + Columna(r, "PorcentajeInteresDescubierto"), periodo)
                 numerosSql.VentasNumeros_U(idSucursal, "RECUPERO", "X", 1S, numero, Now)
                 sqlCargos.ActualizarComprobante(idCargo, periodo, idCliente, idEmbarcacion, "Expensa", idSucursal, "RECUPERO", "X", 1, numero)
             End If
             If Importe(r("ImporteAlquiler")) > 0 Then
                 Dim numero As Long = numeros.GetProximoNumero(idSucursal, "ALQUILER", "X", 1S)
-                sqlCC.CuentasCorrientes_I(idSucursal, "ALQUILER", "X", 1S, numero, idCliente, fechaCargo, vencimiento, Importe(r("ImporteAlquiler")), 1)
+                Asentar(idSucursal, "ALQUILER", numero, idCliente, fechaCargo, vencimiento, Importe(r("ImporteAlquiler")), 1)
                 numerosSql.VentasNumeros_U(idSucursal, "ALQUILER", "X", 1S, numero, Now)
                 sqlCargos.ActualizarComprobante(idCargo, periodo, idCliente, idEmbarcacion, "Alquiler", idSucursal, "ALQUILER", "X", 1, numero)
             End If
             If Importe(r("ImporteServicios")) > 0 Then
                 Dim numero As Long = numeros.GetProximoNumero(idSucursal, "SERVICIO", "X", 1S)
-                sqlCC.CuentasCorrientes_I(idSucursal, "SERVICIO", "X", 1S, numero, idCliente, inicio, fechaCargo.AddDays(-1), Importe(r("ImporteServicios")), 1)
+                Asentar(idSucursal, "SERVICIO", numero, idCliente, inicio, fechaCargo.AddDays(-1), Importe(r("ImporteServicios")), 1)
                 numerosSql.VentasNumeros_U(idSucursal, "SERVICIO", "X", 1S, numero, Now)
                 sqlServicios.AsignarPeriodoLiquidacion(periodo, fechaCargo.AddSeconds(-1), idEmbarcacion)
             End If
         Next
     End Sub
 
+    ''' <summary>A settlement voucher (letter X, issuing point 1) on the client's current account, with its one installment.</summary>
+    Private Sub Asentar(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal numero As Long, ByVal idCliente As Long, ByVal fecha As Date,
+                        ByVal vencimiento As Date, ByVal importe As Decimal, ByVal cuota As Integer)
+        Dim cc As New Brivitia.Entidades.CuentaCorriente With {.IdSucursal = idSucursal, .Letra = "X", .CentroEmisor = 1S, .NumeroComprobante = numero, .Fecha = fecha,
+                                                               .FechaVencimiento = vencimiento, .ImporteTotal = importe, .Saldo = importe, .ImportePesos = importe,
+                                                               .CantidadCuotas = 1, .Observacion = String.Empty}
+        cc.TipoComprobante.IdTipoComprobante = idTipoComprobante
+        cc.Cliente.IdCliente = idCliente
+        Dim pago As New Brivitia.Entidades.CuentaCorrientePago With {.IdSucursal = idSucursal, .Letra = "X", .CentroEmisor = 1S, .NumeroComprobante = numero, .Cuota = cuota,
+                                                                     .FechaVencimiento = vencimiento, .ImporteCuota = importe, .SaldoCuota = importe, .CuentaCorriente = cc}
+        pago.TipoComprobante.IdTipoComprobante = idTipoComprobante
+        Call New Brivitia.Reglas.CuentasCorrientes(da).GrabaCtaCte(cc, pago, Brivitia.Entidades.Entidad.MetodoGrabacion.Nuevo, NombreEntidad)
+    End Sub
+
     ''' <summary>
     ''' Deletes the period's settlement (of the kind, when rent and expenses are settled apart) in
-    ''' one transaction: the current-account vouchers that it wrote, its charges, the settling of its
-    ''' services, and the header (only the kind's mark while the other kind stays settled).
+    ''' one transaction: the current-account vouchers that it wrote, its charges, the detail of the
+    ''' purchases it settled, the settling of its services, the expenses' snapshot, and the header (only
+    ''' the kind's mark while the other kind stays settled).
     ''' </summary>
     Public Sub EliminarLiquidacionYCargos(ByVal periodo As Integer, ByVal tipo As Liquidacion.TipoLiquidacion?)
         EjecutaConTransaccion(
@@ -326,7 +353,13 @@ Public Class Liquidaciones
                     sqlCC.BorrarCtaCtePorPeriodo(CInt(fecha.ToString("yyyyMMdd")))
                 Next
                 Call New SqlServer.Cargos(da).Cargos_D(periodo, tipo)
+                Call New SqlServer.LiquidacionesDetalles(da).LiquidacionesDetalles_D(periodo, tipo)
                 Call New SqlServer.MovimientosServicios(da).LiberarPeriodoLiquidacion(periodo)
+                If tipo.HasValue AndAlso tipo.Value = Liquidacion.TipoLiquidacion.Expensas Then
+                    For Each tabla As String In TablasFoto
+                        Call New Clientes(da).EliminarLiquidacionesTablas(tabla, periodo, "'E'")
+                    Next
+                End If
 
                 Dim sqlLiq As New SqlServer.Liquidaciones(da)
                 Dim l As Liquidacion = _GetUno(periodo)
