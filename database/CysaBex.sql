@@ -444,8 +444,6 @@ INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Clientes-NivelAu
 -- Columns that issue 22's jobs read and the tables above lack: the Banco Macro VAT condition of a tax category (the
 -- investors' beneficiaries file).
 ALTER TABLE CategoriasFiscales ADD IdCondicionIVAMacro int NULL;
--- A rack category's municipal rate (the racks read with their holders, as the per-rack expense settlement reads them).
-ALTER TABLE CategoriasCamas ADD TasaMunicipal decimal(18,2) NULL;
 
 -- Menu rows of issue 22's jobs that the block above does not hold: the menu command that mails the document-expiry
 -- notices (CmdEnvioMasivoDocumentosAVencer, an IComandoMenu that BasePrincipal2 runs instead of showing it).

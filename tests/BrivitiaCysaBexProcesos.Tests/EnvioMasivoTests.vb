@@ -3,10 +3,20 @@ Imports Brivitia.CysaBex.Win
 
 ''' <summary>
 ''' The menu command that mails the document-expiry notices, run as BasePrincipal2 runs a menu row's IComandoMenu,
-''' against the local mail server of .ci/mail.sh (postfix on 127.0.0.1:25 delivers root@localhost to /var/mail/root).
+''' against the local mail server of .ci/mail.sh on 127.0.0.1:25: postfix delivers root@localhost to /var/mail/root, or,
+''' where postfix hands local mail to dovecot (mailbox_transport lmtp), the tests' mailbox pruebas@localhost to its Maildir.
 ''' </summary>
 <Collection("cysabex22_procesos")>
 Public Class EnvioMasivoTests
+
+    ''' <summary>The address the local server delivers and where its mails land.</summary>
+    Private Shared Function Buzon() As KeyValuePair(Of String, String)
+        Dim postconf = Process.Start(New ProcessStartInfo("postconf", "-h mailbox_transport") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim transporte = postconf.StandardOutput.ReadToEnd().Trim()
+        postconf.WaitForExit()
+        If transporte.StartsWith("lmtp") Then Return New KeyValuePair(Of String, String)("pruebas@localhost", "/var/mail/brivitia/pruebas/Maildir")
+        Return New KeyValuePair(Of String, String)("root@localhost", "/var/mail/root")
+    End Function
 
     <Fact>
     Public Sub ElComandoDelMenuEnviaElAvisoDeUnCarnetPorVencer()
@@ -15,10 +25,11 @@ Public Class EnvioMasivoTests
         BaseProcesos.Parametro("MailDireccion", "cysabex@localhost")
         BaseProcesos.Parametro("MailRequiereSSL", "False")
         BaseProcesos.Parametro("MailRequiereAutenticacion", "False")
+        Dim destino = Buzon()
         Dim nombre As String = "Aviso " & Guid.NewGuid().ToString("N").Substring(0, 8)
         BaseProcesos.TipoTimonel()
         BaseProcesos.NuevaEmbarcacion(nombre, Sub(c)
-                                                  c.CorreoElectronico = "root@localhost"
+                                                  c.CorreoElectronico = destino.Key
                                                   c.TipoTimonel.IdTipoTimonel = 1
                                                   c.NumeroCarnetTimonel = "T-1"
                                                   c.RecibeNotificaciones = True
@@ -28,13 +39,18 @@ Public Class EnvioMasivoTests
         Dim comando As Brivitia.Win.IComandoMenu = New CmdEnvioMasivoDocumentosAVencer()
         comando.Ejecutar(Nothing, "CysaBex.CmdEnvioMasivoDocumentosAVencer")
 
-        Dim buzon As String = String.Empty
+        Dim correo As String = Nothing
         For i As Integer = 1 To 40
-            If File.Exists("/var/mail/root") Then buzon = File.ReadAllText("/var/mail/root")
-            If buzon.Contains(nombre) Then Exit For
+            Dim archivos = If(Directory.Exists(destino.Value), Directory.GetFiles(destino.Value, "*", SearchOption.AllDirectories),
+                              If(File.Exists(destino.Value), {destino.Value}, New String() {}))
+            For Each archivo In archivos
+                Dim texto = File.ReadAllText(archivo)
+                If texto.Contains(nombre) Then correo = texto.Substring(texto.LastIndexOf("From: cysabex@localhost"))
+            Next
+            If correo IsNot Nothing Then Exit For
             Threading.Thread.Sleep(250)
         Next
-        Dim correo As String = buzon.Substring(buzon.LastIndexOf("From cysabex@localhost"))
+        Assert.NotNull(correo)
         Assert.Contains(nombre, correo)
         Assert.Contains("Documentaci", correo)
         Assert.Contains("Carnet: " & Today.AddDays(10).ToString("dd/MM/yyyy"), correo)
