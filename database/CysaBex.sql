@@ -44,7 +44,9 @@ CREATE TABLE Nacionalidades (IdNacionalidad int NULL, NombreNacionalidad varchar
 CREATE TABLE Destinos (IdDestino int NULL, NombreDestino varchar(200) NULL, EsLibre bit NOT NULL DEFAULT 0);
 CREATE TABLE CategoriasCamas (IdCategoriaCama int NULL, NombreCategoriaCama varchar(200) NULL, NombreCategoria varchar(200) NULL, ImporteAlquiler decimal(18,4) NULL, Color int NULL, Largo decimal(18,2) NULL, TasaMunicipal decimal(18,4) NULL);
 CREATE TABLE GruposCamas (IdGrupoCama int NULL, NombreGrupoCama varchar(200) NULL);
-CREATE TABLE Naves (IdNave smallint NULL, CodigoNave varchar(200) NULL, NombreNave varchar(200) NULL);
+CREATE TABLE Naves (IdNave smallint NULL, CodigoNave varchar(200) NULL, NombreNave varchar(200) NULL, IdTipoNave smallint NULL);
+CREATE TABLE TiposNaves (IdTipoNave smallint NULL, NombreTipoNave varchar(200) NULL);
+CREATE TABLE CategoriasImagenes (IdCategoria int NULL, IdTipoNave int NULL, Foto varbinary(max) NULL, FotoReverso varbinary(max) NULL, ColorFuente varchar(30) NULL, ColorFuenteVto varchar(30) NULL);
 CREATE TABLE MarcasEmbarcaciones (IdMarcaEmbarcacion int NULL, NombreMarcaEmbarcacion varchar(200) NULL);
 CREATE TABLE ModelosEmbarcaciones (IdModeloEmbarcacion int NULL, NombreModeloEmbarcacion varchar(200) NULL, IdMarcaEmbarcacion int NULL);
 CREATE TABLE MarcasMotores (IdMarcaMotor int NULL, NombreMarcaMotor varchar(200) NULL);

@@ -19,7 +19,7 @@ Partial Public Class ClientesDetalle
     ''' </summary>
     Private Sub tsbAgregarEmbarcacion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbAgregarEmbarcacion.Click
         Dim row As DataRow
-        Dim cat As Categoria
+        Dim cat As CysaBex.Entidades.Categoria
         cat = New CysaBex.Reglas.Categorias().GetUno(CInt(cmbCategorias.SelectedValue.ToString))
         Using Emp As New EmbarcacionDLG(cat)
             If Emp.ShowDialog(Me) = DialogResult.OK Then
@@ -90,7 +90,7 @@ Partial Public Class ClientesDetalle
             Dim row As DataRow
             Dim rowAux As DataRow ' esta variable es solo para recuperar el estado del row
             Dim CliEmb As EmbarcacionCliente
-            Dim cat As Categoria
+            Dim cat As CysaBex.Entidades.Categoria
             Dim emp2 As New EmbarcacionCliente
             Dim EmbClienteDLG As New EmbarcacionCliente
             cat = New CysaBex.Reglas.Categorias().GetUno(CInt(cmbCategorias.SelectedValue.ToString))

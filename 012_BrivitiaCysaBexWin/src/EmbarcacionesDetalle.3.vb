@@ -73,9 +73,9 @@ Partial Public Class EmbarcacionesDetalle
         ' complex, but never both. For example, 1 titular and 0 complex passes, 0 and 2 passes, 2
         ' and 0 fails, 1 and 1 fails.
         Dim cantidadDeTitulares As Integer = tablaClientes.Select(String.Format("{0} = '{1}' AND {2}", EmbarcacionCliente.Columnas.Tipo.ToString, EmbarcacionCliente.TipoCliente.T.ToString, EmbarcacionCliente.Columnas.ResponsableCargos.ToString)).Length
-        ' The filter is just the EsComplejo column name, so it matches rows where that boolean is
+        ' The filter is just the PerteneceAlComplejo column name, so it matches rows where that boolean is
         ' true.
-        Dim contadorClienteComplejo As Integer = tablaClientes.Select(String.Format("{0}", Entidades.Categoria.Columnas.EsComplejo.ToString)).Length
+        Dim contadorClienteComplejo As Integer = tablaClientes.Select(String.Format("{0}", Entidades.Categoria.Columnas.PerteneceAlComplejo.ToString)).Length
 
         If cantidadDeTitulares = 0 Then
             If contadorClienteComplejo = 0 Then

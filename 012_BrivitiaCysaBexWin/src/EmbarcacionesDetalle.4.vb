@@ -109,9 +109,9 @@ Partial Public Class EmbarcacionesDetalle
         Me.TryCatched(
             Sub()
                 Using f As New ClientesDLG
-                    ' The grid row index is used as the position in EmbarcacionesClientes, so both
+                    ' The grid row index is used as the position in Clientes, so both
                     ' must list the clients in the same order.
-                    f.EmbarcacionCliente = EntidadEmbarcacion.EmbarcacionesClientes(e.Cell.Row.Index)
+                    f.EmbarcacionCliente = EntidadEmbarcacion.Clientes(e.Cell.Row.Index)
                     f.StateForm = StateForm.Update
                     f.CierraAutomaticamente = True
                     If f.ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -260,21 +260,21 @@ Partial Public Class EmbarcacionesDetalle
     Private Sub FormateaGrillaMotores()
         With dgvMotores.DisplayLayout.Bands(0)
             Dim colIndex As Int32 = 0
-            Ayudante.Grilla.OcultoPosicion(.Columns(EmbarcacionMotor.Columnas.IdEmbarcacionMotor.ToString), True, colIndex)
+            Ayudante.Grilla.OcultoPosicion(.Columns(EmbarcacionMotor.Columnas.IdMotor.ToString), True, colIndex)
             Ayudante.Grilla.OcultoPosicion(.Columns(EmbarcacionMotor.Columnas.IdTipoMotor.ToString), True, colIndex)
             Ayudante.Grilla.OcultoPosicion(.Columns(EmbarcacionMotor.Columnas.IdTipoCombustible.ToString), True, colIndex)
             Ayudante.Grilla.OcultoPosicion(.Columns(EmbarcacionMotor.Columnas.IdMarcaMotor.ToString), True, colIndex)
             Ayudante.Grilla.OcultoPosicion(.Columns(EmbarcacionMotor.Columnas.IdEmbarcacion.ToString), True, colIndex)
-            Ayudante.Grilla.OcultoPosicion(.Columns(EmbarcacionMotor.Columnas.Nro.ToString), True, colIndex)
+            Ayudante.Grilla.OcultoPosicion(.Columns(EmbarcacionMotor.Columnas.IdModeloMotor.ToString), True, colIndex)
             Ayudante.Grilla.OcultoPosicion(.Columns("TipoMotor"), True, colIndex)
             Ayudante.Grilla.OcultoPosicion(.Columns("MarcaMotor"), True, colIndex)
 
-            Ayudante.Grilla.FormatearColumna(.Columns(EmbarcacionMotor.Columnas.MarcaMotor.ToString), "Marca Motor", colIndex, 150, HAlign.Default, False, "", "", UltraWinGrid.Activation.ActivateOnly, " ")
-            Ayudante.Grilla.FormatearColumna(.Columns(EmbarcacionMotor.Columnas.Modelo.ToString), "Modelo Motor", colIndex, 100, HAlign.Default, False, "", "", UltraWinGrid.Activation.ActivateOnly, " ")
-            Ayudante.Grilla.FormatearColumna(.Columns(EmbarcacionMotor.Columnas.Potencia.ToString), "Potencia", colIndex, 40, HAlign.Center, False, "", "", UltraWinGrid.Activation.ActivateOnly, " ")
-            Ayudante.Grilla.FormatearColumna(.Columns(EmbarcacionMotor.Columnas.NumeroSerie.ToString), "Nro. Serie Motor", colIndex, 130, HAlign.Default, False, "", "", UltraWinGrid.Activation.ActivateOnly, " ")
+            Ayudante.Grilla.FormatearColumna(.Columns(EmbarcacionMotor.Columnas.NombreMarcaMotor.ToString), "Marca Motor", colIndex, 150, HAlign.Default, False, "", "", UltraWinGrid.Activation.ActivateOnly, " ")
+            Ayudante.Grilla.FormatearColumna(.Columns(EmbarcacionMotor.Columnas.NombreModeloMotor.ToString), "Modelo Motor", colIndex, 100, HAlign.Default, False, "", "", UltraWinGrid.Activation.ActivateOnly, " ")
+            Ayudante.Grilla.FormatearColumna(.Columns(EmbarcacionMotor.Columnas.PotenciaMotor.ToString), "Potencia", colIndex, 40, HAlign.Center, False, "", "", UltraWinGrid.Activation.ActivateOnly, " ")
+            Ayudante.Grilla.FormatearColumna(.Columns(EmbarcacionMotor.Columnas.NumeroSerieMotor.ToString), "Nro. Serie Motor", colIndex, 130, HAlign.Default, False, "", "", UltraWinGrid.Activation.ActivateOnly, " ")
             Ayudante.Grilla.FormatearColumna(.Columns(EmbarcacionMotor.Columnas.Principal.ToString), "Principal", colIndex, 60, HAlign.Default, False, "", "", UltraWinGrid.Activation.ActivateOnly, " ")
-            Ayudante.Grilla.FormatearColumna(.Columns(TipoMotor.Columnas.Tipo.ToString), "Tipo", colIndex, 110, HAlign.Default, False, "", "", UltraWinGrid.Activation.ActivateOnly, " ")
+            Ayudante.Grilla.FormatearColumna(.Columns(TipoMotor.Columnas.NombreTipoMotor.ToString), "Tipo", colIndex, 110, HAlign.Default, False, "", "", UltraWinGrid.Activation.ActivateOnly, " ")
             Ayudante.Grilla.FormatearColumna(.Columns("DescripcionTipoCombustible"), "Comb.", colIndex, 60, HAlign.Default, False, "", "", UltraWinGrid.Activation.ActivateOnly, " ")
             Ayudante.Grilla.FormatearColumna(.Columns(EmbarcacionMotor.Columnas.Anio.ToString), "Año", colIndex, 70, HAlign.Center, False, "", "", UltraWinGrid.Activation.ActivateOnly, " ")
         End With
@@ -309,9 +309,9 @@ Partial Public Class EmbarcacionesDetalle
             .Columns(Cama.Columnas.Posicion.ToString).Width = 50
             .Columns(Cama.Columnas.Posicion.ToString).CellAppearance.TextHAlign = HAlign.Center
 
-            .Columns(Cama.Columnas.Metros.ToString).Header.Caption = "m3"
-            .Columns(Cama.Columnas.Metros.ToString).Width = 50
-            .Columns(Cama.Columnas.Metros.ToString).CellAppearance.TextHAlign = HAlign.Center
+            .Columns(Cama.Columnas.M3.ToString).Header.Caption = "m3"
+            .Columns(Cama.Columnas.M3.ToString).Width = 50
+            .Columns(Cama.Columnas.M3.ToString).CellAppearance.TextHAlign = HAlign.Center
 
             .Columns(Cama.Columnas.Sector.ToString).Width = 100
         End With

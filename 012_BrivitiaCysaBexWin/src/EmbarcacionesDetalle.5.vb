@@ -181,13 +181,13 @@ Partial Public Class EmbarcacionesDetalle
         End If
         ' The default flag is read before Delete, because the row is gone afterwards. Passing
         ' False deletes without asking for confirmation.
-        Dim MotorPredetermnadoEliminado As Boolean = DirectCast(Me.dgvMotores.Selected.Rows(0).Cells(EmbarcacionMotor.Columnas.Predeterminado.ToString).Value, Boolean)
+        Dim MotorPredetermnadoEliminado As Boolean = DirectCast(Me.dgvMotores.Selected.Rows(0).Cells(EmbarcacionMotor.Columnas.Principal.ToString).Value, Boolean)
         Me.dgvMotores.Selected.Rows(0).Delete(False) 'ELIMINADO EN LA COLECCION
 
         ' If the default engine was removed and engines remain, the first one becomes the default.
         ' Deleting the last engine leaves no default.
         If MotorPredetermnadoEliminado AndAlso Me.dgvMotores.Rows.Count > 0 Then 'PASAR EL PREDETERMINADO AL PRIMERO DE LA COLECCION
-            Me.dgvMotores.Rows(0).Cells(EmbarcacionMotor.Columnas.Predeterminado.ToString).Value = True
+            Me.dgvMotores.Rows(0).Cells(EmbarcacionMotor.Columnas.Principal.ToString).Value = True
         End If
 
     End Sub

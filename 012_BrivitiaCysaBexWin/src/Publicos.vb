@@ -9,6 +9,13 @@ Imports System.Net
 ''' </summary>
 Public Class Publicos
 
+    ''' <summary>The local folder under which the Brivitia folder lies.</summary>
+    Public Shared ReadOnly Property DriverBase As String
+        Get
+            Return Brivitia.Entidades.Publicos.DriverBase
+        End Get
+    End Property
+
 #Region "Recupero SMTP, Luego moverlo cuando exista un Modulo Comprobadores"
 
 

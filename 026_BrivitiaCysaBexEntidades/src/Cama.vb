@@ -50,6 +50,7 @@ Public Class Cama
         EsMamaSanta
         LimiteCredito
         TasaMunicipal
+        Sector
     End Enum
 
     Public Enum Estados

@@ -84,6 +84,17 @@ Public Class TablaSimple(Of T As {Entidad, New})
         Return EjecutaConConexion(Function() New SqlServer.Comunes(da).GetCodigoMaximo(_columnaId, _tabla))
     End Function
 
+    ''' <summary>Inserts the entity in a transaction of its own; an entity without id takes the highest one plus one.</summary>
+    Public Overrides Sub Insertar(ByVal entidad As Entidad)
+        EjecutaConTransaccion(Sub()
+                                  Dim id As PropertyInfo = GetType(T).GetProperty(_columnaId, BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase)
+                                  If id IsNot Nothing AndAlso CLng(id.GetValue(entidad, Nothing)) = 0 Then
+                                      id.SetValue(entidad, Convert.ChangeType(New SqlServer.Comunes(da).GetCodigoMaximo(_columnaId, _tabla) + 1, id.PropertyType), Nothing)
+                                  End If
+                                  _Insertar(CType(entidad, T))
+                              End Sub)
+    End Sub
+
     ''' <summary>Inserts the entity, each column of the table from the property of its name, on the caller's connection.</summary>
     Public Sub _Insertar(ByVal entidad As T)
         Dim columnas As New List(Of String)
