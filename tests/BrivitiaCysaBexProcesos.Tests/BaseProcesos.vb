@@ -17,16 +17,18 @@ Public Class BaseProcesos
     End Sub
 
     ''' <summary>
-    ''' A client with a share, holder of a boat in a rack, saved as the client and boat screens save them; datos fills in
+    ''' A client with a share, holder of a rack and of the boat in it, saved as the client and boat screens save them; datos fills in
     ''' what a job reads of the client before it is saved.
     ''' </summary>
     Public Shared Function NuevaEmbarcacion(ByVal nombre As String, Optional ByVal datos As Action(Of Brivitia.CysaBex.Entidades.Cliente) = Nothing) As Brivitia.CysaBex.Entidades.Embarcacion
         Dim cliente = BrivitiaCysaBexProcesos.Tests.Datos.NuevoCliente(nombre)
         cliente.Acciones.Add(New Brivitia.CysaBex.Entidades.AccionCliente With {.IdAccion = BrivitiaCysaBexProcesos.Tests.Datos.NuevaAccion().IdAccion,
                                                                               .Tipo = Brivitia.CysaBex.Entidades.AccionCliente.TipoCliente.T.ToString})
+        Dim cama = BrivitiaCysaBexProcesos.Tests.Datos.NuevaCama("N1")
+        cliente.Camas.Add(New Brivitia.CysaBex.Entidades.CamaCliente With {.IdCama = cama.IdCama, .Tipo = Brivitia.CysaBex.Entidades.CamaCliente.TipoCliente.TITULAR.ToString, .Cargos = True})
         If datos IsNot Nothing Then datos(cliente)
         Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(cliente)
-        Dim emb = BrivitiaCysaBexProcesos.Tests.Datos.NuevaEmbarcacion("Barco de " & nombre, cliente, BrivitiaCysaBexProcesos.Tests.Datos.NuevaCama("N1"))
+        Dim emb = BrivitiaCysaBexProcesos.Tests.Datos.NuevaEmbarcacion("Barco de " & nombre, cliente, cama)
         emb.FechaVtoPoliza = Today.AddDays(200)
         emb.FechaVtoElemSeguridad = Today.AddDays(200)
         Call New Brivitia.CysaBex.Cliente.Embarcaciones().Insertar(emb)

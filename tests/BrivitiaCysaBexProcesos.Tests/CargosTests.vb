@@ -13,7 +13,7 @@ Public Class CargosTests
         Dim adicional As New AdicionalLiquidacion With {.IdAdicionalLiquidacion = adicionales.GetCodigoMaximo() + 1, .NombreAdicionalLiquidacion = "Luz",
                                                         .Monto = 150D, .Activo = True, .ModificaImporte = True, .ModificaCantidad = True, .CantidadMeses = 1}
         adicionales.Insertar(adicional)
-        Dim marcada = Datos.NuevaCama("AD"), otra = Datos.NuevaCama("AD")
+        Dim marcada = BaseProcesos.NuevaEmbarcacion("Adicional A").Cama, otra = BaseProcesos.NuevaEmbarcacion("Adicional B").Cama
         For Each cama In {marcada, otra}
             Call New Brivitia.CysaBex.Reglas.AdicionalesCamas().Insertar(New AdicionalCama With {.IdCama = cama.IdCama, .IdAdicionalLiquidacion = adicional.IdAdicionalLiquidacion,
                                                                                                   .Monto = 100D, .Cantidad = 1D})

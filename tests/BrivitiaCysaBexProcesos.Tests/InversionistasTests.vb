@@ -154,4 +154,27 @@ Public Class InversionistasTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub LaLiquidacionDeExpensasPorCamaSeGeneraYSeEliminaDesdeLaPantalla()
+        BaseProcesos.NuevaEmbarcacion("Por cama " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        Dim liquidaciones As New Brivitia.CysaBex.Cliente.Liquidaciones()
+        Dim anterior = liquidaciones.GetUltimoPeriodoLiquidacion(Nothing)
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("GeneracionLiquidacionPorCama")
+            Dim periodo = Integer.Parse(Ctl(Of DateTimePicker)(pantalla, "dtpPeriodo").Value.ToString("yyyyMM"))
+            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbGeneracion").PerformClick()
+            Application.DoEvents()
+            Assert.Equal(periodo, liquidaciones.GetUltimoPeriodoLiquidacion(Nothing))
+            Assert.True(periodo > anterior)
+
+            Ctl(Of RadioButton)(pantalla, "rbLiquidado").Checked = True
+            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbEliminarLiquidacion").PerformClick()
+            Application.DoEvents()
+            Assert.Contains(mensajes.Textos, Function(t) t.Contains("eliminación se realizó"))
+        End Using
+        Assert.Equal(anterior, liquidaciones.GetUltimoPeriodoLiquidacion(Nothing))
+    End Sub
+
 End Class
