@@ -2,7 +2,7 @@ Imports Brivitia.CysaBex.Entidades
 Imports Brivitia.CysaBex.Win
 
 ''' <summary>
-''' The menu command that mails the document-expiry notices, run as BasePrincipal2 runs a menu row's IComandoMenu,
+''' The menu command that mails the document-expiry notices, clicked in BasePrincipal2's menu (which runs a row's IComandoMenu),
 ''' against the local mail server of .ci/mail.sh on 127.0.0.1:25: postfix delivers root@localhost to /var/mail/root, or,
 ''' where postfix hands local mail to dovecot (mailbox_transport lmtp), the tests' mailbox pruebas@localhost to its Maildir.
 ''' </summary>
@@ -16,6 +16,10 @@ Public Class EnvioMasivoTests
         postconf.WaitForExit()
         If transporte.StartsWith("lmtp") Then Return New KeyValuePair(Of String, String)("pruebas@localhost", "/var/mail/brivitia/pruebas/Maildir")
         Return New KeyValuePair(Of String, String)("root@localhost", "/var/mail/root")
+    End Function
+
+    Private Shared Function Controles(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(h) {h}.Concat(Controles(h)))
     End Function
 
     <Fact>
@@ -36,8 +40,18 @@ Public Class EnvioMasivoTests
                                                   c.FechaVtoCarnet = Today.AddDays(10)
                                               End Sub)
 
-        Dim comando As Brivitia.Win.IComandoMenu = New CmdEnvioMasivoDocumentosAVencer()
-        comando.Ejecutar(Nothing, "CysaBex.CmdEnvioMasivoDocumentosAVencer")
+        ' The shipped user logs in and clicks the menu row, which BasePrincipal2 runs as a menu command.
+        EntrarAlPedirLogin()
+        Using mensajes As New Mensajes(), principal As New BasePrincipal2()
+            principal.Show()
+            Application.DoEvents()
+            Dim menu = Controles(principal).OfType(Of MenuStrip)().Single()
+            Dim administracion = menu.Items.OfType(Of ToolStripMenuItem)().Single(Function(i) i.Text = "Administración")
+            administracion.DropDownItems.OfType(Of ToolStripMenuItem)().Single(Function(i) i.Name = "CysaBex.CmdEnvioMasivoDocumentosAVencer").PerformClick()
+            Application.DoEvents()
+            Assert.Empty(mensajes.Textos)
+            Assert.Empty(principal.MdiChildren)
+        End Using
 
         Dim correo As String = Nothing
         For i As Integer = 1 To 40

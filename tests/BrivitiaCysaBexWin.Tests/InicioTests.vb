@@ -9,16 +9,7 @@ Public Class InicioTests
 
     <Fact>
     Public Sub ElUsuarioEntregadoEntraYUnaFilaDelMenuAbreSuPantalla()
-        Dim reloj As New Timer With {.Interval = 100}
-        AddHandler reloj.Tick, Sub()
-                                   Dim login = Application.OpenForms.OfType(Of Brivitia.Win.BaseLogin)().FirstOrDefault()
-                                   If login Is Nothing Then Return
-                                   reloj.Stop()
-                                   login.txtUsuario.Text = "admin"
-                                   login.txtPwd.Text = "admin"
-                                   CType(login.AcceptButton, IButtonControl).PerformClick()
-                               End Sub
-        reloj.Start()
+        EntrarAlPedirLogin()
 
         Using mensajes As New Mensajes(), principal As New BasePrincipal2()
             principal.Show()
