@@ -58,6 +58,7 @@ CREATE TABLE CategoriasAcciones (IdCategoriaAccion int NULL, NombreCategoriaAcci
 CREATE TABLE TiposSociedades (IdTipoSociedad int NULL, NombreTipoSociedad varchar(200) NULL);
 CREATE TABLE TiposTimoneles (IdTipoTimonel int NULL, NombreTipoTimonel varchar(200) NULL);
 CREATE TABLE Tarjetas (IdTarjeta int NULL, NombreTarjeta varchar(200) NULL);
+CREATE TABLE TiposDeExension (IdTipoDeExension smallint NULL, NombreTipoDeExension varchar(200) NULL);
 CREATE TABLE Intereses (IdInteres int NULL, NombreInteres varchar(200) NULL, Porcentaje decimal(18,4) NULL);
 CREATE TABLE AreasComunes (IdAreaComun varchar(200) NULL, NombreAreaComun varchar(200) NULL, IdNave smallint NULL, Nave bit NOT NULL DEFAULT 0);
 CREATE TABLE Documentos (idDocumento int NULL, Nombre varchar(200) NULL, Grupo varchar(200) NULL, Version decimal(18,4) NULL, Documento varbinary(max) NULL);
@@ -216,6 +217,11 @@ INSERT INTO Productos (IdProducto, NombreProducto, Alicuota) VALUES ('EXPENSAS_S
 INSERT INTO Productos (IdProducto, NombreProducto, Alicuota) VALUES ('GTOS_ADMIN_EXPENSAS_SECO', 'Gastos administrativos', 21);
 INSERT INTO Productos (IdProducto, NombreProducto, Alicuota) VALUES ('UTI_AMARRE', 'Alquiler de amarre', 21);
 INSERT INTO Productos (IdProducto, NombreProducto, Alicuota) VALUES ('LIQUIDO', 'Líquido a inversionistas', 0);
+
+-- Parameters the client and boat screens read at load.
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'MODULOCONTABILIDAD', 'Módulo de contabilidad', 'False');
+UPDATE Sucursales SET IdLocalidad = 1 WHERE IdSucursal = 1;
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CODIGOPOSTALCLIENTEDEFAULT', 'Localidad de los clientes nuevos', '1');
 
 -- Menu rows of the CysaBex program (012): one per screen that nothing else opens, under the main window's
 -- ribbon tabs (the Id of a top row is the key of a tab its designer holds), granted to the role ADMIN.

@@ -1,6 +1,14 @@
 Public Class Localidades
     Inherits Brivitia.Reglas.Localidades
 
+    ''' <summary>The locality, with the name of its province (an empty one when the id does not exist).</summary>
+    Public Overloads Function GetUna(ByVal idLocalidad As Integer) As Brivitia.Entidades.Localidad
+        Dim o As Brivitia.Entidades.Localidad = MyBase.GetUna(idLocalidad)
+        Dim dt As DataTable = EjecutaConConexion(Function() Brivitia.SqlServer.ConsultarConParametros(da, "SELECT NombreProvincia FROM Provincias WHERE IdProvincia = @provincia", "@provincia", o.IdProvincia))
+        o.NombreProvincia = If(dt.Rows.Count = 0, "", dt.Rows(0)(0).ToString)
+        Return o
+    End Function
+
     ''' <summary>
     ''' Only a lookup that throws counts as not found and creates the locality with the given id
     ''' and name. If the base returns Nothing without throwing, nothing is inserted and Nothing

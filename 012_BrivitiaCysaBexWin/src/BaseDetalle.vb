@@ -259,7 +259,9 @@ Public Class BaseDetalle
                     ' Updates reach the entity on every property change, so _entidad already holds
                     ' the edits when Aceptar runs. Adding a second binding to the same control
                     ' property throws, and that error is caught below, so bind once per form.
-                    control.DataBindings.Add(New Binding(_contBindeos.BindearPropiedadControl, dataSource, _contBindeos.BindearPropiedadEntidad, True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged, Nothing))
+                    ' FormattingEnabled is set again because Mono's constructor drops it: without it, a value the
+                    ' control can't take (an unset date in a date picker) throws instead of leaving the control as it is.
+                    control.DataBindings.Add(New Binding(_contBindeos.BindearPropiedadControl, dataSource, _contBindeos.BindearPropiedadEntidad, True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged, Nothing) With {.FormattingEnabled = True})
                 End If
             End If
         Catch ex As Exception
@@ -287,9 +289,9 @@ Public Class BaseDetalle
                         ' A missing key throws, and the message box below is titled with the full
                         ' dotted name.
                         dataSource = dataSources(npropertyEntidad(0))
-                        control.DataBindings.Add(New Binding(_contBindeos.BindearPropiedadControl, dataSource, npropertyEntidad(1), True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged, Nothing))
+                        control.DataBindings.Add(New Binding(_contBindeos.BindearPropiedadControl, dataSource, npropertyEntidad(1), True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged, Nothing) With {.FormattingEnabled = True})
                     Else
-                        control.DataBindings.Add(New Binding(_contBindeos.BindearPropiedadControl, dataSource, _contBindeos.BindearPropiedadEntidad, True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged, Nothing))
+                        control.DataBindings.Add(New Binding(_contBindeos.BindearPropiedadControl, dataSource, _contBindeos.BindearPropiedadEntidad, True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged, Nothing) With {.FormattingEnabled = True})
                     End If
                 End If
             End If

@@ -175,12 +175,12 @@ Public Class ClientesABM
         Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.NivelAutorizacion.ToString()), "Nivel Autorizacion", pos, 85, HAlign.Center)
 
         Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns(Entidades.Cliente.Columnas.IdCuentaContable.ToString()), "Cuenta", pos, 90)
-        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns("NombreCuenta"), "Nombre Cuenta", pos, 200)
+        Brivitia.Win.Ayudante.Grilla.FormatearColumna(band.Columns("NombreCuentaContable"), "Nombre Cuenta", pos, 200)
         ' Without the accounting module, the account columns are still positioned and formatted
         ' above but stay hidden. They remain in the data.
         If Not Publicos.TieneModuloContabilidad Then
             band.Columns(Entidades.Cliente.Columnas.IdCuentaContable.ToString()).Hidden = True
-            band.Columns("NombreCuenta").Hidden = True
+            band.Columns("NombreCuentaContable").Hidden = True
         End If
 
     End Sub

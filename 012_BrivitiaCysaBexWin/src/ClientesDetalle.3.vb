@@ -137,7 +137,7 @@ Partial Public Class ClientesDetalle
             ' IdAccion.
             dr.IdAccion = Long.Parse(fila.Cells(AccionCliente.Columnas.IdAccion.ToString).Value.ToString())
             dr.IdCliente = DirectCast(_entidad, Entidades.Cliente).IdCliente
-            dr.Tipo = fila.Cells(AccionCliente.Columnas.TipoAccion.ToString).Value.ToString()
+            dr.Tipo = fila.Cells(AccionCliente.Columnas.Tipo.ToString).Value.ToString()
             acciones.Add(dr)
 
         Next

@@ -72,8 +72,8 @@ Partial Public Class ClientesDetalle
         b.Columns("NombreTipo").Header.Caption = "Tipo"
         b.Columns("NombreTipo").Width = 100
 
-        b.Columns(Accion.Columnas.Pies.ToString).Header.Caption = "Pies"
-        b.Columns(Accion.Columnas.Pies.ToString).Width = 70
+        b.Columns("NombreCategoriaAccion").Header.Caption = "Pies"
+        b.Columns("NombreCategoriaAccion").Width = 70
 
         ' Only these four keys stay visible. Any other column is hidden, even if it got a caption
         ' above.
@@ -303,7 +303,7 @@ Partial Public Class ClientesDetalle
         Try
             ' Changes raised while the combo has no data source, or has no selection, are ignored.
             If cboCobrador.SelectedIndex <> -1 AndAlso cboCobrador.DataSource IsNot Nothing Then
-                Dim Empleado As Empleado = CType(cboCobrador.SelectedItem, Empleado)
+                Dim Empleado As Empleado = New Brivitia.Reglas.Empleados().GetUno(CInt(cboCobrador.SelectedValue))
                 If Empleado.DebitoTarjeta Then
                     cmbTarTarjeta.SelectedValue = Empleado.IdTarjeta
                 Else

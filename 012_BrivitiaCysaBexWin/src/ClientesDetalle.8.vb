@@ -147,6 +147,8 @@ Partial Public Class ClientesDetalle
                 ' Seleccionar si sólo hay un elemento
                 If cmbCategorias.Items.Count = 1 Then
                     cmbCategorias.SelectedIndex = 0
+                    ' The change handler is skipped while loading: the category's visibility is set here, as an existing client's is.
+                    EstablecerVisibilidadPorCategorias()
                 End If
                 If cboCobrador.Items.Count = 1 Then
                     cboCobrador.SelectedIndex = 0

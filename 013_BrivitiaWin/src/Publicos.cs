@@ -162,11 +162,15 @@ namespace Brivitia.Win
         }
 
         /// <summary>
-        /// Fills cmb with the fiscal categories (value: IdCategoriaFiscal, text: NombreCategoriaFiscal), none selected.
+        /// Fills cmb with the fiscal categories as entities (value: IdCategoriaFiscal, text: NombreCategoriaFiscal), none selected.
         /// </summary>
         public void CargaComboCategoriasFiscales(Brivitia.Controles.ComboBox cmb)
         {
-            CargaComboTabla(cmb, "CategoriasFiscales", "IdCategoriaFiscal", "NombreCategoriaFiscal");
+            cmb.DataSource = null;
+            cmb.DisplayMember = "NombreCategoriaFiscal";
+            cmb.ValueMember = "IdCategoriaFiscal";
+            cmb.DataSource = new Brivitia.Reglas.CategoriasFiscales().GetTodos();
+            cmb.SelectedIndex = -1;
         }
 
         /// <summary>

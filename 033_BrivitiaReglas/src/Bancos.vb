@@ -27,6 +27,10 @@ Public Class Bancos
                                                                  Function() New Banco, AccionesSiNoExisteRegistro.Vacio, Nothing))
     End Function
 
+    Public Overrides Function GetAll() As DataTable
+        Return EjecutaConConexion(Function() da.GetDataTable("SELECT * FROM Bancos ORDER BY NombreBanco"))
+    End Function
+
     Public Function GetFiltradoPorNombre(ByVal nombre As String) As DataTable
         Return EjecutaConConexion(Function() SqlServer.ConsultarConParametros(da, "SELECT * FROM Bancos WHERE NombreBanco LIKE @nombre", "@nombre", "%" & nombre & "%"))
     End Function

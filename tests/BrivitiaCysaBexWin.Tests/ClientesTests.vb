@@ -1,0 +1,45 @@
+Imports Brivitia.CysaBex.Win
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>
+''' The client record as the client list opens it: a new client with a share is saved and listed.
+''' </summary>
+<Collection("cysabexwin_win")>
+Public Class ClientesTests
+
+    <Fact>
+    Public Sub UnClienteNuevoConSuAccionSeGrabaYApareceEnLaLista()
+        Consultar("DELETE FROM Acciones WHERE IdAccion = 610; INSERT INTO Acciones (IdAccion, CodigoAccion, IdCategoriaAccion, SeUtilizaEnCargos) VALUES (610, '610', 1, 1)")
+        Consultar("DELETE FROM CondicionesGanancias WHERE IdCondicionGanancias = 20; INSERT INTO CondicionesGanancias (IdCondicionGanancias, NombreCondicionGanancias, Activo) VALUES (20, 'Exento', 1)")
+        Consultar("DELETE FROM CondicionesIngresosBrutos WHERE IdCondicionIngresosBrutos = 21; INSERT INTO CondicionesIngresosBrutos (IdCondicionIngresosBrutos, NombreCondicionIngresosBrutos, Activo) VALUES (21, 'Exento', 1)")
+        Using mensajes As New Mensajes(), abm = Abrir(Of ClientesABM)("ClientesABM")
+            AlAbrir(Of ClientesDetalle)(Sub(det)
+                                            Ctl(Of Control)(det, "txtNombre").Text = "Perez Juan"
+                                            Ctl(Of Control)(det, "txtNroDoc").Text = "20111222"
+                                            Ctl(Of Control)(det, "txtDireccion").Text = "Mitre 100"
+                                            Ctl(Of Control)(det, "txtNivelAutorizacion").Text = "1"
+                                            Ctl(Of ComboBox)(det, "cmbNacionalidad").SelectedIndex = 0
+                                            Ctl(Of ComboBox)(det, "cmbEstadoCivil").SelectedIndex = 0
+                                            AlAbrir(Of AccionesDLG)(Sub(dlg)
+                                                                        Dim accion = Ctl(Of Brivitia.Controles.Buscador)(dlg, "bscAccion")
+                                                                        accion.Text = "610"
+                                                                        accion.PresionarBoton()
+                                                                        Ctl(Of ComboBox)(dlg, "cmbTipo").SelectedIndex = 0
+                                                                        Ctl(Of Button)(dlg, "btnAceptar").PerformClick()
+                                                                    End Sub)
+                                            Ctl(Of ToolStrip)(det, "tspMenuAcciones").Items("tsbAgregarAccion").PerformClick()
+                                            Ctl(Of Control)(det, "txtIngresosBrutos").Text = "0211112223"
+                                            Ctl(Of ComboBox)(det, "cmbCondicionGanancias").SelectedValue = 20S
+                                            Ctl(Of ComboBox)(det, "cmbCondicionIngresosBrutos").SelectedValue = 21S
+                                            Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                                        End Sub)
+            Ctl(Of ToolStrip)(abm, "tstBarra").Items("tsbNuevo").PerformClick()
+            Dim cliente = Consultar("SELECT IdCliente, NroDocCliente, IdLocalidad FROM Clientes WHERE NombreCliente = 'Perez Juan'")
+            Assert.Equal(20111222L, CLng(cliente.Rows(0)("NroDocCliente")))
+            Assert.Equal(1L, CLng(cliente.Rows(0)("IdLocalidad")))
+            Assert.Equal("T", Consultar("SELECT Tipo FROM AccionesClientes WHERE IdAccion = 610 AND IdCliente = " & cliente.Rows(0)("IdCliente").ToString()).Rows(0)(0).ToString())
+            Assert.Contains("Perez Juan", Ctl(Of UltraGrid)(abm, "dgvDatos").Rows.Cast(Of UltraGridRow)().Select(Function(r) r.Cells("NombreCliente").Value.ToString()))
+        End Using
+    End Sub
+
+End Class
