@@ -21,7 +21,7 @@ case "${1:-}" in
 esac
 bash .ci/setup.sh || exit 1
 bash .ci/postgres.sh || exit 1
-if [ "$1" = correos ] || [ "$1" = dominios ]; then bash .ci/mail.sh || exit 1; fi
+if [ "$1" = correos ] || [ "$1" = dominios ] || [ "$1" = cysabex ]; then bash .ci/mail.sh || exit 1; fi
 [ -f "bin/Release/$exe" ] || dotnet build Brivitia.sln -c Release -v q -nologo || exit 1
 if ! PGPASSWORD=postgres psql -h 127.0.0.1 -U postgres -lqt | cut -d'|' -f1 | grep -qw "$db"; then
   mono bin/Release/SqlServerStandIn.exe createdb "$db" $scripts || exit 1

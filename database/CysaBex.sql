@@ -44,7 +44,9 @@ CREATE TABLE Nacionalidades (IdNacionalidad int NULL, NombreNacionalidad varchar
 CREATE TABLE Destinos (IdDestino int NULL, NombreDestino varchar(200) NULL, EsLibre bit NOT NULL DEFAULT 0);
 CREATE TABLE CategoriasCamas (IdCategoriaCama int NULL, NombreCategoriaCama varchar(200) NULL, NombreCategoria varchar(200) NULL, ImporteAlquiler decimal(18,4) NULL, Color int NULL, Largo decimal(18,2) NULL, TasaMunicipal decimal(18,4) NULL);
 CREATE TABLE GruposCamas (IdGrupoCama int NULL, NombreGrupoCama varchar(200) NULL);
-CREATE TABLE Naves (IdNave smallint NULL, CodigoNave varchar(200) NULL, NombreNave varchar(200) NULL);
+CREATE TABLE Naves (IdNave smallint NULL, CodigoNave varchar(200) NULL, NombreNave varchar(200) NULL, IdTipoNave smallint NULL);
+CREATE TABLE TiposNaves (IdTipoNave smallint NULL, NombreTipoNave varchar(200) NULL);
+CREATE TABLE CategoriasImagenes (IdCategoria int NULL, IdTipoNave int NULL, Foto varbinary(max) NULL, FotoReverso varbinary(max) NULL, ColorFuente varchar(30) NULL, ColorFuenteVto varchar(30) NULL);
 CREATE TABLE MarcasEmbarcaciones (IdMarcaEmbarcacion int NULL, NombreMarcaEmbarcacion varchar(200) NULL);
 CREATE TABLE ModelosEmbarcaciones (IdModeloEmbarcacion int NULL, NombreModeloEmbarcacion varchar(200) NULL, IdMarcaEmbarcacion int NULL);
 CREATE TABLE MarcasMotores (IdMarcaMotor int NULL, NombreMarcaMotor varchar(200) NULL);
@@ -56,6 +58,7 @@ CREATE TABLE CategoriasAcciones (IdCategoriaAccion int NULL, NombreCategoriaAcci
 CREATE TABLE TiposSociedades (IdTipoSociedad int NULL, NombreTipoSociedad varchar(200) NULL);
 CREATE TABLE TiposTimoneles (IdTipoTimonel int NULL, NombreTipoTimonel varchar(200) NULL);
 CREATE TABLE Tarjetas (IdTarjeta int NULL, NombreTarjeta varchar(200) NULL);
+CREATE TABLE TiposDeExension (IdTipoDeExension smallint NULL, NombreTipoDeExension varchar(200) NULL);
 CREATE TABLE Intereses (IdInteres int NULL, NombreInteres varchar(200) NULL, Porcentaje decimal(18,4) NULL);
 CREATE TABLE AreasComunes (IdAreaComun varchar(200) NULL, NombreAreaComun varchar(200) NULL, IdNave smallint NULL, Nave bit NOT NULL DEFAULT 0);
 CREATE TABLE Documentos (idDocumento int NULL, Nombre varchar(200) NULL, Grupo varchar(200) NULL, Version decimal(18,4) NULL, Documento varbinary(max) NULL);
@@ -78,7 +81,7 @@ CREATE TABLE Productos (IdProducto varchar(40) NOT NULL PRIMARY KEY, NombreProdu
   EsObservacion bit NOT NULL DEFAULT 0, Kilos decimal(18,3) NOT NULL DEFAULT 0, IdMoneda int NULL);
 CREATE TABLE TiposComprobantes (IdTipoComprobante varchar(10) NOT NULL PRIMARY KEY, DescripcionAbrev varchar(30) NULL, UtilizaImpuestos bit NOT NULL DEFAULT 0,
   GrabaLibro bit NOT NULL DEFAULT 0, EsComercial bit NOT NULL DEFAULT 0, EsPreElectronico bit NOT NULL DEFAULT 0, LetrasHabilitadas varchar(10) NULL,
-  ActualizaCtaCte bit NOT NULL DEFAULT 0, EsAnticipo bit NOT NULL DEFAULT 0);
+  ActualizaCtaCte bit NOT NULL DEFAULT 0, EsAnticipo bit NOT NULL DEFAULT 0, EsRecibo bit NOT NULL DEFAULT 0);
 CREATE TABLE TiposImpuestos (IdTipoImpuesto varchar(20) NOT NULL PRIMARY KEY, NombreTipoImpuesto varchar(100) NOT NULL);
 CREATE TABLE Impresoras (IdImpresora int NOT NULL PRIMARY KEY, IdSucursal int NOT NULL, NombrePC varchar(100) NULL, IdTipoComprobante varchar(10) NOT NULL, CentroEmisor smallint NOT NULL);
 CREATE TABLE CajasNombres (IdCaja int NOT NULL PRIMARY KEY, NombreCaja varchar(100) NOT NULL);
@@ -214,6 +217,11 @@ INSERT INTO Productos (IdProducto, NombreProducto, Alicuota) VALUES ('EXPENSAS_S
 INSERT INTO Productos (IdProducto, NombreProducto, Alicuota) VALUES ('GTOS_ADMIN_EXPENSAS_SECO', 'Gastos administrativos', 21);
 INSERT INTO Productos (IdProducto, NombreProducto, Alicuota) VALUES ('UTI_AMARRE', 'Alquiler de amarre', 21);
 INSERT INTO Productos (IdProducto, NombreProducto, Alicuota) VALUES ('LIQUIDO', 'Líquido a inversionistas', 0);
+
+-- Parameters the client and boat screens read at load.
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'MODULOCONTABILIDAD', 'Módulo de contabilidad', 'False');
+UPDATE Sucursales SET IdLocalidad = 1 WHERE IdSucursal = 1;
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CODIGOPOSTALCLIENTEDEFAULT', 'Localidad de los clientes nuevos', '1');
 
 -- Menu rows of the CysaBex program (012): one per screen that nothing else opens, under the main window's
 -- ribbon tabs (the Id of a top row is the key of a tab its designer holds), granted to the role ADMIN.
@@ -440,3 +448,17 @@ INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'CysaBex.CRMTipos
 INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'CysaBex.ParametrosAplicacion');
 INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Clientes-ImprimirCredencial');
 INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Clientes-NivelAutorizacion');
+
+-- Columns that issue 22's jobs read and the tables above lack: the Banco Macro VAT condition of a tax category (the
+-- investors' beneficiaries file).
+ALTER TABLE CategoriasFiscales ADD IdCondicionIVAMacro int NULL;
+
+-- Menu rows of issue 22's jobs that the block above does not hold: the menu command that mails the document-expiry
+-- notices (CmdEnvioMasivoDocumentosAVencer, an IComandoMenu that BasePrincipal2 runs instead of showing it).
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('CysaBex.CmdEnvioMasivoDocumentosAVencer', 'Envío Masivo de Documentos a Vencer', 'Envío Masivo de Documentos a Vencer', 1, 0, 1, 1, 'Administracion', 112, 'Brivitia.CysaBex.Win', 'CmdEnvioMasivoDocumentosAVencer');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'CysaBex.CmdEnvioMasivoDocumentosAVencer');
+
+-- The voucher kinds' print layouts per letter (the charges' print reads RECUPERO/X; none is shipped, so the embedded
+-- layout is used).
+CREATE TABLE TiposComprobantesLetras (IdTipoComprobante varchar(10) NOT NULL, Letra varchar(1) NOT NULL, ArchivoAImprimir varchar(100) NULL, ArchivoAImprimirEmbebido bit NOT NULL DEFAULT 0);

@@ -23,6 +23,15 @@ namespace Brivitia.Win
             get { return Brivitia.Entidades.Publicos.CarpetaBrivitia + "LOGOEMPRESA.jpeg"; }
         }
 
+        /// <summary>
+        /// Which of a client's addresses the mails go to (a Brivitia.Entidades.Cliente.ConfiguracionMail name, stored as
+        /// the parameter ConfiguracionMail; by default CorreoElectronico).
+        /// </summary>
+        public static string ConfiguraciónMail
+        {
+            get { return new Brivitia.Reglas.Parametros().GetValorPD("ConfiguracionMail", Brivitia.Entidades.Cliente.ConfiguracionMail.CorreoElectronico.ToString()); }
+        }
+
         public static bool PasajeComprasIncluyeImpuestos
         {
             get { return Brivitia.Reglas.Publicos.PasajeComprasIncluyeImpuestos; }
@@ -162,11 +171,15 @@ namespace Brivitia.Win
         }
 
         /// <summary>
-        /// Fills cmb with the fiscal categories (value: IdCategoriaFiscal, text: NombreCategoriaFiscal), none selected.
+        /// Fills cmb with the fiscal categories as entities (value: IdCategoriaFiscal, text: NombreCategoriaFiscal), none selected.
         /// </summary>
         public void CargaComboCategoriasFiscales(Brivitia.Controles.ComboBox cmb)
         {
-            CargaComboTabla(cmb, "CategoriasFiscales", "IdCategoriaFiscal", "NombreCategoriaFiscal");
+            cmb.DataSource = null;
+            cmb.DisplayMember = "NombreCategoriaFiscal";
+            cmb.ValueMember = "IdCategoriaFiscal";
+            cmb.DataSource = new Brivitia.Reglas.CategoriasFiscales().GetTodos();
+            cmb.SelectedIndex = -1;
         }
 
         /// <summary>
