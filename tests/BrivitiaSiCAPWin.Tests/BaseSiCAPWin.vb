@@ -85,3 +85,24 @@ Public Module PantallaMenu
         Return hallados.OfType(Of T)().Single()
     End Function
 End Module
+
+''' <summary>Runs the action on the dialog of type T as soon as it shows (ShowDialog blocks the caller), then closes it.</summary>
+Public Class Dialogo(Of T As Form)
+    Implements IDisposable
+    Private ReadOnly _timer As New Timer With {.Interval = 100}
+
+    Public Sub New(ByVal accion As Action(Of T))
+        AddHandler _timer.Tick, Sub()
+                                    Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                                    If f Is Nothing Then Return
+                                    _timer.Stop()
+                                    accion(f)
+                                    If f.Visible Then f.Close()
+                                End Sub
+        _timer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _timer.Dispose()
+    End Sub
+End Class

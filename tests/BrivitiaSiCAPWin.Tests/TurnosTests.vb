@@ -8,27 +8,6 @@ Imports Infragistics.Win.UltraWinGrid
 <Collection("sicap_win")>
 Public Class TurnosTests
 
-    ''' <summary>Runs the action on the dialog of type T as soon as it shows (ShowDialog blocks the caller), then closes it.</summary>
-    Private Class Dialogo(Of T As Form)
-        Implements IDisposable
-        Private ReadOnly _timer As New Timer With {.Interval = 100}
-
-        Public Sub New(ByVal accion As Action(Of T))
-            AddHandler _timer.Tick, Sub()
-                                        Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
-                                        If f Is Nothing Then Return
-                                        _timer.Stop()
-                                        accion(f)
-                                        If f.Visible Then f.Close()
-                                    End Sub
-            _timer.Start()
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            _timer.Dispose()
-        End Sub
-    End Class
-
     Private Shared Function Slot(ByVal f As Form, ByVal horario As String) As UltraGridRow
         Return Ctl(Of UltraGrid)(f, "grdTurnos").Rows.Cast(Of UltraGridRow)().Single(Function(r) r.Cells("horarioGrabar").Value.ToString() = horario)
     End Function
