@@ -86,16 +86,18 @@ Public Module PantallaMenu
     End Function
 End Module
 
-''' <summary>Runs the action on the dialog of type T as soon as it shows (ShowDialog blocks the caller), then closes it.</summary>
+''' <summary>Runs the action on the dialog of type T as soon as it shows (ShowDialog blocks the caller), closes it, and disposes it at the end.</summary>
 Public Class Dialogo(Of T As Form)
     Implements IDisposable
     Private ReadOnly _timer As New Timer With {.Interval = 100}
+    Private _form As T
 
     Public Sub New(ByVal accion As Action(Of T))
         AddHandler _timer.Tick, Sub()
                                     Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
                                     If f Is Nothing Then Return
                                     _timer.Stop()
+                                    _form = f
                                     accion(f)
                                     If f.Visible Then f.Close()
                                 End Sub
@@ -104,5 +106,6 @@ Public Class Dialogo(Of T As Form)
 
     Public Sub Dispose() Implements IDisposable.Dispose
         _timer.Dispose()
+        If _form IsNot Nothing Then _form.Dispose()
     End Sub
 End Class
