@@ -32,6 +32,24 @@ Public Class LiquidacionTests
         Assert.Equal(80000D, CDec(SqlPrueba.Consultar("SELECT ExpensasInmueble FROM Expensas WHERE IdExpensa = " & idExpensa).Rows(0)(0)))
         Assert.Equal(7L, CLng(SqlPrueba.Consultar("SELECT IdCliente FROM CuentasCorrientes WHERE IdTipoComprobante = 'EXPENSA' AND NumeroComprobante = " & idExpensa).Rows(0)(0)))
 
+        ' The expense slips of the period: the lot's slip is listed and sent to the report viewer.
+        Using d As New Dialogos()
+            Dim f = PantallaMenu.Abrir(Of Form)("ImpresionExpensas")
+            Ctl(Of System.Windows.Forms.Button)(f, "btnConsultar").PerformClick()
+            Application.DoEvents()
+            Dim expensas = CType(Ctl(Of Infragistics.Win.UltraWinGrid.UltraGrid)(f, "ugDetalle").DataSource, DataTable)
+            Assert.True(expensas IsNot Nothing AndAlso expensas.Rows.Cast(Of DataRow)().Any(Function(r) CInt(r("IdInmueble")) = 70), String.Join(Environment.NewLine, d.Mensajes))
+            Ctl(Of ToolStrip)(f, "tstBarra").Items("tsbImpresion").PerformClick()
+            Application.DoEvents()
+            Dim visor = Application.OpenForms.OfType(Of Brivitia.Win.VisorReportes)().Last()
+            Dim informe = visor.rvReporte.LocalReport
+            Assert.Equal("Brivitia.SiCAP.Win.Expensas.rdlc", informe.ReportEmbeddedResource)
+            Assert.Equal(expensas.Rows.Count, CType(informe.DataSources("SistemaDataSet_Expensas").Value, DataTable).Rows.Count)
+            visor.Close()
+            visor.Dispose()
+            f.Close()
+        End Using
+
         Using d As New Dialogos()
             Dim f = PantallaMenu.Abrir(Of Form)("GeneracionLiquidacion")
             Ctl(Of RadioButton)(f, "rbLiquidado").Checked = True
