@@ -153,15 +153,16 @@ Public Class DocumentosEmpresasPersonas
 
     ''' <summary>
     ''' Rebuilds the comma list so only parsed Int64 values reach the SQL text. For example, "
-    ''' 12, -3 ,7" gives "12,-3,7". Trim is needed because AllowLeadingSign admits no spaces. An
-    ''' empty part, as in "1,,2", or a non-number throws FormatException, and a value outside
-    ''' Int64 throws OverflowException. Duplicates are kept.
+    ''' 12, -3 ,7" gives "12,-3,7". Trim is needed because AllowLeadingSign admits no spaces. The
+    ''' document screens send each id quoted ("'12','15'"), so the quotes around an id are dropped
+    ''' too. An empty part, as in "1,,2", or a non-number throws FormatException, and a value
+    ''' outside Int64 throws OverflowException. Duplicates are kept.
     ''' </summary>
     Private Shared Function ListaIdentificadores(valores As String) As String
         If String.IsNullOrWhiteSpace(valores) Then Return String.Empty
         Dim ids As New System.Collections.Generic.List(Of String)
         For Each parte As String In valores.Split(","c)
-            Dim id As Int64 = Int64.Parse(parte.Trim(), Globalization.NumberStyles.AllowLeadingSign, Globalization.CultureInfo.InvariantCulture)
+            Dim id As Int64 = Int64.Parse(parte.Trim().Trim("'"c).Trim(), Globalization.NumberStyles.AllowLeadingSign, Globalization.CultureInfo.InvariantCulture)
             ids.Add(id.ToString(Globalization.CultureInfo.InvariantCulture))
         Next
         Return String.Join(",", ids)
