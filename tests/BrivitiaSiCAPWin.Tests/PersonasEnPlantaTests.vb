@@ -9,7 +9,7 @@ Imports Infragistics.Win.UltraWinGrid
 Public Class PersonasEnPlantaTests
 
     ''' <summary>Answers the next file dialog of a screen (Mono's own) with the given path.</summary>
-    Private Shared Function GuardarComo(ByVal ruta As String) As Timer
+    Friend Shared Function GuardarComo(ByVal ruta As String) As Timer
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
