@@ -1,6 +1,7 @@
 ''' <summary>
 ''' An infraction charged to an owner on the infractions screen as the menu opens it: the owner and the infraction
-''' chosen through their searchers, one line added and the charge saved, to be billed with the next expenses.
+''' chosen through their searchers, one line added and the charge saved, to be billed with the next expenses; the
+''' infractions report lists the day's charge.
 ''' </summary>
 <Collection("sicap_win")>
 Public Class InfraccionesTests
@@ -32,6 +33,16 @@ Public Class InfraccionesTests
         Dim fila = SqlPrueba.Consultar("SELECT IdMovimientoInfraccion, ImporteTotal FROM MovimientosInfracciones WHERE idCliente = 9").Rows(0)
         Assert.Equal(250D, CDec(fila("ImporteTotal")))
         Assert.Equal(1, New Brivitia.SiCAP.Reglas.MovimientosInfracciones().GetParaLiquidacion(Date.Today.AddDays(-1), Date.Today.AddDays(1), 0, 9).Rows.Count)
+
+        Using d As New Dialogos()
+            Dim f = PantallaMenu.Abrir(Of Form)("InformesInfracciones")
+            Ctl(Of Button)(f, "btnConsultar").PerformClick()
+            Application.DoEvents()
+            Dim tabla = CType(Ctl(Of Infragistics.Win.UltraWinGrid.UltraGrid)(f, "ugDetalle").DataSource, DataTable)
+            f.Close()
+            Assert.True(tabla IsNot Nothing AndAlso tabla.Rows.Cast(Of DataRow)().Any(Function(r) r.ItemArray.Any(Function(v) v.ToString() = "Diaz Infractor")),
+                        String.Join(Environment.NewLine, d.Mensajes))
+        End Using
     End Sub
 
 End Class
