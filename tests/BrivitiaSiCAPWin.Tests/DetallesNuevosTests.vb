@@ -60,4 +60,57 @@ Public Class DetallesNuevosTests
         Assert.True(a.Activo)
     End Sub
 
+    <Fact>
+    Public Sub UnVehiculoNuevoConSuPropietarioSeGraba()
+        Using d As New Dialogos(), f As New VehiculosDetalle(New Vehiculo)
+            f.StateForm = Brivitia.Win.StateForm.Insertar
+            f.Show()
+            Application.DoEvents()
+            Ctl(Of TextBox)(f, "txtPatenteVehiculo").Text = "NUE777"
+            Ctl(Of ComboBox)(f, "cmbMarcaVehiculo").SelectedValue = 1
+            Ctl(Of ComboBox)(f, "cmbModeloVehiculo").SelectedValue = 1
+            Ctl(Of TextBox)(f, "txtColor").Text = "Verde"
+            Ctl(Of ComboBox)(f, "cmbTipoAcceso").SelectedValue = "PROPIETARIO"
+            Dim propietario = Ctl(Of Brivitia.Controles.Buscador2)(f, "bscCliente")
+            propietario.Text = "Perez"
+            propietario.PresionarBoton()
+            Application.DoEvents()
+            Ctl(Of Button)(f, "btnAceptar").PerformClick()
+            Application.DoEvents()
+            Assert.True(d.Mensajes.Contains("Se ingreso el registro."), String.Join(" | ", d.Mensajes))
+        End Using
+        Dim fila = SqlPrueba.Consultar("SELECT IdModeloVehiculo, IdCliente, Color, IdTipoAcceso FROM Vehiculos WHERE PatenteVehiculo = 'NUE777'").Rows(0)
+        Assert.Equal(1, CInt(fila("IdModeloVehiculo")))
+        Assert.Equal(7L, CLng(fila("IdCliente")))
+        Assert.Equal("Verde", fila("Color").ToString())
+        Assert.Equal("PROPIETARIO", fila("IdTipoAcceso").ToString())
+    End Sub
+
+    <Fact>
+    Public Sub UnaPersonaNuevaConTipoDeAccesoYProveedorSeGraba()
+        Using d As New Dialogos(), f As New PersonasDetalle(New Persona)
+            f.StateForm = Brivitia.Win.StateForm.Insertar
+            f.Show()
+            Application.DoEvents()
+            Ctl(Of ComboBox)(f, "cmbTipoDoc").SelectedValue = "DNI"
+            Ctl(Of TextBox)(f, "txtNroDoc").Text = "28000028"
+            Ctl(Of TextBox)(f, "txtNombre").Text = "Pablo Proveedor"
+            Ctl(Of TextBox)(f, "txtDireccion").Text = "Ruta 9 km 3"
+            Ctl(Of ComboBox)(f, "cmbLocalidad").SelectedValue = 1
+            Ctl(Of ComboBox)(f, "cmbTipoAcceso").SelectedValue = "CONTRATISTA"
+            Ctl(Of ComboBox)(f, "cmbAreasComunes").SelectedValue = "PLANTA"
+            Dim proveedor = Ctl(Of Brivitia.Controles.Buscador)(f, "bscProveedor")
+            proveedor.Text = "Proveedor"
+            proveedor.PresionarBoton()
+            Application.DoEvents()
+            Ctl(Of Button)(f, "btnAceptar").PerformClick()
+            Application.DoEvents()
+            Assert.True(d.Mensajes.Contains("Se ingreso el registro."), String.Join(" | ", d.Mensajes))
+        End Using
+        Dim p = New Brivitia.SiCAP.Reglas.Personas().GetUno("DNI", 28000028)
+        Assert.Equal("Pablo Proveedor", p.NombrePersona)
+        Assert.Equal("CONTRATISTA", p.IdTipoAcceso)
+        Assert.Equal(30111111118L, p.Proveedor.NroDocProveedor)
+    End Sub
+
 End Class
