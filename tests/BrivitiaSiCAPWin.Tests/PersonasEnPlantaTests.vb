@@ -3,7 +3,7 @@ Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
 ''' People inside the plant (Personas en planta, as the menu opens it): a contractor whose entry has no exit is listed,
-''' and the list exported to Excel holds the person's name.
+''' the list exported to Excel holds the person's name, and the control list it opens shows the person too.
 ''' </summary>
 <Collection("sicap_win")>
 Public Class PersonasEnPlantaTests
@@ -45,7 +45,15 @@ Public Class PersonasEnPlantaTests
             Using GuardarComo(xls)
                 exportar.DropDownItems("tsmiAExcel").PerformClick()
             End Using
+            Dim enControl As Boolean = False
+            Using New Dialogo(Of Brivitia.SiCAP.Win.ListadoDeControl)(Sub(c)
+                                                                        Dim tabla = TryCast(Ctl(Of UltraGrid)(c, "ugDetalle").DataSource, DataTable)
+                                                                        enControl = tabla IsNot Nothing AndAlso tabla.Rows.Cast(Of DataRow)().Any(Function(r) r.ItemArray.Any(Function(v) v.ToString() = "Adela Adentro"))
+                                                                    End Sub)
+                Ctl(Of ToolStrip)(f, "tstBarra").Items("tsbListadoDeControl").PerformClick()
+            End Using
             f.Close()
+            Assert.True(enControl, String.Join(" | ", d.Mensajes))
             Assert.True(File.Exists(xls), String.Join(" | ", d.Mensajes))
         End Using
         Using s = File.OpenRead(xls)
