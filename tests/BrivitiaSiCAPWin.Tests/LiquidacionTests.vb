@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The monthly expenses settlement as its screen runs it: the unsettled purchases of the period are listed, the
-''' generation bills each lot that pays expenses to its owner (an expense and the owner's account entry), and the
-''' deletion of the last settlement takes them back.
+''' generation bills each lot that pays expenses to its owner (an expense and the owner's account entry); the
+''' expenses report and the slips show it; the deletion of the last settlement takes them back.
 ''' </summary>
 <Collection("sicap_win")>
 Public Class LiquidacionTests
@@ -31,6 +31,17 @@ Public Class LiquidacionTests
         Dim idExpensa As Long = CLng(periodo & "0070")
         Assert.Equal(80000D, CDec(SqlPrueba.Consultar("SELECT ExpensasInmueble FROM Expensas WHERE IdExpensa = " & idExpensa).Rows(0)(0)))
         Assert.Equal(7L, CLng(SqlPrueba.Consultar("SELECT IdCliente FROM CuentasCorrientes WHERE IdTipoComprobante = 'EXPENSA' AND NumeroComprobante = " & idExpensa).Rows(0)(0)))
+
+        ' The expenses report of the last settlement lists the lot's expense.
+        Using d As New Dialogos()
+            Dim f = PantallaMenu.Abrir(Of Form)("InfExpensas")
+            Ctl(Of System.Windows.Forms.Button)(f, "btnConsultar").PerformClick()
+            Application.DoEvents()
+            Dim informe = TryCast(Ctl(Of Infragistics.Win.UltraWinGrid.UltraGrid)(f, "ugdDetalle").DataSource, DataTable)
+            f.Close()
+            Assert.True(informe IsNot Nothing AndAlso informe.Rows.Cast(Of DataRow)().Any(Function(r) r.ItemArray.Any(Function(v) v.ToString() = idExpensa.ToString())),
+                        String.Join(Environment.NewLine, d.Mensajes))
+        End Using
 
         ' The expense slips of the period: the lot's slip is listed and sent to the report viewer.
         Using d As New Dialogos()
