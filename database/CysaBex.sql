@@ -450,8 +450,11 @@ INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Clientes-Imprimi
 INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Clientes-NivelAutorizacion');
 
 -- Columns that issue 22's jobs read and the tables above lack: the Banco Macro VAT condition of a tax category (the
--- investors' beneficiaries file).
+-- investors' beneficiaries file); a client's second address line (the boats-in-storage report), with its audit and settlement copies.
 ALTER TABLE CategoriasFiscales ADD IdCondicionIVAMacro int NULL;
+ALTER TABLE Clientes ADD DireccionAdicional varchar(100) NULL;
+ALTER TABLE AuditoriaClientes ADD DireccionAdicional varchar(100) NULL;
+ALTER TABLE LiquidacionesClientes ADD DireccionAdicional varchar(100) NULL;
 
 -- Menu rows of issue 22's jobs that the block above does not hold: the menu command that mails the document-expiry
 -- notices (CmdEnvioMasivoDocumentosAVencer, an IComandoMenu that BasePrincipal2 runs instead of showing it).

@@ -234,11 +234,11 @@ Public Class InfEmbarcacionesEnGuarderia
         ' A Nothing row means nothing was selected, and the current filter stays as it is.
         If dr Is Nothing Then Exit Sub
 
-        Me.bscCodigoEmbarcacion.Text = dr.Cells(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.Codigo.ToString).Value.ToString
-        Me.bscNombreEmbarcacion.Text = dr.Cells(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.Nombre.ToString).Value.ToString
+        Me.bscCodigoEmbarcacion.Text = dr.Cells(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.CodigoEmbarcacion.ToString).Value.ToString
+        Me.bscNombreEmbarcacion.Text = dr.Cells(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.NombreEmbarcacion.ToString).Value.ToString
         ' The Id goes to Tag for the query, while Text keeps the visible code that the validation
         ' checks.
-        Me.bscCodigoEmbarcacion.Tag = dr.Cells(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.Id.ToString).Value.ToString
+        Me.bscCodigoEmbarcacion.Tag = dr.Cells(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.IdEmbarcacion.ToString).Value.ToString
         ' Both search boxes are disabled so the chosen boat cannot be edited by hand.
         Me.bscCodigoEmbarcacion.Enabled = False
         Me.bscNombreEmbarcacion.Enabled = False
@@ -248,8 +248,8 @@ Public Class InfEmbarcacionesEnGuarderia
     Private Sub CargarCliente(dr As DataGridViewRow)
         If dr Is Nothing Then Exit Sub
 
-        Me.bscCodigoCliente.Text = dr.Cells(Brivitia.CysaBex.Entidades.Cliente.Columnas.codigo.ToString).Value.ToString
-        Me.bscNombreCliente.Text = dr.Cells(Brivitia.CysaBex.Entidades.Cliente.Columnas.Nombre.ToString).Value.ToString
+        Me.bscCodigoCliente.Text = dr.Cells(Brivitia.CysaBex.Entidades.Cliente.Columnas.CodigoCliente.ToString).Value.ToString
+        Me.bscNombreCliente.Text = dr.Cells(Brivitia.CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString).Value.ToString
         Me.bscCodigoCliente.Tag = dr.Cells(Brivitia.CysaBex.Entidades.Cliente.Columnas.IdCliente.ToString).Value.ToString
         Me.bscCodigoCliente.Enabled = False
         Me.bscNombreCliente.Enabled = False

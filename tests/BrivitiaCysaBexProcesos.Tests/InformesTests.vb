@@ -55,6 +55,44 @@ Public Class InformesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ElInformeDeEmbarcacionesEnGuarderiaMuestraLaRecibidaConSuTitularYSeExportaAPdf()
+        Dim emb = BaseProcesos.NuevaEmbarcacion("Guarda " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        BaseCysaBex.Ejecutar("UPDATE Embarcaciones SET Situacion = 'ENGUARDERIA', FechaRecepcion = @p0 WHERE IdEmbarcacion = @p1", Today, emb.IdEmbarcacion)
+        Dim pdf = Path.Combine(Path.GetTempPath(), "cysabex22_guarderia.pdf")
+        File.Delete(pdf)
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("InfEmbarcacionesEnGuarderia")
+            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Application.DoEvents()
+
+            Dim datos = DirectCast(Ctl(Of UltraGrid)(pantalla, "ugDetalle").DataSource, DataSet)
+            Assert.Single(datos.Tables("Embarcaciones").Select("IdEmbarcacion = " & emb.IdEmbarcacion))
+            Dim titular = Assert.Single(datos.Tables("Clientes").Select("IdEmbarcacion = " & emb.IdEmbarcacion))
+            Assert.Equal(emb.Clientes.Single().Cliente.NombreCliente, titular("NombreCliente").ToString())
+
+            Using reloj = InversionistasTests.GuardarEn(pdf)
+                DirectCast(Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsddExportar"), ToolStripDropDownButton).DropDownItems("tsmiAPDF").PerformClick()
+            End Using
+            Assert.Equal("%PDF", File.ReadAllText(pdf).Substring(0, 4))
+            Assert.Empty(mensajes.Textos)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ElInformeDeEmbarcacionesYClientesMuestraLaEmbarcacionConSuTitular()
+        Dim emb = BaseProcesos.NuevaEmbarcacion("Listado " & Guid.NewGuid().ToString("N").Substring(0, 6))
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("InfEmbarcacionesYClientes")
+            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Application.DoEvents()
+
+            Dim filas = DirectCast(Ctl(Of UltraGrid)(pantalla, "ugDetalle").DataSource, DataTable).Select("NombreEmbarcacion = '" & emb.NombreEmbarcacion & "'")
+            Assert.Equal(emb.Clientes.Single().Cliente.NombreCliente, Assert.Single(filas)("NombreCliente").ToString())
+            Assert.Empty(mensajes.Textos)
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>

@@ -10,7 +10,7 @@ Imports Infragistics.Win.UltraWinGrid
 Public Class InversionistasTests
 
     ''' <summary>Answers the screen's next file dialogs (Mono's own), one path each, in order.</summary>
-    Private Shared Function GuardarEn(ParamArray rutas() As String) As Timer
+    Friend Shared Function GuardarEn(ParamArray rutas() As String) As Timer
         Dim pendientes As New Queue(Of String)(rutas)
         Dim reloj As New Timer With {.Interval = 100}
         AddHandler reloj.Tick, Sub()

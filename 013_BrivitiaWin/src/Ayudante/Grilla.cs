@@ -59,6 +59,18 @@ namespace Brivitia.Win.Ayudante
             }
         }
 
+        /// <summary>
+        /// The filter row on the columns of the first list; the columns of the second list get none.
+        /// </summary>
+        public static void AgregarFiltroEnLinea(UltraGrid grilla, string[] columnas, string[] sinFiltro)
+        {
+            AgregarFiltroEnLinea(grilla, columnas);
+            foreach (UltraGridColumn columna in grilla.DisplayLayout.Bands[0].Columns)
+            {
+                if (System.Array.IndexOf(sinFiltro, columna.Key) >= 0) columna.AllowRowFiltering = DefaultableBoolean.False;
+            }
+        }
+
         public static void AgregarFiltroEnLinea(UltraGrid grilla, string columna)
         {
             AgregarFiltroEnLinea(grilla, new string[] { columna });
