@@ -135,7 +135,7 @@ Partial Class InfReservas
         Me.tssInfo = New System.Windows.Forms.ToolStripStatusLabel()
         Me.tspBarra = New System.Windows.Forms.ToolStripProgressBar()
         Me.tssRegistros = New System.Windows.Forms.ToolStripStatusLabel()
-        Me.SistemaDataSet = New Brivitia.CysaBex.Win.SistemaDataSet()
+        Me.SistemaDataSet = New Brivitia.BrasaVel.Win.SistemaDataSet()
         Me.ClientesBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.tstBarra.SuspendLayout()
         CType(Me.ugDetalle, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -996,6 +996,6 @@ Partial Class InfReservas
     Friend WithEvents lblNombreCliente As Brivitia.Controles.Label
     Friend WithEvents lblCodigoEmbarcacion As Brivitia.Controles.Label
     Friend WithEvents lblNombreEmbarcacion As Brivitia.Controles.Label
-    Friend WithEvents SistemaDataSet As Brivitia.CysaBex.Win.SistemaDataSet
+    Friend WithEvents SistemaDataSet As Brivitia.BrasaVel.Win.SistemaDataSet
     Friend WithEvents ClientesBindingSource As BindingSource
 End Class

@@ -42,7 +42,7 @@ Public Class InfReservas
             _tit = GetColumnasVisiblesGrilla(ugDetalle)
 
             'Agregamos los FiltroEnLinea 
-            Dim arr As String() = {Brivitia.CysaBex.Entidades.Cliente.Columnas.Nombre.ToString, Embarcacion.Columnas.Nombre.ToString, "NombreDestino"}
+            Dim arr As String() = {Brivitia.CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString, Embarcacion.Columnas.NombreEmbarcacion.ToString, "NombreDestino"}
             ' These keys must match column keys in the grid band, or the inline filter has no
             ' column to attach to.
             Brivitia.Win.Ayudante.Grilla.AgregarFiltroEnLinea(ugDetalle, arr)

@@ -93,6 +93,25 @@ Public Class InformesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ElInformeDeReservasMuestraLaSalidaDelDia()
+        Dim emb = BaseProcesos.NuevaEmbarcacion("Reserva " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        Dim titular = emb.Clientes.Single().Cliente
+        Dim res As New Brivitia.CysaBex.Entidades.Reserva With {.CantidadPasajeros = 3, .FechaHoraSalida = Today.AddHours(10), .FechaHoraLlegada = Today.AddHours(14),
+            .DestinoLibre = "Isla", .Estado = Brivitia.CysaBex.Entidades.Reserva.Estados.Alta, .Activo = True, .Usuario = "admin", .Embarcacion = emb, .Cliente = titular, .Timonel = titular}
+        res.DestinoENT.IdDestino = 1
+        Call New Brivitia.CysaBex.Cliente.Reservas().Insertar(res)
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("InfReservas")
+            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Application.DoEvents()
+
+            Dim fila = Assert.Single(DirectCast(Ctl(Of UltraGrid)(pantalla, "ugDetalle").DataSource, DataTable).Select("NombreEmbarcacion = '" & emb.NombreEmbarcacion & "'"))
+            Assert.Equal(titular.NombreCliente, fila("NombreCliente").ToString())
+            Assert.Empty(mensajes.Textos)
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>
