@@ -52,6 +52,10 @@ Public Class Acciones
     End Function
 
     ''' <summary>The share with its holders, or an empty one when the id does not exist.</summary>
+    Public Function GetTodasLasAccionesYClientes(Optional ByVal buscar As Brivitia.Entidades.Buscar = Nothing) As DataTable
+        Return EjecutaConConexion(Function() New SqlServer.Acciones(da).GetTodasLasAccionesYClientes(buscar))
+    End Function
+
     Public Function GetUno(ByVal idAccion As Integer) As Accion
         Return EjecutaConConexion(
             Function()

@@ -55,6 +55,28 @@ Public Class Acciones
         Return ConsultarConParametros(_da, "SELECT * FROM Acciones WHERE IdAccion = @IdAccion", "@IdAccion", idAccion)
     End Function
 
+    ''' <summary>
+    ''' Every share with each of its clients, one row per link (a share without clients once), the rows of a share together;
+    ''' buscar (optional) keeps those whose column holds its value, the column read where GetMaximaCantidadDeClientes reads it.
+    ''' </summary>
+    Public Function GetTodasLasAccionesYClientes(ByVal buscar As Brivitia.Entidades.Buscar) As DataTable
+        Dim stb As New StringBuilder()
+        stb.AppendLine("SELECT A.IdAccion, A.CodigoAccion, A.Estado, CA.NombreCategoriaAccion, A.SeUtilizaEnCargos,")
+        stb.AppendLine("       C.CodigoCliente, C.NombreCliente, C.TipoDocCliente, C.NroDocCliente, AC.Tipo")
+        stb.AppendLine("  FROM Acciones A")
+        stb.AppendLine("  LEFT JOIN CategoriasAcciones CA ON CA.IdCategoriaAccion = A.IdCategoriaAccion")
+        stb.AppendLine("  LEFT JOIN AccionesClientes AC ON AC.IdAccion = A.IdAccion")
+        stb.AppendLine("  LEFT JOIN Clientes C ON C.IdCliente = AC.IdCliente")
+        If buscar Is Nothing Then
+            stb.AppendLine(" ORDER BY A.CodigoAccion, A.IdAccion")
+            Return GetDataTable(stb)
+        End If
+        Dim tabla As String = If(buscar.Columna = "Tipo", "AC", If(buscar.Columna = "CodigoCliente" OrElse buscar.Columna = "NombreCliente", "C", "A"))
+        stb.AppendFormat(" WHERE {0}.[{1}] LIKE @Valor", tabla, buscar.Columna.Replace("]", "]]")).AppendLine()
+        stb.AppendLine(" ORDER BY A.CodigoAccion, A.IdAccion")
+        Return ConsultarConParametros(_da, stb.ToString(), "@Valor", "%" & Convert.ToString(buscar.Valor) & "%")
+    End Function
+
     Public Overloads Function Buscar(ByVal columna As String, ByVal valor As String) As DataTable
         Return Buscar(columna, valor, AddressOf SelectTexto, "A")
     End Function

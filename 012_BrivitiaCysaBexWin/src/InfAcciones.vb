@@ -184,15 +184,15 @@ Public Class InfAcciones
         Dim dtAccionesPivot As New DataTable("Pivot")
         With dtAccionesPivot.Columns
             .Add(Accion.Columnas.IdAccion.ToString, System.Type.GetType("System.Int64"))
-            .Add(Accion.Columnas.CodigoAccion.ToString, System.Type.GetType("System.Int64"))
+            .Add(Accion.Columnas.CodigoAccion.ToString, System.Type.GetType("System.String"))
             .Add(Accion.Columnas.Estado.ToString, System.Type.GetType("System.String"))
-            .Add(Brivitia.Entidades.CategoriaAccion.Columnas.Nombre.ToString, System.Type.GetType("System.Int32"))
+            .Add(Brivitia.Entidades.CategoriaAccion.Columnas.NombreCategoriaAccion.ToString, System.Type.GetType("System.String"))
             .Add(Accion.Columnas.SeUtilizaEnCargos.ToString, System.Type.GetType("System.Boolean"))
             For i As Integer = 1 To cantClientes
-                .Add(Brivitia.CysaBex.Entidades.Cliente.Columnas.Nombre.ToString & i.ToString, System.Type.GetType("System.String"))
-                .Add(Brivitia.CysaBex.Entidades.Cliente.Columnas.Codigo.ToString & i.ToString, System.Type.GetType("System.Int64"))
-                .Add(Brivitia.CysaBex.Entidades.Cliente.Columnas.TipoDocumentoSigla.ToString & i.ToString, System.Type.GetType("System.String"))
-                .Add(Brivitia.CysaBex.Entidades.Cliente.Columnas.NumeroDocumento.ToString & i.ToString, System.Type.GetType("System.String"))
+                .Add(Brivitia.CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString & i.ToString, System.Type.GetType("System.String"))
+                .Add(Brivitia.CysaBex.Entidades.Cliente.Columnas.CodigoCliente.ToString & i.ToString, System.Type.GetType("System.Int64"))
+                .Add(Brivitia.CysaBex.Entidades.Cliente.Columnas.TipoDocCliente.ToString & i.ToString, System.Type.GetType("System.String"))
+                .Add(Brivitia.CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString & i.ToString, System.Type.GetType("System.String"))
                 .Add(AccionCliente.Columnas.Tipo.ToString & i.ToString, System.Type.GetType("System.String"))
             Next
         End With
@@ -229,19 +229,19 @@ Public Class InfAcciones
                     drPivot.Item(Accion.Columnas.IdAccion.ToString) = dr.Item(Accion.Columnas.IdAccion.ToString)
                     drPivot.Item(Accion.Columnas.CodigoAccion.ToString) = dr.Item(Accion.Columnas.CodigoAccion.ToString)
                     drPivot.Item(Accion.Columnas.Estado.ToString) = dr.Item(Accion.Columnas.Estado.ToString)
-                    drPivot.Item(Brivitia.Entidades.CategoriaAccion.Columnas.Nombre.ToString) = dr.Item(Brivitia.Entidades.CategoriaAccion.Columnas.Nombre.ToString)
+                    drPivot.Item(Brivitia.Entidades.CategoriaAccion.Columnas.NombreCategoriaAccion.ToString) = dr.Item(Brivitia.Entidades.CategoriaAccion.Columnas.NombreCategoriaAccion.ToString)
                     drPivot.Item(Accion.Columnas.SeUtilizaEnCargos.ToString) = dr.Item(Accion.Columnas.SeUtilizaEnCargos.ToString)
 
                     ' cantClien must not exceed cantClientes, because only columns with suffixes 1
                     ' to cantClientes exist in dtAccionesPivot.
-                    drPivot.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.Codigo.ToString & cantClien.ToString) = dr.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.Codigo.ToString)
-                    drPivot.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.Nombre.ToString & cantClien.ToString) = dr.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.Nombre.ToString)
+                    drPivot.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.CodigoCliente.ToString & cantClien.ToString) = dr.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.CodigoCliente.ToString)
+                    drPivot.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString & cantClien.ToString) = dr.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString)
 
                     ' Document type and number are copied only when the number is non-empty.
                     ' Otherwise both cells stay DBNull.
-                    If Not String.IsNullOrEmpty(dr.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.NumeroDocumento.ToString).ToString) Then
-                        drPivot.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.TipoDocumentoSigla.ToString & cantClien.ToString) = dr.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.TipoDocumentoSigla.ToString)
-                        drPivot.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.NumeroDocumento.ToString & cantClien.ToString) = dr.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.NumeroDocumento.ToString)
+                    If Not String.IsNullOrEmpty(dr.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString).ToString) Then
+                        drPivot.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.TipoDocCliente.ToString & cantClien.ToString) = dr.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.TipoDocCliente.ToString)
+                        drPivot.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString & cantClien.ToString) = dr.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString)
                     End If
 
                     drPivot.Item(AccionCliente.Columnas.Tipo.ToString & cantClien.ToString) = dr.Item(AccionCliente.Columnas.Tipo.ToString)
@@ -254,16 +254,16 @@ Public Class InfAcciones
                         drPivot.Item(Accion.Columnas.IdAccion.ToString) = dr.Item(Accion.Columnas.IdAccion.ToString)
                         drPivot.Item(Accion.Columnas.CodigoAccion.ToString) = dr.Item(Accion.Columnas.CodigoAccion.ToString)
                         drPivot.Item(Accion.Columnas.Estado.ToString) = dr.Item(Accion.Columnas.Estado.ToString)
-                        drPivot.Item(Brivitia.Entidades.CategoriaAccion.Columnas.Nombre.ToString) = dr.Item(Brivitia.Entidades.CategoriaAccion.Columnas.Nombre.ToString)
+                        drPivot.Item(Brivitia.Entidades.CategoriaAccion.Columnas.NombreCategoriaAccion.ToString) = dr.Item(Brivitia.Entidades.CategoriaAccion.Columnas.NombreCategoriaAccion.ToString)
                         drPivot.Item(Accion.Columnas.SeUtilizaEnCargos.ToString) = dr.Item(Accion.Columnas.SeUtilizaEnCargos.ToString)
                     End If
 
-                    drPivot.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.Codigo.ToString & cantClien.ToString) = dr.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.Codigo.ToString)
-                    drPivot.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.Nombre.ToString & cantClien.ToString) = dr.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.Nombre.ToString)
+                    drPivot.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.CodigoCliente.ToString & cantClien.ToString) = dr.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.CodigoCliente.ToString)
+                    drPivot.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString & cantClien.ToString) = dr.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString)
 
-                    If Not String.IsNullOrEmpty(dr.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.NumeroDocumento.ToString).ToString) Then
-                        drPivot.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.TipoDocumentoSigla.ToString & cantClien.ToString) = dr.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.TipoDocumentoSigla.ToString)
-                        drPivot.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.NumeroDocumento.ToString & cantClien.ToString) = dr.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.NumeroDocumento.ToString)
+                    If Not String.IsNullOrEmpty(dr.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString).ToString) Then
+                        drPivot.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.TipoDocCliente.ToString & cantClien.ToString) = dr.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.TipoDocCliente.ToString)
+                        drPivot.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString & cantClien.ToString) = dr.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString)
                     End If
 
                     drPivot.Item(AccionCliente.Columnas.Tipo.ToString & cantClien.ToString) = dr.Item(AccionCliente.Columnas.Tipo.ToString)
@@ -277,17 +277,17 @@ Public Class InfAcciones
         ugDetalle.DataSource = dtAccionesPivot
         FormatearGrilla()
         For i As Integer = 1 To cantClientes
-            ugDetalle.DisplayLayout.Bands.Item(0).Columns.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.Codigo.ToString & i.ToString).Header.Caption = "Codigo " & "(" & i.ToString & ")"
-            ugDetalle.DisplayLayout.Bands.Item(0).Columns.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.Codigo.ToString & i.ToString).Width = 80
+            ugDetalle.DisplayLayout.Bands.Item(0).Columns.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.CodigoCliente.ToString & i.ToString).Header.Caption = "Codigo " & "(" & i.ToString & ")"
+            ugDetalle.DisplayLayout.Bands.Item(0).Columns.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.CodigoCliente.ToString & i.ToString).Width = 80
 
-            ugDetalle.DisplayLayout.Bands.Item(0).Columns.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.Nombre.ToString & i.ToString).Header.Caption = "Cliente " & "(" & i.ToString & ")"
-            ugDetalle.DisplayLayout.Bands.Item(0).Columns.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.Nombre.ToString & i.ToString).Width = 200
+            ugDetalle.DisplayLayout.Bands.Item(0).Columns.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString & i.ToString).Header.Caption = "Cliente " & "(" & i.ToString & ")"
+            ugDetalle.DisplayLayout.Bands.Item(0).Columns.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString & i.ToString).Width = 200
 
-            ugDetalle.DisplayLayout.Bands.Item(0).Columns.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.TipoDocumentoSigla.ToString & i.ToString).Header.Caption = "T.Doc. " & "(" & i.ToString & ")"
-            ugDetalle.DisplayLayout.Bands.Item(0).Columns.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.TipoDocumentoSigla.ToString & i.ToString).Width = 80
+            ugDetalle.DisplayLayout.Bands.Item(0).Columns.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.TipoDocCliente.ToString & i.ToString).Header.Caption = "T.Doc. " & "(" & i.ToString & ")"
+            ugDetalle.DisplayLayout.Bands.Item(0).Columns.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.TipoDocCliente.ToString & i.ToString).Width = 80
 
-            ugDetalle.DisplayLayout.Bands.Item(0).Columns.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.NumeroDocumento.ToString & i.ToString).Header.Caption = "Nro.Doc. " & "(" & i.ToString & ")"
-            ugDetalle.DisplayLayout.Bands.Item(0).Columns.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.NumeroDocumento.ToString & i.ToString).Width = 80
+            ugDetalle.DisplayLayout.Bands.Item(0).Columns.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString & i.ToString).Header.Caption = "Nro.Doc. " & "(" & i.ToString & ")"
+            ugDetalle.DisplayLayout.Bands.Item(0).Columns.Item(Brivitia.CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString & i.ToString).Width = 80
 
             ugDetalle.DisplayLayout.Bands.Item(0).Columns.Item(AccionCliente.Columnas.Tipo.ToString & i.ToString).Header.Caption = "Tipo " & "(" & i.ToString & ")"
             ugDetalle.DisplayLayout.Bands.Item(0).Columns.Item(AccionCliente.Columnas.Tipo.ToString & i.ToString).Width = 70
@@ -306,8 +306,8 @@ Public Class InfAcciones
 
         band.Columns.Item(Accion.Columnas.Estado.ToString).Width = 100
 
-        band.Columns.Item(Brivitia.Entidades.CategoriaAccion.Columnas.Nombre.ToString).Width = 50
-        band.Columns.Item(Brivitia.Entidades.CategoriaAccion.Columnas.Nombre.ToString).CellAppearance.TextHAlign = HAlign.Center
+        band.Columns.Item(Brivitia.Entidades.CategoriaAccion.Columnas.NombreCategoriaAccion.ToString).Width = 50
+        band.Columns.Item(Brivitia.Entidades.CategoriaAccion.Columnas.NombreCategoriaAccion.ToString).CellAppearance.TextHAlign = HAlign.Center
 
         band.Columns.Item(Accion.Columnas.SeUtilizaEnCargos.ToString).Header.Caption = "En Cargos"
         band.Columns.Item(Accion.Columnas.SeUtilizaEnCargos.ToString).Width = 70

@@ -6,4 +6,12 @@ Imports Brivitia.CysaBex.Entidades
 Public Class AccionesClientes
     Inherits BaseClienteReglas(Of CysaBex.Reglas.AccionesClientes)
 
+    Public Function GetMaximaCantidadDeClientes() As Integer
+        Return _wcf.GetMaximaCantidadDeClientes()
+    End Function
+
+    Public Function GetMaximaCantidadDeClientes2(ByVal buscar As Brivitia.Entidades.Buscar) As Integer
+        Return _wcf.GetMaximaCantidadDeClientes2(buscar)
+    End Function
+
 End Class

@@ -112,6 +112,21 @@ Public Class InformesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ElInformeDeAccionesMuestraCadaAccionConSusClientesEnColumnas()
+        Dim emb = BaseProcesos.NuevaEmbarcacion("Accionista " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        Dim cliente = emb.Clientes.Single().Cliente
+        Dim accion = New Brivitia.CysaBex.Cliente.Acciones().GetUno(CInt(cliente.Acciones.Single().IdAccion))
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("InfAcciones")
+            Dim fila = Assert.Single(DirectCast(Ctl(Of UltraGrid)(pantalla, "ugDetalle").DataSource, DataTable).Select("IdAccion = " & accion.IdAccion))
+            Assert.Equal(accion.CodigoAccion, fila("CodigoAccion").ToString())
+            Assert.Equal(cliente.NombreCliente, fila("NombreCliente1").ToString())
+            Assert.Equal("T", fila("Tipo1").ToString())
+            Assert.Empty(mensajes.Textos)
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>
