@@ -110,7 +110,7 @@ Public Class AdicionalesClientes
             Dim d As New SqlServer.AdicionalesClientes(da)
 
             For Each dr As DataRow In drActualizar
-                d.AdicionalesClientes_U(CInt(dr(AdicionalCliente.Columnas.IdAdicional.ToString)), CLng(dr(AdicionalCliente.Columnas.IdCliente.ToString)), CDec(dr(AdicionalCliente.Columnas.Monto.ToString)), CDec(dr(AdicionalCliente.Columnas.Cantidad.ToString)))
+                d.AdicionalesClientes_U(CInt(dr(AdicionalCliente.Columnas.IdAdicionalLiquidacion.ToString)), CLng(dr(AdicionalCliente.Columnas.IdCliente.ToString)), CDec(dr(AdicionalCliente.Columnas.Monto.ToString)), CDec(dr(AdicionalCliente.Columnas.Cantidad.ToString)))
             Next
 
             da.CommitTransaction()

@@ -2,17 +2,38 @@ Imports Brivitia.CysaBex.Entidades
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' The add-on charges as their menu rows open them: the bulk change of an add-on's amount over the racks that carry it.
+''' The add-on charges as their menu rows open them: the bulk change of an add-on's amount over the racks, or the clients,
+''' that carry it.
 ''' </summary>
 <Collection("cysabex22_procesos")>
 Public Class CargosTests
 
+    ''' <summary>A new add-on whose amount may be changed, at monto.</summary>
+    Private Shared Function NuevoAdicional(ByVal nombre As String, ByVal monto As Decimal) As AdicionalLiquidacion
+        Dim adicionales As New Brivitia.CysaBex.Reglas.AdicionalesLiquidacion()
+        Dim adicional As New AdicionalLiquidacion With {.IdAdicionalLiquidacion = adicionales.GetCodigoMaximo() + 1, .NombreAdicionalLiquidacion = nombre,
+                                                        .Monto = monto, .Activo = True, .ModificaImporte = True, .ModificaCantidad = True, .CantidadMeses = 1}
+        adicionales.Insertar(adicional)
+        Return adicional
+    End Function
+
+    ''' <summary>Picks the add-on on the screen, lists its holders, marks the one whose columna is id, applies the amount and saves.</summary>
+    Private Shared Sub AplicarImporteAlMarcado(ByVal pantalla As Form, ByVal adicional As AdicionalLiquidacion, ByVal grilla As String, ByVal columna As String, ByVal id As Long)
+        Dim codigo = Ctl(Of Brivitia.Controles.Buscador)(pantalla, "bscIdAdicional")
+        codigo.Text = adicional.IdAdicionalLiquidacion.ToString()
+        codigo.PresionarBoton()
+        Ctl(Of Button)(pantalla, "btnModificarValor").PerformClick()
+        For Each fila As UltraGridRow In Ctl(Of UltraGrid)(pantalla, grilla).Rows
+            fila.Cells("Check").Value = CLng(fila.Cells(columna).Value) = id
+        Next
+        Ctl(Of Button)(pantalla, "btnActualizaImporte").PerformClick()
+        Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbGrabar").PerformClick()
+        Application.DoEvents()
+    End Sub
+
     <Fact>
     Public Sub ElImporteDelAdicionalSeAplicaALasCamasMarcadasYSeGraba()
-        Dim adicionales As New Brivitia.CysaBex.Reglas.AdicionalesLiquidacion()
-        Dim adicional As New AdicionalLiquidacion With {.IdAdicionalLiquidacion = adicionales.GetCodigoMaximo() + 1, .NombreAdicionalLiquidacion = "Luz",
-                                                        .Monto = 150D, .Activo = True, .ModificaImporte = True, .ModificaCantidad = True, .CantidadMeses = 1}
-        adicionales.Insertar(adicional)
+        Dim adicional = NuevoAdicional("Luz", 150D)
         Dim marcada = BaseProcesos.NuevaEmbarcacion("Adicional A").Cama, otra = BaseProcesos.NuevaEmbarcacion("Adicional B").Cama
         For Each cama In {marcada, otra}
             Call New Brivitia.CysaBex.Reglas.AdicionalesCamas().Insertar(New AdicionalCama With {.IdCama = cama.IdCama, .IdAdicionalLiquidacion = adicional.IdAdicionalLiquidacion,
@@ -20,20 +41,29 @@ Public Class CargosTests
         Next
 
         Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("ModificarImporteAdicional")
-            Dim codigo = Ctl(Of Brivitia.Controles.Buscador)(pantalla, "bscIdAdicional")
-            codigo.Text = adicional.IdAdicionalLiquidacion.ToString()
-            codigo.PresionarBoton()
-            Ctl(Of Button)(pantalla, "btnModificarValor").PerformClick()
-            Dim grilla = Ctl(Of UltraGrid)(pantalla, "ugvCamas")
-            For Each fila As UltraGridRow In grilla.Rows
-                fila.Cells("Check").Value = CLng(fila.Cells("IdCama").Value) = marcada.IdCama
-            Next
-            Ctl(Of Button)(pantalla, "btnActualizaImporte").PerformClick()
-            Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbGrabar").PerformClick()
-            Application.DoEvents()
+            AplicarImporteAlMarcado(pantalla, adicional, "ugvCamas", "IdCama", marcada.IdCama)
 
             Assert.Equal(150D, New Brivitia.CysaBex.Reglas.AdicionalesCamas().GetUno(CInt(marcada.IdCama), adicional.IdAdicionalLiquidacion).Monto)
             Assert.Equal(100D, New Brivitia.CysaBex.Reglas.AdicionalesCamas().GetUno(CInt(otra.IdCama), adicional.IdAdicionalLiquidacion).Monto)
+            Assert.Contains(mensajes.Textos, Function(t) t.Contains("grabados exitosamente"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ElImporteDelAdicionalSeAplicaALosClientesMarcadosYSeGraba()
+        Dim adicional = NuevoAdicional("Seguro", 80D)
+        Dim marcado = BaseProcesos.NuevaEmbarcacion("Adicional C").Clientes.Single().IdCliente, otro = BaseProcesos.NuevaEmbarcacion("Adicional D").Clientes.Single().IdCliente
+        For Each cliente In {marcado, otro}
+            Call New Brivitia.CysaBex.Reglas.AdicionalesClientes().Insertar(New AdicionalCliente With {.IdCliente = cliente, .IdAdicionalLiquidacion = adicional.IdAdicionalLiquidacion,
+                                                                                                       .Monto = 50D, .Cantidad = 1D})
+        Next
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("ModificarImporteAdicionalPorCliente")
+            AplicarImporteAlMarcado(pantalla, adicional, "ugvClientes", "IdCliente", marcado)
+
+            Dim montos = New Brivitia.CysaBex.Reglas.AdicionalesClientes().Get(Nothing, adicional.IdAdicionalLiquidacion, False)
+            Assert.Equal(80D, CDec(montos.Select("IdCliente = " & marcado).Single()("Monto")))
+            Assert.Equal(50D, CDec(montos.Select("IdCliente = " & otro).Single()("Monto")))
             Assert.Contains(mensajes.Textos, Function(t) t.Contains("grabados exitosamente"))
         End Using
     End Sub
