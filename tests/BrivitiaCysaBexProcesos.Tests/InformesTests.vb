@@ -55,6 +55,78 @@ Public Class InformesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ElInformeDeEmbarcacionesEnGuarderiaMuestraLaRecibidaConSuTitularYSeExportaAPdf()
+        Dim emb = BaseProcesos.NuevaEmbarcacion("Guarda " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        BaseCysaBex.Ejecutar("UPDATE Embarcaciones SET Situacion = 'ENGUARDERIA', FechaRecepcion = @p0 WHERE IdEmbarcacion = @p1", Today, emb.IdEmbarcacion)
+        Dim pdf = Path.Combine(Path.GetTempPath(), "cysabex22_guarderia.pdf")
+        File.Delete(pdf)
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("InfEmbarcacionesEnGuarderia")
+            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Application.DoEvents()
+
+            Dim datos = DirectCast(Ctl(Of UltraGrid)(pantalla, "ugDetalle").DataSource, DataSet)
+            Assert.Single(datos.Tables("Embarcaciones").Select("IdEmbarcacion = " & emb.IdEmbarcacion))
+            Dim titular = Assert.Single(datos.Tables("Clientes").Select("IdEmbarcacion = " & emb.IdEmbarcacion))
+            Assert.Equal(emb.Clientes.Single().Cliente.NombreCliente, titular("NombreCliente").ToString())
+
+            Using reloj = InversionistasTests.GuardarEn(pdf)
+                DirectCast(Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsddExportar"), ToolStripDropDownButton).DropDownItems("tsmiAPDF").PerformClick()
+            End Using
+            Assert.Equal("%PDF", File.ReadAllText(pdf).Substring(0, 4))
+            Assert.Empty(mensajes.Textos)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ElInformeDeEmbarcacionesYClientesMuestraLaEmbarcacionConSuTitular()
+        Dim emb = BaseProcesos.NuevaEmbarcacion("Listado " & Guid.NewGuid().ToString("N").Substring(0, 6))
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("InfEmbarcacionesYClientes")
+            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Application.DoEvents()
+
+            Dim filas = DirectCast(Ctl(Of UltraGrid)(pantalla, "ugDetalle").DataSource, DataTable).Select("NombreEmbarcacion = '" & emb.NombreEmbarcacion & "'")
+            Assert.Equal(emb.Clientes.Single().Cliente.NombreCliente, Assert.Single(filas)("NombreCliente").ToString())
+            Assert.Empty(mensajes.Textos)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ElInformeDeReservasMuestraLaSalidaDelDia()
+        Dim emb = BaseProcesos.NuevaEmbarcacion("Reserva " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        Dim titular = emb.Clientes.Single().Cliente
+        Dim res As New Brivitia.CysaBex.Entidades.Reserva With {.CantidadPasajeros = 3, .FechaHoraSalida = Today.AddHours(10), .FechaHoraLlegada = Today.AddHours(14),
+            .DestinoLibre = "Isla", .Estado = Brivitia.CysaBex.Entidades.Reserva.Estados.Alta, .Activo = True, .Usuario = "admin", .Embarcacion = emb, .Cliente = titular, .Timonel = titular}
+        res.DestinoENT.IdDestino = 1
+        Call New Brivitia.CysaBex.Cliente.Reservas().Insertar(res)
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("InfReservas")
+            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Application.DoEvents()
+
+            Dim fila = Assert.Single(DirectCast(Ctl(Of UltraGrid)(pantalla, "ugDetalle").DataSource, DataTable).Select("NombreEmbarcacion = '" & emb.NombreEmbarcacion & "'"))
+            Assert.Equal(titular.NombreCliente, fila("NombreCliente").ToString())
+            Assert.Empty(mensajes.Textos)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ElInformeDeAccionesMuestraCadaAccionConSusClientesEnColumnas()
+        Dim emb = BaseProcesos.NuevaEmbarcacion("Accionista " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        Dim cliente = emb.Clientes.Single().Cliente
+        Dim accion = New Brivitia.CysaBex.Cliente.Acciones().GetUno(CInt(cliente.Acciones.Single().IdAccion))
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("InfAcciones")
+            Dim fila = Assert.Single(DirectCast(Ctl(Of UltraGrid)(pantalla, "ugDetalle").DataSource, DataTable).Select("IdAccion = " & accion.IdAccion))
+            Assert.Equal(accion.CodigoAccion, fila("CodigoAccion").ToString())
+            Assert.Equal(cliente.NombreCliente, fila("NombreCliente1").ToString())
+            Assert.Equal("T", fila("Tipo1").ToString())
+            Assert.Empty(mensajes.Textos)
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>
