@@ -30,9 +30,9 @@ Partial Public Class ControlAccesosPersonasDetalle
             '' DE TIPO DOCUMENTO
             _liSources.Add("PorteriaIngreso", _entidad.PorteriaIngreso)
             _liSources.Add("TipoAcceso", _entidad.TipoAcceso)
-            _liSources.Add("Autorizante.TipoDocAutorizante", _entidad.Autorizante.TipoDocPersona)
+            _liSources.Add("Autorizante.TipoDocPersona", _entidad.Autorizante.TipoDocPersona)
             _liSources.Add("Autorizante", _entidad.Autorizante)
-            _liSources.Add("Entrevistante.TipoDocEntrevistante", _entidad.Entrevistante.TipoDocPersona)
+            _liSources.Add("Entrevistante.TipoDocPersona", _entidad.Entrevistante.TipoDocPersona)
             _liSources.Add("Entrevistante", _entidad.Entrevistante)
 
 

@@ -44,6 +44,8 @@ Partial Public Class ControlAccesosPersonasDetalle
             ' Unchecking only turns the plate search back on. The vehicle fields cleared below
             ' stay empty.
             Me.bscPatente.Enabled = Not Me.chbCaminando.Checked
+            ' On foot there is no plate to give, as ValidarDetalle asks for one only when not walking.
+            Me.bscPatente.IsRequired = Not Me.chbCaminando.Checked
             Me.tsbNuevoVehiculo.Visible = Not Me.chbCaminando.Checked
             If Me.chbCaminando.Checked = True Then
                 Me.bscPatente.Text = ""

@@ -48,6 +48,8 @@ Public Class IngresoEgreso
     Public Property PatenteVehiculoIngreso As String
     Public Property Color As String
     Public Property VencimientoSeguro As Date
+    ''' <summary>The vehicle's previous entry, shown on the people gate detail.</summary>
+    Public Property FechaUltimoIngreso As Date
     Public Property NombreMarcaVehiculo As String
     Public Property NombreModeloVehiculo As String
     Public Property PersonaResponsable As New Persona
