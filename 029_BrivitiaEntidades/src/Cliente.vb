@@ -48,7 +48,7 @@ Public Class Cliente
     Public Property AnioExension As Integer
     Public Property NroCertExension As String
     Public Property NroCertPropio As String
-    Public Property Vendedor As Empleado
+    Public Property Vendedor As New Empleado
     Public Property IdListaPrecios As Integer
     Public Property LimiteDeCredito As Decimal
     Public Property DescuentoRecargoPorc2 As Decimal

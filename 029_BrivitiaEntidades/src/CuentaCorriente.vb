@@ -14,7 +14,7 @@ Public Class CuentaCorriente
     Public Property Fecha As Date
     Public Property FechaVencimiento As Date
     Public Property Cliente As New Cliente
-    Public Property Vendedor As Empleado
+    Public Property Vendedor As New Empleado
     Public Property FormaPago As New VentaFormaPago
     Public Property CantidadCuotas As Integer
     Public Property Observacion As String

@@ -14,7 +14,7 @@ Public Class CuentaCorrientePago
     Public Property Letra As String
     Public Property CentroEmisor As Short
     Public Property NumeroComprobante As Long
-    Public Property CuentaCorriente As CuentaCorriente
+    Public Property CuentaCorriente As New CuentaCorriente
     Public Property FechaEmision As Date
     Public Property DescuentoRecargoPorc As Decimal
     Public Property DescuentoRecargo As Decimal

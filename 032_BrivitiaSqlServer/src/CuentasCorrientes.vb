@@ -18,7 +18,7 @@ Public Class CuentasCorrientes
                       " IdVendedor, IdFormasPago, Observacion) VALUES (@sucursal, @tipo, @letra, @centro, @numero, @cliente, @fecha, @vto, @total, @saldo, @vendedor, @forma, @observacion)",
                  "@sucursal", cc.IdSucursal, "@tipo", cc.TipoComprobante.IdTipoComprobante, "@letra", cc.Letra, "@centro", cc.CentroEmisor, "@numero", cc.NumeroComprobante,
                  "@cliente", cc.Cliente.IdCliente, "@fecha", cc.Fecha, "@vto", cc.FechaVencimiento, "@total", cc.ImporteTotal, "@saldo", cc.Saldo,
-                 "@vendedor", If(cc.Vendedor Is Nothing, Nothing, CObj(cc.Vendedor.IdEmpleado)), "@forma", cc.FormaPago.IdFormasPago, "@observacion", cc.Observacion)
+                 "@vendedor", If(cc.Vendedor Is Nothing OrElse cc.Vendedor.IdEmpleado = 0, Nothing, CObj(cc.Vendedor.IdEmpleado)), "@forma", cc.FormaPago.IdFormasPago, "@observacion", cc.Observacion)
     End Sub
 
     ''' <summary>An installment of a current-account voucher.</summary>
