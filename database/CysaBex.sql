@@ -113,7 +113,7 @@ CREATE TABLE CRMNovedades (IdTipoNovedad varchar(20) NOT NULL, IdNovedad bigint 
 CREATE TABLE CRMNovedadesSeguimiento (IdTipoNovedad varchar(20) NOT NULL, IdNovedad bigint NOT NULL, FechaSeguimiento datetime NOT NULL, Comentario varchar(2000) NULL,
   Interlocutor varchar(100) NULL, EsComentarioPrivado bit NOT NULL DEFAULT 0, IdEstadoNovedad int NULL, Usuario varchar(50) NULL);
 CREATE TABLE Numeradores (IdNumerador varchar(30) NOT NULL PRIMARY KEY, Numero bigint NOT NULL, Descripcion varchar(100) NULL);
-CREATE TABLE MovimientosServicios (IdMovimientoServicio int NOT NULL PRIMARY KEY, Fecha datetime NOT NULL, IdEmbarcacion bigint NOT NULL, ImporteTotal decimal(18,2) NOT NULL, Usuario varchar(50) NULL, PeriodoLiquidacion int NULL);
+CREATE TABLE MovimientosServicios (IdMovimientoServicio int NOT NULL PRIMARY KEY, Fecha datetime NOT NULL, IdEmbarcacion bigint NOT NULL, ImporteTotal decimal(18,2) NOT NULL, IdUsuario varchar(50) NULL, PeriodoLiquidacion int NULL);
 CREATE TABLE MovimientosServiciosDetalles (IdMovimientoServicio int NOT NULL, Item int NOT NULL, IdServicio int NOT NULL, Cantidad decimal(18,2) NOT NULL, Precio decimal(18,2) NOT NULL, ImporteTotal decimal(18,2) NOT NULL);
 -- The purchases passed to the settlements and how they are shared out (ComprasLiquidacion, LiquidacionesDetalle).
 CREATE TABLE Proveedores (IdProveedor bigint NOT NULL PRIMARY KEY, NombreProveedor varchar(100) NOT NULL, TipoDocProveedor varchar(10) NULL, NroDocProveedor bigint NULL);

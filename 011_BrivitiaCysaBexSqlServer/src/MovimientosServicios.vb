@@ -17,7 +17,7 @@ Public Class MovimientosServicios
     End Function
 
     Public Sub MovimientosServicios_I(ByVal en As MovimientoServicio)
-        EjecutarConParametros(_da, "INSERT INTO MovimientosServicios (IdMovimientoServicio, Fecha, IdEmbarcacion, ImporteTotal, Usuario) VALUES (@id, @fecha, @embarcacion, @total, @usuario)",
+        EjecutarConParametros(_da, "INSERT INTO MovimientosServicios (IdMovimientoServicio, Fecha, IdEmbarcacion, ImporteTotal, IdUsuario) VALUES (@id, @fecha, @embarcacion, @total, @usuario)",
                               "@id", en.IdMovimientoServicio, "@fecha", en.Fecha, "@embarcacion", en.Embarcacion.IdEmbarcacion, "@total", en.ImporteTotal, "@usuario", en.Usuario)
     End Sub
 

@@ -127,6 +127,22 @@ Public Class InformesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ElInformeDeServiciosMuestraElServicioDelDia()
+        Dim emb = BaseProcesos.NuevaEmbarcacion("Servicio " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        Call New Brivitia.CysaBex.Cliente.MovimientosServicios().Insertar(
+            New Brivitia.CysaBex.Entidades.MovimientoServicio With {.Fecha = Today.AddHours(9), .Embarcacion = emb, .ImporteTotal = 420D, .Usuario = "admin"})
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("InfServicios")
+            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Application.DoEvents()
+
+            Dim fila = Assert.Single(DirectCast(Ctl(Of UltraGrid)(pantalla, "ugDetalle").DataSource, DataTable).Select("IdEmbarcacion = " & emb.IdEmbarcacion))
+            Assert.Equal(420D, CDec(fila("ImporteTotal")))
+            Assert.Empty(mensajes.Textos)
+        End Using
+    End Sub
+
 End Class
 
 ''' <summary>
