@@ -6,6 +6,16 @@ Imports Infragistics.Win.UltraWinGrid
 <Collection("cysabex22_procesos")>
 Public Class InformesTests
 
+    ''' <summary>A launch booking of the boat's holder for today from 10 to 14, saved as the booking screen saves it.</summary>
+    Private Shared Function NuevaReserva(ByVal emb As Brivitia.CysaBex.Entidades.Embarcacion) As Brivitia.CysaBex.Entidades.Reserva
+        Dim titular = emb.Clientes.Single().Cliente
+        Dim res As New Brivitia.CysaBex.Entidades.Reserva With {.CantidadPasajeros = 3, .FechaHoraSalida = Today.AddHours(10), .FechaHoraLlegada = Today.AddHours(14),
+            .DestinoLibre = "Isla", .Estado = Brivitia.CysaBex.Entidades.Reserva.Estados.Alta, .Activo = True, .Usuario = "admin", .Embarcacion = emb, .Cliente = titular, .Timonel = titular}
+        res.DestinoENT.IdDestino = 1
+        Call New Brivitia.CysaBex.Cliente.Reservas().Insertar(res)
+        Return res
+    End Function
+
     Private Shared Function DatosDelGrafico(ByVal pantalla As Form) As DataTable
         Return DirectCast(Ctl(Of Infragistics.Win.UltraWinChart.UltraChart)(pantalla, "ucGrafico").Data.DataSource, DataTable)
     End Function
@@ -29,6 +39,21 @@ Public Class InformesTests
         Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("CamasEstadosGrafico")
             Dim ocupadas = Assert.Single(DatosDelGrafico(pantalla).Select("Estado = 'OCUPADO'"))
             Assert.True(CInt(ocupadas("Cantidad")) > 0)
+            Assert.Empty(mensajes.Textos)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ElGraficoDeBotadosCuentaElBotadoDeLaHoraEnSuNave()
+        Dim emb = BaseProcesos.NuevaEmbarcacion("Botado " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        Dim res = NuevaReserva(emb)
+        Dim nave = BaseCysaBex.Consultar("SELECT N.IdNave, N.NombreNave FROM Camas C INNER JOIN Naves N ON N.IdNave = C.IdNave WHERE C.IdCama = " & emb.Cama.IdCama).Rows(0)
+        BaseCysaBex.Ejecutar("UPDATE Reservas SET Estado = 'BOTADO', FechaHoraBotada = @p0, IdNave = @p1 WHERE IdReserva = @p2", Today.AddHours(10).AddMinutes(5), nave("IdNave"), res.IdReserva)
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("EstadBotadoGrafico")
+            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Dim porNave = Assert.Single(DatosDelGrafico(pantalla).Select("NombreNave = '" & nave("NombreNave").ToString() & "'"))
+            Assert.True(CInt(porNave("10:00 a 11:00")) >= 1)
             Assert.Empty(mensajes.Textos)
         End Using
     End Sub
@@ -97,10 +122,7 @@ Public Class InformesTests
     Public Sub ElInformeDeReservasMuestraLaSalidaDelDia()
         Dim emb = BaseProcesos.NuevaEmbarcacion("Reserva " & Guid.NewGuid().ToString("N").Substring(0, 6))
         Dim titular = emb.Clientes.Single().Cliente
-        Dim res As New Brivitia.CysaBex.Entidades.Reserva With {.CantidadPasajeros = 3, .FechaHoraSalida = Today.AddHours(10), .FechaHoraLlegada = Today.AddHours(14),
-            .DestinoLibre = "Isla", .Estado = Brivitia.CysaBex.Entidades.Reserva.Estados.Alta, .Activo = True, .Usuario = "admin", .Embarcacion = emb, .Cliente = titular, .Timonel = titular}
-        res.DestinoENT.IdDestino = 1
-        Call New Brivitia.CysaBex.Cliente.Reservas().Insertar(res)
+        NuevaReserva(emb)
 
         Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("InfReservas")
             Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
