@@ -119,7 +119,7 @@ CREATE TABLE MovimientosServiciosDetalles (IdMovimientoServicio int NOT NULL, It
 CREATE TABLE Proveedores (IdProveedor bigint NOT NULL PRIMARY KEY, NombreProveedor varchar(100) NOT NULL, TipoDocProveedor varchar(10) NULL, NroDocProveedor bigint NULL);
 CREATE TABLE RubrosConceptos (IdRubroConcepto int NOT NULL PRIMARY KEY, NombreRubroConcepto varchar(100) NOT NULL);
 CREATE TABLE Conceptos (IdConcepto int NOT NULL PRIMARY KEY, IdRubroConcepto int NOT NULL, NombreConcepto varchar(100) NOT NULL, ImprimeProveedor bit NOT NULL DEFAULT 0,
-  EsNogravado bit NOT NULL DEFAULT 0);
+  EsNogravado bit NOT NULL DEFAULT 0, ImprimeDetalleComprobante bit NOT NULL DEFAULT 0);
 CREATE TABLE ComprasProductos (IdSucursal int NOT NULL, IdTipoComprobante varchar(10) NOT NULL, Letra varchar(1) NOT NULL, CentroEmisor int NOT NULL, NumeroComprobante bigint NOT NULL,
   IdProveedor bigint NOT NULL, Orden bigint NOT NULL, IdConcepto int NOT NULL, Importe decimal(18,2) NOT NULL, Alicuota decimal(10,2) NULL, MontoAplicado decimal(18,2) NOT NULL DEFAULT 0,
   MontoSaldo decimal(18,2) NOT NULL DEFAULT 0, PasajeMovimiento bit NOT NULL DEFAULT 0);
@@ -455,6 +455,13 @@ ALTER TABLE CategoriasFiscales ADD IdCondicionIVAMacro int NULL;
 ALTER TABLE Clientes ADD DireccionAdicional varchar(100) NULL;
 ALTER TABLE AuditoriaClientes ADD DireccionAdicional varchar(100) NULL;
 ALTER TABLE LiquidacionesClientes ADD DireccionAdicional varchar(100) NULL;
+-- The purchases' headers, whose net amounts the expense statements per rack share out over the concepts' lines.
+CREATE TABLE Compras (IdSucursal int NOT NULL, IdTipoComprobante varchar(10) NOT NULL, Letra varchar(1) NOT NULL, CentroEmisor int NOT NULL, NumeroComprobante bigint NOT NULL,
+  IdProveedor bigint NOT NULL, Fecha datetime NULL, Neto105 decimal(18,2) NOT NULL DEFAULT 0, Neto210 decimal(18,2) NOT NULL DEFAULT 0, Neto270 decimal(18,2) NOT NULL DEFAULT 0,
+  NetoNoGravado decimal(18,2) NOT NULL DEFAULT 0, ImporteTotal decimal(18,2) NOT NULL DEFAULT 0);
+-- The concepts' expense group (A, B, C: the statement's columns) and whether the statement prints the purchases' lines; a purchase line's product text.
+ALTER TABLE Conceptos ADD GrupoGastos varchar(1) NULL;
+ALTER TABLE ComprasProductos ADD NombreProducto varchar(200) NULL;
 
 -- Menu rows of issue 22's jobs that the block above does not hold: the menu command that mails the document-expiry
 -- notices (CmdEnvioMasivoDocumentosAVencer, an IComandoMenu that BasePrincipal2 runs instead of showing it).

@@ -155,6 +155,47 @@ Public Class InversionistasTests
     End Sub
 
     <Fact>
+    Public Sub LasExpensasDeLaNaveSeMuestranEnElVisorDeReportes()
+        Const periodo As Integer = 203801
+        If BaseCysaBex.Consultar("SELECT * FROM AreasComunes WHERE IdAreaComun = 'NAVE2'").Rows.Count = 0 Then
+            BaseCysaBex.Ejecutar("INSERT INTO Naves (IdNave, CodigoNave, NombreNave) VALUES (2, 'N2', 'Nave 2')")
+            BaseCysaBex.Ejecutar("INSERT INTO AreasComunes (IdAreaComun, NombreAreaComun, IdNave, Nave) VALUES ('NAVE2', 'Nave 2', 2, 1)")
+            BaseCysaBex.Ejecutar("INSERT INTO CategoriasCamas (IdCategoriaCama, NombreCategoriaCama, NombreCategoria, ImporteAlquiler, Color, Largo, TasaMunicipal) VALUES (2, 'Nave 2', 'Nave 2', 0, 0, 7, 1)")
+            BaseCysaBex.Ejecutar("INSERT INTO Proveedores (IdProveedor, NombreProveedor, TipoDocProveedor, NroDocProveedor) VALUES (2, 'Mantenimiento SRL', 'CUIT', 30222222220)")
+            BaseCysaBex.Ejecutar("INSERT INTO RubrosConceptos (IdRubroConcepto, NombreRubroConcepto) VALUES (1, 'Mantenimiento')")
+            BaseCysaBex.Ejecutar("INSERT INTO Conceptos (IdConcepto, IdRubroConcepto, NombreConcepto, GrupoGastos) VALUES (6, 1, 'Pintura', 'A')")
+        End If
+        ' A purchase of the shed's maintenance, shared out over its held racks.
+        BaseCysaBex.Ejecutar("INSERT INTO Compras (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, IdProveedor, Fecha, Neto210, ImporteTotal) VALUES (1, 'FACTPROV', 'A', 1, 88, 2, @p0, 900, 1089)", Today)
+        BaseCysaBex.Ejecutar("INSERT INTO ComprasProductos (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, IdProveedor, Orden, IdConcepto, Importe, Alicuota," &
+                             " MontoAplicado, MontoSaldo) VALUES (1, 'FACTPROV', 'A', 1, 88, 2, 1, 6, 900, 21, 0, 900)")
+        BaseCysaBex.Ejecutar("INSERT INTO ComprasDistribucionExpensas (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, IdProveedor, IdAreaComun, Importe)" &
+                             " VALUES (1, 'FACTPROV', 'A', 1, 88, 2, 'NAVE2', 900)")
+        Dim cama As Cama = Datos.NuevaCama("N2", 2, 2)
+        Dim titular As Cliente = Datos.NuevoTitular("Expensas " & Guid.NewGuid().ToString("N").Substring(0, 6), cama)
+        Dim compras As New Brivitia.CysaBex.Reglas.ComprasLiquidacion()
+        compras.GrabaMovimientosLiquidaciones(New List(Of ComprasLiquidacion) From {Datos.ParteDeCompra(88, 2, 6, 600D)})
+        compras.GuardarLiquidacion(compras.GetMovimientosLiquidacion(periodo, Nothing), periodo, Nothing)
+        Try
+            Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("ImpresionDeExpensas")
+                Ctl(Of DateTimePicker)(pantalla, "dtpPeriodo").Value = New Date(2038, 1, 1)
+                Ctl(Of ComboBox)(pantalla, "cmbAreaComun").SelectedValue = "NAVE2"
+                Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+                Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbImpresion").PerformClick()
+                Application.DoEvents()
+                Assert.Empty(mensajes.Textos)
+
+                Dim visor = Application.OpenForms.OfType(Of Brivitia.Win.VisorReportes)().Last()
+                Dim datos = DirectCast(visor.rvReporte.LocalReport.DataSources(0).Value, DataTable)
+                visor.Close()
+                Assert.Single(datos.Select("IdCliente = " & titular.IdCliente))
+            End Using
+        Finally
+            compras.EliminarLiquidacion(periodo, Nothing)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub LaLiquidacionDeExpensasPorCamaSeGeneraYSeEliminaDesdeLaPantalla()
         BaseProcesos.NuevaEmbarcacion("Por cama " & Guid.NewGuid().ToString("N").Substring(0, 6))
         Dim liquidaciones As New Brivitia.CysaBex.Cliente.Liquidaciones()

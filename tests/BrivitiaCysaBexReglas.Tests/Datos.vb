@@ -49,4 +49,20 @@ Friend Module Datos
         Return e
     End Function
 
+    ''' <summary>A new client, holder with charges of the rack, saved as the client screen saves it.</summary>
+    Friend Function NuevoTitular(ByVal nombre As String, ByVal cama As Cama) As Cliente
+        Dim titular As Cliente = NuevoCliente(nombre)
+        titular.Camas.Add(New CamaCliente With {.IdCama = cama.IdCama, .Tipo = CamaCliente.TipoCliente.TITULAR.ToString, .Cargos = True})
+        Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(titular)
+        Return titular
+    End Function
+
+    ''' <summary>The part importe of line 1 (concept idConcepto) of purchase FACTPROV A 1-numero of the supplier, to be passed to a settlement.</summary>
+    Friend Function ParteDeCompra(ByVal numero As Long, ByVal idProveedor As Long, ByVal idConcepto As Integer, ByVal importe As Decimal) As ComprasLiquidacion
+        Dim parte As New ComprasLiquidacion With {.Sucursal = 1, .TipoComprobante = New Brivitia.Entidades.TipoComprobante With {.IdTipoComprobante = "FACTPROV"}, .Letra = "A",
+                                                  .CentroEmisor = 1, .NumeroComprobante = numero, .Orden = 1, .IdConcepto = idConcepto, .ImporteALiquidar = importe}
+        parte.Proveedor.IdProveedor = idProveedor
+        Return parte
+    End Function
+
 End Module

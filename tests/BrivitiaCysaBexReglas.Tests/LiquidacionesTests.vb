@@ -165,9 +165,7 @@ Public Class LiquidacionesTests
                              " MontoAplicado, MontoSaldo) VALUES (1, 'FACTPROV', 'A', 1, 77, 1, 1, 5, 1000, 21, 0, 1000)")
         Dim reglas As New Brivitia.CysaBex.Reglas.ComprasLiquidacion()
         Dim antes As Decimal = reglas.GetTotalComprasLiquidaciones()
-        Dim parte As New ComprasLiquidacion With {.Sucursal = 1, .TipoComprobante = New Brivitia.Entidades.TipoComprobante With {.IdTipoComprobante = "FACTPROV"}, .Letra = "A",
-                                                  .CentroEmisor = 1, .NumeroComprobante = 77, .Orden = 1, .IdConcepto = 5, .ImporteALiquidar = 400D}
-        parte.Proveedor.IdProveedor = 1
+        Dim parte As ComprasLiquidacion = Datos.ParteDeCompra(77, 1, 5, 400D)
 
         reglas.GrabaMovimientosLiquidaciones(New List(Of ComprasLiquidacion) From {parte})
         Assert.Equal(antes + 400D, reglas.GetTotalComprasLiquidaciones())
@@ -199,13 +197,9 @@ Public Class LiquidacionesTests
         BaseCysaBex.Ejecutar("INSERT INTO Parametros (IdEmpresa, IdParametro, ValorParametro) VALUES (1, 'CAMASCLIENTEPARASINPOSESION', @p0)", sinPosesion.IdCliente.ToString())
         Try
             Dim cama As Cama = Datos.NuevaCama("N2", 2, 2)
-            Dim titular As Cliente = Datos.NuevoCliente("Titular Nave Dos")
-            titular.Camas.Add(New CamaCliente With {.IdCama = cama.IdCama, .Tipo = CamaCliente.TipoCliente.TITULAR.ToString, .Cargos = True})
-            Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(titular)
+            Dim titular As Cliente = Datos.NuevoTitular("Titular Nave Dos", cama)
             Dim compras As New Brivitia.CysaBex.Reglas.ComprasLiquidacion()
-            Dim parte As New ComprasLiquidacion With {.Sucursal = 1, .TipoComprobante = New Brivitia.Entidades.TipoComprobante With {.IdTipoComprobante = "FACTPROV"}, .Letra = "A",
-                                                      .CentroEmisor = 1, .NumeroComprobante = 88, .Orden = 1, .IdConcepto = 6, .ImporteALiquidar = 600D}
-            parte.Proveedor.IdProveedor = 2
+            Dim parte As ComprasLiquidacion = Datos.ParteDeCompra(88, 2, 6, 600D)
             compras.GrabaMovimientosLiquidaciones(New List(Of ComprasLiquidacion) From {parte})
 
             Dim ds As DataSet = compras.GetMovimientosLiquidacion(periodo, Nothing)
