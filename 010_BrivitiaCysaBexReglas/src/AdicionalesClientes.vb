@@ -178,7 +178,7 @@ Public Class AdicionalesClientes
             sq.AdicionalesClientes_D()
             Dim dr As DataRow
             For Each dr In listado.Rows
-                sq.AdicionalesClientes_I(Integer.Parse(dr(AdicionalCliente.Columnas.IdAdicional.ToString).ToString), Long.Parse(dr(AdicionalCliente.Columnas.IdCliente.ToString).ToString), Decimal.Parse(dr(AdicionalCliente.Columnas.Monto.ToString).ToString), Decimal.Parse(dr(AdicionalCliente.Columnas.Cantidad.ToString).ToString))
+                sq.AdicionalesClientes_I(Integer.Parse(dr(AdicionalCliente.Columnas.IdAdicionalLiquidacion.ToString).ToString), Long.Parse(dr(AdicionalCliente.Columnas.IdCliente.ToString).ToString), Decimal.Parse(dr(AdicionalCliente.Columnas.Monto.ToString).ToString), Decimal.Parse(dr(AdicionalCliente.Columnas.Cantidad.ToString).ToString))
             Next
             da.CommitTransaction()
 

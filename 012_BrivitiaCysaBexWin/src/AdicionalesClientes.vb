@@ -108,7 +108,7 @@ Public Class AdicionalesClientes
                 row(_selecColumn) = False
                 ' Restore the list price and a quantity of 1, so prices and quantities from the
                 ' previous client do not carry over to the next one.
-                row(AdicionalLiquidacion.Columnas.monto.ToString()) = row(AdicionalLiquidacion.ColumnasAdicionales.montoOriginal.ToString())
+                row(AdicionalLiquidacion.Columnas.monto.ToString()) = row(AdicionalLiquidacion.ColumnasAdicionales.MontoTotal.ToString())
                 row(_cantidadColumn) = 1
             Next
             ' If the box was ticked, this raises chbTodos_CheckedChanged, which clears Selec again
@@ -124,20 +124,20 @@ Public Class AdicionalesClientes
                 Me.dgvAdicionales.DisplayLayout.Bands(0).Columns(_selecColumn).CellActivation = Infragistics.Win.UltraWinGrid.Activation.AllowEdit
 
                 Dim rowSelected As DataRow = CType(Me.dgvClientes.ActiveRow.ListObject, DataRowView).Row
-                Me.txtCodigoCliente.Text = rowSelected(CysaBex.Entidades.Cliente.Columnas.numero.ToString).ToString()
+                Me.txtCodigoCliente.Text = rowSelected(CysaBex.Entidades.Cliente.Columnas.CodigoCliente.ToString).ToString()
 
                 ' The filter is built without quotes, so the id is compared as a number. The rows
                 ' found are this client's saved assignments.
                 Dim rowAdicionales As DataRow() = Me._dtAdicionalesClientes.Select(String.Format("{0} = {1}", _
-                                                                                    CysaBex.Entidades.Cliente.Columnas.id.ToString, _
-                                                                                    rowSelected(CysaBex.Entidades.Cliente.Columnas.id.ToString)))
+                                                                                    CysaBex.Entidades.Cliente.Columnas.IdCliente.ToString, _
+                                                                                    rowSelected(CysaBex.Entidades.Cliente.Columnas.IdCliente.ToString)))
 
                 For Each rowR As DataRow In rowAdicionales
                     ' Tick each charge the client already has and load the saved price and
                     ' quantity in place of the list values.
                     For Each row As DataRow In Me._dtAdicionales.Select(String.Format("{0} = {1}", _
-                                                                                AdicionalLiquidacion.Columnas.id.ToString, _
-                                                                               rowR(AdicionalCliente.Columnas.id_adicional.ToString)))
+                                                                                AdicionalLiquidacion.Columnas.IdAdicional.ToString, _
+                                                                               rowR(AdicionalCliente.Columnas.IdAdicionalLiquidacion.ToString)))
                         row(_selecColumn) = True
                         row(AdicionalLiquidacion.Columnas.monto.ToString()) = rowR(AdicionalCliente.Columnas.monto.ToString)
                         row(_cantidadColumn) = rowR(AdicionalCliente.Columnas.cantidad.ToString)
@@ -163,7 +163,7 @@ Public Class AdicionalesClientes
             ' Otherwise reset to the default colours, because rows are reinitialized when their
             ' values change.
             If CDec(CType(CType(e.Row.ListObject, DataRowView).Row, DataRow)(AdicionalLiquidacion.Columnas.monto.ToString)) _
-                <> CDec(CType(CType(e.Row.ListObject, DataRowView).Row, DataRow)(AdicionalLiquidacion.ColumnasAdicionales.montoOriginal.ToString)) Then
+                <> CDec(CType(CType(e.Row.ListObject, DataRowView).Row, DataRow)(AdicionalLiquidacion.ColumnasAdicionales.MontoTotal.ToString)) Then
                 e.Row.Cells(AdicionalLiquidacion.Columnas.monto.ToString).Appearance.BackColor = Color.Cyan
                 e.Row.Cells(AdicionalLiquidacion.Columnas.monto.ToString).Appearance.ForeColor = Color.Black
                 e.Row.Cells(AdicionalLiquidacion.Columnas.monto.ToString).ActiveAppearance.BackColor = Color.Cyan
@@ -196,10 +196,10 @@ Public Class AdicionalesClientes
 
         'si está en estado activo le doy permiso para editar montos
         If CBool(e.Row.Cells(_selecColumn).Value) Then
-            If CBool(e.Row.Cells(AdicionalLiquidacion.Columnas.variable.ToString).Value) Then
+            If CBool(e.Row.Cells(AdicionalLiquidacion.Columnas.ModificaImporte.ToString).Value) Then
                 e.Row.Cells(AdicionalLiquidacion.Columnas.monto.ToString).Activation = Infragistics.Win.UltraWinGrid.Activation.AllowEdit
             End If
-            If CBool(e.Row.Cells(AdicionalLiquidacion.Columnas.seleccionable.ToString).Value) Then
+            If CBool(e.Row.Cells(AdicionalLiquidacion.Columnas.ModificaCantidad.ToString).Value) Then
                 e.Row.Cells(AdicionalCliente.Columnas.cantidad.ToString).Activation = Infragistics.Win.UltraWinGrid.Activation.AllowEdit
             End If
         End If
@@ -228,15 +228,15 @@ Public Class AdicionalesClientes
             End If
 
             Dim row2 As DataRow
-            Dim idAdicionalLiquidacion As Integer = CInt(cell.Row.Cells(AdicionalLiquidacion.Columnas.id.ToString).Value)
-            Dim idCliente As Long = CLng(Me.dgvClientes.ActiveRow.Cells(CysaBex.Entidades.Cliente.Columnas.id.ToString).Value)
+            Dim idAdicionalLiquidacion As Integer = CInt(cell.Row.Cells(AdicionalLiquidacion.Columnas.IdAdicional.ToString).Value)
+            Dim idCliente As Long = CLng(Me.dgvClientes.ActiveRow.Cells(CysaBex.Entidades.Cliente.Columnas.IdCliente.ToString).Value)
 
             ' Looks up the assignment for this charge and client. When ticking, the first match is
             ' reused, so ticking again does not add a second row.
             Dim rowAdicionales As DataRow() = Me._dtAdicionalesClientes.Select(String.Format("{0} = {1} AND {2} = {3}", _
-                                                                                    AdicionalCliente.Columnas.id_adicional.ToString, _
+                                                                                    AdicionalCliente.Columnas.IdAdicionalLiquidacion.ToString, _
                                                                                     idAdicionalLiquidacion, _
-                                                                                    AdicionalCliente.Columnas.id_cliente.ToString, _
+                                                                                    AdicionalCliente.Columnas.IdCliente.ToString, _
                                                                                     idCliente))
 
             If cell.Column.Key = _selecColumn Then
@@ -266,17 +266,18 @@ Public Class AdicionalesClientes
 
                     ' Written after the copies so they override whatever those loops set. Example:
                     ' price 80.00 × quantity 3 gives an importe of 240.00.
+                    row2(AdicionalCliente.Columnas.IdAdicionalLiquidacion.ToString) = idAdicionalLiquidacion
                     row2(AdicionalCliente.Columnas.monto.ToString) = CDec(cell.Row.Cells(AdicionalLiquidacion.Columnas.monto.ToString).Value)
                     row2(AdicionalCliente.Columnas.cantidad.ToString) = CDec(cell.Row.Cells(_cantidadColumn).Value)
                     row2(_importeColumn) = CDec(cell.Row.Cells(AdicionalLiquidacion.Columnas.monto.ToString).Value) * CDec(cell.Row.Cells(_cantidadColumn).Value)
 
                     'permito que si puedan modificar el monto
-                    If CBool(cell.Row.Cells(AdicionalLiquidacion.Columnas.variable.ToString).Value) Then
+                    If CBool(cell.Row.Cells(AdicionalLiquidacion.Columnas.ModificaImporte.ToString).Value) Then
                         cell.Row.Cells(AdicionalLiquidacion.Columnas.monto.ToString).Activation = Infragistics.Win.UltraWinGrid.Activation.AllowEdit
                     Else
                         cell.Row.Cells(AdicionalLiquidacion.Columnas.monto.ToString).Activation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
                     End If
-                    If CBool(cell.Row.Cells(AdicionalLiquidacion.Columnas.seleccionable.ToString).Value) Then
+                    If CBool(cell.Row.Cells(AdicionalLiquidacion.Columnas.ModificaCantidad.ToString).Value) Then
                         cell.Row.Cells(_cantidadColumn).Activation = Infragistics.Win.UltraWinGrid.Activation.AllowEdit
                     Else
                         cell.Row.Cells(_cantidadColumn).Activation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
@@ -333,13 +334,13 @@ Public Class AdicionalesClientes
             End If
 
             Dim row2 As DataRow
-            Dim idAdicionalLiquidacion As Integer = CInt(cell.Row.Cells(AdicionalLiquidacion.Columnas.id.ToString).Value)
-            Dim idCliente As Long = CLng(Me.dgvClientes.ActiveRow.Cells(CysaBex.Entidades.Cliente.Columnas.id.ToString).Value)
+            Dim idAdicionalLiquidacion As Integer = CInt(cell.Row.Cells(AdicionalLiquidacion.Columnas.IdAdicional.ToString).Value)
+            Dim idCliente As Long = CLng(Me.dgvClientes.ActiveRow.Cells(CysaBex.Entidades.Cliente.Columnas.IdCliente.ToString).Value)
 
             Dim rowAdicionales As DataRow() = Me._dtAdicionalesClientes.Select(String.Format("{0} = {1} AND {2} = {3}", _
-                                                                                    AdicionalCliente.Columnas.id_adicional.ToString, _
+                                                                                    AdicionalCliente.Columnas.IdAdicionalLiquidacion.ToString, _
                                                                                     idAdicionalLiquidacion, _
-                                                                                    AdicionalCliente.Columnas.id_cliente.ToString, _
+                                                                                    AdicionalCliente.Columnas.IdCliente.ToString, _
                                                                                     idCliente))
             If cell.Column.Key = _selecColumn Then
                 If cell.Text = Boolean.TrueString Then
@@ -362,17 +363,18 @@ Public Class AdicionalesClientes
                         End If
                     Next
 
+                    row2(AdicionalCliente.Columnas.IdAdicionalLiquidacion.ToString) = idAdicionalLiquidacion
                     row2(AdicionalCliente.Columnas.monto.ToString) = CDec(cell.Row.Cells(AdicionalLiquidacion.Columnas.monto.ToString).Value)
                     row2(AdicionalCliente.Columnas.cantidad.ToString) = CDec(cell.Row.Cells(_cantidadColumn).Value)
                     row2(_importeColumn) = CDec(cell.Row.Cells(AdicionalLiquidacion.Columnas.monto.ToString).Value) * CDec(cell.Row.Cells(_cantidadColumn).Value)
 
                     'permito que si puedan modificar el monto
-                    If CBool(cell.Row.Cells(AdicionalLiquidacion.Columnas.variable.ToString).Value) Then
+                    If CBool(cell.Row.Cells(AdicionalLiquidacion.Columnas.ModificaImporte.ToString).Value) Then
                         cell.Row.Cells(AdicionalLiquidacion.Columnas.monto.ToString).Activation = Infragistics.Win.UltraWinGrid.Activation.AllowEdit
                     Else
                         cell.Row.Cells(AdicionalLiquidacion.Columnas.monto.ToString).Activation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
                     End If
-                    If CBool(cell.Row.Cells(AdicionalLiquidacion.Columnas.seleccionable.ToString).Value) Then
+                    If CBool(cell.Row.Cells(AdicionalLiquidacion.Columnas.ModificaCantidad.ToString).Value) Then
                         cell.Row.Cells(_cantidadColumn).Activation = Infragistics.Win.UltraWinGrid.Activation.AllowEdit
                     Else
                         cell.Row.Cells(_cantidadColumn).Activation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
@@ -469,37 +471,37 @@ Public Class AdicionalesClientes
             columna.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
         Next
 
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.numero.ToString).Hidden = False
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.numero.ToString).Header.Caption = "Código"
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.numero.ToString).Width = 80
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.numero.ToString).MinWidth = 60
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.numero.ToString).Header.VisiblePosition = 1
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.CodigoCliente.ToString).Hidden = False
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.CodigoCliente.ToString).Header.Caption = "Código"
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.CodigoCliente.ToString).Width = 80
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.CodigoCliente.ToString).MinWidth = 60
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.CodigoCliente.ToString).Header.VisiblePosition = 1
 
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.tipoDoc.ToString).Hidden = False
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.tipoDoc.ToString).Header.Caption = "Tp.Doc"
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.tipoDoc.ToString).Header.VisiblePosition = 2
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.tipoDoc.ToString).Width = 60
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.TipoDocCliente.ToString).Hidden = False
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.TipoDocCliente.ToString).Header.Caption = "Tp.Doc"
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.TipoDocCliente.ToString).Header.VisiblePosition = 2
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.TipoDocCliente.ToString).Width = 60
 
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.documento.ToString).Hidden = False
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.documento.ToString).Header.Caption = "Nro.Doc"
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.documento.ToString).Header.VisiblePosition = 3
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.documento.ToString).Width = 100
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.documento.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString).Hidden = False
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString).Header.Caption = "Nro.Doc"
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString).Header.VisiblePosition = 3
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString).Width = 100
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.razonSocial.ToString).Hidden = False
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.razonSocial.ToString).Header.Caption = "Cliente"
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.razonSocial.ToString).Width = 300
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.razonSocial.ToString).Header.VisiblePosition = 4
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString).Hidden = False
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString).Header.Caption = "Cliente"
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString).Width = 300
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString).Header.VisiblePosition = 4
 
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.categoria.ToString).Hidden = False
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.categoria.ToString).Header.Caption = "Categoría"
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.categoria.ToString).Width = 150
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.categoria.ToString).Header.VisiblePosition = 5
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.NombreCategoria.ToString).Hidden = False
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.NombreCategoria.ToString).Header.Caption = "Categoría"
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.NombreCategoria.ToString).Width = 150
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.NombreCategoria.ToString).Header.VisiblePosition = 5
 
-        band.Columns(CysaBex.Entidades.AdicionalLiquidacion.Columnas.nombre.ToString).Hidden = False
-        band.Columns(CysaBex.Entidades.AdicionalLiquidacion.Columnas.nombre.ToString).Header.Caption = "Nombre adicional"
-        band.Columns(CysaBex.Entidades.AdicionalLiquidacion.Columnas.nombre.ToString).Width = 300
-        band.Columns(CysaBex.Entidades.AdicionalLiquidacion.Columnas.nombre.ToString).Header.VisiblePosition = 6
+        band.Columns(CysaBex.Entidades.AdicionalLiquidacion.Columnas.NombreAdicionalLiquidacion.ToString).Hidden = False
+        band.Columns(CysaBex.Entidades.AdicionalLiquidacion.Columnas.NombreAdicionalLiquidacion.ToString).Header.Caption = "Nombre adicional"
+        band.Columns(CysaBex.Entidades.AdicionalLiquidacion.Columnas.NombreAdicionalLiquidacion.ToString).Width = 300
+        band.Columns(CysaBex.Entidades.AdicionalLiquidacion.Columnas.NombreAdicionalLiquidacion.ToString).Header.VisiblePosition = 6
 
         band.Columns(CysaBex.Entidades.AdicionalCliente.Columnas.cantidad.ToString).Hidden = False
         band.Columns(CysaBex.Entidades.AdicionalCliente.Columnas.cantidad.ToString).Header.Caption = "Cantidad"
@@ -560,32 +562,32 @@ Public Class AdicionalesClientes
             columna.CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
         Next
 
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.numero.ToString).Hidden = False
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.numero.ToString).Header.Caption = "Código"
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.numero.ToString).Width = 80
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.numero.ToString).Header.VisiblePosition = 1
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.numero.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.CodigoCliente.ToString).Hidden = False
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.CodigoCliente.ToString).Header.Caption = "Código"
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.CodigoCliente.ToString).Width = 80
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.CodigoCliente.ToString).Header.VisiblePosition = 1
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.CodigoCliente.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.tipoDoc.ToString).Hidden = False
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.tipoDoc.ToString).Header.Caption = "Tp.Doc"
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.tipoDoc.ToString).Header.VisiblePosition = 2
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.tipoDoc.ToString).Width = 60
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.TipoDocCliente.ToString).Hidden = False
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.TipoDocCliente.ToString).Header.Caption = "Tp.Doc"
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.TipoDocCliente.ToString).Header.VisiblePosition = 2
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.TipoDocCliente.ToString).Width = 60
 
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.documento.ToString).Hidden = False
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.documento.ToString).Header.Caption = "Nro.Doc"
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.documento.ToString).Header.VisiblePosition = 3
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.documento.ToString).Width = 100
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.documento.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString).Hidden = False
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString).Header.Caption = "Nro.Doc"
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString).Header.VisiblePosition = 3
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString).Width = 100
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.razonSocial.ToString).Hidden = False
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.razonSocial.ToString).Header.Caption = "Cliente"
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.razonSocial.ToString).Width = 300
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.razonSocial.ToString).Header.VisiblePosition = 4
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString).Hidden = False
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString).Header.Caption = "Cliente"
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString).Width = 300
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString).Header.VisiblePosition = 4
 
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.categoria.ToString).Hidden = False
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.categoria.ToString).Header.Caption = "Categoría"
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.categoria.ToString).Width = 150
-        band.Columns(CysaBex.Entidades.Cliente.Columnas.categoria.ToString).Header.VisiblePosition = 5
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.NombreCategoria.ToString).Hidden = False
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.NombreCategoria.ToString).Header.Caption = "Categoría"
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.NombreCategoria.ToString).Width = 150
+        band.Columns(CysaBex.Entidades.Cliente.Columnas.NombreCategoria.ToString).Header.VisiblePosition = 5
 
         band = Nothing
 

@@ -68,4 +68,27 @@ Public Class CargosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ElAdicionalMarcadoAlClienteSeGrabaDesdeLaPantalla()
+        Dim adicional = NuevoAdicional("Amarra", 70D)
+        Dim cliente = BaseProcesos.NuevaEmbarcacion("Adicional E").Clientes.Single().Cliente
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("AdicionalesClientes")
+            Assert.Empty(mensajes.Textos)
+            Dim clientes = Ctl(Of UltraGrid)(pantalla, "dgvClientes")
+            clientes.ActiveRow = clientes.Rows.Cast(Of UltraGridRow)().Single(Function(r) CLng(r.Cells("IdCliente").Value) = cliente.IdCliente)
+            Dim adicionales = Ctl(Of UltraGrid)(pantalla, "dgvAdicionales")
+            Dim fila = adicionales.Rows.Cast(Of UltraGridRow)().Single(Function(r) CInt(r.Cells("IdAdicional").Value) = adicional.IdAdicionalLiquidacion)
+            ' The user's tick in the Selec cell, on the grid's display.
+            Dim vista = adicionales.Controls(0).Controls.OfType(Of DataGridView)().Single()
+            vista.Rows(fila.Index).Cells("Selec").Value = True
+            Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbGrabar").PerformClick()
+            Application.DoEvents()
+
+            Dim guardado = New Brivitia.CysaBex.Reglas.AdicionalesClientes().Get(cliente.IdCliente, adicional.IdAdicionalLiquidacion, False)
+            Assert.Equal(70D, CDec(Assert.Single(guardado.Rows.Cast(Of DataRow)())("Monto")))
+            Assert.Contains(mensajes.Textos, Function(t) t.Contains("Se actualizaron los adicionales"))
+        End Using
+    End Sub
+
 End Class

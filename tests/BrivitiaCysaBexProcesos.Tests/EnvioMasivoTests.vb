@@ -55,10 +55,16 @@ Public Class EnvioMasivoTests
 
         Dim correo As String = Nothing
         For i As Integer = 1 To 40
-            Dim archivos = If(Directory.Exists(destino.Value), Directory.GetFiles(destino.Value, "*", SearchOption.AllDirectories),
+            ' A Maildir's delivered mails are in new and cur; others' mail traffic moves them between the two meanwhile.
+            Dim archivos = If(Directory.Exists(destino.Value), {"new", "cur"}.SelectMany(Function(d) Directory.GetFiles(Path.Combine(destino.Value, d))).ToArray(),
                               If(File.Exists(destino.Value), {destino.Value}, New String() {}))
             For Each archivo In archivos
-                Dim texto = File.ReadAllText(archivo)
+                Dim texto As String
+                Try
+                    texto = File.ReadAllText(archivo)
+                Catch ex As FileNotFoundException
+                    Continue For
+                End Try
                 If texto.Contains(nombre) Then correo = texto.Substring(texto.LastIndexOf("From: cysabex@localhost"))
             Next
             If correo IsNot Nothing Then Exit For
