@@ -1,0 +1,59 @@
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>
+''' The people and vehicle lists (as the menu opens them): a listed record, picked in the grid and edited through the
+''' detail that the list opens, is saved and listed again with the new value.
+''' </summary>
+<Collection("sicap_win")>
+Public Class ListasMaestrosTests
+
+    ''' <summary>
+    ''' Opens the list, activates the row whose column holds the value, presses Editar, runs the edit on the detail and
+    ''' returns the list's data after it refreshed; fails unless the detail reported the update.
+    ''' </summary>
+    Private Shared Function Editar(Of T As Form)(ByVal pantalla As String, ByVal columna As String, ByVal valor As String, ByVal cambiar As Action(Of T)) As DataTable
+        Using d As New Dialogos()
+            Dim f = PantallaMenu.Abrir(Of Form)(pantalla)
+            Dim grilla = Ctl(Of UltraGrid)(f, "dgvDatos")
+            grilla.Rows.Cast(Of UltraGridRow)().Single(Function(r) r.Cells(columna).Value.ToString() = valor).Cells(0).Activate()
+            Using New Dialogo(Of T)(Sub(det)
+                                        cambiar(det)
+                                        Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                                    End Sub)
+                Ctl(Of ToolStrip)(f, "tstBarra").Items("tsbEditar").PerformClick()
+            End Using
+            Application.DoEvents()
+            Dim tabla = CType(grilla.DataSource, DataTable)
+            f.Close()
+            Assert.True(d.Mensajes.Contains("Se actualizo el registro."), String.Join(" | ", d.Mensajes))
+            Return tabla
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub LaPersonaElegidaSeEditaYSeListaDeNuevo()
+        SqlPrueba.Ejecutar("INSERT INTO Personas (TipoDocPersona, NroDocPersona, NombrePersona, Direccion, IdLocalidad, IdTipoAcceso, IdAreaComun, IdProveedor, TipoDocProveedor, NroDocProveedor, FechaAlta, FechaNacimiento, FechaVtoInduccSeguridad, Activo)" &
+                              " VALUES ('DNI', 29000029, 'Lucia Lista', 'Calle 29', 1, 'CONTRATISTA', 'PLANTA', 1, 'CUIT', 30111111118, '2024-01-01', '1985-01-01', '2030-01-01', 1)")
+        Dim tabla = Editar(Of Brivitia.SiCAP.Win.PersonasDetalle)("PersonasABM", "NroDocPersona", "29000029",
+                                                                  Sub(det)
+                                                                      Assert.Equal("Lucia Lista", Ctl(Of TextBox)(det, "txtNombre").Text)
+                                                                      Ctl(Of TextBox)(det, "txtNombre").Text = "Lucia Editada"
+                                                                  End Sub)
+        Assert.Equal(1, tabla.Select("NombrePersona = 'Lucia Editada'").Length)
+        Assert.Equal("Lucia Editada", New Brivitia.SiCAP.Reglas.Personas().GetUno("DNI", 29000029).NombrePersona)
+    End Sub
+
+    <Fact>
+    Public Sub ElVehiculoElegidoSeEditaYSeListaDeNuevo()
+        SqlPrueba.Ejecutar("INSERT INTO Vehiculos (PatenteVehiculo, IdMarcaVehiculo, IdModeloVehiculo, Color, IdCliente, IdTipoAcceso, VencimientoSeguro, VTV, RUTA, EstaAdentro, Activo)" &
+                              " VALUES ('LST123', 1, 1, 'Rojo', 7, 'PROPIETARIO', '2030-01-01', '2030-02-01', '2030-03-01', 0, 1)")
+        Dim tabla = Editar(Of Brivitia.SiCAP.Win.VehiculosDetalle)("VehiculosABM", "PatenteVehiculo", "LST123",
+                                                                   Sub(det)
+                                                                       Assert.Equal("Rojo", Ctl(Of TextBox)(det, "txtColor").Text)
+                                                                       Ctl(Of TextBox)(det, "txtColor").Text = "Azul"
+                                                                   End Sub)
+        Assert.Equal("Azul", tabla.Select("PatenteVehiculo = 'LST123'").Single()("Color").ToString())
+        Assert.Equal("Azul", SqlPrueba.Consultar("SELECT Color FROM Vehiculos WHERE PatenteVehiculo = 'LST123'").Rows(0)(0).ToString())
+    End Sub
+
+End Class
