@@ -27,7 +27,8 @@ Public Class IngresoPersonasTests
                                                                                      Dim o = Ctl(Of Control)(det, "bscPropietarioNombre")
                                                                                      o.Text = "Perez"
                                                                                      o.GetType().GetMethod("PresionarBoton").Invoke(o, Nothing)
-                                                                                     ' The access type of the entry (the combo is emptied once a person is added).
+                                                                                     ' The access type of the entry: the detail empties the combo once a person is added, and under Mono that first
+                                                                                     ' SelectedIndex = -1 on a bound combo lands on its first row (Contratista), so it is picked again.
                                                                                      Ctl(Of ComboBox)(det, "cmbTipoAcceso").SelectedValue = "VISITA"
                                                                                      Ctl(Of ComboBox)(det, "cmbTipoAcceso").SelectedValue = "PROPIETARIO"
                                                                                      Ctl(Of ToolStrip)(det, "tstBarra").Items("tsbGrabarEntrada").PerformClick()
