@@ -2,16 +2,15 @@ Imports Brivitia.CysaBex.Win
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' The boat record as the boat list opens it: a new boat with its holder is saved, listed, and its reception opens.
+''' The boat record as the boat list opens it: a new boat with its holder is saved, listed and received
+''' (the reception opens after saving), then withdrawn for a reason from the withdrawal screen.
 ''' </summary>
 <Collection("cysabexwin_win")>
 Public Class EmbarcacionesTests
 
     <Fact>
-    Public Sub UnaEmbarcacionNuevaConSuTitularSeGrabaYPasaALaRecepcion()
-        Consultar("DELETE FROM Clientes WHERE IdCliente = 700; INSERT INTO Clientes (IdCliente, CodigoCliente, NombreCliente, IdCategoria, IdLocalidad, IdCategoriaFiscal, IdCobrador, Activo, Estado, AccionesAdquiridas, SaldoAcciones, CamasAsignadas, CUIT, NroDocCliente, TipoDocCliente, IdTipoPersona, IdEstadoCivil, IdNacionalidad, FechaAlta, FechaNacimiento, IdVendedor, IdListaPrecios, LimiteDeCredito, DescuentoRecargoPorc, DescuentoRecargoPorc2, NivelAutorizacion) VALUES (700, 700, 'Armador Prueba', 1, 1, 1, 1, 1, 'ALTA', 1, 1, 0, 0, 30111222, 'DNI', 'F', 1, 1, '2020-01-01', '1980-01-01', 1, 0, 0, 0, 0, 1)")
-        Consultar("DELETE FROM Acciones WHERE IdAccion = 611; INSERT INTO Acciones (IdAccion, CodigoAccion, IdCategoriaAccion, SeUtilizaEnCargos) VALUES (611, '611', 1, 1)")
-        Consultar("DELETE FROM AccionesClientes WHERE IdAccion = 611; INSERT INTO AccionesClientes (IdAccion, IdCliente, Tipo) VALUES (611, 700, 'T')")
+    Public Sub UnaEmbarcacionNuevaConSuTitularSeGrabaSeRecibeYSeRetira()
+        ClienteConAccion(700, "Armador Prueba", 611)
         Dim codigoRecibido As String = Nothing
         Using mensajes As New Mensajes(), abm = Abrir(Of EmbarcacionesABM)("EmbarcacionesABM")
             AlAbrir(Of EmbarcacionesDetalle)(Sub(det)
@@ -36,14 +35,31 @@ Public Class EmbarcacionesTests
                                                                              Ctl(Of Button)(dlg, "btnAceptar").PerformClick()
                                                                          End Sub)
                                                  Ctl(Of ToolStrip)(det, "tspMenuClientes").Items("tsbAgregarCliente").PerformClick()
-                                                 AlAbrir(Of RecepcionDeEmbarcaciones)(Sub(rec) codigoRecibido = Ctl(Of Control)(rec, "bscCodigoEmbarcacion").Text)
+                                                 AlAbrir(Of RecepcionDeEmbarcaciones)(Sub(rec)
+                                                                                          codigoRecibido = Ctl(Of Control)(rec, "bscCodigoEmbarcacion").Text
+                                                                                          Ctl(Of ComboBox)(rec, "cmbClientes").SelectedIndex = 0
+                                                                                          Ctl(Of ToolStrip)(rec, "tstBarra").Items("tsbGrabar").PerformClick()
+                                                                                      End Sub)
                                                  Ctl(Of Button)(det, "btnAceptar").PerformClick()
                                              End Sub)
             Ctl(Of ToolStrip)(abm, "tstBarra").Items("tsbNuevo").PerformClick()
             Dim barco = Consultar("SELECT IdEmbarcacion, CodigoEmbarcacion FROM Embarcaciones WHERE NombreEmbarcacion = 'Petrel'")
             Assert.Equal(barco.Rows(0)("CodigoEmbarcacion").ToString(), codigoRecibido)
             Assert.Equal("T", Consultar("SELECT Tipo FROM EmbarcacionesClientes WHERE IdCliente = 700 AND IdEmbarcacion = " & barco.Rows(0)("IdEmbarcacion").ToString()).Rows(0)(0).ToString())
+            Assert.Equal(700L, CLng(Consultar("SELECT IdCliente FROM Recepciones WHERE IdEmbarcacion = " & barco.Rows(0)("IdEmbarcacion").ToString()).Rows(0)(0)))
             Assert.Contains("Petrel", Ctl(Of UltraGrid)(abm, "dgvDatos").Rows.Cast(Of UltraGridRow)().Select(Function(r) r.Cells("NombreEmbarcacion").Value.ToString()))
+        End Using
+        Consultar("DELETE FROM MotivosRetiros WHERE IdMotivoRetiro = 30; INSERT INTO MotivosRetiros (IdMotivoRetiro, NombreMotivoRetiro) VALUES (30, 'Traslado')")
+        Using mensajes As New Mensajes(), retiro = Abrir(Of RetiroDeEmbarcaciones)("RetiroDeEmbarcaciones")
+            Dim codigo = Ctl(Of Brivitia.Controles.Buscador2)(retiro, "bscCodigoEmbarcacion")
+            codigo.Text = codigoRecibido
+            codigo.PresionarBoton()
+            Ctl(Of ComboBox)(retiro, "cmbClientes").SelectedIndex = 0
+            Ctl(Of ComboBox)(retiro, "cmbMotivoRetiro").SelectedValue = 30
+            Ctl(Of ToolStrip)(retiro, "tstBarra").Items("tsbGrabar").PerformClick()
+            Dim fila = Consultar("SELECT R.IdCliente, R.IdMotivoRetiro FROM Retiros R INNER JOIN Embarcaciones E ON E.IdEmbarcacion = R.IdEmbarcacion WHERE E.NombreEmbarcacion = 'Petrel'").Rows(0)
+            Assert.Equal(700L, CLng(fila("IdCliente")))
+            Assert.Equal(30, CInt(fila("IdMotivoRetiro")))
         End Using
     End Sub
 
