@@ -81,7 +81,7 @@ CREATE TABLE Productos (IdProducto varchar(40) NOT NULL PRIMARY KEY, NombreProdu
   EsObservacion bit NOT NULL DEFAULT 0, Kilos decimal(18,3) NOT NULL DEFAULT 0, IdMoneda int NULL);
 CREATE TABLE TiposComprobantes (IdTipoComprobante varchar(10) NOT NULL PRIMARY KEY, DescripcionAbrev varchar(30) NULL, UtilizaImpuestos bit NOT NULL DEFAULT 0,
   GrabaLibro bit NOT NULL DEFAULT 0, EsComercial bit NOT NULL DEFAULT 0, EsPreElectronico bit NOT NULL DEFAULT 0, LetrasHabilitadas varchar(10) NULL,
-  ActualizaCtaCte bit NOT NULL DEFAULT 0, EsAnticipo bit NOT NULL DEFAULT 0);
+  ActualizaCtaCte bit NOT NULL DEFAULT 0, EsAnticipo bit NOT NULL DEFAULT 0, EsRecibo bit NOT NULL DEFAULT 0);
 CREATE TABLE TiposImpuestos (IdTipoImpuesto varchar(20) NOT NULL PRIMARY KEY, NombreTipoImpuesto varchar(100) NOT NULL);
 CREATE TABLE Impresoras (IdImpresora int NOT NULL PRIMARY KEY, IdSucursal int NOT NULL, NombrePC varchar(100) NULL, IdTipoComprobante varchar(10) NOT NULL, CentroEmisor smallint NOT NULL);
 CREATE TABLE CajasNombres (IdCaja int NOT NULL PRIMARY KEY, NombreCaja varchar(100) NOT NULL);

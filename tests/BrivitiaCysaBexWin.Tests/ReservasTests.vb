@@ -1,0 +1,31 @@
+Imports Brivitia.CysaBex.Win
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>
+''' Launch bookings as the menu opens them. The program's validity date (the system record) is an expiry check that stays
+''' in force: with no validity date shipped, a booking is refused and nothing is saved.
+''' </summary>
+<Collection("cysabexwin_win")>
+Public Class ReservasTests
+
+    <Fact>
+    Public Sub UnaReservaDeBotadoSinValidezDelSistemaSeRechaza()
+        ClienteConAccion(720, "Socio Reserva", 613)
+        Consultar("DELETE FROM Camas WHERE IdCama = 930; INSERT INTO Camas (IdCama, CodigoCama, IdNave, Posicion, m3, IdCategoriaCama, Coeficiente) VALUES (930, 'R-930', 1, 1, 10, 1, 1)")
+        Consultar("DELETE FROM Embarcaciones WHERE IdEmbarcacion = 930; INSERT INTO Embarcaciones (IdEmbarcacion, CodigoEmbarcacion, NombreEmbarcacion, Situacion, Estado, IdCategoriaEmbarcacion, IdMarcaEmbarcacion, IdModeloEmbarcacion, IdMonedaImporteAsegurado, Anio, Eslora, Manga, Puntal, AlturaTotal, FechaAlta, Activo, KilosEnSeco, IdCama, ImporteAdicionalEslora, ImporteAdicionalAlturaTotal, PorcDescExpensas, PeriodoDesdeDescExpensas, PeriodoHastaDescExpensas, PorcDescAlquiler, PeriodoDesdeDescAlquiler, PeriodoHastaDescAlquiler, ImporteAlquiler, PorcDescExtra, ImporteAsegurado) " &
+                  "VALUES (930, 930, 'Albatros', 'ENGUARDERIA', 'ACTIVO', 1, 1, 1, 1, 2010, 6, 2, 1, 2, '2020-01-01', 1, 800, 930, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0)")
+        Consultar("DELETE FROM EmbarcacionesClientes WHERE IdEmbarcacion = 930; INSERT INTO EmbarcacionesClientes (IdEmbarcacion, IdCliente, Tipo, ResponsableCargos, Activo) VALUES (930, 720, 'T', 1, 1)")
+        Using mensajes As New Mensajes(), reservas = Abrir(Of ReservasDeBotado)("ReservasDeBotado")
+            Dim cliente = Ctl(Of Brivitia.Controles.Buscador2)(reservas, "bscCodigoCliente")
+            cliente.Text = "720"
+            cliente.PresionarBoton()
+            Dim grilla = Ctl(Of UltraGrid)(reservas, "dgvEmbarcaciones")
+            grilla.ActiveRow = grilla.Rows(0)
+            Ctl(Of ComboBox)(reservas, "cmbDestinos").SelectedIndex = 0
+            Ctl(Of ToolStrip)(reservas, "tstBarra").Items("tsbGrabar").PerformClick()
+            Assert.Contains(mensajes.Textos, Function(t) t.StartsWith("La Fecha es Mayor a la Validez del Sistema"))
+            Assert.Equal(0, Consultar("SELECT IdReserva FROM Reservas WHERE IdEmbarcacion = 930").Rows.Count)
+        End Using
+    End Sub
+
+End Class
