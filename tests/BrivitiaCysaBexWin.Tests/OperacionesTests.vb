@@ -21,4 +21,22 @@ Public Class OperacionesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub UnClienteAsociadoAUnaEmbarcacionQuedaEnSuLista()
+        ClienteConAccion(730, "Socio Asociado", 614)
+        EmbarcacionEnGuarderia(940, "Gaviota Azul")
+        Using mensajes As New Mensajes(), asociar = Abrir(Of EmbarcacionesClientes)("EmbarcacionesClientes")
+            Dim embarcacion = Ctl(Of Brivitia.Controles.Buscador)(asociar, "bscCodigoEmbarcacion")
+            embarcacion.Text = "940"
+            embarcacion.PresionarBoton()
+            Dim cliente = Ctl(Of Brivitia.Controles.Buscador)(asociar, "bscCodigoCliente")
+            cliente.Text = "730"
+            cliente.PresionarBoton()
+            Ctl(Of ComboBox)(asociar, "cmbTipo").SelectedIndex = 0
+            Ctl(Of Button)(asociar, "btnAsociar").PerformClick()
+            Assert.Equal(1, Consultar("SELECT Tipo FROM EmbarcacionesClientes WHERE IdEmbarcacion = 940 AND IdCliente = 730").Rows.Count)
+            Assert.Contains("730", Ctl(Of UltraGrid)(asociar, "dgvAsociadas").Rows.Cast(Of UltraGridRow)().Select(Function(r) r.Cells("CodigoCliente").Value.ToString()))
+        End Using
+    End Sub
+
 End Class

@@ -11,9 +11,7 @@ Public Class ReservasTests
     <Fact>
     Public Sub UnaReservaDeBotadoSinValidezDelSistemaSeRechaza()
         ClienteConAccion(720, "Socio Reserva", 613)
-        Consultar("DELETE FROM Camas WHERE IdCama = 930; INSERT INTO Camas (IdCama, CodigoCama, IdNave, Posicion, m3, IdCategoriaCama, Coeficiente) VALUES (930, 'R-930', 1, 1, 10, 1, 1)")
-        Consultar("DELETE FROM Embarcaciones WHERE IdEmbarcacion = 930; INSERT INTO Embarcaciones (IdEmbarcacion, CodigoEmbarcacion, NombreEmbarcacion, Situacion, Estado, IdCategoriaEmbarcacion, IdMarcaEmbarcacion, IdModeloEmbarcacion, IdMonedaImporteAsegurado, Anio, Eslora, Manga, Puntal, AlturaTotal, FechaAlta, Activo, KilosEnSeco, IdCama, ImporteAdicionalEslora, ImporteAdicionalAlturaTotal, PorcDescExpensas, PeriodoDesdeDescExpensas, PeriodoHastaDescExpensas, PorcDescAlquiler, PeriodoDesdeDescAlquiler, PeriodoHastaDescAlquiler, ImporteAlquiler, PorcDescExtra, ImporteAsegurado) " &
-                  "VALUES (930, 930, 'Albatros', 'ENGUARDERIA', 'ACTIVO', 1, 1, 1, 1, 2010, 6, 2, 1, 2, '2020-01-01', 1, 800, 930, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0)")
+        EmbarcacionEnGuarderia(930, "Albatros")
         Consultar("DELETE FROM EmbarcacionesClientes WHERE IdEmbarcacion = 930; INSERT INTO EmbarcacionesClientes (IdEmbarcacion, IdCliente, Tipo, ResponsableCargos, Activo) VALUES (930, 720, 'T', 1, 1)")
         Using mensajes As New Mensajes(), reservas = Abrir(Of ReservasDeBotado)("ReservasDeBotado")
             Dim cliente = Ctl(Of Brivitia.Controles.Buscador2)(reservas, "bscCodigoCliente")
