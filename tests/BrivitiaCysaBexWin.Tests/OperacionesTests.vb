@@ -39,4 +39,31 @@ Public Class OperacionesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub UnServicioAsignadoAUnaEmbarcacionSeGrabaYMuestraSuComprobante()
+        EmbarcacionEnGuarderia(950, "Pelicano")
+        Consultar("DELETE FROM ServiciosEmbarcaciones WHERE IdServicioEmbarcacion = 60; INSERT INTO ServiciosEmbarcaciones (IdServicioEmbarcacion, NombreServicioEmbarcacion, IdRubroServicioEmbarcacion, Precio, Activo) VALUES (60, 'Lavado', 61, 500, 1)")
+        Consultar("DELETE FROM RubrosServiciosEmbarcaciones WHERE IdRubroServicioEmbarcacion = 61; INSERT INTO RubrosServiciosEmbarcaciones (IdRubroServicioEmbarcacion, NombreRubroServicioEmbarcacion, Activo) VALUES (61, 'Limpieza', 1)")
+        Dim comprobante As String = Nothing
+        Using mensajes As New Mensajes(), servicios = Abrir(Of AsignacionDeServicios)("AsignacionDeServicios")
+            Dim embarcacion = Ctl(Of Brivitia.Controles.Buscador)(servicios, "bscCodigoEmbarcacion")
+            embarcacion.Text = "950"
+            embarcacion.PresionarBoton()
+            Dim servicio = Ctl(Of Brivitia.Controles.Buscador)(servicios, "bscCodigoServicio")
+            servicio.Text = "60"
+            servicio.PresionarBoton()
+            Dim cantidad = Ctl(Of Control)(servicios, "txtCantidad")
+            cantidad.Focus()
+            cantidad.Text = "2"
+            Ctl(Of Control)(servicios, "txtPrecio").Focus()
+            Application.DoEvents()
+            Ctl(Of Button)(servicios, "btnInsertar").PerformClick()
+            AlAbrir(Of Brivitia.Win.VisorReportes)(Sub(visor) comprobante = visor.Text)
+            Ctl(Of ToolStrip)(servicios, "tspBarraSuperior").Items("tsbGrabar").PerformClick()
+            Assert.Equal("Asignación de Servicio", comprobante)
+            Dim movimiento = Consultar("SELECT ImporteTotal FROM MovimientosServicios WHERE IdEmbarcacion = 950")
+            Assert.Equal(1000D, CDec(movimiento.Rows(0)(0)))
+        End Using
+    End Sub
+
 End Class
