@@ -53,17 +53,20 @@ CREATE TABLE MarcasMotores (IdMarcaMotor int NULL, NombreMarcaMotor varchar(200)
 CREATE TABLE ModelosMotores (IdModeloMotor int NULL, NombreModeloMotor varchar(200) NULL, IdMarcaMotor int NULL);
 CREATE TABLE TiposMotores (IdTipoMotor int NULL, NombreTipoMotor varchar(200) NULL, DescripcionTipoMotor varchar(200) NULL);
 CREATE TABLE TiposMatriculas (IdTipoMatricula int NULL, NombreTipoMatricula varchar(200) NULL, TieneNumeros bit NOT NULL DEFAULT 0);
-CREATE TABLE CategoriasEmbarcaciones (IdCategoriaEmbarcacion int NULL, NombreCategoriaEmbarcacion varchar(200) NULL, ImporteGastosAdmin decimal(18,4) NULL, ImporteExpensas decimal(18,2) NULL, ImporteAlquiler decimal(18,2) NULL, ImporteGastosIntermAlq decimal(18,2) NULL, PorcDescAlquiler decimal(18,2) NULL, ExpensasRelacionCategoria decimal(18,4) NULL, Largo decimal(18,2) NULL);
+CREATE TABLE CategoriasEmbarcaciones (IdCategoriaEmbarcacion int NULL, NombreCategoriaEmbarcacion varchar(200) NULL, ImporteGastosAdmin decimal(18,4) NULL, ImporteExpensas decimal(18,2) NULL, ImporteAlquiler decimal(18,2) NULL, ImporteGastosIntermAlq decimal(18,2) NULL, PorcDescAlquiler decimal(18,2) NULL, ExpensasRelacionCategoria decimal(18,4) NULL, Largo decimal(18,2) NULL, IdTipoEmbarcacion int NULL);
 CREATE TABLE CategoriasAcciones (IdCategoriaAccion int NULL, NombreCategoriaAccion varchar(200) NULL, Pies decimal(18,2) NULL, CoeficienteDistribucionExpensas decimal(18,4) NULL);
 CREATE TABLE TiposSociedades (IdTipoSociedad int NULL, NombreTipoSociedad varchar(200) NULL);
 CREATE TABLE TiposTimoneles (IdTipoTimonel int NULL, NombreTipoTimonel varchar(200) NULL);
 CREATE TABLE Tarjetas (IdTarjeta int NULL, NombreTarjeta varchar(200) NULL);
 CREATE TABLE TiposDeExension (IdTipoDeExension smallint NULL, NombreTipoDeExension varchar(200) NULL);
+CREATE TABLE Actividades (IdProvincia varchar(10) NULL, IdActividad int NULL, NombreActividad varchar(200) NULL, Porcentaje decimal(10,2) NULL);
+CREATE TABLE Sectores (IdSector int NULL, NombreSector varchar(200) NULL);
+CREATE TABLE TiposEmbarcaciones (IdTipoEmbarcacion int NULL, NombreTipoEmbarcacion varchar(200) NULL);
 CREATE TABLE Intereses (IdInteres int NULL, NombreInteres varchar(200) NULL, Porcentaje decimal(18,4) NULL);
 CREATE TABLE AreasComunes (IdAreaComun varchar(200) NULL, NombreAreaComun varchar(200) NULL, IdNave smallint NULL, Nave bit NOT NULL DEFAULT 0);
 CREATE TABLE Documentos (idDocumento int NULL, Nombre varchar(200) NULL, Grupo varchar(200) NULL, Version decimal(18,4) NULL, Documento varbinary(max) NULL);
 CREATE TABLE EstadosTurnos (IdEstadoTurno int NULL, NombreEstadoTurno varchar(200) NULL, Finalizado bit NOT NULL DEFAULT 0);
-CREATE TABLE VentasFormasPago (IdFormasPago int NULL, NombreFormasPago varchar(200) NULL, Dias int NULL);
+CREATE TABLE VentasFormasPago (IdFormasPago int NULL, NombreFormasPago varchar(200) NULL, Dias int NULL, Tipo varchar(20) NULL);
 CREATE TABLE Monedas (IdMoneda int NULL, NombreMoneda varchar(200) NULL, FactorConversion decimal(18,4) NULL);
 CREATE TABLE Provincias (IdProvincia varchar(200) NULL, NombreProvincia varchar(200) NULL);
 
@@ -181,8 +184,8 @@ INSERT INTO EstadosTurnos (IdEstadoTurno, NombreEstadoTurno, Finalizado) VALUES 
 INSERT INTO EstadosTurnos (IdEstadoTurno, NombreEstadoTurno, Finalizado) VALUES (2, 'Finalizado', 1);
 INSERT INTO Monedas (IdMoneda, NombreMoneda, FactorConversion) VALUES (1, 'Pesos', 1);
 INSERT INTO Monedas (IdMoneda, NombreMoneda, FactorConversion) VALUES (2, 'Dólares', 1);
-INSERT INTO VentasFormasPago (IdFormasPago, NombreFormasPago, Dias) VALUES (1, 'Contado', 0);
-INSERT INTO VentasFormasPago (IdFormasPago, NombreFormasPago, Dias) VALUES (2, 'Cuenta Corriente', 30);
+INSERT INTO VentasFormasPago (IdFormasPago, NombreFormasPago, Dias, Tipo) VALUES (1, 'Contado', 0, 'VENTAS');
+INSERT INTO VentasFormasPago (IdFormasPago, NombreFormasPago, Dias, Tipo) VALUES (2, 'Cuenta Corriente', 30, 'VENTAS');
 INSERT INTO TiposImpuestos (IdTipoImpuesto, NombreTipoImpuesto) VALUES ('IVA', 'IVA');
 INSERT INTO CajasNombres (IdCaja, NombreCaja) VALUES (1, 'Caja');
 CREATE TABLE CategoriasFiscalesConfiguraciones (IdCategoriaFiscalCliente int NOT NULL, IdCategoriaFiscalEmpresa varchar(10) NOT NULL, LetraFiscal varchar(1) NOT NULL);
@@ -222,6 +225,7 @@ INSERT INTO Productos (IdProducto, NombreProducto, Alicuota) VALUES ('LIQUIDO', 
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'MODULOCONTABILIDAD', 'Módulo de contabilidad', 'False');
 UPDATE Sucursales SET IdLocalidad = 1 WHERE IdSucursal = 1;
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CODIGOPOSTALCLIENTEDEFAULT', 'Localidad de los clientes nuevos', '1');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'RESERVASALDOMINIMOSEMAFORO', 'Saldo mínimo de la luz de deuda de las reservas', '50');
 
 -- Menu rows of the CysaBex program (012): one per screen that nothing else opens, under the main window's
 -- ribbon tabs (the Id of a top row is the key of a tab its designer holds), granted to the role ADMIN.

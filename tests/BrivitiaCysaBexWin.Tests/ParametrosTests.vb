@@ -9,8 +9,6 @@ Public Class ParametrosTests
     <Fact>
     Public Sub ElSaldoMinimoGrabadoEsElQueLeeLaReserva()
         Consultar("DELETE FROM TiposComprobantes WHERE IdTipoComprobante = 'FCX'; INSERT INTO TiposComprobantes (IdTipoComprobante, DescripcionAbrev) VALUES ('FCX', 'Factura de cargos')")
-        ' The shared loader of forms of payment reads their Tipo, which database/CysaBex.sql does not ship yet.
-        Consultar("ALTER TABLE VentasFormasPago ADD Tipo varchar(20) NULL; UPDATE VentasFormasPago SET Tipo = 'VENTAS'")
         Consultar("DELETE FROM Parametros WHERE IdParametro = 'RESERVASALDOMINIMOSEMAFORO'; INSERT INTO Parametros (IdEmpresa, IdParametro, ValorParametro) VALUES (1, 'RESERVASALDOMINIMOSEMAFORO', '50')")
         Using mensajes As New Mensajes(), pantalla = Abrir(Of ParametrosAplicacion)("ParametrosAplicacion")
             For Each combo In {"cmbFormaPagoExpensas", "cmbFormaPagoInversionistas", "cmbFormaPagoAlquileres", "cmbTiposComprobantesRec", "cmbCargosConceptoExpensasTiposComprobantes", "cmbCargosConceptoAlquileresTiposComprobantes", "cmbCargosConceptoInversionistasTiposComprobantes", "cmbCargosConceptoLiquidoTiposComprobantes"}
