@@ -15,11 +15,13 @@ case "${1:-}" in
   brasavel) exe=Brivitia.BrasaVel.WinExe.exe; db=brasavel; scripts="database/Brivitia.sql database/BrasaVel.sql"; afip=1
     mkdir -p "$HOME/Documentos en Treo/Live/ArchivosFinales" "$HOME/Documentos en Treo/Live/ArchivosDatos" ;;
   correos) exe=Interfases.Ejemplo.exe; db=correos; scripts="database/Brivitia.sql tests/Interfases.Tests/Contactos.sql" ;;
-  *) echo "usage: bash start.sh siclub|sync|fiscal|brasavel|correos|cysabex"; exit 2 ;;
+  dominios) exe=Brivitia.Dominios.Win.exe; db=dominios; scripts="database/Brivitia.sql database/Dominios.sql" ;;
+  sicap) exe=Brivitia.SiCAP.Win.exe; db=sicap; scripts="database/Brivitia.sql database/SiCAP.sql" ;;
+  *) echo "usage: bash start.sh siclub|sicap|dominios|cysabex|brasavel|sync|fiscal|correos"; exit 2 ;;
 esac
 bash .ci/setup.sh || exit 1
 bash .ci/postgres.sh || exit 1
-if [ "$1" = correos ]; then bash .ci/mail.sh || exit 1; fi
+if [ "$1" = correos ] || [ "$1" = dominios ] || [ "$1" = cysabex ]; then bash .ci/mail.sh || exit 1; fi
 [ -f "bin/Release/$exe" ] || dotnet build Brivitia.sln -c Release -v q -nologo || exit 1
 if ! PGPASSWORD=postgres psql -h 127.0.0.1 -U postgres -lqt | cut -d'|' -f1 | grep -qw "$db"; then
   mono bin/Release/SqlServerStandIn.exe createdb "$db" $scripts || exit 1
@@ -31,4 +33,12 @@ export MONO_IOMAP=all
 [ "$1" = sync ] && { export PATH="$PWD/../../stubs/adb:$PATH" ADB_DEVICE_STORAGE="$PWD/sync/device"; mkdir -p sync/device/sinergia; cd sync; exe=../Sync2.exe; }
 # BrasaVel asks the AFIP stand-in (stubs/Afip) for CAEs: it is started here when it is not listening yet.
 [ -n "${afip:-}" ] && ! (exec 3<>/dev/tcp/127.0.0.1/8095) 2>/dev/null && { mono AfipStandIn.exe >/dev/null 2>&1 & }
+# Dominios dials through the click-to-dial stand-in on this machine (parameter URLTELEPROM).
+if [ "$db" = dominios ]; then mono TelepromStandIn.exe 8089 teleprom.log >/dev/null 2>&1 & standins="$!"; fi
+# The stand-in ends with the program.
+if [ -n "${standins:-}" ]; then
+  trap 'kill $standins 2>/dev/null' EXIT
+  if [ -n "${DISPLAY:-}" ]; then mono "$exe"; else xvfb-run -a mono "$exe"; fi
+  exit $?
+fi
 if [ -n "${DISPLAY:-}" ]; then exec mono "$exe"; else exec xvfb-run -a mono "$exe"; fi

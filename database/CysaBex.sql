@@ -452,3 +452,20 @@ INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'CysaBex.CRMTipos
 INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'CysaBex.ParametrosAplicacion');
 INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Clientes-ImprimirCredencial');
 INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Clientes-NivelAutorizacion');
+
+-- Columns that issue 22's jobs read and the tables above lack: the Banco Macro VAT condition of a tax category (the
+-- investors' beneficiaries file); a client's second address line (the boats-in-storage report), with its audit and settlement copies.
+ALTER TABLE CategoriasFiscales ADD IdCondicionIVAMacro int NULL;
+ALTER TABLE Clientes ADD DireccionAdicional varchar(100) NULL;
+ALTER TABLE AuditoriaClientes ADD DireccionAdicional varchar(100) NULL;
+ALTER TABLE LiquidacionesClientes ADD DireccionAdicional varchar(100) NULL;
+
+-- Menu rows of issue 22's jobs that the block above does not hold: the menu command that mails the document-expiry
+-- notices (CmdEnvioMasivoDocumentosAVencer, an IComandoMenu that BasePrincipal2 runs instead of showing it).
+INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
+VALUES ('CysaBex.CmdEnvioMasivoDocumentosAVencer', 'Envío Masivo de Documentos a Vencer', 'Envío Masivo de Documentos a Vencer', 1, 0, 1, 1, 'Administracion', 112, 'Brivitia.CysaBex.Win', 'CmdEnvioMasivoDocumentosAVencer');
+INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'CysaBex.CmdEnvioMasivoDocumentosAVencer');
+
+-- The voucher kinds' print layouts per letter (the charges' print reads RECUPERO/X; none is shipped, so the embedded
+-- layout is used).
+CREATE TABLE TiposComprobantesLetras (IdTipoComprobante varchar(10) NOT NULL, Letra varchar(1) NOT NULL, ArchivoAImprimir varchar(100) NULL, ArchivoAImprimirEmbebido bit NOT NULL DEFAULT 0);

@@ -29,7 +29,7 @@ Public Class AcuerdosDetalle
             Me.Cursor = Cursors.WaitCursor
             Dim prm As New Brivitia.Reglas.Parametros
             ' The default percentage is read from the parameter whose key is the textbox Tag.
-            txtPromesaPagoPorcCalculoPorMonto.Text = prm.GetValor2(txtPromesaPagoPorcCalculoPorMonto.Tag.ToString)
+            txtPromesaPagoPorcCalculoPorMonto.Text = prm.GetValor(txtPromesaPagoPorcCalculoPorMonto.Tag.ToString)
             With acuerdoActual.Cuenta
                 txtNombre.Text = .Nombre
                 txtTelefono2.Text = .Telefono2
@@ -46,7 +46,7 @@ Public Class AcuerdosDetalle
                 End If
                 txtUbicacion.Text = .Calle.ToString
 
-                Dim tipo As TipoImpuesto = New TiposImpuestos().GetUno(.IdTipoImpuesto)
+                Dim tipo As Entidades.TipoImpuesto = New TiposImpuestos().GetUno(.IdTipoImpuesto)
                 If tipo.EsGenerico Then
                     dgvPeriodosAdeudados.DataSource = New DeudasGenericas().GetDeUnDato(.Cuenta, .IdTipoImpuesto, .IdMunicipio)
                 Else

@@ -44,6 +44,8 @@ Partial Public Class ControlAccesosPersonasDetalle
             ' Unchecking only turns the plate search back on. The vehicle fields cleared below
             ' stay empty.
             Me.bscPatente.Enabled = Not Me.chbCaminando.Checked
+            ' On foot there is no plate to give, as ValidarDetalle asks for one only when not walking.
+            Me.bscPatente.IsRequired = Not Me.chbCaminando.Checked
             Me.tsbNuevoVehiculo.Visible = Not Me.chbCaminando.Checked
             If Me.chbCaminando.Checked = True Then
                 Me.bscPatente.Text = ""
@@ -299,7 +301,7 @@ Partial Public Class ControlAccesosPersonasDetalle
     End Sub
 
     Private Function ExistePersona(ByVal pers As Brivitia.SiCAP.Entidades.Persona) As Boolean
-        Dim items = From ing In Me._entidad.Personas Where ing.NroDocPersona = pers.NroDocPersona _
+        Dim items = From ing In DirectCast(Me._entidad, IngresoEgreso).Personas Where ing.NroDocPersona = pers.NroDocPersona _
                             And ing.TipoDocPersona.TipoDocumento = pers.TipoDocPersona.TipoDocumento
 
         For Each it As Brivitia.SiCAP.Entidades.Persona In items

@@ -23,6 +23,15 @@ namespace Brivitia.Win
             get { return Brivitia.Entidades.Publicos.CarpetaBrivitia + "LOGOEMPRESA.jpeg"; }
         }
 
+        /// <summary>
+        /// Which of a client's addresses the mails go to (a Brivitia.Entidades.Cliente.ConfiguracionMail name, stored as
+        /// the parameter ConfiguracionMail; by default CorreoElectronico).
+        /// </summary>
+        public static string ConfiguraciónMail
+        {
+            get { return new Brivitia.Reglas.Parametros().GetValorPD("ConfiguracionMail", Brivitia.Entidades.Cliente.ConfiguracionMail.CorreoElectronico.ToString()); }
+        }
+
         public static bool PasajeComprasIncluyeImpuestos
         {
             get { return Brivitia.Reglas.Publicos.PasajeComprasIncluyeImpuestos; }
@@ -233,10 +242,11 @@ namespace Brivitia.Win
 
         /// <summary>
         /// The client search list: the internal id stays hidden.
+        /// The client search list: the internal id and the photo stay hidden.
         /// </summary>
         public void PreparaGrillaClientes(Buscador buscador)
         {
-            buscador.ColumnasOcultas = new string[] { "IdCliente" };
+            buscador.ColumnasOcultas = new string[] { "IdCliente", "Foto" };
             buscador.Titulo = "Clientes";
             buscador.AyudaAncho = 650;
         }

@@ -16,14 +16,14 @@ Public Class AlertasMultas
     ''' </summary>
     Public Sub New()
         Me.NombreEntidad = "AlertasMultas"
-        Me.da = New Datos.DataAccess
+        Me.da = New Brivitia.Datos.DataAccess
     End Sub
 
     ''' <summary>
     ''' Shares the caller's DataAccess, so this instance works on the same connection object as
     ''' the caller.
     ''' </summary>
-    Friend Sub New(ByVal accesoDatos As Datos.DataAccess)
+    Friend Sub New(ByVal accesoDatos As Brivitia.Datos.DataAccess)
         Me.NombreEntidad = "AlertasMultas"
         Me.da = accesoDatos
     End Sub
@@ -182,8 +182,9 @@ Public Class AlertasMultas
             If Not String.IsNullOrEmpty(dr(Dominios.Entidades.AlertaMulta.Columnas.FechaAlerta.ToString).ToString) Then .FechaAlerta = DateTime.Parse(dr(Dominios.Entidades.AlertaMulta.Columnas.FechaAlerta.ToString).ToString)
             If Not String.IsNullOrEmpty(dr(Dominios.Entidades.AlertaMulta.Columnas.MotivoAlerta.ToString).ToString) Then .MotivoAlerta = dr(Dominios.Entidades.AlertaMulta.Columnas.MotivoAlerta.ToString).ToString
             If Not String.IsNullOrEmpty(dr(Dominios.Entidades.AlertaMulta.Columnas.Desactivar.ToString).ToString) Then .Desactivar = Boolean.Parse(dr(Dominios.Entidades.AlertaMulta.Columnas.Desactivar.ToString).ToString)
-            If Not String.IsNullOrEmpty(dr(Dominios.Entidades.AlertaMulta.Columnas.Multa.ToString).ToString) Then
-                .Multa = New Brivitia.Dominios.Reglas.Multas(Me.da).GetUno(Int32.Parse(dr(Dominios.Entidades.AlertaMulta.Columnas.Multa.ToString).ToString))
+            ' The fine's id comes under the name the SQL gives it, IdMulta.
+            If Not String.IsNullOrEmpty(dr("IdMulta").ToString) Then
+                .Multa = New Brivitia.Dominios.Reglas.Multas(Me.da).GetUno(Int32.Parse(dr("IdMulta").ToString))
             Else
                 ' An empty Multa keeps the property from ever being Nothing.
                 .Multa = New Dominios.Entidades.Multa
@@ -191,7 +192,8 @@ Public Class AlertasMultas
             If Not String.IsNullOrEmpty(dr(Dominios.Entidades.AlertaMulta.Columnas.PrioridadAlta.ToString).ToString) Then .PrioridadAlta = Boolean.Parse(dr(Dominios.Entidades.AlertaMulta.Columnas.PrioridadAlta.ToString).ToString)
             ' Each row adds lookups of the fine and notification type on the same DataAccess,
             ' up to 2N extra calls for N rows.
-            If Not String.IsNullOrEmpty(dr(Dominios.Entidades.AlertaMulta.Columnas.TipoNotificacion.ToString).ToString) Then .TipoNotificacion = New Brivitia.Dominios.Reglas.TiposNotificaciones(Me.da).GetUno(Int32.Parse(dr(Dominios.Entidades.AlertaMulta.Columnas.TipoNotificacion.ToString).ToString))
+            ' The type's id comes under the name the SQL gives it, IdTipoNotificacion.
+            If Not String.IsNullOrEmpty(dr("IdTipoNotificacion").ToString) Then .TipoNotificacion = New Brivitia.Dominios.Reglas.TiposNotificaciones(Me.da).GetUno(Int32.Parse(dr("IdTipoNotificacion").ToString))
         End With
     End Sub
     Public Function GetTodos() As List(Of Dominios.Entidades.AlertaMulta)

@@ -14,4 +14,13 @@ Public Class Alerta
         Administrar
         Gestion
     End Enum
+    Public Enum Tipos
+        SinAlerta
+        Propietarios_con_Saldo_en_CtaCte
+        Asociacion_Tarjetas_Temporales
+    End Enum
+
+    Public Property Titulo As String
+    Public Property TituloConsultaGenerica As String
+
 End Class

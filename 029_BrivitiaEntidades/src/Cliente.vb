@@ -48,7 +48,7 @@ Public Class Cliente
     Public Property AnioExension As Integer
     Public Property NroCertExension As String
     Public Property NroCertPropio As String
-    Public Property Vendedor As Empleado
+    Public Property Vendedor As New Empleado
     Public Property IdListaPrecios As Integer
     Public Property LimiteDeCredito As Decimal
     Public Property DescuentoRecargoPorc2 As Decimal
@@ -56,10 +56,21 @@ Public Class Cliente
     Public Property SiMovilIdUsuario As String
     Public Property SiMovilClave As String
     Public Property PublicarEnWeb As Boolean
+    Public Property Foto As System.Drawing.Image
 
     Public Enum Columnas
         IdCliente
         CodigoCliente
+        Activo
+        Documento
+        Nombre
+        NomYApe
+    End Enum
+
+    ''' <summary>Si un builder lee clientes o prospectos.</summary>
+    Public Enum ModoClienteProspecto
+        Cliente
+        Prospecto
     End Enum
 
     ''' <summary>Which of the client's addresses the mails go to.</summary>

@@ -14,5 +14,17 @@ Public Class CuentaCorrientePago
     Public Property Letra As String
     Public Property CentroEmisor As Short
     Public Property NumeroComprobante As Long
-    Public Property CuentaCorriente As CuentaCorriente
+    Public Property CuentaCorriente As New CuentaCorriente
+    Public Property FechaEmision As Date
+    Public Property DescuentoRecargoPorc As Decimal
+    Public Property DescuentoRecargo As Decimal
+    Public Property FechaVencimiento2 As Date?
+    Public Property ImporteCuota2 As Decimal?
+    Public Property FechaVencimiento3 As Date?
+    Public Property ImporteCuota3 As Decimal?
+    Public Property FechaVencimiento4 As Date?
+    Public Property ImporteCuota4 As Decimal?
+    Public Property FechaVencimiento5 As Date?
+    Public Property ImporteCuota5 As Decimal?
+
 End Class

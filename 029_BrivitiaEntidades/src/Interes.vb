@@ -14,4 +14,6 @@ Public Class Interes
         NombreInteres
         Porcentaje
     End Enum
+    Public Property InteresesDias As New List(Of InteresDias)
+
 End Class

@@ -14,4 +14,5 @@ Public Class VentaFormaPago
         NombreFormasPago
         Dias
     End Enum
+
 End Class

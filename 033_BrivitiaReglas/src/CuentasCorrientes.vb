@@ -1,4 +1,5 @@
 Imports Brivitia.Datos
+Imports Brivitia.Entidades
 
 ''' <summary>
 ''' The clients' current accounts (one row per voucher with its balance in CuentasCorrientes).
@@ -47,5 +48,28 @@ Public Class CuentasCorrientes
                 Return If(IsDBNull(dt.Rows(0)(0)), 0D, CDec(dt.Rows(0)(0)))
             End Function)
     End Function
+
+    ''' <summary>El comprobante con esa clave, o Nothing si no existe. Usa la conexión abierta del llamador.</summary>
+    Public Function _GetUna(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String,
+                            ByVal centroEmisor As Integer, ByVal numeroComprobante As Long) As CuentaCorriente
+        Return CargaEntidad(Of CuentaCorriente)(New SqlServer.CuentasCorrientes(da).CuentasCorrientes_G1(idSucursal, idTipoComprobante, letra, centroEmisor, numeroComprobante),
+                                                Sub(c, dr)
+                                                    c.IdSucursal = CInt(dr("IdSucursal"))
+                                                    c.TipoComprobante.IdTipoComprobante = dr("IdTipoComprobante").ToString()
+                                                    c.Letra = dr("Letra").ToString()
+                                                    c.CentroEmisor = CInt(dr("CentroEmisor"))
+                                                    c.NumeroComprobante = CLng(dr("NumeroComprobante"))
+                                                    c.Fecha = CDate(dr("Fecha"))
+                                                    c.ImporteTotal = CDec(dr("ImporteTotal"))
+                                                    c.Saldo = CDec(dr("Saldo"))
+                                                    c.Cliente.IdCliente = CLng(dr("IdCliente"))
+                                                End Sub, Function() New CuentaCorriente, AccionesSiNoExisteRegistro.Nulo, Nothing)
+    End Function
+
+    ''' <summary>Borra el comprobante y sus cuotas, en la conexión y transacción del llamador.</summary>
+    Public Sub EliminarCuentaCorriente(ByVal cuenta As CuentaCorriente)
+        Call New SqlServer.CuentasCorrientes(da).CuentasCorrientes_D(cuenta.IdSucursal, cuenta.TipoComprobante.IdTipoComprobante, cuenta.Letra,
+                                                                cuenta.CentroEmisor, cuenta.NumeroComprobante)
+    End Sub
 
 End Class
