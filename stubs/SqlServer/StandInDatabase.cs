@@ -21,7 +21,6 @@ namespace SqlServerStandIn
         //  float; LEFT/RIGHT of a number; a datetime difference converted to float gives days; INFORMATION_SCHEMA keeps the
         //  names as the scripts wrote them and SQL Server's type names.
         //  A bit is a number where it meets one (a UNION with 0, an amount times a bit), as on SQL Server.
-//  A number matched with LIKE is matched as its text, as on SQL Server.
         const string Compat = @"
 CREATE FUNCTION standin_textcat(text, text) RETURNS text LANGUAGE sql IMMUTABLE AS 'SELECT $1 || $2';
 CREATE OPERATOR + (LEFTARG = text, RIGHTARG = text, FUNCTION = standin_textcat);
@@ -54,8 +53,6 @@ UPDATE pg_cast SET castcontext = 'i' WHERE castsource = 'boolean'::regtype AND c
 UPDATE pg_type SET typcategory = 'N', typispreferred = false WHERE oid = 'boolean'::regtype;
 CREATE FUNCTION standin_numbitmul(numeric, boolean) RETURNS numeric LANGUAGE sql IMMUTABLE AS 'SELECT $1 * $2::integer';
 CREATE OPERATOR * (LEFTARG = numeric, RIGHTARG = boolean, FUNCTION = standin_numbitmul);
-CREATE FUNCTION standin_intilike(bigint, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS 'SELECT $1::text ILIKE $2';
-CREATE OPERATOR ~~* (LEFTARG = bigint, RIGHTARG = text, FUNCTION = standin_intilike);
 CREATE FUNCTION round(double precision, integer) RETURNS double precision LANGUAGE sql IMMUTABLE AS 'SELECT round($1::numeric, $2)::double precision';
 CREATE FUNCTION round(double precision, integer, integer) RETURNS double precision LANGUAGE sql IMMUTABLE
   AS 'SELECT (CASE WHEN $3 = 0 THEN round($1::numeric, $2) ELSE trunc($1::numeric, $2) END)::double precision';
