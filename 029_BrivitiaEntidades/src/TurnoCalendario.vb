@@ -14,5 +14,5 @@ Public Class TurnoCalendario
     Public Property DestinoLibre As String
     Public Property CantidadPasajeros As Integer
     Public Property FechaDesde As Date
-    Public Property FechaHoraLlegada As Date
+    Public Property FechaHoraLlegada As Date?
 End Class
