@@ -26,4 +26,17 @@ Public Class ReservasTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub UnCodigoQRQueNoEsDeUnTurnoSeMuestraComoError()
+        Using mensajes As New Mensajes(), confirmar = Abrir(Of ConfirmarTurnoMovil)("ConfirmarTurnoMovil")
+            Dim codigo = Ctl(Of TextBox)(confirmar, "txtCodigoQR")
+            codigo.Text = "no es un turno"
+            ' The reader ends each code with Enter, as the keyboard does.
+            GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(codigo, New Object() {New KeyEventArgs(Keys.Enter)})
+            Dim mensaje = Ctl(Of Label)(confirmar, "lblMensajeError")
+            Assert.StartsWith("Error leyendo código QR", mensaje.Text)
+            Assert.Null(codigo.Tag)
+        End Using
+    End Sub
+
 End Class
