@@ -472,3 +472,7 @@ INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'CysaBex.CmdEnvio
 -- The voucher kinds' print layouts per letter (the charges' print reads RECUPERO/X; none is shipped, so the embedded
 -- layout is used).
 CREATE TABLE TiposComprobantesLetras (IdTipoComprobante varchar(10) NOT NULL, Letra varchar(1) NOT NULL, ArchivoAImprimir varchar(100) NULL, ArchivoAImprimirEmbebido bit NOT NULL DEFAULT 0);
+
+-- The voucher kinds' sign over amounts and their group, that the settlement screen reads to total the period's rent receipts.
+ALTER TABLE TiposComprobantes ADD CoeficienteValores int NOT NULL DEFAULT 1;
+ALTER TABLE TiposComprobantes ADD Grupo varchar(100) NULL;

@@ -281,12 +281,12 @@ Partial Public Class GeneracionLiquidacion
     ''' 202403 when settling 2024-04. Returns True when that settlement processed the selected type
     ''' but has no invoice date yet. Types other than ALQUILERES and EXPENSAS always give False.
     ''' </summary>
-    Public Function ValidaLiquidaFactura(cTipo As ComboBox) As Boolean
+    Public Function ValidaLiquidaFactura(cTipo As Brivitia.Controles.ComboBox) As Boolean
         Dim pPeriodoLiquidacion As Date = Me.PeriodoLiquidacion()
         Dim cliLiq As New CysaBex.Cliente.Liquidaciones
         Dim itemLiq As Liquidacion = cliLiq.GetUno(Integer.Parse(pPeriodoLiquidacion.AddMonths(-1).ToString("yyyyMM")))
         Dim cRes As Boolean = False
-        Select Case cTipo.ItemSeleccionado(Of Liquidacion.TipoLiquidacion)()
+        Select Case cTipo.ValorSeleccionado(Of Liquidacion.TipoLiquidacion)()
             Case Liquidacion.TipoLiquidacion.ALQUILERES
                 ' #12:00:00 AM# is the default Date value, meaning the invoice date was never set.
                 If itemLiq.ProcesoAlquileres And itemLiq.FechaFacturado = #12:00:00 AM# Then

@@ -34,16 +34,13 @@ Partial Public Class GeneracionLiquidacion
             ' Codigo and Nombre are pinned so the member stays identifiable while scrolling across
             ' the many columns to the right.
             .Columns(Entidades.Cliente.Columnas.IdCliente.ToString).Header.Fixed = True
-            ' A hidden column stays in the bound data. Code can still read its value from the row;
-            ' it is just not shown.
-            .Columns(Entidades.Cliente.Columnas.IdClienteHistorico.ToString).Hidden = True
 
-            .Columns(Entidades.Cliente.Columnas.RazonSocial.ToString).Header.Caption = "Nombre"
-            .Columns(Entidades.Cliente.Columnas.RazonSocial.ToString).Width = 200
-            .Columns(Entidades.Cliente.Columnas.RazonSocial.ToString).Header.Fixed = True
+            .Columns(Entidades.Cliente.Columnas.NombreCliente.ToString).Header.Caption = "Nombre"
+            .Columns(Entidades.Cliente.Columnas.NombreCliente.ToString).Width = 200
+            .Columns(Entidades.Cliente.Columnas.NombreCliente.ToString).Header.Fixed = True
             ' Contains lets users find a member by any part of the name instead of the full exact
             ' text.
-            .Columns(Entidades.Cliente.Columnas.RazonSocial.ToString).FilterOperatorDefaultValue = Infragistics.Win.UltraWinGrid.FilterOperatorDefaultValue.Contains
+            .Columns(Entidades.Cliente.Columnas.NombreCliente.ToString).FilterOperatorDefaultValue = Infragistics.Win.UltraWinGrid.FilterOperatorDefaultValue.Contains
 
 
             .Columns(Entidades.Cliente.Columnas.IdCategoria.ToString).Hidden = True
@@ -54,12 +51,12 @@ Partial Public Class GeneracionLiquidacion
             .Columns(Entidades.Cliente.Columnas.IdTipoPersona.ToString).Width = 40
             .Columns(Entidades.Cliente.Columnas.IdTipoPersona.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-            .Columns(Entidades.Cliente.Columnas.Acciones.ToString).Header.Caption = "Acciones"
-            .Columns(Entidades.Cliente.Columnas.Acciones.ToString).Width = 70
+            .Columns(Entidades.Cliente.Columnas.AccionesAdquiridas.ToString).Header.Caption = "Acciones"
+            .Columns(Entidades.Cliente.Columnas.AccionesAdquiridas.ToString).Width = 70
             ' N0 uses the current culture's group separator and drops decimals. For example, 12345
             ' shows as 12.345 under a culture that groups with dots.
-            .Columns(Entidades.Cliente.Columnas.Acciones.ToString).Format = "N0"
-            .Columns(Entidades.Cliente.Columnas.Acciones.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+            .Columns(Entidades.Cliente.Columnas.AccionesAdquiridas.ToString).Format = "N0"
+            .Columns(Entidades.Cliente.Columnas.AccionesAdquiridas.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
             .Columns(Entidades.Cliente.Columnas.CamasAsignadas.ToString).Header.Caption = "Camas Asig."
             .Columns(Entidades.Cliente.Columnas.CamasAsignadas.ToString).Width = 80
@@ -70,15 +67,15 @@ Partial Public Class GeneracionLiquidacion
             .Columns(Entidades.Cliente.Columnas.SaldoAcciones.ToString).Format = "N0"
             .Columns(Entidades.Cliente.Columnas.SaldoAcciones.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-            .Columns(Entidades.Cliente.Columnas.FirmaMandato.ToString).Header.Caption = "Firma Mandato"
-            .Columns(Entidades.Cliente.Columnas.FirmaMandato.ToString).Width = 70
+            .Columns(Entidades.Cliente.Columnas.FechaFirmaMandato.ToString).Header.Caption = "Firma Mandato"
+            .Columns(Entidades.Cliente.Columnas.FechaFirmaMandato.ToString).Width = 70
             ' Dates use a fixed day/month/year pattern no matter what the machine's culture is.
             ' The date columns below follow the same pattern.
-            .Columns(Entidades.Cliente.Columnas.FirmaMandato.ToString).Format = "dd/MM/yyyy"
-            .Columns(Entidades.Cliente.Columnas.FirmaMandato.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+            .Columns(Entidades.Cliente.Columnas.FechaFirmaMandato.ToString).Format = "dd/MM/yyyy"
+            .Columns(Entidades.Cliente.Columnas.FechaFirmaMandato.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-            .Columns(Entidades.Cliente.Columnas.ApellidoMaternoDenominacion.ToString).Header.Caption = "Apellido Materno"
-            .Columns(Entidades.Cliente.Columnas.ApellidoMaternoDenominacion.ToString).Width = 120
+            .Columns(Entidades.Cliente.Columnas.ApellidoMaterno.ToString).Header.Caption = "Apellido Materno"
+            .Columns(Entidades.Cliente.Columnas.ApellidoMaterno.ToString).Width = 120
 
             .Columns(Entidades.Cliente.Columnas.IdCategoriaFiscal.ToString).Hidden = True
             .Columns(Entidades.Cliente.Columnas.NombreCategoriaFiscal.ToString).Header.Caption = "Categoría Fiscal"
@@ -97,8 +94,8 @@ Partial Public Class GeneracionLiquidacion
             .Columns(Entidades.Cliente.Columnas.IdLocalidad.ToString).Header.Caption = "C.P."
             .Columns(Entidades.Cliente.Columnas.IdLocalidad.ToString).Width = 40
 
-            .Columns(Entidades.Cliente.Columnas.NombreLocalidad.ToString).Header.Caption = "Localidad"
-            .Columns(Entidades.Cliente.Columnas.NombreLocalidad.ToString).Width = 100
+            .Columns("NombreLocalidad").Header.Caption = "Localidad"
+            .Columns("NombreLocalidad").Width = 100
 
             .Columns(Entidades.Cliente.Columnas.Telefono.ToString).Header.Caption = "Telefono"
             .Columns(Entidades.Cliente.Columnas.Telefono.ToString).Width = 120
@@ -114,27 +111,25 @@ Partial Public Class GeneracionLiquidacion
             .Columns(Entidades.Cliente.Columnas.FechaNacimiento.ToString).Format = "dd/MM/yyyy"
             .Columns(Entidades.Cliente.Columnas.FechaNacimiento.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-            .Columns(Entidades.Cliente.Columnas.IdTipoDocumento.ToString).Header.Caption = "Tipo Doc."
-            .Columns(Entidades.Cliente.Columnas.IdTipoDocumento.ToString).Width = 40
+            .Columns(Entidades.Cliente.Columnas.TipoDocCliente.ToString).Header.Caption = "Tipo Doc."
+            .Columns(Entidades.Cliente.Columnas.TipoDocCliente.ToString).Width = 40
 
-            .Columns(Entidades.Cliente.Columnas.NroDocumento.ToString).Header.Caption = "Nro. Doc."
-            .Columns(Entidades.Cliente.Columnas.NroDocumento.ToString).Width = 80
-            .Columns(Entidades.Cliente.Columnas.NroDocumento.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+            .Columns(Entidades.Cliente.Columnas.NroDocCliente.ToString).Header.Caption = "Nro. Doc."
+            .Columns(Entidades.Cliente.Columnas.NroDocCliente.ToString).Width = 80
+            .Columns(Entidades.Cliente.Columnas.NroDocCliente.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-            .Columns(Entidades.Cliente.Columnas.CuitCuil.ToString).Header.Caption = "CUIT"
-            .Columns(Entidades.Cliente.Columnas.CuitCuil.ToString).Width = 100
+            .Columns(Entidades.Cliente.Columnas.CUIT.ToString).Header.Caption = "CUIT"
+            .Columns(Entidades.Cliente.Columnas.CUIT.ToString).Width = 100
             ' A custom numeric pattern that groups an 11-digit value, e.g. 20123456789 shows as
             ' 20-12345678-9. It applies only when the cell value is numeric. A value stored as
             ' text is shown unchanged.
-            .Columns(Entidades.Cliente.Columnas.CuitCuil.ToString).Format = "##-########-#"
-            .Columns(Entidades.Cliente.Columnas.CuitCuil.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+            .Columns(Entidades.Cliente.Columnas.CUIT.ToString).Format = "##-########-#"
+            .Columns(Entidades.Cliente.Columnas.CUIT.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-            .Columns(Entidades.Cliente.Columnas.FechaFinActividadCliente.ToString).Hidden = True
 
             .Columns(Entidades.Cliente.Columnas.IdEstadoCivil.ToString).Header.Caption = "Estado Civil"
             .Columns(Entidades.Cliente.Columnas.IdEstadoCivil.ToString).Width = 120
 
-            .Columns(Entidades.Cliente.Columnas.IdPaisNacionalidad.ToString).Hidden = True
 
             .Columns(Entidades.Cliente.Columnas.IdNacionalidad.ToString).Header.Caption = "Nacionalidad"
             .Columns(Entidades.Cliente.Columnas.IdNacionalidad.ToString).Width = 120
@@ -144,69 +139,59 @@ Partial Public Class GeneracionLiquidacion
             .Columns(Entidades.Cliente.Columnas.IdClienteConyuge.ToString).Width = 80
             .Columns(Entidades.Cliente.Columnas.IdClienteConyuge.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-            .Columns(Entidades.Cliente.Columnas.NombreConyuge.ToString).Header.Caption = "Nombre Conyuge"
-            .Columns(Entidades.Cliente.Columnas.NombreConyuge.ToString).Width = 200
+            .Columns(Entidades.Cliente.Columnas.NombreClienteConyuge.ToString).Header.Caption = "Nombre Conyuge"
+            .Columns(Entidades.Cliente.Columnas.NombreClienteConyuge.ToString).Width = 200
 
 
             .Columns(Entidades.Cliente.Columnas.IdTipoTimonel.ToString).Hidden = True
             .Columns(Entidades.Cliente.Columnas.NombreTipoTimonel.ToString).Header.Caption = "Tipo Timonel"
             .Columns(Entidades.Cliente.Columnas.NombreTipoTimonel.ToString).Width = 120
 
-            .Columns(Entidades.Cliente.Columnas.NumeroCarnet.ToString).Header.Caption = "Nro. Carnet"
-            .Columns(Entidades.Cliente.Columnas.NumeroCarnet.ToString).Width = 120
+            .Columns(Entidades.Cliente.Columnas.NumeroCarnetTimonel.ToString).Header.Caption = "Nro. Carnet"
+            .Columns(Entidades.Cliente.Columnas.NumeroCarnetTimonel.ToString).Width = 120
 
-            .Columns(Entidades.Cliente.Columnas.Estatuto.ToString).Header.Caption = "Estatuto"
-            .Columns(Entidades.Cliente.Columnas.Estatuto.ToString).Width = 70
-            .Columns(Entidades.Cliente.Columnas.Estatuto.ToString).Format = "dd/MM/yyyy"
-            .Columns(Entidades.Cliente.Columnas.Estatuto.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+            .Columns(Entidades.Cliente.Columnas.FechaEstatuto.ToString).Header.Caption = "Estatuto"
+            .Columns(Entidades.Cliente.Columnas.FechaEstatuto.ToString).Width = 70
+            .Columns(Entidades.Cliente.Columnas.FechaEstatuto.ToString).Format = "dd/MM/yyyy"
+            .Columns(Entidades.Cliente.Columnas.FechaEstatuto.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-            .Columns(Entidades.Cliente.Columnas.ActaDirectorioCentral.ToString).Header.Caption = "Acta D.C."
-            .Columns(Entidades.Cliente.Columnas.ActaDirectorioCentral.ToString).Width = 70
-            .Columns(Entidades.Cliente.Columnas.ActaDirectorioCentral.ToString).Format = "dd/MM/yyyy"
-            .Columns(Entidades.Cliente.Columnas.ActaDirectorioCentral.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+            .Columns(Entidades.Cliente.Columnas.FechaActaDistribucionCargos.ToString).Header.Caption = "Acta D.C."
+            .Columns(Entidades.Cliente.Columnas.FechaActaDistribucionCargos.ToString).Width = 70
+            .Columns(Entidades.Cliente.Columnas.FechaActaDistribucionCargos.ToString).Format = "dd/MM/yyyy"
+            .Columns(Entidades.Cliente.Columnas.FechaActaDistribucionCargos.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-            .Columns(Entidades.Cliente.Columnas.Poder.ToString).Header.Caption = "Poder"
-            .Columns(Entidades.Cliente.Columnas.Poder.ToString).Width = 70
-            .Columns(Entidades.Cliente.Columnas.Poder.ToString).Format = "dd/MM/yyyy"
-            .Columns(Entidades.Cliente.Columnas.Poder.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+            .Columns(Entidades.Cliente.Columnas.FechaPoder.ToString).Header.Caption = "Poder"
+            .Columns(Entidades.Cliente.Columnas.FechaPoder.ToString).Width = 70
+            .Columns(Entidades.Cliente.Columnas.FechaPoder.ToString).Format = "dd/MM/yyyy"
+            .Columns(Entidades.Cliente.Columnas.FechaPoder.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-            .Columns(Entidades.Cliente.Columnas.ContratoSocial.ToString).Header.Caption = "C. Social"
-            .Columns(Entidades.Cliente.Columnas.ContratoSocial.ToString).Width = 70
-            .Columns(Entidades.Cliente.Columnas.ContratoSocial.ToString).Format = "dd/MM/yyyy"
-            .Columns(Entidades.Cliente.Columnas.ContratoSocial.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+            .Columns(Entidades.Cliente.Columnas.FechaContratoSocial.ToString).Header.Caption = "C. Social"
+            .Columns(Entidades.Cliente.Columnas.FechaContratoSocial.ToString).Width = 70
+            .Columns(Entidades.Cliente.Columnas.FechaContratoSocial.ToString).Format = "dd/MM/yyyy"
+            .Columns(Entidades.Cliente.Columnas.FechaContratoSocial.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
             .Columns(Entidades.Cliente.Columnas.FechaDesignacionGerente.ToString).Header.Caption = "D. Gerente"
             .Columns(Entidades.Cliente.Columnas.FechaDesignacionGerente.ToString).Width = 70
             .Columns(Entidades.Cliente.Columnas.FechaDesignacionGerente.ToString).Format = "dd/MM/yyyy"
             .Columns(Entidades.Cliente.Columnas.FechaDesignacionGerente.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-            .Columns(Entidades.Cliente.Columnas.Contacto.ToString).Width = 200
 
-            .Columns(Entidades.Cliente.Columnas.AutorizadoRetirarLiquidacion.ToString).Width = 200
 
-            .Columns(Entidades.Cliente.Columnas.ObservacionesAdicionales.ToString).Width = 200
+            .Columns(Entidades.Cliente.Columnas.Observacion.ToString).Width = 200
 
-            .Columns(Entidades.Cliente.Columnas.DiasEntrega.ToString).Hidden = True
 
-            .Columns(Entidades.Cliente.Columnas.AutorizadoRetirarAcciones.ToString).Hidden = True
 
-            .Columns(Entidades.Cliente.Columnas.FechaAcreditacionAcciones.ToString).Hidden = True
 
             .Columns(Entidades.Cliente.Columnas.FechaAlta.ToString).Header.Caption = "Alta"
             .Columns(Entidades.Cliente.Columnas.FechaAlta.ToString).Width = 70
             .Columns(Entidades.Cliente.Columnas.FechaAlta.ToString).Format = "dd/MM/yyyy"
             .Columns(Entidades.Cliente.Columnas.FechaAlta.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-            .Columns(Entidades.Cliente.Columnas.FechaModificacion.ToString).Width = 70
 
-            .Columns(Entidades.Cliente.Columnas.IdEstadoCliente.ToString).Header.Caption = "Activo"
-            .Columns(Entidades.Cliente.Columnas.IdEstadoCliente.ToString).Width = 40
+            .Columns(Entidades.Cliente.Columnas.Estado.ToString).Header.Caption = "Activo"
+            .Columns(Entidades.Cliente.Columnas.Estado.ToString).Width = 40
 
-            .Columns(Entidades.Cliente.Columnas.IdUsuarioAlta.ToString).Hidden = True
 
-            .Columns(Entidades.Cliente.Columnas.FechaDefuncion.ToString).Hidden = True
-            .Columns(Entidades.Cliente.Columnas.IdClienteFallecido.ToString).Hidden = True
-            .Columns(Entidades.Cliente.Columnas.BajaPorFallecimiento.ToString).Hidden = True
             ' These two columns are looked up by literal name, not through Entidades.Cliente.Columnas. The
             ' compiler cannot check these names, so they must match the column names in the bound
             ' source exactly. Hidden is set to False explicitly so they show.
@@ -220,16 +205,13 @@ Partial Public Class GeneracionLiquidacion
 
             ' The bank account details are hidden from this grid. The account's CUIT, below, stays
             ' visible.
-            .Columns(Entidades.Cliente.Columnas.NombreBanco.ToString).Hidden = True
-            .Columns(Entidades.Cliente.Columnas.NombreTipoCuenta.ToString).Hidden = True
-            .Columns(Entidades.Cliente.Columnas.NombreSucursalBanco.ToString).Hidden = True
-            .Columns(Entidades.Cliente.Columnas.TipoCuenta.ToString).Hidden = True
+            .Columns(Entidades.Cliente.Columnas.IdCuentaBancariaClase.ToString).Hidden = True
             .Columns(Entidades.Cliente.Columnas.CBU.ToString).Hidden = True
-            .Columns(Entidades.Cliente.Columnas.NumeroCuenta.ToString).Hidden = True
+            .Columns(Entidades.Cliente.Columnas.NumeroCuentaBancaria.ToString).Hidden = True
 
             ' This is the only banking field left visible, beside the member's own CUIT column.
-            .Columns(Entidades.Cliente.Columnas.CuilCuitCtaBancaria.ToString).Header.Caption = "Cuit Cta.Bancaria"
-            .Columns(Entidades.Cliente.Columnas.CuilCuitCtaBancaria.ToString).Width = 80
+            .Columns(Entidades.Cliente.Columnas.CuitCtaBancaria.ToString).Header.Caption = "Cuit Cta.Bancaria"
+            .Columns(Entidades.Cliente.Columnas.CuitCtaBancaria.ToString).Width = 80
 
         End With
 

@@ -32,18 +32,15 @@ Partial Public Class GeneracionLiquidacion
             ' Column keys come from the enum member names via ToString, so renaming a Columnas
             ' member changes the key. The bound data must contain a column with that exact name
             ' for the lookup to work.
-            With .Columns(Embarcacion.Columnas.EmbarcacionID.ToString)
+            With .Columns(Embarcacion.Columnas.IdEmbarcacion.ToString)
                 .Header.Caption = "Codigo"
                 .Width = 80
                 .CellAppearance.TextHAlign = HAlign.Center
                 .Header.Fixed = True
             End With
 
-            With .Columns(Embarcacion.Columnas.OrganizacionID.ToString)
-                .Hidden = True
-            End With
 
-            With .Columns(Embarcacion.Columnas.Nombre.ToString)
+            With .Columns(Embarcacion.Columnas.NombreEmbarcacion.ToString)
                 .Header.Caption = "Nombre"
                 .Width = 200
                 .Header.Fixed = True
@@ -52,11 +49,11 @@ Partial Public Class GeneracionLiquidacion
                 .FilterOperatorDefaultValue = Infragistics.Win.UltraWinGrid.FilterOperatorDefaultValue.StartsWith
             End With
 
-            With .Columns(Embarcacion.Columnas.ClienteID.ToString)
+            With .Columns("IdCliente")
                 .Hidden = True
             End With
 
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.CategoriaID.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.IdCategoriaEmbarcacion.ToString)
                 .Header.Caption = "Categoria"
                 .Width = 100
             End With
@@ -66,11 +63,8 @@ Partial Public Class GeneracionLiquidacion
                 .Width = 100
             End With
 
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.TieneAyS.ToString)
-                .Hidden = True
-            End With
 
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.CantCamas.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.CodigoCama.ToString)
                 .Header.Caption = "Cama"
                 .Width = 80
                 .CellAppearance.TextHAlign = HAlign.Center
@@ -78,26 +72,26 @@ Partial Public Class GeneracionLiquidacion
 
             ' This column is keyed by a member of a different entity's enum, so the boats data
             ' source must also carry that entity's description column.
-            With .Columns(Brivitia.Entidades.Nave.Columnas.Descripcion.ToString)
+            With .Columns(Brivitia.Entidades.Nave.Columnas.NombreNave.ToString)
                 .Header.Caption = "Nave"
                 .Width = 70
             End With
 
             'Marca, Modelo y color
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.MarcaID.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.IdMarcaEmbarcacion.ToString)
                 .Hidden = True
             End With
 
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.Marca.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.NombreMarcaEmbarcacion.ToString)
                 .Header.Caption = "Marca"
                 .Width = 200
             End With
 
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.ModeloID.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.IdModeloEmbarcacion.ToString)
                 .Hidden = True
             End With
 
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.Modelo.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.NombreModeloEmbarcacion.ToString)
                 .Header.Caption = "Modelo"
                 .Width = 200
             End With
@@ -108,7 +102,7 @@ Partial Public Class GeneracionLiquidacion
             End With
 
             'Dimensiones
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.AnioDimensiones.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.Anio.ToString)
                 .Header.Caption = "Año"
                 .Width = 40
                 .CellAppearance.TextHAlign = HAlign.Center
@@ -133,19 +127,19 @@ Partial Public Class GeneracionLiquidacion
                 .CellAppearance.TextHAlign = HAlign.Center
                 .Format = "N2"
             End With
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.AlturaTope.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.AlturaTotal.ToString)
                 .Header.Caption = "Altura T"
                 .Width = 50
                 .CellAppearance.TextHAlign = HAlign.Center
                 .Format = "N2"
             End With
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.AdicionalEslora.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.ImporteAdicionalEslora.ToString)
                 .Header.Caption = "Ad. Eslora"
                 .Width = 60
                 .CellAppearance.TextHAlign = HAlign.Center
                 .Format = "N2"
             End With
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.AdicionalAlturaTope.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.ImporteAdicionalAlturaTotal.ToString)
                 .Header.Caption = "Ad. Alt.T."
                 .Width = 60
                 .CellAppearance.TextHAlign = HAlign.Center
@@ -153,7 +147,7 @@ Partial Public Class GeneracionLiquidacion
             End With
 
             'CANALES EXPENSAS
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.DescuentoExpPorc.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.PorcDescExpensas.ToString)
                 .Header.Caption = "% D.Exp."
                 .Width = 70
                 .CellAppearance.TextHAlign = HAlign.Center
@@ -162,7 +156,7 @@ Partial Public Class GeneracionLiquidacion
                 .Format = "N4"
             End With
 
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.DescuentoExpDesde.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.PeriodoDesdeDescExpensas.ToString)
                 .Header.Caption = "Desc.Exp.D"
                 .Width = 70
                 .CellAppearance.TextHAlign = HAlign.Left
@@ -171,7 +165,7 @@ Partial Public Class GeneracionLiquidacion
                 ' the value, so a malformed period still shows with a slash.
                 .Format = "0000/00"
             End With
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.DescuentoExpHasta.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.PeriodoHastaDescExpensas.ToString)
                 .Header.Caption = "Desc.Exp.H"
                 .Width = 70
                 .CellAppearance.TextHAlign = HAlign.Left
@@ -179,39 +173,39 @@ Partial Public Class GeneracionLiquidacion
             End With
 
             'CANALES ALQUILER
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.DescuentoAlqPorc.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.PorcDescAlquiler.ToString)
                 .Header.Caption = "% D.Alq."
                 .Width = 70
                 .CellAppearance.TextHAlign = HAlign.Center
                 .Format = "N4"
             End With
 
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.DescuentoAlqDesde.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.PeriodoDesdeDescAlquiler.ToString)
                 .Header.Caption = "Desc.Alq.D"
                 .Width = 70
                 .CellAppearance.TextHAlign = HAlign.Left
                 .Format = "0000/00"
             End With
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.DescuentoAlqHasta.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.PeriodoHastaDescAlquiler.ToString)
                 .Header.Caption = "Desc.Alq.H"
                 .Width = 70
                 .CellAppearance.TextHAlign = HAlign.Left
                 .Format = "0000/00"
             End With
 
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.ImporteAlq.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.ImporteAlquiler.ToString)
                 .Header.Caption = "$.Alq."
                 .Width = 70
                 .CellAppearance.TextHAlign = HAlign.Center
                 .Format = "N4"
             End With
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.ImporteAlqDesde.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.PeriodoDesdeImpAlquiler.ToString)
                 .Header.Caption = "$.Alq.D"
                 .Width = 70
                 .CellAppearance.TextHAlign = HAlign.Left
                 .Format = "0000/00"
             End With
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.ImporteAlqHasta.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.PeriodoHastaImpAlquiler.ToString)
                 .Header.Caption = "$.Alq.H"
                 .Width = 70
                 .CellAppearance.TextHAlign = HAlign.Left
@@ -219,20 +213,20 @@ Partial Public Class GeneracionLiquidacion
             End With
 
             'CANALES EXTRAORD
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.DescuentoExtPorc.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.PorcDescExtra.ToString)
                 .Header.Caption = "% D.Ext."
                 .Width = 70
                 .CellAppearance.TextHAlign = HAlign.Center
                 .Format = "N4"
             End With
 
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.DescuentoExtDesde.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.PeriodoDesdeDescExtra.ToString)
                 .Header.Caption = "Desc.Ext.D"
                 .Width = 70
                 .CellAppearance.TextHAlign = HAlign.Left
                 .Format = "0000/00"
             End With
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.DescuentoExtHasta.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.PeriodoHastaDescExtra.ToString)
                 .Header.Caption = "Desc.Ext.H"
                 .Width = 70
                 .CellAppearance.TextHAlign = HAlign.Left
@@ -245,25 +239,14 @@ Partial Public Class GeneracionLiquidacion
                 .Width = 150
             End With
 
-            'Aseguradora
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.POID.ToString)
-                .Hidden = True
-            End With
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.PODescripcion.ToString)
-                .Width = 200
-            End With
-
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.Kilos.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.KilosEnSeco.ToString)
                 .Header.Caption = "Kilos"
                 .Width = 70
                 .CellAppearance.TextHAlign = HAlign.Center
             End With
 
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.JefeSeguridad.ToString)
-                .Width = 100
-            End With
 
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.Recepcion.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.FechaRecepcion.ToString)
                 .Header.Caption = "Recepcion"
                 .Width = 80
                 ' Dates use a fixed day/month/year pattern regardless of the machine culture.
@@ -271,16 +254,13 @@ Partial Public Class GeneracionLiquidacion
                 .CellAppearance.TextHAlign = HAlign.Center
             End With
 
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.Retiro.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.FechaRetiro.ToString)
                 .Header.Caption = "Retiro"
                 .Width = 80
                 .Format = "dd/MM/yyyy"
                 .CellAppearance.TextHAlign = HAlign.Center
             End With
 
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.PersonalizadoClave.ToString)
-                .Width = 100
-            End With
 
             With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.FechaAlta.ToString)
                 .Header.Caption = "Alta"
@@ -289,13 +269,13 @@ Partial Public Class GeneracionLiquidacion
                 .CellAppearance.TextHAlign = HAlign.Center
             End With
 
-            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.Activa.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Embarcacion.Columnas.Activo.ToString)
                 .Header.Caption = "Activo"
                 .Width = 40
             End With
 
             'Responsable de Cargos
-            With .Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.ClienteID.ToString)
+            With .Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.IdCliente.ToString)
                 .Header.Caption = "Cod.Resp.Cargos"
                 .Width = 80
                 .CellAppearance.TextHAlign = HAlign.Center
@@ -335,36 +315,30 @@ Partial Public Class GeneracionLiquidacion
 
         With ugEmbarcacionesClientes.DisplayLayout.Bands(0)
 
-            With .Columns(Embarcacion.Columnas.EmbarcacionID.ToString)
+            With .Columns(Embarcacion.Columnas.IdEmbarcacion.ToString)
                 .Header.Caption = "Codigo"
                 .Width = 80
                 .CellAppearance.TextHAlign = HAlign.Center
                 .Header.Fixed = True
             End With
 
-            With .Columns(Embarcacion.Columnas.OrganizacionID.ToString)
-                .Hidden = True
-            End With
 
-            With .Columns(Embarcacion.Columnas.Nombre.ToString)
+            With .Columns(Embarcacion.Columnas.NombreEmbarcacion.ToString)
                 .Header.Caption = "Nombre"
                 .Width = 200
                 .Header.Fixed = True
                 .FilterOperatorDefaultValue = Infragistics.Win.UltraWinGrid.FilterOperatorDefaultValue.StartsWith
             End With
 
-            With .Columns(Entidades.Cliente.Columnas.ClienteID.ToString)
+            With .Columns(Entidades.Cliente.Columnas.IdCliente.ToString)
                 .Header.Caption = "Codigo"
                 .Width = 80
                 .CellAppearance.TextHAlign = HAlign.Center
                 .Header.Fixed = True
             End With
 
-            With .Columns(Entidades.Cliente.Columnas.OrganizacionID.ToString)
-                .Hidden = True
-            End With
 
-            With .Columns(Entidades.Cliente.Columnas.Nombre.ToString)
+            With .Columns(Entidades.Cliente.Columnas.NombreCliente.ToString)
                 .Header.Caption = "Nombre"
                 .Width = 200
                 .Header.Fixed = True
@@ -373,12 +347,12 @@ Partial Public Class GeneracionLiquidacion
 
             ' The type of responsibility and whether this client is the one answering for charges
             ' come from the link itself, not from the boat or the client.
-            With .Columns(EmbarcacionCliente.Columnas.TipoResponsable.ToString)
+            With .Columns(EmbarcacionCliente.Columnas.Tipo.ToString)
                 .Header.Caption = "Tipo"
                 .Width = 100
             End With
 
-            With .Columns(EmbarcacionCliente.Columnas.ResponsableDeCargos.ToString)
+            With .Columns(EmbarcacionCliente.Columnas.ResponsableCargos.ToString)
                 .Header.Caption = "Resp.Cargos"
                 .Width = 100
             End With

@@ -51,13 +51,13 @@ Partial Public Class GeneracionLiquidacion
 
                 .Columns(Entidades.Cliente.Columnas.CodigoCliente.ToString).Hidden = True
 
-                .Columns(Entidades.Cliente.Columnas.Nombre.ToString).Header.Caption = "Nombre"
-                .Columns(Entidades.Cliente.Columnas.Nombre.ToString).Width = 200
-                .Columns(Entidades.Cliente.Columnas.Nombre.ToString).Header.Fixed = True
+                .Columns(Entidades.Cliente.Columnas.NombreCliente.ToString).Header.Caption = "Nombre"
+                .Columns(Entidades.Cliente.Columnas.NombreCliente.ToString).Width = 200
+                .Columns(Entidades.Cliente.Columnas.NombreCliente.ToString).Header.Fixed = True
                 ' This overrides the layout-wide Equals default for this column only. Typing part
                 ' of a name in the filter row then matches, while the other columns still need the
                 ' full value.
-                .Columns(Entidades.Cliente.Columnas.Nombre.ToString).FilterOperatorDefaultValue = Infragistics.Win.UltraWinGrid.FilterOperatorDefaultValue.Contains
+                .Columns(Entidades.Cliente.Columnas.NombreCliente.ToString).FilterOperatorDefaultValue = Infragistics.Win.UltraWinGrid.FilterOperatorDefaultValue.Contains
 
                 .Columns("IdCategoria").Hidden = True
                 .Columns("NombreCategoria").Header.Caption = "Categoría"
@@ -67,12 +67,12 @@ Partial Public Class GeneracionLiquidacion
                 .Columns("IdTipoPersona").Width = 40
                 .Columns("IdTipoPersona").CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-                .Columns(Entidades.Cliente.Columnas.CantidadAcciones.ToString).Header.Caption = "Acciones"
-                .Columns(Entidades.Cliente.Columnas.CantidadAcciones.ToString).Width = 70
+                .Columns(Entidades.Cliente.Columnas.AccionesAdquiridas.ToString).Header.Caption = "Acciones"
+                .Columns(Entidades.Cliente.Columnas.AccionesAdquiridas.ToString).Width = 70
                 ' N0 rounds to whole numbers and adds the thousands separator of the current
                 ' culture, so 1234 shows as "1,234" or "1.234".
-                .Columns(Entidades.Cliente.Columnas.CantidadAcciones.ToString).Format = "N0"
-                .Columns(Entidades.Cliente.Columnas.CantidadAcciones.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+                .Columns(Entidades.Cliente.Columnas.AccionesAdquiridas.ToString).Format = "N0"
+                .Columns(Entidades.Cliente.Columnas.AccionesAdquiridas.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
                 .Columns(Entidades.Cliente.Columnas.CamasAsignadas.ToString).Header.Caption = "Camas Asig."
                 .Columns(Entidades.Cliente.Columnas.CamasAsignadas.ToString).Width = 80
@@ -83,15 +83,13 @@ Partial Public Class GeneracionLiquidacion
                 .Columns(Entidades.Cliente.Columnas.SaldoAcciones.ToString).Format = "N0"
                 .Columns(Entidades.Cliente.Columnas.SaldoAcciones.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-                .Columns(Entidades.Cliente.Columnas.FirmaMandato.ToString).Header.Caption = "Firma Mandato"
-                .Columns(Entidades.Cliente.Columnas.FirmaMandato.ToString).Width = 70
+                .Columns(Entidades.Cliente.Columnas.FechaFirmaMandato.ToString).Header.Caption = "Firma Mandato"
+                .Columns(Entidades.Cliente.Columnas.FechaFirmaMandato.ToString).Width = 70
                 ' A date format string only affects date values. The 70-pixel width is sized for
                 ' the ten characters this produces.
-                .Columns(Entidades.Cliente.Columnas.FirmaMandato.ToString).Format = "dd/MM/yyyy"
-                .Columns(Entidades.Cliente.Columnas.FirmaMandato.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+                .Columns(Entidades.Cliente.Columnas.FechaFirmaMandato.ToString).Format = "dd/MM/yyyy"
+                .Columns(Entidades.Cliente.Columnas.FechaFirmaMandato.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-                .Columns(Entidades.Cliente.Columnas.NombreSegundo.ToString).Header.Caption = "Apellido Materno"
-                .Columns(Entidades.Cliente.Columnas.NombreSegundo.ToString).Width = 120
 
                 .Columns("IdCategoriaFiscal").Hidden = True
                 .Columns("NombreCategoriaFiscal").Header.Caption = "Categoría Fiscal"
@@ -143,64 +141,52 @@ Partial Public Class GeneracionLiquidacion
                 .Columns(Entidades.Cliente.Columnas.CUIT.ToString).Format = "##-########-#"
                 .Columns(Entidades.Cliente.Columnas.CUIT.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-                .Columns(Entidades.Cliente.Columnas.IdTipoDocumento.ToString).Hidden = True ' Tipo de Documento
+                .Columns(Entidades.Cliente.Columnas.TipoDocCliente.ToString).Hidden = True ' Tipo de Documento
                 .Columns(Entidades.Cliente.Columnas.IdEstadoCivil.ToString).Header.Caption = "Estado Civil"
                 .Columns(Entidades.Cliente.Columnas.IdEstadoCivil.ToString).Width = 120
 
-                .Columns("CodigoNacionalidad").Hidden = True
                 .Columns(Entidades.Cliente.Columnas.IdNacionalidad.ToString).Header.Caption = "Nacionalidad"
                 .Columns(Entidades.Cliente.Columnas.IdNacionalidad.ToString).Width = 120
 
-                .Columns(Entidades.Cliente.Columnas.CodigoConyuge.ToString).Hidden = True
-                .Columns(Entidades.Cliente.Columnas.CodigoIdConyuge.ToString).Header.Caption = "Cod. Cony."
-                .Columns(Entidades.Cliente.Columnas.CodigoIdConyuge.ToString).Width = 80
-                .Columns(Entidades.Cliente.Columnas.CodigoIdConyuge.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+                .Columns(Entidades.Cliente.Columnas.CodigoClienteConyuge.ToString).Hidden = True
+                .Columns(Entidades.Cliente.Columnas.IdClienteConyuge.ToString).Header.Caption = "Cod. Cony."
+                .Columns(Entidades.Cliente.Columnas.IdClienteConyuge.ToString).Width = 80
+                .Columns(Entidades.Cliente.Columnas.IdClienteConyuge.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-                .Columns(Entidades.Cliente.Columnas.ApellidoNombreConyuge.ToString).Header.Caption = "Nombre Conyuge"
-                .Columns(Entidades.Cliente.Columnas.ApellidoNombreConyuge.ToString).Width = 200
+                .Columns(Entidades.Cliente.Columnas.NombreClienteConyuge.ToString).Header.Caption = "Nombre Conyuge"
+                .Columns(Entidades.Cliente.Columnas.NombreClienteConyuge.ToString).Width = 200
 
-                .Columns(Entidades.Cliente.Columnas.CodigoTipoTimonel.ToString).Hidden = True
                 .Columns(Entidades.Cliente.Columnas.IdTipoTimonel.ToString).Header.Caption = "Tipo Timonel"
                 .Columns(Entidades.Cliente.Columnas.IdTipoTimonel.ToString).Width = 120
 
-                .Columns(Entidades.Cliente.Columnas.NumeroCarnet.ToString).Header.Caption = "Nro. Carnet"
-                .Columns(Entidades.Cliente.Columnas.NumeroCarnet.ToString).Width = 120
+                .Columns(Entidades.Cliente.Columnas.NumeroCarnetTimonel.ToString).Header.Caption = "Nro. Carnet"
+                .Columns(Entidades.Cliente.Columnas.NumeroCarnetTimonel.ToString).Width = 120
 
                 .Columns(Entidades.Cliente.Columnas.FechaEstatuto.ToString).Header.Caption = "Estatuto"
                 .Columns(Entidades.Cliente.Columnas.FechaEstatuto.ToString).Width = 70
                 .Columns(Entidades.Cliente.Columnas.FechaEstatuto.ToString).Format = "dd/MM/yyyy"
                 .Columns(Entidades.Cliente.Columnas.FechaEstatuto.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-                .Columns(Entidades.Cliente.Columnas.ActaDeConformidad.ToString).Header.Caption = "Acta D.C."
-                .Columns(Entidades.Cliente.Columnas.ActaDeConformidad.ToString).Width = 70
-                .Columns(Entidades.Cliente.Columnas.ActaDeConformidad.ToString).Format = "dd/MM/yyyy"
-                .Columns(Entidades.Cliente.Columnas.ActaDeConformidad.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-                .Columns(Entidades.Cliente.Columnas.Poder.ToString).Header.Caption = "Poder"
-                .Columns(Entidades.Cliente.Columnas.Poder.ToString).Width = 70
-                .Columns(Entidades.Cliente.Columnas.Poder.ToString).Format = "dd/MM/yyyy"
-                .Columns(Entidades.Cliente.Columnas.Poder.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+                .Columns(Entidades.Cliente.Columnas.FechaPoder.ToString).Header.Caption = "Poder"
+                .Columns(Entidades.Cliente.Columnas.FechaPoder.ToString).Width = 70
+                .Columns(Entidades.Cliente.Columnas.FechaPoder.ToString).Format = "dd/MM/yyyy"
+                .Columns(Entidades.Cliente.Columnas.FechaPoder.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-                .Columns(Entidades.Cliente.Columnas.ContratoSocial.ToString).Header.Caption = "C. Social"
-                .Columns(Entidades.Cliente.Columnas.ContratoSocial.ToString).Width = 70
-                .Columns(Entidades.Cliente.Columnas.ContratoSocial.ToString).Format = "dd/MM/yyyy"
-                .Columns(Entidades.Cliente.Columnas.ContratoSocial.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+                .Columns(Entidades.Cliente.Columnas.FechaContratoSocial.ToString).Header.Caption = "C. Social"
+                .Columns(Entidades.Cliente.Columnas.FechaContratoSocial.ToString).Width = 70
+                .Columns(Entidades.Cliente.Columnas.FechaContratoSocial.ToString).Format = "dd/MM/yyyy"
+                .Columns(Entidades.Cliente.Columnas.FechaContratoSocial.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-                .Columns(Entidades.Cliente.Columnas.DesignacionGerente.ToString).Header.Caption = "D. Gerente"
-                .Columns(Entidades.Cliente.Columnas.DesignacionGerente.ToString).Width = 70
-                .Columns(Entidades.Cliente.Columnas.DesignacionGerente.ToString).Format = "dd/MM/yyyy"
-                .Columns(Entidades.Cliente.Columnas.DesignacionGerente.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+                .Columns(Entidades.Cliente.Columnas.FechaDesignacionGerente.ToString).Header.Caption = "D. Gerente"
+                .Columns(Entidades.Cliente.Columnas.FechaDesignacionGerente.ToString).Width = 70
+                .Columns(Entidades.Cliente.Columnas.FechaDesignacionGerente.ToString).Format = "dd/MM/yyyy"
+                .Columns(Entidades.Cliente.Columnas.FechaDesignacionGerente.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
                 ' Only the width is set here, so the header shows the column key.
-                .Columns(Entidades.Cliente.Columnas.UsuarioGestor.ToString).Width = 200
 
-                .Columns(Entidades.Cliente.Columnas.UsuarioIntegrador.ToString).Width = 200
 
-                .Columns(Entidades.Cliente.Columnas.Delegado.ToString).Width = 200
 
-                .Columns(Entidades.Cliente.Columnas.IdTitular.ToString).Hidden = True
-                .Columns(Entidades.Cliente.Columnas.Reparticion.ToString).Hidden = True
-                .Columns(Entidades.Cliente.Columnas.CodigoPostalViejo.ToString).Hidden = True
 
                 .Columns(Entidades.Cliente.Columnas.FechaAlta.ToString).Header.Caption = "Alta"
                 .Columns(Entidades.Cliente.Columnas.FechaAlta.ToString).Width = 70
@@ -208,16 +194,11 @@ Partial Public Class GeneracionLiquidacion
                 .Columns(Entidades.Cliente.Columnas.FechaAlta.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
                 ' No caption is set, so the header shows the column key.
-                .Columns(Entidades.Cliente.Columnas.FechaBaja.ToString).Width = 70
                 .Columns(Entidades.Cliente.Columnas.Activo.ToString).Header.Caption = "Activo"
                 .Columns(Entidades.Cliente.Columnas.Activo.ToString).Width = 40
 
-                .Columns(Entidades.Cliente.Columnas.Usuario.ToString).Hidden = True
-                .Columns(Entidades.Cliente.Columnas.Sincronizado.ToString).Hidden = True
 
-                .Columns(Entidades.Cliente.Columnas.IdSistema.ToString).Hidden = True
-                .Columns(Entidades.Cliente.Columnas.CodigoEstadoConvenio.ToString).Hidden = True
-                .Columns(Entidades.Cliente.Columnas.CodigoClienteCtaCte.ToString).Hidden = True
+                .Columns("CodigoClienteCtaCte").Hidden = True
                 ' This names the same column as the enum key on the line above. The later
                 ' assignment wins, so the column ends up visible. Removing this line would leave
                 ' it hidden.
@@ -231,14 +212,9 @@ Partial Public Class GeneracionLiquidacion
                 ' The card and bank payment details from here on stay in the row data but are not
                 ' displayed, so code can still read them. The only bank field left visible is the
                 ' account CUIT.
-                .Columns(Entidades.Cliente.Columnas.CodigoFPDebito.ToString).Hidden = True
-                .Columns(Entidades.Cliente.Columnas.NumeroTarjetaFP.ToString).Hidden = True
-                .Columns(Entidades.Cliente.Columnas.CodigoTitularTarjetaFP.ToString).Hidden = True
-                .Columns(Entidades.Cliente.Columnas.FechaVencimientoTarjetaFP.ToString).Hidden = True
-                .Columns(Entidades.Cliente.Columnas.CodigoFPCtaBancaria.ToString).Hidden = True
-                .Columns(Entidades.Cliente.Columnas.IdTipoDocBancario.ToString).Hidden = True
-                .Columns(Entidades.Cliente.Columnas.CUITCtaBancaria.ToString).Header.Caption = "Cuit Cta.Bancaria"
-                .Columns(Entidades.Cliente.Columnas.CUITCtaBancaria.ToString).Width = 80
+                .Columns(Entidades.Cliente.Columnas.NroTarjeta.ToString).Hidden = True
+                .Columns(Entidades.Cliente.Columnas.CuitCtaBancaria.ToString).Header.Caption = "Cuit Cta.Bancaria"
+                .Columns(Entidades.Cliente.Columnas.CuitCtaBancaria.ToString).Width = 80
 
 
             End With

@@ -41,7 +41,6 @@ Partial Public Class GeneracionLiquidacion
         band.Columns(Embarcacion.Columnas.CodigoEmbarcacion.ToString).Header.Fixed = True
         ' Id columns stay in the data source for lookups but are hidden from the user. Hiding does
         ' not remove them from the row.
-        band.Columns(Embarcacion.Columnas.IdPesEmbarcacion.ToString).Hidden = True
 
         band.Columns(Embarcacion.Columnas.NombreEmbarcacion.ToString).Header.Caption = "Nombre"
         band.Columns(Embarcacion.Columnas.NombreEmbarcacion.ToString).Width = 200
@@ -49,149 +48,145 @@ Partial Public Class GeneracionLiquidacion
         band.Columns(Embarcacion.Columnas.NombreEmbarcacion.ToString).FilterOperatorDefaultValue =
             Infragistics.Win.UltraWinGrid.FilterOperatorDefaultValue.Contains
 
-        band.Columns(Embarcacion.Columnas.IdClasificacionLancha.ToString).Hidden = True
+        band.Columns(Embarcacion.Columnas.IdCategoriaEmbarcacion.ToString).Hidden = True
 
-        band.Columns(Embarcacion.Columnas.NombreClasificacionLancha.ToString).Header.Caption = "Categoria"
-        band.Columns(Embarcacion.Columnas.NombreClasificacionLancha.ToString).Width = 100
+        band.Columns(Embarcacion.Columnas.NombreCategoriaEmbarcacion.ToString).Header.Caption = "Categoria"
+        band.Columns(Embarcacion.Columnas.NombreCategoriaEmbarcacion.ToString).Width = 100
 
         band.Columns(Embarcacion.Columnas.Matricula.ToString).Header.Caption = "Matricula"
         band.Columns(Embarcacion.Columnas.Matricula.ToString).Width = 100
 
-        band.Columns(Embarcacion.Columnas.CodigoMatricula.ToString).Hidden = True
 
-        band.Columns(Embarcacion.Columnas.CantidadTripulantes.ToString).Header.Caption = "Cama"
-        band.Columns(Embarcacion.Columnas.CantidadTripulantes.ToString).Width = 80
-        band.Columns(Embarcacion.Columnas.CantidadTripulantes.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
         ' This key comes from the Nave entity rather than Embarcacion, so the bound data must
         ' include that joined column.
-        band.Columns(Brivitia.Entidades.Nave.Columnas.CodigoNave.ToString).Header.Caption = "Nave"
-        band.Columns(Brivitia.Entidades.Nave.Columnas.CodigoNave.ToString).Width = 70
+        band.Columns(Brivitia.Entidades.Nave.Columnas.NombreNave.ToString).Header.Caption = "Nave"
+        band.Columns(Brivitia.Entidades.Nave.Columnas.NombreNave.ToString).Width = 70
 
-        band.Columns(Embarcacion.Columnas.IdMarca.ToString).Hidden = True
-        band.Columns(Embarcacion.Columnas.NombreMarca.ToString).Header.Caption = "Marca"
-        band.Columns(Embarcacion.Columnas.NombreMarca.ToString).Width = 200
+        band.Columns(Embarcacion.Columnas.IdMarcaEmbarcacion.ToString).Hidden = True
+        band.Columns(Embarcacion.Columnas.NombreMarcaEmbarcacion.ToString).Header.Caption = "Marca"
+        band.Columns(Embarcacion.Columnas.NombreMarcaEmbarcacion.ToString).Width = 200
 
-        band.Columns(Embarcacion.Columnas.IdModelo.ToString).Hidden = True
-        band.Columns(Embarcacion.Columnas.NombreModelo.ToString).Header.Caption = "Modelo"
-        band.Columns(Embarcacion.Columnas.NombreModelo.ToString).Width = 200
+        band.Columns(Embarcacion.Columnas.IdModeloEmbarcacion.ToString).Hidden = True
+        band.Columns(Embarcacion.Columnas.NombreModeloEmbarcacion.ToString).Header.Caption = "Modelo"
+        band.Columns(Embarcacion.Columnas.NombreModeloEmbarcacion.ToString).Width = 200
 
         band.Columns(Embarcacion.Columnas.Color.ToString).Header.Caption = "Color"
         band.Columns(Embarcacion.Columnas.Color.ToString).Width = 100
 
-        band.Columns(Embarcacion.Columnas.AnioConstruccion.ToString).Header.Caption = "Año"
-        band.Columns(Embarcacion.Columnas.AnioConstruccion.ToString).Width = 40
-        band.Columns(Embarcacion.Columnas.AnioConstruccion.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        band.Columns(Embarcacion.Columnas.Anio.ToString).Header.Caption = "Año"
+        band.Columns(Embarcacion.Columnas.Anio.ToString).Width = 40
+        band.Columns(Embarcacion.Columnas.Anio.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-        band.Columns(Embarcacion.Columnas.LoaCasco.ToString).Header.Caption = "Eslora"
-        band.Columns(Embarcacion.Columnas.LoaCasco.ToString).Width = 50
-        band.Columns(Embarcacion.Columnas.LoaCasco.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        band.Columns(Embarcacion.Columnas.Eslora.ToString).Header.Caption = "Eslora"
+        band.Columns(Embarcacion.Columnas.Eslora.ToString).Width = 50
+        band.Columns(Embarcacion.Columnas.Eslora.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
         ' Hull dimensions show two decimals. N uses the current culture's separators, so 12.5
         ' appears as 12.50 or 12,50.
-        band.Columns(Embarcacion.Columnas.LoaCasco.ToString).Format = "N2"
+        band.Columns(Embarcacion.Columnas.Eslora.ToString).Format = "N2"
 
-        band.Columns(Embarcacion.Columnas.BeamCasco.ToString).Header.Caption = "Manga"
-        band.Columns(Embarcacion.Columnas.BeamCasco.ToString).Width = 50
-        band.Columns(Embarcacion.Columnas.BeamCasco.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-        band.Columns(Embarcacion.Columnas.BeamCasco.ToString).Format = "N2"
+        band.Columns(Embarcacion.Columnas.Manga.ToString).Header.Caption = "Manga"
+        band.Columns(Embarcacion.Columnas.Manga.ToString).Width = 50
+        band.Columns(Embarcacion.Columnas.Manga.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        band.Columns(Embarcacion.Columnas.Manga.ToString).Format = "N2"
 
-        band.Columns(Embarcacion.Columnas.PuntalCasco.ToString).Header.Caption = "Puntal"
-        band.Columns(Embarcacion.Columnas.PuntalCasco.ToString).Width = 50
-        band.Columns(Embarcacion.Columnas.PuntalCasco.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-        band.Columns(Embarcacion.Columnas.PuntalCasco.ToString).Format = "N2"
+        band.Columns(Embarcacion.Columnas.Puntal.ToString).Header.Caption = "Puntal"
+        band.Columns(Embarcacion.Columnas.Puntal.ToString).Width = 50
+        band.Columns(Embarcacion.Columnas.Puntal.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        band.Columns(Embarcacion.Columnas.Puntal.ToString).Format = "N2"
 
-        band.Columns(Embarcacion.Columnas.AlturaTotalCasco.ToString).Header.Caption = "Altura T"
-        band.Columns(Embarcacion.Columnas.AlturaTotalCasco.ToString).Width = 50
-        band.Columns(Embarcacion.Columnas.AlturaTotalCasco.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-        band.Columns(Embarcacion.Columnas.AlturaTotalCasco.ToString).Format = "N2"
+        band.Columns(Embarcacion.Columnas.AlturaTotal.ToString).Header.Caption = "Altura T"
+        band.Columns(Embarcacion.Columnas.AlturaTotal.ToString).Width = 50
+        band.Columns(Embarcacion.Columnas.AlturaTotal.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        band.Columns(Embarcacion.Columnas.AlturaTotal.ToString).Format = "N2"
 
-        band.Columns(Embarcacion.Columnas.AdicionalEslora.ToString).Header.Caption = "Ad. Eslora"
-        band.Columns(Embarcacion.Columnas.AdicionalEslora.ToString).Width = 60
-        band.Columns(Embarcacion.Columnas.AdicionalEslora.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-        band.Columns(Embarcacion.Columnas.AdicionalEslora.ToString).Format = "N2"
+        band.Columns(Embarcacion.Columnas.ImporteAdicionalEslora.ToString).Header.Caption = "Ad. Eslora"
+        band.Columns(Embarcacion.Columnas.ImporteAdicionalEslora.ToString).Width = 60
+        band.Columns(Embarcacion.Columnas.ImporteAdicionalEslora.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        band.Columns(Embarcacion.Columnas.ImporteAdicionalEslora.ToString).Format = "N2"
 
-        band.Columns(Embarcacion.Columnas.AdicionalAlturaTotal.ToString).Header.Caption = "Ad. Alt.T."
-        band.Columns(Embarcacion.Columnas.AdicionalAlturaTotal.ToString).Width = 60
-        band.Columns(Embarcacion.Columnas.AdicionalAlturaTotal.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-        band.Columns(Embarcacion.Columnas.AdicionalAlturaTotal.ToString).Format = "N2"
+        band.Columns(Embarcacion.Columnas.ImporteAdicionalAlturaTotal.ToString).Header.Caption = "Ad. Alt.T."
+        band.Columns(Embarcacion.Columnas.ImporteAdicionalAlturaTotal.ToString).Width = 60
+        band.Columns(Embarcacion.Columnas.ImporteAdicionalAlturaTotal.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        band.Columns(Embarcacion.Columnas.ImporteAdicionalAlturaTotal.ToString).Format = "N2"
 
         ' Percentages and per-kilo prices use N4, so 0.125 shows as 0.1250. Fewer decimals would
         ' hide differences that still affect the charge.
-        band.Columns(Embarcacion.Columnas.PorcentajeDescuentoExportacionDerechos.ToString).Header.Caption = "% D.Exp."
-        band.Columns(Embarcacion.Columnas.PorcentajeDescuentoExportacionDerechos.ToString).Width = 70
-        band.Columns(Embarcacion.Columnas.PorcentajeDescuentoExportacionDerechos.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-        band.Columns(Embarcacion.Columnas.PorcentajeDescuentoExportacionDerechos.ToString).Format = "N4"
+        band.Columns(Embarcacion.Columnas.PorcDescExpensas.ToString).Header.Caption = "% D.Exp."
+        band.Columns(Embarcacion.Columnas.PorcDescExpensas.ToString).Width = 70
+        band.Columns(Embarcacion.Columnas.PorcDescExpensas.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        band.Columns(Embarcacion.Columnas.PorcDescExpensas.ToString).Format = "N4"
 
         ' Each discount or price comes with a Desde/Hasta pair of yyyymm periods. They are centred
         ' and masked like Periodo so the range can be read against it.
-        band.Columns(Embarcacion.Columnas.DesdeDescuentoExportacionDerechos.ToString).Header.Caption = "Desc.Exp.D"
-        band.Columns(Embarcacion.Columnas.DesdeDescuentoExportacionDerechos.ToString).Width = 70
-        band.Columns(Embarcacion.Columnas.DesdeDescuentoExportacionDerechos.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
-        band.Columns(Embarcacion.Columnas.DesdeDescuentoExportacionDerechos.ToString).Format = "0000/00"
+        band.Columns(Embarcacion.Columnas.PeriodoDesdeDescExpensas.ToString).Header.Caption = "Desc.Exp.D"
+        band.Columns(Embarcacion.Columnas.PeriodoDesdeDescExpensas.ToString).Width = 70
+        band.Columns(Embarcacion.Columnas.PeriodoDesdeDescExpensas.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        band.Columns(Embarcacion.Columnas.PeriodoDesdeDescExpensas.ToString).Format = "0000/00"
 
-        band.Columns(Embarcacion.Columnas.HastaDescuentoExportacionDerechos.ToString).Header.Caption = "Desc.Exp.H"
-        band.Columns(Embarcacion.Columnas.HastaDescuentoExportacionDerechos.ToString).Width = 70
-        band.Columns(Embarcacion.Columnas.HastaDescuentoExportacionDerechos.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
-        band.Columns(Embarcacion.Columnas.HastaDescuentoExportacionDerechos.ToString).Format = "0000/00"
+        band.Columns(Embarcacion.Columnas.PeriodoHastaDescExpensas.ToString).Header.Caption = "Desc.Exp.H"
+        band.Columns(Embarcacion.Columnas.PeriodoHastaDescExpensas.ToString).Width = 70
+        band.Columns(Embarcacion.Columnas.PeriodoHastaDescExpensas.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        band.Columns(Embarcacion.Columnas.PeriodoHastaDescExpensas.ToString).Format = "0000/00"
 
-        band.Columns(Embarcacion.Columnas.PorcentajeDescuentoAlquiler.ToString).Header.Caption = "% D.Alq."
-        band.Columns(Embarcacion.Columnas.PorcentajeDescuentoAlquiler.ToString).Width = 70
-        band.Columns(Embarcacion.Columnas.PorcentajeDescuentoAlquiler.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-        band.Columns(Embarcacion.Columnas.PorcentajeDescuentoAlquiler.ToString).Format = "N4"
+        band.Columns(Embarcacion.Columnas.PorcDescAlquiler.ToString).Header.Caption = "% D.Alq."
+        band.Columns(Embarcacion.Columnas.PorcDescAlquiler.ToString).Width = 70
+        band.Columns(Embarcacion.Columnas.PorcDescAlquiler.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        band.Columns(Embarcacion.Columnas.PorcDescAlquiler.ToString).Format = "N4"
 
-        band.Columns(Embarcacion.Columnas.DesdeDescuentoAlquiler.ToString).Header.Caption = "Desc.Alq.D"
-        band.Columns(Embarcacion.Columnas.DesdeDescuentoAlquiler.ToString).Width = 70
-        band.Columns(Embarcacion.Columnas.DesdeDescuentoAlquiler.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
-        band.Columns(Embarcacion.Columnas.DesdeDescuentoAlquiler.ToString).Format = "0000/00"
+        band.Columns(Embarcacion.Columnas.PeriodoDesdeDescAlquiler.ToString).Header.Caption = "Desc.Alq.D"
+        band.Columns(Embarcacion.Columnas.PeriodoDesdeDescAlquiler.ToString).Width = 70
+        band.Columns(Embarcacion.Columnas.PeriodoDesdeDescAlquiler.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        band.Columns(Embarcacion.Columnas.PeriodoDesdeDescAlquiler.ToString).Format = "0000/00"
 
-        band.Columns(Embarcacion.Columnas.HastaDescuentoAlquiler.ToString).Header.Caption = "Desc.Alq.H"
-        band.Columns(Embarcacion.Columnas.HastaDescuentoAlquiler.ToString).Width = 70
-        band.Columns(Embarcacion.Columnas.HastaDescuentoAlquiler.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
-        band.Columns(Embarcacion.Columnas.HastaDescuentoAlquiler.ToString).Format = "0000/00"
+        band.Columns(Embarcacion.Columnas.PeriodoHastaDescAlquiler.ToString).Header.Caption = "Desc.Alq.H"
+        band.Columns(Embarcacion.Columnas.PeriodoHastaDescAlquiler.ToString).Width = 70
+        band.Columns(Embarcacion.Columnas.PeriodoHastaDescAlquiler.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        band.Columns(Embarcacion.Columnas.PeriodoHastaDescAlquiler.ToString).Format = "0000/00"
 
-        band.Columns(Embarcacion.Columnas.PrecioKiloAlquiler.ToString).Header.Caption = "$.Alq."
-        band.Columns(Embarcacion.Columnas.PrecioKiloAlquiler.ToString).Width = 70
-        band.Columns(Embarcacion.Columnas.PrecioKiloAlquiler.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-        band.Columns(Embarcacion.Columnas.PrecioKiloAlquiler.ToString).Format = "N4"
+        band.Columns(Embarcacion.Columnas.ImporteAlquiler.ToString).Header.Caption = "$.Alq."
+        band.Columns(Embarcacion.Columnas.ImporteAlquiler.ToString).Width = 70
+        band.Columns(Embarcacion.Columnas.ImporteAlquiler.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        band.Columns(Embarcacion.Columnas.ImporteAlquiler.ToString).Format = "N4"
 
-        band.Columns(Embarcacion.Columnas.DesdePrecioKiloAlquiler.ToString).Header.Caption = "$.Alq.D"
-        band.Columns(Embarcacion.Columnas.DesdePrecioKiloAlquiler.ToString).Width = 70
-        band.Columns(Embarcacion.Columnas.DesdePrecioKiloAlquiler.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
-        band.Columns(Embarcacion.Columnas.DesdePrecioKiloAlquiler.ToString).Format = "0000/00"
+        band.Columns(Embarcacion.Columnas.PeriodoDesdeImpAlquiler.ToString).Header.Caption = "$.Alq.D"
+        band.Columns(Embarcacion.Columnas.PeriodoDesdeImpAlquiler.ToString).Width = 70
+        band.Columns(Embarcacion.Columnas.PeriodoDesdeImpAlquiler.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        band.Columns(Embarcacion.Columnas.PeriodoDesdeImpAlquiler.ToString).Format = "0000/00"
 
-        band.Columns(Embarcacion.Columnas.HastaPrecioKiloAlquiler.ToString).Header.Caption = "$.Alq.H"
-        band.Columns(Embarcacion.Columnas.HastaPrecioKiloAlquiler.ToString).Width = 70
-        band.Columns(Embarcacion.Columnas.HastaPrecioKiloAlquiler.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
-        band.Columns(Embarcacion.Columnas.HastaPrecioKiloAlquiler.ToString).Format = "0000/00"
+        band.Columns(Embarcacion.Columnas.PeriodoHastaImpAlquiler.ToString).Header.Caption = "$.Alq.H"
+        band.Columns(Embarcacion.Columnas.PeriodoHastaImpAlquiler.ToString).Width = 70
+        band.Columns(Embarcacion.Columnas.PeriodoHastaImpAlquiler.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        band.Columns(Embarcacion.Columnas.PeriodoHastaImpAlquiler.ToString).Format = "0000/00"
 
-        band.Columns(Embarcacion.Columnas.PorcentajeDescuentoExternaC.ToString).Header.Caption = "% D.Ext."
-        band.Columns(Embarcacion.Columnas.PorcentajeDescuentoExternaC.ToString).Width = 70
-        band.Columns(Embarcacion.Columnas.PorcentajeDescuentoExternaC.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-        band.Columns(Embarcacion.Columnas.PorcentajeDescuentoExternaC.ToString).Format = "N4"
+        band.Columns(Embarcacion.Columnas.PorcDescExtra.ToString).Header.Caption = "% D.Ext."
+        band.Columns(Embarcacion.Columnas.PorcDescExtra.ToString).Width = 70
+        band.Columns(Embarcacion.Columnas.PorcDescExtra.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        band.Columns(Embarcacion.Columnas.PorcDescExtra.ToString).Format = "N4"
 
-        band.Columns(Embarcacion.Columnas.DesdeDescuentoExternaC.ToString).Header.Caption = "Desc.Ext.D"
-        band.Columns(Embarcacion.Columnas.DesdeDescuentoExternaC.ToString).Width = 70
-        band.Columns(Embarcacion.Columnas.DesdeDescuentoExternaC.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
-        band.Columns(Embarcacion.Columnas.DesdeDescuentoExternaC.ToString).Format = "0000/00"
+        band.Columns(Embarcacion.Columnas.PeriodoDesdeDescExtra.ToString).Header.Caption = "Desc.Ext.D"
+        band.Columns(Embarcacion.Columnas.PeriodoDesdeDescExtra.ToString).Width = 70
+        band.Columns(Embarcacion.Columnas.PeriodoDesdeDescExtra.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        band.Columns(Embarcacion.Columnas.PeriodoDesdeDescExtra.ToString).Format = "0000/00"
 
-        band.Columns(Embarcacion.Columnas.HastaDescuentoExternaC.ToString).Header.Caption = "Desc.Ext.H"
-        band.Columns(Embarcacion.Columnas.HastaDescuentoExternaC.ToString).Width = 70
-        band.Columns(Embarcacion.Columnas.HastaDescuentoExternaC.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
-        band.Columns(Embarcacion.Columnas.HastaDescuentoExternaC.ToString).Format = "0000/00"
+        band.Columns(Embarcacion.Columnas.PeriodoHastaDescExtra.ToString).Header.Caption = "Desc.Ext.H"
+        band.Columns(Embarcacion.Columnas.PeriodoHastaDescExtra.ToString).Width = 70
+        band.Columns(Embarcacion.Columnas.PeriodoHastaDescExtra.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        band.Columns(Embarcacion.Columnas.PeriodoHastaDescExtra.ToString).Format = "0000/00"
 
-        band.Columns(Embarcacion.Columnas.Numero.ToString).Header.Caption = "Nro. Serie Casco"
-        band.Columns(Embarcacion.Columnas.Numero.ToString).Width = 150
+        band.Columns(Embarcacion.Columnas.NumeroSerieCasco.ToString).Header.Caption = "Nro. Serie Casco"
+        band.Columns(Embarcacion.Columnas.NumeroSerieCasco.ToString).Width = 150
 
         ' Observacion, NombreRegimen and NombreEstado get a width only. Their header text stays as
         ' the column key.
         band.Columns(Embarcacion.Columnas.Observacion.ToString).Width = 200
         ' Kilos has no Format, so it shows the raw stored value with no grouping or fixed
         ' decimals.
-        band.Columns(Embarcacion.Columnas.Kilos.ToString).Header.Caption = "Kilos"
-        band.Columns(Embarcacion.Columnas.Kilos.ToString).Width = 70
-        band.Columns(Embarcacion.Columnas.Kilos.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        band.Columns(Embarcacion.Columnas.KilosEnSeco.ToString).Header.Caption = "Kilos"
+        band.Columns(Embarcacion.Columnas.KilosEnSeco.ToString).Width = 70
+        band.Columns(Embarcacion.Columnas.KilosEnSeco.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-        band.Columns(Embarcacion.Columnas.NombreRegimen.ToString).Width = 100
+        band.Columns(Embarcacion.Columnas.Situacion.ToString).Width = 100
 
         ' Dates use a fixed dd/MM/yyyy pattern whatever the machine culture is, so 05/03/2024
         ' always means 5 March.
@@ -200,12 +195,12 @@ Partial Public Class GeneracionLiquidacion
         band.Columns(Embarcacion.Columnas.FechaRecepcion.ToString).Format = "dd/MM/yyyy"
         band.Columns(Embarcacion.Columnas.FechaRecepcion.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-        band.Columns(Embarcacion.Columnas.FechaBaja.ToString).Header.Caption = "Retiro"
-        band.Columns(Embarcacion.Columnas.FechaBaja.ToString).Width = 80
-        band.Columns(Embarcacion.Columnas.FechaBaja.ToString).Format = "dd/MM/yyyy"
-        band.Columns(Embarcacion.Columnas.FechaBaja.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        band.Columns(Embarcacion.Columnas.FechaRetiro.ToString).Header.Caption = "Retiro"
+        band.Columns(Embarcacion.Columnas.FechaRetiro.ToString).Width = 80
+        band.Columns(Embarcacion.Columnas.FechaRetiro.ToString).Format = "dd/MM/yyyy"
+        band.Columns(Embarcacion.Columnas.FechaRetiro.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-        band.Columns(Embarcacion.Columnas.NombreEstado.ToString).Width = 100
+        band.Columns(Embarcacion.Columnas.Estado.ToString).Width = 100
 
         band.Columns(Embarcacion.Columnas.FechaAlta.ToString).Header.Caption = "Alta"
         band.Columns(Embarcacion.Columnas.FechaAlta.ToString).Width = 70
@@ -239,7 +234,6 @@ Partial Public Class GeneracionLiquidacion
         band.Columns(Embarcacion.Columnas.CodigoEmbarcacion.ToString).Width = 80
         band.Columns(Embarcacion.Columnas.CodigoEmbarcacion.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
         band.Columns(Embarcacion.Columnas.CodigoEmbarcacion.ToString).Header.Fixed = True
-        band.Columns(Embarcacion.Columnas.IdPesEmbarcacion.ToString).Hidden = True
 
         band.Columns(Embarcacion.Columnas.NombreEmbarcacion.ToString).Header.Caption = "Nombre"
         band.Columns(Embarcacion.Columnas.NombreEmbarcacion.ToString).Width = 200
@@ -249,27 +243,27 @@ Partial Public Class GeneracionLiquidacion
 
         ' Client columns are addressed through Entidades.Cliente.Columnas. The bound rows must
         ' carry these keys alongside the Embarcacion ones.
-        band.Columns(Entidades.Cliente.Columnas.Codigo.ToString).Header.Caption = "Codigo"
-        band.Columns(Entidades.Cliente.Columnas.Codigo.ToString).Width = 80
-        band.Columns(Entidades.Cliente.Columnas.Codigo.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-        band.Columns(Entidades.Cliente.Columnas.Codigo.ToString).Header.Fixed = True
+        band.Columns(Entidades.Cliente.Columnas.CodigoCliente.ToString).Header.Caption = "Codigo"
+        band.Columns(Entidades.Cliente.Columnas.CodigoCliente.ToString).Width = 80
+        band.Columns(Entidades.Cliente.Columnas.CodigoCliente.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        band.Columns(Entidades.Cliente.Columnas.CodigoCliente.ToString).Header.Fixed = True
         band.Columns(Entidades.Cliente.Columnas.IdCliente.ToString).Hidden = True
 
-        band.Columns(Entidades.Cliente.Columnas.NombreCompleto.ToString).Header.Caption = "Nombre"
-        band.Columns(Entidades.Cliente.Columnas.NombreCompleto.ToString).Width = 200
-        band.Columns(Entidades.Cliente.Columnas.NombreCompleto.ToString).Header.Fixed = True
+        band.Columns(Entidades.Cliente.Columnas.NombreCliente.ToString).Header.Caption = "Nombre"
+        band.Columns(Entidades.Cliente.Columnas.NombreCliente.ToString).Width = 200
+        band.Columns(Entidades.Cliente.Columnas.NombreCliente.ToString).Header.Fixed = True
         ' Client names, like boat names, filter with Contains so a partial name matches.
-        band.Columns(Entidades.Cliente.Columnas.NombreCompleto.ToString).FilterOperatorDefaultValue =
+        band.Columns(Entidades.Cliente.Columnas.NombreCliente.ToString).FilterOperatorDefaultValue =
             Infragistics.Win.UltraWinGrid.FilterOperatorDefaultValue.Contains
 
         ' The Tipo column is bound to IdTipoClienteEmbarcacion and receives a caption and width
         ' only.
-        band.Columns(EmbarcacionCliente.Columnas.IdTipoClienteEmbarcacion.ToString).Header.Caption = "Tipo"
-        band.Columns(EmbarcacionCliente.Columnas.IdTipoClienteEmbarcacion.ToString).Width = 100
+        band.Columns(EmbarcacionCliente.Columnas.Tipo.ToString).Header.Caption = "Tipo"
+        band.Columns(EmbarcacionCliente.Columnas.Tipo.ToString).Width = 100
         ' Responsabilidad is shown as "Resp.Cargos", the column that records who pays the charges
         ' for the boat.
-        band.Columns(EmbarcacionCliente.Columnas.Responsabilidad.ToString).Header.Caption = "Resp.Cargos"
-        band.Columns(EmbarcacionCliente.Columnas.Responsabilidad.ToString).Width = 100
+        band.Columns(EmbarcacionCliente.Columnas.ResponsableCargos.ToString).Header.Caption = "Resp.Cargos"
+        band.Columns(EmbarcacionCliente.Columnas.ResponsableCargos.ToString).Width = 100
 
     End Sub
 

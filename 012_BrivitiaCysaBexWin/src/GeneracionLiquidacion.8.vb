@@ -139,7 +139,7 @@ Partial Public Class GeneracionLiquidacion
     End Function
 
     Private Function ObtenerAlquileresParaCalculos() As Decimal
-        Dim ReglaVentas As New Ventas
+        Dim ReglaVentas As New CysaBex.Reglas.Ventas
         Dim FechaDesde As DateTime
         Dim FechaHasta As DateTime
         Dim Grupo As String
@@ -164,22 +164,22 @@ Partial Public Class GeneracionLiquidacion
         ' and TasaOcupacion.
         If Publicos.CargosCalcularPor = "CAMA" Then
             columns.Add(Cama.Columnas.IdCama.ToString(), "")
-            columns.Add(CategoriaCama.Columnas.IdCategoriaCama.ToString(), "")
+            columns.Add(Brivitia.Entidades.CategoriaCama.Columnas.IdCategoriaCama.ToString(), "")
         Else
             columns.Add(Embarcacion.Columnas.IdEmbarcacion.ToString(), "")
-            columns.Add(Brivitia.Entidades.CategoriaEmbarcacion.Columnas.IdCategoria.ToString(), "")
-            columns.Add(Cargo.Columnas.SaldoCantidad.ToString(), "")
+            columns.Add(Brivitia.Entidades.CategoriaEmbarcacion.Columnas.IdCategoriaEmbarcacion.ToString(), "")
+            columns.Add("SaldoCantidad", "")
             columns.Add("TasaOcupacion", "")
         End If
         columns.Add(Cargo.Columnas.CantAcciones.ToString(), "")
         columns.Add(Cargo.Columnas.ImporteExpensas.ToString(), "")
         columns.Add(Cargo.Columnas.ImporteGastosAdmin.ToString(), "")
-        columns.Add(Cargo.Columnas.PorcentajeInteresDescubierto.ToString(), "")
+        columns.Add("PorcentajeInteresDescubierto", "")
         columns.Add(Cargo.Columnas.ImporteAlquiler.ToString(), "")
-        columns.Add(Cargo.Columnas.ImporteServicio.ToString(), "")
+        columns.Add("ImporteServicios", "")
         columns.Add(Cargo.Columnas.ImporteTotal.ToString(), "")
-        columns.Add(Cargo.Columnas.SaldoCantidad22.ToString(), "")
-        columns.Add(Cargo.Columnas.SaldoCantidadOtros.ToString(), "")
+        columns.Add("SaldoCantidad22", "")
+        columns.Add("SaldoCantidadOtros", "")
 
         ' Hides every grid column whose Key is not in the dictionary. The match is exact and
         ' case-sensitive.
@@ -191,7 +191,7 @@ Partial Public Class GeneracionLiquidacion
     End Sub
     Private Sub GenerarLiquidacion()
         Try
-            Dim ReglaLiquid As New Liquidaciones
+            Dim ReglaLiquid As New CysaBex.Cliente.Liquidaciones
             ' The period is held as year*100+month, the same key used by the existence check and
             ' by the saved data.
             Dim Periodo As Integer = Integer.Parse(dtpPeriodo.Value.ToString("yyyyMM"))
@@ -208,7 +208,7 @@ Partial Public Class GeneracionLiquidacion
 
             ' Saves only when the period (and type) has no settlement yet.
             If dtLiq.Rows.Count = 0 Then
-                Dim ReglaCliente As New Liquidaciones
+                Dim ReglaCliente As New CysaBex.Cliente.Liquidaciones
                 ' Saves the grid's bound data with the amounts as currently shown.
                 ReglaCliente.GrabarLiquidacionYCargos(Periodo, ugDetalle.DataSource, _
                                                       Decimal.Parse(txtTotalGastosOperativos.Text), _
@@ -240,7 +240,7 @@ Partial Public Class GeneracionLiquidacion
                 TipoLiquidacion = cmbTipo.SelectedValue
             End If
 
-            Dim ReglaCliente As New Liquidaciones
+            Dim ReglaCliente As New CysaBex.Cliente.Liquidaciones
 
             ' Deletes without checking first whether a settlement exists for the period.
             ReglaCliente.EliminarLiquidacionYCargos(Periodo, TipoLiquidacion)
@@ -257,7 +257,7 @@ Partial Public Class GeneracionLiquidacion
 
     Private Sub GrabarCtaCteClientes()
         Try
-            Dim ReglaCargos As New Cargos
+            Dim ReglaCargos As New CysaBex.Reglas.Cargos
             Dim Cliente As Entidades.Cliente
             Dim CtaCte As Brivitia.Entidades.CuentaCorriente
             Dim CtaCtePago As Brivitia.Entidades.CuentaCorrientePago
@@ -273,7 +273,7 @@ Partial Public Class GeneracionLiquidacion
             Dim IdTipoComprobanteR As String
             Dim IdTipoComprobanteA As String
             Dim IdTipoComprobanteS As String
-            Dim ReglaCtaCte As CuentasCorrientes
+            Dim ReglaCtaCte As CysaBex.Reglas.CuentasCorrientes
             Dim FechaVencimientoExpensas As DateTime
             Dim FechaVencimientoAlquiler As DateTime
 
@@ -296,7 +296,7 @@ Partial Public Class GeneracionLiquidacion
             NumCtaAlquiler = ReglaNumeros.GetProximoNumero(Brivitia.Entidades.Usuario.Actual.Sucursal, IdTipoComprobanteA, "X", j, False)
             NumCtaServicio = ReglaNumeros.GetProximoNumero(Brivitia.Entidades.Usuario.Actual.Sucursal, IdTipoComprobanteS, "X", k, False)
 
-            ReglaCtaCte = New CuentasCorrientes
+            ReglaCtaCte = New CysaBex.Reglas.CuentasCorrientes
             ' One CtaCte and one CtaCtePago are reused for every row and every voucher type. Each
             ' block must set every field that differs between postings, or the value from the
             ' previous posting carries over.
@@ -330,7 +330,7 @@ Partial Public Class GeneracionLiquidacion
                         .Cliente = Cliente.GetEntidadClienteDelSiGA
                         .ImporteTotal = Decimal.Parse(Fila.Cells(Entidades.Cargo.Columnas.ImporteExpensas.ToString()).Value.ToString()) + _
                                         Decimal.Parse(Fila.Cells(Entidades.Cargo.Columnas.ImporteGastosAdmin.ToString()).Value.ToString()) + _
-                                        Decimal.Parse(Fila.Cells(Entidades.Cargo.Columnas.PorcentajeInteresDescubierto.ToString()).Value.ToString())
+                                        Decimal.Parse(Fila.Cells("PorcentajeInteresDescubierto").Value.ToString())
                         .Saldo = .ImporteTotal
                         .ImportePesos = .ImporteTotal
                         CtaCtePago.IdSucursal = CtaCte.IdSucursal
@@ -397,7 +397,7 @@ Partial Public Class GeneracionLiquidacion
                     End With
                 End If
 
-                If Decimal.Parse(Fila.Cells(Entidades.Cargo.Columnas.ImporteServicio.ToString()).Value.ToString()) > 0 Then
+                If Decimal.Parse(Fila.Cells("ImporteServicios").Value.ToString()) > 0 Then
                     With CtaCte
                         .TipoComprobante.IdTipoComprobante = "SERVICIO"
                         .CentroEmisor = k
@@ -407,7 +407,7 @@ Partial Public Class GeneracionLiquidacion
                         .Fecha = dtpPeriodo.Value.ToString("01/MM/yyyy")
                         .FechaVencimiento = CDate(dtpPeriodo.Value.ToString("01/MM/yyyy")).AddMonths(1).AddDays(-1)
                         .Cliente = Cliente.GetEntidadClienteDelSiGA
-                        .ImporteTotal = Decimal.Parse(Fila.Cells(Entidades.Cargo.Columnas.ImporteServicio.ToString()).Value.ToString())
+                        .ImporteTotal = Decimal.Parse(Fila.Cells("ImporteServicios").Value.ToString())
                         .Saldo = .ImporteTotal
                         .ImportePesos = .ImporteTotal
                         CtaCtePago.IdSucursal = CtaCte.IdSucursal

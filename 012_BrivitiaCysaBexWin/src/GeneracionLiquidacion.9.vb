@@ -62,14 +62,14 @@ Partial Public Class GeneracionLiquidacion
                     ' the conversion and the exception leaves the loop, so later rows are not
                     ' processed.
                     clienteActual = (New Brivitia.CysaBex.Cliente.Clientes).GetUno(CLng(row.Cells(Brivitia.CysaBex.Entidades.Cliente.Columnas.IdCliente.ToString).Value.ToString))
-                    Dim idServicio = CLng(row.Cells(Cargo.Columnas.IdServicio.ToString).Value.ToString)
+                    Dim idServicio = CLng(row.Cells("IdServicio").Value.ToString)
                     ' Only the base amount is tested. Ajuste and prorrateo are added only when
                     ' the base amount is positive.
-                    If CDec(row.Cells(Cargo.Columnas.RecuperoImporte.ToString).Value.ToString) > 0 Then
+                    If CDec(row.Cells("RecuperoImporte").Value.ToString) > 0 Then
                         ' The centre and number for this voucher come from the row, not from
                         ' the counter fetched above.
-                        centroEmisorRecupero = CShort(row.Cells(Cargo.Columnas.RecuperoCentroEmisor.ToString).Value.ToString())
-                        numeroComprobanteRecupero = CLng(row.Cells(Cargo.Columnas.RecuperoNumeroComprobante.ToString).Value.ToString())
+                        centroEmisorRecupero = CShort(row.Cells("RecuperoCentroEmisor").Value.ToString())
+                        numeroComprobanteRecupero = CLng(row.Cells("RecuperoNumeroComprobante").Value.ToString())
 
                         With .TipoComprobante
                             .IdTipoComprobante = "RECUPERO"
@@ -85,8 +85,8 @@ Partial Public Class GeneracionLiquidacion
                         .Cliente = clienteActual.GetEntidadClienteDelSiGA
                         ' Example: importe 1000, ajuste 50, prorrateo -20 gives a total of
                         ' 1030. Saldo and ImportePesos start equal to it.
-                        .ImporteTotal = CDec(row.Cells(Cargo.Columnas.RecuperoImporte.ToString).Value.ToString) + CDec(row.Cells(Cargo.Columnas.RecuperoAjuste.ToString).Value.ToString) + _
-                                        CDec(row.Cells(Cargo.Columnas.RecuperoProrrateo.ToString).Value.ToString)
+                        .ImporteTotal = CDec(row.Cells("RecuperoImporte").Value.ToString) + CDec(row.Cells("RecuperoAjuste").Value.ToString) + _
+                                        CDec(row.Cells("RecuperoProrrateo").Value.ToString)
                         .Saldo = .ImporteTotal
                         .ImportePesos = .ImporteTotal
 
@@ -112,10 +112,10 @@ Partial Public Class GeneracionLiquidacion
                         numeroComprobanteRecupero += 1 'Incremento el numero del recupero en uno.
                     End If
 
-                    If CDec(row.Cells(Cargo.Columnas.AlquilerImporte.ToString).Value.ToString) > 0 Then
+                    If CDec(row.Cells("ImporteAlquiler").Value.ToString) > 0 Then
 
-                        centroEmisorAlquiler = CShort(row.Cells(Cargo.Columnas.AlquilerCentroEmisor.ToString).Value.ToString())
-                        numeroComprobanteAlquiler = CLng(row.Cells(Cargo.Columnas.AlquilerNumeroComprobante.ToString).Value.ToString())
+                        centroEmisorAlquiler = CShort(row.Cells("AlquilerCentroEmisor").Value.ToString())
+                        numeroComprobanteAlquiler = CLng(row.Cells("AlquilerNumeroComprobante").Value.ToString())
                         With .TipoComprobante
                             .IdTipoComprobante = "ALQUILER"
                         End With
@@ -124,7 +124,7 @@ Partial Public Class GeneracionLiquidacion
                         .Fecha = CDate(dtpPeriodo.Value.ToString("01/MM/yyyy")).AddMonths(1)
                         .FechaVencimiento = CDate(.Fecha.ToString("15/MM/yyyy"))
                         .Cliente = clienteActual.GetEntidadClienteDelSiGA
-                        .ImporteTotal = CDec(row.Cells(Cargo.Columnas.AlquilerImporte.ToString).Value.ToString)
+                        .ImporteTotal = CDec(row.Cells("ImporteAlquiler").Value.ToString)
                         .Saldo = .ImporteTotal
                         .ImportePesos = .ImporteTotal
 
@@ -146,7 +146,7 @@ Partial Public Class GeneracionLiquidacion
                         numeroComprobanteAlquiler += 1 'Incremento el numero del alquiler en uno.
                     End If
 
-                    If CDec(row.Cells(Cargo.Columnas.ServicioImporte.ToString).Value.ToString) > 0 Then
+                    If CDec(row.Cells("ImporteServicios").Value.ToString) > 0 Then
                         With .TipoComprobante
                             .IdTipoComprobante = "SERVICIO"
                         End With
@@ -160,7 +160,7 @@ Partial Public Class GeneracionLiquidacion
                         .Fecha = CDate(dtpPeriodo.Value.ToString("01/MM/yyyy"))
                         .FechaVencimiento = CDate(dtpPeriodo.Value.ToString("01/MM/yyyy")).AddMonths(1).AddDays(-1)
                         .Cliente = clienteActual.GetEntidadClienteDelSiGA
-                        .ImporteTotal = CDec(row.Cells(Cargo.Columnas.ServicioImporte.ToString).Value.ToString)
+                        .ImporteTotal = CDec(row.Cells("ImporteServicios").Value.ToString)
                         .Saldo = .ImporteTotal
                         .ImportePesos = .ImporteTotal
 

@@ -1,0 +1,47 @@
+''' <summary>
+''' The period settlement of charges as its menu row opens it (GeneracionLiquidacion): generated over a held boat and deleted.
+''' </summary>
+<Collection("cysabex22_procesos")>
+Public Class LiquidacionTests
+
+    <Fact>
+    Public Sub LaLiquidacionDelPeriodoSeGeneraYSeEliminaDesdeLaPantalla()
+        If BaseCysaBex.Consultar("SELECT 1 FROM CategoriasEmbarcaciones WHERE IdCategoriaEmbarcacion = 120").Rows.Count = 0 Then
+            BaseCysaBex.Ejecutar("INSERT INTO CategoriasEmbarcaciones (IdCategoriaEmbarcacion, NombreCategoriaEmbarcacion, ImporteExpensas, ImporteAlquiler," &
+                                 " ImporteGastosAdmin, ImporteGastosIntermAlq, PorcDescAlquiler) VALUES (120, 'Lancha 6m', 1000, 3000, 100, 0, 0)")
+        End If
+        Dim cliente = Datos.NuevoCliente("Liquidacion " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        cliente.Acciones.Add(New Brivitia.CysaBex.Entidades.AccionCliente With {.IdAccion = Datos.NuevaAccion().IdAccion,
+                                                                              .Tipo = Brivitia.CysaBex.Entidades.AccionCliente.TipoCliente.T.ToString})
+        Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(cliente)
+        Dim emb = Datos.NuevaEmbarcacion("Barco de " & cliente.NombreCliente, cliente, Datos.NuevaCama("L"))
+        emb.CategoriaEmbarcacion.IdCategoriaEmbarcacion = 120
+        Call New Brivitia.CysaBex.Cliente.Embarcaciones().Insertar(emb)
+        Dim liquidaciones As New Brivitia.CysaBex.Cliente.Liquidaciones()
+        Dim anterior = liquidaciones.GetUltimoPeriodoLiquidacion(Nothing)
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("GeneracionLiquidacion")
+            Dim periodo = Integer.Parse(Ctl(Of DateTimePicker)(pantalla, "dtpPeriodo").Value.ToString("yyyyMM"))
+            Ctl(Of TextBox)(pantalla, "txtTotalGastosOperativos").Text = "1000"
+            Ctl(Of TextBox)(pantalla, "txtPagoAdicionalPorAccion").Text = "10"
+            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbGenerarLiquidacion").PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"La Generación se Realizó con EXITO!!"}, mensajes.Textos)
+            Assert.Equal(periodo, liquidaciones.GetUltimoPeriodoLiquidacion(Nothing))
+            Assert.Single(BaseCysaBex.Consultar("SELECT * FROM Cargos WHERE PeriodoLiquidacion = " & periodo & " AND IdEmbarcacion = " & emb.IdEmbarcacion).Rows)
+
+            Ctl(Of RadioButton)(pantalla, "rbLiquidado").Checked = True
+            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbEliminarLiquidacion").PerformClick()
+            Application.DoEvents()
+            Assert.Equal("La eliminación se realizó con éxito!!", mensajes.Textos.Last())
+            ' The settled period's grids load with only the not-yet-invoiced warning before the delete is confirmed.
+            Assert.Equal(4, mensajes.Textos.Count)
+            Assert.StartsWith("ATENCION: Debe Generarse la Facturacion", mensajes.Textos(1))
+            Assert.Empty(BaseCysaBex.Consultar("SELECT * FROM Cargos WHERE PeriodoLiquidacion = " & periodo).Rows)
+        End Using
+        Assert.Equal(anterior, liquidaciones.GetUltimoPeriodoLiquidacion(Nothing))
+    End Sub
+
+End Class
