@@ -99,10 +99,10 @@ Public Class AdicionalesCamas
             ' Limpiamos todos los seleccionados
             For Each dr As DataRow In _dtAdicionales.Rows
                 dr(_selecColumn) = False
-                ' Restores the amount from the ColumnasAdicionales.id column. InitializeRow
+                ' Restores the amount from the list amount (MontoTotal). InitializeRow
                 ' compares monto with that same column to decide the cyan highlight, so a reset
                 ' row shows no highlight.
-                dr(CysaBex.Entidades.AdicionalLiquidacion.Columnas.monto.ToString) = dr(CysaBex.Entidades.AdicionalLiquidacion.ColumnasAdicionales.id.ToString)
+                dr(CysaBex.Entidades.AdicionalLiquidacion.Columnas.monto.ToString) = dr(CysaBex.Entidades.AdicionalLiquidacion.ColumnasAdicionales.MontoTotal.ToString)
                 ' A quantity of 1 is the baseline: InitializeRow highlights any other quantity.
                 dr(_cantidadColumn) = 1
             Next
@@ -114,10 +114,10 @@ Public Class AdicionalesCamas
             If Me.dgvCamas.ActiveRow IsNot Nothing AndAlso Me.dgvCamas.ActiveRow IsNot Nothing AndAlso TypeOf Me.dgvCamas.ActiveRow.ListObject Is DataRowView Then
                 dgvAdicionales.DisplayLayout.Bands(0).Columns.Item(_selecColumn).CellActivation = Activation.AllowEdit ' hacemos editable la columna que selecciona
                 myDr = CType((Me.dgvCamas.ActiveRow.ListObject), DataRowView).Row
-                Me.txtCodigoCama.Text = myDr(CysaBex.Entidades.Cama.Columnas.idCamaCysaBex.ToString).ToString
+                Me.txtCodigoCama.Text = myDr(CysaBex.Entidades.Cama.Columnas.CodigoCama.ToString).ToString
                 ' Recorremos los adicionales de la cama
-                For Each drAdic As DataRow In _dtAdicionalesCamas.Select(String.Format("{0} = {1}", CysaBex.Entidades.Cama.Columnas.idCamaCliente.ToString, myDr(CysaBex.Entidades.Cama.Columnas.idCamaCliente.ToString)))
-                    For Each drAdicional As DataRow In _dtAdicionales.Select(String.Format("{0} = {1}", CysaBex.Entidades.AdicionalLiquidacion.Columnas.id.ToString, drAdic(CysaBex.Entidades.AdicionalCama.Columnas.idAdicionalLiquidacion.ToString)))
+                For Each drAdic As DataRow In _dtAdicionalesCamas.Select(String.Format("{0} = {1}", CysaBex.Entidades.Cama.Columnas.IdCama.ToString, myDr(CysaBex.Entidades.Cama.Columnas.IdCama.ToString)))
+                    For Each drAdicional As DataRow In _dtAdicionales.Select(String.Format("{0} = {1}", CysaBex.Entidades.AdicionalLiquidacion.Columnas.IdAdicional.ToString, drAdic(CysaBex.Entidades.AdicionalCama.Columnas.idAdicionalLiquidacion.ToString)))
                         drAdicional(_selecColumn) = True
                         ' The saved amount and quantity replace the defaults set in the loop
                         ' above.
@@ -144,11 +144,11 @@ Public Class AdicionalesCamas
 
     ''' <summary>
     ''' Runs for each row when it is bound and again when its data changes. Monto and quantity are
-    ''' highlighted when they differ from their defaults (the ColumnasAdicionales.id value and 1).
+    ''' highlighted when they differ from their defaults (the list amount MontoTotal and 1).
     ''' </summary>
     Private Sub dgvAdicionales_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles dgvAdicionales.InitializeRow
         If e.Row IsNot Nothing AndAlso e.Row.ListObject IsNot Nothing AndAlso TypeOf e.Row.ListObject Is DataRowView AndAlso CType(e.Row.ListObject, DataRowView).Row IsNot Nothing Then
-            If CDec(CType(CType(e.Row.ListObject, DataRowView).Row, DataRow)(Entidades.AdicionalLiquidacion.Columnas.monto.ToString)) <> CDec(CType(CType(e.Row.ListObject, DataRowView).Row, DataRow)(Entidades.AdicionalLiquidacion.ColumnasAdicionales.id.ToString)) Then
+            If CDec(CType(CType(e.Row.ListObject, DataRowView).Row, DataRow)(Entidades.AdicionalLiquidacion.Columnas.monto.ToString)) <> CDec(CType(CType(e.Row.ListObject, DataRowView).Row, DataRow)(Entidades.AdicionalLiquidacion.ColumnasAdicionales.MontoTotal.ToString)) Then
                 e.Row.Cells(Entidades.AdicionalLiquidacion.Columnas.monto.ToString).Appearance.BackColor = Color.Cyan
                 e.Row.Cells(Entidades.AdicionalLiquidacion.Columnas.monto.ToString).Appearance.ForeColor = Color.Black
                 e.Row.Cells(Entidades.AdicionalLiquidacion.Columnas.monto.ToString).ActiveAppearance.BackColor = Color.Cyan
@@ -178,10 +178,10 @@ Public Class AdicionalesCamas
 
         ' Si esta seleccionado controlamos los permitidos
         If CBool(e.Row.Cells.Item(_selecColumn).Value) Then
-            If CBool(e.Row.Cells(Entidades.AdicionalLiquidacion.Columnas.editableMonto.ToString).Value) Then
+            If CBool(e.Row.Cells(Entidades.AdicionalLiquidacion.Columnas.ModificaImporte.ToString).Value) Then
                 e.Row.Cells(Entidades.AdicionalLiquidacion.Columnas.monto.ToString).Activation = Activation.AllowEdit
             End If
-            If CBool(e.Row.Cells(Entidades.AdicionalLiquidacion.Columnas.editableCantidad.ToString).Value) Then
+            If CBool(e.Row.Cells(Entidades.AdicionalLiquidacion.Columnas.ModificaCantidad.ToString).Value) Then
                 e.Row.Cells(Entidades.AdicionalCama.Columnas.cantidad.ToString).Activation = Activation.AllowEdit
             End If
         End If
@@ -201,11 +201,11 @@ Public Class AdicionalesCamas
             ' it is queried again.
             If Me._dtAdicionalesCamas IsNot Nothing Then Me._dtAdicionalesCamas.AcceptChanges()
 
-            Dim idAdicional As Integer = CInt(e.Cell.Row.Cells(Entidades.AdicionalLiquidacion.Columnas.id.ToString).Value)
-            Dim idCama As Long = CLng(Me.dgvCamas.ActiveRow.Cells(Entidades.Cama.Columnas.idCamaCliente.ToString).Value)
+            Dim idAdicional As Integer = CInt(e.Cell.Row.Cells(Entidades.AdicionalLiquidacion.Columnas.IdAdicional.ToString).Value)
+            Dim idCama As Long = CLng(Me.dgvCamas.ActiveRow.Cells(Entidades.Cama.Columnas.IdCama.ToString).Value)
             ' The ids are written into the filter as numbers. The result holds every assignment of
             ' this extra to the active bed, normally zero or one.
-            Dim drAdic() As DataRow = _dtAdicionalesCamas.Select(String.Format("{0} = {1} AND {2} = {3}", Entidades.AdicionalCama.Columnas.idAdicionalLiquidacion.ToString, idAdicional, Entidades.AdicionalCama.Columnas.idCamaCliente.ToString, idCama))
+            Dim drAdic() As DataRow = _dtAdicionalesCamas.Select(String.Format("{0} = {1} AND {2} = {3}", Entidades.AdicionalCama.Columnas.idAdicionalLiquidacion.ToString, idAdicional, Entidades.AdicionalCama.Columnas.IdCama.ToString, idCama))
             Dim drAdicionalCama As DataRow   'Fila de AdicionaleCamas
             ' Verificamos que columna cambio
             If e.Cell.Column.Key = _selecColumn Then
@@ -232,6 +232,7 @@ Public Class AdicionalesCamas
                         End If
                     Next
 
+                    drAdicionalCama(CysaBex.Entidades.AdicionalCama.Columnas.IdAdicionalLiquidacion.ToString) = idAdicional
                     drAdicionalCama(CysaBex.Entidades.AdicionalCama.Columnas.monto.ToString) = CType(e.Cell.Row.Cells(CysaBex.Entidades.AdicionalLiquidacion.Columnas.monto.ToString).Value, Decimal)
                     drAdicionalCama(CysaBex.Entidades.AdicionalCama.Columnas.cantidad.ToString) = CType(e.Cell.Row.Cells(_cantidadColumn).Value, Decimal)
                     ' Importe is amount times quantity, for example 150.00 × 2 = 300.00.
@@ -239,12 +240,12 @@ Public Class AdicionalesCamas
 
 
                     ' The editable flags are applied at once, without waiting for InitializeRow.
-                    If CBool(e.Cell.Row.Cells(CysaBex.Entidades.AdicionalLiquidacion.Columnas.editableMonto.ToString).Value) Then
+                    If CBool(e.Cell.Row.Cells(CysaBex.Entidades.AdicionalLiquidacion.Columnas.ModificaImporte.ToString).Value) Then
                         e.Cell.Row.Cells(Entidades.AdicionalLiquidacion.Columnas.monto.ToString).Activation = Activation.AllowEdit
                     Else
                         e.Cell.Row.Cells(Entidades.AdicionalLiquidacion.Columnas.monto.ToString).Activation = Activation.Disabled
                     End If
-                    If CBool(e.Cell.Row.Cells(CysaBex.Entidades.AdicionalLiquidacion.Columnas.editableCantidad.ToString).Value) Then
+                    If CBool(e.Cell.Row.Cells(CysaBex.Entidades.AdicionalLiquidacion.Columnas.ModificaCantidad.ToString).Value) Then
                         e.Cell.Row.Cells(_cantidadColumn).Activation = Activation.AllowEdit
                     Else
                         e.Cell.Row.Cells(_cantidadColumn).Activation = Activation.Disabled
@@ -339,31 +340,31 @@ Public Class AdicionalesCamas
             End While
 
             ' Cama
-            .Columns.Item(CysaBex.Entidades.Cama.Columnas.idCamaCysaBex.ToString).Hidden = False
-            .Columns.Item(CysaBex.Entidades.Cama.Columnas.idCamaCysaBex.ToString).Header.Caption = "Código Cama"
-            .Columns.Item(CysaBex.Entidades.Cama.Columnas.idCamaCysaBex.ToString).Width = 80
-            .Columns.Item(CysaBex.Entidades.Cama.Columnas.idCamaCysaBex.ToString).Header.VisiblePosition = 1
+            .Columns.Item(CysaBex.Entidades.Cama.Columnas.CodigoCama.ToString).Hidden = False
+            .Columns.Item(CysaBex.Entidades.Cama.Columnas.CodigoCama.ToString).Header.Caption = "Código Cama"
+            .Columns.Item(CysaBex.Entidades.Cama.Columnas.CodigoCama.ToString).Width = 80
+            .Columns.Item(CysaBex.Entidades.Cama.Columnas.CodigoCama.ToString).Header.VisiblePosition = 1
 
-            .Columns.Item(CysaBex.Entidades.Cama.Columnas.activo.ToString).Hidden = False
-            .Columns.Item(CysaBex.Entidades.Cama.Columnas.activo.ToString).Header.Caption = "Estado"
-            .Columns.Item(CysaBex.Entidades.Cama.Columnas.activo.ToString).Header.VisiblePosition = 2
-            .Columns.Item(CysaBex.Entidades.Cama.Columnas.activo.ToString).Width = 80
+            .Columns.Item(CysaBex.Entidades.Cama.Columnas.Estado.ToString).Hidden = False
+            .Columns.Item(CysaBex.Entidades.Cama.Columnas.Estado.ToString).Header.Caption = "Estado"
+            .Columns.Item(CysaBex.Entidades.Cama.Columnas.Estado.ToString).Header.VisiblePosition = 2
+            .Columns.Item(CysaBex.Entidades.Cama.Columnas.Estado.ToString).Width = 80
 
-            .Columns.Item(CysaBex.Entidades.Cliente.Columnas.apeynom.ToString).Hidden = False
-            .Columns.Item(CysaBex.Entidades.Cliente.Columnas.apeynom.ToString).Header.Caption = "Cliente"
-            .Columns.Item(CysaBex.Entidades.Cliente.Columnas.apeynom.ToString).Width = 300
-            .Columns.Item(CysaBex.Entidades.Cliente.Columnas.apeynom.ToString).Header.VisiblePosition = 3
+            .Columns.Item(CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString).Hidden = False
+            .Columns.Item(CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString).Header.Caption = "Cliente"
+            .Columns.Item(CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString).Width = 300
+            .Columns.Item(CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString).Header.VisiblePosition = 3
 
-            .Columns.Item(CysaBex.Entidades.CamaCliente.Columnas.UsaCama.ToString).Hidden = False
-            .Columns.Item(CysaBex.Entidades.CamaCliente.Columnas.UsaCama.ToString).Header.Caption = "Usa la cama"
-            .Columns.Item(CysaBex.Entidades.CamaCliente.Columnas.UsaCama.ToString).Width = 80
-            .Columns.Item(CysaBex.Entidades.CamaCliente.Columnas.UsaCama.ToString).Header.VisiblePosition = 4
+            .Columns.Item(CysaBex.Entidades.CamaCliente.Columnas.UsuarioEmbarcacion.ToString).Hidden = False
+            .Columns.Item(CysaBex.Entidades.CamaCliente.Columnas.UsuarioEmbarcacion.ToString).Header.Caption = "Usa la cama"
+            .Columns.Item(CysaBex.Entidades.CamaCliente.Columnas.UsuarioEmbarcacion.ToString).Width = 80
+            .Columns.Item(CysaBex.Entidades.CamaCliente.Columnas.UsuarioEmbarcacion.ToString).Header.VisiblePosition = 4
 
 
-            .Columns.Item(CysaBex.Entidades.AdicionalLiquidacion.Columnas.desAdicLiqCus.ToString).Hidden = False
-            .Columns.Item(CysaBex.Entidades.AdicionalLiquidacion.Columnas.desAdicLiqCus.ToString).Header.Caption = "Nombre adicional"
-            .Columns.Item(CysaBex.Entidades.AdicionalLiquidacion.Columnas.desAdicLiqCus.ToString).Width = 300
-            .Columns.Item(CysaBex.Entidades.AdicionalLiquidacion.Columnas.desAdicLiqCus.ToString).Header.VisiblePosition = 5
+            .Columns.Item(CysaBex.Entidades.AdicionalLiquidacion.Columnas.NombreAdicionalLiquidacion.ToString).Hidden = False
+            .Columns.Item(CysaBex.Entidades.AdicionalLiquidacion.Columnas.NombreAdicionalLiquidacion.ToString).Header.Caption = "Nombre adicional"
+            .Columns.Item(CysaBex.Entidades.AdicionalLiquidacion.Columnas.NombreAdicionalLiquidacion.ToString).Width = 300
+            .Columns.Item(CysaBex.Entidades.AdicionalLiquidacion.Columnas.NombreAdicionalLiquidacion.ToString).Header.VisiblePosition = 5
 
             .Columns.Item(CysaBex.Entidades.AdicionalCama.Columnas.cantidad.ToString).Hidden = False
             .Columns.Item(CysaBex.Entidades.AdicionalCama.Columnas.cantidad.ToString).Header.Caption = "Cantidad"
@@ -420,7 +421,7 @@ Public Class AdicionalesCamas
     End Sub
 
     ''' <summary>
-    ''' The bed grid is read-only. Every column is disabled and only code, state, client and usage
+    ''' The bed grid is read-only. Every column is disabled and only code, state and client
     ''' are shown.
     ''' </summary>
     Private Sub FormatearGrillaCamas()
@@ -433,25 +434,21 @@ Public Class AdicionalesCamas
             End While
 
             ' Cama
-            .Columns.Item(CysaBex.Entidades.Cama.Columnas.idCamaCysaBex.ToString).Hidden = False
-            .Columns.Item(CysaBex.Entidades.Cama.Columnas.idCamaCysaBex.ToString).Header.Caption = "Código Cama"
-            .Columns.Item(CysaBex.Entidades.Cama.Columnas.idCamaCysaBex.ToString).Width = 80
-            .Columns.Item(CysaBex.Entidades.Cama.Columnas.idCamaCysaBex.ToString).Header.VisiblePosition = 1
+            .Columns.Item(CysaBex.Entidades.Cama.Columnas.CodigoCama.ToString).Hidden = False
+            .Columns.Item(CysaBex.Entidades.Cama.Columnas.CodigoCama.ToString).Header.Caption = "Código Cama"
+            .Columns.Item(CysaBex.Entidades.Cama.Columnas.CodigoCama.ToString).Width = 80
+            .Columns.Item(CysaBex.Entidades.Cama.Columnas.CodigoCama.ToString).Header.VisiblePosition = 1
 
-            .Columns.Item(CysaBex.Entidades.Cama.Columnas.activo.ToString).Hidden = False
-            .Columns.Item(CysaBex.Entidades.Cama.Columnas.activo.ToString).Header.Caption = "Estado"
-            .Columns.Item(CysaBex.Entidades.Cama.Columnas.activo.ToString).Header.VisiblePosition = 2
-            .Columns.Item(CysaBex.Entidades.Cama.Columnas.activo.ToString).Width = 80
+            .Columns.Item(CysaBex.Entidades.Cama.Columnas.Estado.ToString).Hidden = False
+            .Columns.Item(CysaBex.Entidades.Cama.Columnas.Estado.ToString).Header.Caption = "Estado"
+            .Columns.Item(CysaBex.Entidades.Cama.Columnas.Estado.ToString).Header.VisiblePosition = 2
+            .Columns.Item(CysaBex.Entidades.Cama.Columnas.Estado.ToString).Width = 80
 
-            .Columns.Item(CysaBex.Entidades.Cliente.Columnas.apeynom.ToString).Hidden = False
-            .Columns.Item(CysaBex.Entidades.Cliente.Columnas.apeynom.ToString).Header.Caption = "Cliente"
-            .Columns.Item(CysaBex.Entidades.Cliente.Columnas.apeynom.ToString).Width = 300
-            .Columns.Item(CysaBex.Entidades.Cliente.Columnas.apeynom.ToString).Header.VisiblePosition = 3
+            .Columns.Item(CysaBex.Entidades.Cliente.Columnas.RazonSocial.ToString).Hidden = False
+            .Columns.Item(CysaBex.Entidades.Cliente.Columnas.RazonSocial.ToString).Header.Caption = "Cliente"
+            .Columns.Item(CysaBex.Entidades.Cliente.Columnas.RazonSocial.ToString).Width = 300
+            .Columns.Item(CysaBex.Entidades.Cliente.Columnas.RazonSocial.ToString).Header.VisiblePosition = 3
 
-            .Columns.Item(CysaBex.Entidades.CamaCliente.Columnas.UsaCama.ToString).Hidden = False
-            .Columns.Item(CysaBex.Entidades.CamaCliente.Columnas.UsaCama.ToString).Header.Caption = "Usa la cama"
-            .Columns.Item(CysaBex.Entidades.CamaCliente.Columnas.UsaCama.ToString).Width = 80
-            .Columns.Item(CysaBex.Entidades.CamaCliente.Columnas.UsaCama.ToString).Header.VisiblePosition = 4
 
         End With
 
@@ -480,10 +477,10 @@ Public Class AdicionalesCamas
             .Columns.Item(_selecColumn).Header.VisiblePosition = 1
             .Columns.Item(_selecColumn).Width = 80
 
-            .Columns.Item(CysaBex.Entidades.AdicionalLiquidacion.Columnas.desAdicLiqCus.ToString).Hidden = False
-            .Columns.Item(CysaBex.Entidades.AdicionalLiquidacion.Columnas.desAdicLiqCus.ToString).Header.Caption = "Nombre adicional"
-            .Columns.Item(CysaBex.Entidades.AdicionalLiquidacion.Columnas.desAdicLiqCus.ToString).Width = 300
-            .Columns.Item(CysaBex.Entidades.AdicionalLiquidacion.Columnas.desAdicLiqCus.ToString).Header.VisiblePosition = 2
+            .Columns.Item(CysaBex.Entidades.AdicionalLiquidacion.Columnas.Nombre.ToString).Hidden = False
+            .Columns.Item(CysaBex.Entidades.AdicionalLiquidacion.Columnas.Nombre.ToString).Header.Caption = "Nombre adicional"
+            .Columns.Item(CysaBex.Entidades.AdicionalLiquidacion.Columnas.Nombre.ToString).Width = 300
+            .Columns.Item(CysaBex.Entidades.AdicionalLiquidacion.Columnas.Nombre.ToString).Header.VisiblePosition = 2
 
             .Columns.Item(_cantidadColumn).Hidden = False
             .Columns.Item(_cantidadColumn).Header.Caption = "Cantidad"

@@ -9,7 +9,7 @@ Imports Infragistics.Win.UltraWinGrid
 Public Class CargosTests
 
     ''' <summary>A new add-on whose amount may be changed, at monto.</summary>
-    Private Shared Function NuevoAdicional(ByVal nombre As String, ByVal monto As Decimal) As AdicionalLiquidacion
+    Friend Shared Function NuevoAdicional(ByVal nombre As String, ByVal monto As Decimal) As AdicionalLiquidacion
         Dim adicionales As New Brivitia.CysaBex.Reglas.AdicionalesLiquidacion()
         Dim adicional As New AdicionalLiquidacion With {.IdAdicionalLiquidacion = adicionales.GetCodigoMaximo() + 1, .NombreAdicionalLiquidacion = nombre,
                                                         .Monto = monto, .Activo = True, .ModificaImporte = True, .ModificaCantidad = True, .CantidadMeses = 1}
