@@ -170,7 +170,7 @@ Public Class InfClientes
             If sfdExportar.ShowDialog() = DialogResult.OK AndAlso Not String.IsNullOrEmpty(sfdExportar.FileName.Trim()) Then
 
                 ' The 97-2003 format matches the .xls extension. It caps a sheet at 65,536 rows
-                ' and 256 columns, so 41 fixed columns plus 3 per boat slot fit up to 71 slots.
+                ' and 256 columns, so 36 fixed columns plus 3 per boat slot fit up to 73 slots.
                 UltraGridExcelExporter1.Export(ugDetalle, sfdExportar.FileName, Infragistics.Documents.Excel.WorkbookFormat.Excel97To2003)
 
             End If
@@ -348,17 +348,16 @@ Public Class InfClientes
 
         pivot.Columns.Add(Entidades.Cliente.Columnas.IdCliente.ToString, Type.GetType("System.Int64"))
         pivot.Columns.Add(Entidades.Cliente.Columnas.CodigoCliente.ToString, Type.GetType("System.Int64"))
-        pivot.Columns.Add(Entidades.Cliente.Columnas.Nombre.ToString, Type.GetType("System.String"))
+        pivot.Columns.Add(Entidades.Cliente.Columnas.NombreCliente.ToString, Type.GetType("System.String"))
         pivot.Columns.Add(Entidades.Cliente.Columnas.NombreCategoria.ToString, Type.GetType("System.String"))
         pivot.Columns.Add(Entidades.Cliente.Columnas.IdTipoPersona.ToString, Type.GetType("System.String"))
         pivot.Columns.Add(Entidades.Cliente.Columnas.SaldoAcciones.ToString, Type.GetType("System.Decimal"))
         pivot.Columns.Add(Entidades.Cliente.Columnas.CamasAsignadas.ToString, Type.GetType("System.Int32"))
-        pivot.Columns.Add(Entidades.Cliente.Columnas.CamasSaldo.ToString, Type.GetType("System.Decimal"))
-        pivot.Columns.Add(Entidades.Cliente.Columnas.FirmaMandato.ToString, Type.GetType("System.String"))
+        pivot.Columns.Add(Entidades.Cliente.Columnas.FechaFirmaMandato.ToString, Type.GetType("System.String"))
         pivot.Columns.Add(Entidades.Cliente.Columnas.ApellidoMaterno.ToString, Type.GetType("System.String"))
         pivot.Columns.Add(Entidades.Cliente.Columnas.NombreCategoriaFiscal.ToString, Type.GetType("System.String"))
         pivot.Columns.Add(Entidades.Cliente.Columnas.NombreTipoSociedad.ToString, Type.GetType("System.String"))
-        pivot.Columns.Add(Entidades.Cliente.Columnas.NombreFantasia.ToString, Type.GetType("System.String"))
+        pivot.Columns.Add(Entidades.Cliente.Columnas.NombreDeFantasia.ToString, Type.GetType("System.String"))
         pivot.Columns.Add(Entidades.Cliente.Columnas.Direccion.ToString, Type.GetType("System.String"))
         pivot.Columns.Add(Entidades.Cliente.Columnas.IdLocalidad.ToString, Type.GetType("System.Int32"))
         pivot.Columns.Add("NombreLocalidad", Type.GetType("System.String"))
@@ -366,35 +365,31 @@ Public Class InfClientes
         pivot.Columns.Add(Entidades.Cliente.Columnas.Celular.ToString, Type.GetType("System.String"))
         pivot.Columns.Add(Entidades.Cliente.Columnas.CorreoElectronico.ToString, Type.GetType("System.String"))
         pivot.Columns.Add(Entidades.Cliente.Columnas.FechaNacimiento.ToString, Type.GetType("System.String"))
-        pivot.Columns.Add(Entidades.Cliente.Columnas.CodigoTipoDocumento.ToString, Type.GetType("System.String"))
-        pivot.Columns.Add(Entidades.Cliente.Columnas.NroDocumento.ToString, Type.GetType("System.Int64"))
+        pivot.Columns.Add(Entidades.Cliente.Columnas.TipoDocCliente.ToString, Type.GetType("System.String"))
+        pivot.Columns.Add(Entidades.Cliente.Columnas.NroDocCliente.ToString, Type.GetType("System.Int64"))
         pivot.Columns.Add(Entidades.Cliente.Columnas.CUIT.ToString, Type.GetType("System.Int64"))
-        pivot.Columns.Add(Entidades.Cliente.Columnas.CodigoEstadoCivil.ToString, Type.GetType("System.String"))
-        pivot.Columns.Add(Entidades.Cliente.Columnas.CodigoNacionalidad.ToString, Type.GetType("System.String"))
-        pivot.Columns.Add(Entidades.Cliente.Columnas.CodigoConyuge.ToString, Type.GetType("System.Int64"))
-        pivot.Columns.Add(Entidades.Cliente.Columnas.NombreConyuge.ToString, Type.GetType("System.String"))
+        pivot.Columns.Add(Entidades.Cliente.Columnas.NombreEstadoCivil.ToString, Type.GetType("System.String"))
+        pivot.Columns.Add(Entidades.Cliente.Columnas.NombreNacionalidad.ToString, Type.GetType("System.String"))
+        pivot.Columns.Add(Entidades.Cliente.Columnas.CodigoClienteConyuge.ToString, Type.GetType("System.Int64"))
+        pivot.Columns.Add(Entidades.Cliente.Columnas.NombreClienteConyuge.ToString, Type.GetType("System.String"))
         pivot.Columns.Add(Entidades.Cliente.Columnas.NombreTipoTimonel.ToString, Type.GetType("System.String"))
-        pivot.Columns.Add(Entidades.Cliente.Columnas.NroCarnet.ToString, Type.GetType("System.String"))
-        pivot.Columns.Add(Entidades.Cliente.Columnas.Estatuto.ToString, Type.GetType("System.String"))
-        pivot.Columns.Add(Entidades.Cliente.Columnas.ActaDirectorioConsejo.ToString, Type.GetType("System.String"))
-        pivot.Columns.Add(Entidades.Cliente.Columnas.Poder.ToString, Type.GetType("System.String"))
-        pivot.Columns.Add(Entidades.Cliente.Columnas.ContratoSocial.ToString, Type.GetType("System.String"))
-        pivot.Columns.Add(Entidades.Cliente.Columnas.DesignacionGerente.ToString, Type.GetType("System.String"))
-        pivot.Columns.Add(Entidades.Cliente.Columnas.HorarioDesde.ToString, Type.GetType("System.String"))
-        pivot.Columns.Add(Entidades.Cliente.Columnas.HorarioHasta.ToString, Type.GetType("System.String"))
-        pivot.Columns.Add(Entidades.Cliente.Columnas.ColorCasco.ToString, Type.GetType("System.String"))
+        pivot.Columns.Add(Entidades.Cliente.Columnas.NumeroCarnetTimonel.ToString, Type.GetType("System.String"))
+        pivot.Columns.Add(Entidades.Cliente.Columnas.FechaEstatuto.ToString, Type.GetType("System.String"))
+        pivot.Columns.Add(Entidades.Cliente.Columnas.FechaActaDistribucionCargos.ToString, Type.GetType("System.String"))
+        pivot.Columns.Add(Entidades.Cliente.Columnas.FechaPoder.ToString, Type.GetType("System.String"))
+        pivot.Columns.Add(Entidades.Cliente.Columnas.FechaContratoSocial.ToString, Type.GetType("System.String"))
+        pivot.Columns.Add(Entidades.Cliente.Columnas.FechaDesignacionGerente.ToString, Type.GetType("System.String"))
         pivot.Columns.Add(Entidades.Cliente.Columnas.FechaAlta.ToString, Type.GetType("System.String"))
-        pivot.Columns.Add(Entidades.Cliente.Columnas.ModalidadPago.ToString, Type.GetType("System.String"))
         pivot.Columns.Add(Entidades.Cliente.Columnas.Activo.ToString, Type.GetType("System.Boolean"))
-        pivot.Columns.Add(Entidades.Cliente.Columnas.Identificacion.ToString, Type.GetType("System.String"))
+        pivot.Columns.Add(Entidades.Cliente.Columnas.IdentificacionCred.ToString, Type.GetType("System.String"))
 
-        ' Each slot adds three columns after the 41 fixed ones. The key is the member's ToString
-        ' text followed by the slot number. With cant = 2 the table has 41 + 6 = 47 columns.
+        ' Each slot adds three columns after the 36 fixed ones. The key is the member's ToString
+        ' text followed by the slot number. With cant = 2 the table has 36 + 6 = 42 columns.
         For i As Integer = 1 To cant
 
-            pivot.Columns.Add(Embarcacion.Columnas.Nombre.ToString & i.ToString, Type.GetType("System.String"))
+            pivot.Columns.Add(Embarcacion.Columnas.NombreEmbarcacion.ToString & i.ToString, Type.GetType("System.String"))
             pivot.Columns.Add(Embarcacion.Columnas.CodigoEmbarcacion.ToString & i.ToString, Type.GetType("System.Int32"))
-            pivot.Columns.Add(EmbarcacionCliente.Columnas.CodigoTipoEmbarcacion.ToString & i.ToString, Type.GetType("System.String"))
+            pivot.Columns.Add(EmbarcacionCliente.Columnas.Tipo.ToString & i.ToString, Type.GetType("System.String"))
 
         Next
 
@@ -440,32 +435,31 @@ Public Class InfClientes
 
                 newRow(Entidades.Cliente.Columnas.IdCliente.ToString) = filaSql(Entidades.Cliente.Columnas.IdCliente.ToString)
                 newRow(Entidades.Cliente.Columnas.CodigoCliente.ToString) = filaSql(Entidades.Cliente.Columnas.CodigoCliente.ToString)
-                newRow(Entidades.Cliente.Columnas.Nombre.ToString) = filaSql(Entidades.Cliente.Columnas.Nombre.ToString)
+                newRow(Entidades.Cliente.Columnas.NombreCliente.ToString) = filaSql(Entidades.Cliente.Columnas.NombreCliente.ToString)
 
-                newRow(Entidades.Cliente.Columnas.NombreFantasia.ToString) = filaSql(Entidades.Cliente.Columnas.NombreFantasia.ToString)
+                newRow(Entidades.Cliente.Columnas.NombreDeFantasia.ToString) = filaSql(Entidades.Cliente.Columnas.NombreDeFantasia.ToString)
                 newRow(Entidades.Cliente.Columnas.Direccion.ToString) = filaSql(Entidades.Cliente.Columnas.Direccion.ToString)
                 newRow(Entidades.Cliente.Columnas.Telefono.ToString) = filaSql(Entidades.Cliente.Columnas.Telefono.ToString)
                 newRow(Entidades.Cliente.Columnas.FechaNacimiento.ToString) = filaSql(Entidades.Cliente.Columnas.FechaNacimiento.ToString)
                 newRow(Entidades.Cliente.Columnas.CorreoElectronico.ToString) = filaSql(Entidades.Cliente.Columnas.CorreoElectronico.ToString)
                 newRow(Entidades.Cliente.Columnas.Celular.ToString) = filaSql(Entidades.Cliente.Columnas.Celular.ToString)
-                newRow(Entidades.Cliente.Columnas.CodigoTipoDocumento.ToString) = filaSql(Entidades.Cliente.Columnas.CodigoTipoDocumento.ToString)
-                newRow(Entidades.Cliente.Columnas.NroDocumento.ToString) = filaSql(Entidades.Cliente.Columnas.NroDocumento.ToString)
-                newRow(Entidades.Cliente.Columnas.FirmaMandato.ToString) = filaSql(Entidades.Cliente.Columnas.FirmaMandato.ToString)
+                newRow(Entidades.Cliente.Columnas.TipoDocCliente.ToString) = filaSql(Entidades.Cliente.Columnas.TipoDocCliente.ToString)
+                newRow(Entidades.Cliente.Columnas.NroDocCliente.ToString) = filaSql(Entidades.Cliente.Columnas.NroDocCliente.ToString)
+                newRow(Entidades.Cliente.Columnas.FechaFirmaMandato.ToString) = filaSql(Entidades.Cliente.Columnas.FechaFirmaMandato.ToString)
                 newRow(Entidades.Cliente.Columnas.ApellidoMaterno.ToString) = filaSql(Entidades.Cliente.Columnas.ApellidoMaterno.ToString)
                 newRow(Entidades.Cliente.Columnas.CUIT.ToString) = filaSql(Entidades.Cliente.Columnas.CUIT.ToString)
-                newRow(Entidades.Cliente.Columnas.CodigoConyuge.ToString) = filaSql(Entidades.Cliente.Columnas.CodigoConyuge.ToString)
-                newRow(Entidades.Cliente.Columnas.NombreConyuge.ToString) = filaSql(Entidades.Cliente.Columnas.NombreConyuge.ToString)
+                newRow(Entidades.Cliente.Columnas.CodigoClienteConyuge.ToString) = filaSql(Entidades.Cliente.Columnas.CodigoClienteConyuge.ToString)
+                newRow(Entidades.Cliente.Columnas.NombreClienteConyuge.ToString) = filaSql(Entidades.Cliente.Columnas.NombreClienteConyuge.ToString)
 
-                newRow(Entidades.Cliente.Columnas.NroCarnet.ToString) = filaSql(Entidades.Cliente.Columnas.NroCarnet.ToString)
-                newRow(Entidades.Cliente.Columnas.Estatuto.ToString) = filaSql(Entidades.Cliente.Columnas.Estatuto.ToString)
-                newRow(Entidades.Cliente.Columnas.ActaDirectorioConsejo.ToString) = filaSql(Entidades.Cliente.Columnas.ActaDirectorioConsejo.ToString)
-                newRow(Entidades.Cliente.Columnas.Poder.ToString) = filaSql(Entidades.Cliente.Columnas.Poder.ToString)
-                newRow(Entidades.Cliente.Columnas.ContratoSocial.ToString) = filaSql(Entidades.Cliente.Columnas.ContratoSocial.ToString)
-                newRow(Entidades.Cliente.Columnas.DesignacionGerente.ToString) = filaSql(Entidades.Cliente.Columnas.DesignacionGerente.ToString)
+                newRow(Entidades.Cliente.Columnas.NumeroCarnetTimonel.ToString) = filaSql(Entidades.Cliente.Columnas.NumeroCarnetTimonel.ToString)
+                newRow(Entidades.Cliente.Columnas.FechaEstatuto.ToString) = filaSql(Entidades.Cliente.Columnas.FechaEstatuto.ToString)
+                newRow(Entidades.Cliente.Columnas.FechaActaDistribucionCargos.ToString) = filaSql(Entidades.Cliente.Columnas.FechaActaDistribucionCargos.ToString)
+                newRow(Entidades.Cliente.Columnas.FechaPoder.ToString) = filaSql(Entidades.Cliente.Columnas.FechaPoder.ToString)
+                newRow(Entidades.Cliente.Columnas.FechaContratoSocial.ToString) = filaSql(Entidades.Cliente.Columnas.FechaContratoSocial.ToString)
+                newRow(Entidades.Cliente.Columnas.FechaDesignacionGerente.ToString) = filaSql(Entidades.Cliente.Columnas.FechaDesignacionGerente.ToString)
 
                 newRow(Entidades.Cliente.Columnas.SaldoAcciones.ToString) = filaSql(Entidades.Cliente.Columnas.SaldoAcciones.ToString)
                 newRow(Entidades.Cliente.Columnas.CamasAsignadas.ToString) = filaSql(Entidades.Cliente.Columnas.CamasAsignadas.ToString)
-                newRow(Entidades.Cliente.Columnas.CamasSaldo.ToString) = filaSql(Entidades.Cliente.Columnas.CamasSaldo.ToString)
 
                 newRow(Entidades.Cliente.Columnas.NombreCategoria.ToString) = filaSql(Entidades.Cliente.Columnas.NombreCategoria.ToString)
                 newRow(Entidades.Cliente.Columnas.IdTipoPersona.ToString) = filaSql(Entidades.Cliente.Columnas.IdTipoPersona.ToString)
@@ -474,23 +468,19 @@ Public Class InfClientes
                 newRow(Entidades.Cliente.Columnas.IdLocalidad.ToString) = filaSql(Entidades.Cliente.Columnas.IdLocalidad.ToString)
                 newRow("NombreLocalidad") = filaSql("NombreLocalidad")
 
-                newRow(Entidades.Cliente.Columnas.CodigoEstadoCivil.ToString) = filaSql(Entidades.Cliente.Columnas.CodigoEstadoCivil.ToString)
-                newRow(Entidades.Cliente.Columnas.CodigoNacionalidad.ToString) = filaSql(Entidades.Cliente.Columnas.CodigoNacionalidad.ToString)
+                newRow(Entidades.Cliente.Columnas.NombreEstadoCivil.ToString) = filaSql(Entidades.Cliente.Columnas.NombreEstadoCivil.ToString)
+                newRow(Entidades.Cliente.Columnas.NombreNacionalidad.ToString) = filaSql(Entidades.Cliente.Columnas.NombreNacionalidad.ToString)
                 newRow(Entidades.Cliente.Columnas.NombreTipoTimonel.ToString) = filaSql(Entidades.Cliente.Columnas.NombreTipoTimonel.ToString)
-                newRow(Entidades.Cliente.Columnas.HorarioDesde.ToString) = filaSql(Entidades.Cliente.Columnas.HorarioDesde.ToString)
-                newRow(Entidades.Cliente.Columnas.HorarioHasta.ToString) = filaSql(Entidades.Cliente.Columnas.HorarioHasta.ToString)
-                newRow(Entidades.Cliente.Columnas.ColorCasco.ToString) = filaSql(Entidades.Cliente.Columnas.ColorCasco.ToString)
                 newRow(Entidades.Cliente.Columnas.FechaAlta.ToString) = filaSql(Entidades.Cliente.Columnas.FechaAlta.ToString)
-                newRow(Entidades.Cliente.Columnas.ModalidadPago.ToString) = filaSql(Entidades.Cliente.Columnas.ModalidadPago.ToString)
                 newRow(Entidades.Cliente.Columnas.Activo.ToString) = filaSql(Entidades.Cliente.Columnas.Activo.ToString)
-                newRow(Entidades.Cliente.Columnas.Identificacion.ToString) = filaSql(Entidades.Cliente.Columnas.Identificacion.ToString)
+                newRow(Entidades.Cliente.Columnas.IdentificacionCred.ToString) = filaSql(Entidades.Cliente.Columnas.IdentificacionCred.ToString)
 
                 newRow(Embarcacion.Columnas.CodigoEmbarcacion.ToString & acumuladoColInicio.ToString) = _
                     filaSql(Embarcacion.Columnas.CodigoEmbarcacion.ToString)
-                newRow(Embarcacion.Columnas.Nombre.ToString & acumuladoColInicio.ToString) = _
-                    filaSql(Embarcacion.Columnas.Nombre.ToString)
-                newRow(EmbarcacionCliente.Columnas.CodigoTipoEmbarcacion.ToString & acumuladoColInicio.ToString) = _
-                    filaSql(EmbarcacionCliente.Columnas.CodigoTipoEmbarcacion.ToString)
+                newRow(Embarcacion.Columnas.NombreEmbarcacion.ToString & acumuladoColInicio.ToString) = _
+                    filaSql(Embarcacion.Columnas.NombreEmbarcacion.ToString)
+                newRow(EmbarcacionCliente.Columnas.Tipo.ToString & acumuladoColInicio.ToString) = _
+                    filaSql(EmbarcacionCliente.Columnas.Tipo.ToString)
 
             Else
 
@@ -502,32 +492,31 @@ Public Class InfClientes
 
                     newRow(Entidades.Cliente.Columnas.IdCliente.ToString) = filaSql(Entidades.Cliente.Columnas.IdCliente.ToString)
                     newRow(Entidades.Cliente.Columnas.CodigoCliente.ToString) = filaSql(Entidades.Cliente.Columnas.CodigoCliente.ToString)
-                    newRow(Entidades.Cliente.Columnas.Nombre.ToString) = filaSql(Entidades.Cliente.Columnas.Nombre.ToString)
+                    newRow(Entidades.Cliente.Columnas.NombreCliente.ToString) = filaSql(Entidades.Cliente.Columnas.NombreCliente.ToString)
 
-                    newRow(Entidades.Cliente.Columnas.NombreFantasia.ToString) = filaSql(Entidades.Cliente.Columnas.NombreFantasia.ToString)
+                    newRow(Entidades.Cliente.Columnas.NombreDeFantasia.ToString) = filaSql(Entidades.Cliente.Columnas.NombreDeFantasia.ToString)
                     newRow(Entidades.Cliente.Columnas.Direccion.ToString) = filaSql(Entidades.Cliente.Columnas.Direccion.ToString)
                     newRow(Entidades.Cliente.Columnas.Telefono.ToString) = filaSql(Entidades.Cliente.Columnas.Telefono.ToString)
                     newRow(Entidades.Cliente.Columnas.FechaNacimiento.ToString) = filaSql(Entidades.Cliente.Columnas.FechaNacimiento.ToString)
                     newRow(Entidades.Cliente.Columnas.CorreoElectronico.ToString) = filaSql(Entidades.Cliente.Columnas.CorreoElectronico.ToString)
                     newRow(Entidades.Cliente.Columnas.Celular.ToString) = filaSql(Entidades.Cliente.Columnas.Celular.ToString)
-                    newRow(Entidades.Cliente.Columnas.CodigoTipoDocumento.ToString) = filaSql(Entidades.Cliente.Columnas.CodigoTipoDocumento.ToString)
-                    newRow(Entidades.Cliente.Columnas.NroDocumento.ToString) = filaSql(Entidades.Cliente.Columnas.NroDocumento.ToString)
-                    newRow(Entidades.Cliente.Columnas.FirmaMandato.ToString) = filaSql(Entidades.Cliente.Columnas.FirmaMandato.ToString)
+                    newRow(Entidades.Cliente.Columnas.TipoDocCliente.ToString) = filaSql(Entidades.Cliente.Columnas.TipoDocCliente.ToString)
+                    newRow(Entidades.Cliente.Columnas.NroDocCliente.ToString) = filaSql(Entidades.Cliente.Columnas.NroDocCliente.ToString)
+                    newRow(Entidades.Cliente.Columnas.FechaFirmaMandato.ToString) = filaSql(Entidades.Cliente.Columnas.FechaFirmaMandato.ToString)
                     newRow(Entidades.Cliente.Columnas.ApellidoMaterno.ToString) = filaSql(Entidades.Cliente.Columnas.ApellidoMaterno.ToString)
                     newRow(Entidades.Cliente.Columnas.CUIT.ToString) = filaSql(Entidades.Cliente.Columnas.CUIT.ToString)
-                    newRow(Entidades.Cliente.Columnas.CodigoConyuge.ToString) = filaSql(Entidades.Cliente.Columnas.CodigoConyuge.ToString)
-                    newRow(Entidades.Cliente.Columnas.NombreConyuge.ToString) = filaSql(Entidades.Cliente.Columnas.NombreConyuge.ToString)
+                    newRow(Entidades.Cliente.Columnas.CodigoClienteConyuge.ToString) = filaSql(Entidades.Cliente.Columnas.CodigoClienteConyuge.ToString)
+                    newRow(Entidades.Cliente.Columnas.NombreClienteConyuge.ToString) = filaSql(Entidades.Cliente.Columnas.NombreClienteConyuge.ToString)
 
-                    newRow(Entidades.Cliente.Columnas.NroCarnet.ToString) = filaSql(Entidades.Cliente.Columnas.NroCarnet.ToString)
-                    newRow(Entidades.Cliente.Columnas.Estatuto.ToString) = filaSql(Entidades.Cliente.Columnas.Estatuto.ToString)
-                    newRow(Entidades.Cliente.Columnas.ActaDirectorioConsejo.ToString) = filaSql(Entidades.Cliente.Columnas.ActaDirectorioConsejo.ToString)
-                    newRow(Entidades.Cliente.Columnas.Poder.ToString) = filaSql(Entidades.Cliente.Columnas.Poder.ToString)
-                    newRow(Entidades.Cliente.Columnas.ContratoSocial.ToString) = filaSql(Entidades.Cliente.Columnas.ContratoSocial.ToString)
-                    newRow(Entidades.Cliente.Columnas.DesignacionGerente.ToString) = filaSql(Entidades.Cliente.Columnas.DesignacionGerente.ToString)
+                    newRow(Entidades.Cliente.Columnas.NumeroCarnetTimonel.ToString) = filaSql(Entidades.Cliente.Columnas.NumeroCarnetTimonel.ToString)
+                    newRow(Entidades.Cliente.Columnas.FechaEstatuto.ToString) = filaSql(Entidades.Cliente.Columnas.FechaEstatuto.ToString)
+                    newRow(Entidades.Cliente.Columnas.FechaActaDistribucionCargos.ToString) = filaSql(Entidades.Cliente.Columnas.FechaActaDistribucionCargos.ToString)
+                    newRow(Entidades.Cliente.Columnas.FechaPoder.ToString) = filaSql(Entidades.Cliente.Columnas.FechaPoder.ToString)
+                    newRow(Entidades.Cliente.Columnas.FechaContratoSocial.ToString) = filaSql(Entidades.Cliente.Columnas.FechaContratoSocial.ToString)
+                    newRow(Entidades.Cliente.Columnas.FechaDesignacionGerente.ToString) = filaSql(Entidades.Cliente.Columnas.FechaDesignacionGerente.ToString)
 
                     newRow(Entidades.Cliente.Columnas.SaldoAcciones.ToString) = filaSql(Entidades.Cliente.Columnas.SaldoAcciones.ToString)
                     newRow(Entidades.Cliente.Columnas.CamasAsignadas.ToString) = filaSql(Entidades.Cliente.Columnas.CamasAsignadas.ToString)
-                    newRow(Entidades.Cliente.Columnas.CamasSaldo.ToString) = filaSql(Entidades.Cliente.Columnas.CamasSaldo.ToString)
 
                     newRow(Entidades.Cliente.Columnas.NombreCategoria.ToString) = filaSql(Entidades.Cliente.Columnas.NombreCategoria.ToString)
                     newRow(Entidades.Cliente.Columnas.IdTipoPersona.ToString) = filaSql(Entidades.Cliente.Columnas.IdTipoPersona.ToString)
@@ -536,26 +525,22 @@ Public Class InfClientes
                     newRow(Entidades.Cliente.Columnas.IdLocalidad.ToString) = filaSql(Entidades.Cliente.Columnas.IdLocalidad.ToString)
                     newRow("NombreLocalidad") = filaSql("NombreLocalidad")
 
-                    newRow(Entidades.Cliente.Columnas.CodigoEstadoCivil.ToString) = filaSql(Entidades.Cliente.Columnas.CodigoEstadoCivil.ToString)
-                    newRow(Entidades.Cliente.Columnas.CodigoNacionalidad.ToString) = filaSql(Entidades.Cliente.Columnas.CodigoNacionalidad.ToString)
+                    newRow(Entidades.Cliente.Columnas.NombreEstadoCivil.ToString) = filaSql(Entidades.Cliente.Columnas.NombreEstadoCivil.ToString)
+                    newRow(Entidades.Cliente.Columnas.NombreNacionalidad.ToString) = filaSql(Entidades.Cliente.Columnas.NombreNacionalidad.ToString)
                     newRow(Entidades.Cliente.Columnas.NombreTipoTimonel.ToString) = filaSql(Entidades.Cliente.Columnas.NombreTipoTimonel.ToString)
-                    newRow(Entidades.Cliente.Columnas.HorarioDesde.ToString) = filaSql(Entidades.Cliente.Columnas.HorarioDesde.ToString)
-                    newRow(Entidades.Cliente.Columnas.HorarioHasta.ToString) = filaSql(Entidades.Cliente.Columnas.HorarioHasta.ToString)
-                    newRow(Entidades.Cliente.Columnas.ColorCasco.ToString) = filaSql(Entidades.Cliente.Columnas.ColorCasco.ToString)
                     newRow(Entidades.Cliente.Columnas.FechaAlta.ToString) = filaSql(Entidades.Cliente.Columnas.FechaAlta.ToString)
-                    newRow(Entidades.Cliente.Columnas.ModalidadPago.ToString) = filaSql(Entidades.Cliente.Columnas.ModalidadPago.ToString)
                     newRow(Entidades.Cliente.Columnas.Activo.ToString) = filaSql(Entidades.Cliente.Columnas.Activo.ToString)
-                    newRow(Entidades.Cliente.Columnas.Identificacion.ToString) = filaSql(Entidades.Cliente.Columnas.Identificacion.ToString)
+                    newRow(Entidades.Cliente.Columnas.IdentificacionCred.ToString) = filaSql(Entidades.Cliente.Columnas.IdentificacionCred.ToString)
 
 
                 End If
 
                 newRow(Embarcacion.Columnas.CodigoEmbarcacion.ToString & acumuladoColInicio.ToString) = _
                     filaSql(Embarcacion.Columnas.CodigoEmbarcacion.ToString)
-                newRow(Embarcacion.Columnas.Nombre.ToString & acumuladoColInicio.ToString) = _
-                    filaSql(Embarcacion.Columnas.Nombre.ToString)
-                newRow(EmbarcacionCliente.Columnas.CodigoTipoEmbarcacion.ToString & acumuladoColInicio.ToString) = _
-                    filaSql(EmbarcacionCliente.Columnas.CodigoTipoEmbarcacion.ToString)
+                newRow(Embarcacion.Columnas.NombreEmbarcacion.ToString & acumuladoColInicio.ToString) = _
+                    filaSql(Embarcacion.Columnas.NombreEmbarcacion.ToString)
+                newRow(EmbarcacionCliente.Columnas.Tipo.ToString & acumuladoColInicio.ToString) = _
+                    filaSql(EmbarcacionCliente.Columnas.Tipo.ToString)
 
             End If
 
@@ -579,11 +564,11 @@ Public Class InfClientes
             ugDetalle.DisplayLayout.Bands(0).Columns(Embarcacion.Columnas.CodigoEmbarcacion.ToString & i.ToString).Header.Caption = "Codigo (" & i.ToString & ")"
             ugDetalle.DisplayLayout.Bands(0).Columns(Embarcacion.Columnas.CodigoEmbarcacion.ToString & i.ToString).Width = 70
 
-            ugDetalle.DisplayLayout.Bands(0).Columns(Embarcacion.Columnas.Nombre.ToString & i.ToString).Header.Caption = "Embarcacion (" & i.ToString & ")"
-            ugDetalle.DisplayLayout.Bands(0).Columns(Embarcacion.Columnas.Nombre.ToString & i.ToString).Width = 200
+            ugDetalle.DisplayLayout.Bands(0).Columns(Embarcacion.Columnas.NombreEmbarcacion.ToString & i.ToString).Header.Caption = "Embarcacion (" & i.ToString & ")"
+            ugDetalle.DisplayLayout.Bands(0).Columns(Embarcacion.Columnas.NombreEmbarcacion.ToString & i.ToString).Width = 200
 
-            ugDetalle.DisplayLayout.Bands(0).Columns(EmbarcacionCliente.Columnas.CodigoTipoEmbarcacion.ToString & i.ToString).Header.Caption = "Tipo (" & i.ToString & ")"
-            ugDetalle.DisplayLayout.Bands(0).Columns(EmbarcacionCliente.Columnas.CodigoTipoEmbarcacion.ToString & i.ToString).Width = 70
+            ugDetalle.DisplayLayout.Bands(0).Columns(EmbarcacionCliente.Columnas.Tipo.ToString & i.ToString).Header.Caption = "Tipo (" & i.ToString & ")"
+            ugDetalle.DisplayLayout.Bands(0).Columns(EmbarcacionCliente.Columnas.Tipo.ToString & i.ToString).Width = 70
 
         Next
 
@@ -615,9 +600,9 @@ Public Class InfClientes
         ' Hidden columns are also left out of the search combo by CargarComboColumnas.
         bandCliente.Columns(Entidades.Cliente.Columnas.IdCliente.ToString).Hidden = True
 
-        bandCliente.Columns(Entidades.Cliente.Columnas.Nombre.ToString).Header.Caption = "Nombre"
-        bandCliente.Columns(Entidades.Cliente.Columnas.Nombre.ToString).Width = 200
-        bandCliente.Columns(Entidades.Cliente.Columnas.Nombre.ToString).Header.Fixed = True
+        bandCliente.Columns(Entidades.Cliente.Columnas.NombreCliente.ToString).Header.Caption = "Nombre"
+        bandCliente.Columns(Entidades.Cliente.Columnas.NombreCliente.ToString).Width = 200
+        bandCliente.Columns(Entidades.Cliente.Columnas.NombreCliente.ToString).Header.Fixed = True
 
         ' These literal keys must equal the ToString text of the matching Columnas members used to
         ' build the pivot in CargarGrilla. A mismatch makes the lookup throw.
@@ -639,15 +624,11 @@ Public Class InfClientes
         bandCliente.Columns(Entidades.Cliente.Columnas.CamasAsignadas.ToString).Width = 80
         bandCliente.Columns(Entidades.Cliente.Columnas.CamasAsignadas.ToString).CellAppearance.TextHAlign = HAlign.Right
 
-        bandCliente.Columns(Entidades.Cliente.Columnas.CamasSaldo.ToString).Header.Caption = "Saldo Acc."
-        bandCliente.Columns(Entidades.Cliente.Columnas.CamasSaldo.ToString).Width = 70
-        bandCliente.Columns(Entidades.Cliente.Columnas.CamasSaldo.ToString).Format = "N0"
-        bandCliente.Columns(Entidades.Cliente.Columnas.CamasSaldo.ToString).CellAppearance.TextHAlign = HAlign.Right
 
-        bandCliente.Columns(Entidades.Cliente.Columnas.FirmaMandato.ToString).Header.Caption = "Firma Mandato"
-        bandCliente.Columns(Entidades.Cliente.Columnas.FirmaMandato.ToString).Width = 70
-        bandCliente.Columns(Entidades.Cliente.Columnas.FirmaMandato.ToString).Format = "dd/MM/yyyy"
-        bandCliente.Columns(Entidades.Cliente.Columnas.FirmaMandato.ToString).CellAppearance.TextHAlign = HAlign.Center
+        bandCliente.Columns(Entidades.Cliente.Columnas.FechaFirmaMandato.ToString).Header.Caption = "Firma Mandato"
+        bandCliente.Columns(Entidades.Cliente.Columnas.FechaFirmaMandato.ToString).Width = 70
+        bandCliente.Columns(Entidades.Cliente.Columnas.FechaFirmaMandato.ToString).Format = "dd/MM/yyyy"
+        bandCliente.Columns(Entidades.Cliente.Columnas.FechaFirmaMandato.ToString).CellAppearance.TextHAlign = HAlign.Center
 
         bandCliente.Columns(Entidades.Cliente.Columnas.ApellidoMaterno.ToString).Header.Caption = "Apellido Materno"
         bandCliente.Columns(Entidades.Cliente.Columnas.ApellidoMaterno.ToString).Width = 120
@@ -658,8 +639,8 @@ Public Class InfClientes
         bandCliente.Columns("NombreTipoSociedad").Header.Caption = "Tipo Soc."
         bandCliente.Columns("NombreTipoSociedad").Width = 60
 
-        bandCliente.Columns(Entidades.Cliente.Columnas.NombreFantasia.ToString).Header.Caption = "Nombre de Fantasia"
-        bandCliente.Columns(Entidades.Cliente.Columnas.NombreFantasia.ToString).Width = 200
+        bandCliente.Columns(Entidades.Cliente.Columnas.NombreDeFantasia.ToString).Header.Caption = "Nombre de Fantasia"
+        bandCliente.Columns(Entidades.Cliente.Columnas.NombreDeFantasia.ToString).Width = 200
 
         bandCliente.Columns(Entidades.Cliente.Columnas.Direccion.ToString).Header.Caption = "Dirección"
         bandCliente.Columns(Entidades.Cliente.Columnas.Direccion.ToString).Width = 200
@@ -684,12 +665,12 @@ Public Class InfClientes
         bandCliente.Columns(Entidades.Cliente.Columnas.FechaNacimiento.ToString).Format = "dd/MM/yyyy"
         bandCliente.Columns(Entidades.Cliente.Columnas.FechaNacimiento.ToString).CellAppearance.TextHAlign = HAlign.Center
 
-        bandCliente.Columns(Entidades.Cliente.Columnas.CodigoTipoDocumento.ToString).Header.Caption = "Tipo Doc."
-        bandCliente.Columns(Entidades.Cliente.Columnas.CodigoTipoDocumento.ToString).Width = 40
+        bandCliente.Columns(Entidades.Cliente.Columnas.TipoDocCliente.ToString).Header.Caption = "Tipo Doc."
+        bandCliente.Columns(Entidades.Cliente.Columnas.TipoDocCliente.ToString).Width = 40
 
-        bandCliente.Columns(Entidades.Cliente.Columnas.NroDocumento.ToString).Header.Caption = "Nro. Doc."
-        bandCliente.Columns(Entidades.Cliente.Columnas.NroDocumento.ToString).Width = 80
-        bandCliente.Columns(Entidades.Cliente.Columnas.NroDocumento.ToString).CellAppearance.TextHAlign = HAlign.Right
+        bandCliente.Columns(Entidades.Cliente.Columnas.NroDocCliente.ToString).Header.Caption = "Nro. Doc."
+        bandCliente.Columns(Entidades.Cliente.Columnas.NroDocCliente.ToString).Width = 80
+        bandCliente.Columns(Entidades.Cliente.Columnas.NroDocCliente.ToString).CellAppearance.TextHAlign = HAlign.Right
 
         bandCliente.Columns(Entidades.Cliente.Columnas.CUIT.ToString).Header.Caption = "CUIT"
         bandCliente.Columns(Entidades.Cliente.Columnas.CUIT.ToString).Width = 100
@@ -698,67 +679,63 @@ Public Class InfClientes
         bandCliente.Columns(Entidades.Cliente.Columnas.CUIT.ToString).Format = "##-########-#"
         bandCliente.Columns(Entidades.Cliente.Columnas.CUIT.ToString).CellAppearance.TextHAlign = HAlign.Center
 
-        bandCliente.Columns(Entidades.Cliente.Columnas.CodigoEstadoCivil.ToString).Header.Caption = "Estado Civil"
-        bandCliente.Columns(Entidades.Cliente.Columnas.CodigoEstadoCivil.ToString).Width = 120
+        bandCliente.Columns(Entidades.Cliente.Columnas.NombreEstadoCivil.ToString).Header.Caption = "Estado Civil"
+        bandCliente.Columns(Entidades.Cliente.Columnas.NombreEstadoCivil.ToString).Width = 120
 
-        bandCliente.Columns(Entidades.Cliente.Columnas.CodigoNacionalidad.ToString).Header.Caption = "Nacionalidad"
-        bandCliente.Columns(Entidades.Cliente.Columnas.CodigoNacionalidad.ToString).Width = 120
+        bandCliente.Columns(Entidades.Cliente.Columnas.NombreNacionalidad.ToString).Header.Caption = "Nacionalidad"
+        bandCliente.Columns(Entidades.Cliente.Columnas.NombreNacionalidad.ToString).Width = 120
 
-        bandCliente.Columns(Entidades.Cliente.Columnas.CodigoConyuge.ToString).Header.Caption = "Cod. Cony."
-        bandCliente.Columns(Entidades.Cliente.Columnas.CodigoConyuge.ToString).Width = 80
-        bandCliente.Columns(Entidades.Cliente.Columnas.CodigoConyuge.ToString).CellAppearance.TextHAlign = HAlign.Right
+        bandCliente.Columns(Entidades.Cliente.Columnas.CodigoClienteConyuge.ToString).Header.Caption = "Cod. Cony."
+        bandCliente.Columns(Entidades.Cliente.Columnas.CodigoClienteConyuge.ToString).Width = 80
+        bandCliente.Columns(Entidades.Cliente.Columnas.CodigoClienteConyuge.ToString).CellAppearance.TextHAlign = HAlign.Right
 
-        bandCliente.Columns(Entidades.Cliente.Columnas.NombreConyuge.ToString).Header.Caption = "Nombre Conyuge"
-        bandCliente.Columns(Entidades.Cliente.Columnas.NombreConyuge.ToString).Width = 200
+        bandCliente.Columns(Entidades.Cliente.Columnas.NombreClienteConyuge.ToString).Header.Caption = "Nombre Conyuge"
+        bandCliente.Columns(Entidades.Cliente.Columnas.NombreClienteConyuge.ToString).Width = 200
 
         bandCliente.Columns(Entidades.Cliente.Columnas.NombreTipoTimonel.ToString).Header.Caption = "Tipo Timonel"
         bandCliente.Columns(Entidades.Cliente.Columnas.NombreTipoTimonel.ToString).Width = 120
 
-        bandCliente.Columns(Entidades.Cliente.Columnas.NroCarnet.ToString).Header.Caption = "Nro. Carnet"
-        bandCliente.Columns(Entidades.Cliente.Columnas.NroCarnet.ToString).Width = 120
+        bandCliente.Columns(Entidades.Cliente.Columnas.NumeroCarnetTimonel.ToString).Header.Caption = "Nro. Carnet"
+        bandCliente.Columns(Entidades.Cliente.Columnas.NumeroCarnetTimonel.ToString).Width = 120
 
-        bandCliente.Columns(Entidades.Cliente.Columnas.Estatuto.ToString).Header.Caption = "Estatuto"
-        bandCliente.Columns(Entidades.Cliente.Columnas.Estatuto.ToString).Width = 70
-        bandCliente.Columns(Entidades.Cliente.Columnas.Estatuto.ToString).Format = "dd/MM/yyyy"
-        bandCliente.Columns(Entidades.Cliente.Columnas.Estatuto.ToString).CellAppearance.TextHAlign = HAlign.Center
+        bandCliente.Columns(Entidades.Cliente.Columnas.FechaEstatuto.ToString).Header.Caption = "Estatuto"
+        bandCliente.Columns(Entidades.Cliente.Columnas.FechaEstatuto.ToString).Width = 70
+        bandCliente.Columns(Entidades.Cliente.Columnas.FechaEstatuto.ToString).Format = "dd/MM/yyyy"
+        bandCliente.Columns(Entidades.Cliente.Columnas.FechaEstatuto.ToString).CellAppearance.TextHAlign = HAlign.Center
 
-        bandCliente.Columns(Entidades.Cliente.Columnas.ActaDirectorioConsejo.ToString).Header.Caption = "Acta D.C."
-        bandCliente.Columns(Entidades.Cliente.Columnas.ActaDirectorioConsejo.ToString).Width = 70
-        bandCliente.Columns(Entidades.Cliente.Columnas.ActaDirectorioConsejo.ToString).Format = "dd/MM/yyyy"
-        bandCliente.Columns(Entidades.Cliente.Columnas.ActaDirectorioConsejo.ToString).CellAppearance.TextHAlign = HAlign.Center
+        bandCliente.Columns(Entidades.Cliente.Columnas.FechaActaDistribucionCargos.ToString).Header.Caption = "Acta D.C."
+        bandCliente.Columns(Entidades.Cliente.Columnas.FechaActaDistribucionCargos.ToString).Width = 70
+        bandCliente.Columns(Entidades.Cliente.Columnas.FechaActaDistribucionCargos.ToString).Format = "dd/MM/yyyy"
+        bandCliente.Columns(Entidades.Cliente.Columnas.FechaActaDistribucionCargos.ToString).CellAppearance.TextHAlign = HAlign.Center
 
-        bandCliente.Columns(Entidades.Cliente.Columnas.Poder.ToString).Header.Caption = "Poder"
-        bandCliente.Columns(Entidades.Cliente.Columnas.Poder.ToString).Width = 70
-        bandCliente.Columns(Entidades.Cliente.Columnas.Poder.ToString).Format = "dd/MM/yyyy"
-        bandCliente.Columns(Entidades.Cliente.Columnas.Poder.ToString).CellAppearance.TextHAlign = HAlign.Center
+        bandCliente.Columns(Entidades.Cliente.Columnas.FechaPoder.ToString).Header.Caption = "Poder"
+        bandCliente.Columns(Entidades.Cliente.Columnas.FechaPoder.ToString).Width = 70
+        bandCliente.Columns(Entidades.Cliente.Columnas.FechaPoder.ToString).Format = "dd/MM/yyyy"
+        bandCliente.Columns(Entidades.Cliente.Columnas.FechaPoder.ToString).CellAppearance.TextHAlign = HAlign.Center
 
-        bandCliente.Columns(Entidades.Cliente.Columnas.ContratoSocial.ToString).Header.Caption = "C. Social"
-        bandCliente.Columns(Entidades.Cliente.Columnas.ContratoSocial.ToString).Width = 70
-        bandCliente.Columns(Entidades.Cliente.Columnas.ContratoSocial.ToString).Format = "dd/MM/yyyy"
-        bandCliente.Columns(Entidades.Cliente.Columnas.ContratoSocial.ToString).CellAppearance.TextHAlign = HAlign.Center
+        bandCliente.Columns(Entidades.Cliente.Columnas.FechaContratoSocial.ToString).Header.Caption = "C. Social"
+        bandCliente.Columns(Entidades.Cliente.Columnas.FechaContratoSocial.ToString).Width = 70
+        bandCliente.Columns(Entidades.Cliente.Columnas.FechaContratoSocial.ToString).Format = "dd/MM/yyyy"
+        bandCliente.Columns(Entidades.Cliente.Columnas.FechaContratoSocial.ToString).CellAppearance.TextHAlign = HAlign.Center
 
-        bandCliente.Columns(Entidades.Cliente.Columnas.DesignacionGerente.ToString).Header.Caption = "D. Gerente"
-        bandCliente.Columns(Entidades.Cliente.Columnas.DesignacionGerente.ToString).Width = 70
-        bandCliente.Columns(Entidades.Cliente.Columnas.DesignacionGerente.ToString).Format = "dd/MM/yyyy"
-        bandCliente.Columns(Entidades.Cliente.Columnas.DesignacionGerente.ToString).CellAppearance.TextHAlign = HAlign.Center
+        bandCliente.Columns(Entidades.Cliente.Columnas.FechaDesignacionGerente.ToString).Header.Caption = "D. Gerente"
+        bandCliente.Columns(Entidades.Cliente.Columnas.FechaDesignacionGerente.ToString).Width = 70
+        bandCliente.Columns(Entidades.Cliente.Columnas.FechaDesignacionGerente.ToString).Format = "dd/MM/yyyy"
+        bandCliente.Columns(Entidades.Cliente.Columnas.FechaDesignacionGerente.ToString).CellAppearance.TextHAlign = HAlign.Center
 
-        bandCliente.Columns(Entidades.Cliente.Columnas.HorarioDesde.ToString).Width = 200
-        bandCliente.Columns(Entidades.Cliente.Columnas.HorarioHasta.ToString).Width = 200
-        bandCliente.Columns(Entidades.Cliente.Columnas.ColorCasco.ToString).Width = 200
 
         bandCliente.Columns(Entidades.Cliente.Columnas.FechaAlta.ToString).Header.Caption = "Alta"
         bandCliente.Columns(Entidades.Cliente.Columnas.FechaAlta.ToString).Width = 70
         bandCliente.Columns(Entidades.Cliente.Columnas.FechaAlta.ToString).Format = "dd/MM/yyyy"
         bandCliente.Columns(Entidades.Cliente.Columnas.FechaAlta.ToString).CellAppearance.TextHAlign = HAlign.Center
 
-        bandCliente.Columns(Entidades.Cliente.Columnas.ModalidadPago.ToString).Width = 70
 
         bandCliente.Columns(Entidades.Cliente.Columnas.Activo.ToString).Header.Caption = "Activo"
         ' The "Activo" caption is also the stop marker in CargarComboColumnas.
         bandCliente.Columns(Entidades.Cliente.Columnas.Activo.ToString).Width = 40
 
-        bandCliente.Columns(Entidades.Cliente.Columnas.Identificacion.ToString).Header.Caption = "Ident. Cred."
-        bandCliente.Columns(Entidades.Cliente.Columnas.Identificacion.ToString).Width = 80
+        bandCliente.Columns(Entidades.Cliente.Columnas.IdentificacionCred.ToString).Header.Caption = "Ident. Cred."
+        bandCliente.Columns(Entidades.Cliente.Columnas.IdentificacionCred.ToString).Width = 80
 
 
     End Sub
