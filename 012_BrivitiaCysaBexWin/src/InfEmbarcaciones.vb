@@ -203,64 +203,46 @@ Public Class InfEmbarcaciones
         ' Column names come from the enum names, and cells are copied by the same name from the
         ' source table. Each key must therefore also exist as a column in dt, or the copy throws.
         ' Add order here is the grid's column order.
-        dtPivot.Columns.Add(Embarcacion.Columnas.IntegranteId.ToString, Type.GetType("System.Int64"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Codigo.ToString, Type.GetType("System.String"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Categoria.ToString, Type.GetType("System.String"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.ClaseId.ToString, Type.GetType("System.String"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.CamaId.ToString, Type.GetType("System.String"))
+        dtPivot.Columns.Add(Embarcacion.Columnas.CodigoEmbarcacion.ToString, Type.GetType("System.Int64"))
+        dtPivot.Columns.Add(Embarcacion.Columnas.NombreEmbarcacion.ToString, Type.GetType("System.String"))
+        dtPivot.Columns.Add(Embarcacion.Columnas.NombreCategoriaEmbarcacion.ToString, Type.GetType("System.String"))
+        dtPivot.Columns.Add(Embarcacion.Columnas.CodigoCama.ToString, Type.GetType("System.String"))
         dtPivot.Columns.Add(Nave.Columnas.NombreNave.ToString, Type.GetType("System.String"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Marca.ToString, Type.GetType("System.String"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Modelo.ToString, Type.GetType("System.String"))
+        dtPivot.Columns.Add(Embarcacion.Columnas.NombreMarcaEmbarcacion.ToString, Type.GetType("System.String"))
+        dtPivot.Columns.Add(Embarcacion.Columnas.NombreModeloEmbarcacion.ToString, Type.GetType("System.String"))
         dtPivot.Columns.Add(Embarcacion.Columnas.Color.ToString, Type.GetType("System.String"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Ano.ToString, Type.GetType("System.String"))
+        dtPivot.Columns.Add(Embarcacion.Columnas.Anio.ToString, Type.GetType("System.String"))
         dtPivot.Columns.Add(Embarcacion.Columnas.Eslora.ToString, Type.GetType("System.Decimal"))
         dtPivot.Columns.Add(Embarcacion.Columnas.Manga.ToString, Type.GetType("System.Decimal"))
         dtPivot.Columns.Add(Embarcacion.Columnas.Puntal.ToString, Type.GetType("System.Decimal"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Altura_Total.ToString, Type.GetType("System.Decimal"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Adicional_Eslora.ToString, Type.GetType("System.Decimal"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Adicional_Altura_Total.ToString, Type.GetType("System.Decimal"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.VigentePcc.ToString, Type.GetType("System.Decimal"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Dias_Descuento.ToString, Type.GetType("System.Int32"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Horas_Descuento.ToString, Type.GetType("System.Int32"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Vigente_Pcc_Servicio_Dueno.ToString, Type.GetType("System.Decimal"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Dias_Descuento_Dueno.ToString, Type.GetType("System.Int32"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Horas_Descuento_Dueno.ToString, Type.GetType("System.Int32"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Vigente_Pcc_Adicional_Eslora_Dueno.ToString, Type.GetType("System.Decimal"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Dias_Descuento_Adicional_Eslora_Dueno.ToString, Type.GetType("System.Int32"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Horas_Descuento_Adicional_Eslora_Dueno.ToString, Type.GetType("System.Int32"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Vigente_Pcc_Adicional_Eslora_Locador.ToString, Type.GetType("System.Decimal"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Dias_Descuento_Adicional_Eslora_Locador.ToString, Type.GetType("System.Int32"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Horas_Descuento_Adicional_Eslora_Locador.ToString, Type.GetType("System.Int32"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Casco_Serie_Nro.ToString, Type.GetType("System.String"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Casco_Matricula.ToString, Type.GetType("System.String"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Puerto_Matricula_Id.ToString, Type.GetType("System.Boolean"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Asegurada.ToString, Type.GetType("System.Boolean"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Kilos.ToString, Type.GetType("System.String"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Ubicacion_Id.ToString, Type.GetType("System.String"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Fecha_Recepcion.ToString, Type.GetType("System.String"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Fecha_Retiro.ToString, Type.GetType("System.String"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Casco_Registro_Interno.ToString, Type.GetType("System.String"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Fecha_Alta.ToString, Type.GetType("System.String"))
+        dtPivot.Columns.Add(Embarcacion.Columnas.AlturaTotal.ToString, Type.GetType("System.Decimal"))
+        dtPivot.Columns.Add(Embarcacion.Columnas.ImporteAdicionalEslora.ToString, Type.GetType("System.Decimal"))
+        dtPivot.Columns.Add(Embarcacion.Columnas.ImporteAdicionalAlturaTotal.ToString, Type.GetType("System.Decimal"))
+        dtPivot.Columns.Add(Embarcacion.Columnas.NumeroSerieCasco.ToString, Type.GetType("System.String"))
+        dtPivot.Columns.Add(Embarcacion.Columnas.Matricula.ToString, Type.GetType("System.String"))
+        dtPivot.Columns.Add(Embarcacion.Columnas.KilosEnSeco.ToString, Type.GetType("System.String"))
+        dtPivot.Columns.Add(Embarcacion.Columnas.FechaRecepcion.ToString, Type.GetType("System.String"))
+        dtPivot.Columns.Add(Embarcacion.Columnas.FechaRetiro.ToString, Type.GetType("System.String"))
+        dtPivot.Columns.Add(Embarcacion.Columnas.FechaAlta.ToString, Type.GetType("System.String"))
         dtPivot.Columns.Add(Embarcacion.Columnas.Activo.ToString, Type.GetType("System.Boolean"))
-        dtPivot.Columns.Add(Embarcacion.Columnas.Importe_Asegurado.ToString, Type.GetType("System.Decimal"))
+        dtPivot.Columns.Add(Embarcacion.Columnas.ImporteAsegurado.ToString, Type.GetType("System.Decimal"))
 
         Dim i As Integer
         ' Each engine slot adds three columns named with the key plus the slot number. For example
-        ' maxMotores = 2 gives Marca1, Potencia1, Nro_Serie1, Marca2, Potencia2, Nro_Serie2,
+        ' maxMotores = 2 gives NombreMarcaMotor1, PotenciaMotor1, NumeroSerieMotor1, NombreMarcaMotor2, ...,
         ' placed between the boat columns and the client columns.
         For i = 1 To maxMotores
-            dtPivot.Columns.Add(EmbarcacionMotor.Columnas.Marca.ToString & i.ToString, Type.GetType("System.String"))
-            dtPivot.Columns.Add(EmbarcacionMotor.Columnas.Potencia.ToString & i.ToString, Type.GetType("System.Int32"))
-            dtPivot.Columns.Add(EmbarcacionMotor.Columnas.Nro_Serie.ToString & i.ToString, Type.GetType("System.String"))
+            dtPivot.Columns.Add(EmbarcacionMotor.Columnas.NombreMarcaMotor.ToString & i.ToString, Type.GetType("System.String"))
+            dtPivot.Columns.Add(EmbarcacionMotor.Columnas.PotenciaMotor.ToString & i.ToString, Type.GetType("System.Int32"))
+            dtPivot.Columns.Add(EmbarcacionMotor.Columnas.NumeroSerieMotor.ToString & i.ToString, Type.GetType("System.String"))
         Next
         ' The client columns come after the engine slots, so their position shifts with
         ' maxMotores.
-        dtPivot.Columns.Add(Entidades.Cliente.Columnas.Cliente_id.ToString, Type.GetType("System.Int64"))
-        dtPivot.Columns.Add(Entidades.Cliente.Columnas.Codigo.ToString, Type.GetType("System.String"))
+        dtPivot.Columns.Add(Entidades.Cliente.Columnas.CodigoCliente.ToString, Type.GetType("System.String"))
         dtPivot.Columns.Add(Entidades.Cliente.Columnas.Telefono.ToString, Type.GetType("System.String"))
         dtPivot.Columns.Add(Entidades.Cliente.Columnas.Celular.ToString, Type.GetType("System.String"))
-        dtPivot.Columns.Add(Entidades.Cliente.Columnas.Email.ToString, Type.GetType("System.String"))
-        dtPivot.Columns.Add(Categoria.Columnas.Nombre.ToString, Type.GetType("System.String"))
+        dtPivot.Columns.Add(Entidades.Cliente.Columnas.CorreoElectronico.ToString, Type.GetType("System.String"))
+        dtPivot.Columns.Add(Brivitia.CysaBex.Entidades.Categoria.Columnas.NombreCategoria.ToString, Type.GetType("System.String"))
         Dim nroRegistro As Integer = 0
         Dim cntIteraciones As Integer = 0
         Dim dr As DataRow = Nothing
@@ -296,116 +278,80 @@ Public Class InfEmbarcaciones
                 ' This block must set exactly the same fields as the one under cntIteraciones = 1.
                 ' A boat's fields come from one block or the other depending on its position, so a
                 ' field added to only one block would be blank for some boats.
-                dr(Embarcacion.Columnas.IntegranteId.ToString) = row(Embarcacion.Columnas.IntegranteId.ToString)
-                dr(Embarcacion.Columnas.Codigo.ToString) = row(Embarcacion.Columnas.Codigo.ToString)
-                dr(Embarcacion.Columnas.Categoria.ToString) = row(Embarcacion.Columnas.Categoria.ToString)
-                dr(Embarcacion.Columnas.ClaseId.ToString) = row(Embarcacion.Columnas.ClaseId.ToString)
-                dr(Embarcacion.Columnas.CamaId.ToString) = row(Embarcacion.Columnas.CamaId.ToString)
+                dr(Embarcacion.Columnas.CodigoEmbarcacion.ToString) = row(Embarcacion.Columnas.CodigoEmbarcacion.ToString)
+                dr(Embarcacion.Columnas.NombreEmbarcacion.ToString) = row(Embarcacion.Columnas.NombreEmbarcacion.ToString)
+                dr(Embarcacion.Columnas.NombreCategoriaEmbarcacion.ToString) = row(Embarcacion.Columnas.NombreCategoriaEmbarcacion.ToString)
+                dr(Embarcacion.Columnas.CodigoCama.ToString) = row(Embarcacion.Columnas.CodigoCama.ToString)
                 dr(Nave.Columnas.NombreNave.ToString) = row(Nave.Columnas.NombreNave.ToString)
-                dr(Embarcacion.Columnas.Marca.ToString) = row(Embarcacion.Columnas.Marca.ToString)
-                dr(Embarcacion.Columnas.Modelo.ToString) = row(Embarcacion.Columnas.Modelo.ToString)
+                dr(Embarcacion.Columnas.NombreMarcaEmbarcacion.ToString) = row(Embarcacion.Columnas.NombreMarcaEmbarcacion.ToString)
+                dr(Embarcacion.Columnas.NombreModeloEmbarcacion.ToString) = row(Embarcacion.Columnas.NombreModeloEmbarcacion.ToString)
                 dr(Embarcacion.Columnas.Color.ToString) = row(Embarcacion.Columnas.Color.ToString)
-                dr(Embarcacion.Columnas.Ano.ToString) = row(Embarcacion.Columnas.Ano.ToString)
+                dr(Embarcacion.Columnas.Anio.ToString) = row(Embarcacion.Columnas.Anio.ToString)
                 dr(Embarcacion.Columnas.Eslora.ToString) = row(Embarcacion.Columnas.Eslora.ToString)
                 dr(Embarcacion.Columnas.Manga.ToString) = row(Embarcacion.Columnas.Manga.ToString)
                 dr(Embarcacion.Columnas.Puntal.ToString) = row(Embarcacion.Columnas.Puntal.ToString)
-                dr(Embarcacion.Columnas.Altura_Total.ToString) = row(Embarcacion.Columnas.Altura_Total.ToString)
-                dr(Embarcacion.Columnas.Adicional_Eslora.ToString) = row(Embarcacion.Columnas.Adicional_Eslora.ToString)
-                dr(Embarcacion.Columnas.Adicional_Altura_Total.ToString) = row(Embarcacion.Columnas.Adicional_Altura_Total.ToString)
-                dr(Embarcacion.Columnas.VigentePcc.ToString) = row(Embarcacion.Columnas.VigentePcc.ToString)
-                dr(Embarcacion.Columnas.Dias_Descuento.ToString) = row(Embarcacion.Columnas.Dias_Descuento.ToString)
-                dr(Embarcacion.Columnas.Horas_Descuento.ToString) = row(Embarcacion.Columnas.Horas_Descuento.ToString)
-                dr(Embarcacion.Columnas.Vigente_Pcc_Servicio_Dueno.ToString) = row(Embarcacion.Columnas.Vigente_Pcc_Servicio_Dueno.ToString)
-                dr(Embarcacion.Columnas.Dias_Descuento_Dueno.ToString) = row(Embarcacion.Columnas.Dias_Descuento_Dueno.ToString)
-                dr(Embarcacion.Columnas.Horas_Descuento_Dueno.ToString) = row(Embarcacion.Columnas.Horas_Descuento_Dueno.ToString)
-                dr(Embarcacion.Columnas.Vigente_Pcc_Adicional_Eslora_Dueno.ToString) = row(Embarcacion.Columnas.Vigente_Pcc_Adicional_Eslora_Dueno.ToString)
-                dr(Embarcacion.Columnas.Dias_Descuento_Adicional_Eslora_Dueno.ToString) = row(Embarcacion.Columnas.Dias_Descuento_Adicional_Eslora_Dueno.ToString)
-                dr(Embarcacion.Columnas.Horas_Descuento_Adicional_Eslora_Dueno.ToString) = row(Embarcacion.Columnas.Horas_Descuento_Adicional_Eslora_Dueno.ToString)
-                dr(Embarcacion.Columnas.Vigente_Pcc_Adicional_Eslora_Locador.ToString) = row(Embarcacion.Columnas.Vigente_Pcc_Adicional_Eslora_Locador.ToString)
-                dr(Embarcacion.Columnas.Dias_Descuento_Adicional_Eslora_Locador.ToString) = row(Embarcacion.Columnas.Dias_Descuento_Adicional_Eslora_Locador.ToString)
-                dr(Embarcacion.Columnas.Horas_Descuento_Adicional_Eslora_Locador.ToString) = row(Embarcacion.Columnas.Horas_Descuento_Adicional_Eslora_Locador.ToString)
-                dr(Embarcacion.Columnas.Casco_Serie_Nro.ToString) = row(Embarcacion.Columnas.Casco_Serie_Nro.ToString)
-                dr(Embarcacion.Columnas.Casco_Matricula.ToString) = row(Embarcacion.Columnas.Casco_Matricula.ToString)
-                dr(Embarcacion.Columnas.Puerto_Matricula_Id.ToString) = row(Embarcacion.Columnas.Puerto_Matricula_Id.ToString)
-                dr(Embarcacion.Columnas.Asegurada.ToString) = row(Embarcacion.Columnas.Asegurada.ToString)
-                dr(Embarcacion.Columnas.Kilos.ToString) = row(Embarcacion.Columnas.Kilos.ToString)
-                dr(Embarcacion.Columnas.Ubicacion_Id.ToString) = row(Embarcacion.Columnas.Ubicacion_Id.ToString)
-                dr(Embarcacion.Columnas.Fecha_Recepcion.ToString) = row(Embarcacion.Columnas.Fecha_Recepcion.ToString)
-                dr(Embarcacion.Columnas.Fecha_Retiro.ToString) = row(Embarcacion.Columnas.Fecha_Retiro.ToString)
-                dr(Embarcacion.Columnas.Casco_Registro_Interno.ToString) = row(Embarcacion.Columnas.Casco_Registro_Interno.ToString)
-                dr(Embarcacion.Columnas.Fecha_Alta.ToString) = row(Embarcacion.Columnas.Fecha_Alta.ToString)
+                dr(Embarcacion.Columnas.AlturaTotal.ToString) = row(Embarcacion.Columnas.AlturaTotal.ToString)
+                dr(Embarcacion.Columnas.ImporteAdicionalEslora.ToString) = row(Embarcacion.Columnas.ImporteAdicionalEslora.ToString)
+                dr(Embarcacion.Columnas.ImporteAdicionalAlturaTotal.ToString) = row(Embarcacion.Columnas.ImporteAdicionalAlturaTotal.ToString)
+                dr(Embarcacion.Columnas.NumeroSerieCasco.ToString) = row(Embarcacion.Columnas.NumeroSerieCasco.ToString)
+                dr(Embarcacion.Columnas.Matricula.ToString) = row(Embarcacion.Columnas.Matricula.ToString)
+                dr(Embarcacion.Columnas.KilosEnSeco.ToString) = row(Embarcacion.Columnas.KilosEnSeco.ToString)
+                dr(Embarcacion.Columnas.FechaRecepcion.ToString) = row(Embarcacion.Columnas.FechaRecepcion.ToString)
+                dr(Embarcacion.Columnas.FechaRetiro.ToString) = row(Embarcacion.Columnas.FechaRetiro.ToString)
+                dr(Embarcacion.Columnas.FechaAlta.ToString) = row(Embarcacion.Columnas.FechaAlta.ToString)
                 dr(Embarcacion.Columnas.Activo.ToString) = row(Embarcacion.Columnas.Activo.ToString)
-                dr(Embarcacion.Columnas.Importe_Asegurado.ToString) = row(Embarcacion.Columnas.Importe_Asegurado.ToString)
+                dr(Embarcacion.Columnas.ImporteAsegurado.ToString) = row(Embarcacion.Columnas.ImporteAsegurado.ToString)
 
                 ' The first engine of a new boat always goes into slot 1, since cntIteraciones was
                 ' just reset to 1.
-                dr(EmbarcacionMotor.Columnas.Marca.ToString & cntIteraciones.ToString) = row(EmbarcacionMotor.Columnas.Marca.ToString)
-                dr(EmbarcacionMotor.Columnas.Potencia.ToString & cntIteraciones.ToString) = row(EmbarcacionMotor.Columnas.Potencia.ToString)
-                dr(EmbarcacionMotor.Columnas.Nro_Serie.ToString & cntIteraciones.ToString) = row(EmbarcacionMotor.Columnas.Nro_Serie.ToString)
-                dr(Entidades.Cliente.Columnas.Cliente_id.ToString) = row(Entidades.Cliente.Columnas.Cliente_id.ToString)
-                dr(Entidades.Cliente.Columnas.Codigo.ToString) = row(Entidades.Cliente.Columnas.Codigo.ToString)
+                dr(EmbarcacionMotor.Columnas.NombreMarcaMotor.ToString & cntIteraciones.ToString) = row(EmbarcacionMotor.Columnas.NombreMarcaMotor.ToString)
+                dr(EmbarcacionMotor.Columnas.PotenciaMotor.ToString & cntIteraciones.ToString) = row(EmbarcacionMotor.Columnas.PotenciaMotor.ToString)
+                dr(EmbarcacionMotor.Columnas.NumeroSerieMotor.ToString & cntIteraciones.ToString) = row(EmbarcacionMotor.Columnas.NumeroSerieMotor.ToString)
+                dr(Entidades.Cliente.Columnas.CodigoCliente.ToString) = row(Entidades.Cliente.Columnas.CodigoCliente.ToString)
                 dr(Entidades.Cliente.Columnas.Telefono.ToString) = row(Entidades.Cliente.Columnas.Telefono.ToString)
                 dr(Entidades.Cliente.Columnas.Celular.ToString) = row(Entidades.Cliente.Columnas.Celular.ToString)
-                dr(Entidades.Cliente.Columnas.Email.ToString) = row(Entidades.Cliente.Columnas.Email.ToString)
-                dr(Categoria.Columnas.Nombre.ToString) = row(Categoria.Columnas.Nombre.ToString)
+                dr(Entidades.Cliente.Columnas.CorreoElectronico.ToString) = row(Entidades.Cliente.Columnas.CorreoElectronico.ToString)
+                dr(Brivitia.CysaBex.Entidades.Categoria.Columnas.NombreCategoria.ToString) = row(Brivitia.CysaBex.Entidades.Categoria.Columnas.NombreCategoria.ToString)
             Else
 
                 ' NO ES UNA EMBARCACION NUEVA
                 If cntIteraciones = 1 Then
                     dr = dtPivot.NewRow()
-                    dr(Embarcacion.Columnas.IntegranteId.ToString) = row(Embarcacion.Columnas.IntegranteId.ToString)
-                    dr(Embarcacion.Columnas.Codigo.ToString) = row(Embarcacion.Columnas.Codigo.ToString)
-                    dr(Embarcacion.Columnas.Categoria.ToString) = row(Embarcacion.Columnas.Categoria.ToString)
-                    dr(Embarcacion.Columnas.ClaseId.ToString) = row(Embarcacion.Columnas.ClaseId.ToString)
-                    dr(Embarcacion.Columnas.CamaId.ToString) = row(Embarcacion.Columnas.CamaId.ToString)
+                    dr(Embarcacion.Columnas.CodigoEmbarcacion.ToString) = row(Embarcacion.Columnas.CodigoEmbarcacion.ToString)
+                    dr(Embarcacion.Columnas.NombreEmbarcacion.ToString) = row(Embarcacion.Columnas.NombreEmbarcacion.ToString)
+                    dr(Embarcacion.Columnas.NombreCategoriaEmbarcacion.ToString) = row(Embarcacion.Columnas.NombreCategoriaEmbarcacion.ToString)
+                    dr(Embarcacion.Columnas.CodigoCama.ToString) = row(Embarcacion.Columnas.CodigoCama.ToString)
                     dr(Nave.Columnas.NombreNave.ToString) = row(Nave.Columnas.NombreNave.ToString)
-                    dr(Embarcacion.Columnas.Marca.ToString) = row(Embarcacion.Columnas.Marca.ToString)
-                    dr(Embarcacion.Columnas.Modelo.ToString) = row(Embarcacion.Columnas.Modelo.ToString)
+                    dr(Embarcacion.Columnas.NombreMarcaEmbarcacion.ToString) = row(Embarcacion.Columnas.NombreMarcaEmbarcacion.ToString)
+                    dr(Embarcacion.Columnas.NombreModeloEmbarcacion.ToString) = row(Embarcacion.Columnas.NombreModeloEmbarcacion.ToString)
                     dr(Embarcacion.Columnas.Color.ToString) = row(Embarcacion.Columnas.Color.ToString)
-                    dr(Embarcacion.Columnas.Ano.ToString) = row(Embarcacion.Columnas.Ano.ToString)
+                    dr(Embarcacion.Columnas.Anio.ToString) = row(Embarcacion.Columnas.Anio.ToString)
                     dr(Embarcacion.Columnas.Eslora.ToString) = row(Embarcacion.Columnas.Eslora.ToString)
                     dr(Embarcacion.Columnas.Manga.ToString) = row(Embarcacion.Columnas.Manga.ToString)
                     dr(Embarcacion.Columnas.Puntal.ToString) = row(Embarcacion.Columnas.Puntal.ToString)
-                    dr(Embarcacion.Columnas.Altura_Total.ToString) = row(Embarcacion.Columnas.Altura_Total.ToString)
-                    dr(Embarcacion.Columnas.Adicional_Eslora.ToString) = row(Embarcacion.Columnas.Adicional_Eslora.ToString)
-                    dr(Embarcacion.Columnas.Adicional_Altura_Total.ToString) = row(Embarcacion.Columnas.Adicional_Altura_Total.ToString)
-                    dr(Embarcacion.Columnas.VigentePcc.ToString) = row(Embarcacion.Columnas.VigentePcc.ToString)
-                    dr(Embarcacion.Columnas.Dias_Descuento.ToString) = row(Embarcacion.Columnas.Dias_Descuento.ToString)
-                    dr(Embarcacion.Columnas.Horas_Descuento.ToString) = row(Embarcacion.Columnas.Horas_Descuento.ToString)
-                    dr(Embarcacion.Columnas.Vigente_Pcc_Servicio_Dueno.ToString) = row(Embarcacion.Columnas.Vigente_Pcc_Servicio_Dueno.ToString)
-                    dr(Embarcacion.Columnas.Dias_Descuento_Dueno.ToString) = row(Embarcacion.Columnas.Dias_Descuento_Dueno.ToString)
-                    dr(Embarcacion.Columnas.Horas_Descuento_Dueno.ToString) = row(Embarcacion.Columnas.Horas_Descuento_Dueno.ToString)
-                    dr(Embarcacion.Columnas.Vigente_Pcc_Adicional_Eslora_Dueno.ToString) = row(Embarcacion.Columnas.Vigente_Pcc_Adicional_Eslora_Dueno.ToString)
-                    dr(Embarcacion.Columnas.Dias_Descuento_Adicional_Eslora_Dueno.ToString) = row(Embarcacion.Columnas.Dias_Descuento_Adicional_Eslora_Dueno.ToString)
-                    dr(Embarcacion.Columnas.Horas_Descuento_Adicional_Eslora_Dueno.ToString) = row(Embarcacion.Columnas.Horas_Descuento_Adicional_Eslora_Dueno.ToString)
-                    dr(Embarcacion.Columnas.Vigente_Pcc_Adicional_Eslora_Locador.ToString) = row(Embarcacion.Columnas.Vigente_Pcc_Adicional_Eslora_Locador.ToString)
-                    dr(Embarcacion.Columnas.Dias_Descuento_Adicional_Eslora_Locador.ToString) = row(Embarcacion.Columnas.Dias_Descuento_Adicional_Eslora_Locador.ToString)
-                    dr(Embarcacion.Columnas.Horas_Descuento_Adicional_Eslora_Locador.ToString) = row(Embarcacion.Columnas.Horas_Descuento_Adicional_Eslora_Locador.ToString)
-                    dr(Embarcacion.Columnas.Casco_Serie_Nro.ToString) = row(Embarcacion.Columnas.Casco_Serie_Nro.ToString)
-                    dr(Embarcacion.Columnas.Casco_Matricula.ToString) = row(Embarcacion.Columnas.Casco_Matricula.ToString)
-                    dr(Embarcacion.Columnas.Puerto_Matricula_Id.ToString) = row(Embarcacion.Columnas.Puerto_Matricula_Id.ToString)
-                    dr(Embarcacion.Columnas.Asegurada.ToString) = row(Embarcacion.Columnas.Asegurada.ToString)
-                    dr(Embarcacion.Columnas.Kilos.ToString) = row(Embarcacion.Columnas.Kilos.ToString)
-                    dr(Embarcacion.Columnas.Ubicacion_Id.ToString) = row(Embarcacion.Columnas.Ubicacion_Id.ToString)
-                    dr(Embarcacion.Columnas.Fecha_Recepcion.ToString) = row(Embarcacion.Columnas.Fecha_Recepcion.ToString)
-                    dr(Embarcacion.Columnas.Fecha_Retiro.ToString) = row(Embarcacion.Columnas.Fecha_Retiro.ToString)
-                    dr(Embarcacion.Columnas.Casco_Registro_Interno.ToString) = row(Embarcacion.Columnas.Casco_Registro_Interno.ToString)
-                    dr(Embarcacion.Columnas.Fecha_Alta.ToString) = row(Embarcacion.Columnas.Fecha_Alta.ToString)
+                    dr(Embarcacion.Columnas.AlturaTotal.ToString) = row(Embarcacion.Columnas.AlturaTotal.ToString)
+                    dr(Embarcacion.Columnas.ImporteAdicionalEslora.ToString) = row(Embarcacion.Columnas.ImporteAdicionalEslora.ToString)
+                    dr(Embarcacion.Columnas.ImporteAdicionalAlturaTotal.ToString) = row(Embarcacion.Columnas.ImporteAdicionalAlturaTotal.ToString)
+                    dr(Embarcacion.Columnas.NumeroSerieCasco.ToString) = row(Embarcacion.Columnas.NumeroSerieCasco.ToString)
+                    dr(Embarcacion.Columnas.Matricula.ToString) = row(Embarcacion.Columnas.Matricula.ToString)
+                    dr(Embarcacion.Columnas.KilosEnSeco.ToString) = row(Embarcacion.Columnas.KilosEnSeco.ToString)
+                    dr(Embarcacion.Columnas.FechaRecepcion.ToString) = row(Embarcacion.Columnas.FechaRecepcion.ToString)
+                    dr(Embarcacion.Columnas.FechaRetiro.ToString) = row(Embarcacion.Columnas.FechaRetiro.ToString)
+                    dr(Embarcacion.Columnas.FechaAlta.ToString) = row(Embarcacion.Columnas.FechaAlta.ToString)
                     dr(Embarcacion.Columnas.Activo.ToString) = row(Embarcacion.Columnas.Activo.ToString)
-                    dr(Embarcacion.Columnas.Importe_Asegurado.ToString) = row(Embarcacion.Columnas.Importe_Asegurado.ToString)
-                    dr(Entidades.Cliente.Columnas.Cliente_id.ToString) = row(Entidades.Cliente.Columnas.Cliente_id.ToString)
-                    dr(Entidades.Cliente.Columnas.Codigo.ToString) = row(Entidades.Cliente.Columnas.Codigo.ToString)
+                    dr(Embarcacion.Columnas.ImporteAsegurado.ToString) = row(Embarcacion.Columnas.ImporteAsegurado.ToString)
+                    dr(Entidades.Cliente.Columnas.CodigoCliente.ToString) = row(Entidades.Cliente.Columnas.CodigoCliente.ToString)
                     dr(Entidades.Cliente.Columnas.Telefono.ToString) = row(Entidades.Cliente.Columnas.Telefono.ToString)
                     dr(Entidades.Cliente.Columnas.Celular.ToString) = row(Entidades.Cliente.Columnas.Celular.ToString)
-                    dr(Entidades.Cliente.Columnas.Email.ToString) = row(Entidades.Cliente.Columnas.Email.ToString)
-                    dr(Categoria.Columnas.Nombre.ToString) = row(Categoria.Columnas.Nombre.ToString)
+                    dr(Entidades.Cliente.Columnas.CorreoElectronico.ToString) = row(Entidades.Cliente.Columnas.CorreoElectronico.ToString)
+                    dr(Brivitia.CysaBex.Entidades.Categoria.Columnas.NombreCategoria.ToString) = row(Brivitia.CysaBex.Entidades.Categoria.Columnas.NombreCategoria.ToString)
                 End If
                 ' Later engines of the same boat fill the next slot, e.g. the third row of a boat
-                ' writes Marca3, Potencia3 and Nro_Serie3. A slot column exists only up to
+                ' writes NombreMarcaMotor3, PotenciaMotor3 and NumeroSerieMotor3. A slot column exists only up to
                 ' maxMotores, so that count must cover every boat's engine rows.
-                dr(EmbarcacionMotor.Columnas.Marca.ToString & cntIteraciones.ToString) = row(EmbarcacionMotor.Columnas.Marca.ToString)
-                dr(EmbarcacionMotor.Columnas.Potencia.ToString & cntIteraciones.ToString) = row(EmbarcacionMotor.Columnas.Potencia.ToString)
-                dr(EmbarcacionMotor.Columnas.Nro_Serie.ToString & cntIteraciones.ToString) = row(EmbarcacionMotor.Columnas.Nro_Serie.ToString)
+                dr(EmbarcacionMotor.Columnas.NombreMarcaMotor.ToString & cntIteraciones.ToString) = row(EmbarcacionMotor.Columnas.NombreMarcaMotor.ToString)
+                dr(EmbarcacionMotor.Columnas.PotenciaMotor.ToString & cntIteraciones.ToString) = row(EmbarcacionMotor.Columnas.PotenciaMotor.ToString)
+                dr(EmbarcacionMotor.Columnas.NumeroSerieMotor.ToString & cntIteraciones.ToString) = row(EmbarcacionMotor.Columnas.NumeroSerieMotor.ToString)
 
             End If
 
@@ -426,13 +372,13 @@ Public Class InfEmbarcaciones
         ' "Nro. Serie (2)". These captions are set after FormatearGrilla because their column
         ' count varies per load.
         For i = 1 To maxMotores
-            ugDetalle.DisplayLayout.Bands(0).Columns(EmbarcacionMotor.Columnas.Marca.ToString & i.ToString).Header.Caption = "Motor (" & i.ToString & ")"
-            ugDetalle.DisplayLayout.Bands(0).Columns(EmbarcacionMotor.Columnas.Marca.ToString & i.ToString).Width = 200
-            ugDetalle.DisplayLayout.Bands(0).Columns(EmbarcacionMotor.Columnas.Potencia.ToString & i.ToString).Header.Caption = "Potencia (" & i.ToString & ")"
-            ugDetalle.DisplayLayout.Bands(0).Columns(EmbarcacionMotor.Columnas.Potencia.ToString & i.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-            ugDetalle.DisplayLayout.Bands(0).Columns(EmbarcacionMotor.Columnas.Potencia.ToString & i.ToString).Width = 80
-            ugDetalle.DisplayLayout.Bands(0).Columns(EmbarcacionMotor.Columnas.Nro_Serie.ToString & i.ToString).Header.Caption = "Nro. Serie (" & i.ToString & ")"
-            ugDetalle.DisplayLayout.Bands(0).Columns(EmbarcacionMotor.Columnas.Nro_Serie.ToString & i.ToString).Width = 130
+            ugDetalle.DisplayLayout.Bands(0).Columns(EmbarcacionMotor.Columnas.NombreMarcaMotor.ToString & i.ToString).Header.Caption = "Motor (" & i.ToString & ")"
+            ugDetalle.DisplayLayout.Bands(0).Columns(EmbarcacionMotor.Columnas.NombreMarcaMotor.ToString & i.ToString).Width = 200
+            ugDetalle.DisplayLayout.Bands(0).Columns(EmbarcacionMotor.Columnas.PotenciaMotor.ToString & i.ToString).Header.Caption = "Potencia (" & i.ToString & ")"
+            ugDetalle.DisplayLayout.Bands(0).Columns(EmbarcacionMotor.Columnas.PotenciaMotor.ToString & i.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+            ugDetalle.DisplayLayout.Bands(0).Columns(EmbarcacionMotor.Columnas.PotenciaMotor.ToString & i.ToString).Width = 80
+            ugDetalle.DisplayLayout.Bands(0).Columns(EmbarcacionMotor.Columnas.NumeroSerieMotor.ToString & i.ToString).Header.Caption = "Nro. Serie (" & i.ToString & ")"
+            ugDetalle.DisplayLayout.Bands(0).Columns(EmbarcacionMotor.Columnas.NumeroSerieMotor.ToString & i.ToString).Width = 130
         Next
 
         usbPie.Panels("Registros").Text = Me.ugDetalle.Rows.Count.ToString + " Registros"
@@ -443,35 +389,33 @@ Public Class InfEmbarcaciones
         ' columns then stay in view while scrolling sideways.
         ugDetalle.DisplayLayout.UseFixedHeaders = True
         With ugDetalle.DisplayLayout.Bands(0)
-            .Columns(Embarcacion.Columnas.IntegranteId.ToString).Header.Caption = "Codigo"
-            .Columns(Embarcacion.Columnas.IntegranteId.ToString).Width = 80
-            .Columns(Embarcacion.Columnas.IntegranteId.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-            .Columns(Embarcacion.Columnas.IntegranteId.ToString).Header.Fixed = True
+            .Columns(Embarcacion.Columnas.CodigoEmbarcacion.ToString).Header.Caption = "Codigo"
+            .Columns(Embarcacion.Columnas.CodigoEmbarcacion.ToString).Width = 80
+            .Columns(Embarcacion.Columnas.CodigoEmbarcacion.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+            .Columns(Embarcacion.Columnas.CodigoEmbarcacion.ToString).Header.Fixed = True
 
-            .Columns(Embarcacion.Columnas.Codigo.ToString).Header.Caption = "Nombre"
-            .Columns(Embarcacion.Columnas.Codigo.ToString).Width = 200
-            .Columns(Embarcacion.Columnas.Codigo.ToString).Header.Fixed = True
+            .Columns(Embarcacion.Columnas.NombreEmbarcacion.ToString).Header.Caption = "Nombre"
+            .Columns(Embarcacion.Columnas.NombreEmbarcacion.ToString).Width = 200
+            .Columns(Embarcacion.Columnas.NombreEmbarcacion.ToString).Header.Fixed = True
 
-            .Columns(Embarcacion.Columnas.Categoria.ToString).Header.Caption = "Categoria"
-            .Columns(Embarcacion.Columnas.Categoria.ToString).Width = 100
+            .Columns(Embarcacion.Columnas.NombreCategoriaEmbarcacion.ToString).Header.Caption = "Categoria"
+            .Columns(Embarcacion.Columnas.NombreCategoriaEmbarcacion.ToString).Width = 100
 
-            .Columns(Embarcacion.Columnas.ClaseId.ToString).Header.Caption = "Matricula"
-            .Columns(Embarcacion.Columnas.ClaseId.ToString).Width = 100
-            .Columns(Embarcacion.Columnas.CamaId.ToString).Header.Caption = "Cama"
-            .Columns(Embarcacion.Columnas.CamaId.ToString).Width = 80
-            .Columns(Embarcacion.Columnas.CamaId.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+            .Columns(Embarcacion.Columnas.CodigoCama.ToString).Header.Caption = "Cama"
+            .Columns(Embarcacion.Columnas.CodigoCama.ToString).Width = 80
+            .Columns(Embarcacion.Columnas.CodigoCama.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
             .Columns(Nave.Columnas.NombreNave.ToString).Header.Caption = "Nave"
             .Columns(Nave.Columnas.NombreNave.ToString).Width = 70
 
-            .Columns(Embarcacion.Columnas.Marca.ToString).Header.Caption = "Marca"
-            .Columns(Embarcacion.Columnas.Marca.ToString).Width = 200
-            .Columns(Embarcacion.Columnas.Modelo.ToString).Header.Caption = "Modelo"
-            .Columns(Embarcacion.Columnas.Modelo.ToString).Width = 200
+            .Columns(Embarcacion.Columnas.NombreMarcaEmbarcacion.ToString).Header.Caption = "Marca"
+            .Columns(Embarcacion.Columnas.NombreMarcaEmbarcacion.ToString).Width = 200
+            .Columns(Embarcacion.Columnas.NombreModeloEmbarcacion.ToString).Header.Caption = "Modelo"
+            .Columns(Embarcacion.Columnas.NombreModeloEmbarcacion.ToString).Width = 200
             .Columns(Embarcacion.Columnas.Color.ToString).Header.Caption = "Color"
             .Columns(Embarcacion.Columnas.Color.ToString).Width = 100
-            .Columns(Embarcacion.Columnas.Ano.ToString).Header.Caption = "Año"
-            .Columns(Embarcacion.Columnas.Ano.ToString).Width = 40
-            .Columns(Embarcacion.Columnas.Ano.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+            .Columns(Embarcacion.Columnas.Anio.ToString).Header.Caption = "Año"
+            .Columns(Embarcacion.Columnas.Anio.ToString).Width = 40
+            .Columns(Embarcacion.Columnas.Anio.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
             .Columns(Embarcacion.Columnas.Eslora.ToString).Header.Caption = "Eslora"
             .Columns(Embarcacion.Columnas.Eslora.ToString).Width = 50
@@ -490,126 +434,58 @@ Public Class InfEmbarcaciones
             .Columns(Embarcacion.Columnas.Puntal.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
             .Columns(Embarcacion.Columnas.Puntal.ToString).Format = "N2"
 
-            .Columns(Embarcacion.Columnas.Altura_Total.ToString).Header.Caption = "Altura T"
-            .Columns(Embarcacion.Columnas.Altura_Total.ToString).Width = 50
-            .Columns(Embarcacion.Columnas.Altura_Total.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-            .Columns(Embarcacion.Columnas.Altura_Total.ToString).Format = "N2"
+            .Columns(Embarcacion.Columnas.AlturaTotal.ToString).Header.Caption = "Altura T"
+            .Columns(Embarcacion.Columnas.AlturaTotal.ToString).Width = 50
+            .Columns(Embarcacion.Columnas.AlturaTotal.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+            .Columns(Embarcacion.Columnas.AlturaTotal.ToString).Format = "N2"
 
-            .Columns(Embarcacion.Columnas.Adicional_Eslora.ToString).Header.Caption = "Ad. Eslora"
-            .Columns(Embarcacion.Columnas.Adicional_Eslora.ToString).Width = 60
-            .Columns(Embarcacion.Columnas.Adicional_Eslora.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-            .Columns(Embarcacion.Columnas.Adicional_Eslora.ToString).Format = "N2"
+            .Columns(Embarcacion.Columnas.ImporteAdicionalEslora.ToString).Header.Caption = "Ad. Eslora"
+            .Columns(Embarcacion.Columnas.ImporteAdicionalEslora.ToString).Width = 60
+            .Columns(Embarcacion.Columnas.ImporteAdicionalEslora.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+            .Columns(Embarcacion.Columnas.ImporteAdicionalEslora.ToString).Format = "N2"
 
-            .Columns(Embarcacion.Columnas.Adicional_Altura_Total.ToString).Header.Caption = "Ad. Alt.T."
-            .Columns(Embarcacion.Columnas.Adicional_Altura_Total.ToString).Width = 60
-            .Columns(Embarcacion.Columnas.Adicional_Altura_Total.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-            .Columns(Embarcacion.Columnas.Adicional_Altura_Total.ToString).Format = "N2"
+            .Columns(Embarcacion.Columnas.ImporteAdicionalAlturaTotal.ToString).Header.Caption = "Ad. Alt.T."
+            .Columns(Embarcacion.Columnas.ImporteAdicionalAlturaTotal.ToString).Width = 60
+            .Columns(Embarcacion.Columnas.ImporteAdicionalAlturaTotal.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+            .Columns(Embarcacion.Columnas.ImporteAdicionalAlturaTotal.ToString).Format = "N2"
 
-            .Columns(Embarcacion.Columnas.VigentePcc.ToString).Header.Caption = "% D.Exp."
-            .Columns(Embarcacion.Columnas.VigentePcc.ToString).Width = 70
-            .Columns(Embarcacion.Columnas.VigentePcc.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-            ' Four decimals, e.g. 0.125 shows as 0.1250 with the current culture's separator.
-            .Columns(Embarcacion.Columnas.VigentePcc.ToString).Format = "N4"
+            .Columns(Embarcacion.Columnas.NumeroSerieCasco.ToString).Header.Caption = "Nro. Serie Casco"
+            .Columns(Embarcacion.Columnas.NumeroSerieCasco.ToString).Width = 150
+            .Columns(Embarcacion.Columnas.Matricula.ToString).Width = 200
 
-            .Columns(Embarcacion.Columnas.Dias_Descuento.ToString).Header.Caption = "Desc.Exp.D"
-            .Columns(Embarcacion.Columnas.Dias_Descuento.ToString).Width = 70
-            .Columns(Embarcacion.Columnas.Dias_Descuento.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
-            ' A custom numeric format prints the slash as a literal. For example 123456 shows as
-            ' "1234/56" and 5 as "0000/05".
-            .Columns(Embarcacion.Columnas.Dias_Descuento.ToString).Format = "0000/00"
-
-            .Columns(Embarcacion.Columnas.Horas_Descuento.ToString).Header.Caption = "Desc.Exp.H"
-            .Columns(Embarcacion.Columnas.Horas_Descuento.ToString).Width = 70
-            .Columns(Embarcacion.Columnas.Horas_Descuento.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
-            .Columns(Embarcacion.Columnas.Horas_Descuento.ToString).Format = "0000/00"
-
-            .Columns(Embarcacion.Columnas.Vigente_Pcc_Servicio_Dueno.ToString).Header.Caption = "% D.Alq."
-            .Columns(Embarcacion.Columnas.Vigente_Pcc_Servicio_Dueno.ToString).Width = 70
-            .Columns(Embarcacion.Columnas.Vigente_Pcc_Servicio_Dueno.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-            .Columns(Embarcacion.Columnas.Vigente_Pcc_Servicio_Dueno.ToString).Format = "N4"
-
-            .Columns(Embarcacion.Columnas.Dias_Descuento_Dueno.ToString).Header.Caption = "Desc.Alq.D"
-            .Columns(Embarcacion.Columnas.Dias_Descuento_Dueno.ToString).Width = 70
-            .Columns(Embarcacion.Columnas.Dias_Descuento_Dueno.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
-            .Columns(Embarcacion.Columnas.Dias_Descuento_Dueno.ToString).Format = "0000/00"
-
-            .Columns(Embarcacion.Columnas.Horas_Descuento_Dueno.ToString).Header.Caption = "Desc.Alq.H"
-            .Columns(Embarcacion.Columnas.Horas_Descuento_Dueno.ToString).Width = 70
-            .Columns(Embarcacion.Columnas.Horas_Descuento_Dueno.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
-            .Columns(Embarcacion.Columnas.Horas_Descuento_Dueno.ToString).Format = "0000/00"
-
-            .Columns(Embarcacion.Columnas.Vigente_Pcc_Adicional_Eslora_Dueno.ToString).Header.Caption = "$.Alq."
-            .Columns(Embarcacion.Columnas.Vigente_Pcc_Adicional_Eslora_Dueno.ToString).Width = 70
-            .Columns(Embarcacion.Columnas.Vigente_Pcc_Adicional_Eslora_Dueno.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-            .Columns(Embarcacion.Columnas.Vigente_Pcc_Adicional_Eslora_Dueno.ToString).Format = "N4"
-
-            .Columns(Embarcacion.Columnas.Dias_Descuento_Adicional_Eslora_Dueno.ToString).Header.Caption = "$.Alq.D"
-            .Columns(Embarcacion.Columnas.Dias_Descuento_Adicional_Eslora_Dueno.ToString).Width = 70
-            .Columns(Embarcacion.Columnas.Dias_Descuento_Adicional_Eslora_Dueno.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
-            .Columns(Embarcacion.Columnas.Dias_Descuento_Adicional_Eslora_Dueno.ToString).Format = "0000/00"
-
-            .Columns(Embarcacion.Columnas.Horas_Descuento_Adicional_Eslora_Dueno.ToString).Header.Caption = "$.Alq.H"
-            .Columns(Embarcacion.Columnas.Horas_Descuento_Adicional_Eslora_Dueno.ToString).Width = 70
-            .Columns(Embarcacion.Columnas.Horas_Descuento_Adicional_Eslora_Dueno.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
-            .Columns(Embarcacion.Columnas.Horas_Descuento_Adicional_Eslora_Dueno.ToString).Format = "0000/00"
-
-            .Columns(Embarcacion.Columnas.Vigente_Pcc_Adicional_Eslora_Locador.ToString).Header.Caption = "% D.Ext."
-            .Columns(Embarcacion.Columnas.Vigente_Pcc_Adicional_Eslora_Locador.ToString).Width = 70
-            .Columns(Embarcacion.Columnas.Vigente_Pcc_Adicional_Eslora_Locador.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-            .Columns(Embarcacion.Columnas.Vigente_Pcc_Adicional_Eslora_Locador.ToString).Format = "N4"
-
-            .Columns(Embarcacion.Columnas.Dias_Descuento_Adicional_Eslora_Locador.ToString).Header.Caption = "Desc.Ext.D"
-            .Columns(Embarcacion.Columnas.Dias_Descuento_Adicional_Eslora_Locador.ToString).Width = 70
-            .Columns(Embarcacion.Columnas.Dias_Descuento_Adicional_Eslora_Locador.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
-            .Columns(Embarcacion.Columnas.Dias_Descuento_Adicional_Eslora_Locador.ToString).Format = "0000/00"
-
-            .Columns(Embarcacion.Columnas.Horas_Descuento_Adicional_Eslora_Locador.ToString).Header.Caption = "Desc.Ext.H"
-            .Columns(Embarcacion.Columnas.Horas_Descuento_Adicional_Eslora_Locador.ToString).Width = 70
-            .Columns(Embarcacion.Columnas.Horas_Descuento_Adicional_Eslora_Locador.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
-            .Columns(Embarcacion.Columnas.Horas_Descuento_Adicional_Eslora_Locador.ToString).Format = "0000/00"
-
-            .Columns(Embarcacion.Columnas.Casco_Serie_Nro.ToString).Header.Caption = "Nro. Serie Casco"
-            .Columns(Embarcacion.Columnas.Casco_Serie_Nro.ToString).Width = 150
-            .Columns(Embarcacion.Columnas.Casco_Matricula.ToString).Width = 200
-
-            .Columns(Embarcacion.Columnas.Kilos.ToString).Header.Caption = "Kilos"
-            .Columns(Embarcacion.Columnas.Kilos.ToString).Width = 70
-            .Columns(Embarcacion.Columnas.Kilos.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-            .Columns(Embarcacion.Columnas.Ubicacion_Id.ToString).Width = 100
-            .Columns(Embarcacion.Columnas.Fecha_Recepcion.ToString).Header.Caption = "Recepcion"
-            .Columns(Embarcacion.Columnas.Fecha_Recepcion.ToString).Width = 80
-            .Columns(Embarcacion.Columnas.Fecha_Recepcion.ToString).Format = "dd/MM/yyyy"
-            .Columns(Embarcacion.Columnas.Fecha_Recepcion.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
-            .Columns(Embarcacion.Columnas.Fecha_Retiro.ToString).Header.Caption = "Retiro"
-            .Columns(Embarcacion.Columnas.Fecha_Retiro.ToString).Width = 80
-            .Columns(Embarcacion.Columnas.Fecha_Retiro.ToString).Format = "dd/MM/yyyy"
-            .Columns(Embarcacion.Columnas.Fecha_Retiro.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
-            .Columns(Embarcacion.Columnas.Casco_Registro_Interno.ToString).Width = 100
-            .Columns(Embarcacion.Columnas.Fecha_Alta.ToString).Header.Caption = "Alta"
-            .Columns(Embarcacion.Columnas.Fecha_Alta.ToString).Width = 70
-            .Columns(Embarcacion.Columnas.Fecha_Alta.ToString).Format = "dd/MM/yyyy"
-            .Columns(Embarcacion.Columnas.Fecha_Alta.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+            .Columns(Embarcacion.Columnas.KilosEnSeco.ToString).Header.Caption = "Kilos"
+            .Columns(Embarcacion.Columnas.KilosEnSeco.ToString).Width = 70
+            .Columns(Embarcacion.Columnas.KilosEnSeco.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+            .Columns(Embarcacion.Columnas.FechaRecepcion.ToString).Header.Caption = "Recepcion"
+            .Columns(Embarcacion.Columnas.FechaRecepcion.ToString).Width = 80
+            .Columns(Embarcacion.Columnas.FechaRecepcion.ToString).Format = "dd/MM/yyyy"
+            .Columns(Embarcacion.Columnas.FechaRecepcion.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+            .Columns(Embarcacion.Columnas.FechaRetiro.ToString).Header.Caption = "Retiro"
+            .Columns(Embarcacion.Columnas.FechaRetiro.ToString).Width = 80
+            .Columns(Embarcacion.Columnas.FechaRetiro.ToString).Format = "dd/MM/yyyy"
+            .Columns(Embarcacion.Columnas.FechaRetiro.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+            .Columns(Embarcacion.Columnas.FechaAlta.ToString).Header.Caption = "Alta"
+            .Columns(Embarcacion.Columnas.FechaAlta.ToString).Width = 70
+            .Columns(Embarcacion.Columnas.FechaAlta.ToString).Format = "dd/MM/yyyy"
+            .Columns(Embarcacion.Columnas.FechaAlta.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
             .Columns(Embarcacion.Columnas.Activo.ToString).Header.Caption = "Activo"
             .Columns(Embarcacion.Columnas.Activo.ToString).Width = 40
 
-            .Columns(Embarcacion.Columnas.Importe_Asegurado.ToString).Header.Caption = "Imp. Asegurado"
-            .Columns(Embarcacion.Columnas.Importe_Asegurado.ToString).Width = 150
-            .Columns(Embarcacion.Columnas.Importe_Asegurado.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-            .Columns(Embarcacion.Columnas.Importe_Asegurado.ToString).Format = "N2"
+            .Columns(Embarcacion.Columnas.ImporteAsegurado.ToString).Header.Caption = "Imp. Asegurado"
+            .Columns(Embarcacion.Columnas.ImporteAsegurado.ToString).Width = 150
+            .Columns(Embarcacion.Columnas.ImporteAsegurado.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+            .Columns(Embarcacion.Columnas.ImporteAsegurado.ToString).Format = "N2"
 
-            .Columns(Entidades.Cliente.Columnas.Cliente_id.ToString).Header.Caption = "Cod.Resp.Cargos"
-            .Columns(Entidades.Cliente.Columnas.Cliente_id.ToString).Width = 80
-            .Columns(Entidades.Cliente.Columnas.Cliente_id.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-            .Columns(Entidades.Cliente.Columnas.Codigo.ToString).Header.Caption = "Responsable Cargos"
-            .Columns(Entidades.Cliente.Columnas.Codigo.ToString).Width = 200
+            .Columns(Entidades.Cliente.Columnas.CodigoCliente.ToString).Header.Caption = "Responsable Cargos"
+            .Columns(Entidades.Cliente.Columnas.CodigoCliente.ToString).Width = 200
             .Columns(Entidades.Cliente.Columnas.Telefono.ToString).Header.Caption = "Telefono"
             .Columns(Entidades.Cliente.Columnas.Telefono.ToString).Width = 120
             .Columns(Entidades.Cliente.Columnas.Celular.ToString).Header.Caption = "Celular"
             .Columns(Entidades.Cliente.Columnas.Celular.ToString).Width = 120
-            .Columns(Entidades.Cliente.Columnas.Email.ToString).Header.Caption = "Correo Electronico"
-            .Columns(Entidades.Cliente.Columnas.Email.ToString).Width = 150
-            .Columns(Categoria.Columnas.Nombre.ToString).Header.Caption = "Categoría Resp. Cargos"
-            .Columns(Categoria.Columnas.Nombre.ToString).Width = 120
+            .Columns(Entidades.Cliente.Columnas.CorreoElectronico.ToString).Header.Caption = "Correo Electronico"
+            .Columns(Entidades.Cliente.Columnas.CorreoElectronico.ToString).Width = 150
+            .Columns(Brivitia.CysaBex.Entidades.Categoria.Columnas.NombreCategoria.ToString).Header.Caption = "Categoría Resp. Cargos"
+            .Columns(Brivitia.CysaBex.Entidades.Categoria.Columnas.NombreCategoria.ToString).Width = 120
         End With
     End Sub
 

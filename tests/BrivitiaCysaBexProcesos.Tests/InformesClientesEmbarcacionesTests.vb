@@ -23,4 +23,20 @@ Public Class InformesClientesEmbarcacionesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ElInformeDeEmbarcacionesMuestraCadaEmbarcacionConSusMotoresEnColumnas()
+        Dim emb = BaseProcesos.NuevaEmbarcacion("Motores " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        BaseCysaBex.Ejecutar("INSERT INTO EmbarcacionesMotores (IdEmbarcacion, IdMotor, IdMarcaMotor, PotenciaMotor, NumeroSerieMotor, Principal) VALUES (@p0, 1, 1, 90, @p1, 'True')",
+                             emb.IdEmbarcacion, "S-" & emb.IdEmbarcacion)
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("InfEmbarcaciones")
+            Dim fila = Assert.Single(Grilla(pantalla).Select("NombreEmbarcacion = '" & emb.NombreEmbarcacion & "'"))
+            Assert.Equal(emb.CodigoEmbarcacion, CLng(fila("CodigoEmbarcacion")))
+            Assert.Equal("A DEFINIR", fila("NombreMarcaMotor1").ToString())
+            Assert.Equal(90, CInt(fila("PotenciaMotor1")))
+            Assert.Equal(emb.Clientes.Single().Cliente.CodigoCliente.ToString(), fila("CodigoCliente").ToString())
+            Assert.Empty(mensajes.Textos)
+        End Using
+    End Sub
+
 End Class
