@@ -472,3 +472,7 @@ INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'CysaBex.CmdEnvio
 -- The voucher kinds' print layouts per letter (the charges' print reads RECUPERO/X; none is shipped, so the embedded
 -- layout is used).
 CREATE TABLE TiposComprobantesLetras (IdTipoComprobante varchar(10) NOT NULL, Letra varchar(1) NOT NULL, ArchivoAImprimir varchar(100) NULL, ArchivoAImprimirEmbebido bit NOT NULL DEFAULT 0);
+
+-- The clients' states (a new client is 1, pending entry); the clients' audit report names each audit row's state.
+CREATE TABLE EstadosClientes (IdEstadoCliente int NOT NULL PRIMARY KEY, NombreEstadoCliente varchar(50) NOT NULL);
+INSERT INTO EstadosClientes (IdEstadoCliente, NombreEstadoCliente) VALUES (1, 'Pendiente Ingreso');

@@ -446,9 +446,9 @@ Public Class InfAuditoriaClientes
 
         ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.IdCliente.ToString).Hidden = True
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.RazonSocial.ToString).Header.Caption = "Nombre"
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.RazonSocial.ToString).Width = 200
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.RazonSocial.ToString).Header.Fixed = True
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString).Header.Caption = "Nombre"
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString).Width = 200
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.NombreCliente.ToString).Header.Fixed = True
 
         ultraBDL.Columns("IdEstado").Hidden = True
 
@@ -464,19 +464,19 @@ Public Class InfAuditoriaClientes
         ultraBDL.Columns("IdTipoPersona").Width = 40
         ultraBDL.Columns("IdTipoPersona").CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.Acciones.ToString).Header.Caption = "Acciones"
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.Acciones.ToString).Width = 70
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.Acciones.ToString).Format = "N0"
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.Acciones.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.AccionesAdquiridas.ToString).Header.Caption = "Acciones"
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.AccionesAdquiridas.ToString).Width = 70
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.AccionesAdquiridas.ToString).Format = "N0"
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.AccionesAdquiridas.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.CantidadFechasVisitas.ToString).Header.Caption = "Camas Asig."
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.CantidadFechasVisitas.ToString).Width = 80
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.CantidadFechasVisitas.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.CamasAsignadas.ToString).Header.Caption = "Camas Asig."
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.CamasAsignadas.ToString).Width = 80
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.CamasAsignadas.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.AccionesCntxMedico.ToString).Header.Caption = "Saldo Acc."
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.AccionesCntxMedico.ToString).Width = 70
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.AccionesCntxMedico.ToString).Format = "N0"
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.AccionesCntxMedico.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.SaldoAcciones.ToString).Header.Caption = "Saldo Acc."
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.SaldoAcciones.ToString).Width = 70
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.SaldoAcciones.ToString).Format = "N0"
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.SaldoAcciones.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
         ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaFirmaMandato.ToString).Header.Caption = "Firma Mandato"
         ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaFirmaMandato.ToString).Width = 70
@@ -535,87 +535,73 @@ Public Class InfAuditoriaClientes
         ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.Cuit.ToString).Format = "##-########-#"
         ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.Cuit.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.TipoDocumento.ToString).Hidden = True
 
         ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.IdEstadoCivil.ToString).Header.Caption = "Estado Civil"
         ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.IdEstadoCivil.ToString).Width = 120
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.DescripcionSexo.ToString).Hidden = True
 
         ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.IdNacionalidad.ToString).Header.Caption = "Nacionalidad"
         ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.IdNacionalidad.ToString).Width = 120
 
         ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.NombreNacionalidad.ToString).Hidden = True
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.CodigoConyuge.ToString).Header.Caption = "Cod. Cony."
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.CodigoConyuge.ToString).Width = 80
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.CodigoConyuge.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.CodigoClienteConyuge.ToString).Header.Caption = "Cod. Cony."
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.CodigoClienteConyuge.ToString).Width = 80
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.CodigoClienteConyuge.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.ApellidoConyuge.ToString).Header.Caption = "Nombre Conyuge"
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.ApellidoConyuge.ToString).Width = 200
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.NombreClienteConyuge.ToString).Header.Caption = "Nombre Conyuge"
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.NombreClienteConyuge.ToString).Width = 200
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.DescripcionTimonel.ToString).Hidden = True
 
         ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.IdTipoTimonel.ToString).Header.Caption = "Tipo Timonel"
         ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.IdTipoTimonel.ToString).Width = 120
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.NumeroLicenciaTimonel.ToString).Header.Caption = "Nro. Carnet"
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.NumeroLicenciaTimonel.ToString).Width = 120
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.NumeroCarnetTimonel.ToString).Header.Caption = "Nro. Carnet"
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.NumeroCarnetTimonel.ToString).Width = 120
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.Estatuto.ToString).Header.Caption = "Estatuto"
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.Estatuto.ToString).Width = 70
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.Estatuto.ToString).Format = "dd/MM/yyyy"
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.Estatuto.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaEstatuto.ToString).Header.Caption = "Estatuto"
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaEstatuto.ToString).Width = 70
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaEstatuto.ToString).Format = "dd/MM/yyyy"
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaEstatuto.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.ActaDirectCuerpoColegiado.ToString).Header.Caption = "Acta D.C."
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.ActaDirectCuerpoColegiado.ToString).Width = 70
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.ActaDirectCuerpoColegiado.ToString).Format = "dd/MM/yyyy"
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.ActaDirectCuerpoColegiado.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaActaDistribucionCargos.ToString).Header.Caption = "Acta D.C."
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaActaDistribucionCargos.ToString).Width = 70
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaActaDistribucionCargos.ToString).Format = "dd/MM/yyyy"
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaActaDistribucionCargos.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.Poder.ToString).Header.Caption = "Poder"
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.Poder.ToString).Width = 70
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.Poder.ToString).Format = "dd/MM/yyyy"
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.Poder.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaPoder.ToString).Header.Caption = "Poder"
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaPoder.ToString).Width = 70
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaPoder.ToString).Format = "dd/MM/yyyy"
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaPoder.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.ContratoSocial.ToString).Header.Caption = "C. Social"
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.ContratoSocial.ToString).Width = 70
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.ContratoSocial.ToString).Format = "dd/MM/yyyy"
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.ContratoSocial.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaContratoSocial.ToString).Header.Caption = "C. Social"
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaContratoSocial.ToString).Width = 70
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaContratoSocial.ToString).Format = "dd/MM/yyyy"
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaContratoSocial.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.DesignacionGerente.ToString).Header.Caption = "D. Gerente"
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.DesignacionGerente.ToString).Width = 70
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.DesignacionGerente.ToString).Format = "dd/MM/yyyy"
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.DesignacionGerente.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaDesignacionGerente.ToString).Header.Caption = "D. Gerente"
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaDesignacionGerente.ToString).Width = 70
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaDesignacionGerente.ToString).Format = "dd/MM/yyyy"
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaDesignacionGerente.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.NombrePais.ToString).Width = 200
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.Fax.ToString).Width = 200
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.NombreLista.ToString).Width = 200
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.ValidaLimiteCredito.ToString).Hidden = True
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FactorRecargoVQ.ToString).Hidden = True
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.BloqueoClienteVQ.ToString).Hidden = True
 
         ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaAlta.ToString).Header.Caption = "Alta"
         ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaAlta.ToString).Width = 70
         ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaAlta.ToString).Format = "dd/MM/yyyy"
         ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaAlta.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaModificacion.ToString).Width = 70
 
         ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.Activo.ToString).Header.Caption = "Activo"
         ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.Activo.ToString).Width = 40
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.FechaBaja.ToString).Hidden = True
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.IdUsuarioModificador.ToString).Hidden = True
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.IdUsuarioBaja.ToString).Hidden = True
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.IdUsuarioCreador.ToString).Hidden = True
 
         ultraBDL.Columns("CodigoClienteCtaCte").Hidden = False
         ultraBDL.Columns("CodigoClienteCtaCte").Header.Caption = "Cod.Cliente Cta.Cte."
@@ -626,29 +612,24 @@ Public Class InfAuditoriaClientes
         ' This later width of 150 is the one that takes effect.
         ultraBDL.Columns("NombreClienteCtaCte").Width = 150
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.IdentificadorCredito.ToString).Header.Caption = "Ident. Cred."
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.IdentificadorCredito.ToString).Width = 80
-
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.ModificaLimiteCredito.ToString).Hidden = True
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.IdentificacionCred.ToString).Header.Caption = "Ident. Cred."
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.IdentificacionCred.ToString).Width = 80
 
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.CuitCuentaBancaria.ToString).Hidden = True ' Cuit cuenta bancaria
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.Banco.ToString).Hidden = True
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.CuitCtaBancaria.ToString).Hidden = True ' Cuit cuenta bancaria
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.Sucursal.ToString).Hidden = True
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.CbuBancaria.ToString).Hidden = True
+
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.CBU.ToString).Hidden = True
 
         ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.NumeroCuentaBancaria.ToString).Hidden = True
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.IdentificadorBanco.ToString).Hidden = True ' Identidicador del BANCO 
 
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.IdentificadorCuentaBancaria.ToString).Hidden = True
         ' The column stays hidden from the line above. Caption and width only show if a user
         ' unhides it through Preferencias.
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.CuitCuentaBancaria.ToString).Header.Caption = "Cuit Cta.Bancaria"
-        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.CuitCuentaBancaria.ToString).Width = 80
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.CuitCtaBancaria.ToString).Header.Caption = "Cuit Cta.Bancaria"
+        ultraBDL.Columns(Brivitia.CysaBex.Entidades.Cliente.Columnas.CuitCtaBancaria.ToString).Width = 80
     End Sub
 #End Region
 End Class

@@ -1,3 +1,4 @@
+Imports System.Drawing
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
@@ -35,6 +36,29 @@ Public Class InformesClientesEmbarcacionesTests
             Assert.Equal("A DEFINIR", fila("NombreMarcaMotor1").ToString())
             Assert.Equal(90, CInt(fila("PotenciaMotor1")))
             Assert.Equal(emb.Clientes.Single().Cliente.CodigoCliente.ToString(), fila("CodigoCliente").ToString())
+            Assert.Empty(mensajes.Textos)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LaAuditoriaDeClientesMarcaElCampoCambiadoEnLaModificacion()
+        Dim cliente = BaseProcesos.NuevaEmbarcacion("Auditoria " & Guid.NewGuid().ToString("N").Substring(0, 6)).Clientes.Single().Cliente
+        ' A change of the client's phone, saved as the client screen saves it, which its audit records.
+        Dim guardado = New Brivitia.CysaBex.Cliente.Clientes().GetUno(cliente.IdCliente)
+        guardado.Telefono = "4222222"
+        guardado.Usuario = "admin"
+        Call New Brivitia.CysaBex.Cliente.Clientes().Actualizar(guardado)
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("InfAuditoriaClientes")
+            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Application.DoEvents()
+
+            Dim filas = Ctl(Of UltraGrid)(pantalla, "ugDetalle").Rows.Cast(Of UltraGridRow)().Where(Function(r) CLng(r.Cells("IdCliente").Value) = cliente.IdCliente).ToList()
+            Dim modificada = filas.Single(Function(r) r.Cells("OperacionAuditoria").Value.ToString() = "M")
+            Assert.Equal("4222222", modificada.Cells("Telefono").Value.ToString())
+            Assert.Equal(Color.SkyBlue, modificada.Cells("Telefono").Appearance.BackColor)
+            Assert.NotEqual(Color.SkyBlue, modificada.Cells("NombreCliente").Appearance.BackColor)
+            Assert.Equal(Color.Yellow, modificada.Cells("Modificado").Appearance.BackColor)
             Assert.Empty(mensajes.Textos)
         End Using
     End Sub
