@@ -473,38 +473,35 @@ Public Class InfAuditoriaEmbarcaciones
         ' Fixed headers keep the code and name in view while scrolling sideways.
         bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.IdEmbarcacion.ToString).Header.Fixed = True
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.IdCliente.ToString).Hidden = True
         bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.NombreEmbarcacion.ToString).Header.Caption = "Nombre"
         bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.NombreEmbarcacion.ToString).Width = 200
         bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.NombreEmbarcacion.ToString).Header.Fixed = True
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.NombreCliente.ToString).Hidden = True
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.Categoria.ToString).Header.Caption = "Categoria"
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.Categoria.ToString).Width = 100
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.NombreCategoriaEmbarcacion.ToString).Header.Caption = "Categoria"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.NombreCategoriaEmbarcacion.ToString).Width = 100
 
         bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.Matricula.ToString).Header.Caption = "Matricula"
         bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.Matricula.ToString).Width = 100
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.TipoTarifa.ToString).Hidden = True
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.Cama.ToString).Header.Caption = "Cama"
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.Cama.ToString).Width = 80
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.Cama.ToString).CellAppearance.TextHAlign = HAlign.Right
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.IdCama.ToString).Header.Caption = "Cama"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.IdCama.ToString).Width = 80
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.IdCama.ToString).CellAppearance.TextHAlign = HAlign.Right
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.IdMarca.ToString).Hidden = True
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.NombreMarca.ToString).Header.Caption = "Marca"
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.NombreMarca.ToString).Width = 200
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.IdMarcaEmbarcacion.ToString).Hidden = True
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.NombreMarcaEmbarcacion.ToString).Header.Caption = "Marca"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.NombreMarcaEmbarcacion.ToString).Width = 200
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.IdModelo.ToString).Hidden = True
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.NombreModelo.ToString).Header.Caption = "Modelo"
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.NombreModelo.ToString).Width = 200
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.IdModeloEmbarcacion.ToString).Hidden = True
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.NombreModeloEmbarcacion.ToString).Header.Caption = "Modelo"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.NombreModeloEmbarcacion.ToString).Width = 200
 
         bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.Color.ToString).Header.Caption = "Color"
         bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.Color.ToString).Width = 100
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.AnioEmbarcacion.ToString).Header.Caption = "Año"
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.AnioEmbarcacion.ToString).Width = 40
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.AnioEmbarcacion.ToString).CellAppearance.TextHAlign = HAlign.Right
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.Anio.ToString).Header.Caption = "Año"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.Anio.ToString).Width = 40
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.Anio.ToString).CellAppearance.TextHAlign = HAlign.Right
 
         bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.Eslora.ToString).Header.Caption = "Eslora"
         bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.Eslora.ToString).Width = 50
@@ -521,106 +518,96 @@ Public Class InfAuditoriaEmbarcaciones
         bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.Puntal.ToString).CellAppearance.TextHAlign = HAlign.Right
         bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.Puntal.ToString).Format = "N2"
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.AlturaT.ToString).Header.Caption = "Altura T"
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.AlturaT.ToString).Width = 50
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.AlturaT.ToString).CellAppearance.TextHAlign = HAlign.Right
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.AlturaT.ToString).Format = "N2"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.AlturaTotal.ToString).Header.Caption = "Altura T"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.AlturaTotal.ToString).Width = 50
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.AlturaTotal.ToString).CellAppearance.TextHAlign = HAlign.Right
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.AlturaTotal.ToString).Format = "N2"
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.AdicionalEslora.ToString).Header.Caption = "Ad. Eslora"
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.AdicionalEslora.ToString).Width = 60
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.AdicionalEslora.ToString).CellAppearance.TextHAlign = HAlign.Right
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.AdicionalEslora.ToString).Format = "N2"
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.AdicionalAlturaT.ToString).Header.Caption = "Ad. Alt.T."
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.AdicionalAlturaT.ToString).Width = 60
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.AdicionalAlturaT.ToString).CellAppearance.TextHAlign = HAlign.Right
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.AdicionalAlturaT.ToString).Format = "N2"
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PorcentajeDescuentoExportacionDias.ToString).Header.Caption = "% D.Exp."
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PorcentajeDescuentoExportacionDias.ToString).Width = 70
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PorcentajeDescuentoExportacionDias.ToString).CellAppearance.TextHAlign = HAlign.Right
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PorcDescExpensas.ToString).Header.Caption = "% D.Exp."
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PorcDescExpensas.ToString).Width = 70
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PorcDescExpensas.ToString).CellAppearance.TextHAlign = HAlign.Right
         ' Shows four decimals, e.g. 12.5 displays as 12.5000 with the culture's decimal separator.
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PorcentajeDescuentoExportacionDias.ToString).Format = "N4"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PorcDescExpensas.ToString).Format = "N4"
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoExportacionDesde.ToString).Header.Caption = "Desc.Exp.D"
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoExportacionDesde.ToString).Width = 70
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoExportacionDesde.ToString).CellAppearance.TextHAlign = HAlign.Center
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoDesdeDescExpensas.ToString).Header.Caption = "Desc.Exp.D"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoDesdeDescExpensas.ToString).Width = 70
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoDesdeDescExpensas.ToString).CellAppearance.TextHAlign = HAlign.Center
         ' Numeric format with a literal slash, e.g. 202403 displays as 2024/03.
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoExportacionDesde.ToString).Format = "0000/00"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoDesdeDescExpensas.ToString).Format = "0000/00"
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoExportacionHasta.ToString).Header.Caption = "Desc.Exp.H"
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoExportacionHasta.ToString).Width = 70
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoExportacionHasta.ToString).CellAppearance.TextHAlign = HAlign.Center
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoExportacionHasta.ToString).Format = "0000/00"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoHastaDescExpensas.ToString).Header.Caption = "Desc.Exp.H"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoHastaDescExpensas.ToString).Width = 70
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoHastaDescExpensas.ToString).CellAppearance.TextHAlign = HAlign.Center
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoHastaDescExpensas.ToString).Format = "0000/00"
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.IdProductoInventario.ToString).Header.Caption = "% D.Alq."
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.IdProductoInventario.ToString).Width = 70
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.IdProductoInventario.ToString).CellAppearance.TextHAlign = HAlign.Right
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.IdProductoInventario.ToString).Format = "N4"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PorcDescAlquiler.ToString).Header.Caption = "% D.Alq."
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PorcDescAlquiler.ToString).Width = 70
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PorcDescAlquiler.ToString).CellAppearance.TextHAlign = HAlign.Right
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PorcDescAlquiler.ToString).Format = "N4"
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoDesdeAlquiler.ToString).Header.Caption = "Desc.Alq.D"
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoDesdeAlquiler.ToString).Width = 70
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoDesdeAlquiler.ToString).CellAppearance.TextHAlign = HAlign.Center
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoDesdeAlquiler.ToString).Format = "0000/00"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoDesdeDescAlquiler.ToString).Header.Caption = "Desc.Alq.D"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoDesdeDescAlquiler.ToString).Width = 70
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoDesdeDescAlquiler.ToString).CellAppearance.TextHAlign = HAlign.Center
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoDesdeDescAlquiler.ToString).Format = "0000/00"
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoHastaAlquiler.ToString).Header.Caption = "Desc.Alq.H"
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoHastaAlquiler.ToString).Width = 70
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoHastaAlquiler.ToString).CellAppearance.TextHAlign = HAlign.Center
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoHastaAlquiler.ToString).Format = "0000/00"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoHastaDescAlquiler.ToString).Header.Caption = "Desc.Alq.H"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoHastaDescAlquiler.ToString).Width = 70
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoHastaDescAlquiler.ToString).CellAppearance.TextHAlign = HAlign.Center
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoHastaDescAlquiler.ToString).Format = "0000/00"
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoPorcentajeAlquiler.ToString).Header.Caption = "$.Alq."
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoPorcentajeAlquiler.ToString).Width = 70
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoPorcentajeAlquiler.ToString).CellAppearance.TextHAlign = HAlign.Right
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoPorcentajeAlquiler.ToString).Format = "N4"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.ImporteAlquiler.ToString).Header.Caption = "$.Alq."
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.ImporteAlquiler.ToString).Width = 70
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.ImporteAlquiler.ToString).CellAppearance.TextHAlign = HAlign.Right
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.ImporteAlquiler.ToString).Format = "N4"
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoDesdeAlquiler2.ToString).Header.Caption = "$.Alq.D"
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoDesdeAlquiler2.ToString).Width = 70
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoDesdeAlquiler2.ToString).CellAppearance.TextHAlign = HAlign.Center
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoDesdeAlquiler2.ToString).Format = "0000/00"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoDesdeImpAlquiler.ToString).Header.Caption = "$.Alq.D"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoDesdeImpAlquiler.ToString).Width = 70
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoDesdeImpAlquiler.ToString).CellAppearance.TextHAlign = HAlign.Center
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoDesdeImpAlquiler.ToString).Format = "0000/00"
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoHastaAlquiler2.ToString).Header.Caption = "$.Alq.H"
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoHastaAlquiler2.ToString).Width = 70
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoHastaAlquiler2.ToString).CellAppearance.TextHAlign = HAlign.Center
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoHastaAlquiler2.ToString).Format = "0000/00"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoHastaImpAlquiler.ToString).Header.Caption = "$.Alq.H"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoHastaImpAlquiler.ToString).Width = 70
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoHastaImpAlquiler.ToString).CellAppearance.TextHAlign = HAlign.Center
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoHastaImpAlquiler.ToString).Format = "0000/00"
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoPorcentajeEstadia.ToString).Header.Caption = "% D.Ext."
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoPorcentajeEstadia.ToString).Width = 70
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoPorcentajeEstadia.ToString).CellAppearance.TextHAlign = HAlign.Right
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoPorcentajeEstadia.ToString).Format = "N4"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PorcDescExtra.ToString).Header.Caption = "% D.Ext."
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PorcDescExtra.ToString).Width = 70
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PorcDescExtra.ToString).CellAppearance.TextHAlign = HAlign.Right
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PorcDescExtra.ToString).Format = "N4"
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoDesdeEstadia.ToString).Header.Caption = "Desc.Ext.D"
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoDesdeEstadia.ToString).Width = 70
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoDesdeEstadia.ToString).CellAppearance.TextHAlign = HAlign.Center
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoDesdeEstadia.ToString).Format = "0000/00"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoDesdeDescExtra.ToString).Header.Caption = "Desc.Ext.D"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoDesdeDescExtra.ToString).Width = 70
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoDesdeDescExtra.ToString).CellAppearance.TextHAlign = HAlign.Center
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoDesdeDescExtra.ToString).Format = "0000/00"
 
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoHastaEstadia.ToString).Header.Caption = "Desc.Ext.H"
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoHastaEstadia.ToString).Width = 70
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoHastaEstadia.ToString).CellAppearance.TextHAlign = HAlign.Center
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.DescuentoHastaEstadia.ToString).Format = "0000/00"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoHastaDescExtra.ToString).Header.Caption = "Desc.Ext.H"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoHastaDescExtra.ToString).Width = 70
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoHastaDescExtra.ToString).CellAppearance.TextHAlign = HAlign.Center
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.PeriodoHastaDescExtra.ToString).Format = "0000/00"
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.SerieCasco.ToString).Header.Caption = "Nro. Serie Casco"
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.SerieCasco.ToString).Width = 150
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.NumeroSerieCasco.ToString).Header.Caption = "Nro. Serie Casco"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.NumeroSerieCasco.ToString).Width = 150
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.Observaciones.ToString).Width = 200
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.Observacion.ToString).Width = 200
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.IdTipoDeArqueo.ToString).Header.Caption = "Kilos"
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.IdTipoDeArqueo.ToString).Width = 70
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.IdTipoDeArqueo.ToString).CellAppearance.TextHAlign = HAlign.Right
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.KilosEnSeco.ToString).Header.Caption = "Kilos"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.KilosEnSeco.ToString).Width = 70
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.KilosEnSeco.ToString).CellAppearance.TextHAlign = HAlign.Right
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.TieneInmovilizador.ToString).Width = 100
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.FechaInicioFacturacion.ToString).Header.Caption = "Recepcion"
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.FechaInicioFacturacion.ToString).Width = 80
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.FechaInicioFacturacion.ToString).Format = "dd/MM/yyyy"
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.FechaInicioFacturacion.ToString).CellAppearance.TextHAlign = HAlign.Center
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.FechaRecepcion.ToString).Header.Caption = "Recepcion"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.FechaRecepcion.ToString).Width = 80
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.FechaRecepcion.ToString).Format = "dd/MM/yyyy"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.FechaRecepcion.ToString).CellAppearance.TextHAlign = HAlign.Center
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.FechaFinFacturacion.ToString).Header.Caption = "Retiro"
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.FechaFinFacturacion.ToString).Width = 80
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.FechaFinFacturacion.ToString).Format = "dd/MM/yyyy"
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.FechaFinFacturacion.ToString).CellAppearance.TextHAlign = HAlign.Center
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.FechaRetiro.ToString).Header.Caption = "Retiro"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.FechaRetiro.ToString).Width = 80
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.FechaRetiro.ToString).Format = "dd/MM/yyyy"
+        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.FechaRetiro.ToString).CellAppearance.TextHAlign = HAlign.Center
 
-        bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.IdClaveFiscalFacturacion.ToString).Width = 100
 
         bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.FechaAlta.ToString).Header.Caption = "Alta"
         bandaPrincipal.Columns(Entidades.Embarcacion.Columnas.FechaAlta.ToString).Width = 70

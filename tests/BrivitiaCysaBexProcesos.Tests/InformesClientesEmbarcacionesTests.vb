@@ -63,4 +63,25 @@ Public Class InformesClientesEmbarcacionesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub LaAuditoriaDeEmbarcacionesMarcaElCampoCambiadoEnLaModificacion()
+        Dim emb = BaseProcesos.NuevaEmbarcacion("Auditada " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        ' A change of the boat's colour, saved as the boat screen saves it, which its audit records.
+        Dim guardada = New Brivitia.CysaBex.Cliente.Embarcaciones().GetUno(emb.IdEmbarcacion)
+        guardada.Color = "Verde agua"
+        guardada.Usuario = "admin"
+        Call New Brivitia.CysaBex.Cliente.Embarcaciones().Actualizar(guardada)
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("InfAuditoriaEmbarcaciones")
+            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Application.DoEvents()
+
+            Dim filas = Ctl(Of UltraGrid)(pantalla, "ugDetalle").Rows.Cast(Of UltraGridRow)().Where(Function(r) CLng(r.Cells("IdEmbarcacion").Value) = emb.IdEmbarcacion).ToList()
+            Dim modificada = filas.Single(Function(r) r.Cells("Color").Value.ToString() = "Verde agua")
+            Assert.Equal(Color.SkyBlue, modificada.Cells("Color").Appearance.BackColor)
+            Assert.NotEqual(Color.SkyBlue, modificada.Cells("NombreEmbarcacion").Appearance.BackColor)
+            Assert.Empty(mensajes.Textos)
+        End Using
+    End Sub
+
 End Class
