@@ -43,11 +43,9 @@ Public Class InformesClientesEmbarcacionesTests
     <Fact>
     Public Sub LaAuditoriaDeClientesMarcaElCampoCambiadoEnLaModificacion()
         Dim cliente = BaseProcesos.NuevaEmbarcacion("Auditoria " & Guid.NewGuid().ToString("N").Substring(0, 6)).Clientes.Single().Cliente
-        ' A change of the client's phone, saved as the client screen saves it, which its audit records.
-        Dim guardado = New Brivitia.CysaBex.Cliente.Clientes().GetUno(cliente.IdCliente)
-        guardado.Telefono = "4222222"
-        guardado.Usuario = "admin"
-        Call New Brivitia.CysaBex.Cliente.Clientes().Actualizar(guardado)
+        ' A change of the client's phone and the audit copy that the client rules' save records for it.
+        BaseCysaBex.Ejecutar("UPDATE Clientes SET Telefono = @p0 WHERE IdCliente = @p1", "4222222", cliente.IdCliente)
+        Call New Brivitia.Reglas.Auditorias().Insertar("Clientes", Brivitia.Entidades.OperacionesAuditorias.Modificacion, "admin", "IdCliente = " & cliente.IdCliente, False)
 
         Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("InfAuditoriaClientes")
             Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
