@@ -480,3 +480,6 @@ CREATE TABLE TiposComprobantesLetras (IdTipoComprobante varchar(10) NOT NULL, Le
 -- The voucher kinds' sign over amounts and their group, that the settlement screen reads to total the period's rent receipts.
 ALTER TABLE TiposComprobantes ADD CoeficienteValores int NOT NULL DEFAULT 1;
 ALTER TABLE TiposComprobantes ADD Grupo varchar(100) NULL;
+-- The clients' states (a new client is 1, pending entry); the clients' audit report names each audit row's state.
+CREATE TABLE EstadosClientes (IdEstadoCliente int NOT NULL PRIMARY KEY, NombreEstadoCliente varchar(50) NOT NULL);
+INSERT INTO EstadosClientes (IdEstadoCliente, NombreEstadoCliente) VALUES (1, 'Pendiente Ingreso');
