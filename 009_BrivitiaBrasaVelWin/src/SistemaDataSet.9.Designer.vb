@@ -53,6 +53,8 @@ Partial Public Class SistemaDataSet
             Me.columnIdTipoImpuesto = MyBase.Columns("IdTipoImpuesto")
             Me.columnAlicuotaImpuesto = MyBase.Columns("AlicuotaImpuesto")
             Me.columnImporteImpuesto = MyBase.Columns("ImporteImpuesto")
+            Me.columnDescRecGeneralProducto = MyBase.Columns("DescRecGeneralProducto")
+            Me.columnImporteTotalNeto = MyBase.Columns("ImporteTotalNeto")
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -102,6 +104,10 @@ Partial Public Class SistemaDataSet
             MyBase.Columns.Add(Me.columnAlicuotaImpuesto)
             Me.columnImporteImpuesto = New Global.System.Data.DataColumn("ImporteImpuesto", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnImporteImpuesto)
+            Me.columnDescRecGeneralProducto = New Global.System.Data.DataColumn("DescRecGeneralProducto", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDescRecGeneralProducto)
+            Me.columnImporteTotalNeto = New Global.System.Data.DataColumn("ImporteTotalNeto", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnImporteTotalNeto)
             Me.columnIdSucursal.AllowDBNull = false
             Me.columnIdTipoComprobante.AllowDBNull = false
             Me.columnIdTipoComprobante.MaxLength = 50

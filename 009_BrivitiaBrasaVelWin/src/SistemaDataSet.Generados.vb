@@ -2536,9 +2536,103 @@ Partial Public Class SistemaDataSet
     Partial Public Class VentasObservacionesRow
         Inherits Global.System.Data.DataRow
 
+        Private tableVentasObservaciones As VentasObservacionesDataTable
+
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
+            Me.tableVentasObservaciones = CType(Me.Table, VentasObservacionesDataTable)
         End Sub
+
+        Public Property IdSucursal() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableVentasObservaciones.IdSucursalColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'IdSucursal' in table 'VentasObservaciones' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVentasObservaciones.IdSucursalColumn) = value
+            End Set
+        End Property
+
+        Public Property IdTipoComprobante() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableVentasObservaciones.IdTipoComprobanteColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'IdTipoComprobante' in table 'VentasObservaciones' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVentasObservaciones.IdTipoComprobanteColumn) = value
+            End Set
+        End Property
+
+        Public Property Letra() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableVentasObservaciones.LetraColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Letra' in table 'VentasObservaciones' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVentasObservaciones.LetraColumn) = value
+            End Set
+        End Property
+
+        Public Property CentroEmisor() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableVentasObservaciones.CentroEmisorColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'CentroEmisor' in table 'VentasObservaciones' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVentasObservaciones.CentroEmisorColumn) = value
+            End Set
+        End Property
+
+        Public Property NumeroComprobante() As Long
+            Get
+                Try
+                    Return CType(Me(Me.tableVentasObservaciones.NumeroComprobanteColumn),Long)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'NumeroComprobante' in table 'VentasObservaciones' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVentasObservaciones.NumeroComprobanteColumn) = value
+            End Set
+        End Property
+
+        Public Property Linea() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableVentasObservaciones.LineaColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Linea' in table 'VentasObservaciones' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVentasObservaciones.LineaColumn) = value
+            End Set
+        End Property
+
+        Public Property Observacion() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableVentasObservaciones.ObservacionColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Observacion' in table 'VentasObservaciones' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVentasObservaciones.ObservacionColumn) = value
+            End Set
+        End Property
     End Class
 
     Partial Public Class VentasProductosRow
@@ -2547,6 +2641,272 @@ Partial Public Class SistemaDataSet
             MyBase.New(rb)
             Me.tableVentasProductos = CType(Me.Table, VentasProductosDataTable)
         End Sub
+
+        Public Property IdSucursal() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableVentasProductos.IdSucursalColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'IdSucursal' in table 'VentasProductos' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVentasProductos.IdSucursalColumn) = value
+            End Set
+        End Property
+
+        Public Property IdTipoComprobante() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableVentasProductos.IdTipoComprobanteColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'IdTipoComprobante' in table 'VentasProductos' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVentasProductos.IdTipoComprobanteColumn) = value
+            End Set
+        End Property
+
+        Public Property Letra() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableVentasProductos.LetraColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Letra' in table 'VentasProductos' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVentasProductos.LetraColumn) = value
+            End Set
+        End Property
+
+        Public Property CentroEmisor() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableVentasProductos.CentroEmisorColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'CentroEmisor' in table 'VentasProductos' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVentasProductos.CentroEmisorColumn) = value
+            End Set
+        End Property
+
+        Public Property NumeroComprobante() As Long
+            Get
+                Try
+                    Return CType(Me(Me.tableVentasProductos.NumeroComprobanteColumn),Long)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'NumeroComprobante' in table 'VentasProductos' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVentasProductos.NumeroComprobanteColumn) = value
+            End Set
+        End Property
+
+        Public Property IdProducto() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableVentasProductos.IdProductoColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'IdProducto' in table 'VentasProductos' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVentasProductos.IdProductoColumn) = value
+            End Set
+        End Property
+
+        Public Property Cantidad() As Decimal
+            Get
+                Try
+                    Return CType(Me(Me.tableVentasProductos.CantidadColumn),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Cantidad' in table 'VentasProductos' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVentasProductos.CantidadColumn) = value
+            End Set
+        End Property
+
+        Public Property Precio() As Decimal
+            Get
+                Try
+                    Return CType(Me(Me.tableVentasProductos.PrecioColumn),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Precio' in table 'VentasProductos' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVentasProductos.PrecioColumn) = value
+            End Set
+        End Property
+
+        Public Property Descuento() As Decimal
+            Get
+                Try
+                    Return CType(Me(Me.tableVentasProductos.DescuentoColumn),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Descuento' in table 'VentasProductos' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVentasProductos.DescuentoColumn) = value
+            End Set
+        End Property
+
+        Public Property DescuentoProducto() As Decimal
+            Get
+                Try
+                    Return CType(Me(Me.tableVentasProductos.DescuentoProductoColumn),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'DescuentoProducto' in table 'VentasProductos' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVentasProductos.DescuentoProductoColumn) = value
+            End Set
+        End Property
+
+        Public Property DescuentoProductoPorc1() As Decimal
+            Get
+                Try
+                    Return CType(Me(Me.tableVentasProductos.DescuentoProductoPorc1Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'DescuentoProductoPorc1' in table 'VentasProductos' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVentasProductos.DescuentoProductoPorc1Column) = value
+            End Set
+        End Property
+
+        Public Property DescuentoProductoPorc2() As Decimal
+            Get
+                Try
+                    Return CType(Me(Me.tableVentasProductos.DescuentoProductoPorc2Column),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'DescuentoProductoPorc2' in table 'VentasProductos' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVentasProductos.DescuentoProductoPorc2Column) = value
+            End Set
+        End Property
+
+        Public Property ImporteTotal() As Decimal
+            Get
+                Try
+                    Return CType(Me(Me.tableVentasProductos.ImporteTotalColumn),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'ImporteTotal' in table 'VentasProductos' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVentasProductos.ImporteTotalColumn) = value
+            End Set
+        End Property
+
+        Public Property NombreProducto() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableVentasProductos.NombreProductoColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'NombreProducto' in table 'VentasProductos' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVentasProductos.NombreProductoColumn) = value
+            End Set
+        End Property
+
+        Public Property NroLinea() As Integer
+            Get
+                Try
+                    Return CType(Me(Me.tableVentasProductos.NroLineaColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'NroLinea' in table 'VentasProductos' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVentasProductos.NroLineaColumn) = value
+            End Set
+        End Property
+
+        Public Property PrecioNeto() As Decimal
+            Get
+                Try
+                    Return CType(Me(Me.tableVentasProductos.PrecioNetoColumn),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'PrecioNeto' in table 'VentasProductos' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVentasProductos.PrecioNetoColumn) = value
+            End Set
+        End Property
+
+        Public Property AlicuotaImpuesto() As Decimal
+            Get
+                Try
+                    Return CType(Me(Me.tableVentasProductos.AlicuotaImpuestoColumn),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'AlicuotaImpuesto' in table 'VentasProductos' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVentasProductos.AlicuotaImpuestoColumn) = value
+            End Set
+        End Property
+
+        Public Property DescRecGeneralProducto() As Decimal
+            Get
+                Try
+                    Return CType(Me(Me.tableVentasProductos.DescRecGeneralProductoColumn),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'DescRecGeneralProducto' in table 'VentasProductos' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVentasProductos.DescRecGeneralProductoColumn) = value
+            End Set
+        End Property
+
+        Public Property ImporteTotalNeto() As Decimal
+            Get
+                Try
+                    Return CType(Me(Me.tableVentasProductos.ImporteTotalNetoColumn),Decimal)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'ImporteTotalNeto' in table 'VentasProductos' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableVentasProductos.ImporteTotalNetoColumn) = value
+            End Set
+        End Property
+    End Class
+
+    Partial Public Class VentasProductosDataTable
+
+        Private columnDescRecGeneralProducto As Global.System.Data.DataColumn
+
+        Private columnImporteTotalNeto As Global.System.Data.DataColumn
+
+        Public ReadOnly Property DescRecGeneralProductoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDescRecGeneralProducto
+            End Get
+        End Property
+
+        Public ReadOnly Property ImporteTotalNetoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnImporteTotalNeto
+            End Get
+        End Property
     End Class
 
     Public Delegate Sub CategoriasRowChangeEventHandler(ByVal sender As Object, ByVal e As CategoriasRowChangeEvent)

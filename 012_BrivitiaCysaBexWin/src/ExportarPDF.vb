@@ -234,7 +234,7 @@ Public Class ExportarPDF
         If oVentas.TipoComprobante.EsElectronico Then
             ' An electronic voucher cannot be printed without its CAE. The check runs before any
             ' data is built.
-            If String.IsNullOrEmpty(oVentas.AFIPCAE.CAE) Then
+            If String.IsNullOrEmpty(oVentas.CAE) Then
                 Throw New Exception("No se puede imprimir porque este comprobante tiene que tener CAE.")
             End If
         End If
@@ -329,8 +329,8 @@ Public Class ExportarPDF
         'si la categoria de la empresa discrimina o es otra que discrimine entonces coloca el importen total sin iva
         Dim TotalImpuestosTodos As Decimal = oVentas.TotalImpuestos
         Dim TotalImpuestosTodosOtros As Decimal = 0
-        For Each ventaImpuesto As Brivitia.Entidades.VentaImpuesto In oVentas.ImpuestosVarios
-            TotalImpuestosTodosOtros += ventaImpuesto.Importe
+        For Each ventaImpuesto As DataRow In oVentas.ImpuestosVarios.Rows
+            TotalImpuestosTodosOtros += CDec(ventaImpuesto("Importe"))
         Next
         Dim TotalIVA As Decimal = TotalImpuestosTodos - TotalImpuestosTodosOtros
 
@@ -385,7 +385,7 @@ Public Class ExportarPDF
         reportParameters.Add(New ReportParameter("Localidad", oVentas.Localidad.NombreLocalidad + " - " + oVentas.Localidad.NombreProvincia))
         ' The dashes are removed and a "0" is prefixed: "11-22-3" prints as "011223".
         reportParameters.Add(New ReportParameter("Cuit", "0" + oVentas.Cliente.Cuit.Replace("-", "")))
-        reportParameters.Add(New ReportParameter("FormaPago", oVentas.FormaPago.DescripcionFormasPago))
+        reportParameters.Add(New ReportParameter("FormaPago", oVentas.FormaPago.NombreFormasPago))
         reportParameters.Add(New ReportParameter("FormaPagoDias", oVentas.FormaPago.Dias.ToString))
         reportParameters.Add(New ReportParameter("Observacion", oVentas.Observacion))
         reportParameters.Add(New ReportParameter("Vendedor", oVentas.Vendedor.NombreEmpleado))
@@ -476,8 +476,8 @@ Public Class ExportarPDF
                     Dim img As New Brivitia.Reglas.ParametrosImagenes
                     Dim CodigoBarras As String
 
-                    reportParameters.Add(New ReportParameter("CAE", oVentas.AFIPCAE.CAE))
-                    reportParameters.Add(New ReportParameter("CAEVencimiento", oVentas.AFIPCAE.CAEVencimiento.ToString))
+                    reportParameters.Add(New ReportParameter("CAE", oVentas.CAE))
+                    reportParameters.Add(New ReportParameter("CAEVencimiento", oVentas.CAEVencimiento.ToString))
                     reportParameters.Add(New ReportParameter("EmpresaCUIT", Publicos.CuitEmpresa))
                     reportParameters.Add(New ReportParameter("NombreFantasia", Publicos.NombreFantasia))
                     reportParameters.Add(New ReportParameter("FechaInicioActividades", Publicos.FechaInicioActividades.ToString))
@@ -487,7 +487,7 @@ Public Class ExportarPDF
                     reportParameters.Add(New ReportParameter("Logo", NombreLogo))
                     ' Decimal.Parse throws if the company CUIT is empty or still contains dashes
                     ' or other non-digit characters.
-                    CodigoBarras = New Publicos().GetCodigoBarrasFE(Decimal.Parse(Publicos.CuitEmpresa), oVentas.AFIPIdTipoComprobante, oVentas.CentroEmisor, oVentas.AFIPCAE.CAE, oVentas.AFIPCAE.CAEVencimiento)
+                    CodigoBarras = New Publicos().GetCodigoBarrasFE(Decimal.Parse(Publicos.CuitEmpresa), oVentas.AFIPIdTipoComprobante, oVentas.CentroEmisor, oVentas.CAE, oVentas.CAEVencimiento)
                     reportParameters.Add(New ReportParameter("CodigoBarras", CodigoBarras))
                     reportParameters.Add(New ReportParameter("IdAFIPTipoComprobante", oVentas.AFIPIdTipoComprobante.ToString))
                     'Tendria que discriminar segun las alicuotas que se usan

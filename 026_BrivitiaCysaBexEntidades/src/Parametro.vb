@@ -280,6 +280,7 @@ Public Class Parametro
         DireccionEmpresa
         CysabexSincroOdooToken
         CysabexSincroOdooTokenBaseURL
+        RutaComprobantesElectronicos
     End Enum
 
 #End Region

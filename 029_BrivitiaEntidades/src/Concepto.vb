@@ -9,5 +9,6 @@ Public Class Concepto
     Public Property NombreConcepto As String
     Public Property IdRubroConcepto As Integer
     Public Property ImprimeProveedor As Boolean
+    Public Property ImprimeDetalleComprobante As Boolean
 
 End Class

@@ -16,6 +16,10 @@ Public Class TipoComprobante
     Public Property EsPreElectronico As Boolean
     Public Property LetrasHabilitadas As String
     Public Property ActualizaCtaCte As Boolean
+    ' How vouchers of the type are printed: its full name, whether it needs a CAE, and the factor its quantities and amounts print multiplied by.
+    Public Property Descripcion As String
+    Public Property EsElectronico As Boolean
+    Public Property CoeficienteValores As Integer = 1
 
     Public Enum Columnas
         IdTipoComprobante

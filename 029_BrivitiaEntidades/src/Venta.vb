@@ -15,6 +15,10 @@ Public Class Venta
     Public Property Anulado As Boolean
     Public Property CAE As String
     Public Property CAEVencimiento As Date?
+    ' What the printed voucher shows: the tax authority's code of its type, the client's town and the balance kept with it.
+    Public Property AFIPIdTipoComprobante As Integer
+    Public Property Localidad As Localidad = New Localidad
+    Public Property SaldoActualCtaCte As Decimal?
 
     ' The data that a sale posted by a process carries (client, taxes, lines, payment, and the boat and rack it is for).
     Public Property CategoriaFiscal As CategoriaFiscal
@@ -75,6 +79,12 @@ Public Class Venta
             Return TipoComprobante.IdTipoComprobante
         End Get
     End Property
+
+    ''' <summary>The VAT of the voucher at the rate given (the sum of its tax rows at that rate).</summary>
+    Public Function TotalIVA(ByVal alicuota As Decimal) As Decimal
+        If VentasImpuestos Is Nothing Then Return 0
+        Return VentasImpuestos.Where(Function(i) i.Alicuota = alicuota).Sum(Function(i) i.Importe)
+    End Function
 
     Public Enum Columnas
         IdSucursal

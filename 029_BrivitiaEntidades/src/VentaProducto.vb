@@ -23,4 +23,9 @@ Public Class VentaProducto
     Public Property DescuentoRecargoPorc2 As Decimal
     Public Property Stock As Decimal
     Public Property NombreListaPrecios As String
+    ' What the printed voucher shows of the line: its point of sale, its discounts (its own and its share of the general one) and its net total.
+    Public Property CentroEmisor As Short
+    Public Property DescuentoRecargoProducto As Decimal
+    Public Property DescRecGeneralProducto As Decimal
+    Public Property ImporteTotalNeto As Decimal
 End Class

@@ -24,6 +24,7 @@ Public Class Conceptos
                                                         c.NombreConcepto = dr("NombreConcepto").ToString()
                                                         c.IdRubroConcepto = If(IsDBNull(dr("IdRubroConcepto")), 0, CInt(dr("IdRubroConcepto")))
                                                         c.ImprimeProveedor = Not IsDBNull(dr("ImprimeProveedor")) AndAlso CBool(dr("ImprimeProveedor"))
+                                                        c.ImprimeDetalleComprobante = Not IsDBNull(dr("ImprimeDetalleComprobante")) AndAlso CBool(dr("ImprimeDetalleComprobante"))
                                                     End Sub, Function() New Concepto, AccionesSiNoExisteRegistro.Vacio, Nothing))
     End Function
 

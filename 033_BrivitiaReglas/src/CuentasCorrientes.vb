@@ -49,6 +49,18 @@ Public Class CuentasCorrientes
             End Function)
     End Function
 
+    ''' <summary>
+    ''' The client's balance over the branches given, as the printed vouchers show it: up to fechaHasta (every
+    ''' voucher when it is empty, Date.MinValue), counting the hour of the vouchers only when contemplaHora.
+    ''' grabaLibro is not kept by these programs' vouchers and is not applied, as the other filters.
+    ''' </summary>
+    Public Function GetSaldoCliente(ByVal sucursales As Sucursal(), ByVal idCliente As Long, ByVal fechaHasta As Date, ByVal contemplaHora As Boolean,
+                                    ByVal grupo As String, ByVal grabaLibro As Boolean, ByVal idVendedor As Integer?, ByVal idZonaGeografica As String,
+                                    ByVal soloVencido As Boolean, ByVal idCobrador As Integer, ByVal idCategoria As Integer) As Decimal
+        Dim hasta As Date? = If(fechaHasta = Date.MinValue, CType(Nothing, Date?), If(contemplaHora, fechaHasta, fechaHasta.Date.AddDays(1).AddTicks(-1)))
+        Return sucursales.Select(Function(s) s.IdSucursal).Distinct().Take(If(Publicos.CtaCte.CtaCteClientesSeparar, Integer.MaxValue, 1)).Sum(Function(id) GetSaldoCliente(id, idCliente, hasta, soloVencido, grupo, idVendedor, idZonaGeografica, "", idCobrador, idCategoria))
+    End Function
+
     ''' <summary>El comprobante con esa clave, o Nothing si no existe. Usa la conexión abierta del llamador.</summary>
     Public Function _GetUna(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String,
                             ByVal centroEmisor As Integer, ByVal numeroComprobante As Long) As CuentaCorriente

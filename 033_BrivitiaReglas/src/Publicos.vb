@@ -73,11 +73,48 @@ Public Class Publicos
             End Get
         End Property
 
+        ''' <summary>Si el saldo que se imprime cuenta la hora de los comprobantes además del día.</summary>
+        Public Shared ReadOnly Property SaldoContemplaHora As Boolean
+            Get
+                Return Boolean.Parse(New Parametros().GetValorPD("SaldoContemplaHora", Boolean.FalseString))
+            End Get
+        End Property
+
+        ''' <summary>Si el saldo que se imprime es el de hoy (si no, el de la fecha del comprobante).</summary>
+        Public Shared ReadOnly Property SaldoTomaActualAlImprimir As Boolean
+            Get
+                Return Boolean.Parse(New Parametros().GetValorPD("SaldoTomaActualAlImprimir", Boolean.FalseString))
+            End Get
+        End Property
+
+        Public Class Impresion
+            ''' <summary>Si el comprobante impreso muestra el saldo del cliente.</summary>
+            Public Shared ReadOnly Property MuestraSaldoImpresion As Boolean
+                Get
+                    Return Boolean.Parse(New Parametros().GetValorPD("MuestraSaldoImpresion", Boolean.FalseString))
+                End Get
+            End Property
+        End Class
+
         Public Class Redondeo
             ''' <summary>Decimales a los que se redondea el precio de cada línea.</summary>
             Public Shared ReadOnly Property FacturacionDecimalesRedondeoEnPrecio As Integer
                 Get
                     Return Integer.Parse(New Parametros().GetValorPD("FacturacionDecimalesRedondeoEnPrecio", "2"))
+                End Get
+            End Property
+
+            ''' <summary>Decimales con que se imprime el precio de cada línea.</summary>
+            Public Shared ReadOnly Property FacturacionDecimalesEnPrecio As Integer
+                Get
+                    Return Integer.Parse(New Parametros().GetValorPD("FacturacionDecimalesEnPrecio", "2"))
+                End Get
+            End Property
+
+            ''' <summary>Decimales con que se imprime el total de cada línea.</summary>
+            Public Shared ReadOnly Property FacturacionDecimalesEnTotalXProducto As Integer
+                Get
+                    Return Integer.Parse(New Parametros().GetValorPD("FacturacionDecimalesEnTotalXProducto", "2"))
                 End Get
             End Property
         End Class
