@@ -483,3 +483,14 @@ ALTER TABLE TiposComprobantes ADD Grupo varchar(100) NULL;
 -- The clients' states (a new client is 1, pending entry); the clients' audit report names each audit row's state.
 CREATE TABLE EstadosClientes (IdEstadoCliente int NOT NULL PRIMARY KEY, NombreEstadoCliente varchar(50) NOT NULL);
 INSERT INTO EstadosClientes (IdEstadoCliente, NombreEstadoCliente) VALUES (1, 'Pendiente Ingreso');
+-- The investors' payments read back from the bank's reply (RecepPagoAInversionistas): the receipt type the parameter
+-- names is a receipt whose amount cap is negative (it pays out), posted to one of the company's bank accounts.
+ALTER TABLE TiposComprobantes ADD ImporteTope decimal(18,2) NOT NULL DEFAULT 0;
+ALTER TABLE TiposComprobantes ADD ComprobantesAsociados varchar(200) NULL;
+INSERT INTO TiposComprobantes (IdTipoComprobante, DescripcionAbrev, UtilizaImpuestos, GrabaLibro, EsComercial, EsPreElectronico, LetrasHabilitadas, ActualizaCtaCte, EsRecibo, ImporteTope, ComprobantesAsociados)
+  VALUES ('PAGO-INV', 'Pago a inversionistas', 0, 0, 0, 0, 'X', 1, 1, -1, 'LIQUIDO');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'COMPROBANTEPAGOINVERSIONISTAS', 'Comprobante de pago a inversionistas', 'PAGO-INV');
+CREATE TABLE CuentasBancarias (IdCuentaBancaria int NOT NULL PRIMARY KEY, NombreCuenta varchar(100) NOT NULL, CodigoCuenta varchar(30) NULL, IdCuentaBancariaClase int NULL,
+  IdMoneda int NULL, IdBanco int NULL, Chequera bit NOT NULL DEFAULT 0, SucursalBanco int NULL, IdLocalidad int NULL, Saldo decimal(18,2) NOT NULL DEFAULT 0,
+  SaldoConfirmado decimal(18,2) NOT NULL DEFAULT 0);
+INSERT INTO CuentasBancarias (IdCuentaBancaria, NombreCuenta, CodigoCuenta) VALUES (1, 'Cuenta corriente Banco Macro', '1');

@@ -1,5 +1,6 @@
 using System;
 using System.Collections.Generic;
+using System.Linq;
 using System.Windows.Forms;
 using Brivitia.Win.Extensiones;
 using Infragistics.Win.UltraWinGrid;
@@ -65,6 +66,14 @@ namespace Brivitia.Win
         public void ShowMessage(string mensaje)
         {
             FormExtensions.ShowMessage(this, mensaje);
+        }
+
+        /// <summary>Clears the information message of the main window the screen sits in (its status label tssInfo).</summary>
+        public void LimpiarMensaje()
+        {
+            if (MdiParent == null) return;
+            foreach (StatusStrip barra in MdiParent.Controls.OfType<StatusStrip>())
+                foreach (ToolStripItem item in barra.Items.Find("tssInfo", false)) item.Text = string.Empty;
         }
 
         public DialogResult ShowPregunta(string pregunta)

@@ -200,6 +200,17 @@ namespace Brivitia.Win
         }
 
         /// <summary>
+        /// Fills cmb with the cash boxes (value: IdCaja, text: NombreCaja); the first is selected when seleccionaPrimero. The
+        /// schema keeps no branch, computer or state per cash box (CajasNombres), so those filters of the callers select
+        /// nothing out.
+        /// </summary>
+        public void CargaComboCajas(Brivitia.Controles.ComboBox cmb, int idSucursal, bool seleccionaPrimero, bool soloDeEstaPC, bool soloHabilitadas)
+        {
+            CargaComboTabla(cmb, "CajasNombres", "IdCaja", "NombreCaja");
+            if (seleccionaPrimero && cmb.Items.Count > 0) cmb.SelectedIndex = 0;
+        }
+
+        /// <summary>
         /// Fills cmb with the currencies (value: IdMoneda, text: NombreMoneda), none selected.
         /// </summary>
         public void CargaComboMonedas(Brivitia.Controles.ComboBox cmb)

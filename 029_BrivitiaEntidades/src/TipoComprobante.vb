@@ -16,6 +16,11 @@ Public Class TipoComprobante
     Public Property EsPreElectronico As Boolean
     Public Property LetrasHabilitadas As String
     Public Property ActualizaCtaCte As Boolean
+    Public Property EsRecibo As Boolean
+    ' A receipt whose ImporteTope is negative pays out (the investors' payments).
+    Public Property ImporteTope As Decimal
+    ' The voucher types (comma-separated) whose balances a receipt of the type settles.
+    Public Property ComprobantesAsociados As String
 
     Public Enum Columnas
         IdTipoComprobante
