@@ -44,7 +44,7 @@ Public Class CuentasCorrientes
                     "SELECT SUM(Saldo) FROM CuentasCorrientes WHERE IdCliente = @cliente AND (@todas = 1 OR IdSucursal = @sucursal)" &
                     " AND (@hasta IS NULL OR Fecha <= @hasta) AND (@vencido = 0 OR FechaVencimiento <= @hoy)",
                     "@cliente", idCliente, "@todas", If(Publicos.CtaCte.CtaCteClientesSeparar, 0, 1), "@sucursal", idSucursal,
-                    "@hasta", fechaHasta, "@vencido", If(soloVencido, 1, 0), "@hoy", Date.Today)
+                    "@hasta", If(fechaHasta, Date.MaxValue), "@vencido", If(soloVencido, 1, 0), "@hoy", Date.Today)
                 Return If(IsDBNull(dt.Rows(0)(0)), 0D, CDec(dt.Rows(0)(0)))
             End Function)
     End Function

@@ -46,7 +46,7 @@ Public Class RecepcionPagosTests
 
         Dim recibo = Assert.Single(BaseCysaBex.Consultar("SELECT * FROM CuentasCorrientes WHERE IdCliente = " & c.IdCliente & " AND IdTipoComprobante = 'PAGO-INV'").Rows.Cast(Of DataRow)())
         Assert.Equal(800D, CDec(recibo("ImporteTotal")))
-        Assert.Equal(-200D, New Brivitia.Reglas.CuentasCorrientes().GetSaldoCliente({Brivitia.Entidades.Usuario.Actual.Sucursal}, c.IdCliente, Nothing, False, "", Nothing, Nothing, "", False, 0, 0))
+        Assert.Equal(-200D, New Brivitia.Reglas.CuentasCorrientes().GetSaldoCliente(1, c.IdCliente, Nothing, False, "", Nothing, Nothing, "", 0, 0))
     End Sub
 
 End Class
