@@ -20,6 +20,11 @@ Public Class TipoComprobante
     Public Property Descripcion As String
     Public Property EsElectronico As Boolean
     Public Property CoeficienteValores As Integer = 1
+    Public Property EsRecibo As Boolean
+    ' A receipt whose ImporteTope is negative pays out (the investors' payments).
+    Public Property ImporteTope As Decimal
+    ' The voucher types (comma-separated) whose balances a receipt of the type settles.
+    Public Property ComprobantesAsociados As String
 
     Public Enum Columnas
         IdTipoComprobante
