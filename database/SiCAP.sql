@@ -84,6 +84,7 @@ CREATE TABLE Conceptos (
     IdConcepto int NULL,
     IdRubroConcepto int NULL,
     ImprimeProveedor bit NULL,
+    ImprimeDetalleComprobante bit NULL,
     NombreConcepto varchar(100) NULL
 );
 

@@ -11,7 +11,7 @@ Public Class Conceptos
     End Sub
 
     Public Function Conceptos_G1(ByVal idConcepto As Integer) As DataTable
-        Return Consultar(_da, "SELECT IdConcepto, NombreConcepto, IdRubroConcepto, ImprimeProveedor FROM Conceptos WHERE IdConcepto = @id", "@id", idConcepto)
+        Return Consultar(_da, "SELECT IdConcepto, NombreConcepto, IdRubroConcepto, ImprimeProveedor, ImprimeDetalleComprobante FROM Conceptos WHERE IdConcepto = @id", "@id", idConcepto)
     End Function
 
 End Class
