@@ -300,7 +300,7 @@ Public Class ImportarEmbarcacionesExcel
             '  Abrir el archivo Excel
             Dim tabla As DataTable = CrearDT()
             Dim ds As New DataSet()
-            Dim ad As OleDb.OleDbDataAdapter = Nothing
+            Dim ad As OleDbDataAdapter = Nothing
             ' Crear una nueva conexión
 
             Me.AbrirExcel(Me.txtArchivoOrigen.Text)

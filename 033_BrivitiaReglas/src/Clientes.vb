@@ -50,6 +50,11 @@ Partial Public Class Clientes
         Return EjecutaConConexion(Function() New SqlServer.Clientes(da).Clientes_GPorCodigo(codigo, busquedaParcial, soloActivos))
     End Function
 
+    ''' <summary>True when a client, active or not, has exactly that code.</summary>
+    Public Function ExisteCodigo(ByVal codigo As Long) As Boolean
+        Return codigo > 0 AndAlso GetFiltradoPorCodigo(codigo, False, False).Rows.Count > 0
+    End Function
+
     ''' <summary>The clients whose name holds the text, with the columns of GetFiltradoPorCodigo.</summary>
     Public Function GetFiltradoPorNombre(ByVal nombre As String, ByVal soloActivos As Boolean) As DataTable
         Return EjecutaConConexion(Function() New SqlServer.Clientes(da).Clientes_GPorNombre(nombre, soloActivos))

@@ -19,4 +19,8 @@ Public Class MarcasEmbarcaciones
         Return GetPorNombreExacto(nombreMarca)
     End Function
 
+    Public Function ExistePorNombreMarca(ByVal nombreMarca As String) As Boolean
+        Return ExistePorNombreExacto(nombreMarca)
+    End Function
+
 End Class

@@ -21,4 +21,8 @@ Public Class ModelosEmbarcaciones
                                                                                " WHERE MA.NombreMarcaEmbarcacion = @marca AND MO.NombreModeloEmbarcacion = @modelo", "@marca", nombreMarca, "@modelo", nombreModelo))
     End Function
 
+    Public Function ExistePorNombreModelo(ByVal nombreMarca As String, ByVal nombreModelo As String) As Boolean
+        Return GetPorNombreModelo(nombreMarca, nombreModelo).Rows.Count > 0
+    End Function
+
 End Class

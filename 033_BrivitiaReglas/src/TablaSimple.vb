@@ -73,6 +73,11 @@ Public Class TablaSimple(Of T As {Entidad, New})
         Return EjecutaConConexion(Function() SqlServer.ConsultarConParametros(da, "SELECT * FROM " & _tabla & " WHERE " & _columnaNombre & " = @nombre", "@nombre", nombre))
     End Function
 
+    ''' <summary>True when a row is named exactly so.</summary>
+    Public Function ExistePorNombreExacto(ByVal nombre As String) As Boolean
+        Return GetPorNombreExacto(nombre).Rows.Count > 0
+    End Function
+
     ''' <summary>The rows whose name contains the text.</summary>
     Public Function GetFiltradoPorNombre(ByVal nombre As String) As DataTable
         Return EjecutaConConexion(Function() SqlServer.ConsultarConParametros(da, "SELECT * FROM " & _tabla & " WHERE " & _columnaNombre & " LIKE @nombre ORDER BY " & _columnaNombre,

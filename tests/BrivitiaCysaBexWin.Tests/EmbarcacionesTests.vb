@@ -63,4 +63,35 @@ Public Class EmbarcacionesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub UnaEmbarcacionSeImportaDeUnRangoDeExcel()
+        Dim archivo As String = Path.Combine(Path.GetTempPath(), "cysabexwin_embarcaciones.xlsx")
+        Dim libro As New NPOI.XSSF.UserModel.XSSFWorkbook()
+        Dim hoja = libro.CreateSheet("Hoja1")
+        Dim filas = {Enumerable.Range(1, 24).Select(Function(i) "C" & i).ToArray(),
+                     New String() {"9101", "Gaviota", "A DEFINIR", "2024-03-01", "A DEFINIR", "45", "R-9101", "A DEFINIR", "A DEFINIR", "7", "2", "1", "2",
+                                   "Rojo", "2018", "CS1", "Importada", "", "", "", "A DEFINIR", "NAFTA", "", ""}}
+        For i = 0 To 1
+            Dim fila = hoja.CreateRow(i)
+            For j = 0 To 23
+                fila.CreateCell(j).SetCellValue(filas(i)(j))
+            Next
+        Next
+        Using salida = File.Create(archivo)
+            libro.Write(salida)
+        End Using
+        Consultar("DELETE FROM Embarcaciones WHERE CodigoEmbarcacion = 9101; DELETE FROM Camas WHERE IdCama = 9101; INSERT INTO Camas (IdCama, CodigoCama, IdNave, Posicion, m3, IdCategoriaCama, Coeficiente) VALUES (9101, 'R-9101', 1, 1, 10, 1, 1)")
+        Using mensajes As New Mensajes(), f = Abrir(Of Form)("ImportarEmbarcacionesExcel")
+            Ctl(Of Control)(f, "txtArchivoOrigen").Text = archivo
+            Ctl(Of Control)(f, "txtRangoCeldas").Text = "A1:X2"
+            Ctl(Of Button)(f, "btnMostrar").PerformClick()
+            Dim grilla = Ctl(Of DataGridView)(f, "dgvDetalle")
+            Assert.Equal(1, grilla.RowCount)
+            Assert.Equal("A", grilla.Rows(0).Cells("Accion").Value.ToString())
+            Ctl(Of ToolStrip)(f, "tstBarra").Items("tsbImportar").PerformClick()
+        End Using
+        Dim barco = Consultar("SELECT NombreEmbarcacion, Matricula, IdCama, Estado FROM Embarcaciones WHERE CodigoEmbarcacion = 9101").Rows(0)
+        Assert.Equal({"Gaviota", "A DEFINIR-45", "9101", "ALTA"}, barco.ItemArray.Select(Function(v) v.ToString()).ToArray())
+    End Sub
+
 End Class
