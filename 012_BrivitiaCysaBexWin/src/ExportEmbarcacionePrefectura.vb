@@ -468,25 +468,25 @@ Public Class ExportEmbarcacionePrefectura
             If cmbTodos.SelectedValue IsNot Nothing AndAlso TypeOf (cmbTodos.SelectedValue) Is Reglas.Publicos.TodosEnum Then
                 Me.Cursor = Cursors.WaitCursor
                 Select Case CType(cmbTodos.SelectedValue, Reglas.Publicos.TodosEnum)
-                    Case Reglas.Publicos.TodosEnum.Todos
+                    Case Reglas.Publicos.TodosEnum.MararTodos
                         MarcarDesmarcar(True, Me.ugDetalle.Rows.ToArray())
                         ' The combo flips to the opposite choice so the next click undoes this
                         ' one. The Invertir cases leave it as is.
-                        cmbTodos.SelectedValue = Reglas.Publicos.TodosEnum.Ninguno
-                    Case Reglas.Publicos.TodosEnum.Ninguno
+                        cmbTodos.SelectedValue = Reglas.Publicos.TodosEnum.DesmarcarTodos
+                    Case Reglas.Publicos.TodosEnum.DesmarcarTodos
                         MarcarDesmarcar(False, Me.ugDetalle.Rows.ToArray())
-                        cmbTodos.SelectedValue = Reglas.Publicos.TodosEnum.Todos
-                    Case Reglas.Publicos.TodosEnum.FiltradosTodos
+                        cmbTodos.SelectedValue = Reglas.Publicos.TodosEnum.MararTodos
+                    Case Reglas.Publicos.TodosEnum.MarcarFiltrados
                         ' Only rows passing the filter row are touched, and group-by header rows
                         ' are left out.
                         MarcarDesmarcar(True, ugDetalle.Rows.GetFilteredInNonGroupByRows)
-                        cmbTodos.SelectedValue = Reglas.Publicos.TodosEnum.FiltradosNinguno
-                    Case Reglas.Publicos.TodosEnum.FiltradosNinguno
+                        cmbTodos.SelectedValue = Reglas.Publicos.TodosEnum.DesmarcarFiltrados
+                    Case Reglas.Publicos.TodosEnum.DesmarcarFiltrados
                         MarcarDesmarcar(False, ugDetalle.Rows.GetFilteredInNonGroupByRows)
-                        cmbTodos.SelectedValue = Reglas.Publicos.TodosEnum.FiltradosTodos
-                    Case Reglas.Publicos.TodosEnum.Invertir
+                        cmbTodos.SelectedValue = Reglas.Publicos.TodosEnum.MarcarFiltrados
+                    Case Reglas.Publicos.TodosEnum.InvertirMarcasTodos
                         MarcarDesmarcar(Nothing, Me.ugDetalle.Rows.ToArray())
-                    Case Reglas.Publicos.TodosEnum.FiltradosInvertir
+                    Case Reglas.Publicos.TodosEnum.InvertirMarcasFiltrados
                         MarcarDesmarcar(Nothing, ugDetalle.Rows.GetFilteredInNonGroupByRows)
                 End Select
             End If

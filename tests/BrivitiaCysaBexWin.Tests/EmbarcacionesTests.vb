@@ -94,4 +94,31 @@ Public Class EmbarcacionesTests
         Assert.Equal({"Gaviota", "A DEFINIR-45", "9101", "ALTA"}, barco.ItemArray.Select(Function(v) v.ToString()).ToArray())
     End Sub
 
+    <Fact>
+    Public Sub LasEmbarcacionesMarcadasSeExportanParaPrefectura()
+        ClienteConAccion(720, "Titular Prefectura", 621)
+        EmbarcacionEnGuarderia(9201, "Albatros")
+        Consultar("UPDATE Embarcaciones SET Matricula = 'REY-123' WHERE IdEmbarcacion = 9201; DELETE FROM EmbarcacionesClientes WHERE IdEmbarcacion = 9201; INSERT INTO EmbarcacionesClientes (IdEmbarcacion, IdCliente, Tipo) VALUES (9201, 720, 'T')")
+        Consultar("DELETE FROM EmbarcacionesMotores WHERE IdEmbarcacion = 9201; INSERT INTO EmbarcacionesMotores (IdEmbarcacion, IdMotor, IdMarcaMotor, NumeroSerieMotor, Principal) VALUES (9201, 1, 1, 'M-77', 1)")
+        Dim archivo As String = Path.Combine(Path.GetTempPath(), "cysabexwin_prefectura.xls")
+        File.Delete(archivo)
+        Using mensajes As New Mensajes(), f = Abrir(Of Form)("ExportEmbarcacionePrefectura")
+            Ctl(Of Button)(f, "btnConsultar").PerformClick()
+            Ctl(Of ComboBox)(f, "cmbTodos").SelectedValue = Brivitia.CysaBex.Reglas.Publicos.TodosEnum.MararTodos
+            Ctl(Of Button)(f, "btnTodos").PerformClick()
+            Ctl(Of Control)(f, "txtArchivoDestinoComprobantes").Text = archivo
+            Ctl(Of ToolStrip)(f, "tstBarra").Items("tsdGenerarArchivo").PerformClick()
+            Assert.Contains("Exportacion de archivo Exitosa.-", mensajes.Textos)
+        End Using
+        Using entrada = File.OpenRead(archivo)
+            Dim hoja = New NPOI.HSSF.UserModel.HSSFWorkbook(entrada).GetSheetAt(0)
+            Dim filas = Enumerable.Range(0, hoja.LastRowNum + 1).Select(Function(i) hoja.GetRow(i)).Where(Function(r) r IsNot Nothing).
+                Select(Function(r) r.Cells.Select(Function(c) c.ToString()).ToList()).ToList()
+            Dim barco = filas.Single(Function(r) r.Contains("Albatros"))
+            Assert.Contains("REY-123", barco)
+            Assert.Contains("M-77", barco)
+            Assert.Contains("Titular Prefectura", barco)
+        End Using
+    End Sub
+
 End Class

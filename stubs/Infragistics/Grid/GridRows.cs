@@ -292,6 +292,7 @@ namespace Infragistics.Win.UltraWinGrid
         public RowEnumerator GetEnumerator() { return new RowEnumerator(list.ToArray()); }
         IEnumerator IEnumerable.GetEnumerator() { return GetEnumerator(); }
         public UltraGridRow[] All { get { return list.ToArray(); } }
+        public UltraGridRow[] ToArray() { return list.ToArray(); }
 
         internal IEnumerable<UltraGridRow> VisibleRows() { return list.Where(r => !r.Hidden); }
 
