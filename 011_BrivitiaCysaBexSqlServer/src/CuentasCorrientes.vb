@@ -159,19 +159,9 @@ Public Class CuentasCorrientes
 #End Region
 
 
-    ''' <summary>The sum of the balances of the vouchers that match every given filter (a boat's through its sale).</summary>
+    ''' <summary>The shared balance query (Brivitia.SqlServer.CuentasCorrientes.GetSaldosCtaCte).</summary>
     Public Function GetSaldosCtaCte(ByVal idSucursal As Integer?, ByVal idCliente As Long?, ByVal idCategoria As Integer?, ByVal idEmbarcacion As Long?) As DataTable
-        Dim sql As New StringBuilder(
-            "SELECT SUM(CC.Saldo) AS Saldo, CAST(NULL AS decimal(18,2)) AS IMPORTE2 FROM CuentasCorrientes CC" &
-            " LEFT JOIN Clientes C ON C.IdCliente = CC.IdCliente" &
-            " LEFT JOIN Ventas V ON V.IdSucursal = CC.IdSucursal AND V.IdTipoComprobante = CC.IdTipoComprobante AND V.LetraComprobante = CC.Letra AND V.CentroEmisor = CC.CentroEmisor AND V.NumeroComprobante = CC.NumeroComprobante" &
-            " WHERE 1 = 1")
-        Dim pares As New List(Of Object)
-        If idSucursal.HasValue Then sql.Append(" AND CC.IdSucursal = @IdSucursal") : pares.AddRange({"@IdSucursal", idSucursal.Value})
-        If idCliente.HasValue Then sql.Append(" AND CC.IdCliente = @IdCliente") : pares.AddRange({"@IdCliente", idCliente.Value})
-        If idCategoria.HasValue Then sql.Append(" AND C.IdCategoria = @IdCategoria") : pares.AddRange({"@IdCategoria", idCategoria.Value})
-        If idEmbarcacion.HasValue Then sql.Append(" AND V.IdEmbarcacion = @IdEmbarcacion") : pares.AddRange({"@IdEmbarcacion", idEmbarcacion.Value})
-        Return Brivitia.SqlServer.ConsultarConParametros(_da, sql.ToString(), pares.ToArray())
+        Return New Brivitia.SqlServer.CuentasCorrientes(_da).GetSaldosCtaCte(idSucursal, idCliente, idCategoria, idEmbarcacion)
     End Function
     ''' <summary>Takes a voucher out of the current account (its installments too) and out of the sales taxes that the sale rows leave.</summary>
     Public Sub Comprobante_D(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String, ByVal centroEmisor As Short, ByVal numero As Long)

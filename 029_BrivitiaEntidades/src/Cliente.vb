@@ -84,4 +84,9 @@ Public Class Cliente
     Public Enum Alicuota2DeProductoSegun
         NoAplicable
     End Enum
+
+    ''' <summary>Whose current account a balance is read from: the client's own.</summary>
+    Public Enum ClienteVinculado
+        Cliente
+    End Enum
 End Class

@@ -18,4 +18,13 @@ Public Class CuentasCorrientesPagos
         Return EjecutaConConexion(Function() New Brivitia.SqlServer.CuentasCorrientesPagos(da).GetPagos(idSucursal, periodo, If(tipo.HasValue, tipo.Value.ToString(), Nothing)))
     End Function
 
+    ''' <summary>
+    ''' The current-account balance (Saldo) of a client's own account (vinculado), of a boat's sales, or both; a
+    ''' client or boat of 0 is left out, as is a branch of Nothing.
+    ''' </summary>
+    Public Function GetSaldosCtaCte(ByVal idSucursal As Integer?, ByVal idCliente As Long, ByVal vinculado As Cliente.ClienteVinculado, ByVal idEmbarcacion As Long) As DataTable
+        Return EjecutaConConexion(Function() New Brivitia.SqlServer.CuentasCorrientes(da).GetSaldosCtaCte(idSucursal, If(idCliente > 0, idCliente, CType(Nothing, Long?)), Nothing,
+                                                                                                         If(idEmbarcacion > 0, idEmbarcacion, CType(Nothing, Long?))))
+    End Function
+
 End Class

@@ -92,6 +92,7 @@ Public Class EmbarcacionesTests
         End Using
         Dim barco = Consultar("SELECT NombreEmbarcacion, Matricula, IdCama, Estado FROM Embarcaciones WHERE CodigoEmbarcacion = 9101").Rows(0)
         Assert.Equal({"Gaviota", "A DEFINIR-45", "9101", "ALTA"}, barco.ItemArray.Select(Function(v) v.ToString()).ToArray())
+        Consultar("DELETE FROM Embarcaciones WHERE CodigoEmbarcacion = 9101")
     End Sub
 
     <Fact>
@@ -119,6 +120,7 @@ Public Class EmbarcacionesTests
             Assert.Contains("M-77", barco)
             Assert.Contains("Titular Prefectura", barco)
         End Using
+        Consultar("DELETE FROM Embarcaciones WHERE IdEmbarcacion = 9201")
     End Sub
 
 End Class

@@ -39,4 +39,30 @@ Public Class ReservasTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub EnElKioscoUnDNIEscaneadoEncuentraAlSocioGuardaSuCredencialYLaReservaSeRechazaPorLaValidez()
+        ClienteConAccion(740, "Socio Kiosco", 623)
+        Consultar("UPDATE Clientes SET IdentificacionCred = NULL WHERE IdCliente = 740; DELETE FROM BitacoraLecturasDNI WHERE IdCliente = 740")
+        EmbarcacionEnGuarderia(940, "Cormoran")
+        Consultar("DELETE FROM EmbarcacionesClientes WHERE IdEmbarcacion = 940; INSERT INTO EmbarcacionesClientes (IdEmbarcacion, IdCliente, Tipo, ResponsableCargos, Activo) VALUES (940, 740, 'T', 1, 1)")
+        ' The reader types the card's "@" separators as double quotes.
+        Dim codigo As String = String.Join(Chr(34), {"00512345678", "SOCIO", "KIOSCO", "M", "30000740", "A", "01/01/1980", "01/01/2015", "200"})
+        Using mensajes As New Mensajes(), seleccion = Abrir(Of ReservasDeBotadoSeleccion)("ReservasDeBotadoSeleccion")
+            AlAbrir(Of ReservasDeBotadoTactil)(Sub(kiosco)
+                                                   Dim documento = Ctl(Of Brivitia.Controles.Buscador)(kiosco, "bscNroDocCliente")
+                                                   documento.Text = codigo
+                                                   documento.PresionarBoton()
+                                                   Ctl(Of ComboBox)(kiosco, "cmbEmbarcaciones").SelectedIndex = 0
+                                                   Ctl(Of ComboBox)(kiosco, "cmbCantidadPasajeros").SelectedIndex = 1
+                                                   Ctl(Of ComboBox)(kiosco, "cmbDestinos").SelectedIndex = 0
+                                                   Ctl(Of Button)(kiosco, "btnGrabar").PerformClick()
+                                               End Sub)
+            Ctl(Of Button)(seleccion, "btnIngresoConDNI").PerformClick()
+            Assert.Contains(mensajes.Textos, Function(t) t.StartsWith("La Fecha es Mayor a la Validez del Sistema"))
+        End Using
+        Assert.Equal("00512345678", Consultar("SELECT IdentificacionCred FROM Clientes WHERE IdCliente = 740").Rows(0)(0).ToString())
+        Assert.Equal(1, Consultar("SELECT IdCliente FROM BitacoraLecturasDNI WHERE IdCliente = 740 AND LecturaExitosa = 1").Rows.Count)
+        Assert.Equal(0, Consultar("SELECT IdReserva FROM Reservas WHERE IdEmbarcacion = 940").Rows.Count)
+    End Sub
+
 End Class
