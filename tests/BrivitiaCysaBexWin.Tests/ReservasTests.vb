@@ -65,4 +65,30 @@ Public Class ReservasTests
         Assert.Equal(0, Consultar("SELECT IdReserva FROM Reservas WHERE IdEmbarcacion = 940").Rows.Count)
     End Sub
 
+    <Fact>
+    Public Sub UnaReservaExpressSeGrabaParaLaEmbarcacionYSuUnicoTitular()
+        ClienteConAccion(750, "Socio Express", 625)
+        ' The member is also the helmsman, with a licence in force.
+        Consultar("DELETE FROM TiposTimoneles WHERE IdTipoTimonel = 1; INSERT INTO TiposTimoneles (IdTipoTimonel, NombreTipoTimonel) VALUES (1, 'Timonel')")
+        Consultar("UPDATE Clientes SET IdTipoTimonel = 1, NumeroCarnetTimonel = 'T-750', FechaVtoCarnet = '" & Date.Today.AddYears(1).ToString("yyyy-MM-dd") & "' WHERE IdCliente = 750")
+        EmbarcacionEnGuarderia(950, "Petrel Express")
+        Consultar("DELETE FROM EmbarcacionesClientes WHERE IdEmbarcacion = 950; INSERT INTO EmbarcacionesClientes (IdEmbarcacion, IdCliente, Tipo, ResponsableCargos, Activo) VALUES (950, 750, 'T', 1, 1); DELETE FROM Reservas WHERE IdEmbarcacion = 950")
+        Using mensajes As New Mensajes(), express = Abrir(Of ReservasDeBotadoExpress)("ReservasDeBotadoExpress")
+            Dim embarcacion = Ctl(Of Brivitia.Controles.Buscador2)(express, "bscCodigoEmbarcacion")
+            embarcacion.Text = "950"
+            embarcacion.PresionarBoton()
+            Assert.Equal("Socio Express", Ctl(Of Control)(express, "bscNombreCliente").Text)
+            Dim timonel = Ctl(Of Brivitia.Controles.Buscador2)(express, "bscCodigoTimonel")
+            timonel.Text = "750"
+            timonel.PresionarBoton()
+            Ctl(Of ComboBox)(express, "cmbDestinos").SelectedIndex = 0
+            Dim impreso As String = Nothing
+            AlAbrir(Of BotadosPendientes)(Sub(pendientes) AlAbrir(Of Brivitia.Win.VisorReportes)(Sub(visor) impreso = visor.Text))
+            Ctl(Of Button)(express, "btnGrabar").PerformClick()
+            Assert.Equal("Reserva Botado", impreso)
+        End Using
+        Dim reserva = Consultar("SELECT IdCliente, Estado FROM Reservas WHERE IdEmbarcacion = 950").Rows(0)
+        Assert.Equal({"750", "ACTIVA"}, reserva.ItemArray.Select(Function(v) v.ToString()).ToArray())
+    End Sub
+
 End Class
