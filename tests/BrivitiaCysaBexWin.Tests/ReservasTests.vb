@@ -10,9 +10,7 @@ Public Class ReservasTests
 
     <Fact>
     Public Sub UnaReservaDeBotadoSinValidezDelSistemaSeRechaza()
-        ClienteConAccion(720, "Socio Reserva", 613)
-        EmbarcacionEnGuarderia(930, "Albatros")
-        Consultar("DELETE FROM EmbarcacionesClientes WHERE IdEmbarcacion = 930; INSERT INTO EmbarcacionesClientes (IdEmbarcacion, IdCliente, Tipo, ResponsableCargos, Activo) VALUES (930, 720, 'T', 1, 1)")
+        SocioConEmbarcacion(720, "Socio Reserva", 613, 930, "Albatros")
         Using mensajes As New Mensajes(), reservas = Abrir(Of ReservasDeBotado)("ReservasDeBotado")
             Dim cliente = Ctl(Of Brivitia.Controles.Buscador2)(reservas, "bscCodigoCliente")
             cliente.Text = "720"
@@ -41,10 +39,8 @@ Public Class ReservasTests
 
     <Fact>
     Public Sub EnElKioscoUnDNIEscaneadoEncuentraAlSocioGuardaSuCredencialYLaReservaSeRechazaPorLaValidez()
-        ClienteConAccion(740, "Socio Kiosco", 623)
+        SocioConEmbarcacion(740, "Socio Kiosco", 623, 940, "Cormoran")
         Consultar("UPDATE Clientes SET IdentificacionCred = NULL WHERE IdCliente = 740; DELETE FROM BitacoraLecturasDNI WHERE IdCliente = 740")
-        EmbarcacionEnGuarderia(940, "Cormoran")
-        Consultar("DELETE FROM EmbarcacionesClientes WHERE IdEmbarcacion = 940; INSERT INTO EmbarcacionesClientes (IdEmbarcacion, IdCliente, Tipo, ResponsableCargos, Activo) VALUES (940, 740, 'T', 1, 1)")
         ' The reader types the card's "@" separators as double quotes.
         Dim codigo As String = String.Join(Chr(34), {"00512345678", "SOCIO", "KIOSCO", "M", "30000740", "A", "01/01/1980", "01/01/2015", "200"})
         Using mensajes As New Mensajes(), seleccion = Abrir(Of ReservasDeBotadoSeleccion)("ReservasDeBotadoSeleccion")
@@ -67,12 +63,11 @@ Public Class ReservasTests
 
     <Fact>
     Public Sub UnaReservaExpressSeGrabaParaLaEmbarcacionYSuUnicoTitular()
-        ClienteConAccion(750, "Socio Express", 625)
+        SocioConEmbarcacion(750, "Socio Express", 625, 950, "Petrel Express")
         ' The member is also the helmsman, with a licence in force.
         Consultar("DELETE FROM TiposTimoneles WHERE IdTipoTimonel = 1; INSERT INTO TiposTimoneles (IdTipoTimonel, NombreTipoTimonel) VALUES (1, 'Timonel')")
         Consultar("UPDATE Clientes SET IdTipoTimonel = 1, NumeroCarnetTimonel = 'T-750', FechaVtoCarnet = '" & Date.Today.AddYears(1).ToString("yyyy-MM-dd") & "' WHERE IdCliente = 750")
-        EmbarcacionEnGuarderia(950, "Petrel Express")
-        Consultar("DELETE FROM EmbarcacionesClientes WHERE IdEmbarcacion = 950; INSERT INTO EmbarcacionesClientes (IdEmbarcacion, IdCliente, Tipo, ResponsableCargos, Activo) VALUES (950, 750, 'T', 1, 1); DELETE FROM Reservas WHERE IdEmbarcacion = 950")
+        Consultar("DELETE FROM Reservas WHERE IdEmbarcacion = 950")
         Using mensajes As New Mensajes(), express = Abrir(Of ReservasDeBotadoExpress)("ReservasDeBotadoExpress")
             Dim embarcacion = Ctl(Of Brivitia.Controles.Buscador2)(express, "bscCodigoEmbarcacion")
             embarcacion.Text = "950"
@@ -89,6 +84,13 @@ Public Class ReservasTests
         End Using
         Dim reserva = Consultar("SELECT IdCliente, Estado FROM Reservas WHERE IdEmbarcacion = 950").Rows(0)
         Assert.Equal({"750", "ACTIVA"}, reserva.ItemArray.Select(Function(v) v.ToString()).ToArray())
+    End Sub
+
+    ''' <summary>A member with a share, holder of a boat in storage that he is responsible for.</summary>
+    Private Shared Sub SocioConEmbarcacion(ByVal idCliente As Long, ByVal nombre As String, ByVal idAccion As Long, ByVal idEmbarcacion As Long, ByVal nombreEmbarcacion As String)
+        ClienteConAccion(idCliente, nombre, idAccion)
+        EmbarcacionEnGuarderia(idEmbarcacion, nombreEmbarcacion)
+        Consultar("DELETE FROM EmbarcacionesClientes WHERE IdEmbarcacion = " & idEmbarcacion & "; INSERT INTO EmbarcacionesClientes (IdEmbarcacion, IdCliente, Tipo, ResponsableCargos, Activo) VALUES (" & idEmbarcacion & ", " & idCliente & ", 'T', 1, 1)")
     End Sub
 
 End Class
