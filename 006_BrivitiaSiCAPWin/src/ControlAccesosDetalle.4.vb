@@ -18,7 +18,7 @@ Partial Class ControlAccesosDetalle
         End Try
     End Sub
 
-    Private Sub bscPropietarioCodigo_BuscadorSeleccion(ByVal sender As Object, ByVal e As Brivitia.Controles.BuscadorEventArgs) Handles bscPropietarioCodigo.BuscadorSeleccion
+    Private Sub bscPropietarioCodigo_BuscadorSeleccion(ByVal sender As Object, ByVal e As Brivitia.Controles.BuscadorEventArgs) Handles bscPropietarioCodigo.BuscadorSeleccion, bscPropietarioCliente.BuscadorSeleccion, bscPropietarioNroDoc.BuscadorSeleccion
         Try
             If e.FilaDevuelta IsNot Nothing Then CargarDatosCliente(e.FilaDevuelta)
         Catch ex As Exception
@@ -35,26 +35,10 @@ Partial Class ControlAccesosDetalle
         End Try
     End Sub
 
-    Private Sub bscPropietarioCliente_BuscadorSeleccion(ByVal sender As Object, ByVal e As Brivitia.Controles.BuscadorEventArgs) Handles bscPropietarioCliente.BuscadorSeleccion
-        Try
-            If e.FilaDevuelta IsNot Nothing Then CargarDatosCliente(e.FilaDevuelta)
-        Catch ex As Exception
-            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End Try
-    End Sub
-
     Private Sub bscPropietarioNroDoc_BuscadorClick() Handles bscPropietarioNroDoc.BuscadorClick
         Try
             _PublicosBrivitia.PreparaGrillaClientes(bscPropietarioNroDoc)
             bscPropietarioNroDoc.Datos = New Brivitia.Reglas.Clientes().GetFiltradoPorTipoYNroDocumento(cmbPropietarioTipoDoc.Text, If(IsNumeric(bscPropietarioNroDoc.Text), Long.Parse(bscPropietarioNroDoc.Text), 0))
-        Catch ex As Exception
-            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End Try
-    End Sub
-
-    Private Sub bscPropietarioNroDoc_BuscadorSeleccion(ByVal sender As Object, ByVal e As Brivitia.Controles.BuscadorEventArgs) Handles bscPropietarioNroDoc.BuscadorSeleccion
-        Try
-            If e.FilaDevuelta IsNot Nothing Then CargarDatosCliente(e.FilaDevuelta)
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
@@ -69,7 +53,7 @@ Partial Class ControlAccesosDetalle
         End Try
     End Sub
 
-    Private Sub bscCodigoAutorizante_BuscadorSeleccion(ByVal sender As Object, ByVal e As Brivitia.Controles.BuscadorEventArgs) Handles bscCodigoAutorizante.BuscadorSeleccion
+    Private Sub bscCodigoAutorizante_BuscadorSeleccion(ByVal sender As Object, ByVal e As Brivitia.Controles.BuscadorEventArgs) Handles bscCodigoAutorizante.BuscadorSeleccion, bscNombreAutorizante.BuscadorSeleccion
         Try
             If e.FilaDevuelta IsNot Nothing Then CargarDatosAutorizante(e.FilaDevuelta)
         Catch ex As Exception
@@ -86,14 +70,6 @@ Partial Class ControlAccesosDetalle
         End Try
     End Sub
 
-    Private Sub bscNombreAutorizante_BuscadorSeleccion(ByVal sender As Object, ByVal e As Brivitia.Controles.BuscadorEventArgs) Handles bscNombreAutorizante.BuscadorSeleccion
-        Try
-            If e.FilaDevuelta IsNot Nothing Then CargarDatosAutorizante(e.FilaDevuelta)
-        Catch ex As Exception
-            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End Try
-    End Sub
-
     Private Sub bscNroDocEntrevistante_BuscadorClick() Handles bscNroDocEntrevistante.BuscadorClick
         Try
             _publicos.PreparaGrillaVisitantes(bscNroDocEntrevistante)
@@ -104,7 +80,7 @@ Partial Class ControlAccesosDetalle
         End Try
     End Sub
 
-    Private Sub bscNroDocEntrevistante_BuscadorSeleccion(ByVal sender As Object, ByVal e As Brivitia.Controles.BuscadorEventArgs) Handles bscNroDocEntrevistante.BuscadorSeleccion
+    Private Sub bscNroDocEntrevistante_BuscadorSeleccion(ByVal sender As Object, ByVal e As Brivitia.Controles.BuscadorEventArgs) Handles bscNroDocEntrevistante.BuscadorSeleccion, bscNombreEntrevistante.BuscadorSeleccion
         Try
             If e.FilaDevuelta IsNot Nothing Then CargarDatosEntrevistante(e.FilaDevuelta)
         Catch ex As Exception
@@ -116,14 +92,6 @@ Partial Class ControlAccesosDetalle
         Try
             _publicos.PreparaGrillaVisitantes(bscNombreEntrevistante)
             bscNombreEntrevistante.Datos = New Reglas.Visitantes().GetPorNombre(bscNombreEntrevistante.Text.Trim)
-        Catch ex As Exception
-            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End Try
-    End Sub
-
-    Private Sub bscNombreEntrevistante_BuscadorSeleccion(ByVal sender As Object, ByVal e As Brivitia.Controles.BuscadorEventArgs) Handles bscNombreEntrevistante.BuscadorSeleccion
-        Try
-            If e.FilaDevuelta IsNot Nothing Then CargarDatosEntrevistante(e.FilaDevuelta)
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
