@@ -115,6 +115,8 @@ CREATE TABLE CRMNovedades (IdTipoNovedad varchar(20) NOT NULL, IdNovedad bigint 
   Fecha datetime NULL, IdEstadoNovedad int NULL, FechaEstadoNovedad datetime NULL, Interlocutor varchar(100) NULL, IdCliente bigint NULL, IdEmbarcacion bigint NULL);
 CREATE TABLE CRMNovedadesSeguimiento (IdTipoNovedad varchar(20) NOT NULL, IdNovedad bigint NOT NULL, FechaSeguimiento datetime NOT NULL, Comentario varchar(2000) NULL,
   Interlocutor varchar(100) NULL, EsComentarioPrivado bit NOT NULL DEFAULT 0, IdEstadoNovedad int NULL, Usuario varchar(50) NULL);
+CREATE TABLE CRMTiposNovedades (IdTipoNovedad varchar(20) NOT NULL PRIMARY KEY, NombreTipoNovedad varchar(100) NOT NULL);
+CREATE TABLE CRMTiposNovedadesDinamicos (IdTipoNovedad varchar(20) NOT NULL, IdNombreDinamico varchar(50) NOT NULL);
 CREATE TABLE Numeradores (IdNumerador varchar(30) NOT NULL PRIMARY KEY, Numero bigint NOT NULL, Descripcion varchar(100) NULL);
 CREATE TABLE MovimientosServicios (IdMovimientoServicio int NOT NULL PRIMARY KEY, Fecha datetime NOT NULL, IdEmbarcacion bigint NOT NULL, ImporteTotal decimal(18,2) NOT NULL, IdUsuario varchar(50) NULL, PeriodoLiquidacion int NULL);
 CREATE TABLE MovimientosServiciosDetalles (IdMovimientoServicio int NOT NULL, Item int NOT NULL, IdServicio int NOT NULL, Cantidad decimal(18,2) NOT NULL, Precio decimal(18,2) NOT NULL, ImporteTotal decimal(18,2) NOT NULL);

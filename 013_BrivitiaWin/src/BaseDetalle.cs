@@ -454,6 +454,22 @@ namespace Brivitia.Win
         }
 
         /// <summary>
+        /// Adds a text box bound to the entity's property at height y, with its label on the left.
+        /// </summary>
+        protected Brivitia.Controles.TextBox CajaConEtiqueta(string nombre, string propiedad, string etiqueta, int y, int ancho)
+        {
+            var caja = new Brivitia.Controles.TextBox();
+            caja.Name = nombre;
+            caja.Location = new System.Drawing.Point(90, y);
+            caja.Size = new System.Drawing.Size(ancho, 20);
+            caja.BindearPropiedadControl = "Text";
+            caja.BindearPropiedadEntidad = propiedad;
+            this.Controls.Add(caja);
+            this.Controls.Add(new System.Windows.Forms.Label { Text = etiqueta, AutoSize = true, Location = new System.Drawing.Point(12, y + 3) });
+            return caja;
+        }
+
+        /// <summary>
         /// Lets Enter move the focus to the next control; call it from a KeyDown handler.
         /// </summary>
         protected void PresionarTab(KeyEventArgs e)

@@ -26,6 +26,13 @@ Public Class CRMNovedades
         Return ConsultarConParametros(_da, stb.ToString(), "@IdTipoNovedad", idTipoNovedad, "@IdNovedad", idNovedad)
     End Function
 
+    Public Function CRMNovedades_G1(ByVal idEmpresa As Integer, ByVal idSucursal As Integer, ByVal idNovedad As Long, ByVal numeroNovedad As Long) As DataTable
+        Dim stb As New StringBuilder()
+        SelectTexto(stb, False)
+        stb.AppendLine(" WHERE N.IdEmpresa = @IdEmpresa AND N.IdSucursal = @IdSucursal AND N.IdNovedad = @IdNovedad AND N.NumeroNovedad = @NumeroNovedad")
+        Return ConsultarConParametros(_da, stb.ToString(), "@IdEmpresa", idEmpresa, "@IdSucursal", idSucursal, "@IdNovedad", idNovedad, "@NumeroNovedad", numeroNovedad)
+    End Function
+
     Public Sub CRMNovedades_I(ByVal en As Brivitia.Entidades.CRMNovedad)
         EjecutarConParametros(_da, "INSERT INTO CRMNovedades (IdTipoNovedad, IdNovedad, NumeroNovedad, IdEmpresa, IdSucursal, Descripcion, Fecha, IdEstadoNovedad, FechaEstadoNovedad, Interlocutor, IdCliente)" &
                               " VALUES (@IdTipoNovedad, @IdNovedad, @NumeroNovedad, @IdEmpresa, @IdSucursal, @Descripcion, @Fecha, @IdEstadoNovedad, @FechaEstadoNovedad, @Interlocutor, @IdCliente)",

@@ -43,6 +43,12 @@ Public Class CRMNovedades
         Return EjecutaConConexion(Function() _GetUno(idTipoNovedad, idNovedad))
     End Function
 
+    ''' <summary>The novelty of the company and branch by its id and number, as a list row names it.</summary>
+    Public Function GetUno(ByVal idEmpresa As Integer, ByVal idSucursal As Integer, ByVal idNovedad As Long, ByVal numeroNovedad As Long) As CRMNovedad
+        Return EjecutaConConexion(Function() CargaEntidad(Of CRMNovedad)(GetSqlServer().CRMNovedades_G1(idEmpresa, idSucursal, idNovedad, numeroNovedad), AddressOf CargarUno, AddressOf GetNewEntity,
+                                                                        AccionesSiNoExisteRegistro.Excepcion, Function() "No existe la novedad " & numeroNovedad.ToString()))
+    End Function
+
     Private Function _GetUno(ByVal idTipoNovedad As String, ByVal idNovedad As Long) As CRMNovedad
         Return CargaEntidad(Of CRMNovedad)(GetSqlServer().CRMNovedades_G1(idTipoNovedad, idNovedad), AddressOf CargarUno, AddressOf GetNewEntity,
                                            AccionesSiNoExisteRegistro.Excepcion, Function() "No existe la novedad " & idTipoNovedad & " " & idNovedad.ToString())

@@ -7,9 +7,9 @@ namespace Brivitia.Win.Ayudante
     /// Column layout helpers for the grids: each call places one column at the running position and
     /// moves the position on.
     /// </summary>
-    public class Grilla
+    public static class Grilla
     {
-        public static UltraGridColumn FormatearColumna(UltraGridColumn columna, string titulo, ref int posicion, int ancho,
+        public static UltraGridColumn FormatearColumna(this UltraGridColumn columna, string titulo, ref int posicion, int ancho,
             HAlign alineacion = HAlign.Default, bool oculto = false, string formato = "", string mascara = "",
             Activation activacion = Activation.AllowEdit, string textoNulo = "")
         {
