@@ -515,7 +515,7 @@ Public Class Buscador
         'PONGO EL ANCHO DE LAS COLUMNAS
         If Not _columnasAncho Is Nothing Then
             For i As Integer = 0 To _columnasAncho.Length - 1
-                grid.Columns(i).Width = _columnasAncho(i)
+                grid.Columns(i).Width = Math.Max(_columnasAncho(i), grid.Columns(i).MinimumWidth)
             Next
         End If
 
