@@ -91,7 +91,8 @@ CREATE TABLE CajasNombres (IdCaja int NOT NULL PRIMARY KEY, NombreCaja varchar(1
 CREATE TABLE VentasNumeros (IdSucursal int NOT NULL, IdTipoComprobante varchar(10) NOT NULL, LetraFiscal varchar(1) NOT NULL, CentroEmisor smallint NOT NULL, Numero bigint NOT NULL, Fecha datetime NULL);
 CREATE TABLE Ventas (IdSucursal int NOT NULL, IdTipoComprobante varchar(10) NOT NULL, LetraComprobante varchar(1) NOT NULL, CentroEmisor smallint NOT NULL, NumeroComprobante bigint NOT NULL,
   Fecha datetime NOT NULL, IdCliente bigint NOT NULL, ImporteTotal decimal(18,2) NOT NULL, Periodo int NULL, Observacion varchar(500) NULL, Usuario varchar(50) NULL, Anulado bit NOT NULL DEFAULT 0,
-  IdEmbarcacion bigint NULL, CodigoEmbarcacion bigint NULL, NombreEmbarcacion varchar(100) NULL, IdCategoriaEmbarcacion int NULL, NombreCategoriaEmbarcacion varchar(100) NULL);
+  IdEmbarcacion bigint NULL, CodigoEmbarcacion bigint NULL, NombreEmbarcacion varchar(100) NULL, IdCategoriaEmbarcacion int NULL, NombreCategoriaEmbarcacion varchar(100) NULL,
+  IdFormasPago int NULL, IdVendedor int NULL);
 CREATE TABLE VentasProductos (IdSucursal int NOT NULL, IdTipoComprobante varchar(10) NOT NULL, LetraComprobante varchar(1) NOT NULL, CentroEmisor smallint NOT NULL, NumeroComprobante bigint NOT NULL,
   Orden int NOT NULL, IdProducto varchar(40) NOT NULL, NombreProducto varchar(200) NULL, Cantidad decimal(18,2) NOT NULL, Precio decimal(18,2) NOT NULL, Alicuota decimal(10,2) NOT NULL);
 CREATE TABLE VentasObservaciones (IdSucursal int NOT NULL, IdTipoComprobante varchar(10) NOT NULL, LetraComprobante varchar(1) NOT NULL, CentroEmisor smallint NOT NULL, NumeroComprobante bigint NOT NULL,
@@ -128,6 +129,10 @@ CREATE TABLE ComprasProductos (IdSucursal int NOT NULL, IdTipoComprobante varcha
   MontoSaldo decimal(18,2) NOT NULL DEFAULT 0, PasajeMovimiento bit NOT NULL DEFAULT 0);
 CREATE TABLE ComprasDistribucionExpensas (IdSucursal int NOT NULL, IdTipoComprobante varchar(10) NOT NULL, Letra varchar(1) NOT NULL, CentroEmisor int NOT NULL,
   NumeroComprobante bigint NOT NULL, IdProveedor bigint NOT NULL, IdAreaComun varchar(200) NOT NULL, Importe decimal(18,2) NOT NULL);
+-- How a purchase is shared out over the groups of racks (the owners' earnings deduct each group's part; the purchases' entry,
+-- which is not in this repository, writes it, as it writes ComprasDistribucionExpensas).
+CREATE TABLE ComprasDistribucionPorGrupo (IdSucursal int NOT NULL, IdTipoComprobante varchar(10) NOT NULL, Letra varchar(1) NOT NULL, CentroEmisor int NOT NULL,
+  NumeroComprobante bigint NOT NULL, IdProveedor bigint NOT NULL, IdGrupoCama int NOT NULL, Importe decimal(18,2) NOT NULL);
 CREATE TABLE ComprasLiquidaciones (IdSucursal int NOT NULL, IdTipoComprobante varchar(10) NOT NULL, Letra varchar(1) NOT NULL, CentroEmisor int NOT NULL, NumeroComprobante bigint NOT NULL,
   IdProveedor bigint NOT NULL, IdConcepto int NOT NULL, Orden bigint NOT NULL, OrdenLiquidacion int NOT NULL, ImporteALiquidar decimal(18,2) NOT NULL, Liquidado bit NOT NULL DEFAULT 0,
   PeriodoLiquidacion int NULL, FechaLiquidacion datetime NULL);
@@ -223,6 +228,8 @@ INSERT INTO Productos (IdProducto, NombreProducto, Alicuota) VALUES ('LIQUIDO', 
 
 -- Parameters the client and boat screens read at load.
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'MODULOCONTABILIDAD', 'Módulo de contabilidad', 'False');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'DIASVALIDEZPRESUPUESTO', 'Días de validez de un presupuesto, que el comprobante impreso muestra', '30');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'PRODUCTOUTILIZACANTIDADESENTERAS', 'Los productos se venden en cantidades enteras (el comprobante impreso las muestra sin decimales)', 'True');
 UPDATE Sucursales SET IdLocalidad = 1 WHERE IdSucursal = 1;
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CODIGOPOSTALCLIENTEDEFAULT', 'Localidad de los clientes nuevos', '1');
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'RESERVASALDOMINIMOSEMAFORO', 'Saldo mínimo de la luz de deuda de las reservas', '50');

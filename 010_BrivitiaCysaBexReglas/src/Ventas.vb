@@ -473,6 +473,43 @@ Public Class Ventas
         End Try
     End Function
 
+    ''' <summary>
+    ''' The sale as GrabarComprobanteAutomatico posted it: the client with its fiscal category, address and town as the
+    ''' invoice took them, the taxes by rate (their net, VAT and gross make the subtotal, taxes and gross amount), the
+    ''' payment form and seller it was posted with, and the printer of its point of sale.
+    ''' </summary>
+    Public Overrides Function GetUna(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String, ByVal centroEmisor As Short, ByVal numero As Long) As Brivitia.Entidades.Venta
+        Return EjecutaConConexion(Function()
+                                      Dim v As Brivitia.Entidades.Venta = MyBase.GetUna(idSucursal, idTipoComprobante, letra, centroEmisor, numero)
+                                      Dim sq As New Brivitia.SqlServer.Ventas(da)
+                                      Dim dr As DataRow = sq.Ventas_G1(idSucursal, idTipoComprobante, letra, centroEmisor, numero).Rows(0)
+                                      v.Cliente = New Clientes(da)._GetUno(v.Cliente.IdCliente).GetEntidadClienteDelSiGA2
+                                      v.CategoriaFiscal = v.Cliente.CategoriaFiscal
+                                      v.Direccion = v.Cliente.Direccion
+                                      v.Localidad = v.Cliente.Localidad
+                                      v.IdLocalidad = v.Cliente.IdLocalidad
+                                      v.Cuit = v.Cliente.Cuit
+                                      v.FormaPago = New Brivitia.Reglas.VentasFormasPago(da)._GetUno(If(IsDBNull(dr("IdFormasPago")), 0, dr("IdFormasPago")))
+                                      v.Vendedor = New Brivitia.Reglas.Empleados(da).GetUno(If(IsDBNull(dr("IdVendedor")), 0, CInt(dr("IdVendedor"))))
+                                      v.Impresora = New Brivitia.Entidades.Impresora With {.IdSucursal = idSucursal, .IdTipoComprobante = idTipoComprobante, .CentroEmisor = centroEmisor}
+                                      v.VentasImpuestos = New List(Of Brivitia.Entidades.VentaImpuesto)
+                                      For Each i As DataRow In sq.VentasImpuestos_G(idSucursal, idTipoComprobante, letra, centroEmisor, numero).Rows
+                                          Dim impuesto As New Brivitia.Entidades.VentaImpuesto With {.Alicuota = CDec(i("Alicuota")), .Bruto = CDec(i("Bruto")), .Neto = CDec(i("Neto")),
+                                                                                                       .Importe = CDec(i("Importe"))}
+                                          impuesto.TipoImpuesto.IdTipoImpuesto = i("IdTipoImpuesto").ToString
+                                          impuesto.Total = impuesto.Neto + impuesto.Importe
+                                          v.VentasImpuestos.Add(impuesto)
+                                          v.ImporteBruto += impuesto.Bruto
+                                          v.Subtotal += impuesto.Neto
+                                          v.TotalImpuestos += impuesto.Importe
+                                      Next
+                                      ' The perceptions are not kept apart from the total, so none is listed.
+                                      v.ImpuestosVarios = New DataTable
+                                      v.ImpuestosVarios.Columns.Add("Importe", GetType(Decimal))
+                                      Return v
+                                  End Function)
+    End Function
+
     Public Function GetTotalPorGrupoComprobante(ByVal idSucursal As Integer, ByVal fechaDesde As DateTime, ByVal fechaHasta As DateTime, ByVal Grupo As String) As Decimal
         Try
             ' Opens and closes the connection unconditionally, without a transaction, even if it

@@ -78,6 +78,10 @@ Public Class VentasSIGA
         With venta
             ActualizarEmbarcacion(.IdSucursal, .IdTipoComprobante, .LetraComprobante, .CentroEmisor, .NumeroComprobante,
                                   .IdEmbarcacion, .CodigoEmbarcacion, .NombreEmbarcacion, .IdCategoriaEmbarcacion, .NombreCategoriaEmbarcacion)
+            Brivitia.SqlServer.EjecutarConParametros(_da, "UPDATE Ventas SET IdFormasPago = @formaPago, IdVendedor = @vendedor WHERE IdSucursal = @sucursal AND IdTipoComprobante = @tipo" &
+                          " AND LetraComprobante = @letra AND CentroEmisor = @centro AND NumeroComprobante = @numero",
+                     "@formaPago", .FormaPago.IdFormasPago, "@vendedor", .Vendedor.IdEmpleado, "@sucursal", .IdSucursal, "@tipo", .IdTipoComprobante,
+                     "@letra", .LetraComprobante, "@centro", .CentroEmisor, "@numero", .NumeroComprobante)
         End With
     End Sub
 

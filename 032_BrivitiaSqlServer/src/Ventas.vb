@@ -66,6 +66,21 @@ Public Class Ventas
         Return Consultar(_da, "SELECT * FROM Ventas" & Condicion, Clave(idSucursal, idTipoComprobante, letra, centroEmisor, numero).ToArray)
     End Function
 
+    ''' <summary>The lines of the document, in their order.</summary>
+    Public Function VentasProductos_G(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String, ByVal centroEmisor As Short, ByVal numero As Long) As DataTable
+        Return Consultar(_da, "SELECT * FROM VentasProductos" & Condicion & " ORDER BY Orden", Clave(idSucursal, idTipoComprobante, letra, centroEmisor, numero).ToArray)
+    End Function
+
+    ''' <summary>The observations of the document, by line.</summary>
+    Public Function VentasObservaciones_G(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String, ByVal centroEmisor As Short, ByVal numero As Long) As DataTable
+        Return Consultar(_da, "SELECT * FROM VentasObservaciones" & Condicion & " ORDER BY Linea", Clave(idSucursal, idTipoComprobante, letra, centroEmisor, numero).ToArray)
+    End Function
+
+    ''' <summary>The taxes of the document, one row per tax and rate.</summary>
+    Public Function VentasImpuestos_G(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String, ByVal centroEmisor As Short, ByVal numero As Long) As DataTable
+        Return Consultar(_da, "SELECT * FROM VentasImpuestos" & Condicion, Clave(idSucursal, idTipoComprobante, letra, centroEmisor, numero).ToArray)
+    End Function
+
     Public Function Existe(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String, ByVal centroEmisor As Short, ByVal numero As Long) As Boolean
         Return Ventas_G1(idSucursal, idTipoComprobante, letra, centroEmisor, numero).Rows.Count > 0
     End Function

@@ -59,9 +59,14 @@ Public Class Ventas
         Return v
     End Function
 
-    ''' <summary>The document, or an error when it does not exist.</summary>
-    Public Function GetUna(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String, ByVal centroEmisor As Short, ByVal numero As Long) As Venta
-        Return EjecutaConConexion(Function() CargaEntidad(Of Venta)(New Brivitia.SqlServer.Ventas(da).Ventas_G1(idSucursal, idTipoComprobante, letra, centroEmisor, numero),
+    ''' <summary>
+    ''' The document with its lines and observations, or an error when it does not exist. A vertical loads what its
+    ''' sales keep beyond that (client, taxes, payment) in its override.
+    ''' </summary>
+    Public Overridable Function GetUna(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String, ByVal centroEmisor As Short, ByVal numero As Long) As Venta
+        Return EjecutaConConexion(Function()
+                                      Dim sq As New Brivitia.SqlServer.Ventas(da)
+                                      Dim venta As Venta = CargaEntidad(Of Venta)(sq.Ventas_G1(idSucursal, idTipoComprobante, letra, centroEmisor, numero),
                                                     Sub(o, dr)
                                                         o.IdSucursal = CInt(dr(Venta.Columnas.IdSucursal.ToString))
                                                         o.TipoComprobante = New TiposComprobantes(da).GetUno(dr(Venta.Columnas.IdTipoComprobante.ToString).ToString)
@@ -72,8 +77,30 @@ Public Class Ventas
                                                         o.Cliente.IdCliente = CLng(dr(Venta.Columnas.IdCliente.ToString))
                                                         o.ImporteTotal = CDec(dr(Venta.Columnas.ImporteTotal.ToString))
                                                         o.Anulado = CBool(dr(Venta.Columnas.Anulado.ToString))
+                                                        o.Observacion = dr("Observacion").ToString
+                                                        o.Usuario = dr("Usuario").ToString
                                                     End Sub, Function() New Venta, AccionesSiNoExisteRegistro.Excepcion,
-                                                    Function() String.Format("No existe el comprobante {0} {1} {2}-{3}", idTipoComprobante, letra, centroEmisor, numero)))
+                                                    Function() String.Format("No existe el comprobante {0} {1} {2}-{3}", idTipoComprobante, letra, centroEmisor, numero))
+                                      venta.VentasProductos = CargaLista(sq.VentasProductos_G(idSucursal, idTipoComprobante, letra, centroEmisor, numero),
+                                                    Sub(p, dr)
+                                                        p.IdSucursal = venta.IdSucursal
+                                                        p.CentroEmisor = venta.CentroEmisor
+                                                        p.Orden = CInt(dr("Orden"))
+                                                        p.Producto = New Producto With {.IdProducto = dr("IdProducto").ToString, .NombreProducto = dr("NombreProducto").ToString}
+                                                        p.Cantidad = CDec(dr("Cantidad"))
+                                                        p.Precio = CDec(dr("Precio"))
+                                                        p.PrecioNeto = p.Precio
+                                                        p.AlicuotaImpuesto = CDec(dr("Alicuota"))
+                                                        p.ImporteTotal = p.Precio * p.Cantidad
+                                                        p.ImporteTotalNeto = p.ImporteTotal
+                                                    End Sub, Function() New VentaProducto)
+                                      venta.VentasObservaciones = CargaLista(sq.VentasObservaciones_G(idSucursal, idTipoComprobante, letra, centroEmisor, numero),
+                                                    Sub(o, dr)
+                                                        o.Linea = CInt(dr("Linea"))
+                                                        o.Observacion = dr("Observacion").ToString
+                                                    End Sub, Function() New VentaObservacion)
+                                      Return venta
+                                  End Function)
     End Function
 
     ''' <summary>Marks the document as cancelled, under the user set on it.</summary>

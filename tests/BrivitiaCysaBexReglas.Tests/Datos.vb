@@ -57,6 +57,16 @@ Friend Module Datos
         Return titular
     End Function
 
+    ''' <summary>An invoice of charges (FACTCARGOS, payment form 2) of one 1210 expenses line for the client's boat and rack, as the invoicing of charges posts it.</summary>
+    Friend Function NuevaFacturaDeCargos(ByVal cliente As Cliente, ByVal emb As Embarcacion, ByVal cama As Cama) As Brivitia.Entidades.Venta
+        Dim linea As New Brivitia.Entidades.VentaProducto With {.Producto = New Brivitia.Entidades.Producto With {.IdProducto = "EXPENSAS", .NombreProducto = "Expensas", .Alicuota = 21D},
+                                                               .Cantidad = 1D, .PrecioLista = 1210D}
+        Return New Brivitia.CysaBex.Reglas.Ventas().GrabarComprobanteAutomatico(
+            1, "FACTCARGOS", cliente, Today, 1, 2, "Expensas del período", 1, cliente.Categoria,
+            New List(Of Brivitia.Entidades.VentaProducto) From {linea}, New List(Of Brivitia.Entidades.VentaObservacion),
+            Brivitia.Entidades.Entidad.MetodoGrabacion.Automatica, "GenerarFacturasDeCargos", emb, cama)
+    End Function
+
     ''' <summary>The part importe of line 1 (concept idConcepto) of purchase FACTPROV A 1-numero of the supplier, to be passed to a settlement.</summary>
     Friend Function ParteDeCompra(ByVal numero As Long, ByVal idProveedor As Long, ByVal idConcepto As Integer, ByVal importe As Decimal) As ComprasLiquidacion
         Dim parte As New ComprasLiquidacion With {.Sucursal = 1, .TipoComprobante = New Brivitia.Entidades.TipoComprobante With {.IdTipoComprobante = "FACTPROV"}, .Letra = "A",

@@ -15,13 +15,8 @@ Public Class FacturacionTests
         cliente = New Brivitia.CysaBex.Reglas.Clientes().GetUno(cliente.IdCliente)
         Dim emb As Embarcacion = Datos.NuevaEmbarcacion("Facturable", cliente, cama)
         emb.CodigoEmbarcacion = 555
-        Dim linea As New Brivitia.Entidades.VentaProducto With {.Producto = New Brivitia.Entidades.Producto With {.IdProducto = "EXPENSAS", .NombreProducto = "Expensas", .Alicuota = 21D},
-                                                               .Cantidad = 1D, .PrecioLista = 1210D}
 
-        Dim venta As Brivitia.Entidades.Venta = New Brivitia.CysaBex.Reglas.Ventas().GrabarComprobanteAutomatico(
-            1, "FACTCARGOS", cliente, Today, 1, 2, "Expensas del período", 1, cliente.Categoria,
-            New List(Of Brivitia.Entidades.VentaProducto) From {linea}, New List(Of Brivitia.Entidades.VentaObservacion),
-            Brivitia.Entidades.Entidad.MetodoGrabacion.Automatica, "GenerarFacturasDeCargos", emb, cama)
+        Dim venta As Brivitia.Entidades.Venta = Datos.NuevaFacturaDeCargos(cliente, emb, cama)
 
         Dim fila As DataRow = BaseCysaBex.Consultar("SELECT ImporteTotal, IdCliente, CodigoEmbarcacion FROM Ventas WHERE NumeroComprobante = " & venta.NumeroComprobante &
                                                     " AND IdTipoComprobante = 'FACTCARGOS'").Rows(0)
