@@ -154,9 +154,11 @@ Public Class InversionistasTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub LasExpensasDeLaNaveSeMuestranEnElVisorDeReportes()
-        Const periodo As Integer = 203801
+    ''' <summary>
+    ''' A purchase (FACTPROV A 1-numero) of shed 2's maintenance, shared out over the shed's held racks, of which 600 is settled
+    ''' by rack in the period (EliminarLiquidacion of the rules returned undoes it).
+    ''' </summary>
+    Private Shared Function LiquidarCompraDeLaNave2(ByVal numero As Long, ByVal periodo As Integer) As Brivitia.CysaBex.Reglas.ComprasLiquidacion
         If BaseCysaBex.Consultar("SELECT * FROM AreasComunes WHERE IdAreaComun = 'NAVE2'").Rows.Count = 0 Then
             BaseCysaBex.Ejecutar("INSERT INTO Naves (IdNave, CodigoNave, NombreNave) VALUES (2, 'N2', 'Nave 2')")
             BaseCysaBex.Ejecutar("INSERT INTO AreasComunes (IdAreaComun, NombreAreaComun, IdNave, Nave) VALUES ('NAVE2', 'Nave 2', 2, 1)")
@@ -165,17 +167,23 @@ Public Class InversionistasTests
             BaseCysaBex.Ejecutar("INSERT INTO RubrosConceptos (IdRubroConcepto, NombreRubroConcepto) VALUES (1, 'Mantenimiento')")
             BaseCysaBex.Ejecutar("INSERT INTO Conceptos (IdConcepto, IdRubroConcepto, NombreConcepto, GrupoGastos) VALUES (6, 1, 'Pintura', 'A')")
         End If
-        ' A purchase of the shed's maintenance, shared out over its held racks.
-        BaseCysaBex.Ejecutar("INSERT INTO Compras (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, IdProveedor, Fecha, Neto210, ImporteTotal) VALUES (1, 'FACTPROV', 'A', 1, 88, 2, @p0, 900, 1089)", Today)
+        BaseCysaBex.Ejecutar("INSERT INTO Compras (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, IdProveedor, Fecha, Neto210, ImporteTotal) VALUES (1, 'FACTPROV', 'A', 1, @p0, 2, @p1, 900, 1089)", numero, Today)
         BaseCysaBex.Ejecutar("INSERT INTO ComprasProductos (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, IdProveedor, Orden, IdConcepto, Importe, Alicuota," &
-                             " MontoAplicado, MontoSaldo) VALUES (1, 'FACTPROV', 'A', 1, 88, 2, 1, 6, 900, 21, 0, 900)")
+                             " MontoAplicado, MontoSaldo) VALUES (1, 'FACTPROV', 'A', 1, @p0, 2, 1, 6, 900, 21, 0, 900)", numero)
         BaseCysaBex.Ejecutar("INSERT INTO ComprasDistribucionExpensas (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, IdProveedor, IdAreaComun, Importe)" &
-                             " VALUES (1, 'FACTPROV', 'A', 1, 88, 2, 'NAVE2', 900)")
+                             " VALUES (1, 'FACTPROV', 'A', 1, @p0, 2, 'NAVE2', 900)", numero)
+        Dim compras As New Brivitia.CysaBex.Reglas.ComprasLiquidacion()
+        compras.GrabaMovimientosLiquidaciones(New List(Of ComprasLiquidacion) From {Datos.ParteDeCompra(numero, 2, 6, 600D)})
+        compras.GuardarLiquidacion(compras.GetMovimientosLiquidacion(periodo, Nothing), periodo, Nothing)
+        Return compras
+    End Function
+
+    <Fact>
+    Public Sub LasExpensasDeLaNaveSeMuestranEnElVisorDeReportes()
+        Const periodo As Integer = 203801
         Dim cama As Cama = Datos.NuevaCama("N2", 2, 2)
         Dim titular As Cliente = Datos.NuevoTitular("Expensas " & Guid.NewGuid().ToString("N").Substring(0, 6), cama)
-        Dim compras As New Brivitia.CysaBex.Reglas.ComprasLiquidacion()
-        compras.GrabaMovimientosLiquidaciones(New List(Of ComprasLiquidacion) From {Datos.ParteDeCompra(88, 2, 6, 600D)})
-        compras.GuardarLiquidacion(compras.GetMovimientosLiquidacion(periodo, Nothing), periodo, Nothing)
+        Dim compras = LiquidarCompraDeLaNave2(88, periodo)
         Try
             Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("ImpresionDeExpensas")
                 Ctl(Of DateTimePicker)(pantalla, "dtpPeriodo").Value = New Date(2038, 1, 1)
@@ -190,6 +198,37 @@ Public Class InversionistasTests
                 visor.Close()
                 Assert.Single(datos.Select("IdCliente = " & titular.IdCliente))
             End Using
+        Finally
+            compras.EliminarLiquidacion(periodo, Nothing)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LasGananciasDePropietariosListanElCargoDelPropietarioDeLaCamaYSeGeneranDesdeLaPantalla()
+        Const periodo As Integer = 203901
+        If BaseCysaBex.Consultar("SELECT * FROM GruposCamas WHERE IdGrupoCama = 39").Rows.Count = 0 Then
+            BaseCysaBex.Ejecutar("INSERT INTO GruposCamas (IdGrupoCama, NombreGrupoCama) VALUES (39, 'Grupo de propietarios')")
+        End If
+        ' A rack of shed 2 in the group, used in charges, held by its owner, who gets its charge in the settlement of the shed's purchase by rack.
+        Dim cama As Cama = Datos.NuevaCama("GP", 2, 2)
+        cama.SeUtilizaEnCargos = True
+        cama.GrupoCama.IdGrupoCama = 39
+        Call New Brivitia.CysaBex.Cliente.Camas().Actualizar(cama)
+        Dim propietario As Cliente = Datos.NuevoTitular("Propietario " & Guid.NewGuid().ToString("N").Substring(0, 6), cama)
+        Dim compras = LiquidarCompraDeLaNave2(89, periodo)
+        Try
+            Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("GenerarGananciasPropietarios")
+                Ctl(Of DateTimePicker)(pantalla, "dtpPeriodo").Value = New Date(2039, 1, 1)
+                Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+                Dim filas = DirectCast(Ctl(Of UltraGrid)(pantalla, "ugDetalle").DataSource, DataTable).Select("IdCliente = " & propietario.IdCliente)
+                Assert.Equal(cama.CodigoCama, Assert.Single(filas)("CodigoCama").ToString())
+                Assert.Equal("Grupo de propietarios", filas(0)("NombreGrupoCama").ToString())
+
+                Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbGenerarGanancias").PerformClick()
+                Application.DoEvents()
+                Assert.Contains(mensajes.Textos, Function(t) t.Contains("GANANCIAS se Realiz"))
+            End Using
+            Assert.Equal(Today, New Brivitia.CysaBex.Cliente.Liquidaciones().GetUno(periodo).FechaPagoGanancias.Date)
         Finally
             compras.EliminarLiquidacion(periodo, Nothing)
         End Try
