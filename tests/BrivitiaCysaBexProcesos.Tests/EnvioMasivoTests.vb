@@ -10,7 +10,7 @@ Imports Brivitia.CysaBex.Win
 Public Class EnvioMasivoTests
 
     ''' <summary>The address the local server delivers and where its mails land.</summary>
-    Private Shared Function Buzon() As KeyValuePair(Of String, String)
+    Friend Shared Function Buzon() As KeyValuePair(Of String, String)
         Dim postconf = Process.Start(New ProcessStartInfo("postconf", "-h mailbox_transport") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Dim transporte = postconf.StandardOutput.ReadToEnd().Trim()
         postconf.WaitForExit()
@@ -22,13 +22,40 @@ Public Class EnvioMasivoTests
         Return c.Controls.Cast(Of Control)().SelectMany(Function(h) {h}.Concat(Controles(h)))
     End Function
 
-    <Fact>
-    Public Sub ElComandoDelMenuEnviaElAvisoDeUnCarnetPorVencer()
+    ''' <summary>The program's mail parameters set to the local server, from cysabex@localhost, without SSL or authentication.</summary>
+    Friend Shared Sub ServidorLocal()
         BaseProcesos.Parametro("MailServidor", "localhost")
         BaseProcesos.Parametro("MailPuertoSalida", "25")
         BaseProcesos.Parametro("MailDireccion", "cysabex@localhost")
         BaseProcesos.Parametro("MailRequiereSSL", "False")
         BaseProcesos.Parametro("MailRequiereAutenticacion", "False")
+    End Sub
+
+    ''' <summary>The mail from cysabex@localhost that holds texto, once delivered to the mailbox (Nothing after 10 seconds).</summary>
+    Friend Shared Function Recibido(ByVal buzon As String, ByVal texto As String) As String
+        Dim correo As String = Nothing
+        For i As Integer = 1 To 40
+            ' A Maildir's delivered mails are in new and cur; others' mail traffic moves them between the two meanwhile.
+            Dim archivos = If(Directory.Exists(buzon), {"new", "cur"}.SelectMany(Function(d) Directory.GetFiles(Path.Combine(buzon, d))).ToArray(),
+                              If(File.Exists(buzon), {buzon}, New String() {}))
+            For Each archivo In archivos
+                Dim contenido As String
+                Try
+                    contenido = File.ReadAllText(archivo)
+                Catch ex As FileNotFoundException
+                    Continue For
+                End Try
+                If contenido.Contains(texto) Then correo = contenido.Substring(contenido.LastIndexOf("From: cysabex@localhost"))
+            Next
+            If correo IsNot Nothing Then Exit For
+            Threading.Thread.Sleep(250)
+        Next
+        Return correo
+    End Function
+
+    <Fact>
+    Public Sub ElComandoDelMenuEnviaElAvisoDeUnCarnetPorVencer()
+        ServidorLocal()
         Dim destino = Buzon()
         Dim nombre As String = "Aviso " & Guid.NewGuid().ToString("N").Substring(0, 8)
         BaseProcesos.TipoTimonel()
@@ -53,23 +80,7 @@ Public Class EnvioMasivoTests
             Assert.Empty(principal.MdiChildren)
         End Using
 
-        Dim correo As String = Nothing
-        For i As Integer = 1 To 40
-            ' A Maildir's delivered mails are in new and cur; others' mail traffic moves them between the two meanwhile.
-            Dim archivos = If(Directory.Exists(destino.Value), {"new", "cur"}.SelectMany(Function(d) Directory.GetFiles(Path.Combine(destino.Value, d))).ToArray(),
-                              If(File.Exists(destino.Value), {destino.Value}, New String() {}))
-            For Each archivo In archivos
-                Dim texto As String
-                Try
-                    texto = File.ReadAllText(archivo)
-                Catch ex As FileNotFoundException
-                    Continue For
-                End Try
-                If texto.Contains(nombre) Then correo = texto.Substring(texto.LastIndexOf("From: cysabex@localhost"))
-            Next
-            If correo IsNot Nothing Then Exit For
-            Threading.Thread.Sleep(250)
-        Next
+        Dim correo As String = Recibido(destino.Value, nombre)
         Assert.NotNull(correo)
         Assert.Contains(nombre, correo)
         Assert.Contains("Documentaci", correo)

@@ -22,14 +22,18 @@ Public Class ExportarPDFTests
         Assert.Contains("(" & reporte & ")", texto)
     End Sub
 
+    ''' <summary>An invoice of charges to a new holder of a rack and its boat, whose mail address is correo.</summary>
+    Private Shared Function FacturaDeCargos(ByVal correo As String) As Brivitia.Entidades.Venta
+        Dim cama As Cama = Datos.NuevaCama("PDF")
+        Dim cliente As Cliente = New Brivitia.CysaBex.Reglas.Clientes().GetUno(Datos.NuevoTitular("Comprobante PDF", cama, correo).IdCliente)
+        Return Datos.NuevaFacturaDeCargos(cliente, Datos.NuevaEmbarcacion("Exportable", cliente, cama), cama)
+    End Function
+
     <Fact>
     Public Sub ElComprobanteDeUnaVentaSeExportaAPdfDesdeLaVentaGrabada()
         Dim carpetaPdf As String = Carpeta()
         BaseProcesos.Parametro(Parametro.Parametros.RutaComprobantesElectronicos.ToString(), carpetaPdf)
-        Dim cama As Cama = Datos.NuevaCama("PDF")
-        Dim cliente As Cliente = New Brivitia.CysaBex.Reglas.Clientes().GetUno(Datos.NuevoTitular("Comprobante PDF", cama).IdCliente)
-        Dim emb As Embarcacion = Datos.NuevaEmbarcacion("Exportable", cliente, cama)
-        Dim venta As Brivitia.Entidades.Venta = Datos.NuevaFacturaDeCargos(cliente, emb, cama)
+        Dim venta As Brivitia.Entidades.Venta = FacturaDeCargos(String.Empty)
 
         ExportarPDF.ArmarDocumento(venta, "Su factura", "Adjuntamos su factura.")
 
@@ -37,10 +41,31 @@ Public Class ExportarPDFTests
         EsPdfDe(archivo, "Brivitia.Win.Comprobante.rdlc")
         ' The sale reloaded for it carries what the voucher prints: the client, the line, the taxes and the payment form.
         Dim grabada = New Brivitia.CysaBex.Reglas.Ventas().GetUna(venta.IdSucursal, "FACTCARGOS", venta.LetraComprobante, venta.CentroEmisor, venta.NumeroComprobante)
-        Assert.Equal(cliente.NombreCliente, grabada.Cliente.NombreCliente)
+        Assert.Equal("Comprobante PDF", grabada.Cliente.NombreCliente)
         Assert.Equal("Expensas", grabada.VentasProductos.Single().Producto.NombreProducto)
         Assert.Equal(grabada.ImporteTotal, grabada.Subtotal + grabada.TotalImpuestos)
         Assert.Equal(2, grabada.FormaPago.IdFormasPago)
+    End Sub
+
+    <Fact>
+    Public Sub ElComprobanteSeEnviaPorCorreoAlClienteConElPdfAdjunto()
+        Dim carpetaPdf As String = Carpeta()
+        BaseProcesos.Parametro(Parametro.Parametros.RutaComprobantesElectronicos.ToString(), carpetaPdf)
+        EnvioMasivoTests.ServidorLocal()
+        Dim destino = EnvioMasivoTests.Buzon()
+        Dim venta As Brivitia.Entidades.Venta = FacturaDeCargos(destino.Key)
+        Dim asunto As String = "Factura " & Guid.NewGuid().ToString("N").Substring(0, 8)
+        BaseProcesos.Parametro("EnviaMailComprobanteElectronico", "True")
+        Try
+            ExportarPDF.ArmarDocumento(venta, asunto, "Adjuntamos su factura.")
+        Finally
+            BaseProcesos.Parametro("EnviaMailComprobanteElectronico", "False")
+        End Try
+
+        Dim archivo As String = Path.GetFileName(Directory.GetFiles(carpetaPdf).Single())
+        Dim correo As String = EnvioMasivoTests.Recibido(destino.Value, asunto)
+        Assert.NotNull(correo)
+        Assert.Contains(archivo, correo)
     End Sub
 
     <Fact>

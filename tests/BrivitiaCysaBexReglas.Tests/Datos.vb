@@ -49,9 +49,10 @@ Friend Module Datos
         Return e
     End Function
 
-    ''' <summary>A new client, holder with charges of the rack, saved as the client screen saves it.</summary>
-    Friend Function NuevoTitular(ByVal nombre As String, ByVal cama As Cama) As Cliente
+    ''' <summary>A new client (mail address correo), holder with charges of the rack, saved as the client screen saves it.</summary>
+    Friend Function NuevoTitular(ByVal nombre As String, ByVal cama As Cama, Optional ByVal correo As String = "") As Cliente
         Dim titular As Cliente = NuevoCliente(nombre)
+        titular.CorreoElectronico = correo
         titular.Camas.Add(New CamaCliente With {.IdCama = cama.IdCama, .Tipo = CamaCliente.TipoCliente.TITULAR.ToString, .Cargos = True})
         Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(titular)
         Return titular
