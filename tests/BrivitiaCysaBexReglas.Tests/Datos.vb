@@ -49,12 +49,23 @@ Friend Module Datos
         Return e
     End Function
 
-    ''' <summary>A new client, holder with charges of the rack, saved as the client screen saves it.</summary>
-    Friend Function NuevoTitular(ByVal nombre As String, ByVal cama As Cama) As Cliente
+    ''' <summary>A new client (mail address correo), holder with charges of the rack, saved as the client screen saves it.</summary>
+    Friend Function NuevoTitular(ByVal nombre As String, ByVal cama As Cama, Optional ByVal correo As String = "") As Cliente
         Dim titular As Cliente = NuevoCliente(nombre)
+        titular.CorreoElectronico = correo
         titular.Camas.Add(New CamaCliente With {.IdCama = cama.IdCama, .Tipo = CamaCliente.TipoCliente.TITULAR.ToString, .Cargos = True})
         Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(titular)
         Return titular
+    End Function
+
+    ''' <summary>An invoice of charges (FACTCARGOS, payment form 2) of one 1210 expenses line for the client's boat and rack, as the invoicing of charges posts it.</summary>
+    Friend Function NuevaFacturaDeCargos(ByVal cliente As Cliente, ByVal emb As Embarcacion, ByVal cama As Cama) As Brivitia.Entidades.Venta
+        Dim linea As New Brivitia.Entidades.VentaProducto With {.Producto = New Brivitia.Entidades.Producto With {.IdProducto = "EXPENSAS", .NombreProducto = "Expensas", .Alicuota = 21D},
+                                                               .Cantidad = 1D, .PrecioLista = 1210D}
+        Return New Brivitia.CysaBex.Reglas.Ventas().GrabarComprobanteAutomatico(
+            1, "FACTCARGOS", cliente, Today, 1, 2, "Expensas del período", 1, cliente.Categoria,
+            New List(Of Brivitia.Entidades.VentaProducto) From {linea}, New List(Of Brivitia.Entidades.VentaObservacion),
+            Brivitia.Entidades.Entidad.MetodoGrabacion.Automatica, "GenerarFacturasDeCargos", emb, cama)
     End Function
 
     ''' <summary>The part importe of line 1 (concept idConcepto) of purchase FACTPROV A 1-numero of the supplier, to be passed to a settlement.</summary>
