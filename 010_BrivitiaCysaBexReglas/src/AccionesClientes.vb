@@ -195,11 +195,11 @@ Public Class AccionesClientes
             ' value not listed, the string stays empty.
             Dim tipoStr As String = String.Empty
             If tipo.HasValue Then
-                If tipo.Value = CysaBex.Entidades.Liquidacion.TipoLiquidacion.Admision Then
+                If tipo.Value = CysaBex.Entidades.Liquidacion.TipoLiquidacion.Alquiler Then
                     tipoStr = "'A'"
-                ElseIf tipo.Value = CysaBex.Entidades.Liquidacion.TipoLiquidacion.Egreso Then
+                ElseIf tipo.Value = CysaBex.Entidades.Liquidacion.TipoLiquidacion.Expensas Then
                     tipoStr = "'E'"
-                ElseIf tipo.Value = CysaBex.Entidades.Liquidacion.TipoLiquidacion.Ulterior Then
+                ElseIf tipo.Value = CysaBex.Entidades.Liquidacion.TipoLiquidacion.Unificada Then
                     tipoStr = "'U'"
                 End If
             End If

@@ -274,11 +274,11 @@ Public Class Categorias
             Dim rLiquidaciones = New SqlServer.LiquidacionesTablas(da)
             Dim tipoCondicion As String = String.Empty
             If tipo.HasValue Then
-                If tipo.Value = Entidades.Liquidacion.TipoLiquidacion.Agrupados Then
+                If tipo.Value = Entidades.Liquidacion.TipoLiquidacion.Alquiler Then
                     tipoCondicion = "'A'"
-                ElseIf tipo.Value = Entidades.Liquidacion.TipoLiquidacion.Enseñanza Then
+                ElseIf tipo.Value = Entidades.Liquidacion.TipoLiquidacion.Expensas Then
                     tipoCondicion = "'E'"
-                ElseIf tipo.Value = Entidades.Liquidacion.TipoLiquidacion.Universitaria Then
+                ElseIf tipo.Value = Entidades.Liquidacion.TipoLiquidacion.Unificada Then
                     tipoCondicion = "'U'"
                 End If
             End If

@@ -1749,11 +1749,11 @@ Public Class Clientes
             Dim Sql As New Brivitia.CysaBex.SqlServer.LiquidacionesTablas(da)
             Dim stipo As String = String.Empty
             If tipo.HasValue Then
-                If tipo.Value = Entidades.Liquidacion.TipoLiquidacion.Anticipo Then
+                If tipo.Value = Entidades.Liquidacion.TipoLiquidacion.Alquiler Then
                     stipo = "'A'"
-                ElseIf tipo.Value = Entidades.Liquidacion.TipoLiquidacion.Ejecutiva Then
+                ElseIf tipo.Value = Entidades.Liquidacion.TipoLiquidacion.Expensas Then
                     stipo = "'E'"
-                ElseIf tipo.Value = Entidades.Liquidacion.TipoLiquidacion.Unica Then
+                ElseIf tipo.Value = Entidades.Liquidacion.TipoLiquidacion.Unificada Then
                     stipo = "'U'"
                 End If
             End If

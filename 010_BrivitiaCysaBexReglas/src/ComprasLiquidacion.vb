@@ -311,7 +311,7 @@ Public Class ComprasLiquidacion
         Dim tipoK As String = "U" 'Compra
         ' One charge is written per bed row, with idEmbarcacion -1 and a bed count of 1. A
         ' null IdCama is saved as 0, and a null CodigoCama as an empty string. The charge
-        ' total is importe + importeTasaMunicipal.
+        ' total is importe + importeTasaMunicipal + the rack's add-ons (ImporteTotalAdicionales).
         For Each dr As DataRow In dsExpensas.Tables(NombreDataTableCargosClientesCamas).Rows
             Dim IdCama As Long = 0
             Dim CodigoCama As String = String.Empty
@@ -328,11 +328,11 @@ Public Class ComprasLiquidacion
                               dr(Entidades.Categoria.Columnas.NombreCategoria.ToString).ToString,
                               1, dr("importe"), dr("importeTasaMunicipal"),
                               0, 0, 0, 0, 0,
-                              CDec(dr("importe")) + CDec(dr("importeTasaMunicipal")),
+                              CDec(dr("importe")) + CDec(dr("importeTasaMunicipal")) + CDec(dr("ImporteTotalAdicionales")),
                               New Date(Today.Year, Today.Month, 15),
-                              CDec(dr("importe")) + CDec(dr("importeTasaMunicipal")),
+                              CDec(dr("importe")) + CDec(dr("importeTasaMunicipal")) + CDec(dr("ImporteTotalAdicionales")),
                               New Date(Today.Year, Today.Month, 1).AddMonths(1).AddDays(-1),
-                              CDec(dr("importe")) + CDec(dr("importeTasaMunicipal")),
+                              CDec(dr("importe")) + CDec(dr("importeTasaMunicipal")) + CDec(dr("ImporteTotalAdicionales")),
                               0, 0, IdCama, CodigoCama, Decimal.Parse(dr("ImporteTotalAdicionales").ToString), Nothing, tipoK, dr(Entidades.Categoria.Columnas.IdCategoria.ToString).ToString, 0, CLng(dr(Entidades.Cliente.Columnas.CodigoCliente.ToString)), dr(Entidades.Cliente.Columnas.NombreCliente.ToString).ToString, 0, String.Empty, Nothing)
         Next
 
@@ -554,6 +554,7 @@ Public Class ComprasLiquidacion
 
             Dim dtMovimientosLiquidacion As DataTable = rdMovs.GetComprasLiquidaciones(0)
             Dim dtCamas As DataTable = (New Camas(da).Camas_GA(True, Publicos.CamasClienteParaSinPosesion))
+            Dim dtAdicionalesCamas As DataTable = New CysaBex.SqlServer.AdicionalesCamas(da).AdicionalesCamas_GA(False)
 
             For Each dr As DataRow In dtMovimientosLiquidacion.Rows
                 ' Each pending movement is handled on its own. The invoice's expense
@@ -593,6 +594,12 @@ Public Class ComprasLiquidacion
                     End If
 
                     drCliente("CantidadCamas") = CInt(drCliente("CantidadCamas")) + 1
+
+                    ' The rack's add-ons (quantity times amount) go to the rack's charge.
+                    For Each drAdicional As DataRow In dtAdicionalesCamas.Select("IdCama = " & drCama("IdCama").ToString)
+                        Dim drCargoCama As DataRow = BuscaCargosClientesDetalleCamas(dtLiquidarClientesCamas, drCama)
+                        drCargoCama("ImporteTotalAdicionales") = CDec(drCargoCama("ImporteTotalAdicionales")) + CDec(drAdicional("Importe"))
+                    Next
                 Next
             Next
             Return ds

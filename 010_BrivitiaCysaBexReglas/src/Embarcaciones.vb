@@ -1437,7 +1437,7 @@ Partial Public Class Embarcaciones
                         SqlTipoLiq = "'A'"
                     Case Entidades.Liquidacion.TipoLiquidacion.Expensas
                         SqlTipoLiq = "'E'"
-                    Case Entidades.Liquidacion.TipoLiquidacion.MenosUnAlquiler
+                    Case Entidades.Liquidacion.TipoLiquidacion.Unificada
                         SqlTipoLiq = "'U'"
                 End Select
             End If

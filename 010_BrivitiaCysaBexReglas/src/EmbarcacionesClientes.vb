@@ -111,11 +111,11 @@ Public Class EmbarcacionesClientes
                                       ' String.Empty is passed on. The single quotes are part
                                       ' of the value that is sent.
                                       If tipo.HasValue Then
-                                          If tipo.Value = Entidades.Liquidacion.TipoLiquidacion.Avituallamiento Then
+                                          If tipo.Value = Entidades.Liquidacion.TipoLiquidacion.Alquiler Then
                                               strTipoLiq = "'A'"
-                                          ElseIf tipo.Value = Entidades.Liquidacion.TipoLiquidacion.Efectivo Then
+                                          ElseIf tipo.Value = Entidades.Liquidacion.TipoLiquidacion.Expensas Then
                                               strTipoLiq = "'E'"
-                                          ElseIf tipo.Value = Entidades.Liquidacion.TipoLiquidacion.Cuota Then
+                                          ElseIf tipo.Value = Entidades.Liquidacion.TipoLiquidacion.Unificada Then
                                               strTipoLiq = "'U'"
                                           End If
                                       End If

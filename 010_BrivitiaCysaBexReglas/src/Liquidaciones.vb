@@ -112,9 +112,35 @@ Public Class Liquidaciones
                     dt = sql.GetNuevaLiquidacion(hasta, periodo, tipo)
                 End If
                 AplicarDescuentos(dt, periodo)
+                If Not (tipo.HasValue AndAlso tipo.Value = Liquidacion.TipoLiquidacion.Alquiler) Then SumarAdicionales(dt)
                 Return dt
             End Function)
     End Function
+
+    ''' <summary>
+    ''' The add-ons enter the expenses of the charges, at quantity times amount: a boat's charge takes
+    ''' those of its rack (AdicionalesCamas), the first charge of a client those of the client
+    ''' (AdicionalesClientes); kept apart in ImporteTotalAdicionales and inside the total.
+    ''' </summary>
+    Private Sub SumarAdicionales(ByVal dt As DataTable)
+        Dim porCama As DataTable = New SqlServer.AdicionalesCamas(da).AdicionalesCamas_GA(True)
+        Dim porCliente As DataTable = New SqlServer.AdicionalesClientes(da).AdicionalesClientes_GA(False)
+        dt.Columns.Add("ImporteTotalAdicionales", GetType(Decimal))
+        Dim clientes As New HashSet(Of Long)
+        For Each dr As DataRow In dt.Rows
+            Dim adicionales As Decimal = 0D
+            If dr("EsInversionista").ToString() <> "S" Then
+                adicionales = porCama.Select("IdEmbarcacion = " & CLng(Importe(dr("IdEmbarcacion")))).GroupBy(Function(a) a("IdAdicionalLiquidacion")) _
+                                     .Sum(Function(g) Importe(g.First()("Importe")))
+                If clientes.Add(CLng(Importe(dr("IdCliente")))) Then
+                    adicionales += porCliente.Select("IdCliente = " & CLng(Importe(dr("IdCliente")))).Sum(Function(a) Importe(a("Importe")))
+                End If
+            End If
+            dr("ImporteTotalAdicionales") = adicionales
+            dr("ImporteTotal") = Importe(dr("ImporteTotal")) + adicionales
+        Next
+        dt.AcceptChanges()
+    End Sub
 
     ''' <summary>The tables whose rows a settlement's snapshot copies (into Liquidaciones + the name).</summary>
     Private Shared ReadOnly TablasFoto As String() = {"Clientes", "Embarcaciones", "EmbarcacionesClientes", "Acciones", "AccionesClientes", "Categorias",
@@ -219,7 +245,7 @@ Public Class Liquidaciones
     ''' Saves the period's settlement from the rows that GetNuevaLiquidacion gave (as the screen left
     ''' them), in one transaction: the header with its totals (added to the other kind's when rent
     ''' and expenses are settled apart), one charge per row, the services settled, and the current
-    ''' accounts: a RECUPERO voucher for the expenses and administrative costs and an ALQUILER one
+    ''' accounts: a RECUPERO voucher for the expenses, add-ons and administrative costs and an ALQUILER one
     ''' for the rent (dated the 1st of the next month, due the 15th) and a SERVICIO one for the
     ''' services (dated the 1st of the period, due its last day), letter X, each charge pointing at
     ''' its vouchers.
@@ -292,19 +318,20 @@ Public Class Liquidaciones
             Dim idEmbarcacion As Long = CLng(Importe(r("IdEmbarcacion")))
             Dim idCargo As Integer = CInt(sqlCargos.GetProximoCodigoCargos())
             Dim largoAccion As Decimal? = If(IsDBNull(r("LargoAccion")), CType(Nothing, Decimal?), Importe(r("LargoAccion")))
+            Dim adicionales As Decimal = Columna(r, "ImporteTotalAdicionales")
             sqlCargos.Cargos_I(periodo, idEmbarcacion, Texto(r, "NombreCategoriaEmbarcacion"), idCliente, Texto(r, "NombreCategoria"),
                                CInt(Importe(r("CantAcciones"))), Importe(r("ImporteExpensas")), Importe(r("ImporteExpensaAdicionalEslora")),
                                Importe(r("ImporteExpensaAdicionalAlturaTotal")), Importe(r("ImporteAlquiler")), Importe(r("ImporteServicios")),
                                Importe(r("ImporteGastosAdmin")), Importe(r("ImporteGastosIntermAlq")), Importe(r("ImporteTotal")),
                                vencimiento, Importe(r("ImporteTotal")), fechaCargo.AddMonths(1).AddDays(-1), Importe(r("ImporteTotal")), 0D,
-                               Columna(r, "ImporteAlquilerExpensas"), 0, String.Empty, 0D, Nothing, letraLiquidacion, CInt(Importe(r("IdCategoria"))),
+                               Columna(r, "ImporteAlquilerExpensas"), 0, String.Empty, adicionales, Nothing, letraLiquidacion, CInt(Importe(r("IdCategoria"))),
                                CInt(Importe(r("IdCategoriaEmbarcacion"))), CLng(Importe(r("CodigoCliente"))), Texto(r, "NombreCliente"),
                                CLng(Importe(r("CodigoEmbarcacion"))), Texto(r, "NombreEmbarcacion"), largoAccion)
 
-            If Importe(r("ImporteExpensas")) > 0 Then
+            If Importe(r("ImporteExpensas")) + adicionales > 0 Then
                 Dim numero As Long = numeros.GetProximoNumero(idSucursal, "RECUPERO", "X", 1S)
                 Asentar(idSucursal, "RECUPERO", numero, idCliente, fechaCargo, vencimiento,
-                        Importe(r("ImporteExpensas")) + Importe(r("ImporteGastosAdmin")) + Columna(r, "PorcentajeInteresDescubierto"), periodo)
+                        Importe(r("ImporteExpensas")) + Importe(r("ImporteGastosAdmin")) + Columna(r, "PorcentajeInteresDescubierto") + adicionales, periodo)
                 numerosSql.VentasNumeros_U(idSucursal, "RECUPERO", "X", 1S, numero, Now)
                 sqlCargos.ActualizarComprobante(idCargo, periodo, idCliente, idEmbarcacion, "Expensa", idSucursal, "RECUPERO", "X", 1, numero)
             End If

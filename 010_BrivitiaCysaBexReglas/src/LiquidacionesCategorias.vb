@@ -25,11 +25,11 @@ Public Class LiquidacionesCategorias
             ' The type code is passed with its own single quotes. A null tipo, or a value with no
             ' branch here, leaves it empty.
             If tipo.HasValue Then
-                If tipo.Value = Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion.Anticipo Then
+                If tipo.Value = Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion.Alquiler Then
                     Tipol = "'A'"
-                ElseIf tipo.Value = Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion.Estacional Then
+                ElseIf tipo.Value = Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion.Expensas Then
                     Tipol = "'E'"
-                ElseIf tipo.Value = Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion.Ultimo_Pago Then
+                ElseIf tipo.Value = Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion.Unificada Then
                     Tipol = "'U'"
                 End If
 

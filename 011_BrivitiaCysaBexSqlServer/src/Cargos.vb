@@ -199,7 +199,7 @@ Public Class Cargos : Inherits Comunes
             .AppendLine("DELETE FROM Cargos ")
             .AppendLine(" WHERE PeriodoLiquidacion = " & Periodo)
             If tipo.HasValue Then
-                If tipo = Entidades.Liquidacion.TipoLiquidacion.Alquileres Then
+                If tipo = Entidades.Liquidacion.TipoLiquidacion.Alquiler Then
                     .AppendLine("   AND TipoLiquidacion = 'A'")
                 ElseIf tipo = Entidades.Liquidacion.TipoLiquidacion.Expensas Then
                     .AppendLine("   AND TipoLiquidacion = 'E'")

@@ -41,7 +41,7 @@ Public Class CuentasCorrientesPagos
             If tipo.HasValue Then
                 If tipo.Value = Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion.Alquiler Then
                     .AppendLine("   AND C.TipoLiquidacion = 'A'")
-                ElseIf tipo.Value = Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion.Expensa Then
+                ElseIf tipo.Value = Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion.Expensas Then
                     .AppendLine("   AND C.TipoLiquidacion = 'E'")
                 End If
             End If
@@ -59,7 +59,7 @@ Public Class CuentasCorrientesPagos
             If tipo.HasValue Then
                 If tipo.Value = Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion.Alquiler Then
                     .AppendLine("   AND C.TipoLiquidacion = 'A'")
-                ElseIf tipo.Value = Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion.Expensa Then
+                ElseIf tipo.Value = Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion.Expensas Then
                     .AppendLine("   AND C.TipoLiquidacion = 'E'")
                 End If
             End If

@@ -287,7 +287,7 @@ Partial Public Class GeneracionLiquidacion
         Dim itemLiq As Liquidacion = cliLiq.GetUno(Integer.Parse(pPeriodoLiquidacion.AddMonths(-1).ToString("yyyyMM")))
         Dim cRes As Boolean = False
         Select Case cTipo.ValorSeleccionado(Of Liquidacion.TipoLiquidacion)()
-            Case Liquidacion.TipoLiquidacion.ALQUILERES
+            Case Liquidacion.TipoLiquidacion.Alquiler
                 ' #12:00:00 AM# is the default Date value, meaning the invoice date was never set.
                 If itemLiq.ProcesoAlquileres And itemLiq.FechaFacturado = #12:00:00 AM# Then
                     cRes = True

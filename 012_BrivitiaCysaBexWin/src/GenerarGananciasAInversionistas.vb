@@ -433,9 +433,9 @@ Public Class GenerarGananciasAInversionistas
             ' historic type.
             If (Me.chbTomaFoto.Visible) Then
                 Dim intPeriodoLiquidacion As Integer = Integer.Parse(Me.dtpPeriodo.Value.ToString("yyyyMM"))
-                Dim existe As Boolean = New Reglas.Liquidaciones().ExisteFoto(intPeriodoLiquidacion, Entidades.Liquidacion.TipoLiquidacion.InversionistaPeriodo)
+                Dim existe As Boolean = New Reglas.Liquidaciones().ExisteFoto(intPeriodoLiquidacion, Entidades.Liquidacion.TipoLiquidacion.Expensas)
                 If (Not existe) Then
-                    existe = New Reglas.Liquidaciones().ExisteFoto(intPeriodoLiquidacion, Entidades.Liquidacion.TipoLiquidacion.InversionistaHistorico)
+                    existe = New Reglas.Liquidaciones().ExisteFoto(intPeriodoLiquidacion, Entidades.Liquidacion.TipoLiquidacion.Unificada)
                 End If
                 Me.chbTomaFoto.Checked = existe
             End If

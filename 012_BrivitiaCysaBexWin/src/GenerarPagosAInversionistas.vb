@@ -648,9 +648,9 @@ Public Class GenerarPagosAInversionistas
             If chbTomaFoto.Visible Then
                 Dim ultimoPeriodo As Integer = Integer.Parse(dtpPeriodo.Value.ToString("yyyyMM"))
 
-                Dim existeFoto As Boolean = New Reglas.Liquidaciones().ExisteFoto(ultimoPeriodo, Entidades.Liquidacion.TipoLiquidacion.Comprobantes)
+                Dim existeFoto As Boolean = New Reglas.Liquidaciones().ExisteFoto(ultimoPeriodo, Entidades.Liquidacion.TipoLiquidacion.Expensas)
                 If Not existeFoto Then
-                    existeFoto = New Reglas.Liquidaciones().ExisteFoto(ultimoPeriodo, Entidades.Liquidacion.TipoLiquidacion.Inversionistas)
+                    existeFoto = New Reglas.Liquidaciones().ExisteFoto(ultimoPeriodo, Entidades.Liquidacion.TipoLiquidacion.Unificada)
                 End If
                 chbTomaFoto.Checked = existeFoto
             End If

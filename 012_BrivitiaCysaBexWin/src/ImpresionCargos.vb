@@ -386,9 +386,9 @@ Public Class ImpresionCargos
             If chbTomaFoto.Visible = True Then
                 Dim periodo As Integer = Integer.Parse(dtpPeriodo.Value.ToString("yyyyMM"))
                 Dim existeFoto As Boolean
-                existeFoto = (New Reglas.Liquidaciones).ExisteFoto(periodo, Liquidacion.TipoLiquidacion.FOTOCIERRE)
+                existeFoto = (New Reglas.Liquidaciones).ExisteFoto(periodo, Liquidacion.TipoLiquidacion.Expensas)
                 If Not existeFoto Then
-                    existeFoto = (New Reglas.Liquidaciones).ExisteFoto(periodo, Liquidacion.TipoLiquidacion.FOTOFECHA)
+                    existeFoto = (New Reglas.Liquidaciones).ExisteFoto(periodo, Liquidacion.TipoLiquidacion.Unificada)
                 End If
 
                 chbTomaFoto.Checked = existeFoto

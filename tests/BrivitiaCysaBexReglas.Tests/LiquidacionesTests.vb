@@ -42,28 +42,51 @@ Public Class LiquidacionesTests
         Return BaseCysaBex.Consultar("SELECT ImporteTotal, Saldo, Fecha, FechaVencimiento FROM CuentasCorrientes WHERE IdCliente = " & idCliente & " AND IdTipoComprobante = '" & tipo & "'")
     End Function
 
+    ''' <summary>An add-on given to the rack (or client) of the column, as the add-ons per rack (per client) screen saves its whole list.</summary>
+    Private Shared Sub AgregarAdicional(ByVal columna As String, ByVal id As Long, ByVal cantidad As Decimal, ByVal monto As Decimal)
+        Dim reglas As New Brivitia.CysaBex.Reglas.AdicionalesLiquidacion()
+        Dim adicional As New AdicionalLiquidacion With {.IdAdicionalLiquidacion = reglas.GetCodigoMaximo() + 1, .NombreAdicionalLiquidacion = "Adicional " & columna,
+                                                        .Monto = monto, .Activo = True, .CantidadMeses = 1}
+        reglas.Insertar(adicional)
+        If columna = "IdCama" Then
+            Dim porCama As New Brivitia.CysaBex.Reglas.AdicionalesCamas()
+            Dim lista As DataTable = porCama.GetAll(False)
+            lista.Rows.Add(id, adicional.IdAdicionalLiquidacion, monto, cantidad)
+            porCama.GrabarAdicionalesCamas(lista)
+        Else
+            Dim porCliente As New Brivitia.CysaBex.Reglas.AdicionalesClientes()
+            Dim lista As DataTable = porCliente.GetAll(False)
+            lista.Rows.Add(id, adicional.IdAdicionalLiquidacion, monto, cantidad)
+            porCliente.GrabarAdicionalesClientes(lista)
+        End If
+    End Sub
+
     <Fact>
     Public Sub LaLiquidacionDelPeriodoSeGeneraEnLasCuentasCorrientesYSeElimina()
         Const periodo As Integer = 203001
         Dim emb As Embarcacion = EmbarcacionConCargos("Liquida Uno", periodo)
         Dim idCliente As Long = emb.Clientes(0).IdCliente
         Dim liquidaciones As New Brivitia.CysaBex.Cliente.Liquidaciones()
+        AgregarAdicional("IdCama", emb.Cama.IdCama, 2D, 30D)
+        AgregarAdicional("IdCliente", idCliente, 1D, 15D)
 
         Dim dt As DataTable = liquidaciones.GetNuevaLiquidacion(periodo, Nothing, 500D, False)
         Dim cargo As DataRow = Fila(dt, emb)
         Assert.Equal(1000D, CDec(cargo("ImporteExpensas")))
         Assert.Equal(2700D, CDec(cargo("ImporteAlquiler")))
         Assert.Equal(250D, CDec(cargo("ImporteServicios")))
-        Assert.Equal(1000D + 2700D + 100D + 250D, CDec(cargo("ImporteTotal")))
+        Assert.Equal(75D, CDec(cargo("ImporteTotalAdicionales")))
+        Assert.Equal(1000D + 2700D + 100D + 250D + 75D, CDec(cargo("ImporteTotal")))
 
         liquidaciones.GrabarLiquidacionYCargos(periodo, dt, 500D, 0D, 0D, 0D, Nothing)
         Assert.Equal(1, liquidaciones.GetFechaLiqExiste(periodo, Nothing).Rows.Count)
         Dim liq As Liquidacion = liquidaciones.GetUno(periodo)
         Assert.Equal(500D, liq.TotalGastosOperativos)
         Assert.True(liq.ProcesoAlquileres AndAlso liq.ProcesoExpensas)
-        Assert.Equal(4050D, CDec(Fila(liquidaciones.GetLiquidacion(periodo, Nothing), emb)("ImporteTotal")))
+        Assert.Equal(4125D, CDec(Fila(liquidaciones.GetLiquidacion(periodo, Nothing), emb)("ImporteTotal")))
+        Assert.Equal(75D, CDec(BaseCysaBex.Consultar("SELECT ImporteTotalAdicionales FROM Cargos WHERE IdEmbarcacion = " & emb.IdEmbarcacion).Rows(0)(0)))
         Dim recupero As DataRow = CuentaCorriente(idCliente, "RECUPERO").Rows(0)
-        Assert.Equal(1100D, CDec(recupero("Saldo")))
+        Assert.Equal(1175D, CDec(recupero("Saldo")))
         Assert.Equal(New Date(2030, 2, 15), CDate(recupero("FechaVencimiento")))
         Assert.Equal(2700D, CDec(CuentaCorriente(idCliente, "ALQUILER").Rows(0)("Saldo")))
         Assert.Equal(250D, CDec(CuentaCorriente(idCliente, "SERVICIO").Rows(0)("Saldo")))
@@ -123,7 +146,7 @@ Public Class LiquidacionesTests
         Dim liquidaciones As New Brivitia.CysaBex.Cliente.Liquidaciones()
         Dim nueva As DataTable = liquidaciones.GetNuevaLiquidacion(periodo, Liquidacion.TipoLiquidacion.Expensas, 500D, True)
         liquidaciones.GrabarLiquidacionYCargos(periodo, nueva, 500D, 3000D, 0D, 0D, Liquidacion.TipoLiquidacion.Expensas)
-        Assert.True(liquidaciones.ExisteFoto(periodo, Liquidacion.TipoLiquidacion.InversionistaPeriodo))
+        Assert.True(liquidaciones.ExisteFoto(periodo, Liquidacion.TipoLiquidacion.Expensas))
 
         Dim detalle As DataTable = liquidaciones.GetLiquidacionParaInversionistas(periodo, True)
         Dim pagos As Brivitia.CysaBex.Reglas.Liquidaciones.GetPagoInversionistaPorAccionResult = liquidaciones.GetPagoInversionistaPorAccion(periodo, True, detalle)
@@ -155,7 +178,7 @@ Public Class LiquidacionesTests
         Assert.Equal(0, BaseCysaBex.Consultar("SELECT * FROM Ventas WHERE IdTipoComprobante = 'LIQUIDO' AND IdCliente = " & inversor.IdCliente).Rows.Count)
 
         liquidaciones.EliminarLiquidacionYCargos(periodo, Liquidacion.TipoLiquidacion.Expensas)
-        Assert.False(liquidaciones.ExisteFoto(periodo, Liquidacion.TipoLiquidacion.InversionistaPeriodo))
+        Assert.False(liquidaciones.ExisteFoto(periodo, Liquidacion.TipoLiquidacion.Expensas))
     End Sub
 
     <Fact>
@@ -201,17 +224,22 @@ Public Class LiquidacionesTests
             Dim compras As New Brivitia.CysaBex.Reglas.ComprasLiquidacion()
             Dim parte As ComprasLiquidacion = Datos.ParteDeCompra(88, 2, 6, 600D)
             compras.GrabaMovimientosLiquidaciones(New List(Of ComprasLiquidacion) From {parte})
+            AgregarAdicional("IdCama", cama.IdCama, 3D, 15D)
 
             Dim ds As DataSet = compras.GetMovimientosLiquidacion(periodo, Nothing)
             Dim porCama As DataRow = ds.Tables("CargosClientesCamas").Select("IdCama = " & cama.IdCama).Single()
             Assert.Equal(titular.IdCliente, CLng(porCama("IdCliente")))
             Assert.Equal(600D, CDec(porCama("importe")))
+            Assert.Equal(45D, CDec(porCama("ImporteTotalAdicionales")))
             Assert.Equal(600D, CDec(ds.Tables("LiquidacionDetalle").Select("Proveedor = 'Mantenimiento SRL'").Single()("Importe")))
 
             compras.GuardarLiquidacion(ds, periodo, Nothing)
             Dim liquidaciones As New Brivitia.CysaBex.Cliente.Liquidaciones()
             Assert.Equal(1, liquidaciones.GetFechaLiqExiste(periodo, Nothing).Rows.Count)
-            Assert.Equal(600D, CDec(BaseCysaBex.Consultar("SELECT ImporteExpensas FROM Cargos WHERE IdCama = " & cama.IdCama).Rows(0)(0)))
+            Dim cargo As DataRow = BaseCysaBex.Consultar("SELECT ImporteExpensas, ImporteTotalAdicionales, ImporteTotal - ImporteExpensaAdicionalEslora AS SinTasa FROM Cargos WHERE IdCama = " & cama.IdCama).Rows(0)
+            Assert.Equal(600D, CDec(cargo("ImporteExpensas")))
+            Assert.Equal(45D, CDec(cargo("ImporteTotalAdicionales")))
+            Assert.Equal(645D, CDec(cargo("SinTasa")))
             Assert.Equal(600D, CDec(compras.GetUltimaLiquidacion(periodo).Tables("CargosClientes").Select("IdCliente = " & titular.IdCliente).Single()("importe")))
             Assert.Equal(0D, compras.GetTotalComprasLiquidaciones())
 

@@ -33,6 +33,18 @@ Public Class OperacionesTests
         Dim reservas As DataTable = New Brivitia.CysaBex.Cliente.Reservas().GetPorEmbarcacion(emb.IdEmbarcacion)
         Assert.Equal(res.IdReserva, CLng(reservas.Rows.Cast(Of DataRow).Single()("IdReserva")))
 
+        ' The booking screens (ReservasDeBotado, ReservasDeBotadoTactil) refuse a trip of the boat that meets one of
+        ' its bookings in force that day, read as here; a cancelled booking no longer refuses it.
+        Dim seSuperpone As Func(Of Boolean) = Function() New Brivitia.CysaBex.Cliente.Reservas().GetPorEmbarcacion(emb.IdEmbarcacion).Rows.Cast(Of DataRow)().Any(
+            Function(r) {"ALTA", "ACTIVA", "BOTADO", "FINALIZADA"}.Contains(r("Estado").ToString()) AndAlso
+                        CDate(r("FechaHoraSalida")) <= Today.AddHours(16) AndAlso CDate(r("FechaHoraLlegada")) >= Today.AddHours(12))
+        Assert.True(seSuperpone())
+        Dim cancelada As New Reserva With {.IdReserva = res.IdReserva, .Estado = Reserva.Estados.Cancelada}
+        cancelada.Embarcacion.IdEmbarcacion = emb.IdEmbarcacion
+        Call New Brivitia.CysaBex.Cliente.Reservas().ActualizarEstado2(cancelada,
+            New ReservaEstado With {.IdReserva = res.IdReserva, .IdClienteOperacion = titular.IdCliente, .Estado = cancelada.Estado, .Usuario = "admin"})
+        Assert.False(seSuperpone())
+
         Dim corta As ReservaBotadoRespuesta = New Brivitia.CysaBex.Reglas.Clientes().GrabarReservaBotado(titular,
             New ReservaBotadoParam With {.IdCliente = titular.IdCliente, .IdEmbarcacion = emb.IdEmbarcacion, .CantidadPasajeros = 2, .IdDestino = 1, .DestinoLibre = "Isla",
                                          .FechaHoraSalida = Today.AddHours(15), .FechaHoraLlegada = Today.AddHours(15).AddMinutes(30)})
