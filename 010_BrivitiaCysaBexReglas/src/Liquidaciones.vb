@@ -410,7 +410,7 @@ Public Class Liquidaciones
 
     ''' <summary>
     ''' Invoices the period's charges (the rows of GetLiquidacionParaFacturar) in one transaction: for
-    ''' a boat's charge an expenses invoice (expenses, their length and height surcharges, services,
+    ''' a boat's charge an expenses invoice (expenses with the add-ons, their length and height surcharges, services,
     ''' administrative costs) and a rent invoice, for an investor's charge one invoice of the
     ''' investors' kind; each of the kind, date and payment form of the parameters of the charges'
     ''' concepts. The settlement voucher that an invoice replaces leaves the current account, the
@@ -451,7 +451,7 @@ Public Class Liquidaciones
                     Dim embarcacion As Embarcacion = If(idEmbarcacion > 0, New Embarcaciones(da)._GetUno(idEmbarcacion, True), Nothing)
                     If Texto(r, "IdTipoComprobanteExpensa") <> tipoExpensas AndAlso Importe(r("ImporteVarios")) > 0 Then
                         Dim items As New List(Of Brivitia.Entidades.VentaProducto)
-                        AgregarItem(items, Publicos.CargosConceptos.ExpensasImporteExpensas, Importe(r("ImporteExpensas")))
+                        AgregarItem(items, Publicos.CargosConceptos.ExpensasImporteExpensas, Importe(r("ImporteExpensas")) + Importe(r("ImporteTotalAdicionales")))
                         AgregarItem(items, Publicos.CargosConceptos.ExpensasImporteExpensasAdicionalEslora, Importe(r("ImporteExpensaAdicionalEslora")))
                         AgregarItem(items, Publicos.CargosConceptos.ExpensasImporteExpensasAdicionalAlturaTotal, Importe(r("ImporteExpensaAdicionalAlturaTotal")))
                         AgregarItem(items, Publicos.CargosConceptos.ExpensasImporteServicios, Importe(r("ImporteServicios")))

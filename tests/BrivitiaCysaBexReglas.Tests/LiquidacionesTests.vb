@@ -106,6 +106,7 @@ Public Class LiquidacionesTests
         Dim emb As Embarcacion = EmbarcacionConCargos("Factura Cargos", periodo)
         Dim idCliente As Long = emb.Clientes(0).IdCliente
         Dim liquidaciones As New Brivitia.CysaBex.Cliente.Liquidaciones()
+        AgregarAdicional("IdCliente", idCliente, 1D, 20D)
         liquidaciones.GrabarLiquidacionYCargos(periodo, liquidaciones.GetNuevaLiquidacion(periodo, Nothing, 0D, False), 0D, 0D, 0D, 0D, Nothing)
         Assert.True(liquidaciones.GetUltimoPeriodoLiquidacion() >= periodo)
 
@@ -113,11 +114,11 @@ Public Class LiquidacionesTests
                                              Brivitia.Entidades.Entidad.MetodoGrabacion.Facturar, "GenerarFacturasDeCargos")
         Dim cargo As DataRow = Fila(liquidaciones.GetLiquidacionParaFacturar(periodo), emb)
         Assert.Equal("FACT-CYO", cargo("IdTipoComprobanteExpensa").ToString())
-        Assert.Equal(1100D + 250D, CDec(cargo("ImporteTotalExpensas")))
+        Assert.Equal(1100D + 250D + 20D, CDec(cargo("ImporteTotalExpensas")))
         Assert.Equal("ePRE-FACT", cargo("IdTipoComprobanteAlquiler").ToString())
         Assert.Equal(2700D, CDec(cargo("ImporteTotalAlquiler")))
         Assert.Equal(0, CuentaCorriente(idCliente, "RECUPERO").Rows.Count)
-        Assert.Equal(1350D, CDec(CuentaCorriente(idCliente, "FACT-CYO").Rows(0)("Saldo")))
+        Assert.Equal(1370D, CDec(CuentaCorriente(idCliente, "FACT-CYO").Rows(0)("Saldo")))
         Dim liq As Liquidacion = liquidaciones.GetUno(periodo)
         Assert.Equal(Today, liq.FechaFacturado.Date)
         Assert.Equal(909.09D, liq.TotalGastosNeto210)
