@@ -196,6 +196,8 @@ Partial Public Class EmbarcacionesDetalle
             EntidadEmbarcacion.PeriodoContratoHasta = Nothing
         End If
 
+        ' The base save clears the fields for the next record, so the saved code is kept first.
+        Dim codigoEmbarcacion As String = txtCodigoEmbarcacion.Text
         MyBase.Aceptar()
 
         ' The arrival screen opens only after the base save, only for a new boat, and only if no
@@ -205,7 +207,7 @@ Partial Public Class EmbarcacionesDetalle
                 Dim recepcion As New RecepcionDeEmbarcaciones
                 recepcion._desdeEmision = True
 
-                recepcion.bscCodigoEmbarcacion.Text = txtCodigoEmbarcacion.Text
+                recepcion.bscCodigoEmbarcacion.Text = codigoEmbarcacion
                 ' The first client responsible for charges is preselected. When there is none, no
                 ' client is preselected.
                 Dim clienteTitular As EmbarcacionCliente = listaEmbarcacionCliente.FirstOrDefault(Function(c) c.ResponsableCargos)

@@ -3,7 +3,8 @@ Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
 ''' The boat record as the boat list opens it: a new boat with its holder is saved, listed and received
-''' (the reception opens after saving), then withdrawn for a reason from the withdrawal screen.
+''' (the reception opens after saving), then withdrawn for a reason from the withdrawal screen. Its code is the one
+''' after the year's highest, which the reception receives although the saved detail clears its fields.
 ''' </summary>
 <Collection("cysabexwin_win")>
 Public Class EmbarcacionesTests
@@ -11,6 +12,8 @@ Public Class EmbarcacionesTests
     <Fact>
     Public Sub UnaEmbarcacionNuevaConSuTitularSeGrabaSeRecibeYSeRetira()
         ClienteConAccion(700, "Armador Prueba", 611)
+        Dim mayor As Long = Date.Today.Year * 10000L + 8500
+        EmbarcacionEnGuarderia(mayor, "Cormoran")
         Dim codigoRecibido As String = Nothing
         Using mensajes As New Mensajes(), abm = Abrir(Of EmbarcacionesABM)("EmbarcacionesABM")
             AlAbrir(Of EmbarcacionesDetalle)(Sub(det)
@@ -44,6 +47,7 @@ Public Class EmbarcacionesTests
                                              End Sub)
             Ctl(Of ToolStrip)(abm, "tstBarra").Items("tsbNuevo").PerformClick()
             Dim barco = Consultar("SELECT IdEmbarcacion, CodigoEmbarcacion FROM Embarcaciones WHERE NombreEmbarcacion = 'Petrel'")
+            Assert.Equal((mayor + 1).ToString(), barco.Rows(0)("CodigoEmbarcacion").ToString())
             Assert.Equal(barco.Rows(0)("CodigoEmbarcacion").ToString(), codigoRecibido)
             Assert.Equal("T", Consultar("SELECT Tipo FROM EmbarcacionesClientes WHERE IdCliente = 700 AND IdEmbarcacion = " & barco.Rows(0)("IdEmbarcacion").ToString()).Rows(0)(0).ToString())
             Assert.Equal(700L, CLng(Consultar("SELECT IdCliente FROM Recepciones WHERE IdEmbarcacion = " & barco.Rows(0)("IdEmbarcacion").ToString()).Rows(0)(0)))
@@ -61,6 +65,7 @@ Public Class EmbarcacionesTests
             Assert.Equal(700L, CLng(fila("IdCliente")))
             Assert.Equal(30, CInt(fila("IdMotivoRetiro")))
         End Using
+        Consultar("DELETE FROM Embarcaciones WHERE IdEmbarcacion = " & mayor)
     End Sub
 
     <Fact>
