@@ -197,7 +197,7 @@ Public Class GenerarGananciasAInversionistas
             Cursor = Cursors.Default
         End Try
     End Sub
-    Private Sub chkExpandAll_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkExpandAll_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkExpandAll.CheckedChanged
         If chkExpandAll.Checked = True Then
             ugDetalle.Rows.ExpandAll(True)
         Else

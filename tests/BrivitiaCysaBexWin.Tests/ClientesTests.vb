@@ -42,4 +42,23 @@ Public Class ClientesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ElCodigoDelConyugeBuscaYCargaAlConyuge()
+        ClienteConAccion(730, "Conyuge Prueba", 631)
+        Dim nombre As String = Nothing, idConyuge As Object = Nothing
+        Using mensajes As New Mensajes(), abm = Abrir(Of ClientesABM)("ClientesABM")
+            AlAbrir(Of ClientesDetalle)(Sub(det)
+                                            Ctl(Of CheckBox)(det, "chbClienteConyuge").Checked = True
+                                            Dim codigo = Ctl(Of Brivitia.Controles.Buscador)(det, "bscCodigoClienteConyuge")
+                                            codigo.Text = "730"
+                                            codigo.PresionarBoton()
+                                            nombre = Ctl(Of Control)(det, "bscNombreClienteConyuge").Text
+                                            idConyuge = codigo.Tag
+                                        End Sub)
+            Ctl(Of ToolStrip)(abm, "tstBarra").Items("tsbNuevo").PerformClick()
+        End Using
+        Assert.Equal("Conyuge Prueba", nombre)
+        Assert.Equal(730L, CLng(idConyuge))
+    End Sub
+
 End Class
