@@ -515,7 +515,9 @@ Public Class Buscador
         'PONGO EL ANCHO DE LAS COLUMNAS
         If Not _columnasAncho Is Nothing Then
             For i As Integer = 0 To _columnasAncho.Length - 1
-                grid.Columns(i).Width = _columnasAncho(i)
+                ' A width under the column's minimum (0 for the id columns) stands for the minimum, as on Windows;
+                ' Mono's grid refuses it.
+                grid.Columns(i).Width = Math.Max(_columnasAncho(i), grid.Columns(i).MinimumWidth)
             Next
         End If
 

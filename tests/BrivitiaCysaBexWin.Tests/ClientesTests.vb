@@ -44,13 +44,13 @@ Public Class ClientesTests
 
     <Fact>
     Public Sub ElCodigoDelConyugeBuscaYCargaAlConyuge()
-        ClienteConAccion(730, "Conyuge Prueba", 631)
+        ClienteConAccion(735, "Conyuge Prueba", 635)
         Dim nombre As String = Nothing, idConyuge As Object = Nothing
         Using mensajes As New Mensajes(), abm = Abrir(Of ClientesABM)("ClientesABM")
             AlAbrir(Of ClientesDetalle)(Sub(det)
                                             Ctl(Of CheckBox)(det, "chbClienteConyuge").Checked = True
                                             Dim codigo = Ctl(Of Brivitia.Controles.Buscador)(det, "bscCodigoClienteConyuge")
-                                            codigo.Text = "730"
+                                            codigo.Text = "735"
                                             codigo.PresionarBoton()
                                             nombre = Ctl(Of Control)(det, "bscNombreClienteConyuge").Text
                                             idConyuge = codigo.Tag
@@ -58,7 +58,7 @@ Public Class ClientesTests
             Ctl(Of ToolStrip)(abm, "tstBarra").Items("tsbNuevo").PerformClick()
         End Using
         Assert.Equal("Conyuge Prueba", nombre)
-        Assert.Equal(730L, CLng(idConyuge))
+        Assert.Equal(735L, CLng(idConyuge))
     End Sub
 
 End Class

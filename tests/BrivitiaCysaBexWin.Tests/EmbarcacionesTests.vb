@@ -128,4 +128,23 @@ Public Class EmbarcacionesTests
         Consultar("DELETE FROM Embarcaciones WHERE IdEmbarcacion = 9201")
     End Sub
 
+    <Fact>
+    Public Sub LaRecepcionBuscaPorParteDelCodigoYSeEligeLaEmbarcacionDeLaLista()
+        EmbarcacionEnGuarderia(9601, "Ganso")
+        EmbarcacionEnGuarderia(9602, "Pato")
+        Using mensajes As New Mensajes(), recepcion = Abrir(Of RecepcionDeEmbarcaciones)("RecepcionDeEmbarcaciones")
+            AlAbrir(Of Brivitia.Controles.SeleccionaFila)(Sub(lista)
+                                                               Dim pato = lista.dgvDatos.Rows.Cast(Of DataGridViewRow)().Single(Function(r) r.Cells("NombreEmbarcacion").Value.ToString() = "Pato")
+                                                               lista.dgvDatos.CurrentCell = pato.Cells("NombreEmbarcacion")
+                                                               lista.DialogResult = DialogResult.OK
+                                                           End Sub)
+            Dim codigo = Ctl(Of Brivitia.Controles.Buscador)(recepcion, "bscCodigoEmbarcacion")
+            codigo.Text = "960"
+            codigo.PresionarBoton()
+            Assert.Equal("9602", codigo.Text)
+            Assert.Equal("Pato", Ctl(Of Control)(recepcion, "bscNombreEmbarcacion").Text)
+        End Using
+        Consultar("DELETE FROM Embarcaciones WHERE IdEmbarcacion IN (9601, 9602)")
+    End Sub
+
 End Class
