@@ -35,6 +35,7 @@ CREATE TABLE Canchas (
 );
 
 CREATE TABLE Clientes (
+    IdZonaGeografica varchar(20) NULL,
     Celular varchar(100) NULL,
     CorreoElectronico varchar(100) NULL,
     Direccion varchar(100) NULL,
@@ -175,6 +176,9 @@ CREATE TABLE Embarcaciones (
 );
 
 CREATE TABLE Empleados (
+    IdEmpleado int NULL,
+    IdBanco int NULL,
+    IdUsuario varchar(50) NULL,
     NombreEmpleado varchar(100) NULL,
     NroDocEmpleado bigint NULL,
     TipoDocEmpleado varchar(10) NULL
@@ -544,6 +548,8 @@ CREATE TABLE TiposAccesosImagenes (
 );
 
 CREATE TABLE TiposComprobantes (
+    EsFiscal bit NOT NULL DEFAULT 0,
+    IdTipoComprobanteSecundario varchar(50) NULL,
     DescripcionAbrev varchar(100) NULL,
     Grupo varchar(100) NULL,
     IdTipoComprobante varchar(50) NULL,
@@ -551,7 +557,7 @@ CREATE TABLE TiposComprobantes (
     EsAnticipo bit NULL,
     EsRecibo bit NULL,
     GrabaLibro bit NULL,
-    UtilizaImpuestos bit NULL
+    UtilizaImpuestos bit NOT NULL DEFAULT 0
 );
 
 CREATE TABLE TiposDocumentosControl (
@@ -689,6 +695,24 @@ CREATE TABLE TiposComprobantesLetras (
     ArchivoAImprimir varchar(200) NULL,
     ArchivoAImprimirEmbebido bit NULL
 );
+
+-- The banks that the employees' table names, and the clients' geographic zones (filters of the owners' account statement).
+CREATE TABLE Bancos (
+    IdBanco int NOT NULL PRIMARY KEY,
+    NombreBanco varchar(100) NOT NULL
+);
+
+CREATE TABLE ZonasGeograficas (
+    IdZonaGeografica varchar(20) NOT NULL PRIMARY KEY,
+    NombreZonaGeografica varchar(100) NOT NULL
+);
+
+-- The sales that the statement's button prints again (SiCAP records none: its vouchers are expenses, receipts and
+-- agreements).
+CREATE TABLE Ventas (IdSucursal int NOT NULL, IdTipoComprobante varchar(10) NOT NULL, LetraComprobante varchar(1) NOT NULL, CentroEmisor smallint NOT NULL, NumeroComprobante bigint NOT NULL,
+  Fecha datetime NOT NULL, IdCliente bigint NOT NULL, ImporteTotal decimal(18,2) NOT NULL, Periodo int NULL, Observacion varchar(500) NULL, Usuario varchar(50) NULL, Anulado bit NOT NULL DEFAULT 0);
+CREATE TABLE VentasProductos (IdSucursal int NOT NULL, IdTipoComprobante varchar(10) NOT NULL, LetraComprobante varchar(1) NOT NULL, CentroEmisor smallint NOT NULL, NumeroComprobante bigint NOT NULL,
+  Orden int NOT NULL, IdProducto varchar(20) NOT NULL, NombreProducto varchar(200) NULL, Cantidad decimal(18,2) NOT NULL, Precio decimal(18,2) NOT NULL, Alicuota decimal(10,2) NOT NULL);
 
 CREATE TABLE ParametrosImagenes (
     IdParametro varchar(50) NOT NULL PRIMARY KEY,

@@ -28,6 +28,10 @@ Partial Public Class InfCtaCteDetalleClientesDesgloseExpensas
     Friend WithEvents chbExcluirMinutas As Brivitia.Controles.CheckBox
     Friend WithEvents txtIdInmueble As Brivitia.Controles.TextBox
     Friend WithEvents chbIdInmueble As Brivitia.Controles.CheckBox
+    Private _publicos As Brivitia.Win.Publicos
+    Private _utilizaIntereses As Boolean
+    ' The signed-in user, whose own salesperson the report is locked to when the user is an employee.
+    Private IdUsuario As String = Brivitia.Entidades.Usuario.Actual.Id
 
     ''' <summary>
     ''' Load failures are shown as a message and the form stays open, so any combo or column set

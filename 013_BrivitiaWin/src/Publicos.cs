@@ -142,32 +142,22 @@ namespace Brivitia.Win
         }
 
         /// <summary>
-        /// Fills cmb with the employees (value: IdEmpleado, text: NombreEmpleado), none selected; filtro,
-        /// when given, is a row filter over those columns; conTodos adds a first entry "TODOS" with value
-        /// -1. tipo names sellers or collectors; the shipped Empleados table holds no kind, so both list
-        /// every employee.
+        /// Fills cmb with the employees as entities (Brivitia.Entidades.Empleado; value: IdEmpleado, text:
+        /// NombreEmpleado), none selected; idUsuario, when given, keeps only the employee that the user is;
+        /// conTodos adds a first entry "TODOS" with value -1. tipo names sellers or collectors; the shipped
+        /// Empleados table holds no kind, so both list every employee.
         /// </summary>
         public void CargaComboEmpleados(Brivitia.Controles.ComboBox cmb, Brivitia.Entidades.Publicos.TiposEmpleados tipo,
-            string filtro, bool conTodos)
+            string idUsuario, bool conTodos)
         {
-            DataTable dt = new Brivitia.Reglas.Empleados().GetAll();
-            if (!string.IsNullOrEmpty(filtro))
-            {
-                dt.DefaultView.RowFilter = filtro;
-                dt = dt.DefaultView.ToTable();
-            }
+            var reglas = new Brivitia.Reglas.Empleados();
+            DataTable dt = string.IsNullOrEmpty(idUsuario) ? reglas.GetAll() : reglas.GetPorUsuario(idUsuario);
+            var empleados = new System.Collections.Generic.List<Brivitia.Entidades.Empleado>();
             if (conTodos)
-            {
-                DataRow fila = dt.NewRow();
-                fila["IdEmpleado"] = -1;
-                fila["NombreEmpleado"] = "TODOS";
-                dt.Rows.InsertAt(fila, 0);
-            }
-            cmb.DataSource = null;
-            cmb.DisplayMember = "NombreEmpleado";
-            cmb.ValueMember = "IdEmpleado";
-            cmb.DataSource = dt;
-            cmb.SelectedIndex = -1;
+                empleados.Add(new Brivitia.Entidades.Empleado { IdEmpleado = -1, NombreEmpleado = "TODOS" });
+            foreach (DataRow fila in dt.Rows)
+                empleados.Add(new Brivitia.Entidades.Empleado { IdEmpleado = Convert.ToInt32(fila["IdEmpleado"]), NombreEmpleado = fila["NombreEmpleado"].ToString() });
+            Enlazar(cmb, empleados, "IdEmpleado", "NombreEmpleado");
         }
 
         /// <summary>
@@ -229,6 +219,58 @@ namespace Brivitia.Win
         {
             CargaComboTabla(cmb, "TiposComprobantes", "IdTipoComprobante", "DescripcionAbrev");
             if (seleccionaPrimero && cmb.Items.Count > 0) cmb.SelectedIndex = 0;
+        }
+
+        /// <summary>
+        /// Fills cmb with the voucher types of the clients' current accounts (value: IdTipoComprobante, text:
+        /// DescripcionAbrev), none selected.
+        /// </summary>
+        public void CargaComboTiposComprobantesCtaCteClientes(Brivitia.Controles.ComboBox cmb)
+        {
+            CargaComboTabla(cmb, "TiposComprobantes", "IdTipoComprobante", "DescripcionAbrev");
+        }
+
+        /// <summary>
+        /// Fills cmb with the groups of the voucher types (value and text: Grupo), none selected.
+        /// </summary>
+        public void CargaComboGrupos(Brivitia.Controles.ComboBox cmb)
+        {
+            Enlazar(cmb, new Brivitia.Reglas.TiposComprobantes().GetGrupos(), "Grupo", "Grupo");
+        }
+
+        /// <summary>
+        /// Fills cmb with the clients' categories (value: IdCategoria, text: NombreCategoria), none selected.
+        /// </summary>
+        public void CargaComboCategorias(Brivitia.Controles.ComboBox cmb)
+        {
+            CargaComboTabla(cmb, "Categorias", "IdCategoria", "NombreCategoria");
+        }
+
+        /// <summary>
+        /// Fills cmb with the provinces (value: IdProvincia, text: NombreProvincia), none selected.
+        /// </summary>
+        public void CargaComboProvincias(Brivitia.Controles.ComboBox cmb)
+        {
+            CargaComboTabla(cmb, "Provincias", "IdProvincia", "NombreProvincia");
+        }
+
+        /// <summary>
+        /// Fills cmb with the geographic zones as entities (Brivitia.Entidades.ZonaGeografica; value: IdZonaGeografica,
+        /// text: NombreZonaGeografica), none selected.
+        /// </summary>
+        public void CargaComboZonasGeograficas(Brivitia.Controles.ComboBox cmb)
+        {
+            Enlazar(cmb, new Brivitia.Reglas.ZonasGeograficas().GetTodas(), "IdZonaGeografica", "NombreZonaGeografica");
+        }
+
+        /// <summary>Binds cmb to the rows or entities of fuente (value: id, text: nombre), none selected.</summary>
+        private static void Enlazar(Brivitia.Controles.ComboBox cmb, object fuente, string id, string nombre)
+        {
+            cmb.DataSource = null;
+            cmb.DisplayMember = nombre;
+            cmb.ValueMember = id;
+            cmb.DataSource = fuente;
+            cmb.SelectedIndex = -1;
         }
 
         private static void CargaComboTabla(Brivitia.Controles.ComboBox cmb, string tabla, string id, string nombre)

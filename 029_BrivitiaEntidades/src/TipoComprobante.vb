@@ -25,6 +25,10 @@ Public Class TipoComprobante
     Public Property ImporteTope As Decimal
     ' The voucher types (comma-separated) whose balances a receipt of the type settles.
     Public Property ComprobantesAsociados As String
+    ' An advance is settled under its secondary type; a fiscal voucher is printed again through the fiscal printer.
+    Public Property EsAnticipo As Boolean
+    Public Property IdTipoComprobanteSecundario As String
+    Public Property EsFiscal As Boolean
 
     Public Enum Columnas
         IdTipoComprobante

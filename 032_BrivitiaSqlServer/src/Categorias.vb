@@ -14,4 +14,8 @@ Public Class Categorias
         Return Consultar(_da, "SELECT IdCategoria, NombreCategoria, IdInteres FROM Categorias WHERE IdCategoria = @id", "@id", idCategoria)
     End Function
 
+    Public Function Categorias_GA() As DataTable
+        Return GetDataTable("SELECT IdCategoria, NombreCategoria, IdInteres FROM Categorias ORDER BY NombreCategoria")
+    End Function
+
 End Class

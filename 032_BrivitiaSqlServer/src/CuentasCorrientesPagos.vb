@@ -16,6 +16,14 @@ Public Class CuentasCorrientesPagos
                          "@sucursal", idSucursal, "@periodo", periodo, "@tipo", tipoLiquidacion)
     End Function
 
+    ''' <summary>The installments of a voucher (a receipt's: the vouchers it pays), by installment.</summary>
+    Public Function GetPorComprobante(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String,
+                                      ByVal centroEmisor As Integer, ByVal numeroComprobante As Long) As DataTable
+        Return Consultar(_da, "SELECT * FROM CuentasCorrientesPagos WHERE IdSucursal = @sucursal AND IdTipoComprobante = @tipo AND Letra = @letra" &
+                         " AND CentroEmisor = @centro AND NumeroComprobante = @numero ORDER BY Cuota",
+                         "@sucursal", idSucursal, "@tipo", idTipoComprobante, "@letra", letra, "@centro", centroEmisor, "@numero", numeroComprobante)
+    End Function
+
     ''' <summary>
     ''' Graba una cuota de un comprobante: su clave y número de cuota, emisión, vencimiento, importe y saldo, forma
     ''' de pago, observación, el comprobante de cuenta corriente al que pertenece y los vencimientos 2 a 5 con su

@@ -27,6 +27,11 @@ Public Class Empleados
         Return GetDataTable(SelectTexto & " WHERE E.IdBanco IS NOT NULL ORDER BY E.NombreEmpleado")
     End Function
 
+    ''' <summary>The employee that the user is (Empleados.IdUsuario).</summary>
+    Public Function GetPorUsuario(ByVal idUsuario As String) As DataTable
+        Return Consultar(_da, SelectTexto & " WHERE E.IdUsuario = @usuario", "@usuario", idUsuario)
+    End Function
+
     Public Function GetPorNombreExacto(ByVal nombre As String) As DataTable
         Return Consultar(_da, SelectTexto & " WHERE E.NombreEmpleado = @nombre", "@nombre", nombre)
     End Function

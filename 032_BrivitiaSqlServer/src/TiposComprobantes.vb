@@ -17,4 +17,9 @@ Public Class TiposComprobantes
                          "@grupo", If(grupo, ""))
     End Function
 
+    ''' <summary>The groups of the voucher types (Grupo), by name.</summary>
+    Public Function TiposComprobantes_GGrupos() As DataTable
+        Return GetDataTable("SELECT DISTINCT Grupo FROM TiposComprobantes WHERE Grupo IS NOT NULL ORDER BY Grupo")
+    End Function
+
 End Class

@@ -66,6 +66,11 @@ Public Class Ventas
         Return Consultar(_da, "SELECT * FROM Ventas" & Condicion, Clave(idSucursal, idTipoComprobante, letra, centroEmisor, numero).ToArray)
     End Function
 
+    ''' <summary>The lines of the voucher, in their order.</summary>
+    Public Function VentasProductos_G(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String, ByVal centroEmisor As Short, ByVal numero As Long) As DataTable
+        Return Consultar(_da, "SELECT * FROM VentasProductos" & Condicion & " ORDER BY Orden", Clave(idSucursal, idTipoComprobante, letra, centroEmisor, numero).ToArray)
+    End Function
+
     Public Function Existe(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String, ByVal centroEmisor As Short, ByVal numero As Long) As Boolean
         Return Ventas_G1(idSucursal, idTipoComprobante, letra, centroEmisor, numero).Rows.Count > 0
     End Function

@@ -26,4 +26,16 @@ Public Class Categorias
                                                     End Sub, Function() New CategoriaCliente, AccionesSiNoExisteRegistro.Vacio, Nothing))
     End Function
 
+    ''' <summary>Every category (IdCategoria, NombreCategoria, IdInteres), by name.</summary>
+    Public Overrides Function GetAll() As DataTable
+        Return EjecutaConConexion(Function() New SqlServer.Categorias(da).Categorias_GA())
+    End Function
+
+    ''' <summary>The categories that charge late-payment interest (those that name an interest).</summary>
+    Public Function CategoriasConInteres() As List(Of CategoriaCliente)
+        Return GetAll().Rows.Cast(Of DataRow)().Where(Function(dr) Not IsDBNull(dr("IdInteres"))) _
+                       .Select(Function(dr) New CategoriaCliente With {.IdCategoria = CInt(dr("IdCategoria")), .NombreCategoria = dr("NombreCategoria").ToString(),
+                                                                       .IdInteres = CInt(dr("IdInteres"))}).ToList()
+    End Function
+
 End Class

@@ -112,6 +112,12 @@ Public Class CuentasCorrientes
             End Sub)
     End Sub
 
+    ''' <summary>El comprobante con esa clave, o Nothing si no existe, en una conexión propia.</summary>
+    Public Function GetUna(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String,
+                           ByVal centroEmisor As Integer, ByVal numeroComprobante As Long) As CuentaCorriente
+        Return EjecutaConConexion(Function() _GetUna(idSucursal, idTipoComprobante, letra, centroEmisor, numeroComprobante))
+    End Function
+
     ''' <summary>El comprobante con esa clave, o Nothing si no existe. Usa la conexión abierta del llamador.</summary>
     Public Function _GetUna(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String,
                             ByVal centroEmisor As Integer, ByVal numeroComprobante As Long) As CuentaCorriente

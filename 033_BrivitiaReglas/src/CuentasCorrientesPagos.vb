@@ -18,6 +18,12 @@ Public Class CuentasCorrientesPagos
         Return EjecutaConConexion(Function() New Brivitia.SqlServer.CuentasCorrientesPagos(da).GetPagos(idSucursal, periodo, If(tipo.HasValue, tipo.Value.ToString(), Nothing)))
     End Function
 
+    ''' <summary>The installments of the voucher (a receipt's: the vouchers it pays), by installment.</summary>
+    Public Function GetPorComprobante(ByVal cuenta As CuentaCorriente) As DataTable
+        Return EjecutaConConexion(Function() New Brivitia.SqlServer.CuentasCorrientesPagos(da).GetPorComprobante(cuenta.IdSucursal, cuenta.TipoComprobante.IdTipoComprobante,
+                                                                                                          cuenta.Letra, cuenta.CentroEmisor, cuenta.NumeroComprobante))
+    End Function
+
     ''' <summary>
     ''' The current-account balance (Saldo) of a client's own account (vinculado), of a boat's sales, or both; a
     ''' client or boat of 0 is left out, as is a branch of Nothing.

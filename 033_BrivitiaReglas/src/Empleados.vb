@@ -46,6 +46,11 @@ Public Class Empleados
         Return EjecutaConConexion(Function() New Brivitia.SqlServer.Empleados(da).GetDebitosDirectos())
     End Function
 
+    ''' <summary>The employee that the user is, as a table (no row when the user is no employee).</summary>
+    Public Function GetPorUsuario(ByVal idUsuario As String) As DataTable
+        Return EjecutaConConexion(Function() New Brivitia.SqlServer.Empleados(da).GetPorUsuario(idUsuario))
+    End Function
+
     Public Function GetPorNombreExacto(ByVal nombre As String) As DataTable
         Return EjecutaConConexion(Function() New Brivitia.SqlServer.Empleados(da).GetPorNombreExacto(nombre))
     End Function

@@ -40,4 +40,9 @@ Public Class TiposComprobantes
                                   End Function)
     End Function
 
+    ''' <summary>The groups of the voucher types (column Grupo), by name.</summary>
+    Public Function GetGrupos() As DataTable
+        Return EjecutaConConexion(Function() New SqlServer.TiposComprobantes(da).TiposComprobantes_GGrupos())
+    End Function
+
 End Class

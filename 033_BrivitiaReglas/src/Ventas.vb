@@ -76,6 +76,12 @@ Public Class Ventas
                                                     Function() String.Format("No existe el comprobante {0} {1} {2}-{3}", idTipoComprobante, letra, centroEmisor, numero)))
     End Function
 
+    ''' <summary>The lines of the voucher (VentasProductos), in their order.</summary>
+    Public Function GetProductos(ByVal venta As Venta) As DataTable
+        Return EjecutaConConexion(Function() New Brivitia.SqlServer.Ventas(da).VentasProductos_G(venta.IdSucursal, venta.IdTipoComprobante, venta.LetraComprobante,
+                                                                                                venta.CentroEmisor, venta.NumeroComprobante))
+    End Function
+
     ''' <summary>Marks the document as cancelled, under the user set on it.</summary>
     Public Sub AnularComprobante(ByVal comprobante As Venta, ByVal metodo As Entidad.MetodoGrabacion, ByVal idFuncion As String)
         EjecutaConTransaccion(Sub() Call New Brivitia.SqlServer.Ventas(da).Ventas_UAnulado(comprobante.IdSucursal, comprobante.IdTipoComprobante, comprobante.LetraComprobante,

@@ -36,12 +36,11 @@ Public Class InicioTests
     End Sub
 
     ''' <summary>
-    ''' Every menu row opens its screen without an error message (but the owners' account statement, whose screen is
-    ''' kept out of the build: see the README).
+    ''' Every menu row opens its screen without an error message.
     ''' </summary>
     <Fact>
     Public Sub CadaEntradaDelMenuAbreSuPantalla()
-        Dim filas = SqlPrueba.Consultar("SELECT Id, Pantalla FROM Funciones WHERE Archivo = 'Brivitia.SiCAP.Win' AND Id <> 'SaldosCtaCteClientes' ORDER BY Posicion")
+        Dim filas = SqlPrueba.Consultar("SELECT Id, Pantalla FROM Funciones WHERE Archivo = 'Brivitia.SiCAP.Win' ORDER BY Posicion")
         Dim fallas As New List(Of String)
         For Each fila As DataRow In filas.Rows
             Dim pantalla As String = fila("Pantalla").ToString()
