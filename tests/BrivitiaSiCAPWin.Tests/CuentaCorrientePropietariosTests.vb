@@ -9,6 +9,12 @@ Imports Brivitia.Controles
 <Collection("sicap_win")>
 Public Class CuentaCorrientePropietariosTests
 
+    ''' <summary>Clicks the row's "Ver" button as the grid does (its ClickCellButton on the cell).</summary>
+    Private Shared Sub PresionarVer(ByVal grilla As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal fila As Infragistics.Win.UltraWinGrid.UltraGridRow)
+        GetType(Infragistics.Win.UltraWinGrid.UltraGrid).GetMethod("RaiseClickCellButton", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic) _
+            .Invoke(grilla, {fila.Cells("Ver")})
+    End Sub
+
     <Fact>
     Public Sub ElPropietarioVeSuSaldoConElDesgloseDeLaExpensaYReimprimeElRecibo()
         SqlPrueba.Ejecutar("INSERT INTO Clientes (IdCliente, CodigoCliente, NombreCliente, TipoDocCliente, NroDocCliente, IdCategoria, Activo, IdLocalidad) VALUES (71, 7171, 'Lopez Saldo', 'DNI', 17000071, 1, 1, 1)")
@@ -50,11 +56,7 @@ Public Class CuentaCorrientePropietariosTests
             Assert.Equal(71, CInt(filas.Single(Function(r) r("IdTipoComprobante").ToString() = "RECIBO")("IdInmueble")))
 
             ' The receipt's "Ver" button prints it again: its installment (the expense it pays) in the report viewer.
-            Dim verFila = Sub(tipo As String)
-                              Dim fila = grilla.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Single(Function(r) r.Cells("IdTipoComprobante").Value.ToString() = tipo)
-                              GetType(Infragistics.Win.UltraWinGrid.UltraGrid).GetMethod("RaiseClickCellButton", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic) _
-                                  .Invoke(grilla, {fila.Cells("Ver")})
-                          End Sub
+            Dim verFila = Sub(tipo As String) PresionarVer(grilla, grilla.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Single(Function(r) r.Cells("IdTipoComprobante").Value.ToString() = tipo))
             Dim datos As DataTable = Nothing
             Using visor As New Dialogo(Of Brivitia.Win.VisorReportes)(Sub(v) datos = CType(v.rvReporte.LocalReport.DataSources("SistemaDataSet_CuentasCorrientesPagos").Value, DataTable))
                 verFila("RECIBO")
@@ -67,6 +69,51 @@ Public Class CuentaCorrientePropietariosTests
             Assert.Equal({"No existe el comprobante EXPENSA X 1-2018010071"}, d.Mensajes)
             f.Close()
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' A fiscal sale on an owner's account is printed again from its "Ver" button as a non-fiscal copy on the fiscal printer
+    ''' of the parameters (the stand-in printer on COM7 of a scratch folder).
+    ''' </summary>
+    <Fact>
+    Public Sub UnaFacturaFiscalSeReimprimeComoCopiaEnLaImpresoraFiscal()
+        SqlPrueba.Ejecutar("INSERT INTO Clientes (IdCliente, CodigoCliente, NombreCliente, TipoDocCliente, NroDocCliente, IdCategoria, Activo, IdLocalidad) VALUES (72, 7272, 'Diaz Factura', 'DNI', 17000072, 1, 1, 1)")
+        SqlPrueba.Ejecutar("INSERT INTO TiposComprobantes (IdTipoComprobante, DescripcionAbrev, Grupo, EsPreElectronico, EsAnticipo, EsRecibo, GrabaLibro, EsFiscal) VALUES ('FACTURA', 'Factura', 'FACTURA', 0, 0, 0, 1, 1)")
+        SqlPrueba.Ejecutar("INSERT INTO Ventas (IdSucursal, IdTipoComprobante, LetraComprobante, CentroEmisor, NumeroComprobante, Fecha, IdCliente, ImporteTotal) VALUES (1, 'FACTURA', 'B', 1, 99, '2018-03-01', 72, 150)")
+        SqlPrueba.Ejecutar("INSERT INTO VentasProductos (IdSucursal, IdTipoComprobante, LetraComprobante, CentroEmisor, NumeroComprobante, Orden, IdProducto, NombreProducto, Cantidad, Precio, Alicuota)" &
+                           " VALUES (1, 'FACTURA', 'B', 1, 99, 1, 'P1', 'Alquiler de quincho', 1, 150, 21)")
+        SqlPrueba.Ejecutar("INSERT INTO CuentasCorrientes (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, Fecha, FechaVencimiento, IdCliente, ImporteTotal, Saldo) VALUES (1, 'FACTURA', 'B', 1, 99, '2018-03-01', '2018-03-31', 72, 150, 150)")
+        SqlPrueba.Ejecutar("INSERT INTO CuentasCorrientesPagos (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, Cuota, FechaEmision, FechaVencimiento, ImporteCuota, SaldoCuota) VALUES (1, 'FACTURA', 'B', 1, 99, 1, '2018-03-01', '2018-03-31', 150, 150)")
+        SqlPrueba.Ejecutar("INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'IMPRESORAFISCALMODELO', 'Modelo de la impresora fiscal', 'HASAR_715')")
+        SqlPrueba.Ejecutar("INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'IMPRESORAFISCALPUERTO', 'Puerto de la impresora fiscal', '7')")
+
+        Dim carpeta As String = Path.Combine(Path.GetTempPath(), "sicap-fiscal-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(carpeta)
+        Dim anterior As String = Directory.GetCurrentDirectory()
+        Using d As New Dialogos(), impresora As New FiscalPrinterStandIn.ImpresoraFiscalSimulada(Path.Combine(carpeta, "COM7"))
+            Dim f = PantallaMenu.Abrir(Of Form)("InfCtaCteDetalleClientesDesgloseExpensas")
+            Ctl(Of System.Windows.Forms.CheckBox)(f, "chbCliente").Checked = True
+            Dim codigo = Ctl(Of Buscador2)(f, "bscCodigoCliente")
+            codigo.Text = "7272"
+            codigo.PresionarBoton()
+            Ctl(Of System.Windows.Forms.Button)(f, "btnConsultar").PerformClick()
+            Application.DoEvents()
+            Dim grilla = Ctl(Of Infragistics.Win.UltraWinGrid.UltraGrid)(f, "ugDetalle")
+            Dim fila = grilla.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Single()
+            ' The library opens "COM" & port, a name that Mono takes from the working directory.
+            Directory.SetCurrentDirectory(carpeta)
+            Try
+                PresionarVer(grilla, fila)
+            Finally
+                Directory.SetCurrentDirectory(anterior)
+            End Try
+            f.Close()
+            Assert.Empty(d.Mensajes)
+            Dim recibido = impresora.Registro.Where(Function(l) l.StartsWith("recibido:")).ToList()
+            Assert.Contains(recibido, Function(l) l.Contains("REIMPRESION Factura B 0001-00000099"))
+            Assert.Contains(recibido, Function(l) l.Contains("Alquiler de quincho"))
+        End Using
+        Directory.Delete(carpeta, True)
     End Sub
 
 End Class
