@@ -73,17 +73,20 @@ Public Class CuentaCorrientePropietariosTests
 
     ''' <summary>
     ''' A fiscal sale on an owner's account is printed again from its "Ver" button as a non-fiscal copy on the fiscal printer
-    ''' of the parameters (the stand-in printer on COM7 of a scratch folder).
+    ''' of the parameters (the stand-in printer on COM7 of a scratch folder); a non-fiscal one in the report viewer.
     ''' </summary>
     <Fact>
-    Public Sub UnaFacturaFiscalSeReimprimeComoCopiaEnLaImpresoraFiscal()
+    Public Sub UnaVentaSeReimprimeEnLaImpresoraFiscalOEnElVisorSegunSuTipo()
         SqlPrueba.Ejecutar("INSERT INTO Clientes (IdCliente, CodigoCliente, NombreCliente, TipoDocCliente, NroDocCliente, IdCategoria, Activo, IdLocalidad) VALUES (72, 7272, 'Diaz Factura', 'DNI', 17000072, 1, 1, 1)")
         SqlPrueba.Ejecutar("INSERT INTO TiposComprobantes (IdTipoComprobante, DescripcionAbrev, Grupo, EsPreElectronico, EsAnticipo, EsRecibo, GrabaLibro, EsFiscal) VALUES ('FACTURA', 'Factura', 'FACTURA', 0, 0, 0, 1, 1)")
-        SqlPrueba.Ejecutar("INSERT INTO Ventas (IdSucursal, IdTipoComprobante, LetraComprobante, CentroEmisor, NumeroComprobante, Fecha, IdCliente, ImporteTotal) VALUES (1, 'FACTURA', 'B', 1, 99, '2018-03-01', 72, 150)")
-        SqlPrueba.Ejecutar("INSERT INTO VentasProductos (IdSucursal, IdTipoComprobante, LetraComprobante, CentroEmisor, NumeroComprobante, Orden, IdProducto, NombreProducto, Cantidad, Precio, Alicuota)" &
-                           " VALUES (1, 'FACTURA', 'B', 1, 99, 1, 'P1', 'Alquiler de quincho', 1, 150, 21)")
-        SqlPrueba.Ejecutar("INSERT INTO CuentasCorrientes (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, Fecha, FechaVencimiento, IdCliente, ImporteTotal, Saldo) VALUES (1, 'FACTURA', 'B', 1, 99, '2018-03-01', '2018-03-31', 72, 150, 150)")
-        SqlPrueba.Ejecutar("INSERT INTO CuentasCorrientesPagos (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, Cuota, FechaEmision, FechaVencimiento, ImporteCuota, SaldoCuota) VALUES (1, 'FACTURA', 'B', 1, 99, 1, '2018-03-01', '2018-03-31', 150, 150)")
+        SqlPrueba.Ejecutar("INSERT INTO TiposComprobantes (IdTipoComprobante, DescripcionAbrev, Grupo, EsPreElectronico, EsAnticipo, EsRecibo, GrabaLibro, EsFiscal) VALUES ('NOTADEBITO', 'Nota de débito', 'NOTADEBITO', 0, 0, 0, 0, 0)")
+        For Each v In {New With {.Tipo = "FACTURA", .Numero = 99, .Producto = "Alquiler de quincho"}, New With {.Tipo = "NOTADEBITO", .Numero = 100, .Producto = "Llave extra"}}
+            SqlPrueba.Ejecutar("INSERT INTO Ventas (IdSucursal, IdTipoComprobante, LetraComprobante, CentroEmisor, NumeroComprobante, Fecha, IdCliente, ImporteTotal) VALUES (1, @p0, 'B', 1, @p1, '2018-03-01', 72, 150)", v.Tipo, v.Numero)
+            SqlPrueba.Ejecutar("INSERT INTO VentasProductos (IdSucursal, IdTipoComprobante, LetraComprobante, CentroEmisor, NumeroComprobante, Orden, IdProducto, NombreProducto, Cantidad, Precio, Alicuota)" &
+                               " VALUES (1, @p0, 'B', 1, @p1, 1, 'P1', @p2, 1, 150, 21)", v.Tipo, v.Numero, v.Producto)
+            SqlPrueba.Ejecutar("INSERT INTO CuentasCorrientes (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, Fecha, FechaVencimiento, IdCliente, ImporteTotal, Saldo) VALUES (1, @p0, 'B', 1, @p1, '2018-03-01', '2018-03-31', 72, 150, 150)", v.Tipo, v.Numero)
+            SqlPrueba.Ejecutar("INSERT INTO CuentasCorrientesPagos (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, Cuota, FechaEmision, FechaVencimiento, ImporteCuota, SaldoCuota) VALUES (1, @p0, 'B', 1, @p1, 1, '2018-03-01', '2018-03-31', 150, 150)", v.Tipo, v.Numero)
+        Next
         SqlPrueba.Ejecutar("INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'IMPRESORAFISCALMODELO', 'Modelo de la impresora fiscal', 'HASAR_715')")
         SqlPrueba.Ejecutar("INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'IMPRESORAFISCALPUERTO', 'Puerto de la impresora fiscal', '7')")
 
@@ -99,7 +102,13 @@ Public Class CuentaCorrientePropietariosTests
             Ctl(Of System.Windows.Forms.Button)(f, "btnConsultar").PerformClick()
             Application.DoEvents()
             Dim grilla = Ctl(Of Infragistics.Win.UltraWinGrid.UltraGrid)(f, "ugDetalle")
-            Dim fila = grilla.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().Single()
+            Dim filas = grilla.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().ToList()
+            Dim lineas As DataTable = Nothing
+            Using visor As New Dialogo(Of Brivitia.Win.VisorReportes)(Sub(v) lineas = CType(v.rvReporte.LocalReport.DataSources("SistemaDataSet_VentasProductos").Value, DataTable))
+                PresionarVer(grilla, filas.Single(Function(r) r.Cells("IdTipoComprobante").Value.ToString() = "NOTADEBITO"))
+            End Using
+            Assert.Equal("Llave extra", Assert.Single(lineas.Rows.Cast(Of DataRow)())("NombreProducto").ToString())
+            Dim fila = filas.Single(Function(r) r.Cells("IdTipoComprobante").Value.ToString() = "FACTURA")
             ' The library opens "COM" & port, a name that Mono takes from the working directory.
             Directory.SetCurrentDirectory(carpeta)
             Try
