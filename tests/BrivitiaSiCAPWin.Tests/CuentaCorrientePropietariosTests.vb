@@ -3,8 +3,8 @@ Imports Brivitia.Controles
 ''' <summary>
 ''' The owners' account statement with the expenses breakdown as its menu entry opens it: an owner with a settled expense
 ''' for a lot (the lot's share, an extra charge and the late-payment interest) partly paid by a receipt is chosen by code,
-''' and the search lists the expense's unpaid balance broken down in proportion, and the receipt; the receipt's button
-''' prints it again in the report viewer.
+''' with the salesperson filter, and the search lists the expense's unpaid balance broken down in proportion, and the
+''' receipt; the receipt's button prints it again in the report viewer.
 ''' </summary>
 <Collection("sicap_win")>
 Public Class CuentaCorrientePropietariosTests
@@ -17,7 +17,8 @@ Public Class CuentaCorrientePropietariosTests
 
     <Fact>
     Public Sub ElPropietarioVeSuSaldoConElDesgloseDeLaExpensaYReimprimeElRecibo()
-        SqlPrueba.Ejecutar("INSERT INTO Clientes (IdCliente, CodigoCliente, NombreCliente, TipoDocCliente, NroDocCliente, IdCategoria, Activo, IdLocalidad) VALUES (71, 7171, 'Lopez Saldo', 'DNI', 17000071, 1, 1, 1)")
+        SqlPrueba.Ejecutar("INSERT INTO Empleados (IdEmpleado, NombreEmpleado) VALUES (5, 'Vendedor Cinco')")
+        SqlPrueba.Ejecutar("INSERT INTO Clientes (IdCliente, CodigoCliente, NombreCliente, TipoDocCliente, NroDocCliente, IdCategoria, Activo, IdLocalidad, IdVendedor) VALUES (71, 7171, 'Lopez Saldo', 'DNI', 17000071, 1, 1, 1, 5)")
         ' The lot no longer pays expenses (so the settlement of the other tests leaves it out); its past expense stays.
         SqlPrueba.Ejecutar("INSERT INTO Inmuebles (IdInmueble, Direccion, Superficie, CoefParticipacion, IdTipoInmueble, IdSector, PagaExpensas) VALUES (71, 'Manzana 71', 600, 10, 'CASA', 'NORTE', 0)")
         SqlPrueba.Ejecutar("INSERT INTO Liquidaciones (PeriodoLiquidacion, TotalLiquidacion, FechaLiquidacion) VALUES (201801, 10000, '2018-02-01')")
@@ -41,6 +42,8 @@ Public Class CuentaCorrientePropietariosTests
             Application.DoEvents()
             Assert.Equal("Lopez Saldo", Ctl(Of Buscador2)(f, "bscCliente").Text)
             Ctl(Of System.Windows.Forms.RadioButton)(f, "optTodos").Checked = True
+            ' The salesperson filter takes the owner's current salesperson, the first (and only) one of its combo.
+            Ctl(Of System.Windows.Forms.CheckBox)(f, "chbVendedor").Checked = True
             Ctl(Of System.Windows.Forms.Button)(f, "btnConsultar").PerformClick()
             Application.DoEvents()
             Assert.Empty(d.Mensajes)
@@ -50,6 +53,7 @@ Public Class CuentaCorrientePropietariosTests
             Assert.Equal({"EXPENSA", "RECIBO"}, filas.Select(Function(r) r("IdTipoComprobante").ToString()).OrderBy(Function(t) t).ToArray())
             Dim expensa = filas.Single(Function(r) r("IdTipoComprobante").ToString() = "EXPENSA")
             Assert.Equal(71, CInt(expensa("IdInmueble")))
+            Assert.Equal("Vendedor Cinco", expensa("NombreVendedor").ToString())
             Assert.Equal(500D, CDec(expensa("SaldoCuota")))
             ' The unpaid 500 of 1250 (40 %) of the lot's share 1000, the extra charge 200 and the interest 50.
             Assert.Equal({400D, 80D, 20D}, {CDec(expensa("SaldoExpensasProp")), CDec(expensa("SaldoAdicionalProp")), CDec(expensa("SaldoInteresesProp"))})
