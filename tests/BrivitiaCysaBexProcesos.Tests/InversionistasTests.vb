@@ -209,13 +209,24 @@ Public Class InversionistasTests
         If BaseCysaBex.Consultar("SELECT * FROM GruposCamas WHERE IdGrupoCama = 39").Rows.Count = 0 Then
             BaseCysaBex.Ejecutar("INSERT INTO GruposCamas (IdGrupoCama, NombreGrupoCama) VALUES (39, 'Grupo de propietarios')")
         End If
-        ' A rack of shed 2 in the group, used in charges, held by its owner, who gets its charge in the settlement of the shed's purchase by rack.
-        Dim cama As Cama = Datos.NuevaCama("GP", 2, 2)
-        cama.SeUtilizaEnCargos = True
-        cama.GrupoCama.IdGrupoCama = 39
-        Call New Brivitia.CysaBex.Cliente.Camas().Actualizar(cama)
+        ' Two racks of shed 2 in the group, used in charges, each held by its owner, who gets its charge in the settlement of the shed's purchase by rack.
+        Dim camaDelGrupo = Function()
+                               Dim c As Cama = Datos.NuevaCama("GP", 2, 2)
+                               c.SeUtilizaEnCargos = True
+                               c.GrupoCama.IdGrupoCama = 39
+                               Call New Brivitia.CysaBex.Cliente.Camas().Actualizar(c)
+                               Return c
+                           End Function
+        Dim cama As Cama = camaDelGrupo()
         Dim propietario As Cliente = Datos.NuevoTitular("Propietario " & Guid.NewGuid().ToString("N").Substring(0, 6), cama)
+        Datos.NuevoTitular("Propietario " & Guid.NewGuid().ToString("N").Substring(0, 6), camaDelGrupo())
         Dim compras = LiquidarCompraDeLaNave2(89, periodo)
+        ' What the writers that the repository lacks would write: the group's rent of 1000 in the owner's charge, and 300 of the
+        ' purchase (net 900) left pending, of which the purchase's split gives the group 450: 300 * 450 / 900 = 150.
+        BaseCysaBex.Ejecutar("UPDATE Cargos SET IdGrupoCama = 39, ImporteAlquiler = 1000 WHERE PeriodoLiquidacion = @p0 AND IdCliente = @p1", periodo, propietario.IdCliente)
+        compras.GrabaMovimientosLiquidaciones(New List(Of ComprasLiquidacion) From {Datos.ParteDeCompra(89, 2, 6, 300D)})
+        BaseCysaBex.Ejecutar("INSERT INTO ComprasDistribucionPorGrupo (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, IdProveedor, IdGrupoCama, Importe)" &
+                             " VALUES (1, 'FACTPROV', 'A', 1, 89, 2, 39, 450)")
         Try
             Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("GenerarGananciasPropietarios")
                 Ctl(Of DateTimePicker)(pantalla, "dtpPeriodo").Value = New Date(2039, 1, 1)
@@ -223,11 +234,16 @@ Public Class InversionistasTests
                 Dim filas = DirectCast(Ctl(Of UltraGrid)(pantalla, "ugDetalle").DataSource, DataTable).Select("IdCliente = " & propietario.IdCliente)
                 Assert.Equal(cama.CodigoCama, Assert.Single(filas)("CodigoCama").ToString())
                 Assert.Equal("Grupo de propietarios", filas(0)("NombreGrupoCama").ToString())
+                ' (1000 - 150) over the group's two racks.
+                Assert.Equal(425D, CDec(filas(0)("ImporteDistribuir")))
 
                 Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbGenerarGanancias").PerformClick()
                 Application.DoEvents()
                 Assert.Contains(mensajes.Textos, Function(t) t.Contains("GANANCIAS se Realiz"))
             End Using
+            ' Each owner is credited its share by a voucher of the earnings' kind in the current account.
+            Dim ganancia = Assert.Single(BaseCysaBex.Consultar("SELECT * FROM CuentasCorrientes WHERE IdCliente = " & propietario.IdCliente & " AND IdTipoComprobante = 'LIQUIDO'").Rows.Cast(Of DataRow)())
+            Assert.Equal(-425D, CDec(ganancia("ImporteTotal")))
             Assert.Equal(Today, New Brivitia.CysaBex.Cliente.Liquidaciones().GetUno(periodo).FechaPagoGanancias.Date)
         Finally
             compras.EliminarLiquidacion(periodo, Nothing)
