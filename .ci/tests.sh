@@ -24,6 +24,9 @@ for dll in "${dlls[@]}"; do
   # Mono now and then hangs unloading the runner's application domain after the tests have finished: such a run is
   # ended after 10 minutes and run once more.
   for try in 1 2; do
+    # Mono keeps the file dialogs' last folder in ~/.mono/mwf_config: where an earlier run has since removed that
+    # folder, the dialog answers a typed full path with a message box of its own and the test run blocks.
+    rm -f ~/.mono/mwf_config
     timeout -k 10 600 xvfb-run -a mono "$runner" "$dll" -parallel none -noshadow > "$out.one" 2>&1
     r=$?
     [ "$r" -ne 124 ] && [ "$r" -ne 137 ] && break
