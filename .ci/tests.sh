@@ -17,20 +17,21 @@ for d in $(dotnet sln Brivitia.sln list | tr '\\' '/' | grep '^tests/' | xargs -
   [ -f "bin/Release/$n.dll" ] && dlls+=("bin/Release/$n.dll") || { echo "missing bin/Release/$n.dll"; exit 1; }
 done
 [ ${#dlls[@]} -gt 0 ] || { echo "no test projects"; exit 1; }
+# Mono's file dialog opens in the last folder it used (kept in ~/.mono/mwf_config) or, where a test has since removed
+# that folder, in the desktop folder: a machine without one makes the dialog refuse every path with a message box of
+# its own, and the test run blocks.
+mkdir -p ~/Desktop
 out=$(mktemp)
 rc=0
 # One runner process per test assembly: Mono aborts when one runner loads several in application domains.
 for dll in "${dlls[@]}"; do
   # Mono now and then hangs unloading the runner's application domain after the tests have finished: such a run is
-  # ended after 10 minutes and run once more.
+  # ended after 5 minutes (a whole project takes well under one) and run once more.
   for try in 1 2; do
-    # Mono keeps the file dialogs' last folder in ~/.mono/mwf_config: where an earlier run has since removed that
-    # folder, the dialog answers a typed full path with a message box of its own and the test run blocks.
-    rm -f ~/.mono/mwf_config
-    timeout -k 10 600 xvfb-run -a mono "$runner" "$dll" -parallel none -noshadow > "$out.one" 2>&1
+    timeout -k 10 300 xvfb-run -a mono "$runner" "$dll" -parallel none -noshadow > "$out.one" 2>&1
     r=$?
     [ "$r" -ne 124 ] && [ "$r" -ne 137 ] && break
-    echo "$(basename "$dll"): no end after 10 minutes, run again"
+    echo "$(basename "$dll"): no end after 5 minutes, run again"
   done
   [ "$r" -eq 0 ] || rc=1
   grep -vE "^\s+(at |\[0x)" "$out.one" | tail -n 100
