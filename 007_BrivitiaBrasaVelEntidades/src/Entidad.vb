@@ -20,7 +20,7 @@ Public Class Entidad
 #Region "Propiedades"
 
     <DataMember()> _
-    Public Property Usuario() As String
+    Public Overrides Property Usuario() As String
         Get
             Return _usuario
         End Get

@@ -288,8 +288,9 @@ Public Class BaseDetalle
                 ' control.
                 If Not (ctrl.BindearPropiedadControl Is Nothing And ctrl.BindearPropiedadEntidad Is Nothing) Then
                     ' OnPropertyChanged writes each edit to the entity as it happens, so _entidad
-                    ' already holds the screen values when Aceptar saves it.
-                    control.DataBindings.Add(New Binding(ctrl.BindearPropiedadControl, dataSource, ctrl.BindearPropiedadEntidad, True, DataSourceUpdateMode.OnPropertyChanged, Nothing))
+                    ' already holds the screen values when Aceptar saves it. FormattingEnabled is set
+                    ' again (Mono's constructor drops it), so an emptied Integer box leaves the entity as it is.
+                    control.DataBindings.Add(New Binding(ctrl.BindearPropiedadControl, dataSource, ctrl.BindearPropiedadEntidad, True, DataSourceUpdateMode.OnPropertyChanged, Nothing) With {.FormattingEnabled = True})
                 End If
             End If
         Catch ex As Exception
@@ -317,9 +318,9 @@ Public Class BaseDetalle
                         ' The dataSource parameter is ByVal, so replacing it here does not change
                         ' the caller's entity for later controls.
                         dataSource = dataSources(liDataBinding(0))
-                        control.DataBindings.Add(New Binding(ctrl.BindearPropiedadControl, dataSource, liDataBinding(1), True, DataSourceUpdateMode.OnPropertyChanged, Nothing))
+                        control.DataBindings.Add(New Binding(ctrl.BindearPropiedadControl, dataSource, liDataBinding(1), True, DataSourceUpdateMode.OnPropertyChanged, Nothing) With {.FormattingEnabled = True})
                     Else
-                        control.DataBindings.Add(New Binding(ctrl.BindearPropiedadControl, dataSource, ctrl.BindearPropiedadEntidad, True, DataSourceUpdateMode.OnPropertyChanged, Nothing))
+                        control.DataBindings.Add(New Binding(ctrl.BindearPropiedadControl, dataSource, ctrl.BindearPropiedadEntidad, True, DataSourceUpdateMode.OnPropertyChanged, Nothing) With {.FormattingEnabled = True})
                     End If
 
                 End If

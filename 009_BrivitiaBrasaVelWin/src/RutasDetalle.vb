@@ -71,4 +71,9 @@ Public Class RutasDetalle
         MyBase.Aceptar()
     End Sub
 
+    ''' <summary>After Accept in insert mode, a fresh code is proposed for the next route.</summary>
+    Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
+        If Me.StateForm = Brivitia.Win.StateForm.Insertar Then txtIdRuta.Text = New Reglas.Rutas().GetProximoId().ToString()
+    End Sub
+
 End Class

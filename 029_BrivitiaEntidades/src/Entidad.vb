@@ -2,7 +2,7 @@ Imports System.Runtime.Serialization
 
 ''' <summary>
 ''' Base de todas las entidades. Las de cada vertical la heredan (007/026 Entidad.vb) y pueden
-''' declarar otra vez Usuario, Password e IdSucursal.
+''' declarar otra vez Usuario (007 lo sobrescribe), Password e IdSucursal.
 ''' </summary>
 <Serializable()>
 <DataContract()>
@@ -14,7 +14,7 @@ Public Class Entidad
     ''' <summary>
     ''' Usuario que graba la entidad (BaseDetalle lo llena con Usuario.Actual.Nombre).
     ''' </summary>
-    Public Property Usuario As String
+    Public Overridable Property Usuario As String
 
     Public Property Password As String
 

@@ -23,4 +23,22 @@ Public Class FamiliasTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub DosFamiliasSeguidasSeGrabanSinCartelDeError()
+        Using dialogos As New Dialogos(), abm = Abrir(Of FamiliasABM)("FamiliasABM")
+            Dim segunda As String = Nothing
+            CuandoAparezca(Of FamiliasDetalle)(Sub(d)
+                                                   Ctl(Of TextBox)(d, "txtNombreFamilia").Text = "Aguas"
+                                                   Ctl(Of Button)(d, "btnAceptar").PerformClick()
+                                                   segunda = Ctl(Of TextBox)(d, "txtFamilia").Text
+                                                   Ctl(Of TextBox)(d, "txtNombreFamilia").Text = "Jugos"
+                                                   Ctl(Of Button)(d, "btnAceptar").PerformClick()
+                                               End Sub)
+            Ctl(Of ToolStrip)(abm, "tstBarra").Items("tsbNuevo").PerformClick()
+
+            Assert.Equal({"Se ingreso el registro.", "Se ingreso el registro."}, dialogos.Mensajes)
+            Assert.Equal("Jugos", BaseBrasaVelWin.Consultar("SELECT NombreFamilia FROM Familias WHERE IdFamilia = " & segunda).Rows(0)(0))
+        End Using
+    End Sub
+
 End Class

@@ -47,4 +47,27 @@ Public Class RutasTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub DosRutasSeguidasLaSegundaConElCodigoSiguienteYElUsuarioEnAmbasTablas()
+        Using dialogos As New Dialogos(), abm = Abrir(Of RutasABM)("RutasABM")
+            Dim primera As Integer
+            CuandoAparezca(Of RutasDetalle)(Sub(d)
+                                                primera = CInt(Ctl(Of TextBox)(d, "txtIdRuta").Text)
+                                                For Each nombre As String In {"Este", "Oeste"}
+                                                    Ctl(Of TextBox)(d, "txtNombreRuta").Text = nombre
+                                                    Ctl(Of ComboBox)(d, "cmbVendedor").SelectedIndex = 0
+                                                    Ctl(Of Button)(d, "btnAceptar").PerformClick()
+                                                Next
+                                            End Sub)
+            Ctl(Of ToolStrip)(abm, "tstBarra").Items("tsbNuevo").PerformClick()
+
+            Dim segunda = Fila(abm, "Oeste")
+            Assert.True(segunda IsNot Nothing, String.Join(" | ", dialogos.Mensajes))
+            Assert.Equal(primera + 1, CInt(segunda.Cells("IdRuta").Value))
+            For Each tabla As String In {"Rutas", "MovilRutas"}
+                Assert.Equal(Brivitia.Entidades.Usuario.Actual.Nombre, BaseBrasaVelWin.Consultar("SELECT Usuario FROM " & tabla & " WHERE IdRuta = " & (primera + 1)).Rows(0)(0).ToString())
+            Next
+        End Using
+    End Sub
+
 End Class
