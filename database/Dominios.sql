@@ -15,9 +15,10 @@ CREATE TABLE Acuerdos (
   ImporteTotal decimal(18,2) NULL, PrimerVencimiento datetime NULL, TipoPromesa varchar(200) NULL
 );
 CREATE TABLE AcuerdosDetalle (
-  IdAlerta bigint NULL, IdMunicipio int NULL, IdPromesaDePago bigint NULL, IdTipoImpuesto int NULL,
+  IdAcuerdo bigint NULL, IdAlerta bigint NULL, IdMunicipio int NULL, IdPromesaDePago bigint NULL, IdTipoImpuesto int NULL,
   IdUsuario varchar(200) NULL, Cuenta bigint NULL, FechaCuota datetime NULL, FechaPago datetime NULL,
-  Importe decimal(18,2) NULL, NumeroAcuerdoExterno int NULL, NumeroCuota int NULL, Periodo varchar(20) NULL
+  FechaVencimientoCuota datetime NULL, Importe decimal(18,2) NULL, NumeroAcuerdoExterno int NULL, NumeroCuota int NULL,
+  Periodo varchar(20) NULL
 );
 CREATE TABLE AcuerdosMultas (
   IdMotivoQuiebre int NULL, IdMulta int NULL, IdPromesaDePago bigint NULL, IdUsuario varchar(200) NULL,
@@ -26,9 +27,9 @@ CREATE TABLE AcuerdosMultas (
   TipoPromesa varchar(200) NULL
 );
 CREATE TABLE AcuerdosMultasDetalle (
-  IdAlerta bigint NULL, IdMulta int NULL, IdPromesaDePago bigint NULL, IdUsuario varchar(200) NULL,
-  FechaCuota datetime NULL, FechaPago datetime NULL, Importe decimal(18,2) NULL, NumeroAcuerdoExterno int NULL,
-  NumeroCuota int NULL, Periodo varchar(20) NULL
+  IdAcuerdo bigint NULL, IdAlerta bigint NULL, IdMulta int NULL, IdPromesaDePago bigint NULL, IdUsuario varchar(200) NULL,
+  Fecha datetime NULL, FechaCuota datetime NULL, FechaPago datetime NULL, Importe decimal(18,2) NULL, NroExterno int NULL,
+  Numero int NULL, NumeroAcuerdoExterno int NULL, NumeroCuota int NULL, Periodo varchar(20) NULL
 );
 CREATE TABLE Alertas (
   IdAlerta bigint NULL, IdDato bigint NULL, IdTipoNotificacion int NULL, Desactivar bit NULL,

@@ -468,7 +468,9 @@ Public Class Datos
             .Append(" from Datos")
         End With
 
-        Return Int64.Parse(GetDataTable(SQL.ToString()).Rows(0).Item("Maximo").ToString())
+        Dim Maximo As Object = GetDataTable(SQL.ToString()).Rows(0).Item("Maximo")
+        If IsDBNull(Maximo) Then Return 0
+        Return Int64.Parse(Maximo.ToString())
     End Function
 
     ''' <summary>

@@ -518,8 +518,8 @@ Public Class Pagos
             .Append(" from Pagos")
         End With
         dt = GetDataTable(s.ToString)
-        ' On an empty table MAX returns NULL. The cell is then DBNull, its ToString is empty, and
-        ' Long.Parse throws a FormatException.
+        ' On an empty table MAX returns NULL: that is 0.
+        If IsDBNull(dt.Rows(0)("Maximo")) Then Return 0
         Return Long.Parse(dt.Rows(0)("Maximo").ToString)
     End Function
 

@@ -32,8 +32,9 @@ Public Class TiposImpuestos
         Return ConsultarConParametros(_da, SelectTexto & " WHERE TI.IdTipoImpuesto = @IdTipoImpuesto", "@IdTipoImpuesto", IdTipoImpuesto)
     End Function
 
+    ''' <summary>Every type by its id: the screens' combos count on that order (the first is type 1).</summary>
     Public Function TiposImpuestos_GA() As DataTable
-        Return GetDataTable(SelectTexto & " ORDER BY TI.NombreTipoImpuesto")
+        Return GetDataTable(SelectTexto & " ORDER BY TI.IdTipoImpuesto")
     End Function
 
     ''' <summary>The type whose name is Tipo (CEMENTERIO, TASA, ...).</summary>

@@ -73,6 +73,9 @@ namespace Brivitia.Dominios.Entidades
         public int IdMunicipio { get; set; }
         public int IdTipoImpuesto { get; set; }
         public bool Importa { get; set; }
+        /// <summary>The amount of the first update, which the screens show and total as "Importe" (the debts
+        /// grid's Importe column is stored as Importe1).</summary>
+        public decimal Importe { get { return Importe1; } }
         public decimal Importe1 { get; set; }
         public decimal Importe10 { get; set; }
         public decimal Importe11 { get; set; }

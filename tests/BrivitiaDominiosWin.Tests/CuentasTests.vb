@@ -9,12 +9,13 @@ Public Class CuentasTests
     Public Sub LasCuotasDeLosAcuerdosSeExportanAlArchivoDeAnchoFijo()
         BaseDominiosWin.Consultar("DELETE FROM Acuerdos WHERE Cuenta = 8101; DELETE FROM AcuerdosDetalle WHERE Cuenta = 8101; " &
             "INSERT INTO Acuerdos (IdPromesaDePago, Cuenta, IdTipoImpuesto, IdMunicipio, FechaCreacion, IdUsuario, Estado, CantidadCuotas, CantidadPeriodos, FormaVencimiento, ImporteTotal, TipoPromesa, PrimerVencimiento) " &
-            "VALUES (1, 8101, 5, 1, '20240105', 'admin', 'ACTIVA', 2, 2, 'MENSUAL', 350.5, 'O', '20240210'); " &
+            "VALUES (1, 8101, 1, 1, '20240105', 'admin', 'ACTIVA', 2, 2, 'MENSUAL', 350.5, 'O', '20240210'); " &
             "INSERT INTO AcuerdosDetalle (IdPromesaDePago, Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe, NumeroCuota, FechaCuota, IdUsuario, NumeroAcuerdoExterno) " &
-            "VALUES (1, 8101, 5, 1, '2023/011', 200, 1, '20240210', 'admin', 41), (1, 8101, 5, 1, '2023/012', 150.5, 2, '20240310', 'admin', 42)")
+            "VALUES (1, 8101, 1, 1, '2023/011', 200, 1, '20240210', 'admin', 41), (1, 8101, 1, 1, '2023/012', 150.5, 2, '20240310', 'admin', 42)")
         Dim destino As String = Path.Combine(Path.GetTempPath(), "ACUERDO-dominios.txt")
         If File.Exists(destino) Then File.Delete(destino)
         Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("ExportacionArchivos")
+            ' The first tax type, the one the screen gives the agreements' file to.
             Ctl(Of ComboBox)(f, "cmbTipoCuenta").SelectedIndex = 0
             Ctl(Of ComboBox)(f, "cmbLocalidades").SelectedValue = 1
             Ctl(Of ComboBox)(f, "cmbArchivos").SelectedIndex = 0
@@ -24,7 +25,7 @@ Public Class CuentasTests
             Ctl(Of Button)(f, "btnConsultar").PerformClick()
             Assert.Equal(2, Ctl(Of UltraGrid)(f, "ugDetalle").Rows.Count)
             Presionar(f, "tsbGestion")
-            Assert.Contains("Se Exportaron 2 registros EXITOSAMENTE !!!", dialogos.Mensajes)
+            Assert.Equal({"Se Exportaron 2 registros EXITOSAMENTE !!!"}, dialogos.Mensajes)
         End Using
         ' Account 7, agreement 3, period yyyy + its last two, due date 8, amount in cents 8.
         Assert.Equal({"00081010412023112024021000020000", "00081010422023122024031000015050"}, File.ReadAllLines(destino))
@@ -33,10 +34,10 @@ Public Class CuentasTests
     <Fact>
     Public Sub LaFichaDeLaCuentaSeAbreDesdeLaExportacionYRegistraUnaGestion()
         BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8102; DELETE FROM Acuerdos WHERE Cuenta = 8102; DELETE FROM AcuerdosDetalle WHERE Cuenta = 8102; " &
-            "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno) VALUES (8102, 5, 1, 'SOSA RAUL', 20444555, 10, 2000, 0, 1, 0); " &
+            "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno) VALUES (8102, 1, 1, 'SOSA RAUL', 20444555, 10, 2000, 0, 1, 0); " &
             "INSERT INTO Acuerdos (IdPromesaDePago, Cuenta, IdTipoImpuesto, IdMunicipio, FechaCreacion, IdUsuario, Estado, CantidadCuotas, CantidadPeriodos, FormaVencimiento, ImporteTotal, TipoPromesa, PrimerVencimiento) " &
-            "VALUES (1, 8102, 5, 1, '20240105', 'admin', 'ACTIVA', 1, 1, 'MENSUAL', 100, 'O', '20240210'); " &
-            "INSERT INTO AcuerdosDetalle (IdPromesaDePago, Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe, NumeroCuota, FechaCuota, IdUsuario, NumeroAcuerdoExterno) VALUES (1, 8102, 5, 1, '2023/010', 100, 1, '20240210', 'admin', 1)")
+            "VALUES (1, 8102, 1, 1, '20240105', 'admin', 'ACTIVA', 1, 1, 'MENSUAL', 100, 'O', '20240210'); " &
+            "INSERT INTO AcuerdosDetalle (IdPromesaDePago, Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe, NumeroCuota, FechaCuota, IdUsuario, NumeroAcuerdoExterno) VALUES (1, 8102, 1, 1, '2023/010', 100, 1, '20240210', 'admin', 1)")
         Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("ExportacionArchivos")
             Ctl(Of ComboBox)(f, "cmbTipoCuenta").SelectedIndex = 0
             Ctl(Of ComboBox)(f, "cmbLocalidades").SelectedValue = 1
@@ -72,6 +73,16 @@ Public Class CuentasTests
         ImportarTitulares(1, archivo, Nothing)
         Dim c = BaseDominiosWin.Consultar("SELECT Nombre, Calle, Nro, IdTipoImpuesto, IdMunicipio FROM Cuentas WHERE Cuenta = 8201").Rows(0)
         Assert.Equal({"BENITEZ CARLA", "OROÑO", "250", "1", "1"}, c.ItemArray.Select(Function(v) v.ToString()).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub LasDeudasDeUnArchivoTxtSeLeenConSuTotalYSeImportan()
+        ' Account 10, period 8, then each update's date 8 and amount 12 (in cents); the first only.
+        Dim archivo As String = Path.Combine(Path.GetTempPath(), "dominios_deudas.txt")
+        File.WriteAllLines(archivo, {"DEUDAS", "CUENTA PERIODO ...", "0000008202" & "2023/011" & "20231110" & "000000012550"})
+        BaseDominiosWin.Consultar("DELETE FROM Deudas WHERE Cuenta = 8202")
+        ImportarTitulares(1, archivo, Nothing, 1)
+        Assert.Equal(125.5D, CDec(BaseDominiosWin.Consultar("SELECT Importe1 FROM Deudas WHERE Cuenta = 8202 AND Periodo = '2023/011'").Rows(0)(0)))
     End Sub
 
     <Fact>
@@ -264,6 +275,8 @@ Public Class CuentasTests
             Using ElegirArchivo(archivo)
                 Presionar(f, "tsbLeerArchivo")
             End Using
+            ' The read shows its rows with their totals, or a message of what it could not read.
+            Assert.Empty(dialogos.Mensajes)
             Assert.Equal(1, Ctl(Of Infragistics.Win.UltraWinGrid.UltraGrid)(f, "ugDetalle").Rows.Count)
             Presionar(f, "tsbGrabarArchivo")
             Assert.Contains("Se grabaron exitosamente los registros.", dialogos.Mensajes)

@@ -91,7 +91,7 @@ Public Class MultasTests
             Ctl(Of TextBox)(f, "txtCuenta").Text = "404"
             Ctl(Of Button)(f, "btnConsultar").PerformClick()
             Presionar(f, "tsbGestion")
-            Assert.Contains("Se Exportaron 1 registros EXITOSAMENTE !!!", dialogos.Mensajes)
+            Assert.Equal({"Se Exportaron 1 registros EXITOSAMENTE !!!"}, dialogos.Mensajes)
         End Using
         ' Rebeldía 6, instalment 1, due date 8, amount in cents 8.
         Assert.Equal({"00032112024031000125050"}, File.ReadAllLines(destino))

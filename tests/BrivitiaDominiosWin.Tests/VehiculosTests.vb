@@ -55,9 +55,8 @@ Public Class VehiculosTests
     Public Sub UnaLineaDelPadronSeImportaEnDatosYPagos()
         Dim origen As String = Path.Combine(Path.GetTempPath(), "dominios_importar.txt")
         File.WriteAllLines(origen, {LineaPadron("XY987", "MORALES ANA", "2024/01/120050", "2024/02/130000")})
-        ' The padrón numbers new rows after the highest ones there (a town already imported once).
-        BaseDominiosWin.Consultar("DELETE FROM Datos WHERE IdDato = 900; INSERT INTO Datos (IdDato, Titular, PatenteVehiculo, IdLocalidad, IdTipoVehiculo, IdEstadoRegistro, TotalDeuda) VALUES (900, 'PREVIO', 'PP000', 2, 1, 1, 0)")
-        BaseDominiosWin.Consultar("DELETE FROM Pagos WHERE IdPago = 900; INSERT INTO Pagos (IdPago, IdDato, Periodo, ImporteAproximado, ImporteCobrado, IdLocalidad) VALUES (900, 900, '2023-12', 0, 0, 2)")
+        ' The first import of a new install: no vehicle or period yet to number the new rows after.
+        BaseDominiosWin.Consultar("DELETE FROM Pagos; DELETE FROM Datos")
         Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("ImportarMunicipio")
             Ctl(Of TextBox)(f, "txtArchivoOrigen").Text = origen
             Presionar(f, "tsbIniciar")
