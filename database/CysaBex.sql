@@ -97,7 +97,7 @@ CREATE TABLE VentasProductos (IdSucursal int NOT NULL, IdTipoComprobante varchar
   Orden int NOT NULL, IdProducto varchar(40) NOT NULL, NombreProducto varchar(200) NULL, Cantidad decimal(18,2) NOT NULL, Precio decimal(18,2) NOT NULL, Alicuota decimal(10,2) NOT NULL);
 CREATE TABLE VentasObservaciones (IdSucursal int NOT NULL, IdTipoComprobante varchar(10) NOT NULL, LetraComprobante varchar(1) NOT NULL, CentroEmisor smallint NOT NULL, NumeroComprobante bigint NOT NULL,
   Linea int NOT NULL, Observacion varchar(500) NULL);
-CREATE TABLE VentasImpuestos (IdSucursal int NOT NULL, IdTipoComprobante varchar(10) NOT NULL, LetraComprobante varchar(1) NOT NULL, CentroEmisor smallint NOT NULL, NumeroComprobante bigint NOT NULL,
+CREATE TABLE VentasImpuestos (IdSucursal int NOT NULL, IdTipoComprobante varchar(10) NOT NULL, Letra varchar(1) NOT NULL, CentroEmisor smallint NOT NULL, NumeroComprobante bigint NOT NULL,
   IdTipoImpuesto varchar(20) NOT NULL, Alicuota decimal(10,2) NOT NULL, Bruto decimal(18,2) NULL, Neto decimal(18,2) NULL, Importe decimal(18,2) NULL);
 CREATE TABLE CuentasCorrientes (IdSucursal int NOT NULL, IdTipoComprobante varchar(10) NOT NULL, Letra varchar(1) NOT NULL, CentroEmisor smallint NOT NULL, NumeroComprobante bigint NOT NULL,
   IdCliente bigint NOT NULL, Fecha datetime NOT NULL, FechaVencimiento datetime NULL, ImporteTotal decimal(18,2) NOT NULL, Saldo decimal(18,2) NOT NULL, IdVendedor int NULL,
@@ -162,9 +162,11 @@ CREATE TABLE Liquidaciones (PeriodoLiquidacion int NOT NULL, FechaLiquidacion da
   TotalAlquilerAnteriorCalculos decimal(18,2) NULL, CantAcciones int NULL, CantAccionesExpensas int NULL, CantAccionesAlquileres int NULL, CantAccionesInversionistas int NULL,
   FechaPagoGanancias datetime NULL, ImporteGananciasAdicPorAccion decimal(18,2) NULL, ImporteAdicionalPorAccionOtros decimal(18,2) NULL);
 
--- What a new install needs to offer its jobs: a collector, the client and boat catalogues' first rows
--- (the "A DEFINIR" rows that the imports fall back on), a shed, a destination for free-text launches.
-INSERT INTO Empleados (IdEmpleado, NombreEmpleado, TipoEmpleado) VALUES (1, 'Administración', 'Cobrador');
+-- What a new install needs to offer its jobs: a collector (on Banco Macro: the collectors of the investors' payments
+-- are the employees with a bank), the client and boat catalogues' first rows (the "A DEFINIR" rows that the imports
+-- fall back on), a shed, a destination for free-text launches.
+INSERT INTO Bancos (IdBanco, NombreBanco) VALUES (285, 'Banco Macro');
+INSERT INTO Empleados (IdEmpleado, NombreEmpleado, IdBanco, TipoEmpleado) VALUES (1, 'Administración', 285, 'Cobrador');
 INSERT INTO ZonasGeograficas (IdZonaGeografica, NombreZonaGeografica) VALUES ('1', 'General');
 INSERT INTO TiposDocumento (TipoDocumento, NombreTipoDocumento) VALUES ('DNI', 'Documento Nacional de Identidad');
 INSERT INTO TiposDocumento (TipoDocumento, NombreTipoDocumento) VALUES ('CUIT', 'Clave Única de Identificación Tributaria');

@@ -411,8 +411,9 @@ Public Class Liquidaciones
     ''' <summary>
     ''' Invoices the period's charges (the rows of GetLiquidacionParaFacturar) in one transaction: for
     ''' a boat's charge an expenses invoice (expenses with the add-ons, their length and height surcharges, services,
-    ''' administrative costs) and a rent invoice, for an investor's charge one invoice of the
-    ''' investors' kind; each of the kind, date and payment form of the parameters of the charges'
+    ''' administrative costs) and a rent invoice, for a charge without a boat (an investor's, or a rack's
+    ''' of the per-rack settlement) one invoice of the investors' kind (expenses with the add-ons,
+    ''' administrative costs); each of the kind, date and payment form of the parameters of the charges'
     ''' concepts. The settlement voucher that an invoice replaces leaves the current account, the
     ''' charge points at its invoice, and the period keeps the invoicing date and the VAT totals of
     ''' the expenses recovered. A part already invoiced is left as it is.
@@ -438,7 +439,7 @@ Public Class Liquidaciones
                     If r("EsInversionista").ToString() = "S" Then
                         If Texto(r, "IdTipoComprobanteInversionista") = String.Empty AndAlso Importe(r("ImporteTotal")) <> 0 Then
                             Dim items As New List(Of Brivitia.Entidades.VentaProducto)
-                            AgregarItem(items, Publicos.CargosConceptos.ExpensasImporteExpensas, Importe(r("ImporteExpensas")))
+                            AgregarItem(items, Publicos.CargosConceptos.ExpensasImporteExpensas, Importe(r("ImporteExpensas")) + Importe(r("ImporteTotalAdicionales")))
                             AgregarItem(items, Publicos.CargosConceptos.ExpensasImporteGastosAdministrativos, Importe(r("ImporteGastosAdmin")))
                             Dim venta As Brivitia.Entidades.Venta = Facturar(cliente, Nothing, tipoInversionistas, periodo, Publicos.CargosConceptos.ExpensasFechaFactura,
                                                                              Publicos.CargosConceptos.InversionistasFormaPago, items, metodo, idFuncion)

@@ -168,7 +168,7 @@ Public Class CuentasCorrientes
         Dim clave As Object() = {"@sucursal", idSucursal, "@tipo", idTipoComprobante, "@letra", letra, "@centro", centroEmisor, "@numero", numero}
         For Each sql As String In {"DELETE FROM CuentasCorrientesCuotas WHERE IdSucursal = @sucursal AND IdTipoComprobante = @tipo AND Letra = @letra AND CentroEmisor = @centro AND NumeroComprobante = @numero",
                                    "DELETE FROM CuentasCorrientes WHERE IdSucursal = @sucursal AND IdTipoComprobante = @tipo AND Letra = @letra AND CentroEmisor = @centro AND NumeroComprobante = @numero",
-                                   "DELETE FROM VentasImpuestos WHERE IdSucursal = @sucursal AND IdTipoComprobante = @tipo AND LetraComprobante = @letra AND CentroEmisor = @centro AND NumeroComprobante = @numero"}
+                                   "DELETE FROM VentasImpuestos WHERE IdSucursal = @sucursal AND IdTipoComprobante = @tipo AND Letra = @letra AND CentroEmisor = @centro AND NumeroComprobante = @numero"}
             Brivitia.SqlServer.EjecutarConParametros(_da, sql, clave)
         Next
     End Sub

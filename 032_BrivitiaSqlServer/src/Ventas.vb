@@ -76,9 +76,9 @@ Public Class Ventas
         Return Consultar(_da, "SELECT * FROM VentasObservaciones" & Condicion & " ORDER BY Linea", Clave(idSucursal, idTipoComprobante, letra, centroEmisor, numero).ToArray)
     End Function
 
-    ''' <summary>The taxes of the document, one row per tax and rate.</summary>
+    ''' <summary>The taxes of the document, one row per tax and rate (the table's letter column is Letra, as the settlements' queries read it).</summary>
     Public Function VentasImpuestos_G(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String, ByVal centroEmisor As Short, ByVal numero As Long) As DataTable
-        Return Consultar(_da, "SELECT * FROM VentasImpuestos" & Condicion, Clave(idSucursal, idTipoComprobante, letra, centroEmisor, numero).ToArray)
+        Return Consultar(_da, "SELECT * FROM VentasImpuestos" & Condicion.Replace("LetraComprobante", "Letra"), Clave(idSucursal, idTipoComprobante, letra, centroEmisor, numero).ToArray)
     End Function
 
     Public Function Existe(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String, ByVal centroEmisor As Short, ByVal numero As Long) As Boolean
@@ -103,7 +103,7 @@ Public Class Ventas
             For Each i As Brivitia.Entidades.VentaImpuesto In If(.VentasImpuestos, New List(Of Brivitia.Entidades.VentaImpuesto))
                 Dim pares As List(Of Object) = Clave(.IdSucursal, .IdTipoComprobante, .LetraComprobante, .CentroEmisor, .NumeroComprobante)
                 pares.AddRange(New Object() {"@impuesto", i.TipoImpuesto.IdTipoImpuesto, "@alicuota", i.Alicuota, "@bruto", i.Bruto, "@neto", i.Neto, "@importe", i.Importe})
-                Ejecutar(_da, "INSERT INTO VentasImpuestos (IdSucursal, IdTipoComprobante, LetraComprobante, CentroEmisor, NumeroComprobante, IdTipoImpuesto, Alicuota, Bruto, Neto, Importe)" &
+                Ejecutar(_da, "INSERT INTO VentasImpuestos (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, IdTipoImpuesto, Alicuota, Bruto, Neto, Importe)" &
                               " VALUES (@sucursal, @tipo, @letra, @centro, @numero, @impuesto, @alicuota, @bruto, @neto, @importe)", pares.ToArray)
             Next
             If .VentasObservaciones IsNot Nothing Then

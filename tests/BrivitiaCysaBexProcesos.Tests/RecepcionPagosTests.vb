@@ -15,12 +15,9 @@ Public Class RecepcionPagosTests
         Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(c)
         Dim idCargo As Integer = CInt(c.IdCliente Mod 1000000) + 700000
         BaseCysaBex.Ejecutar("INSERT INTO Cargos (IdCargo, PeriodoLiquidacion, IdCliente) VALUES (@p0, 203501, @p1)", idCargo, c.IdCliente)
-        ' What the settlement owes the investor, and a collector that pays by bank.
+        ' What the settlement owes the investor (the collector that pays by bank is the shipped one).
         BaseCysaBex.Ejecutar("INSERT INTO CuentasCorrientes (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, IdCliente, Fecha, ImporteTotal, Saldo) VALUES (1, 'LIQUIDO', 'X', 1, @p0, @p1, @p2, -1000, -1000)",
                              idCargo, c.IdCliente, Date.Today)
-        If BaseCysaBex.Consultar("SELECT * FROM Empleados WHERE IdEmpleado = 901").Rows.Count = 0 Then
-            BaseCysaBex.Ejecutar("INSERT INTO Empleados (IdEmpleado, NombreEmpleado, IdBanco, TipoEmpleado) VALUES (901, 'Cobrador Macro', 1, 'Cobrador')")
-        End If
         Dim csv = Path.Combine(Path.GetTempPath(), "cys22d_respuesta_macro.csv")
         File.WriteAllLines(csv, {"Nro de envío,Estado,Id,Cod. OPG cliente,Fecha de envío,Fecha Pago,Beneficiario,Forma de Pago,Importe",
                                  "15,PAGADA,1,Cargo " & idCargo & ",05/01/2035,06/01/2035," & c.NombreCliente & ",Transferencia,""$ 800,00"""}, Encoding.UTF8)
