@@ -57,9 +57,9 @@ Public Class AcuerdosDePagosMultasDetalle
 
 
             ' The default first due date is the last day of the current month. On 15/03,
-            ' "1/03/yyyy" parses as 1 March under a day-first culture; adding one month gives 1
+            ' "1/03/yyyy" is read as es-AR, day first, as 1 March; adding one month gives 1
             ' April, and subtracting one day gives 31 March.
-            txtPrimerVencimiento.Text = Date.Parse(Now.ToString("1/MM/yyyy")).AddMonths(1).AddDays(-1).ToString("dd/MM/yyyy")
+            txtPrimerVencimiento.Value = Date.Parse(Now.ToString("1/MM/yyyy"), New Globalization.CultureInfo("es-AR")).AddMonths(1).AddDays(-1)
 
             CargarColumnasASumar()
             ' In edit mode the plan and its configuration are locked, and only payment dates of
@@ -365,7 +365,7 @@ Public Class AcuerdosDePagosMultasDetalle
         If rabDiaFijo.Checked Then
             txtPrimerVencimiento.Value = Now
         Else
-            txtPrimerVencimiento.Text = Date.Parse(Now.ToString("1/MM/yyyy")).AddMonths(1).AddDays(-1).ToString("dd/MM/yyyy")
+            txtPrimerVencimiento.Value = Date.Parse(Now.ToString("1/MM/yyyy"), New Globalization.CultureInfo("es-AR")).AddMonths(1).AddDays(-1)
         End If
     End Sub
     Private Sub ugvPromesaDePago_AfterExitEditMode(ByVal sender As Object, ByVal e As EventArgs) Handles ugvPromesaDePago.AfterExitEditMode

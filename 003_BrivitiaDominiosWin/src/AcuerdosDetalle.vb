@@ -57,9 +57,8 @@ Public Class AcuerdosDetalle
                 ' by the name "CheckBox".
                 InsertarColumnaCheckBox(Me.dgvPeriodosAdeudados)
                 ' Sets the last day of the current month: first of the month, plus one month,
-                ' minus one day, so 14/03 gives 31/03. Parsing "1/MM/yyyy" relies on the current
-                ' culture reading the day first.
-                txtPrimerVencimiento.Text = Date.Parse(Now.ToString("1/MM/yyyy")).AddMonths(1).AddDays(-1).ToString("dd/MM/yyyy")
+                ' minus one day, so 14/03 gives 31/03. "1/MM/yyyy" is read as es-AR, day first.
+                txtPrimerVencimiento.Value = Date.Parse(Now.ToString("1/MM/yyyy"), New Globalization.CultureInfo("es-AR")).AddMonths(1).AddDays(-1)
 
                 ' Registers the footer total that ValidarDetalle later reads.
                 CargarColumnasASumar()
@@ -404,7 +403,7 @@ Public Class AcuerdosDetalle
         If rabDiaFijo.Checked Then
             txtPrimerVencimiento.Value = Now()
         Else
-            txtPrimerVencimiento.Text() = Date.Parse(Now.ToString("1/MM/yyyy")).AddMonths(1).AddDays(-1).ToString("dd/MM/yyyy")
+            txtPrimerVencimiento.Value = Date.Parse(Now.ToString("1/MM/yyyy"), New Globalization.CultureInfo("es-AR")).AddMonths(1).AddDays(-1)
         End If
     End Sub
 

@@ -156,10 +156,10 @@ Public Class InfPromesasDePagos
         Try
 
             If chkMesCompleto.Checked = True Then
-                ' The string is built day-first, so it yields the first of the month only under a
-                ' culture that reads dates as dd/MM. The time part is midnight. Example: Desde
-                ' 15/03/2024 gives "01/03/2024", parsed as 1 March 2024 00:00.
-                dtpDesde.Value = DateTime.Parse("01/" + dtpDesde.Value.Month.ToString("00") + "/" + dtpDesde.Value.Year.ToString("0000"))
+                ' The string is built day first and read as es-AR, day first. The time part is
+                ' midnight. Example: Desde 15/03/2024 gives "01/03/2024", parsed as 1 March 2024
+                ' 00:00.
+                dtpDesde.Value = DateTime.Parse("01/" + dtpDesde.Value.Month.ToString("00") + "/" + dtpDesde.Value.Year.ToString("0000"), New Globalization.CultureInfo("es-AR"))
                 ' One month ahead, one day back, then forward to 23:59:59 gives the last second of
                 ' the month. Example: 1 Feb 2024 becomes 1 Mar, then 29 Feb, then 29/02/2024
                 ' 23:59:59.

@@ -168,10 +168,10 @@ Public Class InfPromesasDePagosPeriodos
             If chkMesCompleto.Checked Then
                 'Fecha Desde
                 Dim fecha As New DateTime
-                ' The string is built day/month/year, so the parse relies on the current culture
-                ' reading the first field as the day. If it fails, the catch unchecks the box,
-                ' which fires this handler again and re-enables both pickers.
-                fecha = DateTime.Parse("01/" & dtpDesde.Value.Month.ToString("00") & "/" & dtpDesde.Value.Year.ToString("0000"))
+                ' The string is built day/month/year and read as es-AR, day first. If it fails,
+                ' the catch unchecks the box, which fires this handler again and re-enables both
+                ' pickers.
+                fecha = DateTime.Parse("01/" & dtpDesde.Value.Month.ToString("00") & "/" & dtpDesde.Value.Year.ToString("0000"), New Globalization.CultureInfo("es-AR"))
                 dtpDesde.Value = fecha
 
                 'Fecha hasta

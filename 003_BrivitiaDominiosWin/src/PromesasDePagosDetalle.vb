@@ -95,7 +95,7 @@ Public Class PromesasDePagosDetalle
 
             ' The first of the current month plus one month minus one day gives the last day of
             ' the current month, e.g. day 30 for a 30-day month.
-            txtPrimerVencimiento.Text = Date.Parse(Now.ToString("1/MM/yyyy")).AddMonths(1).AddDays(-1).ToString("dd/MM/yyyy")
+            txtPrimerVencimiento.Value = Date.Parse(Now.ToString("1/MM/yyyy"), New Globalization.CultureInfo("es-AR")).AddMonths(1).AddDays(-1)
 
 
             ' ValidarDetalle reads the total from this "ImporteAproximado" summary, so the summary
@@ -685,7 +685,7 @@ Public Class PromesasDePagosDetalle
         If rabDiaFijo.Checked Then
             txtPrimerVencimiento.Value = Now
         Else
-            txtPrimerVencimiento.Text = Date.Parse(Now.ToString("1/MM/yyyy")).AddMonths(1).AddDays(-1).ToString("dd/MM/yyyy")
+            txtPrimerVencimiento.Value = Date.Parse(Now.ToString("1/MM/yyyy"), New Globalization.CultureInfo("es-AR")).AddMonths(1).AddDays(-1)
         End If
     End Sub
 

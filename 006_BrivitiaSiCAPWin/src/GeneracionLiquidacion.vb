@@ -334,13 +334,12 @@ Public Class GeneracionLiquidacion
                 Dim regCtaCte As Reglas.CtasCtesPropietarios
                 Dim SaldoSucursales As Decimal
                 Dim InteresPunitorio As Decimal
-                ' The strings are built day first ("10/04/2024" for period 03/2024), so Date.Parse
-                ' depends on a day/month culture. The first due date is the 10th of the month
-                ' after the settled period.
-                periodo = Date.Parse("10/" + dtpPeriodo.Value.AddMonths(1).ToString("MM/yyyy"))
+                ' The strings are built day first ("10/04/2024" for period 03/2024) and read as
+                ' es-AR, day first. The first due date is the 10th of the month after the period.
+                periodo = Date.Parse("10/" + dtpPeriodo.Value.AddMonths(1).ToString("MM/yyyy"), New Globalization.CultureInfo("es-AR"))
                 ' Vto1 is the 1st of the month after the period. Vto2 is the last day of that
                 ' month, e.g. 01/04/2024 and 30/04/2024.
-                Vto1 = Date.Parse("01/" + dtpPeriodo.Value.AddMonths(1).ToString("MM/yyyy"))
+                Vto1 = Date.Parse("01/" + dtpPeriodo.Value.AddMonths(1).ToString("MM/yyyy"), New Globalization.CultureInfo("es-AR"))
                 Vto2 = Date.Parse(Vto1.AddMonths(1).AddDays(-1).ToString())
 
                 ' The monthly index is a percentage parameter, with "1" passed as its fallback.

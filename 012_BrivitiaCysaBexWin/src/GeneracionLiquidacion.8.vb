@@ -321,12 +321,12 @@ Partial Public Class GeneracionLiquidacion
                         .CentroEmisor = i
                         .NumeroComprobante = NumCtaRecupero
                         ' The voucher date is the 1st of the month after the period, and the due
-                        ' date is the 15th of that month. CDate reads the "01/MM/yyyy" text in the
-                        ' current culture, so it needs a day-first date order.
-                        .Fecha = CDate(dtpPeriodo.Value.ToString("01/MM/yyyy")).AddMonths(1)
+                        ' date is the 15th of that month. The "01/MM/yyyy" text is read as es-AR,
+                        ' day first.
+                        .Fecha = Date.Parse(dtpPeriodo.Value.ToString("01/MM/yyyy"), New Globalization.CultureInfo("es-AR")).AddMonths(1)
                         'Fecha de vencimiento del dia 15 en el mes siguiente
                         FechaVencimientoExpensas = .Fecha
-                        .FechaVencimiento = FechaVencimientoExpensas.ToString("15/MM/yyyy")
+                        .FechaVencimiento = Date.Parse(FechaVencimientoExpensas.ToString("15/MM/yyyy"), New Globalization.CultureInfo("es-AR"))
                         .Cliente = Cliente.GetEntidadClienteDelSiGA
                         .ImporteTotal = Decimal.Parse(Fila.Cells(Entidades.Cargo.Columnas.ImporteExpensas.ToString()).Value.ToString()) + _
                                         Decimal.Parse(Fila.Cells(Entidades.Cargo.Columnas.ImporteGastosAdmin.ToString()).Value.ToString()) + _
@@ -366,9 +366,9 @@ Partial Public Class GeneracionLiquidacion
                         .TipoComprobante.IdTipoComprobante = "ALQUILER"
                         .CentroEmisor = j
                         .NumeroComprobante = NumCtaAlquiler
-                        .Fecha = CDate(dtpPeriodo.Value.ToString("01/MM/yyyy")).AddMonths(1)
+                        .Fecha = Date.Parse(dtpPeriodo.Value.ToString("01/MM/yyyy"), New Globalization.CultureInfo("es-AR")).AddMonths(1)
                         FechaVencimientoAlquiler = .Fecha
-                        .FechaVencimiento = FechaVencimientoAlquiler.ToString("15/MM/yyyy")
+                        .FechaVencimiento = Date.Parse(FechaVencimientoAlquiler.ToString("15/MM/yyyy"), New Globalization.CultureInfo("es-AR"))
                         .Cliente = Cliente.GetEntidadClienteDelSiGA
                         .ImporteTotal = Decimal.Parse(Fila.Cells(Entidades.Cargo.Columnas.ImporteAlquiler.ToString()).Value.ToString())
                         .Saldo = .ImporteTotal
@@ -404,8 +404,8 @@ Partial Public Class GeneracionLiquidacion
                         .NumeroComprobante = NumCtaServicio
                         ' A service voucher is dated the 1st of the period month itself and is due
                         ' on the last day of that month.
-                        .Fecha = dtpPeriodo.Value.ToString("01/MM/yyyy")
-                        .FechaVencimiento = CDate(dtpPeriodo.Value.ToString("01/MM/yyyy")).AddMonths(1).AddDays(-1)
+                        .Fecha = Date.Parse(dtpPeriodo.Value.ToString("01/MM/yyyy"), New Globalization.CultureInfo("es-AR"))
+                        .FechaVencimiento = Date.Parse(dtpPeriodo.Value.ToString("01/MM/yyyy"), New Globalization.CultureInfo("es-AR")).AddMonths(1).AddDays(-1)
                         .Cliente = Cliente.GetEntidadClienteDelSiGA
                         .ImporteTotal = Decimal.Parse(Fila.Cells("ImporteServicios").Value.ToString())
                         .Saldo = .ImporteTotal

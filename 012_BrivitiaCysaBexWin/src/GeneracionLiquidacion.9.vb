@@ -76,12 +76,12 @@ Partial Public Class GeneracionLiquidacion
                         End With
                         .CentroEmisor = centroEmisorRecupero
                         .NumeroComprobante = numeroComprobanteRecupero
-                        ' The date string is built as day/month/year and parsed by CDate with
-                        ' the current culture. Recupero and alquiler fall on the 1st of the
+                        ' The date string is built as day/month/year and read as es-AR, day
+                        ' first. Recupero and alquiler fall on the 1st of the
                         ' month after the period and are due on the 15th. A December period
                         ' gives 1 January and 15 January.
-                        .Fecha = CDate(dtpPeriodo.Value.ToString("01/MM/yyyy")).AddMonths(1)
-                        .FechaVencimiento = CDate(.Fecha.ToString("15/MM/yyyy"))
+                        .Fecha = Date.Parse(dtpPeriodo.Value.ToString("01/MM/yyyy"), New Globalization.CultureInfo("es-AR")).AddMonths(1)
+                        .FechaVencimiento = Date.Parse(.Fecha.ToString("15/MM/yyyy"), New Globalization.CultureInfo("es-AR"))
                         .Cliente = clienteActual.GetEntidadClienteDelSiGA
                         ' Example: importe 1000, ajuste 50, prorrateo -20 gives a total of
                         ' 1030. Saldo and ImportePesos start equal to it.
@@ -121,8 +121,8 @@ Partial Public Class GeneracionLiquidacion
                         End With
                         .CentroEmisor = centroEmisorAlquiler
                         .NumeroComprobante = numeroComprobanteAlquiler
-                        .Fecha = CDate(dtpPeriodo.Value.ToString("01/MM/yyyy")).AddMonths(1)
-                        .FechaVencimiento = CDate(.Fecha.ToString("15/MM/yyyy"))
+                        .Fecha = Date.Parse(dtpPeriodo.Value.ToString("01/MM/yyyy"), New Globalization.CultureInfo("es-AR")).AddMonths(1)
+                        .FechaVencimiento = Date.Parse(.Fecha.ToString("15/MM/yyyy"), New Globalization.CultureInfo("es-AR"))
                         .Cliente = clienteActual.GetEntidadClienteDelSiGA
                         .ImporteTotal = CDec(row.Cells("ImporteAlquiler").Value.ToString)
                         .Saldo = .ImporteTotal
@@ -157,8 +157,8 @@ Partial Public Class GeneracionLiquidacion
                         ' Unlike the other two types, servicio is dated the 1st of the period
                         ' month and falls due on its last day. A February period is due on the
                         ' 28th or the 29th.
-                        .Fecha = CDate(dtpPeriodo.Value.ToString("01/MM/yyyy"))
-                        .FechaVencimiento = CDate(dtpPeriodo.Value.ToString("01/MM/yyyy")).AddMonths(1).AddDays(-1)
+                        .Fecha = Date.Parse(dtpPeriodo.Value.ToString("01/MM/yyyy"), New Globalization.CultureInfo("es-AR"))
+                        .FechaVencimiento = Date.Parse(dtpPeriodo.Value.ToString("01/MM/yyyy"), New Globalization.CultureInfo("es-AR")).AddMonths(1).AddDays(-1)
                         .Cliente = clienteActual.GetEntidadClienteDelSiGA
                         .ImporteTotal = CDec(row.Cells("ImporteServicios").Value.ToString)
                         .Saldo = .ImporteTotal

@@ -878,10 +878,8 @@ Public Class ReservasDeBotadoTactil
 
         ' With an empty or unparseable expiry, the card counts as Date.MinValue. So a helmsman
         ' with no card data always falls into the expired branch below.
-        If Not IsDate(Me.txtFechaVencimiento.Text) Then
+        If Not Date.TryParse(Me.txtFechaVencimiento.Text, New Globalization.CultureInfo("es-AR"), Globalization.DateTimeStyles.None, vtoCarnetTimonel) Then
             vtoCarnetTimonel = Date.MinValue
-        Else
-            vtoCarnetTimonel = DateValue(Me.txtFechaVencimiento.Text)
         End If
 
         ' Strict comparison: a card stays valid through its expiry day.

@@ -109,6 +109,19 @@ Public Class CuentasTests
     End Sub
 
     <Fact>
+    Public Sub UnAcuerdoNuevoProponeSuPrimerVencimientoElUltimoDiaDelMes()
+        BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8302; " &
+            "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno, Calle) VALUES (8302, 1, 1, 'SOSA EVA', 20555667, 14, 2000, 0, 1, 0, 'JUNIN')")
+        Dim propuesto As Date
+        Using dialogos As New Dialogos(), abm = Mostrar(New Brivitia.Dominios.Win.AcuerdosABM(New Brivitia.Dominios.Entidades.Acuerdo With {.Cuenta = New Brivitia.Dominios.Reglas.Cuentas().GetUno(8302, 1, 1)}))
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.AcuerdosDetalle)(Sub(det) propuesto = Ctl(Of DateTimePicker)(det, "txtPrimerVencimiento").Value)
+            Presionar(abm, "tsbNuevo")
+            Assert.Empty(dialogos.Mensajes)
+        End Using
+        Assert.Equal(New Date(Now.Year, Now.Month, 1).AddMonths(1).AddDays(-1), propuesto)
+    End Sub
+
+    <Fact>
     Public Sub LaNotificacionDeUnaCuentaLlevaSuCodigoDeBarrasYQuedaRegistrada()
         BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8401; DELETE FROM Deudas WHERE Cuenta = 8401; " &
             "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, Titular2, Calle2, NroDoc, Nro, Nro2, CP, CP2, Vigente, NumeroAcuerdoExterno, Localidad2) VALUES (8401, 2, 1, 'RIOS ANA', 'RIOS ANA', 'SALTA', 20666777, 1, 15, 2000, 2000, 1, 0, 'ROSARIO'); " &

@@ -225,6 +225,17 @@ Public Class InformesTests
     End Sub
 
     <Fact>
+    Public Sub ElMesCompletoDelInformeDePromesasPorPeriodosVaDelPrimeroAlUltimoDiaDelMes()
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("InfPromesasDePagosPeriodos")
+            Ctl(Of DateTimePicker)(f, "dtpDesde").Value = New Date(2026, 12, 15)
+            Ctl(Of CheckBox)(f, "chkMesCompleto").Checked = True
+            Assert.Empty(dialogos.Mensajes)
+            Assert.Equal(New Date(2026, 12, 1), Ctl(Of DateTimePicker)(f, "dtpDesde").Value)
+            Assert.Equal(New Date(2026, 12, 31, 23, 59, 59), Ctl(Of DateTimePicker)(f, "dtpHasta").Value)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ElInformeDeLiquidacionesImprimeLosPeriodosLiquidadosEnElRango()
         VehiculoConDeuda(808, "NN808NN")
         BaseDominiosWin.Consultar("UPDATE Pagos SET FechaLiquidacion = '" & Date.Today.ToString("yyyyMMdd") & " 10:00:00' WHERE IdDato = 808")

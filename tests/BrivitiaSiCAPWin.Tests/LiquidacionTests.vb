@@ -1,7 +1,8 @@
 ''' <summary>
 ''' The monthly expenses settlement as its screen runs it: the unsettled purchases of the period are listed, the
-''' generation bills each lot that pays expenses to its owner (an expense and the owner's account entry); the
-''' expenses report and the slips show it; the deletion of the last settlement takes them back.
+''' generation bills each lot that pays expenses to its owner (an expense and the owner's account entry, due in the
+''' month after the period); the expenses report and the slips show it; the deletion of the last settlement takes them
+''' back.
 ''' </summary>
 <Collection("sicap_win")>
 Public Class LiquidacionTests
@@ -30,7 +31,12 @@ Public Class LiquidacionTests
 
         Dim idExpensa As Long = CLng(periodo & "0070")
         Assert.Equal(80000D, CDec(SqlPrueba.Consultar("SELECT ExpensasInmueble FROM Expensas WHERE IdExpensa = " & idExpensa).Rows(0)(0)))
-        Assert.Equal(7L, CLng(SqlPrueba.Consultar("SELECT IdCliente FROM CuentasCorrientes WHERE IdTipoComprobante = 'EXPENSA' AND NumeroComprobante = " & idExpensa).Rows(0)(0)))
+        ' Due on the 10th of the month after the period; the owner's entry runs from that month's 1st to its last day.
+        Dim siguiente = New Date(periodo \ 100, periodo Mod 100, 1).AddMonths(1)
+        Assert.Equal(siguiente.AddDays(9), CDate(SqlPrueba.Consultar("SELECT PrimerVto FROM Expensas WHERE IdExpensa = " & idExpensa).Rows(0)(0)))
+        Dim cuenta = SqlPrueba.Consultar("SELECT IdCliente, Fecha, FechaVencimiento FROM CuentasCorrientes WHERE IdTipoComprobante = 'EXPENSA' AND NumeroComprobante = " & idExpensa).Rows(0)
+        Assert.Equal(7L, CLng(cuenta("IdCliente")))
+        Assert.Equal({siguiente, siguiente.AddMonths(1).AddDays(-1)}, {CDate(cuenta("Fecha")), CDate(cuenta("FechaVencimiento"))})
 
         ' The expenses report of the last settlement lists the lot's expense.
         Using d As New Dialogos()
