@@ -453,7 +453,7 @@ Public Class Reservas
 		Dim srvR As New CysaBex.SqlServer.Reservas(da)
 		srvR.ActualizarEstado(idReserva, idEstado, idNave, deviceId, versionCode, versionName)
 		If idEstado = Reserva.Estados.BOTADO.ToString Then
-			Dim idUnicoTurno As String = srvR.Reservas_G1(idReserva).Rows(0).Field(Of String)("IdTurnoUnico")
+			Dim idUnicoTurno As String = Brivitia.SqlServer.ConsultarConParametros(da, "SELECT IdTurnoUnico FROM Reservas WHERE IdReserva = @id", "@id", idReserva).Rows(0).Field(Of String)("IdTurnoUnico")
 			If Not String.IsNullOrWhiteSpace(idUnicoTurno) Then
 				Dim turnosR As New Brivitia.Reglas.TurnosCalendarios(da)
 				Dim listaEst As List(Of Brivitia.Entidades.EstadoTurno) = CType(Brivitia.Reglas.Cache.TurnosCacheHandler.Instancia.EstadosTurnos, Brivitia.Reglas.Ayudante.BusquedaCacheadaCommon(Of Brivitia.Entidades.EstadoTurno)).GetTodos()

@@ -250,13 +250,14 @@ Public Class CamasDetalle
         End If
 
         ' The group is kept only under the same conditions that make its combo visible. Otherwise
-        ' it is cleared, so a hidden selection is never saved.
+        ' it is cleared to an empty group (id 0, no group, as a loaded rack has), so a hidden
+        ' selection is never saved.
         If Publicos.ExpensasRegistraComprasPor = Publicos.ExpensasRegistraComprasPorEnum.GrupoCama.ToString() _
             And chbSeUtilizaEnCargos.Checked _
             And cmbGrupoCama.SelectedItem IsNot Nothing Then
             EntidadCama.GrupoCama = DirectCast(cmbGrupoCama.SelectedItem, Brivitia.Entidades.GrupoCama)
         Else
-            EntidadCama.GrupoCama = Nothing
+            EntidadCama.GrupoCama = New Brivitia.Entidades.GrupoCama
         End If
 
         MyBase.Aceptar()

@@ -306,10 +306,7 @@ Partial Public Class EmbarcacionesDetalle
 
     Private Sub bscCama_BuscadorSeleccion(sender As Object, e As Brivitia.Controles.BuscadorEventArgs) Handles bscCama.BuscadorSeleccion
         TryCatched(Sub()
-                       Dim row As DataRowView = e.Fila
-                       ' Picking a rack overwrites the dry weight with that rack's LimiteKilosSeco
-                       ' value.
-                       txtKilosEnSeco.Text = row.Item("LimiteKilosSeco").ToString
+                       CargarCama(e.FilaDevuelta)
 
                    End Sub)
     End Sub

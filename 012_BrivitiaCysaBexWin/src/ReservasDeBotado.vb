@@ -367,14 +367,14 @@ Public Class ReservasDeBotado
     End Sub
 
     ''' <summary>
-    ''' Only ACTIVA boats are listed. grbEmbarcaciones is enabled only when at least one boat comes
-    ''' back.
+    ''' Only boats in situation ALTA (received, as the reception leaves them) are listed.
+    ''' grbEmbarcaciones is enabled only when at least one boat comes back.
     ''' </summary>
     Private Sub CargarEmbarcaciones()
         Try
             Dim daoEmbarcaciones As New Reglas.Embarcaciones
             grbCliente.Enabled = False
-            dgvEmbarcaciones.DataSource = daoEmbarcaciones.GetPorCodigoCliente(Long.Parse(bscCodigoCliente.Text), Embarcacion.Situaciones.ENGUARDERIA.ToString, True)
+            dgvEmbarcaciones.DataSource = daoEmbarcaciones.GetPorCodigoCliente(Long.Parse(bscCodigoCliente.Text), Embarcacion.Situaciones.ALTA.ToString, True)
             Dim columnasVisibles As New Dictionary(Of String, String)
             columnasVisibles.Add("CodigoEmbarcacion", "Código")
             columnasVisibles.Add("NombreEmbarcacion", "Nombre")

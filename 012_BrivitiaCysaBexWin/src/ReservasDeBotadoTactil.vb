@@ -674,7 +674,7 @@ Public Class ReservasDeBotadoTactil
             _cargandoPantalla = True
             ' The client code from txtCodigoCliente is passed here, not IdCliente. The Long.Parse
             ' fails if that field is empty.
-            _publicos.CargaComboEmbarcaciones(Me.cmbEmbarcaciones, Long.Parse(Me.txtCodigoCliente.Text), Embarcacion.Situaciones.ENGUARDERIA.ToString(), True)
+            _publicos.CargaComboEmbarcaciones(Me.cmbEmbarcaciones, Long.Parse(Me.txtCodigoCliente.Text), Embarcacion.Situaciones.ALTA.ToString(), True)
             _cargandoPantalla = False
 
             If Me.cmbEmbarcaciones.Items.Count > 0 AndAlso Me.cmbEmbarcaciones.Items.Count = 1 Then

@@ -10,6 +10,8 @@ Public Class TiposVencimientosEmbarcacionesDetalle
         MyBase.New()
         'El Diseñador de Windows Forms requiere esta llamada.
         InitializeComponent()
+        ' Opened from the menu: a new record.
+        Me._entidad = New TipoVencimientoEmbarcacion
     End Sub
 
     Public Sub New(ByVal entidad As TipoVencimientoEmbarcacion)

@@ -158,8 +158,8 @@ Public Class TurnosDLG
                     Exit Sub
                 End If
             Else
-                ' Departure is allowed only when Situacion is EnPuerto, compared by enum name.
-                If (dgvEmbarcaciones.ActiveRow.Cells(Entidades.Embarcacion.Columnas.Situacion.ToString).Value.ToString() <> Entidades.Embarcacion.Situaciones.ENGUARDERIA.ToString()) Then
+                ' Departure is allowed only when Situacion is ALTA (received), compared by enum name.
+                If (dgvEmbarcaciones.ActiveRow.Cells(Entidades.Embarcacion.Columnas.Situacion.ToString).Value.ToString() <> Entidades.Embarcacion.Situaciones.ALTA.ToString()) Then
                     MessageBox.Show("ATENCION: La Situacion de la Embarcación NO Permite la Salida.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Me.dgvEmbarcaciones.Focus()
                     Exit Sub

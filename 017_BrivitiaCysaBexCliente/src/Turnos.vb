@@ -1,7 +1,7 @@
 Imports Brivitia.CysaBex.Entidades
 
 ''' <summary>
-''' Only Buscar and GetAll are overridden, so Insertar, Actualizar and Borrar on this class fall
+''' Only Insertar, Buscar and GetAll are overridden, so Actualizar and Borrar on this class fall
 ''' through to BaseCliente and throw at run time.
 ''' </summary>
 Public Class Turnos
@@ -11,6 +11,10 @@ Public Class Turnos
 
     Public Sub New()
         _wcf = New CysaBex.Reglas.Turnos()
+    End Sub
+
+    Public Overloads Overrides Sub Insertar(entidad As Entidad)
+        _wcf.Insertar(DirectCast(entidad, Turno))
     End Sub
 
     Public Overloads Overrides Function Buscar(args As Brivitia.Entidades.Buscar) As DataTable

@@ -24,6 +24,14 @@ Public Class Cama
     Public Property CategoriaCama As New Brivitia.Entidades.CategoriaCama
     Public Property GrupoCama As New Brivitia.Entidades.GrupoCama
     Public Property NombreCategoriaCama As String
+
+    ''' <summary>The rent of the rack's category, which the rack screen shows.</summary>
+    Public ReadOnly Property ImporteAlquilerCategoria As Decimal
+        Get
+            Return CategoriaCama.ImporteAlquiler
+        End Get
+    End Property
+
     Public Property Clientes As New List(Of CamaCliente)
 
     Public Enum Columnas

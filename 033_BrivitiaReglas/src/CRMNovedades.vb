@@ -60,7 +60,7 @@ Public Class CRMNovedades
             Case TipoSP.Grabar
                 ValidarNovedad(entidad, Nothing)
                 entidad.IdNovedad = sql.GetCodigoMaximo(CRMNovedad.Columnas.IdNovedad.ToString(), "CRMNovedades") + 1
-                If entidad.NumeroNovedad = 0 Then entidad.NumeroNovedad = entidad.IdNovedad
+                entidad.NumeroNovedad = entidad.IdNovedad
                 sql.CRMNovedades_I(entidad)
             Case TipoSP.Actualizar
                 ValidarNovedad(entidad, Nothing)

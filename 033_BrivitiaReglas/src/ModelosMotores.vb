@@ -19,4 +19,9 @@ Public Class ModelosMotores
         Return GetPorNombreExacto(nombreModelo)
     End Function
 
+    ''' <summary>The models of one brand.</summary>
+    Public Overloads Function GetAll(ByVal idMarcaMotor As Integer) As DataTable
+        Return EjecutaConConexion(Function() SqlServer.ConsultarConParametros(da, "SELECT * FROM ModelosMotores WHERE IdMarcaMotor = @marca ORDER BY NombreModeloMotor", "@marca", idMarcaMotor))
+    End Function
+
 End Class

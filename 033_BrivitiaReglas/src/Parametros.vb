@@ -58,9 +58,18 @@ Public Class Parametros
         EjecutaConTransaccion(Sub() Call New SqlServer.Parametros(da).Parametros_I(EmpresaOActual(p.IdEmpresa), p.IdParametro, p.ValorParametro, p.CategoriaParametro, p.DescripcionParametro))
     End Sub
 
+    ''' <summary>
+    ''' Graba el parámetro; si no existe lo crea para la empresa dada (0: la de la sucursal actual).
+    ''' </summary>
     Public Overrides Sub Actualizar(ByVal entidad As Entidad)
         Dim p As Parametro = CType(entidad, Parametro)
-        EjecutaConTransaccion(Sub() Call New SqlServer.Parametros(da).Parametros_U(p.IdEmpresa, p.IdParametro, p.ValorParametro, p.CategoriaParametro, p.DescripcionParametro))
+        EjecutaConTransaccion(
+            Sub()
+                Dim sql As New SqlServer.Parametros(da)
+                If sql.Parametros_U(p.IdEmpresa, p.IdParametro, p.ValorParametro, p.CategoriaParametro, p.DescripcionParametro) = 0 Then
+                    sql.Parametros_I(EmpresaOActual(p.IdEmpresa), p.IdParametro, p.ValorParametro, p.CategoriaParametro, p.DescripcionParametro)
+                End If
+            End Sub)
     End Sub
 
     ''' <summary>

@@ -73,6 +73,28 @@ Public Class CRMTests
     End Sub
 
     <Fact>
+    Public Sub DosNovedadesGrabadasSeguidasTienenNumerosDistintos()
+        TipoConEmbarcacion("ROTURA")
+        EmbarcacionEnGuarderia(8804, "Petrel")
+        Try
+            Using mensajes As New Mensajes(), abm = AbrirDelTipo("ROTURA")
+                AlAbrir(Of CRMNovedadesDetalle)(Sub(det)
+                                                    For Each descripcion In {"Mástil", "Timón"}
+                                                        Ctl(Of Control)(det, "txtDescripcion").Text = descripcion
+                                                        ElegirEmbarcacion(det, "8804")
+                                                        Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                                                    Next
+                                                End Sub)
+                Ctl(Of ToolStrip)(abm, "tstBarra").Items("tsbNuevo").PerformClick()
+            End Using
+        Finally
+            QuitarEmbarcaciones(8804)
+        End Try
+        Dim numeros = Consultar("SELECT NumeroNovedad FROM CRMNovedades WHERE IdTipoNovedad = 'ROTURA'").Rows.Cast(Of DataRow)().Select(Function(r) CLng(r(0))).ToList()
+        Assert.Equal(2, numeros.Distinct().Count())
+    End Sub
+
+    <Fact>
     Public Sub UnaNovedadAbiertaMuestraSuEmbarcacionYAlCambiarlaQuedaElSeguimiento()
         TipoConEmbarcacion("DANIO")
         EmbarcacionEnGuarderia(8802, "Gaviota")

@@ -72,6 +72,49 @@ Public Class CatalogosTests
     End Sub
 
     <Fact>
+    Public Sub UnTipoDeVencimientoAbiertoDesdeElMenuSeGrabaConSusDias()
+        Using mensajes As New Mensajes(), det = Abrir(Of TiposVencimientosEmbarcacionesDetalle)("TiposVencimientosEmbarcacionesDetalle")
+            Ctl(Of Control)(det, "txtNombreTipoVencimientoEmbarcacion").Text = "Matricula anual"
+            Ctl(Of DateTimePicker)(det, "dtpDiaMes").Value = New Date(2024, 3, 15)
+            Ctl(Of Button)(det, "btnInsertar").PerformClick()
+            Ctl(Of Button)(det, "btnAceptar").PerformClick()
+            Assert.Contains("Se ingreso el registro.", mensajes.Textos)
+        End Using
+        Dim dia = Consultar("SELECT D.DiaMes FROM TiposVencimientosEmbarcacionesDias D INNER JOIN TiposVencimientosEmbarcaciones T ON T.IdTipoVencimientoEmbarcacion = D.IdTipoVencimientoEmbarcacion WHERE T.NombreTipoVencimientoEmbarcacion = 'Matricula anual'")
+        Assert.Equal("15/03", CDate(dia.Rows(0)(0)).ToString("dd/MM"))
+    End Sub
+
+    <Fact>
+    Public Sub UnaNovedadSeGrabaConSuEstado()
+        Consultar("DELETE FROM NovedadesEstados WHERE IdEstadoNovedad = 'AP'; INSERT INTO NovedadesEstados (IdEstadoNovedad, NombreEstadoNovedad, Posicion, SolicitaUsuario) VALUES ('AP', 'Aprobada', 1, 0)")
+        Using mensajes As New Mensajes(), abm = Abrir(Of NovedadesABM)("NovedadesABM")
+            AlAbrir(Of NovedadesDetalle)(Sub(det)
+                                             Ctl(Of Control)(det, "txtObservacion").Text = "Portón roto"
+                                             Ctl(Of ComboBox)(det, "cboEstado").SelectedValue = "AP"
+                                             Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                                         End Sub)
+            Ctl(Of ToolStrip)(abm, "tstBarra").Items("tsbNuevo").PerformClick()
+            Assert.Contains("Se ingreso el registro.", mensajes.Textos)
+        End Using
+        Assert.Equal("AP", Consultar("SELECT IdEstadoNovedad FROM Novedades WHERE Observacion = 'Portón roto'").Rows(0)(0).ToString())
+    End Sub
+
+    <Fact>
+    Public Sub UnServicioNuevoSeGrabaConElRubroEnviado()
+        Using mensajes As New Mensajes(), abm = Abrir(Of ServiciosEmbarcacionesABM)("ServiciosEmbarcacionesABM")
+            AlAbrir(Of ServiciosEmbarcacionesDetalle)(Sub(det)
+                                                          Ctl(Of Control)(det, "txtNombreServicioEmbarcacion").Text = "Pintura"
+                                                          Ctl(Of Control)(det, "txtPrecio").Text = "300"
+                                                          Ctl(Of ComboBox)(det, "cmbRubroServicioEmbarcacion").SelectedIndex = 0
+                                                          Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                                                      End Sub)
+            Ctl(Of ToolStrip)(abm, "tstBarra").Items("tsbNuevo").PerformClick()
+            Assert.Contains("Pintura", Lista(abm, "NombreServicioEmbarcacion"))
+        End Using
+        Assert.Equal(1, CInt(Consultar("SELECT IdRubroServicioEmbarcacion FROM ServiciosEmbarcaciones WHERE NombreServicioEmbarcacion = 'Pintura'").Rows(0)(0)))
+    End Sub
+
+    <Fact>
     Public Sub UnaAccionNuevaSeGrabaConSuCategoria()
         Using mensajes As New Mensajes(), abm = Abrir(Of AccionesABM)("AccionesABM")
             AlAbrir(Of AccionesDetalle)(Sub(det)

@@ -43,6 +43,34 @@ Public Class ClientesTests
     End Sub
 
     <Fact>
+    Public Sub UnTitularDeUnaEmbarcacionSeEditaYTomaCarnetDeTimonelDelTipoEnviado()
+        SocioConEmbarcacion(770, "Titular Timonel", 670, 9770, "Baliza")
+        ' The boat's record accepts its member holder as responsible for the charges.
+        Assert.Contains("Se actualizo el registro.", EditarEmbarcacion(9770, Sub(det)
+                                                                             End Sub))
+        Consultar("DELETE FROM CondicionesGanancias WHERE IdCondicionGanancias = 20; INSERT INTO CondicionesGanancias (IdCondicionGanancias, NombreCondicionGanancias, Activo) VALUES (20, 'Exento', 1)")
+        Consultar("DELETE FROM CondicionesIngresosBrutos WHERE IdCondicionIngresosBrutos = 21; INSERT INTO CondicionesIngresosBrutos (IdCondicionIngresosBrutos, NombreCondicionIngresosBrutos, Activo) VALUES (21, 'Exento', 1)")
+        Using mensajes As New Mensajes(), abm = Abrir(Of ClientesABM)("ClientesABM")
+            Dim grilla = Ctl(Of UltraGrid)(abm, "dgvDatos")
+            grilla.ActiveCell = grilla.Rows.Cast(Of UltraGridRow)().Single(Function(r) r.Cells("NombreCliente").Value.ToString() = "Titular Timonel").Cells("NombreCliente")
+            AlAbrir(Of ClientesDetalle)(Sub(det)
+                                            Ctl(Of Control)(det, "txtDireccion").Text = "Mitre 200"
+                                            Ctl(Of Control)(det, "txtIngresosBrutos").Text = "0211112224"
+                                            Ctl(Of ComboBox)(det, "cmbCondicionGanancias").SelectedValue = 20S
+                                            Ctl(Of ComboBox)(det, "cmbCondicionIngresosBrutos").SelectedValue = 21S
+                                            Ctl(Of CheckBox)(det, "chbTimonel").Checked = True
+                                            Ctl(Of ComboBox)(det, "cmbTipoTimonel").SelectedIndex = 0
+                                            Ctl(Of Control)(det, "txtNumeroCarnet").Text = "T-770"
+                                            Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                                        End Sub)
+            Ctl(Of ToolStrip)(abm, "tstBarra").Items("tsbEditar").PerformClick()
+            Assert.Contains("Se actualizo el registro.", mensajes.Textos)
+        End Using
+        Assert.Equal(1, CInt(Consultar("SELECT IdTipoTimonel FROM Clientes WHERE IdCliente = 770").Rows(0)(0)))
+        Consultar("DELETE FROM Embarcaciones WHERE IdEmbarcacion = 9770")
+    End Sub
+
+    <Fact>
     Public Sub ElCodigoDelConyugeBuscaYCargaAlConyuge()
         ClienteConAccion(735, "Conyuge Prueba", 635)
         Dim nombre As String = Nothing, idConyuge As Object = Nothing

@@ -35,6 +35,7 @@ Public Class EmbarcacionesTests
                                                                              nombre.Text = "Armador Prueba"
                                                                              nombre.PresionarBoton()
                                                                              Ctl(Of ComboBox)(dlg, "cmbTipo").SelectedIndex = 0
+                                                                             Ctl(Of CheckBox)(dlg, "chbResponsableCargos").Checked = True
                                                                              Ctl(Of Button)(dlg, "btnAceptar").PerformClick()
                                                                          End Sub)
                                                  Ctl(Of ToolStrip)(det, "tspMenuClientes").Items("tsbAgregarCliente").PerformClick()
@@ -66,6 +67,59 @@ Public Class EmbarcacionesTests
             Assert.Equal(30, CInt(fila("IdMotivoRetiro")))
         End Using
         Consultar("DELETE FROM Embarcaciones WHERE IdEmbarcacion = " & mayor)
+    End Sub
+
+    <Fact>
+    Public Sub UnaCamaNuevaSeGrabaYUnaEmbarcacionSeGuardaEnElla()
+        Consultar("DELETE FROM Camas WHERE CodigoCama = 'C-77'")
+        SocioConEmbarcacion(760, "Titular Fragata", 660, 9701, "Fragata")
+        Using mensajes As New Mensajes(), abm = Abrir(Of CamasABM)("CamasABM")
+            AlAbrir(Of CamasDetalle)(Sub(det)
+                                         Ctl(Of Control)(det, "txtCodigoCama").Text = "C-77"
+                                         Ctl(Of Control)(det, "txtm3").Text = "12"
+                                         Ctl(Of Control)(det, "txtLado").Text = "A"
+                                         Ctl(Of Control)(det, "txtFila").Text = "1"
+                                         Ctl(Of Control)(det, "txtColumna").Text = "7"
+                                         Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                                     End Sub)
+            Ctl(Of ToolStrip)(abm, "tstBarra").Items("tsbNuevo").PerformClick()
+            Assert.Contains("Se ingreso el registro.", mensajes.Textos)
+        End Using
+        Dim cama = Consultar("SELECT IdCama, IdNave FROM Camas WHERE CodigoCama = 'C-77'").Rows(0)
+        Assert.Contains("Se actualizo el registro.", EditarEmbarcacion(9701, Sub(det)
+                                                                                 Dim buscador = Ctl(Of Brivitia.Controles.Buscador2)(det, "bscCama")
+                                                                                 buscador.Text = "C-77"
+                                                                                 buscador.PresionarBoton()
+                                                                             End Sub))
+        Dim barco = Consultar("SELECT IdCama FROM Embarcaciones WHERE IdEmbarcacion = 9701").Rows(0)
+        Assert.Equal(CLng(cama("IdCama")), CLng(barco("IdCama")))
+        Assert.Equal(1, CInt(cama("IdNave")))
+    End Sub
+
+    <Fact>
+    Public Sub UnMotorSeAgregaALaEmbarcacionConUnModeloDeSuMarca()
+        SocioConEmbarcacion(761, "Titular Corbeta", 661, 9702, "Corbeta")
+        Consultar("DELETE FROM EmbarcacionesMotores WHERE IdEmbarcacion = 9702")
+        Dim modelos As Integer = -1
+        EditarEmbarcacion(9702, Sub(det)
+                                    AlAbrir(Of MotoresDLG)(Sub(dlg)
+                                                               Ctl(Of ComboBox)(dlg, "cmbMarcasMotores").SelectedIndex = 0
+                                                               Dim modelo = Ctl(Of ComboBox)(dlg, "cmbModelosMotores")
+                                                               modelos = modelo.Items.Count
+                                                               modelo.SelectedIndex = 0
+                                                               Ctl(Of ComboBox)(dlg, "cmbTipoMotor").SelectedIndex = 0
+                                                               Ctl(Of ComboBox)(dlg, "cmbTipoCombustible").SelectedIndex = 0
+                                                               Ctl(Of Control)(dlg, "txtPotenciaMotor").Text = "90"
+                                                               Ctl(Of Control)(dlg, "txtAnio").Text = "2019"
+                                                               Ctl(Of Control)(dlg, "txtNumeroSerieMotor").Text = "MX-1"
+                                                               Ctl(Of Button)(dlg, "btnAceptar").PerformClick()
+                                                           End Sub)
+                                    Ctl(Of ToolStrip)(det, "tspMenuMotor").Items("tsbAgregarMotor").PerformClick()
+                                End Sub)
+        Assert.Equal(1, modelos)
+        Dim motor = Consultar("SELECT IdModeloMotor, NumeroSerieMotor FROM EmbarcacionesMotores WHERE IdEmbarcacion = 9702").Rows(0)
+        Assert.Equal(1, CInt(motor("IdModeloMotor")))
+        Assert.Equal("MX-1", motor("NumeroSerieMotor").ToString())
     End Sub
 
     <Fact>

@@ -21,4 +21,18 @@ Public Class ParametrosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub UnParametroSinFilaSeGrabaConLasFormasDePagoEnviadasYSeLeeAlVolverAAbrir()
+        Consultar("DELETE FROM Parametros WHERE IdParametro = 'RESERVATIEMPOANTESDEVENCER'")
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of ParametrosAplicacion)("ParametrosAplicacion")
+            Assert.Equal(2, Ctl(Of ComboBox)(pantalla, "cmbFormaPagoExpensas").SelectedValue)
+            Ctl(Of TextBox)(pantalla, "txtReservaTiempoAntesDeVencer").Text = "75"
+            Ctl(Of ToolStrip)(pantalla, "tspFacturacion").Items("tsbGrabar").PerformClick()
+            Assert.Equal({"Para que se apliquen estos seteos debe salir y volver a ingresar a la aplicacion."}, mensajes.Textos)
+        End Using
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of ParametrosAplicacion)("ParametrosAplicacion")
+            Assert.Equal("75", Ctl(Of TextBox)(pantalla, "txtReservaTiempoAntesDeVencer").Text)
+        End Using
+    End Sub
+
 End Class

@@ -86,11 +86,66 @@ Public Class ReservasTests
         Assert.Equal({"750", "ACTIVA"}, reserva.ItemArray.Select(Function(v) v.ToString()).ToArray())
     End Sub
 
-    ''' <summary>A member with a share, holder of a boat in storage that he is responsible for.</summary>
-    Private Shared Sub SocioConEmbarcacion(ByVal idCliente As Long, ByVal nombre As String, ByVal idAccion As Long, ByVal idEmbarcacion As Long, ByVal nombreEmbarcacion As String)
-        ClienteConAccion(idCliente, nombre, idAccion)
-        EmbarcacionEnGuarderia(idEmbarcacion, nombreEmbarcacion)
-        Consultar("DELETE FROM EmbarcacionesClientes WHERE IdEmbarcacion = " & idEmbarcacion & "; INSERT INTO EmbarcacionesClientes (IdEmbarcacion, IdCliente, Tipo, ResponsableCargos, Activo) VALUES (" & idEmbarcacion & ", " & idCliente & ", 'T', 1, 1)")
+    <Fact>
+    Public Sub UnaEmbarcacionRecibidaSeListaParaReservarYLaReservaSeRechazaPorLaValidez()
+        SocioConEmbarcacion(780, "Socio Recibido", 680, 9780, "Delfin")
+        Consultar("UPDATE Embarcaciones SET Situacion = 'BAJA' WHERE IdEmbarcacion = 9780")
+        Using mensajes As New Mensajes(), recepcion = Abrir(Of RecepcionDeEmbarcaciones)("RecepcionDeEmbarcaciones")
+            Dim codigo = Ctl(Of Brivitia.Controles.Buscador)(recepcion, "bscCodigoEmbarcacion")
+            codigo.Text = "9780"
+            codigo.PresionarBoton()
+            Ctl(Of ComboBox)(recepcion, "cmbClientes").SelectedIndex = 0
+            Ctl(Of ToolStrip)(recepcion, "tstBarra").Items("tsbGrabar").PerformClick()
+        End Using
+        Using mensajes As New Mensajes(), reservas = Abrir(Of ReservasDeBotado)("ReservasDeBotado")
+            Dim cliente = Ctl(Of Brivitia.Controles.Buscador2)(reservas, "bscCodigoCliente")
+            cliente.Text = "780"
+            cliente.PresionarBoton()
+            Dim grilla = Ctl(Of UltraGrid)(reservas, "dgvEmbarcaciones")
+            Assert.Equal({"Delfin"}, grilla.Rows.Cast(Of UltraGridRow)().Select(Function(r) r.Cells("NombreEmbarcacion").Value.ToString()))
+            grilla.ActiveRow = grilla.Rows(0)
+            Ctl(Of ComboBox)(reservas, "cmbDestinos").SelectedIndex = 0
+            Ctl(Of ToolStrip)(reservas, "tstBarra").Items("tsbGrabar").PerformClick()
+            Assert.Contains(mensajes.Textos, Function(t) t.StartsWith("La Fecha es Mayor a la Validez del Sistema"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnaReservaActivaDelDiaSeBota()
+        SocioConEmbarcacion(790, "Socio Botado", 690, 9790, "Tiburon")
+        Consultar("DELETE FROM Reservas WHERE IdReserva = 9790; INSERT INTO Reservas (IdReserva, IdEmbarcacion, IdCliente, FechaHoraSalida, Estado, Activo) VALUES (9790, 9790, 790, '" & Date.Today.ToString("yyyy-MM-dd") & " 23:00', 'ACTIVA', 1)")
+        Using mensajes As New Mensajes(), botado = Abrir(Of Botado)("Botado")
+            Dim grilla = Ctl(Of UltraGrid)(botado, "ugBotado")
+            grilla.Rows.Cast(Of UltraGridRow)().Single(Function(r) r.Cells("IdReserva").Value.ToString() = "9790").Selected = True
+            Ctl(Of Button)(botado, "btnBotar").PerformClick()
+            Assert.Empty(mensajes.Textos)
+        End Using
+        Assert.Equal("BOTADO", Consultar("SELECT Estado FROM Reservas WHERE IdReserva = 9790").Rows(0)(0).ToString())
+        Assert.Equal("BOTADO", Consultar("SELECT Estado FROM Embarcaciones WHERE IdEmbarcacion = 9790").Rows(0)(0).ToString())
+    End Sub
+
+    <Fact>
+    Public Sub UnTurnoDeSalidaSeGrabaParaLaEmbarcacionDelCliente()
+        SocioConEmbarcacion(795, "Socio Turno", 695, 9795, "Marlin")
+        Consultar("DELETE FROM Turnos WHERE IdEmbarcacion = 9795")
+        Using mensajes As New Mensajes(), turnos = Abrir(Of TurnosABM)("TurnosABM")
+            Ctl(Of MonthCalendar)(turnos, "dtpFecha").SetDate(Date.Today.AddDays(1))
+            Dim grilla = Ctl(Of UltraGrid)(turnos, "grdTurnos")
+            grilla.ActiveRow = grilla.Rows.Cast(Of UltraGridRow)().First(Function(r) CDate(r.Cells("Hora").Value.ToString()).Hour = 10)
+            AlAbrir(Of TurnosDLG)(Sub(dlg)
+                                      Dim cliente = Ctl(Of Brivitia.Controles.Buscador)(dlg, "bscCodigoCliente")
+                                      cliente.Text = "795"
+                                      cliente.PresionarBoton()
+                                      Dim barcos = Ctl(Of UltraGrid)(dlg, "dgvEmbarcaciones")
+                                      barcos.ActiveRow = barcos.Rows(0)
+                                      Ctl(Of ComboBox)(dlg, "cmbTiposDeTurnos").SelectedIndex = 1
+                                      Ctl(Of Button)(dlg, "btnAceptar").PerformClick()
+                                  End Sub)
+            Ctl(Of ToolStrip)(turnos, "tstBarra").Items("tsbReservaTurno").PerformClick()
+            Assert.Empty(mensajes.Textos)
+        End Using
+        Dim turno = Consultar("SELECT IdCliente, IdTipoTurno FROM Turnos WHERE IdEmbarcacion = 9795").Rows(0)
+        Assert.Equal({"795", "S"}, turno.ItemArray.Select(Function(v) v.ToString()).ToArray())
     End Sub
 
 End Class
