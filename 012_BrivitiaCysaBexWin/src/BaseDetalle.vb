@@ -253,9 +253,9 @@ Public Class BaseDetalle
                 Dim _contBindeos As IBindeos = CType(control, Controles.IBindeos)
                 _nombreDataMember = _contBindeos.BindearPropiedadEntidad
 
-                ' The binding is skipped only when both names are Nothing. Empty strings still try
-                ' to bind, and any error is shown in the catch.
-                If Not ((_contBindeos.BindearPropiedadControl Is Nothing) And (_contBindeos.BindearPropiedadEntidad Is Nothing)) Then
+                ' The binding is skipped when both names are Nothing, or when the control's property is empty (a
+                ' binding to no property binds nothing on .NET; Mono refuses it). Any other error is shown in the catch.
+                If Not ((_contBindeos.BindearPropiedadControl Is Nothing) And (_contBindeos.BindearPropiedadEntidad Is Nothing)) AndAlso _contBindeos.BindearPropiedadControl <> "" Then
                     ' Updates reach the entity on every property change, so _entidad already holds
                     ' the edits when Aceptar runs. Adding a second binding to the same control
                     ' property throws, and that error is caught below, so bind once per form.

@@ -78,7 +78,7 @@ Public Class CatalogosTests
             Ctl(Of DateTimePicker)(det, "dtpDiaMes").Value = New Date(2024, 3, 15)
             Ctl(Of Button)(det, "btnInsertar").PerformClick()
             Ctl(Of Button)(det, "btnAceptar").PerformClick()
-            Assert.Contains("Se ingreso el registro.", mensajes.Textos)
+            Assert.Equal({"Se ingreso el registro."}, mensajes.Textos)
         End Using
         Dim dia = Consultar("SELECT D.DiaMes FROM TiposVencimientosEmbarcacionesDias D INNER JOIN TiposVencimientosEmbarcaciones T ON T.IdTipoVencimientoEmbarcacion = D.IdTipoVencimientoEmbarcacion WHERE T.NombreTipoVencimientoEmbarcacion = 'Matricula anual'")
         Assert.Equal("15/03", CDate(dia.Rows(0)(0)).ToString("dd/MM"))
