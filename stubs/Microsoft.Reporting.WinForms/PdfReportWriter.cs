@@ -1,5 +1,6 @@
 // Part of the report viewer stand-in: writes a report's content (name, parameters, a table per data source)
-// as a real PDF through PDFsharp, paging as needed and repeating each table's header on a new page.
+// as a real PDF through PDFsharp, paging as needed and repeating each table's header on a new page; an image
+// cell is drawn as its image (a taller row).
 using System;
 using System.Collections.Generic;
 using System.IO;
@@ -39,6 +40,7 @@ namespace Microsoft.Reporting.WinForms
     internal static class PdfReportWriter
     {
         private const double RowHeight = 12;
+        private const double ImageRowHeight = 40;
 
         public static byte[] Write(ReportContent content, PdfPageLayout layout)
         {
@@ -99,29 +101,41 @@ namespace Microsoft.Reporting.WinForms
                 if (table.Columns.Length == 0)
                     return;
                 double width = Usable / table.Columns.Length;
-                Row(table.Columns, width, _header);
-                foreach (string[] row in table.Rows)
+                double height = Array.IndexOf(table.Images, true) >= 0 ? ImageRowHeight : RowHeight;
+                Row(table.Columns, width, _header, RowHeight);
+                foreach (object[] row in table.Rows)
                 {
-                    if (_y + RowHeight > _layout.Height - _layout.MarginBottom)
+                    if (_y + height > _layout.Height - _layout.MarginBottom)
                     {
                         NewPage();
-                        Row(table.Columns, width, _header);
+                        Row(table.Columns, width, _header, RowHeight);
                     }
-                    Row(row, width, _cell);
+                    Row(row, width, _cell, height);
                 }
             }
 
-            private void Row(string[] cells, double width, XFont font)
+            /// <summary>A row of cells: text, or the PNG bytes of an image, drawn at the largest size that fits.</summary>
+            private void Row(object[] cells, double width, XFont font, double height)
             {
-                Room(RowHeight);
+                Room(height);
                 for (int i = 0; i < cells.Length; i++)
                 {
-                    var rect = new XRect(Left + i * width, _y, width, RowHeight);
+                    var rect = new XRect(Left + i * width, _y, width, height);
                     _g.DrawRectangle(XPens.Gray, rect);
-                    var inner = new XRect(rect.X + 2, rect.Y, rect.Width - 4, rect.Height);
-                    _g.DrawString(Fit(cells[i] ?? "", font, inner.Width), font, XBrushes.Black, inner, XStringFormats.CenterLeft);
+                    var inner = new XRect(rect.X + 2, rect.Y + 2, rect.Width - 4, rect.Height - 4);
+                    var png = cells[i] as byte[];
+                    if (png == null)
+                    {
+                        _g.DrawString(Fit(cells[i] as string ?? "", font, inner.Width), font, XBrushes.Black, inner, XStringFormats.CenterLeft);
+                        continue;
+                    }
+                    using (XImage image = XImage.FromStream(new MemoryStream(png)))
+                    {
+                        double scale = Math.Min(inner.Width / image.PointWidth, inner.Height / image.PointHeight);
+                        _g.DrawImage(image, inner.X, inner.Y, image.PointWidth * scale, image.PointHeight * scale);
+                    }
                 }
-                _y += RowHeight;
+                _y += height;
             }
 
             /// <summary>The text cut to the width it has (a cell shows what fits).</summary>

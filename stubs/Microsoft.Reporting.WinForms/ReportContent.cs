@@ -1,11 +1,13 @@
 // Part of the report viewer stand-in: what a report shows without a layout, read from a LocalReport (its
-// name, its parameters, and each data source's columns and rows as text). The viewer and the PDF writer
-// both show this content.
+// name, its parameters, and each data source's columns and rows as text; a byte[] column as images). The
+// viewer and the PDF writer both show this content.
 using System;
 using System.Collections;
 using System.Collections.Generic;
 using System.ComponentModel;
+using System.Drawing.Imaging;
 using System.Globalization;
+using System.IO;
 using System.Windows.Forms;
 
 namespace Microsoft.Reporting.WinForms
@@ -14,7 +16,9 @@ namespace Microsoft.Reporting.WinForms
     {
         public string Name;
         public string[] Columns;
-        public List<string[]> Rows = new List<string[]>();
+        /// <summary>Per column: an image column (byte[]), whose cells hold the image as PNG bytes or null.</summary>
+        public bool[] Images;
+        public List<object[]> Rows = new List<object[]>();
     }
 
     internal sealed class ReportContent
@@ -43,26 +47,52 @@ namespace Microsoft.Reporting.WinForms
         /// </summary>
         private static ReportTable Table(ReportDataSource ds)
         {
-            var table = new ReportTable { Name = ds.Name, Columns = new string[0] };
+            var table = new ReportTable { Name = ds.Name, Columns = new string[0], Images = new bool[0] };
             if (ds.Value == null)
                 return table;
 
             PropertyDescriptorCollection props = ListBindingHelper.GetListItemProperties(ds.Value);
             table.Columns = new string[props.Count];
+            table.Images = new bool[props.Count];
             for (int i = 0; i < props.Count; i++)
+            {
                 table.Columns[i] = props[i].Name;
+                table.Images[i] = props[i].PropertyType == typeof(byte[]);
+            }
 
             var items = ListBindingHelper.GetList(ds.Value) as IEnumerable;
             if (items == null)
                 return table;
             foreach (object item in items)
             {
-                var row = new string[props.Count];
+                var row = new object[props.Count];
                 for (int i = 0; i < props.Count; i++)
-                    row[i] = Convert.ToString(props[i].GetValue(item), CultureInfo.CurrentCulture);
+                    row[i] = table.Images[i] ? Png(props[i].GetValue(item)) : Convert.ToString(props[i].GetValue(item), CultureInfo.CurrentCulture);
                 table.Rows.Add(row);
             }
             return table;
+        }
+
+        /// <summary>The image that the bytes hold (PNG, JPEG, BMP, GIF ...) as PNG, or null where they hold none.</summary>
+        private static byte[] Png(object value)
+        {
+            var bytes = value as byte[];
+            if (bytes == null || bytes.Length == 0)
+                return null;
+            try
+            {
+                using (var input = new MemoryStream(bytes))
+                using (var image = System.Drawing.Image.FromStream(input))
+                using (var png = new MemoryStream())
+                {
+                    image.Save(png, ImageFormat.Png);
+                    return png.ToArray();
+                }
+            }
+            catch (ArgumentException)
+            {
+                return null;
+            }
         }
     }
 }

@@ -1,9 +1,12 @@
 // Stand-in for the report viewer control (Microsoft.Reporting.WinForms.ReportViewer). Without layouts it
-// shows what its LocalReport holds: the report's name, a grid of its parameters and a grid of each data
-// source's rows, the same content that LocalReport.Render("PDF") writes.
+// shows what its LocalReport holds: the report's name, a grid of its parameters (each value beside its name) and a
+// grid of each data source's rows (an image column drawn as images), the same content that LocalReport.Render("PDF")
+// writes. It takes the size of the report's page (no taller than the screen holds), as the real viewer does.
 using System;
 using System.Data;
 using System.Drawing;
+using System.Drawing.Printing;
+using System.IO;
 using System.Windows.Forms;
 
 namespace Microsoft.Reporting.WinForms
@@ -32,6 +35,18 @@ namespace Microsoft.Reporting.WinForms
             ZoomMode = ZoomMode.Percent;
             _body = new Panel { Dock = DockStyle.Fill, AutoScroll = true, BackColor = Color.White };
             Controls.Add(_body);
+            AutoSize = true;
+        }
+
+        /// <summary>
+        /// The size of the report's page on screen (at 96 dpi), which a form that sizes itself to its content takes; no
+        /// taller than a window on the screen's working area holds, as Windows keeps such a form on the screen (the rest scrolls).
+        /// </summary>
+        public override Size GetPreferredSize(Size proposedSize)
+        {
+            PaperSize page = LocalReport.GetDefaultPageSettings().PaperSize;
+            int room = Screen.PrimaryScreen.WorkingArea.Height - SystemInformation.CaptionHeight - 2 * SystemInformation.FrameBorderSize.Height;
+            return new Size(page.Width * 96 / 100, Math.Min(page.Height * 96 / 100, room));
         }
 
         public LocalReport LocalReport { get; private set; }
@@ -64,7 +79,7 @@ namespace Microsoft.Reporting.WinForms
                 parameters.Columns.Add("Valor");
                 foreach (var p in content.Parameters)
                     parameters.Rows.Add(p.Key, p.Value);
-                Add(Grid("Parametros", parameters));
+                Add(Grid("Parametros", parameters, DataGridViewAutoSizeColumnsMode.Fill));
             }
 
             foreach (ReportTable table in content.Tables)
@@ -72,11 +87,11 @@ namespace Microsoft.Reporting.WinForms
                 Add(new Label { Text = table.Name, AutoSize = false, Height = 22,
                                 Font = new Font(Font, FontStyle.Bold), TextAlign = ContentAlignment.BottomLeft });
                 var data = new DataTable(table.Name);
-                foreach (string column in table.Columns)
-                    data.Columns.Add(column);
-                foreach (string[] row in table.Rows)
-                    data.Rows.Add(row);
-                Add(Grid(table.Name, data));
+                for (int i = 0; i < table.Columns.Length; i++)
+                    data.Columns.Add(table.Columns[i], table.Images[i] ? typeof(Image) : typeof(string));
+                foreach (object[] row in table.Rows)
+                    data.Rows.Add(Array.ConvertAll(row, cell => cell is byte[] ? Image.FromStream(new MemoryStream((byte[])cell)) : cell));
+                Add(Grid(table.Name, data, DataGridViewAutoSizeColumnsMode.DisplayedCells));
             }
             _body.ResumeLayout();
         }
@@ -89,7 +104,8 @@ namespace Microsoft.Reporting.WinForms
             control.BringToFront();
         }
 
-        private static DataGridView Grid(string name, DataTable data)
+        /// <summary>A grid of the table's columns; an Image column is shown as images, zoomed into taller rows.</summary>
+        private static DataGridView Grid(string name, DataTable data, DataGridViewAutoSizeColumnsMode columnsMode)
         {
             var grid = new DataGridView
             {
@@ -98,9 +114,30 @@ namespace Microsoft.Reporting.WinForms
                 AllowUserToAddRows = false,
                 AllowUserToDeleteRows = false,
                 RowHeadersVisible = false,
-                AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.DisplayedCells,
-                DataSource = data
+                AutoSizeColumnsMode = columnsMode,
+                AutoGenerateColumns = false
             };
+            foreach (DataColumn column in data.Columns)
+            {
+                DataGridViewColumn shown = new DataGridViewTextBoxColumn();
+                if (column.DataType == typeof(Image))
+                {
+                    shown = new DataGridViewImageColumn { ImageLayout = DataGridViewImageCellLayout.Zoom, AutoSizeMode = DataGridViewAutoSizeColumnMode.None, Width = 250 };
+                    grid.RowTemplate.Height = 60;
+                }
+                shown.Name = shown.HeaderText = shown.DataPropertyName = column.ColumnName;
+                grid.Columns.Add(shown);
+            }
+            // An empty image (DBNull) reaches the cell as null, as on .NET (Mono's image cell would convert DBNull and throw).
+            grid.CellFormatting += (s, e) =>
+            {
+                if (e.Value == DBNull.Value && grid.Columns[e.ColumnIndex] is DataGridViewImageColumn)
+                {
+                    e.Value = null;
+                    e.FormattingApplied = true;
+                }
+            };
+            grid.DataSource = data;
             grid.Height = grid.ColumnHeadersHeight + grid.RowTemplate.Height * Math.Min(Math.Max(data.Rows.Count, 1), 15) + 4;
             return grid;
         }

@@ -57,6 +57,8 @@ Public Class MultasTests
                                   "VALUES (403, '01', 7403, 'AB403', 'INFRACTOR 403', 4000, 0, 0, '20240110', '20240415', 12, 'Rosario', 'ALEM')")
         Dim codigo As String = Nothing
         Dim imagen As Byte() = Nothing
+        Dim columnaCB As DataGridViewColumn = Nothing
+        Dim pdf As String = Nothing
         Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("CartasMultas")
             Ctl(Of ComboBox)(f, "cmbTipoCarta").SelectedValue = 21
             Ctl(Of CheckBox)(f, "chbNroActa").Checked = True
@@ -69,11 +71,18 @@ Public Class MultasTests
                                                              Dim fila = CType(v.rvReporte.LocalReport.DataSources(0).Value, DataTable).Rows(0)
                                                              codigo = fila("CodigoBarra").ToString()
                                                              imagen = CType(fila("CB"), Byte())
+                                                             columnaCB = Ctl(Of DataGridView)(v, "DominiosDS_Multas").Columns("CB")
+                                                             Dim mime As String = Nothing, codificacion As String = Nothing, extension As String = Nothing
+                                                             Dim flujos As String() = Nothing, avisos As Microsoft.Reporting.WinForms.Warning() = Nothing
+                                                             pdf = Text.Encoding.ASCII.GetString(v.rvReporte.LocalReport.Render("PDF", Nothing, mime, codificacion, extension, flujos, avisos))
                                                          End Sub)
             Presionar(f, "tsbEmitirCartas")
         End Using
         Assert.Matches("^00004811000000011000001290001[0-9]+$", codigo)
         Assert.Equal({CByte(&H89), CByte(&H50), CByte(&H4E), CByte(&H47)}, imagen.Take(4).ToArray())
+        ' The viewer draws the barcode as an image, on screen and in its PDF.
+        Assert.IsType(Of DataGridViewImageColumn)(columnaCB)
+        Assert.Contains("/Subtype/Image", pdf)
         Assert.Equal("ENVIO CARTA 1", BaseDominiosWin.Consultar("SELECT DescripcionGestion FROM GestionesMultas WHERE IdMulta = 403").Rows(0)(0))
     End Sub
 

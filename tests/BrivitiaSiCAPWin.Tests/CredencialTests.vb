@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Card printing (Impresión de credenciales, as the menu opens it): a person chosen by document is printed on the
-''' card of their access type, with the type's picture and font colour, the person's name and document.
+''' card of their access type, with the type's picture and font colour, the person's name and document; the viewer takes a
+''' page's width on the screen and shows each parameter's value beside its name.
 ''' </summary>
 <Collection("sicap_win")>
 Public Class CredencialTests
@@ -19,6 +20,8 @@ Public Class CredencialTests
                               Date.Today.AddMonths(6))
         Dim informe As String = Nothing
         Dim parametros As List(Of Microsoft.Reporting.WinForms.ReportParameter) = Nothing
+        Dim anchoDePagina, enPantalla, columnasCaben As Boolean
+        Dim filas As List(Of String) = Nothing
         Using d As New Dialogos()
             Dim f = PantallaMenu.Abrir(Of Form)("ImpresionCredencial")
             Ctl(Of Brivitia.Controles.ComboBox)(f, "cmbTipoDocPersona").SelectedValue = "DNI"
@@ -30,6 +33,11 @@ Public Class CredencialTests
                                                               Dim li = v.rvReporte.LocalReport
                                                               informe = li.ReportEmbeddedResource
                                                               parametros = CType(li.GetType().GetProperty("Parameters", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(li), IEnumerable(Of Microsoft.Reporting.WinForms.ReportParameter)).ToList()
+                                                              Dim grilla = Ctl(Of DataGridView)(v, "Parametros")
+                                                              anchoDePagina = v.rvReporte.Width >= li.GetDefaultPageSettings().PaperSize.Width * 96 \ 100
+                                                              enPantalla = Screen.PrimaryScreen.WorkingArea.Contains(v.Bounds) AndAlso v.ClientRectangle.Contains(v.rvReporte.Bounds)
+                                                              columnasCaben = grilla.Columns.Cast(Of DataGridViewColumn)().Sum(Function(c) c.Width) <= grilla.ClientSize.Width
+                                                              filas = grilla.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(0).Value.ToString() & "=" & r.Cells(1).Value.ToString()).ToList()
                                                           End Sub)
                 Ctl(Of ToolStrip)(f, "tstBarra").Items("tsbImprimirCredencial").PerformClick()
             End Using
@@ -43,6 +51,11 @@ Public Class CredencialTests
         Assert.Equal("Blue", valor("ColorFuente"))
         Assert.Equal("image/png", valor("TipoAccesoImagenMime"))
         Assert.NotEqual("", valor("TipoAccesoImagen"))
+        Assert.True(anchoDePagina)
+        Assert.True(enPantalla)
+        Assert.True(columnasCaben)
+        Assert.Contains("NombrePersona=Carla Credencial", filas)
+        Assert.Contains("Documento=DNI 27000012", filas)
     End Sub
 
 End Class
