@@ -722,7 +722,8 @@ CREATE TABLE ParametrosImagenes (
 );
 
 -- Reference data a new install starts from: document types, the town, the main gatehouse (the plant gate's
--- checks name it PRINCIPAL), the common areas, the access types, the lot type and sector, the late-payment
+-- checks name it PRINCIPAL), the common areas (CASA, which every gate entry gets), the access types, the lot types (LOTE, which
+-- a new lot gets) and sector, the state a new gatehouse note starts in (SINASIGNAR), the late-payment
 -- interest that the settlement bills as extra charge 100, and the voucher types of the owners' accounts.
 INSERT INTO TiposDocumento (TipoDocumento, NombreTipoDocumento) VALUES ('DNI', 'Documento Nacional de Identidad');
 INSERT INTO TiposDocumento (TipoDocumento, NombreTipoDocumento) VALUES ('CUIT', 'Clave Única de Identificación Tributaria');
@@ -732,6 +733,7 @@ INSERT INTO Provincias (IdProvincia, NombreProvincia) VALUES ('SF', 'Santa Fe');
 INSERT INTO Porterias (IdPorteria, NombrePorteria) VALUES ('PRINCIPAL', 'Principal');
 INSERT INTO AreasComunes (IdAreaComun, NombreAreaComun) VALUES ('BARRIO', 'Barrio');
 INSERT INTO AreasComunes (IdAreaComun, NombreAreaComun) VALUES ('PLANTA', 'Planta');
+INSERT INTO AreasComunes (IdAreaComun, NombreAreaComun) VALUES ('CASA', 'Casa');
 INSERT INTO TiposAccesos (IdtipoAcceso, NombreTipoAcceso, NecesitaAutorizacion, NecesitaEntrevista, SolicitaDatosCarga, IndicaProveedor, EsEmpleado, ImprimePaseVisita, ControlaVtoInduccSeg)
 VALUES ('PROPIETARIO', 'Propietario', 0, 0, 0, 0, 0, 0, 0);
 INSERT INTO TiposAccesos (IdtipoAcceso, NombreTipoAcceso, NecesitaAutorizacion, NecesitaEntrevista, SolicitaDatosCarga, IndicaProveedor, EsEmpleado, ImprimePaseVisita, ControlaVtoInduccSeg)
@@ -741,6 +743,8 @@ VALUES ('CONTRATISTA', 'Contratista', 0, 0, 1, 1, 0, 0, 1);
 INSERT INTO TiposAccesos (IdtipoAcceso, NombreTipoAcceso, NecesitaAutorizacion, NecesitaEntrevista, SolicitaDatosCarga, IndicaProveedor, EsEmpleado, ImprimePaseVisita, ControlaVtoInduccSeg)
 VALUES ('EMPLEADO', 'Empleado', 0, 0, 0, 0, 1, 0, 1);
 INSERT INTO TiposInmuebles (IdTipoInmueble, NombreTipoInmueble) VALUES ('CASA', 'Casa');
+INSERT INTO TiposInmuebles (IdTipoInmueble, NombreTipoInmueble) VALUES ('LOTE', 'Lote');
+INSERT INTO NovedadesEstados (IdEstadoNovedad, NombreEstadoNovedad, Posicion, SolicitaUsuario) VALUES ('SINASIGNAR', 'Sin asignar', 1, 0);
 INSERT INTO Sectores (IdSector, NombreSector) VALUES ('NORTE', 'Norte');
 INSERT INTO Categorias (IdCategoria, NombreCategoria, IdInteres) VALUES (1, 'Propietario', NULL);
 INSERT INTO AdicionalesLiquidacion (IdAdicional, NombreAdicional, Monto, Activo, ImprimeVoucher, CantidadMeses, ModificaImporte, CantidadCuotas, CuotaActual)
@@ -752,7 +756,7 @@ INSERT INTO TiposComprobantes (IdTipoComprobante, DescripcionAbrev, Grupo, EsPre
 -- The parameters that the parameters screen edits (it updates existing rows), with the values their readers take
 -- when they are missing.
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'ACCESOSMESESDECONSULTA', 'Meses de consulta de accesos', '1');
-INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'ALERTAPROPIETARIOSSALDOCTACTE', 'Alerta de propietarios con saldo', '125000');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'ALERTAPROPIETARIOSSALDOCTACTE', 'Alerta de propietarios con saldo', '50000');
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'AREACOMUNACCESOS', 'Área común de los accesos', 'PLANTA');
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'DIASVENCSEGUROVEHICULO', 'Días de aviso del vencimiento del seguro', '30');
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'HUELLASDIGITALESGROUP', 'Grupo del lector de huellas', '1');

@@ -19,4 +19,10 @@ Public Class DataGridView
             End If
         Next
     End Sub
+
+    ''' <summary>An empty image (DBNull) paints as an empty cell, as on .NET, where Mono's image cell fails to convert it.</summary>
+    Protected Overrides Sub OnCellFormatting(ByVal e As DataGridViewCellFormattingEventArgs)
+        If TypeOf e.Value Is DBNull AndAlso TypeOf Me.Columns(e.ColumnIndex) Is DataGridViewImageColumn Then e.Value = Nothing : e.FormattingApplied = True
+        MyBase.OnCellFormatting(e)
+    End Sub
 End Class

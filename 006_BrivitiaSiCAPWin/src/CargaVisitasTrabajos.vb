@@ -175,22 +175,22 @@ Public Class CargaVisitasTrabajos
 
         For Each row As DataRow In _visitas.Rows
 
-            Dim com As String = (New MotivosIngreso).GetUna(CInt(row(VisitaTrabajo.Columnas.IDMOTIVO_INGRESO.ToString))).NombreMotivoIngreso
+            Dim com As String = (New MotivosIngreso).GetUna(CInt(row(VisitaTrabajo.Columnas.IdMotivoIngreso.ToString))).NombreMotivoIngreso
 
             ' The builder is emptied and reused for each row. AppendLine leaves a line break after
             ' the text.
             description.Length = 0
-            description.AppendLine(com & "-" & row(VisitaTrabajo.Columnas.OBSERVACION.ToString).ToString)
+            description.AppendLine(com & "-" & row(VisitaTrabajo.Columnas.Comentarios.ToString).ToString)
 
             ' Dates are turned into strings and parsed back, so the current culture's date format
             ' applies.
-            Dim fechaDesde As DateTime = DateTime.Parse(row(VisitaTrabajo.Columnas.FECHA_DESDE.ToString).ToString)
-            Dim fechaHasta As DateTime = DateTime.Parse(row(VisitaTrabajo.Columnas.FECHA_HASTA.ToString).ToString)
+            Dim fechaDesde As DateTime = DateTime.Parse(row(VisitaTrabajo.Columnas.FechaIngreso.ToString).ToString)
+            Dim fechaHasta As DateTime = DateTime.Parse(row(VisitaTrabajo.Columnas.FechaEgreso.ToString).ToString)
 
             ' The display text goes into Subject and the row id into Description, following
             ' GetAppointment's parameter order. Swapping them breaks the id lookup in
             ' BeforeAppointmentEdit.
-            Dim app As Appointment = GetAppointment(fechaDesde, fechaHasta, description.ToString, CStr(row(VisitaTrabajo.Columnas.IDVISITA_TRABAJO.ToString)))
+            Dim app As Appointment = GetAppointment(fechaDesde, fechaHasta, description.ToString, CStr(row(VisitaTrabajo.Columnas.NumeroVisitaTrabajo.ToString)))
             app.Appearance.BackColor = Color.Turquoise
             Me.UltraCalendarInfo1.Appointments.Add(app)
         Next

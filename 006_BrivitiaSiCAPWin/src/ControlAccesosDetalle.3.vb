@@ -389,8 +389,8 @@ Partial Public Class ControlAccesosDetalle
 
         Try
             ' ColFoto holds the Image of the bound visitor, so it is shown without any conversion
-            ' from bytes.
-            If dgvVisitantes.CurrentRow.Cells("ColFoto").Value IsNot Nothing Then
+            ' from bytes. Mono raises this event while the grid is re-bound, with no current row yet.
+            If dgvVisitantes.CurrentRow IsNot Nothing AndAlso dgvVisitantes.CurrentRow.Cells("ColFoto").Value IsNot Nothing Then
                 pcbFotoVisitante.Image = CType(dgvVisitantes.CurrentRow.Cells("ColFoto").Value, Image)
             Else
                 pcbFotoVisitante.Image = Nothing

@@ -46,7 +46,7 @@ Partial Class ControlAccesosDetalle
 
     Private Sub bscCodigoAutorizante_BuscadorClick() Handles bscCodigoAutorizante.BuscadorClick
         Try
-            _publicos.PreparaGrillaPropietarios(bscCodigoAutorizante)
+            _PublicosBrivitia.PreparaGrillaClientes(bscCodigoAutorizante)
             bscCodigoAutorizante.Datos = New Brivitia.Reglas.Clientes().GetFiltradoPorCodigo(If(IsNumeric(bscCodigoAutorizante.Text), Long.Parse(bscCodigoAutorizante.Text), 0), True, False)
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -63,7 +63,7 @@ Partial Class ControlAccesosDetalle
 
     Private Sub bscNombreAutorizante_BuscadorClick() Handles bscNombreAutorizante.BuscadorClick
         Try
-            _publicos.PreparaGrillaPropietarios(bscNombreAutorizante)
+            _PublicosBrivitia.PreparaGrillaClientes(bscNombreAutorizante)
             bscNombreAutorizante.Datos = New Brivitia.Reglas.Clientes().GetFiltradoPorNombre(bscNombreAutorizante.Text.Trim, False)
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)

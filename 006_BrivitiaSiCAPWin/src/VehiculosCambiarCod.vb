@@ -197,7 +197,7 @@ Public Class VehiculosCambiarCod
                 drdtNew("NombrePorteriaIngreso") = dr("NombrePorteriaIngreso").ToString()
                 drdtNew("NombreTipoAcceso") = dr("NombreTipoAcceso").ToString()
                 drdtNew("NombreVisitante") = dr("NombreVisitante").ToString()
-                drdtNew("NombrePropietario") = dr("NombrePropietario").ToString()
+                drdtNew("NombrePropietario") = dr("NombreCliente").ToString()
                 ' An empty or non-numeric count throws and the whole load stops, leaving the grid
                 ' with its previous data.
                 drdtNew("CantidadPersonas") = Integer.Parse(dr("CantidadPersonas").ToString())

@@ -197,7 +197,7 @@ Public Class VisitantesCambiarCod
 
                 dr.Item("NombrePorteriaIngreso") = dr2.Item("NombrePorteriaIngreso").ToString
                 dr.Item("NombreTipoAcceso") = dr2.Item("NombreTipoAcceso").ToString
-                dr.Item("NombrePropietario") = dr2.Item("NombrePropietario").ToString
+                dr.Item("NombrePropietario") = dr2.Item("NombreCliente").ToString
                 ' An empty count throws here. The catch below reports it and the grid keeps its
                 ' previous data.
                 dr.Item("CantidadPersonas") = Integer.Parse(dr2.Item("CantidadPersonas").ToString)

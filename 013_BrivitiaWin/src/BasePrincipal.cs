@@ -94,6 +94,7 @@ namespace Brivitia.Win
             this.MainMenuStrip = this.mnuPrincipal;
             this.IsMdiContainer = true;
             this.Name = "BasePrincipal";
+            this.WindowState = FormWindowState.Maximized;
             this.ResumeLayout(false);
             this.PerformLayout();
         }

@@ -15,11 +15,6 @@ Public Class VisitaTrabajo
         TipoDocPersona
         NroDocPersona
         NombrePersona
-        IDVISITA_TRABAJO
-        IDMOTIVO_INGRESO
-        FECHA_DESDE
-        FECHA_HASTA
-        OBSERVACION
     End Enum
 
     Public Property NumeroVisitaTrabajo As Long

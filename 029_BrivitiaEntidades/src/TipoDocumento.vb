@@ -10,6 +10,11 @@ Public Class TipoDocumento
     ''' <summary>The members of this type are numbered by the program: the next number is the highest plus one.</summary>
     Public Property EsAutoincremental As Boolean
 
+    ''' <summary>Its short name, as the screens show a document type in text.</summary>
+    Public Overrides Function ToString() As String
+        Return TipoDocumento
+    End Function
+
     Public Enum Columnas
         TipoDocumento
         NombreTipoDocumento

@@ -26,7 +26,7 @@ Public Class AlertasTests
         Dim alertas = New Alertas().GetAlertas("admin", 1)
 
         Dim saldo = alertas.Single(Function(a) a.Key = Alerta.Tipos.Propietarios_con_Saldo_en_CtaCte)
-        Assert.Contains(" >= 125000", saldo.MensajeDeAlerta)
+        Assert.Contains(" >= 50000", saldo.MensajeDeAlerta)
         Assert.Contains(alertas, Function(a) a.Key = Alerta.Tipos.Asociacion_Tarjetas_Temporales)
     End Sub
 

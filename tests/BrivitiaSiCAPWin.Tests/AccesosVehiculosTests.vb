@@ -64,4 +64,50 @@ Public Class AccesosVehiculosTests
         Assert.Equal(2, SqlPrueba.Consultar("SELECT * FROM AccesosVisitantes AV INNER JOIN Accesos A ON A.NumeroAcceso = AV.NumeroAcceso WHERE A.PatenteVehiculo = 'ACC001'").Rows.Count)
     End Sub
 
+    ''' <summary>A visitor added to the entry with its button and taken off with the other leaves the list empty, silently.</summary>
+    <Fact>
+    Public Sub UnVisitanteSeAgregaYSeQuitaDelIngreso()
+        SqlPrueba.Ejecutar("INSERT INTO Visitantes (TipoDocVisitante, NroDocVisitante, NombreVisitante, Direccion, IdLocalidad, Telefono, Celular, CorreoElectronico, FechaNacimiento, FechaAlta, Observacion, Activo)" &
+                           " VALUES ('DNI', 30000011, 'Quique Quitado', '', 1, '', '', '', '1990-01-01', '2024-01-01', '', 1)")
+        Using d As New Dialogos(), f As New ControlAccesosDetalle(New Acceso)
+            f.StateForm = Brivitia.Win.StateForm.Insertar
+            f.Show()
+            Application.DoEvents()
+            Buscar(f, "bscVisitaNombre", "Quique")
+            Ctl(Of System.Windows.Forms.Button)(f, "btnInsertarVisitante").PerformClick()
+            Application.DoEvents()
+            Assert.Equal(1, Ctl(Of DataGridView)(f, "dgvVisitantes").Rows.Count)
+            Ctl(Of System.Windows.Forms.Button)(f, "btnEliminarVisitante").PerformClick()
+            Application.DoEvents()
+            Assert.Equal(0, Ctl(Of DataGridView)(f, "dgvVisitantes").Rows.Count)
+            Assert.Empty(d.Mensajes)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' An owner's vehicle entered from the gate calendar (as the menu opens it) is listed there among those inside.
+    ''' </summary>
+    <Fact>
+    Public Sub UnIngresoDesdeElCalendarioSeListaAdentro()
+        SqlPrueba.Ejecutar("INSERT INTO Vehiculos (PatenteVehiculo, IdMarcaVehiculo, IdModeloVehiculo, Color, VencimientoSeguro, IdTipoAcceso, IdCliente, EstaAdentro, RUTA, VTV, Activo)" &
+                              " VALUES ('CAL001', 1, 1, 'Negro', @p0, 'PROPIETARIO', 7, 0, @p0, @p0, 1)", Date.Today.AddYears(1))
+        Using d As New Dialogos()
+            Dim f = PantallaMenu.Abrir(Of Form)("ControlAccesos")
+            Using New Dialogo(Of ControlAccesosDetalle)(Sub(det)
+                                                            Ctl(Of Brivitia.Controles.ComboBox)(det, "cmbTipoAcceso").SelectedValue = "PROPIETARIO"
+                                                            Buscar(det, "bscPatente", "CAL001")
+                                                            Ctl(Of Control)(det, "txtCantidad").Text = "1"
+                                                            Ctl(Of System.Windows.Forms.Button)(det, "btnAceptar").PerformClick()
+                                                        End Sub)
+                Ctl(Of ToolStrip)(f, "tstBarra").Items("tsbIngreso").PerformClick()
+            End Using
+            Application.DoEvents()
+            f.Close()
+            f = PantallaMenu.Abrir(Of Form)("ControlAccesos")
+            Dim adentro = Ctl(Of System.Windows.Forms.DataGridView)(f, "dgvEnElInterior").Rows.Cast(Of DataGridViewRow)().Count(Function(r) r.Cells("PatenteVehiculo").Value.ToString() = "CAL001")
+            f.Close()
+            Assert.True(adentro = 1, String.Join(" | ", d.Mensajes))
+        End Using
+    End Sub
+
 End Class

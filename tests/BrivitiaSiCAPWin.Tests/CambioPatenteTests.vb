@@ -1,6 +1,6 @@
 ''' <summary>
-''' The plate move screen as the menu opens it: the old plate chosen through its searcher, the new one typed, and on
-''' confirming every record of the vehicle is under the new plate.
+''' The plate move screen as the menu opens it: the old plate chosen through its searcher lists its entries with their
+''' owner, the new one typed, and on confirming every record of the vehicle is under the new plate.
 ''' </summary>
 <Collection("sicap_win")>
 Public Class CambioPatenteTests
@@ -17,6 +17,7 @@ Public Class CambioPatenteTests
             origen.Text = "VIE001"
             origen.PresionarBoton()
             Application.DoEvents()
+            Assert.Equal("Perez Dueño", Ctl(Of DataGridView)(f, "dgvDetalle").Rows(0).Cells("NombrePropietario").Value)
             Ctl(Of Brivitia.Controles.Buscador)(f, "bscPatenteDestino").Text = "NUE002"
             Ctl(Of ToolStrip)(f, "tstBarra").Items("tsbActualizar").PerformClick()
             Application.DoEvents()

@@ -36,6 +36,7 @@ Public Class DocumentacionEmpresasTests
             f.Close()
             Assert.True(datos IsNot Nothing AndAlso datos.Tables("detalle1").Rows.Cast(Of DataRow)().Any(Function(r) r.ItemArray.Any(Function(v) v.ToString() = "27000015")),
                         String.Join(" | ", d.Mensajes))
+            Assert.Equal({"ATENCION: NO hay registros que cumplan con la selección !!!", "Se ingreso el registro."}, d.Mensajes)
         End Using
         Dim doc = SqlPrueba.Consultar("SELECT IdDocumentoEmpresa, IdProveedor FROM DocumentosEmpresas WHERE Detalle = 'Poliza 77'")
         Assert.Equal(1, doc.Rows.Count)

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Documents about to expire (Documentos a vencer, as the menu opens it): a provider's document covering one of its
-''' people that expires today is listed for today's range, with the person under it.
+''' people that expires today is listed for today's range, with the person under it, and counted in the footer.
 ''' </summary>
 <Collection("sicap_win")>
 Public Class DocumentosAVencerTests
@@ -20,10 +20,12 @@ Public Class DocumentosAVencerTests
             Ctl(Of Brivitia.Controles.Button)(f, "btnConsultar").PerformClick()
             Application.DoEvents()
             Dim datos = CType(Ctl(Of Infragistics.Win.UltraWinGrid.UltraGrid)(f, "ugDetalle").DataSource, DataSet)
+            Dim pie = Ctl(Of StatusStrip)(f, "stsStado").Items("tssRegistros").Text
             f.Close()
             Assert.True(datos IsNot Nothing AndAlso datos.Tables("Cabecera").Rows.Cast(Of DataRow)().Any(Function(r) CLng(r("IdDocumentoEmpresa")) = 9801), String.Join(" | ", d.Mensajes))
             Assert.Contains(datos.Tables("detalle1").Rows.Cast(Of DataRow)(), Function(r) r.ItemArray.Any(Function(v) v.ToString() = "27000013"))
             Assert.DoesNotContain("NO hay registros que cumplan con la selección !!!", d.Mensajes)
+            Assert.Equal("1 Registro", pie)
         End Using
     End Sub
 

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' The program's start as My.MyApplication makes it (the framework's main window): server list, update check off,
-''' login of the shipped user, then the menu rows of database/SiCAP.sql; an entry opens its screen as MDI child.
+''' login of the shipped user, then the menu rows of database/SiCAP.sql in the maximized window; an entry opens its screen
+''' as MDI child.
 ''' </summary>
 <Collection("sicap_win")>
 Public Class InicioTests
@@ -19,6 +20,8 @@ Public Class InicioTests
         timer.Start()
 
         Using d As New Dialogos(), principal As New Brivitia.Win.BasePrincipal()
+            ' The state the window opens in (under Xvfb there is no window manager to maximize it).
+            Assert.Equal(FormWindowState.Maximized, principal.WindowState)
             principal.Show()
             Application.DoEvents()
 

@@ -2,7 +2,8 @@ Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
 ''' The people and vehicle lists (as the menu opens them): a listed record, picked in the grid and edited through the
-''' detail that the list opens, is saved and listed again with the new value.
+''' detail that the list opens, is saved and listed again with the new value; the visitor and lot lists: a new record
+''' entered through the detail is listed (a visitor without a photo too).
 ''' </summary>
 <Collection("sicap_win")>
 Public Class ListasMaestrosTests
@@ -54,6 +55,57 @@ Public Class ListasMaestrosTests
                                                                    End Sub)
         Assert.Equal("Azul", tabla.Select("PatenteVehiculo = 'LST123'").Single()("Color").ToString())
         Assert.Equal("Azul", SqlPrueba.Consultar("SELECT Color FROM Vehiculos WHERE PatenteVehiculo = 'LST123'").Rows(0)(0).ToString())
+    End Sub
+
+    ''' <summary>
+    ''' Opens the list, presses Nuevo, fills the detail that the list opens, accepts it, paints the refreshed list (a
+    ''' painting error is raised here) and returns its data.
+    ''' </summary>
+    Private Shared Function Nuevo(Of T As Form)(ByVal pantalla As String, ByVal llenar As Action(Of T)) As DataTable
+        Using d As New Dialogos()
+            Dim f = PantallaMenu.Abrir(Of Form)(pantalla)
+            Using New Dialogo(Of T)(Sub(det)
+                                        llenar(det)
+                                        Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                                    End Sub)
+                Ctl(Of ToolStrip)(f, "tstBarra").Items("tsbNuevo").PerformClick()
+            End Using
+            Application.DoEvents()
+            Dim grilla = Ctl(Of Brivitia.Controles.DataGridView)(f, "dgvDatos")
+            Using imagen As New Drawing.Bitmap(grilla.Width, grilla.Height)
+                grilla.DrawToBitmap(imagen, New Drawing.Rectangle(Drawing.Point.Empty, grilla.Size))
+            End Using
+            Dim tabla = CType(grilla.DataSource, DataTable)
+            f.Close()
+            Assert.True(d.Mensajes.Contains("Se ingreso el registro."), String.Join(" | ", d.Mensajes))
+            Return tabla
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub UnVisitanteNuevoSinFotoSeLista()
+        Dim tabla = Nuevo(Of Brivitia.SiCAP.Win.VisitantesDetalle)("VisitantesABM",
+                                                                  Sub(det)
+                                                                      Ctl(Of ComboBox)(det, "cmbTipoDocVisitante").SelectedValue = "DNI"
+                                                                      Ctl(Of TextBox)(det, "txtNroDocVisitante").Text = "31000032"
+                                                                      Ctl(Of TextBox)(det, "txtNombreVisitante").Text = "Sara Sinfoto"
+                                                                      Ctl(Of ComboBox)(det, "cmbLocalidad").SelectedValue = 1
+                                                                  End Sub)
+        Assert.Equal(1, tabla.Select("NombreVisitante = 'Sara Sinfoto'").Length)
+    End Sub
+
+    <Fact>
+    Public Sub UnLoteNuevoSeLista()
+        Dim tabla = Nuevo(Of Brivitia.SiCAP.Win.InmueblesDetalle)("InmueblesABM",
+                                                                 Sub(det)
+                                                                     Ctl(Of TextBox)(det, "txtIdInmueble").Text = "76"
+                                                                     Ctl(Of TextBox)(det, "txtDireccion").Text = "Manzana 76"
+                                                                     Ctl(Of TextBox)(det, "txtSuperficie").Text = "400"
+                                                                     Ctl(Of ComboBox)(det, "cmbSector").SelectedValue = "NORTE"
+                                                                     Ctl(Of TextBox)(det, "txtCoefPart").Text = "40"
+                                                                     Ctl(Of TextBox)(det, "txtNumerocatastro").Text = "C-76"
+                                                                 End Sub)
+        Assert.Equal(1, tabla.Select("IdInmueble = 76").Length)
     End Sub
 
 End Class

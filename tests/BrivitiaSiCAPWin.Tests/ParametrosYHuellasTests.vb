@@ -50,4 +50,23 @@ Public Class ParametrosYHuellasTests
         Assert.Equal("C-26", terminal.Tarjetas("26000001"))
     End Sub
 
+    ''' <summary>
+    ''' A finger enrolled on the terminal stand-in from the fingerprint registration (as the person's detail opens it, with
+    ''' the stored person) is saved under the person's own document.
+    ''' </summary>
+    <Fact>
+    Public Sub LaHuellaEnroladaSeGrabaConElDocumentoDeLaPersona()
+        SqlPrueba.Ejecutar("INSERT INTO Personas (TipoDocPersona, NroDocPersona, NombrePersona, Direccion, IdLocalidad, Telefono, Celular, CorreoElectronico, FechaNacimiento," &
+                              " FechaAlta, Observacion, Activo, IdTipoAcceso, IdAreaComun, FechaVtoInduccSeguridad, IdProveedor) VALUES ('DNI', 26000002, 'Delia Dedo', '', 1, '', '', ''," &
+                              " '1980-01-01', '2024-01-01', '', 1, 'EMPLEADO', 'PLANTA', '2099-01-01', 1)")
+        Using d As New Dialogos(), f As New RegistroHuellasDigitales(New Brivitia.SiCAP.Reglas.Personas().GetUno("DNI", 26000002))
+            f.Show()
+            Application.DoEvents()
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Ctl(Of BotonOvoide)(f, "Dedo3"), {EventArgs.Empty})
+            Application.DoEvents()
+            Assert.True(d.Mensajes.Contains("Enrolamiento exitoso!!"), String.Join(" | ", d.Mensajes))
+        End Using
+        Assert.Equal(1, SqlPrueba.Consultar("SELECT * FROM PersonasHuellas WHERE TipoDocPersona = 'DNI' AND NroDocPersona = 26000002 AND Posicion = 3").Rows.Count)
+    End Sub
+
 End Class

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Scheduled visits and jobs (Visitas y trabajos, as the menu opens it): a visit with its reason, comment and one
-''' person is entered through the editor the calendar opens, and is stored with its person.
+''' person is entered through the editor the calendar opens, and is stored with its person and shown on the calendar.
 ''' </summary>
 <Collection("sicap_win")>
 Public Class VisitasTrabajosTests
@@ -26,8 +26,10 @@ Public Class VisitasTrabajosTests
                 Ctl(Of ToolStrip)(f, "tstBarra").Items("tsbInsertar").PerformClick()
             End Using
             Application.DoEvents()
+            Dim calendario = Ctl(Of Infragistics.Win.UltraWinSchedule.UltraMonthViewSingle)(f, "UltraMonthViewSingle1").CalendarInfo
             f.Close()
             Assert.DoesNotContain(d.Mensajes, Function(m) m.StartsWith("Debe"))
+            Assert.Contains(calendario.Appointments, Function(a) a.Subject.Contains("Jardineria-Poda del frente"))
         End Using
         Dim visita = SqlPrueba.Consultar("SELECT NumeroVisitaTrabajo, IdMotivoIngreso FROM VisitasTrabajos WHERE Comentarios = 'Poda del frente'")
         Assert.Equal(1, visita.Rows.Count)

@@ -185,9 +185,10 @@ namespace Infragistics.Win.UltraWinGrid
             else root = layout.Bands[0];
             SyncColumns(root, props);
 
-            // child bands: one for each list property of the root items (DataSet relations)
+            // child bands: one for each list property of the root items (DataSet relations); a designer band that no
+            // relation of the source names is dropped, as the bands follow the bound data
             foreach (UltraGridBand b in layout.Bands.Cast<UltraGridBand>().Skip(1).ToArray())
-                if (b.ParentProperty != null && (props == null || props.Find(b.ParentProperty.Name, false) == null)) layout.Bands.Remove(b);
+                if (b.ParentProperty == null || props == null || props.Find(b.ParentProperty.Name, false) == null) layout.Bands.Remove(b);
             if (props != null)
             {
                 foreach (PropertyDescriptor pd in props)
