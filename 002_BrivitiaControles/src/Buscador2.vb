@@ -594,13 +594,13 @@ Public Class Buscador2
     End Sub
 
     ''' <summary>
-    ''' Every column is hidden first, so an empty ColumnasVisibles shows none. A Nombre missing from
-    ''' Datos throws, which ends up in the click handler's message box.
+    ''' Every column is hidden first (shown where ConfigBuscador is Automatico), so an empty ColumnasVisibles shows
+    ''' none. A Nombre missing from Datos throws, which ends up in the click handler's message box.
     ''' </summary>
     Private Sub ConfigurarColumnasVisibles(ByVal grid As UltraGrid)
         Dim columna As Infragistics.Win.UltraWinGrid.UltraGridColumn
         For Each columna In grid.DisplayLayout.Bands(0).Columns
-            columna.Hidden = True
+            columna.Hidden = Me.ConfigBuscador Is Nothing OrElse Not Me.ConfigBuscador.Automatico
         Next
 
         With grid.DisplayLayout.Bands(0)

@@ -8,4 +8,5 @@ Public Class ConfigBuscador
     Public Property Titulo() As String = ""
     Public Property IniciaConFocoEn() As IniciaConFocoEn = IniciaConFocoEn.Busqueda
     Public Property ColumaBusquedaInicial() As String = ""
+    Public Property Automatico() As Boolean
 End Class

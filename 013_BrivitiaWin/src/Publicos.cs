@@ -118,6 +118,8 @@ namespace Brivitia.Win
         {
             if (buscador.ConfigBuscador == null) buscador.ConfigBuscador = new Brivitia.Controles.ConfigBuscador();
             buscador.ConfigBuscador.Titulo = titulo;
+            buscador.ConfigBuscador.Automatico = true;
+            buscador.ColumnasVisibles.Clear();
         }
 
         /// <summary>

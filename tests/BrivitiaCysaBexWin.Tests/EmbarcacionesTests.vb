@@ -97,6 +97,25 @@ Public Class EmbarcacionesTests
     End Sub
 
     <Fact>
+    Public Sub LaCamaSeEligeDeUnaListaDeVariasLibresConSusColumnas()
+        SocioConEmbarcacion(762, "Titular Goleta", 662, 9703, "Goleta")
+        Consultar("DELETE FROM Camas WHERE CodigoCama LIKE 'L-97%'; INSERT INTO Camas (IdCama, CodigoCama, IdNave, Posicion, m3, IdCategoriaCama, Coeficiente, Estado) VALUES (9711, 'L-971', 1, 1, 10, 1, 1, 'ALTA'), (9712, 'L-972', 1, 1, 10, 1, 1, 'ALTA')")
+        Dim lista As Brivitia.Controles.SeleccionaFila2 = Nothing
+        EditarEmbarcacion(9703, Sub(det)
+                                    AlAbrir(Of Brivitia.Controles.SeleccionaFila2)(Sub(l)
+                                                                                       lista = l
+                                                                                       l.dgvDatos.ActiveRow = l.dgvDatos.Rows.Cast(Of UltraGridRow)().Single(Function(r) r.Cells("CodigoCama").Value.ToString() = "L-972")
+                                                                                       l.DialogResult = DialogResult.OK
+                                                                                   End Sub)
+                                    Dim buscador = Ctl(Of Brivitia.Controles.Buscador2)(det, "bscCama")
+                                    buscador.Text = "L-97"
+                                    buscador.PresionarBoton()
+                                End Sub)
+        Assert.False(lista.dgvDatos.DisplayLayout.Bands(0).Columns("CodigoCama").Hidden)
+        Assert.Equal(9712L, CLng(Consultar("SELECT IdCama FROM Embarcaciones WHERE IdEmbarcacion = 9703").Rows(0)(0)))
+    End Sub
+
+    <Fact>
     Public Sub UnMotorSeAgregaALaEmbarcacionConUnModeloDeSuMarca()
         SocioConEmbarcacion(761, "Titular Corbeta", 661, 9702, "Corbeta")
         Consultar("DELETE FROM EmbarcacionesMotores WHERE IdEmbarcacion = 9702")

@@ -1,3 +1,4 @@
+Imports Infragistics.Win.UltraWinGrid
 Imports Brivitia.SiCAP.Entidades
 Imports Brivitia.SiCAP.Win
 
@@ -62,15 +63,7 @@ Public Class DetallesNuevosTests
 
     <Fact>
     Public Sub UnVehiculoNuevoConSuPropietarioSeGraba()
-        Using d As New Dialogos(), f As New VehiculosDetalle(New Vehiculo)
-            f.StateForm = Brivitia.Win.StateForm.Insertar
-            f.Show()
-            Application.DoEvents()
-            Ctl(Of TextBox)(f, "txtPatenteVehiculo").Text = "NUE777"
-            Ctl(Of ComboBox)(f, "cmbMarcaVehiculo").SelectedValue = 1
-            Ctl(Of ComboBox)(f, "cmbModeloVehiculo").SelectedValue = 1
-            Ctl(Of TextBox)(f, "txtColor").Text = "Verde"
-            Ctl(Of ComboBox)(f, "cmbTipoAcceso").SelectedValue = "PROPIETARIO"
+        Using d As New Dialogos(), f = NuevoVehiculo("NUE777", "Verde", "PROPIETARIO")
             Dim propietario = Ctl(Of Brivitia.Controles.Buscador2)(f, "bscCliente")
             propietario.Text = "Perez"
             propietario.PresionarBoton()
@@ -84,6 +77,27 @@ Public Class DetallesNuevosTests
         Assert.Equal(7L, CLng(fila("IdCliente")))
         Assert.Equal("Verde", fila("Color").ToString())
         Assert.Equal("PROPIETARIO", fila("IdTipoAcceso").ToString())
+    End Sub
+
+    <Fact>
+    Public Sub UnVehiculoDeVisitaGrabaElVisitanteElegidoDeUnaListaConSusColumnas()
+        Using d As New Dialogos(), f = NuevoVehiculo("VIS222", "Gris", "VISITA")
+            Dim visitante = Ctl(Of Brivitia.Controles.Buscador2)(f, "bscCliente")
+            visitante.Text = "i"
+            Dim lista As Brivitia.Controles.SeleccionaFila2 = Nothing
+            Using New Dialogo(Of Brivitia.Controles.SeleccionaFila2)(Sub(l)
+                                                                       lista = l
+                                                                       l.dgvDatos.ActiveRow = l.dgvDatos.Rows.Cast(Of UltraGridRow)().Single(Function(r) r.Cells("NombreVisitante").Value.ToString() = "Rita Visita")
+                                                                       l.DialogResult = DialogResult.OK
+                                                                   End Sub)
+                visitante.PresionarBoton()
+                Assert.False(lista.dgvDatos.DisplayLayout.Bands(0).Columns("NombreVisitante").Hidden)
+            End Using
+            Ctl(Of Button)(f, "btnAceptar").PerformClick()
+            Application.DoEvents()
+            Assert.True(d.Mensajes.Contains("Se ingreso el registro."), String.Join(" | ", d.Mensajes))
+        End Using
+        Assert.Equal(30000003L, CLng(SqlPrueba.Consultar("SELECT NroDocVisitante FROM Vehiculos WHERE PatenteVehiculo = 'VIS222'").Rows(0)(0)))
     End Sub
 
     <Fact>
@@ -112,5 +126,19 @@ Public Class DetallesNuevosTests
         Assert.Equal("CONTRATISTA", p.IdTipoAcceso)
         Assert.Equal(30111111118L, p.Proveedor.NroDocProveedor)
     End Sub
+
+    ''' <summary>A new vehicle's detail as its list opens it (Insertar), with plate, the first make and model, colour and access type filled.</summary>
+    Private Function NuevoVehiculo(ByVal patente As String, ByVal color As String, ByVal tipoAcceso As String) As VehiculosDetalle
+        Dim f As New VehiculosDetalle(New Vehiculo)
+        f.StateForm = Brivitia.Win.StateForm.Insertar
+        f.Show()
+        Application.DoEvents()
+        Ctl(Of TextBox)(f, "txtPatenteVehiculo").Text = patente
+        Ctl(Of ComboBox)(f, "cmbMarcaVehiculo").SelectedValue = 1
+        Ctl(Of ComboBox)(f, "cmbModeloVehiculo").SelectedValue = 1
+        Ctl(Of TextBox)(f, "txtColor").Text = color
+        Ctl(Of ComboBox)(f, "cmbTipoAcceso").SelectedValue = tipoAcceso
+        Return f
+    End Function
 
 End Class

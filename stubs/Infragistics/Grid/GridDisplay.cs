@@ -90,7 +90,7 @@ namespace Infragistics.Win.UltraWinGrid
                 var band = grid.Rows.Band ?? (grid.DisplayLayout.Bands.Count > 0 ? grid.DisplayLayout.Bands[0] : null);
                 columns = band == null ? new UltraGridColumn[0] : band.Columns.VisibleInOrder();
                 foreach (var c in columns) view.Columns.Add(MakeColumn(c));
-                displayed = DisplayedRows().ToList();
+                displayed = columns.Length == 0 ? new List<UltraGridRow>() : DisplayedRows().ToList();
                 foreach (var r in displayed)
                 {
                     int i = view.Rows.Add();
