@@ -4,20 +4,31 @@
 Public Class DataGridView
     Inherits System.Windows.Forms.DataGridView
 
+    Private ReadOnly _imagenes As New List(Of DataGridViewColumn)
+
     ''' <summary>
     ''' Mono's grid makes no column for a Byte() (image) column of the bound table, which the .NET grid shows as an
-    ''' image column; it is added here so the screens find it by name.
+    ''' image column; it is added here so the screens find it by name, anew on every binding and in the table's order
+    ''' among the bound columns, as .NET generates its columns (Mono keeps a column added at an earlier binding in
+    ''' front of the columns it generates again).
     ''' </summary>
-    Protected Overrides Sub OnDataSourceChanged(ByVal e As EventArgs)
-        MyBase.OnDataSourceChanged(e)
+    Protected Overrides Sub OnDataBindingComplete(ByVal e As DataGridViewBindingCompleteEventArgs)
+        For Each imagen In _imagenes
+            Me.Columns.Remove(imagen)
+        Next
+        _imagenes.Clear()
         Dim tabla = TryCast(Me.DataSource, DataTable)
         If tabla Is Nothing AndAlso TypeOf Me.DataSource Is DataView Then tabla = CType(Me.DataSource, DataView).Table
-        If tabla Is Nothing OrElse Not Me.AutoGenerateColumns Then Return
-        For Each c As DataColumn In tabla.Columns
-            If c.DataType Is GetType(Byte()) AndAlso Not Me.Columns.Contains(c.ColumnName) Then
-                Me.Columns.Add(New DataGridViewImageColumn With {.Name = c.ColumnName, .DataPropertyName = c.ColumnName, .HeaderText = c.ColumnName})
-            End If
-        Next
+        If tabla IsNot Nothing AndAlso Me.AutoGenerateColumns Then
+            For Each c As DataColumn In tabla.Columns
+                If c.DataType Is GetType(Byte()) AndAlso Not Me.Columns.Contains(c.ColumnName) Then
+                    Dim anterior = Me.Columns.Cast(Of DataGridViewColumn)().LastOrDefault(Function(g) g.IsDataBound AndAlso tabla.Columns.IndexOf(g.DataPropertyName) < c.Ordinal)
+                    _imagenes.Add(New DataGridViewImageColumn With {.Name = c.ColumnName, .DataPropertyName = c.ColumnName, .HeaderText = c.ColumnName})
+                    Me.Columns.Insert(If(anterior Is Nothing, 0, anterior.Index + 1), _imagenes.Last())
+                End If
+            Next
+        End If
+        MyBase.OnDataBindingComplete(e)
     End Sub
 
     ''' <summary>An empty image (DBNull) paints as an empty cell, as on .NET, where Mono's image cell fails to convert it.</summary>

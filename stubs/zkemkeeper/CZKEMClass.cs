@@ -2,10 +2,12 @@
 // driver that can't be had here. It keeps, per terminal address (ip:port), the users, their fingerprint templates and
 // the attendance log in memory, so that sending people, enrolling a finger, reading and clearing the log run. A
 // finger placed on the terminal is CZKEMClass.Fichar (the stand-in's own call, for tests and tries); an enrolment
-// completes at once with a template made from the user and finger, as there is no finger to read.
+// completes at once with a template made from the user and finger, as there is no finger to read, and is reported
+// through the caller's message loop after the enrolment call has returned.
 using System;
 using System.Collections.Generic;
 using System.Linq;
+using System.Threading;
 
 namespace zkemkeeper
 {
@@ -230,7 +232,8 @@ namespace zkemkeeper
 
         /// <summary>
         /// Enrols the finger of the user at once: the template is stored and, when the enrol event is registered
-        /// (mask 8), OnEnrollFingerEx reports it.
+        /// (mask 8), OnEnrollFingerEx reports it after this call has returned, as the terminal does once the finger
+        /// has been read: through the caller's message loop, where the terminal's events arrive.
         /// </summary>
         public bool StartEnrollEx(string UserID, int FingerID, int Flag)
         {
@@ -241,10 +244,11 @@ namespace zkemkeeper
                 if (!actual.Usuarios.ContainsKey(UserID)) actual.Usuarios[UserID] = "";
                 actual.Huellas[Tuple.Create(UserID, FingerID)] = plantilla;
             }
-            if ((eventos & 8) != 0 && OnEnrollFingerEx != null)
+            if ((eventos & 8) != 0)
             {
                 int id;
-                OnEnrollFingerEx(int.TryParse(UserID, out id) ? id : 0, FingerID, 0, plantilla.Length);
+                int.TryParse(UserID, out id);
+                (SynchronizationContext.Current ?? new SynchronizationContext()).Post(_ => OnEnrollFingerEx?.Invoke(id, FingerID, 0, plantilla.Length), null);
             }
             return true;
         }

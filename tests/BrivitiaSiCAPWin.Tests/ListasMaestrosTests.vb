@@ -3,7 +3,7 @@ Imports Infragistics.Win.UltraWinGrid
 ''' <summary>
 ''' The people and vehicle lists (as the menu opens them): a listed record, picked in the grid and edited through the
 ''' detail that the list opens, is saved and listed again with the new value; the visitor and lot lists: a new record
-''' entered through the detail is listed (a visitor without a photo too).
+''' entered through the detail is listed (a visitor without a photo too), and a visitor saved is edited right after.
 ''' </summary>
 <Collection("sicap_win")>
 Public Class ListasMaestrosTests
@@ -58,10 +58,10 @@ Public Class ListasMaestrosTests
     End Sub
 
     ''' <summary>
-    ''' Opens the list, presses Nuevo, fills the detail that the list opens, accepts it, paints the refreshed list (a
-    ''' painting error is raised here) and returns its data.
+    ''' Opens the list, presses Nuevo, fills the detail that the list opens, accepts it, runs what follows on the list (if
+    ''' given), paints the refreshed list (a painting error is raised here) and returns its data.
     ''' </summary>
-    Private Shared Function Nuevo(Of T As Form)(ByVal pantalla As String, ByVal llenar As Action(Of T)) As DataTable
+    Private Shared Function Nuevo(Of T As Form)(ByVal pantalla As String, ByVal llenar As Action(Of T), Optional ByVal luego As Action(Of Form) = Nothing) As DataTable
         Using d As New Dialogos()
             Dim f = PantallaMenu.Abrir(Of Form)(pantalla)
             Using New Dialogo(Of T)(Sub(det)
@@ -71,6 +71,7 @@ Public Class ListasMaestrosTests
                 Ctl(Of ToolStrip)(f, "tstBarra").Items("tsbNuevo").PerformClick()
             End Using
             Application.DoEvents()
+            If luego IsNot Nothing Then luego(f)
             Dim grilla = Ctl(Of Brivitia.Controles.DataGridView)(f, "dgvDatos")
             Using imagen As New Drawing.Bitmap(grilla.Width, grilla.Height)
                 grilla.DrawToBitmap(imagen, New Drawing.Rectangle(Drawing.Point.Empty, grilla.Size))
@@ -92,6 +93,34 @@ Public Class ListasMaestrosTests
                                                                       Ctl(Of ComboBox)(det, "cmbLocalidad").SelectedValue = 1
                                                                   End Sub)
         Assert.Equal(1, tabla.Select("NombreVisitante = 'Sara Sinfoto'").Length)
+    End Sub
+
+    ''' <summary>
+    ''' A visitor saved from the list is edited from the refreshed list right after, and again after the accepted edit:
+    ''' Editar opens the detail of the picked row each time.
+    ''' </summary>
+    <Fact>
+    Public Sub UnVisitanteGrabadoSeEditaEnSeguida()
+        Nuevo(Of Brivitia.SiCAP.Win.VisitantesDetalle)("VisitantesABM",
+                                                       Sub(det)
+                                                           Ctl(Of ComboBox)(det, "cmbTipoDocVisitante").SelectedValue = "DNI"
+                                                           Ctl(Of TextBox)(det, "txtNroDocVisitante").Text = "31000033"
+                                                           Ctl(Of TextBox)(det, "txtNombreVisitante").Text = "Ema Enseguida"
+                                                           Ctl(Of ComboBox)(det, "cmbLocalidad").SelectedValue = 1
+                                                       End Sub,
+                                                       Sub(f)
+                                                           For Each nombre In {"Ema Editada", "Ema Reeditada"}
+                                                               Dim grilla = Ctl(Of Brivitia.Controles.DataGridView)(f, "dgvDatos")
+                                                               grilla.CurrentCell = grilla.Rows.Cast(Of DataGridViewRow)().Single(Function(r) r.Cells("NroDocVisitante").Value.ToString() = "31000033").Cells("NombreVisitante")
+                                                               Using New Dialogo(Of Brivitia.SiCAP.Win.VisitantesDetalle)(Sub(det)
+                                                                                                                            Ctl(Of TextBox)(det, "txtNombreVisitante").Text = nombre
+                                                                                                                            Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                                                                                                                        End Sub)
+                                                                   Ctl(Of ToolStrip)(f, "tstBarra").Items("tsbEditar").PerformClick()
+                                                               End Using
+                                                           Next
+                                                       End Sub)
+        Assert.Equal("Ema Reeditada", New Brivitia.SiCAP.Reglas.Visitantes().GetUno("DNI", 31000033).NombreVisitante)
     End Sub
 
     <Fact>

@@ -52,7 +52,7 @@ Public Class ParametrosYHuellasTests
 
     ''' <summary>
     ''' A finger enrolled on the terminal stand-in from the fingerprint registration (as the person's detail opens it, with
-    ''' the stored person) is saved under the person's own document.
+    ''' the stored person) is saved under the person's own document, and the finger shows green.
     ''' </summary>
     <Fact>
     Public Sub LaHuellaEnroladaSeGrabaConElDocumentoDeLaPersona()
@@ -65,6 +65,7 @@ Public Class ParametrosYHuellasTests
             GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Ctl(Of BotonOvoide)(f, "Dedo3"), {EventArgs.Empty})
             Application.DoEvents()
             Assert.True(d.Mensajes.Contains("Enrolamiento exitoso!!"), String.Join(" | ", d.Mensajes))
+            Assert.Equal(Drawing.Color.Green, Ctl(Of BotonOvoide)(f, "Dedo3").BackColor)
         End Using
         Assert.Equal(1, SqlPrueba.Consultar("SELECT * FROM PersonasHuellas WHERE TipoDocPersona = 'DNI' AND NroDocPersona = 26000002 AND Posicion = 3").Rows.Count)
     End Sub
