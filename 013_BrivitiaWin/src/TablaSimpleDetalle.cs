@@ -67,6 +67,15 @@ namespace Brivitia.Win
             BindearControles(_entidad);
         }
 
+        /// <summary>The screen stays open for the next row: a new entity of the same kind, so the rules give it an id of its own.</summary>
+        protected override void LimpiarControles()
+        {
+            _entidad = (Brivitia.Entidades.Entidad)Activator.CreateInstance(_entidad.GetType());
+            foreach (Control c in this.Controls) c.DataBindings.Clear();
+            BindearControles(_entidad);
+            base.LimpiarControles();
+        }
+
         private void Agregar(string etiqueta, Control control)
         {
             var label = new System.Windows.Forms.Label();

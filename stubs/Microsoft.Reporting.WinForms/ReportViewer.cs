@@ -7,6 +7,7 @@ using System.Data;
 using System.Drawing;
 using System.Drawing.Printing;
 using System.IO;
+using System.Linq;
 using System.Windows.Forms;
 
 namespace Microsoft.Reporting.WinForms
@@ -138,7 +139,12 @@ namespace Microsoft.Reporting.WinForms
                 }
             };
             grid.DataSource = data;
-            grid.Height = grid.ColumnHeadersHeight + grid.RowTemplate.Height * Math.Min(Math.Max(data.Rows.Count, 1), 15) + 4;
+            int height = grid.ColumnHeadersHeight + grid.RowTemplate.Height * Math.Min(Math.Max(data.Rows.Count, 1), 15) + 4;
+            grid.Height = height;
+            // Columns wider than the grid bring a horizontal scroll bar: the grid grows by its height, so it covers no row.
+            EventHandler room = (s, e) => grid.Height = height + (grid.Columns.Cast<DataGridViewColumn>().Sum(c => c.Width) > grid.ClientSize.Width ? SystemInformation.HorizontalScrollBarHeight : 0);
+            grid.SizeChanged += room;
+            grid.ColumnWidthChanged += (s, e) => room(s, e);
             return grid;
         }
     }

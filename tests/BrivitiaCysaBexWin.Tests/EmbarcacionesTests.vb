@@ -123,6 +123,29 @@ Public Class EmbarcacionesTests
     End Sub
 
     <Fact>
+    Public Sub DosModelosDeMotorGrabadosSeguidosTienenCadaUnoSuId()
+        SocioConEmbarcacion(762, "Titular Goleta", 662, 9703, "Goleta")
+        Consultar("DELETE FROM MarcasMotores WHERE IdMarcaMotor = 90; INSERT INTO MarcasMotores (IdMarcaMotor, NombreMarcaMotor) VALUES (90, 'Zeta'); DELETE FROM ModelosMotores WHERE IdMarcaMotor = 90")
+        EditarEmbarcacion(9703, Sub(det)
+                                    AlAbrir(Of MotoresDLG)(Sub(dlg)
+                                                               AlAbrir(Of Brivitia.Win.ModelosMotoresDetalle)(Sub(modelo)
+                                                                                                                 For Each nombre In {"D-F90", "D-F150"}
+                                                                                                                     Ctl(Of Control)(modelo, "txtNombreModeloMotor").Text = nombre
+                                                                                                                     Ctl(Of ComboBox)(modelo, "cmbMarcas").SelectedValue = 90
+                                                                                                                     Ctl(Of Button)(modelo, "btnAceptar").PerformClick()
+                                                                                                                 Next
+                                                                                                             End Sub)
+                                                               Dim link = Ctl(Of LinkLabel)(dlg, "lnkModeloMotor")
+                                                               GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+                                                           End Sub)
+                                    Ctl(Of ToolStrip)(det, "tspMenuMotor").Items("tsbAgregarMotor").PerformClick()
+                                End Sub)
+        Dim ids = Consultar("SELECT IdModeloMotor FROM ModelosMotores WHERE IdMarcaMotor = 90").Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))).ToList()
+        Assert.Equal(2, ids.Count)
+        Assert.Equal(2, ids.Distinct().Count())
+    End Sub
+
+    <Fact>
     Public Sub UnaEmbarcacionSeImportaDeUnRangoDeExcel()
         Dim archivo As String = Path.Combine(Path.GetTempPath(), "cysabexwin_embarcaciones.xlsx")
         Dim libro As New NPOI.XSSF.UserModel.XSSFWorkbook()

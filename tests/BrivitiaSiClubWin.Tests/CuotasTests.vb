@@ -137,6 +137,11 @@ Public Class CuotasTests
             Assert.Equal("1500.00", Ctl(Of TextBox)(f, "txtTotaPagos").Text)
 
             Ctl(Of ToolStrip)(f, "tstBarra").Items("tsbImprimir").PerformClick()
+            Application.DoEvents()
+            ' The payments' table is wider than the viewer: its last row shows above the grid's scroll bar.
+            Dim grilla = Ctl(Of DataGridView)(Application.OpenForms.OfType(Of VisorReportes)().Last(), "DataSetSocios_InfPagoRecibos")
+            Dim barra = grilla.Controls.OfType(Of HScrollBar)().Single()
+            Assert.True(barra.Visible AndAlso grilla.GetRowDisplayRectangle(1, False).Bottom <= barra.Top)
             Dim nombre As String = Nothing
             Assert.Equal(2, Reporte(nombre).Rows.Count)
             Assert.Equal("Brivitia.SiClub.Win.InfPagoRecibos.rdlc", nombre)
