@@ -182,7 +182,8 @@ INSERT INTO Categorias (IdCategoria, NombreCategoria, FirmaMandato, AdquiereAcci
   ImporteGastosAdmin, DescuentoRecargo, PerteneceAlComplejo, NivelAutorizacion) VALUES (1, 'SOCIO', 0, 'S', 'S', 0, 0, 'S', 1, 1, 0, 0, 0, 0);
 INSERT INTO Naves (IdNave, CodigoNave, NombreNave) VALUES (1, 'N1', 'Nave 1');
 INSERT INTO CategoriasCamas (IdCategoriaCama, NombreCategoriaCama, NombreCategoria, ImporteAlquiler, Color, Largo) VALUES (1, 'General', 'General', 0, 0, 7);
-INSERT INTO CategoriasEmbarcaciones (IdCategoriaEmbarcacion, NombreCategoriaEmbarcacion, ImporteGastosAdmin) VALUES (1, 'A DEFINIR', 0);
+INSERT INTO CategoriasEmbarcaciones (IdCategoriaEmbarcacion, NombreCategoriaEmbarcacion, ImporteGastosAdmin, ImporteExpensas, ImporteAlquiler, ImporteGastosIntermAlq)
+  VALUES (1, 'A DEFINIR', 0, 0, 0, 0);
 INSERT INTO MarcasEmbarcaciones (IdMarcaEmbarcacion, NombreMarcaEmbarcacion) VALUES (1, 'A DEFINIR');
 INSERT INTO ModelosEmbarcaciones (IdModeloEmbarcacion, NombreModeloEmbarcacion, IdMarcaEmbarcacion) VALUES (1, 'A DEFINIR', 1);
 INSERT INTO MarcasMotores (IdMarcaMotor, NombreMarcaMotor) VALUES (1, 'A DEFINIR');
@@ -197,14 +198,13 @@ INSERT INTO Monedas (IdMoneda, NombreMoneda, FactorConversion) VALUES (1, 'Pesos
 INSERT INTO Monedas (IdMoneda, NombreMoneda, FactorConversion) VALUES (2, 'Dólares', 1);
 INSERT INTO VentasFormasPago (IdFormasPago, NombreFormasPago, Dias, Tipo) VALUES (1, 'Contado', 0, 'VENTAS');
 INSERT INTO VentasFormasPago (IdFormasPago, NombreFormasPago, Dias, Tipo) VALUES (2, 'Cuenta Corriente', 30, 'VENTAS');
-INSERT INTO TiposImpuestos (IdTipoImpuesto, NombreTipoImpuesto) VALUES ('IVA', 'IVA');
 INSERT INTO CajasNombres (IdCaja, NombreCaja) VALUES (1, 'Caja');
 CREATE TABLE CategoriasFiscalesConfiguraciones (IdCategoriaFiscalCliente int NOT NULL, IdCategoriaFiscalEmpresa varchar(10) NOT NULL, LetraFiscal varchar(1) NOT NULL);
 INSERT INTO CategoriasFiscalesConfiguraciones (IdCategoriaFiscalCliente, IdCategoriaFiscalEmpresa, LetraFiscal) VALUES (1, '2', 'B');
 INSERT INTO CategoriasFiscalesConfiguraciones (IdCategoriaFiscalCliente, IdCategoriaFiscalEmpresa, LetraFiscal) VALUES (2, '2', 'A');
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CATEGORIAFISCALEMPRESA', 'Categoría fiscal de la empresa', '2');
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'TIPODOCUMENTOCLIENTE', 'Tipo de documento por defecto de los clientes', 'DNI');
-INSERT INTO CategoriasAcciones (IdCategoriaAccion, NombreCategoriaAccion) VALUES (1, 'General');
+INSERT INTO CategoriasAcciones (IdCategoriaAccion, NombreCategoriaAccion, Pies) VALUES (1, 'General', 7);
 INSERT INTO TiposImpuestos (IdTipoImpuesto, NombreTipoImpuesto) VALUES ('ResponsableInscripto', 'IVA Responsable Inscripto');
 INSERT INTO TiposComprobantes (IdTipoComprobante, DescripcionAbrev, UtilizaImpuestos, GrabaLibro, EsComercial, EsPreElectronico, LetrasHabilitadas, ActualizaCtaCte)
   VALUES ('FACTCARGOS', 'Factura de cargos', 1, 1, 1, 0, 'A,B', 1);
@@ -235,6 +235,16 @@ INSERT INTO Productos (IdProducto, NombreProducto, Alicuota) VALUES ('EXPENSAS_S
 INSERT INTO Productos (IdProducto, NombreProducto, Alicuota) VALUES ('GTOS_ADMIN_EXPENSAS_SECO', 'Gastos administrativos', 21);
 INSERT INTO Productos (IdProducto, NombreProducto, Alicuota) VALUES ('UTI_AMARRE', 'Alquiler de amarre', 21);
 INSERT INTO Productos (IdProducto, NombreProducto, Alicuota) VALUES ('LIQUIDO', 'Líquido a inversionistas', 0);
+-- The products of the charges' concepts (the parameters screen shows and saves these codes), the ones shipped above.
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CARGOSCNPTEIMPORTEEXPENSAS', 'Producto de las expensas', 'EXPENSAS');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CARGOSCNPTEIMPORTEEXPENSASADICIONALESLORA', 'Producto del adicional por eslora de las expensas', 'EXPENSAS_ADICIONAL_ESLORA');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CARGOSCNPTEIMPORTEEXPENSASADICIONALALTURATOTAL', 'Producto del adicional por altura total de las expensas', 'EXPENSAS_ADICIONAL_ALTURA_TOTAL');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CARGOSCNPTEIMPORTEGASTOSADMINISTRATIVOS', 'Producto de los gastos administrativos de las expensas', 'GTOS_ADMIN_EXPENSAS_SECO');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CARGOSCNPTEIMPORTESERVICIOS', 'Producto de los servicios de las expensas', 'EXPENSAS_SERVICIOS');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CARGOSCNPTAIMPORTEALQUILER', 'Producto del alquiler', 'UTI_AMARRE');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CARGOSCNPTAIMPORTEEXPENSASADICIONALESLORA', 'Producto del adicional por eslora del alquiler', 'UTI_AMARRE');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CARGOSCNPTAIMPORTEEXPENSASADICIONALALTURATOTAL', 'Producto del adicional por altura total del alquiler', 'UTI_AMARRE');
+INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CARGOSCNPTAIMPORTELIQUIDO', 'Producto del líquido a inversionistas', 'LIQUIDO');
 
 -- Parameters the client and boat screens read at load.
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'MODULOCONTABILIDAD', 'Módulo de contabilidad', 'False');

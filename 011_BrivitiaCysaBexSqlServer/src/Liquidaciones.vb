@@ -1097,7 +1097,7 @@ Public Class Liquidaciones
                 .AppendLine("            AND Letra = K.LetraExpensa")
                 .AppendLine("            AND CentroEmisor = K.CentroEmisorExpensa")
                 .AppendLine("            AND NumeroComprobante = K.NumeroComprobanteExpensa")
-                .AppendFormat("            AND IdTipoImpuesto = '{0}') AS TotalImpuestos", TipoImpuesto.Tipos.IVA.ToString).AppendLine()
+                .AppendFormat("            AND IdTipoImpuesto = '{0}') AS TotalImpuestos", TipoImpuesto.Tipos.ResponsableInscripto.ToString).AppendLine()
             Else
                 .AppendLine("       ,0 AS TotalImpuestos")
             End If

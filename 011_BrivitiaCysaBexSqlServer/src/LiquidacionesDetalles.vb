@@ -213,7 +213,7 @@ Public Class LiquidacionesDetalles
                 .AppendLine("            AND Letra = C.LetraExpensa")
                 .AppendLine("            AND CentroEmisor = C.CentroEmisorExpensa")
                 .AppendLine("            AND NumeroComprobante = C.NumeroComprobanteExpensa")
-                .AppendFormat("            AND IdTipoImpuesto = '{0}') AS TotalImpuestos", Brivitia.Entidades.TipoImpuesto.Tipos.IVA.ToString).AppendLine()
+                .AppendFormat("            AND IdTipoImpuesto = '{0}') AS TotalImpuestos", Brivitia.Entidades.TipoImpuesto.Tipos.ResponsableInscripto.ToString).AppendLine()
             Else
                 .AppendLine("       ,0 AS TotalImpuestos")
             End If

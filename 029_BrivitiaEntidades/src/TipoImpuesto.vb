@@ -9,7 +9,6 @@ Public Class TipoImpuesto
     Public Property NombreTipoImpuesto As String
 
     Public Enum Tipos
-        IVA
         ResponsableInscripto
     End Enum
 End Class

@@ -9,9 +9,9 @@ Public Class LiquidacionPorCamaTests
 
     ''' <summary>
     ''' A holder of a rack with add-ons of 100 and 50, the rack settled on the per-rack screen and its charge invoiced on the
-    ''' historic invoices screen; returns the period.
+    ''' historic invoices screen (or the one named); returns the period.
     ''' </summary>
-    Private Shared Function CamaLiquidadaYFacturada(ByVal titular As Embarcacion) As Integer
+    Private Shared Function CamaLiquidadaYFacturada(ByVal titular As Embarcacion, Optional ByVal facturas As String = "GenerarFacturasDeCargosHistoricos") As Integer
         For Each monto In {100D, 50D}
             Call New Brivitia.CysaBex.Reglas.AdicionalesCamas().Insertar(New AdicionalCama With {.IdCama = titular.Cama.IdCama, .Monto = monto, .Cantidad = 1D,
                                                                                                   .IdAdicionalLiquidacion = CargosTests.NuevoAdicional("Adicional " & monto, monto).IdAdicionalLiquidacion})
@@ -23,9 +23,10 @@ Public Class LiquidacionPorCamaTests
             Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbGeneracion").PerformClick()
             Application.DoEvents()
         End Using
-        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("GenerarFacturasDeCargosHistoricos")
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)(facturas)
             Ctl(Of DateTimePicker)(pantalla, "dtpPeriodo").Value = New Date(periodo \ 100, periodo Mod 100, 1)
             Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Ctl(Of TextBox)(pantalla, "txtTotalGastosNeto210").Text = "500"
             Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbGenerarFacturas").PerformClick()
             Application.DoEvents()
             Assert.Contains(mensajes.Textos, Function(t) t.Contains("FACTURAS se Realiz"))
@@ -42,6 +43,18 @@ Public Class LiquidacionPorCamaTests
         Dim lineas = BaseCysaBex.Consultar("SELECT SUM(Precio * Cantidad) FROM VentasProductos WHERE IdTipoComprobante = 'FACT-INV' AND NumeroComprobante = " & CLng(factura("NumeroComprobante")))
         Assert.Equal(150D, CDec(lineas.Rows(0)(0)))
         Assert.True(CDec(factura("ImporteTotal")) >= 150D)
+    End Sub
+
+    <Fact>
+    Public Sub LaFacturaDelCargoSeGeneraTrasGrabarLosParametrosAdicionales()
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("ParametrosAplicacion")
+            Ctl(Of ToolStrip)(pantalla, "tspFacturacion").Items("tsbGrabar").PerformClick()
+        End Using
+        Dim emb = BaseProcesos.NuevaEmbarcacion("Cama con parametros " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        CamaLiquidadaYFacturada(emb, "GenerarFacturasDeCargos")
+
+        ' The invoice carries the products of the concepts the parameters screen saved.
+        Assert.Single(BaseCysaBex.Consultar("SELECT * FROM Ventas WHERE IdTipoComprobante = 'FACT-INV' AND IdCliente = " & emb.Clientes.Single().IdCliente).Rows)
     End Sub
 
     <Fact>
@@ -65,9 +78,11 @@ Public Class LiquidacionPorCamaTests
             Dim visor = Application.OpenForms.OfType(Of Brivitia.Win.VisorReportes)().Last()
             Dim datos = DirectCast(visor.rvReporte.LocalReport.DataSources(0).Value, DataTable)
             visor.Close()
-            ' The charge's row, with the taxes column of its invoice (VentasImpuestos read by its letter column Letra).
-            Assert.Single(datos.Select("IdCliente = " & idCliente))
-            Assert.True(datos.Columns.Contains("TotalImpuestos"))
+            ' The charge's row, with the VAT of its invoice (VentasImpuestos read by its letter column Letra and the tax type the invoicing writes).
+            Dim iva = BaseCysaBex.Consultar("SELECT SUM(I.Importe) FROM VentasImpuestos I INNER JOIN Ventas V ON V.IdTipoComprobante = I.IdTipoComprobante" &
+                                            " AND V.LetraComprobante = I.Letra AND V.NumeroComprobante = I.NumeroComprobante WHERE V.IdCliente = " & idCliente)
+            Assert.True(CDec(iva.Rows(0)(0)) > 0D)
+            Assert.Equal(CDec(iva.Rows(0)(0)), CDec(Assert.Single(datos.Select("IdCliente = " & idCliente))("TotalImpuestos")))
         End Using
     End Sub
 

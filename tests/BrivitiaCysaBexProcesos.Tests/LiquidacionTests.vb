@@ -1,21 +1,22 @@
 ''' <summary>
-''' The period settlement of charges as its menu row opens it (GeneracionLiquidacion): generated over a held boat and deleted.
+''' The period settlement of charges as its menu row opens it (GeneracionLiquidacion): generated over an investor's held boat and deleted.
 ''' </summary>
 <Collection("cysabex22_procesos")>
 Public Class LiquidacionTests
 
     <Fact>
     Public Sub LaLiquidacionDelPeriodoSeGeneraYSeEliminaDesdeLaPantalla()
-        If BaseCysaBex.Consultar("SELECT 1 FROM CategoriasEmbarcaciones WHERE IdCategoriaEmbarcacion = 120").Rows.Count = 0 Then
-            BaseCysaBex.Ejecutar("INSERT INTO CategoriasEmbarcaciones (IdCategoriaEmbarcacion, NombreCategoriaEmbarcacion, ImporteExpensas, ImporteAlquiler," &
-                                 " ImporteGastosAdmin, ImporteGastosIntermAlq, PorcDescAlquiler) VALUES (120, 'Lancha 6m', 1000, 3000, 100, 0, 0)")
-        End If
+        ' An investor (two shares of the shipped category, one left over its boat, and a mandate date) holding a boat of the shipped
+        ' category with a length surcharge.
         Dim cliente = Datos.NuevoCliente("Liquidacion " & Guid.NewGuid().ToString("N").Substring(0, 6))
-        cliente.Acciones.Add(New Brivitia.CysaBex.Entidades.AccionCliente With {.IdAccion = Datos.NuevaAccion().IdAccion,
-                                                                              .Tipo = Brivitia.CysaBex.Entidades.AccionCliente.TipoCliente.T.ToString})
+        cliente.FechaFirmaMandato = Today
+        For i As Integer = 1 To 2
+            cliente.Acciones.Add(New Brivitia.CysaBex.Entidades.AccionCliente With {.IdAccion = Datos.NuevaAccion().IdAccion,
+                                                                                  .Tipo = Brivitia.CysaBex.Entidades.AccionCliente.TipoCliente.T.ToString})
+        Next
         Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(cliente)
         Dim emb = Datos.NuevaEmbarcacion("Barco de " & cliente.NombreCliente, cliente, Datos.NuevaCama("L"))
-        emb.CategoriaEmbarcacion.IdCategoriaEmbarcacion = 120
+        emb.ImporteAdicionalEslora = 100D
         Call New Brivitia.CysaBex.Cliente.Embarcaciones().Insertar(emb)
         Dim liquidaciones As New Brivitia.CysaBex.Cliente.Liquidaciones()
         Dim anterior = liquidaciones.GetUltimoPeriodoLiquidacion(Nothing)
@@ -29,7 +30,7 @@ Public Class LiquidacionTests
             Application.DoEvents()
             Assert.Equal({"La Generación se Realizó con EXITO!!"}, mensajes.Textos)
             Assert.Equal(periodo, liquidaciones.GetUltimoPeriodoLiquidacion(Nothing))
-            Assert.Single(BaseCysaBex.Consultar("SELECT * FROM Cargos WHERE PeriodoLiquidacion = " & periodo & " AND IdEmbarcacion = " & emb.IdEmbarcacion).Rows)
+            Assert.Equal(2, BaseCysaBex.Consultar("SELECT * FROM Cargos WHERE PeriodoLiquidacion = " & periodo & " AND IdCliente = " & cliente.IdCliente).Rows.Count)
 
             Ctl(Of RadioButton)(pantalla, "rbLiquidado").Checked = True
             Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
