@@ -59,9 +59,6 @@ Public Class LiquidacionPorCamaTests
 
     <Fact>
     Public Sub LaImpresionDeExpensasConImpuestosMuestraElCargoFacturado()
-        If BaseCysaBex.Consultar("SELECT * FROM AreasComunes WHERE IdAreaComun = 'NAVE1'").Rows.Count = 0 Then
-            BaseCysaBex.Ejecutar("INSERT INTO AreasComunes (IdAreaComun, NombreAreaComun, IdNave, Nave) VALUES ('NAVE1', 'Nave 1', 1, 1)")
-        End If
         Dim emb = BaseProcesos.NuevaEmbarcacion("Cama impresa " & Guid.NewGuid().ToString("N").Substring(0, 6))
         Dim idCliente = emb.Clientes.Single().IdCliente
         Dim periodo = CamaLiquidadaYFacturada(emb)
