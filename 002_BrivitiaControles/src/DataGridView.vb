@@ -23,8 +23,9 @@ Public Class DataGridView
             For Each c As DataColumn In tabla.Columns
                 If c.DataType Is GetType(Byte()) AndAlso Not Me.Columns.Contains(c.ColumnName) Then
                     Dim anterior = Me.Columns.Cast(Of DataGridViewColumn)().LastOrDefault(Function(g) g.IsDataBound AndAlso tabla.Columns.IndexOf(g.DataPropertyName) < c.Ordinal)
-                    _imagenes.Add(New DataGridViewImageColumn With {.Name = c.ColumnName, .DataPropertyName = c.ColumnName, .HeaderText = c.ColumnName})
-                    Me.Columns.Insert(If(anterior Is Nothing, 0, anterior.Index + 1), _imagenes.Last())
+                    Dim columna As New DataGridViewImageColumn With {.Name = c.ColumnName, .DataPropertyName = c.ColumnName, .HeaderText = c.ColumnName}
+                    _imagenes.Add(columna)
+                    Me.Columns.Insert(If(anterior Is Nothing, 0, anterior.Index + 1), columna)
                 End If
             Next
         End If
