@@ -74,12 +74,11 @@ Public Class CamasClientes
         With stb
             .Length = 0
             .AppendLine("SELECT C." & Cama.Columnas.IdCama.ToString)
-            .AppendLine("      ,C." & Cama.Columnas.NroCama.ToString)
+            .AppendLine("      ,C." & Cama.Columnas.CodigoCama.ToString)
             .AppendLine("      ,C." & Cama.Columnas.IdNave.ToString)
             .AppendLine("      ,N." & Brivitia.Entidades.Nave.Columnas.NombreNave.ToString)
             .AppendLine("      ,C." & Cama.Columnas.IdTipoCama.ToString)
             .AppendLine("      ,C." & Cama.Columnas.EsMamaSanta.ToString)
-            .AppendLine("      ,C." & Cama.Columnas.Cargos.ToString)
             .AppendLine("      ,C." & Cama.Columnas.LimiteCredito.ToString)
             .AppendLine("      ,C." & Cama.Columnas.Estado.ToString)
             .AppendLine("      ,C." & Cama.Columnas.IdCategoriaCama.ToString)

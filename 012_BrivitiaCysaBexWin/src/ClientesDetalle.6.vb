@@ -36,13 +36,8 @@ Partial Public Class ClientesDetalle
                 dr.Item(CamaCliente.Columnas.UsuarioEmbarcacion.ToString()) = camasDlg.CamaCliente.UsuarioEmbarcacion
                 dr.Item("CodigoCama") = camasDlg.CamaCliente.Cama.CodigoCama
                 dr.Item("IdNave") = camasDlg.CamaCliente.Cama.IdNave
-                dr.Item("Lado") = camasDlg.CamaCliente.Cama.Lado
-                dr.Item("Fila") = camasDlg.CamaCliente.Cama.Fila
-                dr.Item("Columna") = camasDlg.CamaCliente.Cama.Columna
-                dr.Item("Posicion") = camasDlg.CamaCliente.Cama.Posicion
-                dr.Item("m3") = camasDlg.CamaCliente.Cama.m3
                 dr.Item("Estado") = camasDlg.CamaCliente.Cama.Estado
-                dr.Item("NombreCategoriaCama") = camasDlg.CamaCliente.Cama.NombreCategoriaCama
+                dr.Item("NombreCategoria") = camasDlg.CamaCliente.Cama.CategoriaCama.NombreCategoriaCama
                 dr.Item("NombreNave") = camasDlg.CamaCliente.Cama.NombreNave
 
                 CType(dgvCamas.DataSource, DataTable).Rows.Add(dr)
@@ -464,8 +459,8 @@ Partial Public Class ClientesDetalle
         band.Columns(Brivitia.Entidades.Nave.Columnas.IdNave.ToString).Hidden = True
 
 
-        band.Columns(Cama.Columnas.NroCama.ToString).Header.Caption = "Cama"
-        band.Columns(Cama.Columnas.NroCama.ToString).Width = 50
+        band.Columns(Cama.Columnas.CodigoCama.ToString).Header.Caption = "Cama"
+        band.Columns(Cama.Columnas.CodigoCama.ToString).Width = 50
         band.Columns(Brivitia.Entidades.Nave.Columnas.NombreNave.ToString).Header.Caption = "Nave"
         band.Columns(Brivitia.Entidades.Nave.Columnas.NombreNave.ToString).Width = 120
 

@@ -48,26 +48,46 @@ Public Class ClientesTests
         ' The boat's record accepts its member holder as responsible for the charges.
         Assert.Contains("Se actualizo el registro.", EditarEmbarcacion(9770, Sub(det)
                                                                              End Sub))
-        Consultar("DELETE FROM CondicionesGanancias WHERE IdCondicionGanancias = 20; INSERT INTO CondicionesGanancias (IdCondicionGanancias, NombreCondicionGanancias, Activo) VALUES (20, 'Exento', 1)")
-        Consultar("DELETE FROM CondicionesIngresosBrutos WHERE IdCondicionIngresosBrutos = 21; INSERT INTO CondicionesIngresosBrutos (IdCondicionIngresosBrutos, NombreCondicionIngresosBrutos, Activo) VALUES (21, 'Exento', 1)")
-        Using mensajes As New Mensajes(), abm = Abrir(Of ClientesABM)("ClientesABM")
-            Dim grilla = Ctl(Of UltraGrid)(abm, "dgvDatos")
-            grilla.ActiveCell = grilla.Rows.Cast(Of UltraGridRow)().Single(Function(r) r.Cells("NombreCliente").Value.ToString() = "Titular Timonel").Cells("NombreCliente")
-            AlAbrir(Of ClientesDetalle)(Sub(det)
-                                            Ctl(Of Control)(det, "txtDireccion").Text = "Mitre 200"
-                                            Ctl(Of Control)(det, "txtIngresosBrutos").Text = "0211112224"
-                                            Ctl(Of ComboBox)(det, "cmbCondicionGanancias").SelectedValue = 20S
-                                            Ctl(Of ComboBox)(det, "cmbCondicionIngresosBrutos").SelectedValue = 21S
-                                            Ctl(Of CheckBox)(det, "chbTimonel").Checked = True
-                                            Ctl(Of ComboBox)(det, "cmbTipoTimonel").SelectedIndex = 0
-                                            Ctl(Of Control)(det, "txtNumeroCarnet").Text = "T-770"
-                                            Ctl(Of Button)(det, "btnAceptar").PerformClick()
-                                        End Sub)
-            Ctl(Of ToolStrip)(abm, "tstBarra").Items("tsbEditar").PerformClick()
-            Assert.Contains("Se actualizo el registro.", mensajes.Textos)
-        End Using
+        Assert.Contains("Se actualizo el registro.", EditarCliente("Titular Timonel", Sub(det)
+                                                                                   Ctl(Of CheckBox)(det, "chbTimonel").Checked = True
+                                                                                   Ctl(Of ComboBox)(det, "cmbTipoTimonel").SelectedIndex = 0
+                                                                                   Ctl(Of Control)(det, "txtNumeroCarnet").Text = "T-770"
+                                                                               End Sub))
         Assert.Equal(1, CInt(Consultar("SELECT IdTipoTimonel FROM Clientes WHERE IdCliente = 770").Rows(0)(0)))
         Consultar("DELETE FROM Embarcaciones WHERE IdEmbarcacion = 9770")
+    End Sub
+
+    <Fact>
+    Public Sub EnModoCamaUnaCamaAgregadaSeGrabaConSusMarcasYSeMuestraConSuCodigo()
+        ClienteConAccion(780, "Cliente Cama", 680)
+        Consultar("DELETE FROM Camas WHERE IdCama = 880; INSERT INTO Camas (IdCama, CodigoCama, IdNave, Posicion, m3, Estado, IdCategoriaCama, Coeficiente) VALUES (880, 'C-880', 1, 1, 10, 'ALTA', 1, 1)")
+        Consultar("DELETE FROM Parametros WHERE IdParametro = 'CARGOSCALCULARPOR'; INSERT INTO Parametros (IdEmpresa, IdParametro, ValorParametro) VALUES (1, 'CARGOSCALCULARPOR', 'CAMA')")
+        Dim cama As Object = Nothing, cargos As Object = Nothing
+        Try
+            ' Added with Agregar Cama and saved; then opened again, its row read and saved once more.
+            Assert.Contains("Se actualizo el registro.", EditarCliente("Cliente Cama", Sub(det)
+                                                                                        AlAbrir(Of CamasClientesDLG)(Sub(dlg)
+                                                                                                                         Dim bsc = Ctl(Of Brivitia.Controles.Buscador)(dlg, "bscCama")
+                                                                                                                         bsc.Text = "C-880"
+                                                                                                                         bsc.PresionarBoton()
+                                                                                                                         Ctl(Of CheckBox)(dlg, "chkCargos").Checked = True
+                                                                                                                         Ctl(Of Button)(dlg, "btnAceptar").PerformClick()
+                                                                                                                     End Sub)
+                                                                                        Ctl(Of ToolStrip)(det, "ToolStrip1").Items("tsbAgregarCama").PerformClick()
+                                                                                    End Sub))
+            Assert.Contains("Se actualizo el registro.", EditarCliente("Cliente Cama", Sub(det)
+                                                                                        Dim fila = Ctl(Of UltraGrid)(det, "dgvCamas").Rows(0)
+                                                                                        cama = fila.Cells.Cast(Of UltraGridCell)().Single(Function(c) c.Column.Header.Caption = "Cama").Value
+                                                                                        cargos = fila.Cells("Cargos").Value
+                                                                                    End Sub))
+        Finally
+            Consultar("DELETE FROM Parametros WHERE IdParametro = 'CARGOSCALCULARPOR'")
+        End Try
+        Assert.Equal("C-880", cama.ToString())
+        Assert.True(CBool(cargos))
+        Dim vinculo = Consultar("SELECT Cargos, UsuarioEmbarcacion FROM CamasClientes WHERE IdCama = 880 AND IdCliente = 780")
+        Assert.True(CBool(vinculo.Rows(0)("Cargos")))
+        Assert.False(CBool(vinculo.Rows(0)("UsuarioEmbarcacion")))
     End Sub
 
     <Fact>
