@@ -209,8 +209,38 @@ Public Class Liquidaciones
                                                                                                    tomaFoto, idAreaComun, incluirIVA))
     End Function
 
+    ''' <summary>
+    ''' The period's purchases settled per nave (the SQL's rows per nave and VAT rate) as one row per nave, as the invoicing
+    ''' screen's grid reads it: the untaxed amount and each rate's net with its VAT, and each part's share (Porc) of the
+    ''' nave's total; a rate other than 0, 10.5, 21 or 27 is left out, as the screen leaves it out of its boxes.
+    ''' </summary>
     Public Function TotalesNetosMultiNave(ByVal periodo As Integer) As DataTable
-        Return EjecutaConConexion(Function() New SqlServer.Liquidaciones(da).TotalesNetosMultiNave(periodo))
+        Dim porTasa As DataTable = EjecutaConConexion(Function() New SqlServer.Liquidaciones(da).TotalesNetosMultiNave(periodo))
+        Dim dt As New DataTable()
+        dt.Columns.Add("IdNave", porTasa.Columns("IdNave").DataType)
+        dt.Columns.Add("NombreNave", GetType(String))
+        For Each col As String In {"NoGravado", "PorcNG", "IVA210", "Neto210", "Porc210", "IVA105", "Neto105", "Porc105", "IVA270", "Neto270", "Porc270"}
+            dt.Columns.Add(col, GetType(Decimal)).DefaultValue = 0D
+        Next
+        dt.PrimaryKey = {dt.Columns("IdNave")}
+        For Each r As DataRow In porTasa.Rows
+            Dim tasa As Decimal = Importe(r("IVA"))
+            Dim neto As String = If(tasa = 0D, "NoGravado", "Neto" & (tasa * 10D).ToString("0"))
+            If IsDBNull(r("IVA")) OrElse Not dt.Columns.Contains(neto) Then Continue For
+            Dim nave As DataRow = If(dt.Rows.Find(r("IdNave")), dt.Rows.Add(r("IdNave"), r("NombreNave")))
+            nave(neto) = Importe(nave(neto)) + Importe(r("ImporteNeto"))
+            If tasa <> 0D Then nave(neto.Replace("Neto", "IVA")) = Decimal.Round(Importe(nave(neto)) * tasa / 100D, 2)
+        Next
+        For Each nave As DataRow In dt.Rows
+            Dim total As Decimal = Importe(nave("NoGravado")) + Importe(nave("Neto105")) + Importe(nave("Neto210")) + Importe(nave("Neto270"))
+            If total = 0D Then Continue For
+            nave("PorcNG") = Math.Round(Importe(nave("NoGravado")) / total * 100D, 2)
+            For Each tasa As String In {"105", "210", "270"}
+                nave("Porc" & tasa) = Math.Round(Importe(nave("Neto" & tasa)) / total * 100D, 2)
+            Next
+        Next
+        dt.AcceptChanges()
+        Return dt
     End Function
 
     Public Function GetLiquidacionParaInversionistas(ByVal periodo As Integer, ByVal tomaFoto As Boolean) As DataTable

@@ -9,7 +9,7 @@ Public Class LiquidacionPorCamaTests
 
     ''' <summary>
     ''' A holder of a rack with add-ons of 100 and 50, the rack settled on the per-rack screen and its charge invoiced on the
-    ''' historic invoices screen (or the one named); returns the period.
+    ''' historic invoices screen (or the one named), whose period opens without a message; returns the period.
     ''' </summary>
     Private Shared Function CamaLiquidadaYFacturada(ByVal titular As Embarcacion, Optional ByVal facturas As String = "GenerarFacturasDeCargosHistoricos") As Integer
         For Each monto In {100D, 50D}
@@ -26,6 +26,7 @@ Public Class LiquidacionPorCamaTests
         Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)(facturas)
             Ctl(Of DateTimePicker)(pantalla, "dtpPeriodo").Value = New Date(periodo \ 100, periodo Mod 100, 1)
             Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Assert.Empty(mensajes.Textos)
             Ctl(Of TextBox)(pantalla, "txtTotalGastosNeto210").Text = "500"
             Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbGenerarFacturas").PerformClick()
             Application.DoEvents()
@@ -81,6 +82,18 @@ Public Class LiquidacionPorCamaTests
             Assert.True(CDec(iva.Rows(0)(0)) > 0D)
             Assert.Equal(CDec(iva.Rows(0)(0)), CDec(Assert.Single(datos.Select("IdCliente = " & idCliente))("TotalImpuestos")))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub EnModoCamaElPeriodoLiquidadoSeAbreYSeFactura()
+        Dim emb = BaseProcesos.NuevaEmbarcacion("Cama por cama " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        BaseProcesos.Parametro("CargosCalcularPor", "CAMA")
+        Try
+            CamaLiquidadaYFacturada(emb, "GenerarFacturasDeCargos")
+        Finally
+            BaseProcesos.Parametro("CargosCalcularPor", "ACCION")
+        End Try
+        Assert.Single(BaseCysaBex.Consultar("SELECT * FROM Ventas WHERE IdTipoComprobante = 'FACT-INV' AND IdCliente = " & emb.Clientes.Single().IdCliente).Rows)
     End Sub
 
 End Class
