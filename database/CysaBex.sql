@@ -179,7 +179,7 @@ INSERT INTO Localidades (IdLocalidad, NombreLocalidad, IdProvincia, CodigoPostal
 INSERT INTO EstadosCiviles (IdEstadoCivil, NombreEstadoCivil) VALUES (1, 'Soltero/a');
 INSERT INTO Nacionalidades (IdNacionalidad, NombreNacionalidad) VALUES (1, 'Argentina');
 INSERT INTO Categorias (IdCategoria, NombreCategoria, FirmaMandato, AdquiereAcciones, AdquiereCamas, PideConyuge, TPFisicaDatosAdicionales, PideEmbarcacion, PagaExpensas, PagaAlquiler,
-  ImporteGastosAdmin, DescuentoRecargo, PerteneceAlComplejo, NivelAutorizacion) VALUES (1, 'SOCIO', 0, 'S', 'S', 0, 0, 'S', 1, 1, 0, 0, 0, 0);
+  ImporteGastosAdmin, DescuentoRecargo, PerteneceAlComplejo, NivelAutorizacion) VALUES (1, 'SOCIO', 1, 'S', 'S', 0, 0, 'S', 1, 1, 0, 0, 0, 0);
 INSERT INTO Naves (IdNave, CodigoNave, NombreNave) VALUES (1, 'N1', 'Nave 1');
 INSERT INTO AreasComunes (IdAreaComun, NombreAreaComun, IdNave, Nave) VALUES ('NAVE1', 'Nave 1', 1, 1);
 INSERT INTO CategoriasCamas (IdCategoriaCama, NombreCategoriaCama, NombreCategoria, ImporteAlquiler, Color, Largo) VALUES (1, 'General', 'General', 0, 0, 7);
@@ -205,7 +205,7 @@ INSERT INTO CategoriasFiscalesConfiguraciones (IdCategoriaFiscalCliente, IdCateg
 INSERT INTO CategoriasFiscalesConfiguraciones (IdCategoriaFiscalCliente, IdCategoriaFiscalEmpresa, LetraFiscal) VALUES (2, '2', 'A');
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'CATEGORIAFISCALEMPRESA', 'Categoría fiscal de la empresa', '2');
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'TIPODOCUMENTOCLIENTE', 'Tipo de documento por defecto de los clientes', 'DNI');
-INSERT INTO CategoriasAcciones (IdCategoriaAccion, NombreCategoriaAccion, Pies) VALUES (1, 'General', 7);
+INSERT INTO CategoriasAcciones (IdCategoriaAccion, NombreCategoriaAccion, Pies, CoeficienteDistribucionExpensas) VALUES (1, 'General', 7, 1);
 INSERT INTO TiposImpuestos (IdTipoImpuesto, NombreTipoImpuesto) VALUES ('ResponsableInscripto', 'IVA Responsable Inscripto');
 INSERT INTO TiposComprobantes (IdTipoComprobante, DescripcionAbrev, UtilizaImpuestos, GrabaLibro, EsComercial, EsPreElectronico, LetrasHabilitadas, ActualizaCtaCte)
   VALUES ('FACTCARGOS', 'Factura de cargos', 1, 1, 1, 0, 'A,B', 1);

@@ -79,16 +79,7 @@ Public Class InversionistasTests
         Const periodo As Integer = 203401
         Dim c = Inversor(periodo)
         Dim liquidaciones As New Brivitia.CysaBex.Cliente.Liquidaciones()
-        liquidaciones.GrabarFacturasDeCargos(periodo, 0D, 0D, 0D, 0D, 0D, 0D, 0D, liquidaciones.GetLiquidacionParaFacturar(periodo),
-                                             Brivitia.Entidades.Entidad.MetodoGrabacion.Facturar, "GenerarFacturasDeCargos")
-
-        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("GenerarGananciasAInversionistas")
-            Ctl(Of DateTimePicker)(pantalla, "dtpPeriodo").Value = New Date(2034, 1, 1)
-            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
-            Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbGenerarGanancias").PerformClick()
-            Application.DoEvents()
-            Assert.Contains(mensajes.Textos, Function(t) t.Contains("GANANCIAS se Realiz"))
-        End Using
+        Assert.Contains(GenerarGanancias(periodo), Function(t) t.Contains("GANANCIAS se Realiz"))
 
         Dim detalle = liquidaciones.GetLiquidacionParaInversionistas(periodo, False)
         Dim ganancias = detalle.Select("IdCliente = " & c.IdCliente)
@@ -271,6 +262,45 @@ Public Class InversionistasTests
             Assert.Contains(mensajes.Textos, Function(t) t.Contains("eliminación se realizó"))
         End Using
         Assert.Equal(anterior, liquidaciones.GetUltimoPeriodoLiquidacion(Nothing))
+    End Sub
+
+    ''' <summary>The period's invoices of charges, then its earnings generated from their screen as its menu row opens it; the messages shown.</summary>
+    Private Shared Function GenerarGanancias(ByVal periodo As Integer) As List(Of String)
+        Dim liquidaciones As New Brivitia.CysaBex.Cliente.Liquidaciones()
+        liquidaciones.GrabarFacturasDeCargos(periodo, 0D, 0D, 0D, 0D, 0D, 0D, 0D, liquidaciones.GetLiquidacionParaFacturar(periodo),
+                                             Brivitia.Entidades.Entidad.MetodoGrabacion.Facturar, "GenerarFacturasDeCargos")
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("GenerarGananciasAInversionistas")
+            Ctl(Of DateTimePicker)(pantalla, "dtpPeriodo").Value = New Date(periodo \ 100, periodo Mod 100, 1)
+            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbGenerarGanancias").PerformClick()
+            Application.DoEvents()
+            Return mensajes.Textos
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' From a new install: the client record offers a client of the shipped category its mandate date, and such a client with a
+    ''' share of the shipped share category earns its part of the period's liquid from the earnings screen, by a LIQUIDO voucher.
+    ''' </summary>
+    <Fact>
+    Public Sub UnSocioConMandatoYUnaAccionDeLaCategoriaEnviadaCobraSusGananciasDesdeLaPantalla()
+        Const periodo As Integer = 204001
+        Dim mandato As Boolean
+        Using mensajes As New Mensajes(), abm = Abrir(Of Form)("ClientesABM")
+            AlAbrir(Of Brivitia.CysaBex.Win.ClientesDetalle)(Sub(det) mandato = Ctl(Of Control)(det, "dtpFechaFirmaMandato").Visible)
+            Ctl(Of ToolStrip)(abm, "tstBarra").Items("tsbNuevo").PerformClick()
+        End Using
+        Assert.True(mandato)
+        Dim c As Cliente = Datos.NuevoCliente("Socio " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        c.FechaFirmaMandato = New Date(2039, 12, 1)
+        c.Acciones.Add(New AccionCliente With {.IdAccion = Datos.NuevaAccion().IdAccion, .Tipo = AccionCliente.TipoCliente.T.ToString})
+        Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(c)
+        Dim liquidaciones As New Brivitia.CysaBex.Cliente.Liquidaciones()
+        liquidaciones.GrabarLiquidacionYCargos(periodo, liquidaciones.GetNuevaLiquidacion(periodo, Liquidacion.TipoLiquidacion.Expensas, 0D, False), 0D, 3000D, 0D, 0D,
+                                               Liquidacion.TipoLiquidacion.Expensas)
+        GenerarGanancias(periodo)
+        Dim ganancia = Assert.Single(BaseCysaBex.Consultar("SELECT * FROM CuentasCorrientes WHERE IdCliente = " & c.IdCliente & " AND IdTipoComprobante = 'LIQUIDO'").Rows.Cast(Of DataRow)())
+        Assert.True(CDec(ganancia("ImporteTotal")) < 0D)
     End Sub
 
 End Class
