@@ -3,7 +3,7 @@ Imports Infragistics.Win.UltraWinGrid
 ''' <summary>
 ''' Pick-list dialog of Buscador2: the rows found are shown in the grid dgvDatos; the search box
 ''' tstBuscar moves to the first row whose ColumaBusquedaInicial cell contains its text. A double
-''' click or Enter takes the active row (DialogResult OK), Escape cancels.
+''' click or Enter takes the active row (DialogResult OK), Escape cancels. The grid takes no edit.
 ''' </summary>
 Public Class SeleccionaFila2
     Inherits System.Windows.Forms.Form
@@ -18,6 +18,7 @@ Public Class SeleccionaFila2
     Public Sub New()
         Me.dgvDatos = New UltraGrid
         Me.dgvDatos.Dock = DockStyle.Fill
+        Me.dgvDatos.DisplayLayout.Override.AllowUpdate = Infragistics.Win.DefaultableBoolean.[False]
         Me.tsBarra = New System.Windows.Forms.ToolStrip
         Me.tstBuscar = New System.Windows.Forms.ToolStripTextBox
         Me.tsBarra.Items.Add(New System.Windows.Forms.ToolStripLabel("Buscar"))

@@ -150,6 +150,7 @@ Public Class Visitantes : Inherits Base
             .TipoDocVisitante = New Brivitia.Reglas.TiposDocumento(da).GetUno(dr(Entidades.Visitante.Columnas.TipoDocVisitante.ToString()).ToString())
             .NroDocVisitante = Long.Parse(dr(Entidades.Visitante.Columnas.NroDocVisitante.ToString()).ToString())
             .NombreVisitante = dr(Entidades.Visitante.Columnas.NombreVisitante.ToString()).ToString()
+            .Direccion = dr(Entidades.Visitante.Columnas.Direccion.ToString()).ToString()
             If Not String.IsNullOrEmpty(dr(Entidades.Visitante.Columnas.IdLocalidad.ToString()).ToString()) Then
                 .Localidad = New Brivitia.Reglas.Localidades(da).GetUna(Integer.Parse(dr(Entidades.Visitante.Columnas.IdLocalidad.ToString()).ToString()))
             End If

@@ -100,6 +100,51 @@ Public Class DetallesNuevosTests
         Assert.Equal(30000003L, CLng(SqlPrueba.Consultar("SELECT NroDocVisitante FROM Vehiculos WHERE PatenteVehiculo = 'VIS222'").Rows(0)(0)))
     End Sub
 
+    ''' <summary>
+    ''' In the visitor searcher's pick list, a click selects a row and a double click on that row then takes it.
+    ''' </summary>
+    <Fact>
+    Public Sub UnVehiculoDeVisitaTomaConDobleClicLaFilaYaElegida()
+        Using d As New Dialogos(), f = NuevoVehiculo("VIS333", "Negro", "VISITA")
+            Dim visitante = Ctl(Of Brivitia.Controles.Buscador2)(f, "bscCliente")
+            visitante.Text = "i"
+            Using New Dialogo(Of Brivitia.Controles.SeleccionaFila2)(Sub(l)
+                                                                       Dim vista = l.dgvDatos.Controls(0).Controls.OfType(Of DataGridView)().Single()
+                                                                       Dim celda = vista.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("NombreVisitante").Value) = "Rita Visita").Cells("NombreVisitante")
+                                                                       Pulsar(celda, &H201, &H202)
+                                                                       Pulsar(celda, &H201, &H202, &H203, &H202)
+                                                                   End Sub)
+                visitante.PresionarBoton()
+            End Using
+            Ctl(Of Button)(f, "btnAceptar").PerformClick()
+            Application.DoEvents()
+            Assert.True(d.Mensajes.Contains("Se ingreso el registro."), String.Join(" | ", d.Mensajes))
+        End Using
+        Assert.Equal("30000003", SqlPrueba.Consultar("SELECT NroDocVisitante FROM Vehiculos WHERE PatenteVehiculo = 'VIS333'").Rows(0)(0).ToString())
+    End Sub
+
+    ''' <summary>
+    ''' The mouse on a grid cell: the pointer moves there and each button message (down, up, double click) goes to the
+    ''' control under it, as the window system sends them.
+    ''' </summary>
+    Private Shared Sub Pulsar(ByVal celda As DataGridViewCell, ParamArray mensajes As Integer())
+        Dim vista = celda.DataGridView
+        Dim area = vista.GetCellDisplayRectangle(celda.ColumnIndex, celda.RowIndex, False)
+        Cursor.Position = vista.PointToScreen(New Drawing.Point(area.X + area.Width \ 2, area.Y + area.Height \ 2))
+        For Each mensaje In mensajes
+            Dim destino As Control = vista
+            Dim hijo = destino.GetChildAtPoint(destino.PointToClient(Cursor.Position))
+            While hijo IsNot Nothing
+                destino = hijo
+                hijo = destino.GetChildAtPoint(destino.PointToClient(Cursor.Position))
+            End While
+            Dim punto = destino.PointToClient(Cursor.Position)
+            Dim m = Message.Create(destino.Handle, mensaje, New IntPtr(If(mensaje = &H202, 0, 1)), New IntPtr(punto.Y << 16 Or punto.X))
+            GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(destino, {m})
+            Application.DoEvents()
+        Next
+    End Sub
+
     <Fact>
     Public Sub UnaPersonaNuevaConTipoDeAccesoYProveedorSeGraba()
         Using d As New Dialogos(), f As New PersonasDetalle(New Persona)

@@ -97,7 +97,7 @@ Public Class ListasMaestrosTests
 
     ''' <summary>
     ''' A visitor saved from the list is edited from the refreshed list right after, and again after the accepted edit:
-    ''' Editar opens the detail of the picked row each time.
+    ''' Editar opens the detail of the picked row each time, and the edits keep the visitor's address.
     ''' </summary>
     <Fact>
     Public Sub UnVisitanteGrabadoSeEditaEnSeguida()
@@ -106,6 +106,7 @@ Public Class ListasMaestrosTests
                                                            Ctl(Of ComboBox)(det, "cmbTipoDocVisitante").SelectedValue = "DNI"
                                                            Ctl(Of TextBox)(det, "txtNroDocVisitante").Text = "31000033"
                                                            Ctl(Of TextBox)(det, "txtNombreVisitante").Text = "Ema Enseguida"
+                                                           Ctl(Of TextBox)(det, "txtDireccion").Text = "Calle Uno 100"
                                                            Ctl(Of ComboBox)(det, "cmbLocalidad").SelectedValue = 1
                                                        End Sub,
                                                        Sub(f)
@@ -121,6 +122,7 @@ Public Class ListasMaestrosTests
                                                            Next
                                                        End Sub)
         Assert.Equal("Ema Reeditada", New Brivitia.SiCAP.Reglas.Visitantes().GetUno("DNI", 31000033).NombreVisitante)
+        Assert.Equal("Calle Uno 100", SqlPrueba.Consultar("SELECT Direccion FROM Visitantes WHERE NroDocVisitante = 31000033").Rows(0)(0).ToString())
     End Sub
 
     <Fact>
