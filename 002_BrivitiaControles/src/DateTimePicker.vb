@@ -34,6 +34,32 @@ Public Class DateTimePicker
         ControlEntrada.PintaLabel(Me.LabelAsoc, Me.ForeColorLostFocus)
     End Sub
 
+    Public Shadows Property Value() As Date
+        Get
+            Return MyBase.Value
+        End Get
+        ' On Windows a value set on the shown control ticks its check box (a record's date shows ticked); Mono leaves
+        ' it as it was.
+        Set(ByVal value As Date)
+            MyBase.Value = value
+            If Me.ShowCheckBox AndAlso Me.IsHandleCreated Then Me.Checked = True
+        End Set
+    End Property
+
+    ' Ticking the check box raises ValueChanged on .NET (the binding then writes the shown date); Mono ticks it in its
+    ' mouse-down and key-press handlers and raises nothing, so a change of Checked there raises it.
+    Protected Overrides Sub OnMouseDown(ByVal e As System.Windows.Forms.MouseEventArgs)
+        Dim marcado As Boolean = Me.Checked
+        MyBase.OnMouseDown(e)
+        If Me.Checked <> marcado Then Me.OnValueChanged(System.EventArgs.Empty)
+    End Sub
+
+    Protected Overrides Sub OnKeyPress(ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        Dim marcado As Boolean = Me.Checked
+        MyBase.OnKeyPress(e)
+        If Me.Checked <> marcado Then Me.OnValueChanged(System.EventArgs.Empty)
+    End Sub
+
     Protected Overrides Sub OnValidated(ByVal e As System.EventArgs)
         MyBase.OnValidated(e)
         ControlEntrada.Valida(Me, Me.LabelAsoc, Me.IsRequired AndAlso Me.EstaVacio(), Me.erp)

@@ -91,6 +91,19 @@ Public Class ClientesTests
     End Sub
 
     <Fact>
+    Public Sub LaFechaDeMandatoTildadaConUnClicSeGrabaYSeConservaAlVolverAGrabar()
+        ClienteConAccion(790, "Socio Mandato", 690)
+        ' A click on the box ticks it, the date left as shown; then the client is opened again and saved as it is.
+        Assert.Contains("Se actualizo el registro.", EditarCliente("Socio Mandato", Sub(det)
+                                                                                     Dim fecha = Ctl(Of Brivitia.Controles.DateTimePicker)(det, "dtpFechaFirmaMandato")
+                                                                                     GetType(Control).GetMethod("OnMouseDown", System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic).Invoke(fecha, {New MouseEventArgs(MouseButtons.Left, 1, 8, fecha.Height \ 2, 0)})
+                                                                                 End Sub))
+        Assert.Contains("Se actualizo el registro.", EditarCliente("Socio Mandato", Sub(det)
+                                                                                 End Sub))
+        Assert.Equal(Date.Today, CDate(Consultar("SELECT FechaFirmaMandato FROM Clientes WHERE IdCliente = 790").Rows(0)(0)).Date)
+    End Sub
+
+    <Fact>
     Public Sub ElCodigoDelConyugeBuscaYCargaAlConyuge()
         ClienteConAccion(735, "Conyuge Prueba", 635)
         Dim nombre As String = Nothing, idConyuge As Object = Nothing
