@@ -180,6 +180,8 @@ INSERT INTO EstadosCiviles (IdEstadoCivil, NombreEstadoCivil) VALUES (1, 'Solter
 INSERT INTO Nacionalidades (IdNacionalidad, NombreNacionalidad) VALUES (1, 'Argentina');
 INSERT INTO Categorias (IdCategoria, NombreCategoria, FirmaMandato, AdquiereAcciones, AdquiereCamas, PideConyuge, TPFisicaDatosAdicionales, PideEmbarcacion, PagaExpensas, PagaAlquiler,
   ImporteGastosAdmin, DescuentoRecargo, PerteneceAlComplejo, NivelAutorizacion) VALUES (1, 'SOCIO', 1, 'S', 'S', 0, 0, 'S', 1, 1, 0, 0, 0, 0);
+INSERT INTO Categorias (IdCategoria, NombreCategoria, FirmaMandato, AdquiereAcciones, AdquiereCamas, PideConyuge, TPFisicaDatosAdicionales, PideEmbarcacion, PagaExpensas, PagaAlquiler,
+  ImporteGastosAdmin, DescuentoRecargo, PerteneceAlComplejo, NivelAutorizacion) VALUES (2, 'CAMA', 1, 'N', 'S', 0, 0, 'S', 1, 1, 0, 0, 0, 0);
 INSERT INTO Naves (IdNave, CodigoNave, NombreNave) VALUES (1, 'N1', 'Nave 1');
 INSERT INTO AreasComunes (IdAreaComun, NombreAreaComun, IdNave, Nave) VALUES ('NAVE1', 'Nave 1', 1, 1);
 INSERT INTO CategoriasCamas (IdCategoriaCama, NombreCategoriaCama, NombreCategoria, ImporteAlquiler, Color, Largo) VALUES (1, 'General', 'General', 0, 0, 7);

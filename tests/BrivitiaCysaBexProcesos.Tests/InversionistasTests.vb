@@ -287,7 +287,10 @@ Public Class InversionistasTests
         Const periodo As Integer = 204001
         Dim mandato As Boolean
         Using mensajes As New Mensajes(), abm = Abrir(Of Form)("ClientesABM")
-            AlAbrir(Of Brivitia.CysaBex.Win.ClientesDetalle)(Sub(det) mandato = Ctl(Of Control)(det, "dtpFechaFirmaMandato").Visible)
+            AlAbrir(Of Brivitia.CysaBex.Win.ClientesDetalle)(Sub(det)
+                                                                 Ctl(Of ComboBox)(det, "cmbCategorias").SelectedValue = 1
+                                                                 mandato = Ctl(Of Control)(det, "dtpFechaFirmaMandato").Visible
+                                                             End Sub)
             Ctl(Of ToolStrip)(abm, "tstBarra").Items("tsbNuevo").PerformClick()
         End Using
         Assert.True(mandato)

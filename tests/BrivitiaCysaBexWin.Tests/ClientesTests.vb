@@ -14,6 +14,7 @@ Public Class ClientesTests
         Consultar("DELETE FROM CondicionesIngresosBrutos WHERE IdCondicionIngresosBrutos = 21; INSERT INTO CondicionesIngresosBrutos (IdCondicionIngresosBrutos, NombreCondicionIngresosBrutos, Activo) VALUES (21, 'Exento', 1)")
         Using mensajes As New Mensajes(), abm = Abrir(Of ClientesABM)("ClientesABM")
             AlAbrir(Of ClientesDetalle)(Sub(det)
+                                            Ctl(Of ComboBox)(det, "cmbCategorias").SelectedValue = 1
                                             Ctl(Of Control)(det, "txtNombre").Text = "Perez Juan"
                                             Ctl(Of Control)(det, "txtNroDoc").Text = "20111222"
                                             Ctl(Of Control)(det, "txtDireccion").Text = "Mitre 100"
@@ -59,13 +60,17 @@ Public Class ClientesTests
 
     <Fact>
     Public Sub EnModoCamaUnaCamaAgregadaSeGrabaConSusMarcasYSeMuestraConSuCodigo()
-        ClienteConAccion(780, "Cliente Cama", 680)
         Consultar("DELETE FROM Camas WHERE IdCama = 880; INSERT INTO Camas (IdCama, CodigoCama, IdNave, Posicion, m3, Estado, IdCategoriaCama, Coeficiente) VALUES (880, 'C-880', 1, 1, 10, 'ALTA', 1, 1)")
         Consultar("DELETE FROM Parametros WHERE IdParametro = 'CARGOSCALCULARPOR'; INSERT INTO Parametros (IdEmpresa, IdParametro, ValorParametro) VALUES (1, 'CARGOSCALCULARPOR', 'CAMA')")
         Dim cama As Object = Nothing, cargos As Object = Nothing
         Try
-            ' Added with Agregar Cama and saved; then opened again, its row read and saved once more.
-            Assert.Contains("Se actualizo el registro.", EditarCliente("Cliente Cama", Sub(det)
+            ' A new client of the shipped rack category, its rack added with Agregar Cama and saved; then opened again, its row
+            ' read and saved once more.
+            Assert.Contains("Se ingreso el registro.", EditarCliente(Nothing, Sub(det)
+                                                                                        Ctl(Of ComboBox)(det, "cmbCategorias").SelectedValue = 2
+                                                                                        Ctl(Of Control)(det, "txtNombre").Text = "Cliente Cama"
+                                                                                        Ctl(Of Control)(det, "txtNroDoc").Text = "20111780"
+                                                                                        Ctl(Of Control)(det, "txtNivelAutorizacion").Text = "1"
                                                                                         AlAbrir(Of CamasClientesDLG)(Sub(dlg)
                                                                                                                          Dim bsc = Ctl(Of Brivitia.Controles.Buscador)(dlg, "bscCama")
                                                                                                                          bsc.Text = "C-880"
@@ -85,7 +90,7 @@ Public Class ClientesTests
         End Try
         Assert.Equal("C-880", cama.ToString())
         Assert.True(CBool(cargos))
-        Dim vinculo = Consultar("SELECT Cargos, UsuarioEmbarcacion FROM CamasClientes WHERE IdCama = 880 AND IdCliente = 780")
+        Dim vinculo = Consultar("SELECT CC.Cargos, CC.UsuarioEmbarcacion FROM CamasClientes CC INNER JOIN Clientes C ON C.IdCliente = CC.IdCliente WHERE CC.IdCama = 880 AND C.NombreCliente = 'Cliente Cama'")
         Assert.True(CBool(vinculo.Rows(0)("Cargos")))
         Assert.False(CBool(vinculo.Rows(0)("UsuarioEmbarcacion")))
     End Sub
