@@ -372,7 +372,7 @@ Public Class CamasDetalle
     End Sub
 
     Private Sub RecuperarEmbarcacion(ByVal idCama As Long)
-        Dim embarcacion As Entidades.EmbarcacionLiviana = New Reglas.Embarcaciones().GetPorCama(idCama)
+        Dim embarcacion As Entidades.EmbarcacionLiviana = New Reglas.Embarcaciones().GetPorCama(idCama, Reglas.Base.AccionesSiNoExisteRegistro.Nulo)
 
         grpEmbarcacion.Visible = (embarcacion IsNot Nothing)
         If embarcacion IsNot Nothing Then

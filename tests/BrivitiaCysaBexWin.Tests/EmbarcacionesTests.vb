@@ -97,6 +97,16 @@ Public Class EmbarcacionesTests
     End Sub
 
     <Fact>
+    Public Sub UnaCamaSinEmbarcacionSeEditaYConservaSuAlquiler()
+        Consultar("DELETE FROM Camas WHERE CodigoCama = 'C-78'; INSERT INTO Camas (IdCama, CodigoCama, IdNave, Lado, Fila, Columna, Posicion, m3, IdCategoriaCama, Coeficiente, Estado, ImporteAlquiler, PeriodoDesdeImpAlquiler, PeriodoHastaImpAlquiler) VALUES (9780, 'C-78', 1, 'A', '1', '8', 1, 10, 1, 1, 'ALTA', 1000, 202612, 202712)")
+        Dim mensajes = EditarCama("C-78", Sub(det) Assert.True(Ctl(Of CheckBox)(det, "chkImporteAlquiler").Checked))
+        Assert.Equal({"Se actualizo el registro."}, mensajes)
+        Dim cama = Consultar("SELECT ImporteAlquiler, PeriodoHastaImpAlquiler FROM Camas WHERE CodigoCama = 'C-78'").Rows(0)
+        Assert.Equal(1000D, CDec(cama("ImporteAlquiler")))
+        Assert.Equal(202712, CInt(cama("PeriodoHastaImpAlquiler")))
+    End Sub
+
+    <Fact>
     Public Sub LaCamaSeEligeDeUnaListaDeVariasLibresConSusColumnas()
         SocioConEmbarcacion(762, "Titular Goleta", 662, 9703, "Goleta")
         Consultar("DELETE FROM Camas WHERE CodigoCama LIKE 'L-97%'; INSERT INTO Camas (IdCama, CodigoCama, IdNave, Posicion, m3, IdCategoriaCama, Coeficiente, Estado) VALUES (9711, 'L-971', 1, 1, 10, 1, 1, 'ALTA'), (9712, 'L-972', 1, 1, 10, 1, 1, 'ALTA')")
