@@ -6,7 +6,7 @@ namespace Brivitia.Dominios.Entidades
     public class Pago : Entidad
     {
         public bool DarDeBaja { get; set; }
-        public Dato Dato { get; set; } = new Dato();
+        public Dato Dato { get; set; }
         public string Documento { get; set; }
         public DateTime FechaActualizadoAl { get; set; }
         public DateTime FechaCarta1 { get; set; }
@@ -29,7 +29,7 @@ namespace Brivitia.Dominios.Entidades
         {
             DarDeBaja,
             Documento,
-            FechaActualizadoAl,
+            FechaActualizadoAl = 8, // its column's place in the payments' SELECT, where 014's Pagos.CargarUno reads it by number
             FechaCarta1,
             FechaCarta2,
             FechaCarta3,

@@ -120,6 +120,32 @@ Public Class VehiculosTests
     End Sub
 
     <Fact>
+    Public Sub UnPeriodoCobradoDesdeLaFichaDelVehiculoSigueEnElVehiculoYBajaSuDeuda()
+        BaseDominiosWin.Consultar("DELETE FROM Datos WHERE IdDato = 904; DELETE FROM Pagos WHERE IdPago = 9041; " &
+            "INSERT INTO Datos (IdDato, Titular, Domicilio, IdLocalidad, IdLocalidad2, PatenteVehiculo, MarcaVehiculo, AnioVehiculo, IdTipoVehiculo, IdEstadoRegistro, TotalDeuda) " &
+            "VALUES (904, 'LUNA EVA', 'JUJUY 4', 1, 1, 'MM904MM', 'FIAT', 2018, 1, 1, 400); " &
+            "INSERT INTO Pagos (IdPago, IdDato, Periodo, ImporteAproximado, ImporteCobrado, DarDeBaja, IdLocalidad, FechaActualizadoAl) VALUES (9041, 904, '2025-01', 400, 0, 0, 1, '20261215')")
+        Using dialogos As New Dialogos(), ficha = Mostrar(New Brivitia.Dominios.Win.DatosDetalle(New Brivitia.Dominios.Reglas.Datos().GetUno(904)))
+            Dim pagos = Ctl(Of DataGridView)(ficha, "dgvPagos")
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.PlanDePagosDetalle)(
+                Sub(det)
+                    Ctl(Of Brivitia.Controles.DateTimePicker)(det, "dtpFechaCobro").Value = #3/10/2025#
+                    Ctl(Of Brivitia.Controles.TextBox)(det, "txtImporteCobrado").Text = "400"
+                    Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                End Sub)
+            pagos.GetType().GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(pagos, {New DataGridViewCellEventArgs(0, 0)})
+            Assert.Contains("Se actualizo el registro.", dialogos.Mensajes)
+            Assert.Equal(1, pagos.Rows.Count)
+        End Using
+        Dim pago = BaseDominiosWin.Consultar("SELECT IdDato, FechaActualizadoAl, FechaCobro, ImporteCobrado FROM Pagos WHERE IdPago = 9041").Rows(0)
+        Assert.Equal(904L, CLng(pago("IdDato")))
+        Assert.Equal(#12/15/2026#, CDate(pago("FechaActualizadoAl")))
+        Assert.Equal(#3/10/2025#, CDate(pago("FechaCobro")).Date)
+        Assert.Equal(400D, CDec(pago("ImporteCobrado")))
+        Assert.Equal(0D, CDec(BaseDominiosWin.Consultar("SELECT TotalDeuda FROM Datos WHERE IdDato = 904").Rows(0)(0)))
+    End Sub
+
+    <Fact>
     Public Sub LaListaDeVehiculosFiltraPorPatenteYAbreLaFichaDelElegido()
         BaseDominiosWin.Consultar("DELETE FROM Datos WHERE IdDato = 902; " &
             "INSERT INTO Datos (IdDato, Titular, Domicilio, IdLocalidad, IdLocalidad2, PatenteVehiculo, MarcaVehiculo, AnioVehiculo, IdTipoVehiculo, IdEstadoRegistro, TotalDeuda) " &
