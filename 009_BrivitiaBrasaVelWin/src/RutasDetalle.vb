@@ -71,9 +71,10 @@ Public Class RutasDetalle
         MyBase.Aceptar()
     End Sub
 
-    ''' <summary>After Accept in insert mode, a fresh code is proposed for the next route.</summary>
+    ''' <summary>After a route saved in insert mode, a fresh code is proposed for the next route; a refused save keeps
+    ''' the code typed. The base's own Click handler (Aceptar) runs before this one, so HayError is current.</summary>
     Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
-        If Me.StateForm = Brivitia.Win.StateForm.Insertar Then txtIdRuta.Text = New Reglas.Rutas().GetProximoId().ToString()
+        If Me.StateForm = Brivitia.Win.StateForm.Insertar AndAlso Not Me.HayError Then txtIdRuta.Text = New Reglas.Rutas().GetProximoId().ToString()
     End Sub
 
 End Class

@@ -48,11 +48,14 @@ Public Class RutasTests
     End Sub
 
     <Fact>
-    Public Sub DosRutasSeguidasLaSegundaConElCodigoSiguienteYElUsuarioEnAmbasTablas()
+    Public Sub UnCodigoEscritoQuedaTrasUnRechazoYDosRutasSeguidasLaSegundaConElCodigoSiguienteYElUsuarioEnAmbasTablas()
         Using dialogos As New Dialogos(), abm = Abrir(Of RutasABM)("RutasABM")
-            Dim primera As Integer
+            Dim primera As Integer, trasElRechazo As String = Nothing
             CuandoAparezca(Of RutasDetalle)(Sub(d)
-                                                primera = CInt(Ctl(Of TextBox)(d, "txtIdRuta").Text)
+                                                primera = CInt(Ctl(Of TextBox)(d, "txtIdRuta").Text) + 5
+                                                Ctl(Of TextBox)(d, "txtIdRuta").Text = primera.ToString()
+                                                Ctl(Of Button)(d, "btnAceptar").PerformClick()
+                                                trasElRechazo = Ctl(Of TextBox)(d, "txtIdRuta").Text
                                                 For Each nombre As String In {"Este", "Oeste"}
                                                     Ctl(Of TextBox)(d, "txtNombreRuta").Text = nombre
                                                     Ctl(Of ComboBox)(d, "cmbVendedor").SelectedIndex = 0
@@ -61,6 +64,8 @@ Public Class RutasTests
                                             End Sub)
             Ctl(Of ToolStrip)(abm, "tstBarra").Items("tsbNuevo").PerformClick()
 
+            Assert.Contains(dialogos.Mensajes, Function(m) m.Contains("Nombre es requerido."))
+            Assert.Equal(primera.ToString(), trasElRechazo)
             Dim segunda = Fila(abm, "Oeste")
             Assert.True(segunda IsNot Nothing, String.Join(" | ", dialogos.Mensajes))
             Assert.Equal(primera + 1, CInt(segunda.Cells("IdRuta").Value))
