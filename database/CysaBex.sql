@@ -43,7 +43,7 @@ CREATE TABLE ClientesDirecciones (IdCliente bigint NULL, IdDireccion int NULL, C
 CREATE TABLE EstadosCiviles (IdEstadoCivil int NULL, NombreEstadoCivil varchar(200) NULL);
 CREATE TABLE Nacionalidades (IdNacionalidad int NULL, NombreNacionalidad varchar(200) NULL);
 CREATE TABLE Destinos (IdDestino int NULL, NombreDestino varchar(200) NULL, EsLibre bit NOT NULL DEFAULT 0);
-CREATE TABLE CategoriasCamas (IdCategoriaCama int NULL, NombreCategoriaCama varchar(200) NULL, NombreCategoria varchar(200) NULL, ImporteAlquiler decimal(18,4) NULL, Color int NULL, Largo decimal(18,2) NULL, TasaMunicipal decimal(18,4) NULL);
+CREATE TABLE CategoriasCamas (IdCategoriaCama int NULL, NombreCategoriaCama varchar(200) NULL, NombreCategoria varchar(200) NULL, ImporteAlquiler decimal(18,4) NULL, Color int NULL, Largo decimal(18,2) NULL, TasaMunicipal decimal(18,4) NULL, ImporteExpensas decimal(18,2) NULL, ImporteGastosAdmin decimal(18,4) NULL, ImporteGastosIntermAlq decimal(18,2) NULL, PorcDescAlquiler decimal(18,2) NULL);
 CREATE TABLE GruposCamas (IdGrupoCama int NULL, NombreGrupoCama varchar(200) NULL);
 CREATE TABLE Naves (IdNave smallint NULL, CodigoNave varchar(200) NULL, NombreNave varchar(200) NULL, IdTipoNave smallint NULL);
 CREATE TABLE TiposNaves (IdTipoNave smallint NULL, NombreTipoNave varchar(200) NULL);
@@ -184,7 +184,8 @@ INSERT INTO Categorias (IdCategoria, NombreCategoria, FirmaMandato, AdquiereAcci
   ImporteGastosAdmin, DescuentoRecargo, PerteneceAlComplejo, NivelAutorizacion) VALUES (2, 'CAMA', 1, 'N', 'S', 0, 0, 'S', 1, 1, 0, 0, 0, 0);
 INSERT INTO Naves (IdNave, CodigoNave, NombreNave) VALUES (1, 'N1', 'Nave 1');
 INSERT INTO AreasComunes (IdAreaComun, NombreAreaComun, IdNave, Nave) VALUES ('NAVE1', 'Nave 1', 1, 1);
-INSERT INTO CategoriasCamas (IdCategoriaCama, NombreCategoriaCama, NombreCategoria, ImporteAlquiler, Color, Largo) VALUES (1, 'General', 'General', 0, 0, 7);
+INSERT INTO CategoriasCamas (IdCategoriaCama, NombreCategoriaCama, NombreCategoria, ImporteAlquiler, Color, Largo, ImporteExpensas, ImporteGastosAdmin, ImporteGastosIntermAlq, PorcDescAlquiler)
+  VALUES (1, 'General', 'General', 0, 0, 7, 0, 0, 0, 0);
 INSERT INTO CategoriasEmbarcaciones (IdCategoriaEmbarcacion, NombreCategoriaEmbarcacion, ImporteGastosAdmin, ImporteExpensas, ImporteAlquiler, ImporteGastosIntermAlq)
   VALUES (1, 'A DEFINIR', 0, 0, 0, 0);
 INSERT INTO MarcasEmbarcaciones (IdMarcaEmbarcacion, NombreMarcaEmbarcacion) VALUES (1, 'A DEFINIR');

@@ -89,7 +89,9 @@ Public Class Liquidaciones
     End Function
 
     ''' <summary>
-    ''' The charges that the period would settle, one row per boat of its paying holder and one per
+    ''' The charges that the period would settle, one row per rack of its holder with charges when the
+    ''' charges are calculated by rack (CAMA, the rack's own rent replacing its category's inside its
+    ''' period), else one row per boat of its paying holder and one per
     ''' investor: rent only or expenses only when they are settled apart (the expenses from the
     ''' period's snapshot when tomaFoto, taken then when the period has none yet), both otherwise. The boat's own rent
     ''' replaces the category's inside its period, and the rent and expenses discounts of the boat
@@ -103,7 +105,9 @@ Public Class Liquidaciones
                 Dim sql As New SqlServer.Liquidaciones(da)
                 Dim hasta As Date = PrimerDia(periodo).AddMonths(1).AddSeconds(-1)
                 Dim dt As DataTable
-                If tipo.HasValue AndAlso tipo.Value = Liquidacion.TipoLiquidacion.Expensas Then
+                If Publicos.CargosCalcularPor() = Parametro.CargosCalcularPor.CAMA.ToString() Then
+                    dt = sql.GetNuevaLiquidacionPorCama(hasta)
+                ElseIf tipo.HasValue AndAlso tipo.Value = Liquidacion.TipoLiquidacion.Expensas Then
                     If tomaFoto Then EjecutaConTransaccion(Sub() TomarFoto(periodo))
                     dt = sql.GetLiquidacionExpensas(hasta, periodo, tomaFoto)
                 ElseIf tipo.HasValue AndAlso tipo.Value = Liquidacion.TipoLiquidacion.Alquiler Then
@@ -118,7 +122,7 @@ Public Class Liquidaciones
     End Function
 
     ''' <summary>
-    ''' The add-ons enter the expenses of the charges, at quantity times amount: a boat's charge takes
+    ''' The add-ons enter the expenses of the charges, at quantity times amount: a boat's or rack's charge takes
     ''' those of its rack (AdicionalesCamas), the first charge of a client those of the client
     ''' (AdicionalesClientes); kept apart in ImporteTotalAdicionales and inside the total.
     ''' </summary>
@@ -130,7 +134,7 @@ Public Class Liquidaciones
         For Each dr As DataRow In dt.Rows
             Dim adicionales As Decimal = 0D
             If dr("EsInversionista").ToString() <> "S" Then
-                adicionales = porCama.Select("IdEmbarcacion = " & CLng(Importe(dr("IdEmbarcacion")))).GroupBy(Function(a) a("IdAdicionalLiquidacion")) _
+                adicionales = porCama.Select(If(dt.Columns.Contains("IdCama"), "IdCama = " & CLng(Importe(dr("IdCama"))), "IdEmbarcacion = " & CLng(Importe(dr("IdEmbarcacion"))))).GroupBy(Function(a) a("IdAdicionalLiquidacion")) _
                                      .Sum(Function(g) Importe(g.First()("Importe")))
                 If clientes.Add(CLng(Importe(dr("IdCliente")))) Then
                     adicionales += porCliente.Select("IdCliente = " & CLng(Importe(dr("IdCliente")))).Sum(Function(a) Importe(a("Importe")))
@@ -347,14 +351,14 @@ Public Class Liquidaciones
             Dim idCliente As Long = CLng(Importe(r("IdCliente")))
             Dim idEmbarcacion As Long = CLng(Importe(r("IdEmbarcacion")))
             Dim idCargo As Integer = CInt(sqlCargos.GetProximoCodigoCargos())
-            Dim largoAccion As Decimal? = If(IsDBNull(r("LargoAccion")), CType(Nothing, Decimal?), Importe(r("LargoAccion")))
+            Dim largoAccion As Decimal? = If(Texto(r, "LargoAccion") = String.Empty, CType(Nothing, Decimal?), Importe(r("LargoAccion")))
             Dim adicionales As Decimal = Columna(r, "ImporteTotalAdicionales")
             sqlCargos.Cargos_I(periodo, idEmbarcacion, Texto(r, "NombreCategoriaEmbarcacion"), idCliente, Texto(r, "NombreCategoria"),
                                CInt(Importe(r("CantAcciones"))), Importe(r("ImporteExpensas")), Importe(r("ImporteExpensaAdicionalEslora")),
                                Importe(r("ImporteExpensaAdicionalAlturaTotal")), Importe(r("ImporteAlquiler")), Importe(r("ImporteServicios")),
                                Importe(r("ImporteGastosAdmin")), Importe(r("ImporteGastosIntermAlq")), Importe(r("ImporteTotal")),
                                vencimiento, Importe(r("ImporteTotal")), fechaCargo.AddMonths(1).AddDays(-1), Importe(r("ImporteTotal")), 0D,
-                               Columna(r, "ImporteAlquilerExpensas"), 0, String.Empty, adicionales, Nothing, letraLiquidacion, CInt(Importe(r("IdCategoria"))),
+                               Columna(r, "ImporteAlquilerExpensas"), CLng(Columna(r, "IdCama")), Texto(r, "CodigoCama"), adicionales, Nothing, letraLiquidacion, CInt(Importe(r("IdCategoria"))),
                                CInt(Importe(r("IdCategoriaEmbarcacion"))), CLng(Importe(r("CodigoCliente"))), Texto(r, "NombreCliente"),
                                CLng(Importe(r("CodigoEmbarcacion"))), Texto(r, "NombreEmbarcacion"), largoAccion)
 
@@ -443,7 +447,7 @@ Public Class Liquidaciones
     ''' a boat's charge an expenses invoice (expenses with the add-ons, their length and height surcharges, services,
     ''' administrative costs) and a rent invoice, for a charge without a boat (an investor's, or a rack's
     ''' of the per-rack settlement) one invoice of the investors' kind (expenses with the add-ons,
-    ''' administrative costs); each of the kind, date and payment form of the parameters of the charges'
+    ''' administrative costs, the rack's rent) that also replaces a rack's settlement vouchers; each of the kind, date and payment form of the parameters of the charges'
     ''' concepts. The settlement voucher that an invoice replaces leaves the current account, the
     ''' charge points at its invoice, and the period keeps the invoicing date and the VAT totals of
     ''' the expenses recovered. A part already invoiced is left as it is.
@@ -467,14 +471,19 @@ Public Class Liquidaciones
                     Dim idEmbarcacion As Long = CLng(Importe(r("IdEmbarcacion")))
                     Dim cliente As Cliente = New Clientes(da)._GetUno(idCliente)
                     If r("EsInversionista").ToString() = "S" Then
-                        If Texto(r, "IdTipoComprobanteInversionista") = String.Empty AndAlso Importe(r("ImporteTotal")) <> 0 Then
+                        Dim comprobante As String = Texto(r, "IdTipoComprobanteInversionista")
+                        If (comprobante = String.Empty OrElse Importe(r("IdCama")) > 0 AndAlso comprobante <> tipoInversionistas) AndAlso Importe(r("ImporteTotal")) <> 0 Then
                             Dim items As New List(Of Brivitia.Entidades.VentaProducto)
                             AgregarItem(items, Publicos.CargosConceptos.ExpensasImporteExpensas, Importe(r("ImporteExpensas")) + Importe(r("ImporteTotalAdicionales")))
                             AgregarItem(items, Publicos.CargosConceptos.ExpensasImporteGastosAdministrativos, Importe(r("ImporteGastosAdmin")))
+                            AgregarItem(items, Publicos.CargosConceptos.AlquileresImporteAlquiler, Importe(r("ImporteAlquiler")))
+                            QuitarComprobanteDeLiquidacion(sqlCC, r, "Inversionista")
+                            QuitarComprobanteDeLiquidacion(sqlCC, r, "Alquiler")
                             Dim venta As Brivitia.Entidades.Venta = Facturar(cliente, Nothing, tipoInversionistas, periodo, Publicos.CargosConceptos.ExpensasFechaFactura,
                                                                              Publicos.CargosConceptos.InversionistasFormaPago, items, metodo, idFuncion)
                             sqlCargos.ActualizarComprobante(idCargo, periodo, idCliente, 0, "Expensa", venta.IdSucursal, venta.IdTipoComprobante,
                                                             venta.LetraComprobante, venta.CentroEmisor, venta.NumeroComprobante)
+                            sqlCargos.ActualizarComprobante(idCargo, periodo, idCliente, 0, "Alquiler", 0, Nothing, Nothing, 0, 0)
                         End If
                         Continue For
                     End If
