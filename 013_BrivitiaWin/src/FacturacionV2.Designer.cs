@@ -24,6 +24,13 @@ namespace Brivitia.Win
 				return false;
 			}
 				
+			if (cmbTiposComprobantes.SelectedIndex == -1)
+			{
+				MessageBox.Show("Falta cargar el tipo de comprobante.", this.Text, MessageBoxButtons.OK, MessageBoxIcon.Hand);
+				cmbTiposComprobantes.Focus();
+				return false;
+			}
+
 			TipoComprobante oTipoComprobante = cmbTiposComprobantes.ItemSeleccionado<TipoComprobante>();
 
 			if (((TipoComprobante)cmbTiposComprobantes.SelectedItem).GrabaLibro | ((TipoComprobante)cmbTiposComprobantes.SelectedItem).EsPreElectronico)
@@ -73,7 +80,7 @@ namespace Brivitia.Win
 				return false;
 			}
 
-            if (_clienteE.EsClienteGenerico)
+            if (_clienteE != null && _clienteE.EsClienteGenerico)
             {
                 if (txtNombreClienteGenerico.Text.Equals(""))
                 {
@@ -213,13 +220,6 @@ namespace Brivitia.Win
 				}
 			}
 
-
-			if (cmbTiposComprobantes.SelectedIndex == -1)
-			{
-				MessageBox.Show("Falta cargar el tipo de comprobante.", this.Text, MessageBoxButtons.OK, MessageBoxIcon.Hand);
-				cmbTiposComprobantes.Focus();
-				return false;
-			}
 
 			if (Brivitia.Reglas.Publicos.Facturacion.FacturacionSolicitaVendedorPorClave)
 			{
@@ -713,19 +713,16 @@ namespace Brivitia.Win
 
 					if (vp.AlicuotaImpuesto != p.Alicuota)
 					{
-						if (p.Alicuota2.HasValue)
+						if (!p.Alicuota2.HasValue || vp.AlicuotaImpuesto != p.Alicuota2.Value)
 						{
-							if (vp.AlicuotaImpuesto != p.Alicuota2.Value)
-							{
-								if (p.Alicuota2.HasValue)
-									if (p.Alicuota2.Value != 0)
-									{
-										MessageBox.Show("ATENCION: El IVA del Producto '" + vp.Producto.IdProducto + " - " + vp.Producto.NombreProducto + "', NO Corresponde: Debe Ser " + p.Alicuota + " % ó " + p.Alicuota2.Value + " %", this.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
-										return false;
-									}
-								MessageBox.Show("ATENCION: El IVA del Producto '" + vp.Producto.IdProducto + " - " + vp.Producto.NombreProducto + "', NO Corresponde: Debe Ser " + p.Alicuota + " %", this.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
-								return false;
-							}
+							if (p.Alicuota2.HasValue)
+								if (p.Alicuota2.Value != 0)
+								{
+									MessageBox.Show("ATENCION: El IVA del Producto '" + vp.Producto.IdProducto + " - " + vp.Producto.NombreProducto + "', NO Corresponde: Debe Ser " + p.Alicuota + " % ó " + p.Alicuota2.Value + " %", this.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
+									return false;
+								}
+							MessageBox.Show("ATENCION: El IVA del Producto '" + vp.Producto.IdProducto + " - " + vp.Producto.NombreProducto + "', NO Corresponde: Debe Ser " + p.Alicuota + " %", this.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
+							return false;
 						}
 					}
 				}
