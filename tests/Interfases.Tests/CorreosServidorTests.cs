@@ -140,6 +140,11 @@ namespace Interfases.Tests
             Assert.Equal("Presupuesto", enviado["Asunto"]);
             Assert.Equal("CLI 3", enviado["TipoContacto"] + " " + enviado["IdCliente"]);
             Assert.True(Convert.ToBoolean(enviado["Leido"]));
+
+            int uid = Convert.ToInt32(enviado["Uids"]);
+            Assert.True(imap.MarcarMensajeLeido("SENTS", uid, "Sent", false));
+            Assert.Equal(1, imap.GetCantidadMensajesNoLeidos("Sent"));
+            Assert.False(new Mensajes().GetUno("SENTS", IdUsuario, uid, false).Leido);
         }
 
         [Fact]

@@ -192,7 +192,7 @@ namespace Correos
 
             try
             {
-                var carpeta = _client.GetFolder(bandeja);
+                var carpeta = _client.GetFolder(ruta);
                 if (carpeta != null)
                 {
                     carpeta.Open(FolderAccess.ReadWrite);
@@ -200,7 +200,10 @@ namespace Correos
                     {
                         if(item.Id == uid)
                         {
-                            carpeta.AddFlags(item, MessageFlags.Seen, true);
+                            if (_estado)
+                                carpeta.AddFlags(item, MessageFlags.Seen, true);
+                            else
+                                carpeta.RemoveFlags(item, MessageFlags.Seen, true);
                         }
                     }
                     Mensaje ent = new Mensaje();
@@ -291,7 +294,7 @@ namespace Correos
                 if (sentFolder != null && sentFolder.Exists)
                 {
                     sentFolder.Append(message, MessageFlags.Seen);
-                    CargaMensajeEnviado(_idContacto, _TipoContacto);
+                    CargaMensajeEnviado(sentFolder, _idContacto, _TipoContacto);
                 }
             }
             catch (Exception ex)
@@ -302,15 +305,10 @@ namespace Correos
             return RetMensaje;
         }
 
-        private bool CargaMensajeEnviado(long _idCliente, string _tipoContacto)
+        private bool CargaMensajeEnviado(IMailFolder sentFolder, long _idCliente, string _tipoContacto)
         {
             MimeMessage message = new MimeMessage();
 
-            IMailFolder sentFolder = null;
-            if (_client.Capabilities.HasFlag(ImapCapabilities.SpecialUse))
-            {
-                sentFolder = _client.GetFolder(SpecialFolder.Sent);
-            }
             sentFolder.Open(FolderAccess.ReadOnly);
 
             if (sentFolder.Count > 0)
