@@ -5,8 +5,8 @@ Partial Class ControlAccesosDetalle
 #Region "Buscadores del propietario, el autorizante, el entrevistado y la visita"
 
     ' Each searcher's click fills its list and its selection loads the fields with the loaders of
-    ' ControlAccesosDetalle.3.vb, as the same searchers do in ConsultarAccesos, VehiculosDetalle and
-    ' ControlAccesosPersonasDetalle.
+    ' ControlAccesosDetalle.Metodos.vb, as the same searchers do in ConsultarAccesos,
+    ' VehiculosDetalle and ControlAccesosPersonasDetalle.
 
     Private Sub bscPropietarioCodigo_BuscadorClick() Handles bscPropietarioCodigo.BuscadorClick
         Try
