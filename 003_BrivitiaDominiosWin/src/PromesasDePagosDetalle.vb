@@ -467,10 +467,10 @@ Public Class PromesasDePagosDetalle
 
         ' A Stack enumerates the last pushed id first, so the periods of one cuota are added in
         ' reverse of their order in the periods grid.
-        For Each issue As Decimal In pila
+        For Each idPago As Decimal In pila
 
             For Each fila2 As DataGridViewRow In dgvPeriodosAdeudados.Rows
-                If Decimal.Compare(issue, Long.Parse(fila2.Cells("ppIdPago").Value.ToString)) = 0 Then
+                If Decimal.Compare(idPago, Long.Parse(fila2.Cells("ppIdPago").Value.ToString)) = 0 Then
                     fila = CType(ugvPromesaDePago.DataSource, DataTable).NewRow()
 
                     fila("Cuota") = nroCuota
