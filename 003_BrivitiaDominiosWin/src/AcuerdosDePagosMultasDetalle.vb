@@ -264,26 +264,26 @@ Public Class AcuerdosDePagosMultasDetalle
             Dim importeDeCuota As Decimal = 0
             Dim pila As New Stack(Of String)
             If Me.dgvPeriodosAdeudados.Rows.Count > 0 Then
-                Dim tempImporte As Decimal
+                Dim importePeriodo As Decimal
                 Dim nroCuota As Integer = 1
                 For Each rowPeriodo As DataGridViewRow In Me.dgvPeriodosAdeudados.Rows
-                    tempImporte = Decimal.Parse(rowPeriodo.Cells("Contado").Value.ToString)
+                    importePeriodo = Decimal.Parse(rowPeriodo.Cells("Contado").Value.ToString)
                     ' Periods accumulate into one installment while the running sum stays below
                     ' the cap. A period that reaches the cap by itself gets an installment of its
                     ' own.
-                    If importeDeCuota + tempImporte < importeMaximoTotalCuota Then
+                    If importeDeCuota + importePeriodo < importeMaximoTotalCuota Then
                         pila.Push(rowPeriodo.Cells("ppPeriodo").Value.ToString)
                         nroCuota = nroCuota
-                        importeDeCuota = importeDeCuota + tempImporte
+                        importeDeCuota = importeDeCuota + importePeriodo
                     Else
                         If pila.Count > 0 Then
                             InsertarDetallePago(pila, nroCuota, importeDeCuota)
                             pila.Clear()
-                            importeDeCuota = tempImporte
+                            importeDeCuota = importePeriodo
                             pila.Push(rowPeriodo.Cells("ppPeriodo").Value.ToString)
                         Else
                             pila.Push(rowPeriodo.Cells("ppPeriodo").Value.ToString)
-                            importeDeCuota = tempImporte
+                            importeDeCuota = importePeriodo
                             InsertarDetallePago(pila, nroCuota, importeDeCuota)
                             pila.Clear()
                             importeDeCuota = 0
