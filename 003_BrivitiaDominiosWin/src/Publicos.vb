@@ -589,13 +589,13 @@ Public Class Publicos
         Public Function swap() As ComponentModel.ListSortDirection
             ' Returns the direction held before the call, then flips it. With the default
             ' Descending, the first call returns Descending and the next returns Ascending.
-            Dim temp As ComponentModel.ListSortDirection = _valor
+            Dim anterior As ComponentModel.ListSortDirection = _valor
             If _valor = ComponentModel.ListSortDirection.Ascending Then 'si es Ascendente pasa a ser Descendente
                 _valor = ComponentModel.ListSortDirection.Descending
-                Return temp
+                Return anterior
             Else    'caso contrario
                 _valor = ComponentModel.ListSortDirection.Ascending
-                Return temp
+                Return anterior
             End If
         End Function
     End Class
