@@ -29,17 +29,17 @@ Public Class PlanDeCuentasInmobiliarioDetalle
         Dim oReglaLocalidades As New Localidades()
         oReglaLocalidades.GetAll()
         MyBase.BindearControles(_entidad)
-        Dim aux As Entidades.InmobiliarioDeuda = CType(_entidad, Entidades.InmobiliarioDeuda)
+        Dim deudaInmobiliaria As Entidades.InmobiliarioDeuda = CType(_entidad, Entidades.InmobiliarioDeuda)
 
         ' Binding leaves the pickers checked, so a date equal to Nothing is shown unchecked rather
         ' than as a real date.
-        If aux.FechaActualizadoAl = Nothing Then
+        If deudaInmobiliaria.FechaActualizadoAl = Nothing Then
             dtpActualizadoAl.Checked = False
         End If
-        If aux.FechaPago = Nothing Then
+        If deudaInmobiliaria.FechaPago = Nothing Then
             dtpFechaCobro.Checked = False
         End If
-        If aux.FechaVencimiento = Nothing Then
+        If deudaInmobiliaria.FechaVencimiento = Nothing Then
             dtpVencimientoCuota.Checked = False
         End If
 
