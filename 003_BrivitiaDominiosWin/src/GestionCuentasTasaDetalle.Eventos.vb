@@ -67,13 +67,13 @@ Partial Public Class GestionCuentasTasaDetalle
             ' Binding must come before the tooltips below, which are seeded with the bound text.
             MyBase.BindearControles(Me._entidad, Me._liSources)
 
-            Dim rTiposImpuestos2 As New Reglas.TiposImpuestos
-            Dim tipoImp2 = rTiposImpuestos2.GetUno(_entidad.IdTipoImpuesto)
+            Dim rTiposImpuestos As New Reglas.TiposImpuestos
+            Dim tipoImp = rTiposImpuestos.GetUno(_entidad.IdTipoImpuesto)
 
             ' Grids and the total are only loaded when editing an existing account.
             If Me.StateForm = Brivitia.Win.StateForm.Update Then
                 TotalDeuda()
-                If (tipoImp2.EsGenerico = True) Then
+                If (tipoImp.EsGenerico = True) Then
                     Me.CargarDeudasGenericas()
                 Else
                     Me.CargarDeudas()
@@ -93,7 +93,7 @@ Partial Public Class GestionCuentasTasaDetalle
             End If
 
             ' This only ever shows the checkbox; it never hides it here.
-            If tipoImp2.CartaGenerica = True Then
+            If tipoImp.CartaGenerica = True Then
                 chbPeriodosPagos.Visible = True
             End If
 
@@ -137,12 +137,12 @@ Partial Public Class GestionCuentasTasaDetalle
             Dim idti As Integer = Integer.Parse(dgvPlanPagos.SelectedCells(0).OwningRow.Cells("IdTipoImpuesto").Value.ToString())
             Dim idmuni As Integer = Integer.Parse(dgvPlanPagos.SelectedCells(0).OwningRow.Cells("IdMunicipio").Value.ToString())
             Dim ppPeriodo As String = dgvPlanPagos.SelectedCells(0).OwningRow.Cells("ppPeriodo").Value.ToString()
-            Dim rTiposImpuestos2 As New Reglas.TiposImpuestos
+            Dim rTiposImpuestos As New Reglas.TiposImpuestos
             ' The debt kind comes from the account's tax type, not from the clicked row.
-            Dim tipoImp2 = rTiposImpuestos2.GetUno(_entidad.IdTipoImpuesto)
+            Dim tipoImp = rTiposImpuestos.GetUno(_entidad.IdTipoImpuesto)
 
             ' Generic debts are looked up by IdDeuda. Ordinary debts are looked up by period.
-            If (tipoImp2.EsGenerico = True) Then
+            If (tipoImp.EsGenerico = True) Then
                 Dim iddeuda As Long = Long.Parse(dgvPlanPagos.SelectedCells(0).OwningRow.Cells("IdDeuda").Value.ToString())
                 Dim deudaGen = (New DeudasGenericas).GetUno(nroCuenta, idti, idmuni, iddeuda)
                 Dim f As New DeudasGenericasDetalle(deudaGen)
@@ -314,10 +314,10 @@ Partial Public Class GestionCuentasTasaDetalle
 
     Private Sub tsbMail_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsbMail.Click
         Dim cartaSel As Carta
-        Dim rTiposImpuestos2 As New Reglas.TiposImpuestos
-        Dim tipoImp2 = rTiposImpuestos2.GetUno(_entidad.IdTipoImpuesto)
+        Dim rTiposImpuestos As New Reglas.TiposImpuestos
+        Dim tipoImp = rTiposImpuestos.GetUno(_entidad.IdTipoImpuesto)
         ' The letter depends only on whether the tax type is generic.
-        If tipoImp2.EsGenerico = True Then
+        If tipoImp.EsGenerico = True Then
             cartaSel = (New Reglas.Cartas).GetUno(705)
         Else
             cartaSel = (New Reglas.Cartas).GetUno(2000)
