@@ -22,8 +22,8 @@ Public Class PlanDePagosDetalle
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
         MyBase.OnLoad(e)
 
-        Dim tmpLocalidades As New Brivitia.Reglas.Localidades
-        tmpLocalidades.GetAll()
+        Dim rLocalidades As New Brivitia.Reglas.Localidades
+        rLocalidades.GetAll()
 
         'Recupera y Bindea los datos en los controles
         Me.BindearControles(Me._entidad)
