@@ -16,11 +16,11 @@ Public Class InformeIntimados
 
         Try
 
-            Dim un As Dominios.Reglas.Datos = New Dominios.Reglas.Datos
+            Dim reglasDatos As Dominios.Reglas.Datos = New Dominios.Reglas.Datos
 
             cmbLocalidades.DisplayMember = "NombreLocalidad"
             cmbLocalidades.ValueMember = "IdLocalidad"
-            cmbLocalidades.DataSource = un.GetLocalidadesImplicadas()
+            cmbLocalidades.DataSource = reglasDatos.GetLocalidadesImplicadas()
 
             'CARGA LA DEUDA                
             'ITEMS PARA DEUDA 
