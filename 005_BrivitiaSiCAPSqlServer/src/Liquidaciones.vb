@@ -38,9 +38,9 @@ Public Class Liquidaciones
         Dim stb As New StringBuilder
         Dim ult As Integer
         stb.AppendLine("SELECT MAX(PeriodoLiquidacion) maximo FROM Liquidaciones")
-        Dim temp As DataTable = Me.GetDataTable(stb.ToString)
-        If Not String.IsNullOrEmpty(temp.Rows(0).Item("maximo").ToString) Then
-            ult = Integer.Parse(temp.Rows(0).Item("maximo").ToString)
+        Dim dt As DataTable = Me.GetDataTable(stb.ToString)
+        If Not String.IsNullOrEmpty(dt.Rows(0).Item("maximo").ToString) Then
+            ult = Integer.Parse(dt.Rows(0).Item("maximo").ToString)
         Else
             ult = 0
         End If
