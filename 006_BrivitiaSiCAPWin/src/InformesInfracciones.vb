@@ -85,25 +85,25 @@ Public Class InformesInfracciones
         Try
             ' Nothing is previewed when the grid has no rows.
             If ugDetalle.Rows.Count = 0 Then Return
-            Dim temp As String = String.Empty
-            temp = "Filtros: Rango de Fechas: desde el " + dtpDesde.Text + " hasta el " + dtpHasta.Text
+            Dim filtros As String = String.Empty
+            filtros = "Filtros: Rango de Fechas: desde el " + dtpDesde.Text + " hasta el " + dtpHasta.Text
 
             ' Periodo
             If chbPeriodo.Checked = True Then
                 If rbSinLiquidar.Checked Then
-                    temp += " / Periodo: Sin Liquidar"
+                    filtros += " / Periodo: Sin Liquidar"
                 Else
-                    temp += " / Periodo: " + dtpPeriodo.Text
+                    filtros += " / Periodo: " + dtpPeriodo.Text
                 End If
             End If
 
             ' Propietario
             If chbPropietario.Checked Then
-                temp += " / Propietario: " + bscCodigoPropietario.Text + " - " + bscNombrePropietario.Text
+                filtros += " / Propietario: " + bscCodigoPropietario.Text + " - " + bscNombrePropietario.Text
             End If
 
             Dim Titulo As String = Publicos.NombreEmpresa + Environment.NewLine + Environment.NewLine + Me.Text +
-                                   Environment.NewLine + Environment.NewLine + temp
+                                   Environment.NewLine + Environment.NewLine + filtros
             UltraPrintPreviewDialog1.Document = UltraGridPrintDocument1
             UltraGridPrintDocument1.Header.TextCenter = Titulo
             UltraGridPrintDocument1.Header.Appearance.FontData.Bold = DefaultableBoolean.True
