@@ -143,74 +143,74 @@ Public Class PersonasABM
     Protected Overrides Sub FormatearGrilla()
         ' Column keys come from the enum member names, so each Persona.Columnas name must match a
         ' column of the data table or the lookup fails.
-        Dim tmp As UltraGridBand = Me.dgvDatos.DisplayLayout.Bands(0)
-        tmp.Columns(Persona.Columnas.TipoDocPersona.ToString).Header.Caption = "Tipo"
-        tmp.Columns(Persona.Columnas.TipoDocPersona.ToString).Width = 50
+        Dim band As UltraGridBand = Me.dgvDatos.DisplayLayout.Bands(0)
+        band.Columns(Persona.Columnas.TipoDocPersona.ToString).Header.Caption = "Tipo"
+        band.Columns(Persona.Columnas.TipoDocPersona.ToString).Width = 50
 
-        tmp.Columns(Persona.Columnas.NroDocPersona.ToString).Header.Caption = "Nro. Doc."
-        tmp.Columns(Persona.Columnas.NroDocPersona.ToString).Width = 100
-        tmp.Columns(Persona.Columnas.NroDocPersona.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        band.Columns(Persona.Columnas.NroDocPersona.ToString).Header.Caption = "Nro. Doc."
+        band.Columns(Persona.Columnas.NroDocPersona.ToString).Width = 100
+        band.Columns(Persona.Columnas.NroDocPersona.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-        tmp.Columns(Persona.Columnas.NombrePersona.ToString).Header.Caption = "Nombre"
-        tmp.Columns(Persona.Columnas.NombrePersona.ToString).Width = 200
+        band.Columns(Persona.Columnas.NombrePersona.ToString).Header.Caption = "Nombre"
+        band.Columns(Persona.Columnas.NombrePersona.ToString).Width = 200
 
-        tmp.Columns(Persona.Columnas.Direccion.ToString).Header.Caption = "Dirección"
-        tmp.Columns(Persona.Columnas.Direccion.ToString).Width = 120
+        band.Columns(Persona.Columnas.Direccion.ToString).Header.Caption = "Dirección"
+        band.Columns(Persona.Columnas.Direccion.ToString).Width = 120
 
-        tmp.Columns(Persona.Columnas.IdLocalidad.ToString).Hidden = True 'Se oculta para no perder el dato
+        band.Columns(Persona.Columnas.IdLocalidad.ToString).Hidden = True 'Se oculta para no perder el dato
 
-        tmp.Columns(Persona.Columnas.NombreLocalidad.ToString).Header.Caption = "Localidad"
-        tmp.Columns(Persona.Columnas.NombreLocalidad.ToString).Width = 120
+        band.Columns(Persona.Columnas.NombreLocalidad.ToString).Header.Caption = "Localidad"
+        band.Columns(Persona.Columnas.NombreLocalidad.ToString).Width = 120
 
-        tmp.Columns(Persona.Columnas.Telefono.ToString).Header.Caption = "Teléfono"
-        tmp.Columns(Persona.Columnas.Telefono.ToString).Width = 100
-        tmp.Columns(Persona.Columnas.Telefono.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        band.Columns(Persona.Columnas.Telefono.ToString).Header.Caption = "Teléfono"
+        band.Columns(Persona.Columnas.Telefono.ToString).Width = 100
+        band.Columns(Persona.Columnas.Telefono.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-        tmp.Columns(Persona.Columnas.Celular.ToString).Header.Caption = "Celular"
-        tmp.Columns(Persona.Columnas.Celular.ToString).Width = 100
-        tmp.Columns(Persona.Columnas.Celular.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
+        band.Columns(Persona.Columnas.Celular.ToString).Header.Caption = "Celular"
+        band.Columns(Persona.Columnas.Celular.ToString).Width = 100
+        band.Columns(Persona.Columnas.Celular.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
-        tmp.Columns(Persona.Columnas.CorreoElectronico.ToString).Header.Caption = "Correo Electronico"
-        tmp.Columns(Persona.Columnas.CorreoElectronico.ToString).Width = 120
+        band.Columns(Persona.Columnas.CorreoElectronico.ToString).Header.Caption = "Correo Electronico"
+        band.Columns(Persona.Columnas.CorreoElectronico.ToString).Width = 120
 
-        tmp.Columns(Persona.Columnas.FechaNacimiento.ToString).Header.Caption = "Fecha Nac."
-        tmp.Columns(Persona.Columnas.FechaNacimiento.ToString).Width = 90
-        tmp.Columns(Persona.Columnas.FechaNacimiento.ToString).Format = "dd/MM/yyyy"
-        tmp.Columns(Persona.Columnas.FechaNacimiento.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        band.Columns(Persona.Columnas.FechaNacimiento.ToString).Header.Caption = "Fecha Nac."
+        band.Columns(Persona.Columnas.FechaNacimiento.ToString).Width = 90
+        band.Columns(Persona.Columnas.FechaNacimiento.ToString).Format = "dd/MM/yyyy"
+        band.Columns(Persona.Columnas.FechaNacimiento.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-        tmp.Columns(Persona.Columnas.FechaAlta.ToString).Header.Caption = "Alta"
-        tmp.Columns(Persona.Columnas.FechaAlta.ToString).Width = 70
-        tmp.Columns(Persona.Columnas.FechaAlta.ToString).Format = "dd/MM/yyyy"
-        tmp.Columns(Persona.Columnas.FechaAlta.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        band.Columns(Persona.Columnas.FechaAlta.ToString).Header.Caption = "Alta"
+        band.Columns(Persona.Columnas.FechaAlta.ToString).Width = 70
+        band.Columns(Persona.Columnas.FechaAlta.ToString).Format = "dd/MM/yyyy"
+        band.Columns(Persona.Columnas.FechaAlta.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
-        tmp.Columns(Persona.Columnas.Observacion.ToString).Header.Caption = "Observacion"
-        tmp.Columns(Persona.Columnas.Observacion.ToString).Width = 400
+        band.Columns(Persona.Columnas.Observacion.ToString).Header.Caption = "Observacion"
+        band.Columns(Persona.Columnas.Observacion.ToString).Width = 400
 
-        tmp.Columns(Persona.Columnas.Activo.ToString).Header.Caption = "Activo"
-        tmp.Columns(Persona.Columnas.Activo.ToString).Width = 40
+        band.Columns(Persona.Columnas.Activo.ToString).Header.Caption = "Activo"
+        band.Columns(Persona.Columnas.Activo.ToString).Width = 40
 
-        tmp.Columns(Persona.Columnas.NombreTipoAcceso.ToString).Header.Caption = "Acceso"
-        tmp.Columns(Persona.Columnas.NombreTipoAcceso.ToString).Width = 100
+        band.Columns(Persona.Columnas.NombreTipoAcceso.ToString).Header.Caption = "Acceso"
+        band.Columns(Persona.Columnas.NombreTipoAcceso.ToString).Width = 100
 
-        tmp.Columns(Persona.Columnas.TipoDocProveedor.ToString).Header.Caption = "Tipo Doc. Prov."
-        tmp.Columns(Persona.Columnas.TipoDocProveedor.ToString).Width = 50
+        band.Columns(Persona.Columnas.TipoDocProveedor.ToString).Header.Caption = "Tipo Doc. Prov."
+        band.Columns(Persona.Columnas.TipoDocProveedor.ToString).Width = 50
 
-        tmp.Columns(Persona.Columnas.NroDocProveedor.ToString).Header.Caption = "Nro. Doc. Prov."
-        tmp.Columns(Persona.Columnas.NroDocProveedor.ToString).Width = 100
+        band.Columns(Persona.Columnas.NroDocProveedor.ToString).Header.Caption = "Nro. Doc. Prov."
+        band.Columns(Persona.Columnas.NroDocProveedor.ToString).Width = 100
 
         ' Not in Persona.Columnas; it is looked up by literal name and must exist in the loaded
         ' data.
-        tmp.Columns("NombreProveedor").Header.Caption = "Proveedor"
-        tmp.Columns("NombreProveedor").Width = 200
+        band.Columns("NombreProveedor").Header.Caption = "Proveedor"
+        band.Columns("NombreProveedor").Width = 200
 
-        tmp.Columns(Persona.Columnas.IdAreaComun.ToString).Hidden = True 'Se oculta para no perder el dato
+        band.Columns(Persona.Columnas.IdAreaComun.ToString).Hidden = True 'Se oculta para no perder el dato
 
-        tmp.Columns("NombreAreaComun").Header.Caption = "Area Común"
-        tmp.Columns("NombreAreaComun").Width = 80
+        band.Columns("NombreAreaComun").Header.Caption = "Area Común"
+        band.Columns("NombreAreaComun").Width = 80
 
-        tmp.Columns(Persona.Columnas.FechaVtoInduccSeguridad.ToString).Header.Caption = "Vto. Inducc. Seg."
-        tmp.Columns(Persona.Columnas.FechaVtoInduccSeguridad.ToString).Width = 70
-        tmp.Columns(Persona.Columnas.FechaVtoInduccSeguridad.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
+        band.Columns(Persona.Columnas.FechaVtoInduccSeguridad.ToString).Header.Caption = "Vto. Inducc. Seg."
+        band.Columns(Persona.Columnas.FechaVtoInduccSeguridad.ToString).Width = 70
+        band.Columns(Persona.Columnas.FechaVtoInduccSeguridad.ToString).CellAppearance.TextHAlign = Infragistics.Win.HAlign.Center
 
         'Aplica los filtros en linea
         Ayudante.Grilla.AgregarFiltroEnLinea(dgvDatos, {Persona.Columnas.NroDocPersona.ToString, _
