@@ -83,19 +83,19 @@ Namespace Brivitia.SiCAP.Win
 
 			''VERIFICO DOCUMENTOS''''
 			'Obtengo los documentos que necesito de las empresas para acceder según el tipo de acceso
-			Dim ot_ As Reglas.TiposAccesosDocumentos = New Reglas.TiposAccesosDocumentos
-			Dim dtActivas As DataTable = ot_.GetTiposAccesosDocumentos(dr.Cells("IdTipoAcceso").Value.ToString, True)
+			Dim rTiposAccesosDocumentos As Reglas.TiposAccesosDocumentos = New Reglas.TiposAccesosDocumentos
+			Dim dtActivas As DataTable = rTiposAccesosDocumentos.GetTiposAccesosDocumentos(dr.Cells("IdTipoAcceso").Value.ToString, True)
 			'Obtengo los documentos de las empresas asociadas a la persona, que no estan vencidos
-			Dim oe_ As Reglas.DocumentosEmpresas = New Reglas.DocumentosEmpresas
+			Dim rDocumentosEmpresas As Reglas.DocumentosEmpresas = New Reglas.DocumentosEmpresas
 
 			' Convert.ToInt64 throws FormatException unless the document number box holds digits
 			' only. The three queries read SelectedValue, so the combo must already resolve the
 			' text set above to a value.
-			Dim dtempp As DataTable = oe_.GetDocumentosEmpresasPersonas(cmbTipoDocPersona.SelectedValue.ToString, Convert.ToInt64(bscNroDocPersona.Text.ToString), dtpFechaHoraIngreso.Value)
-			Dim dtgridempp As DataTable = oe_.GetDocumentosEmpresasPersonasGrilla(cmbTipoDocPersona.SelectedValue.ToString, Convert.ToInt64(bscNroDocPersona.Text.ToString), dtpFechaHoraIngreso.Value)
+			Dim dtempp As DataTable = rDocumentosEmpresas.GetDocumentosEmpresasPersonas(cmbTipoDocPersona.SelectedValue.ToString, Convert.ToInt64(bscNroDocPersona.Text.ToString), dtpFechaHoraIngreso.Value)
+			Dim dtgridempp As DataTable = rDocumentosEmpresas.GetDocumentosEmpresasPersonasGrilla(cmbTipoDocPersona.SelectedValue.ToString, Convert.ToInt64(bscNroDocPersona.Text.ToString), dtpFechaHoraIngreso.Value)
 			'Obtengo los documentos propios de las personas, que no estan vencidos
-			Dim dp_ As Reglas.DocumentosPersonas = New Reglas.DocumentosPersonas
-			Dim dtpp As DataTable = dp_.GetDocumentosPersonas(cmbTipoDocPersona.SelectedValue.ToString, Convert.ToInt64(bscNroDocPersona.Text.ToString), dtpFechaHoraIngreso.Value)
+			Dim rDocumentosPersonas As Reglas.DocumentosPersonas = New Reglas.DocumentosPersonas
+			Dim dtpp As DataTable = rDocumentosPersonas.GetDocumentosPersonas(cmbTipoDocPersona.SelectedValue.ToString, Convert.ToInt64(bscNroDocPersona.Text.ToString), dtpFechaHoraIngreso.Value)
 			' With no required document types the allow button is shown here already; the
 			' induction check further down can still hide it.
 			If dtActivas.Rows.Count = 0 Then
