@@ -14,15 +14,15 @@ Partial Public Class ControlAccesosPersonasDetalle
     ''' </summary>
     Private Sub ValidarSalidaVehiculo(ByVal PatenteVehiculo As String)
 
-        Dim DB As New Vehiculos
-        Dim PE As New Vehiculo
+        Dim rVehiculos As New Vehiculos
+        Dim objVehiculo As New Vehiculo
 
-        PE = DB.GetUno(PatenteVehiculo)
+        objVehiculo = rVehiculos.GetUno(PatenteVehiculo)
 
 
-        If PE.EstaAdentro = False Then
+        If objVehiculo.EstaAdentro = False Then
 
-            MessageBox.Show("El vehiculo no esta en el interior. Tiene Egreso el " & PE.FechaUltimoEgreso.ToString("dd/MM/yyyy HH:mm"), Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("El vehiculo no esta en el interior. Tiene Egreso el " & objVehiculo.FechaUltimoEgreso.ToString("dd/MM/yyyy HH:mm"), Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             bscPatente.Enabled = True
             bscPatente.Text = ""
