@@ -88,7 +88,7 @@ Public Class Acuerdos
         Try
             ' detHelper is built from the entity before the connection opens. Only the insert path
             ' reads its alerts.
-            Dim detHelper As New Reglas.DetalleHelper1(entidad, tipo)
+            Dim detHelper As New Reglas.DetalleHelperAcuerdo(entidad, tipo)
             Dim daoGestionesCtas As Dominios.SqlServer.GestionesCuentas
             Dim idGestionCtas As Long
             Dim objAcuerd As Acuerdo = CType(entidad, Acuerdo)
@@ -138,7 +138,7 @@ Public Class Acuerdos
                     daoCtas.ActualizarNumeroAcuerdoExterno(objAcuerd.Cuenta.Cuenta, objAcuerd.Cuenta.IdTipoImpuesto, objAcuerd.Cuenta.IdMunicipio, nroAcuerdoExterno)
 
                     If objAcuerd.TipoPromesa = "O" Then ''''''''''Si es Débito Automático no generamos alertas
-                        For Each c As DetalleHelper1.ClassCrearAlerta In detHelper.CrearAlertas.Values
+                        For Each c As DetalleHelperAcuerdo.ClassCrearAlerta In detHelper.CrearAlertas.Values
                             Dim msg As String = "PROMESA C." + c.NroCuota().ToString + " V." + c.VencimientoString + " [" + c.Mensaje + "]"
                             Dim Param As New Parametros
                             ' A non-numeric parameter makes Integer.Parse throw, which rolls back

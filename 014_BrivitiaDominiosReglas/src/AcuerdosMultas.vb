@@ -85,7 +85,7 @@ Public Class AcuerdosMultas
 
     Private Sub EjecutaSP(ByVal entidad As Brivitia.Entidades.Entidad, ByVal tipo As TipoSP, Optional ByVal MotivoQuiebre As Integer = -1)
         Dim o As AcuerdoMulta = CType(entidad, AcuerdoMulta)
-        Dim detHelper As New DetalleHelper2(o, tipo)
+        Dim detHelper As New DetalleHelperAcuerdoMulta(o, tipo)
         Dim idMulta As Integer = o.Multa.IdMulta
         ' Payment plans through the bank ("P") log as type 10, the others as 11, as for accounts.
         Dim codTipoGestion As Integer = If(o.TipoPromesa = "P", 10, 11)
@@ -106,7 +106,7 @@ Public Class AcuerdosMultas
                             daoDetalles.AcuerdosMultasDetalles_I(codigo, idMulta, det.Periodo, det.importe, det.NumeroCuota, det.FechaCuota, det.FechaPago, det.IdUsuario, det.NumeroCuota)
                         Next
                         Dim dias As Integer = Integer.Parse(New Parametros().GetValor(Parametro.Parametros.CantidadDiasParaAlertaCaidaPromesaDePago.ToString))
-                        For Each c As DetalleHelper2.ClassCrearAlerta In detHelper.CrearAlertas.Values
+                        For Each c As DetalleHelperAcuerdoMulta.ClassCrearAlerta In detHelper.CrearAlertas.Values
                             Dim idAlerta As Long = daoAlertas.GetProximoId
                             daoAlertas.AlertasMultas_I(idAlerta, c.Vencimiento().AddDays(dias), "PROMESA C." & c.NroCuota().ToString & " V." & c.VencimientoString & " [" & c.Mensaje & "]",
                                                        False, idMulta, False, codTipoGestion)

@@ -4,7 +4,7 @@ Imports Brivitia.Reglas
 ''' Works out which reminder alerts of an agreement's installments to delete, keep or create, and
 ''' builds the alert text for each installment.
 ''' </summary>
-Public Class DetalleHelper1
+Public Class DetalleHelperAcuerdo
     Private _en As List(Of Dominios.Entidades.AcuerdoDetalle)
 #Region "PUBLICs"
     ''' <summary>

@@ -6,7 +6,7 @@ Imports TipoSP = Brivitia.Reglas.Base.TipoSP
 ''' Works out, in the constructor, which old alert ids to delete, which periods keep their alert,
 ''' and one alert to create per instalment number.
 ''' </summary>
-Public Class DetalleHelper2
+Public Class DetalleHelperAcuerdoMulta
     Private _en As List(Of AcuerdoMultaDetalle)
     'key es nro cuota
     Public CrearAlertas As Dictionary(Of Int16, ClassCrearAlerta)
