@@ -41,19 +41,19 @@ Public Class Base
     End Function
 
     Public Overridable Overloads Sub Insertar(ByVal entidad As Entidades.Entidad)
-        MyBase.Insertar(CType(entidad, Brivitia.Entidades.Entidad))
+        MyBase.Insertar(entidad)
     End Sub
 
     Public Overridable Overloads Sub Actualizar(ByVal entidad As Entidades.Entidad)
-        MyBase.Actualizar(CType(entidad, Brivitia.Entidades.Entidad))
+        MyBase.Actualizar(entidad)
     End Sub
 
     Public Overridable Overloads Sub Borrar(ByVal entidad As Entidades.Entidad)
-        MyBase.Borrar(CType(entidad, Brivitia.Entidades.Entidad))
+        MyBase.Borrar(entidad)
     End Sub
 
     Public Overridable Overloads Function Buscar(ByVal entidad As Entidades.Buscar) As DataTable
-        Return MyBase.Buscar(CType(entidad, Brivitia.Entidades.Buscar))
+        Return MyBase.Buscar(entidad)
     End Function
 
     Public Overrides Sub Insertar(ByVal entidad As Brivitia.Entidades.Entidad)
