@@ -484,7 +484,7 @@ INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'CysaBex.Parametr
 INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Clientes-ImprimirCredencial');
 INSERT INTO RolesFunciones (IdRol, IdFuncion) VALUES ('ADMIN', 'Clientes-NivelAutorizacion');
 
--- Columns that issue 22's jobs read and the tables above lack: the Banco Macro VAT condition of a tax category (the
+-- Columns that CysaBex's bank files and reports read and the tables above lack: the Banco Macro VAT condition of a tax category (the
 -- investors' beneficiaries file); a client's second address line (the boats-in-storage report), with its audit and settlement copies.
 ALTER TABLE CategoriasFiscales ADD IdCondicionIVAMacro int NULL;
 ALTER TABLE Clientes ADD DireccionAdicional varchar(100) NULL;
@@ -498,7 +498,7 @@ CREATE TABLE Compras (IdSucursal int NOT NULL, IdTipoComprobante varchar(10) NOT
 ALTER TABLE Conceptos ADD GrupoGastos varchar(1) NULL;
 ALTER TABLE ComprasProductos ADD NombreProducto varchar(200) NULL;
 
--- Menu rows of issue 22's jobs that the block above does not hold: the menu command that mails the document-expiry
+-- CysaBex menu rows that the block above does not hold: the menu command that mails the document-expiry
 -- notices (CmdEnvioMasivoDocumentosAVencer, an IComandoMenu that BasePrincipal2 runs instead of showing it).
 INSERT INTO Funciones (Id, Nombre, Descripcion, EsMenu, EsBoton, Enabled, Visible, IdPadre, Posicion, Archivo, Pantalla)
 VALUES ('CysaBex.CmdEnvioMasivoDocumentosAVencer', 'Envío Masivo de Documentos a Vencer', 'Envío Masivo de Documentos a Vencer', 1, 0, 1, 1, 'Administracion', 112, 'Brivitia.CysaBex.Win', 'CmdEnvioMasivoDocumentosAVencer');
