@@ -79,14 +79,12 @@ Public Class BitacoraLecturasDNI
     Public Overrides Function Buscar(ByVal entidad As Buscar) As DataTable
         Dim s As New CysaBex.SqlServer.BitacoraLecturasDNI(da)
         ' The search value is passed as text whatever its type.
-        Dim dt As DataTable = s.Buscar(entidad.Columna, entidad.Valor.ToString)
-        Return dt
+        Return s.Buscar(entidad.Columna, entidad.Valor.ToString)
     End Function
 
     Public Overrides Function GetAll() As DataTable
         Dim s As New CysaBex.SqlServer.BitacoraLecturasDNI(da)
-        Dim dt As DataTable = s.BitacoraLecturasDNI_GA()
-        Return dt
+        Return s.BitacoraLecturasDNI_GA()
     End Function
 
 #End Region

@@ -58,8 +58,7 @@ Public Class CamasClientes
         Try
             da.OpenConection()
             Dim cc As New CysaBex.SqlServer.CamasClientes(da)
-            Dim r = cc.GetPorCliente(idCliente)
-            Return r
+            Return cc.GetPorCliente(idCliente)
 
         Catch ex As Exception
             Throw

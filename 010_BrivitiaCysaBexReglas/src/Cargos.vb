@@ -197,8 +197,7 @@ Public Class Cargos
     ''' Opens and closes no connection itself, so it runs on whatever state da is in.
     ''' </summary>
     Public Function GetCargosPorPeriodo(ByVal Periodo As Integer, ByVal EsInversionista As String, ByVal Orden As String) As DataTable
-        Dim dt As DataTable = (New SqlServer.Cargos(da)).GetCargosPorPeriodo(Periodo, EsInversionista, Orden)
-        Return dt
+        Return (New SqlServer.Cargos(da)).GetCargosPorPeriodo(Periodo, EsInversionista, Orden)
     End Function
 
     ''' <summary>

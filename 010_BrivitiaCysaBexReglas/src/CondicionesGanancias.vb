@@ -36,8 +36,7 @@ Public Class CondicionesGanancias
         ' doubled, so O'Hara becomes 'O''Hara'. The value matches anywhere in the column, and
         ' a Nothing Valor throws on ToString.
         SQL.AppendLine("  WHERE " & ColumnaBusqueda(entidad.Columna) & " LIKE '%" & entidad.Valor.ToString.Replace("'", "''") & "%'")
-        Dim dt As DataTable = da.GetDataTable(SQL.ToString)
-        Return dt
+        Return da.GetDataTable(SQL.ToString)
     End Function
     Public Overrides Function GetAll() As DataTable
         Return (New SqlServer.CondicionesGanancias(da)).CondicionesGanancias_GA
@@ -104,8 +103,7 @@ Public Class CondicionesGanancias
         Dim SQL As New System.Text.StringBuilder("")
         SelectFiltrado(SQL)
         SQL.AppendLine("  WHERE IdCondicionGanancias = " & IdCondicionGanancias.ToString)
-        Dim dt As DataTable = da.GetDataTable(SQL.ToString)
-        Return dt
+        Return da.GetDataTable(SQL.ToString)
     End Function
     ''' <summary>
     ''' Accepts a name with or without the "CG." prefix, trimmed and in any case, and returns it
@@ -169,8 +167,7 @@ Public Class CondicionesGanancias
     Public Function GetUno(ByVal IdCondicionGanancias As Int16) As Brivitia.CysaBex.Entidades.CondicionGanancia
         Try
             da.OpenConection()
-            Dim o As Brivitia.CysaBex.Entidades.CondicionGanancia = _GetUno(IdCondicionGanancias)
-            Return o
+            Return _GetUno(IdCondicionGanancias)
         Catch ex As Exception
             Throw
         Finally
@@ -205,8 +202,7 @@ Public Class CondicionesGanancias
             .AppendLine("  FROM CondicionesGanancias CG")
             .AppendLine(" WHERE CG.NombreCondicionGanancias = '" & If(nombre, "").Replace("'", "''") & "' ")
         End With
-        Dim dt As DataTable = da.GetDataTable(SQL.ToString)
-        Return dt
+        Return da.GetDataTable(SQL.ToString)
     End Function
 #End Region
 

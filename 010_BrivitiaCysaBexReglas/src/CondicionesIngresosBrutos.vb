@@ -35,8 +35,7 @@ Public Class CondicionesIngresosBrutos
         ' doubled, keeping it inside the literal. The match is a substring match, and a
         ' Nothing Valor throws on ToString.
         SQL.AppendLine("  WHERE " & ColumnaBusqueda(entidad.Columna) & " LIKE '%" & entidad.Valor.ToString.Replace("'", "''") & "%'")
-        Dim dt As DataTable = da.GetDataTable(SQL.ToString)
-        Return dt
+        Return da.GetDataTable(SQL.ToString)
     End Function
     Public Overrides Function GetAll() As DataTable
         Return (New SqlServer.CondicionesIngresosBrutos(da)).CondicionesIngresosBrutos_GA
@@ -102,8 +101,7 @@ Public Class CondicionesIngresosBrutos
         Dim SQL As New System.Text.StringBuilder("")
         SelectFiltrado(SQL)
         SQL.AppendLine("  WHERE IdCondicionIngresosBrutos = " & idCondicionIngresosBrutos.ToString)
-        Dim dt As DataTable = da.GetDataTable(SQL.ToString)
-        Return dt
+        Return da.GetDataTable(SQL.ToString)
     End Function
     ''' <summary>
     ''' Trims the name and accepts it with or without "CIB.", in any case; Substring(4) drops
@@ -163,8 +161,7 @@ Public Class CondicionesIngresosBrutos
     Public Function GetUno(ByVal IdCondicionIngresosBrutos As Int16) As Brivitia.CysaBex.Entidades.CondicionIngBrutos
         Try
             da.OpenConection()
-            Dim o As Brivitia.CysaBex.Entidades.CondicionIngBrutos = _GetUno(IdCondicionIngresosBrutos)
-            Return o
+            Return _GetUno(IdCondicionIngresosBrutos)
         Catch ex As Exception
             Throw
         Finally
@@ -199,8 +196,7 @@ Public Class CondicionesIngresosBrutos
             .AppendLine("  FROM CondicionesIngresosBrutos CIB")
             .AppendLine(" WHERE CIB.NombreCondicionIngresosBrutos = '" & If(nombre, "").Replace("'", "''") & "' ")
         End With
-        Dim dt As DataTable = da.GetDataTable(SQL.ToString)
-        Return dt
+        Return da.GetDataTable(SQL.ToString)
     End Function
 #End Region
 

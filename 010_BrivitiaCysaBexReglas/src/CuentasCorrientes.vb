@@ -25,8 +25,7 @@ Public Class CuentasCorrientes
 
     Public Function GetComprobantesPorPeriodo(ByVal Periodo As Integer, ByVal Orden As String) As DataTable
         Dim lCta As New SqlServer.CuentasCorrientes(da)
-        Dim tabla As DataTable = lCta.GetComprobantesPorPeriodo(Periodo, Orden)
-        Return tabla
+        Return lCta.GetComprobantesPorPeriodo(Periodo, Orden)
     End Function
     Public Function GetComprobantesInversionistasPorPeriodo(ByVal sucursales As Brivitia.Entidades.Sucursal(), ByVal periodo As Integer, ByVal tomaFoto As Boolean) As DataTable
         Dim lCta As New SqlServer.CuentasCorrientes(da)

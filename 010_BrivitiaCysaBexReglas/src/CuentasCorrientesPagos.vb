@@ -26,15 +26,11 @@ Public Class CuentasCorrientesPagos
     ''' </summary>
     Public Function GetPagos(Periodo As Integer, tipo As Entidades.Liquidacion.TipoLiquidacion?) As DataTable
         Dim lCta As New SqlServer.CuentasCorrientesPagos(Me.da)
-        Dim tabla As DataTable = lCta.GetPagos(Periodo, tipo)
-
-        Return tabla
+        Return lCta.GetPagos(Periodo, tipo)
     End Function
     Public Function GetPagosInversionistas(Periodo As Integer) As DataTable
         Dim lCta As New SqlServer.CuentasCorrientesPagos(Me.da)
-        Dim tabla As DataTable = lCta.GetPagosInversionistas(Periodo)
-
-        Return tabla
+        Return lCta.GetPagosInversionistas(Periodo)
     End Function
 
     ''' <summary>

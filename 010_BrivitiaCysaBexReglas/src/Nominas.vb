@@ -20,8 +20,7 @@ Public Class CysaBexCompras
     End Sub
 
     Public Function CalculoExpensasCamas(ByVal dtDistribucion As DataTable) As DataTable
-        Dim dtExpensas As DataTable = Nothing
-        Return dtExpensas
+        Return Nothing
     End Function
 
     ''' <summary>

@@ -33,8 +33,7 @@ Public Class Provincias
             .Append(entidad.Valor.ToString.Replace("'", "''"))
             .Append("%'")
         End With
-        Dim dt As DataTable = Me.da.GetDataTable(sql.ToString)
-        Return dt
+        Return Me.da.GetDataTable(sql.ToString)
     End Function
 
     ''' <summary>

@@ -93,9 +93,7 @@ Public Class Turnos
             da.OpenConection()
 
             Dim dl As New SqlServer.Turnos(da)
-            Dim dtEncontrado As DataTable = dl.GetPorRangoFechas(Desde, Hasta, codEmbarcacion, codCliente, tipoTurno, esEfectivo)
-
-            Return dtEncontrado
+            Return dl.GetPorRangoFechas(Desde, Hasta, codEmbarcacion, codCliente, tipoTurno, esEfectivo)
         Catch ex As Exception
             Throw ex
         Finally
