@@ -54,9 +54,7 @@ Public Class MotivosRetirosDetalle
     End Function
 
     Protected Overrides Function ValidarDetalle() As String
-        Dim resul As String = MyBase.ValidarDetalle()
-
-        Return resul
+        Return MyBase.ValidarDetalle()
     End Function
 
     Protected Overrides Sub LimpiarControles()
