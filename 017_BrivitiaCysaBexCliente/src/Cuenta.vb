@@ -226,23 +226,20 @@ Public Class Cargos
 	Public Function GetCargosParaBanco(ByVal idCobrador As Integer, ByVal tomaFoto As Boolean) As DataTable
 		' tomaFoto reaches the rules layer unchanged. The table comes back exactly as the rules
 		' layer built it.
-		Dim dt = _wcf.GetCargosParaBanco(idCobrador, tomaFoto)
-		Return dt
+		Return _wcf.GetCargosParaBanco(idCobrador, tomaFoto)
 	End Function
 
 	''' <summary>
 	''' The categorias array is handed on as is, with no check here for Nothing or an empty array.
 	''' </summary>
 	Public Function GetCargosParaPMC(ByVal IdSucursal As Integer, ByVal categorias As Categoria(), ByVal tomaFoto As Boolean) As DataTable
-		Dim dt = _wcf.GetCargosParaPMC(IdSucursal, categorias, tomaFoto)
-		Return dt
+		Return _wcf.GetCargosParaPMC(IdSucursal, categorias, tomaFoto)
 	End Function
 	''' <summary>
 	''' The card is identified by a string and forwarded unchanged, together with tomaFoto.
 	''' </summary>
 	Public Function GetCargosDebitosTarjetas(ByVal tarjeta As String, ByVal tomaFoto As Boolean) As DataTable
-		Dim dt = _wcf.GetCargosDebitosTarjetas(tarjeta, tomaFoto)
-		Return dt
+		Return _wcf.GetCargosDebitosTarjetas(tarjeta, tomaFoto)
 	End Function
 
 End Class
