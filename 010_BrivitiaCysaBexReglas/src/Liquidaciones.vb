@@ -296,24 +296,24 @@ Public Class Liquidaciones
                                           ByVal pagoAdicionalPorAccionOtros As Decimal, ByVal tipo As Liquidacion.TipoLiquidacion?)
         Dim sqlLiq As New SqlServer.Liquidaciones(da)
         Dim filas As List(Of DataRow) = dtCargos.Rows.Cast(Of DataRow)().Where(Function(r) r.RowState <> DataRowState.Deleted).ToList()
-        Dim t As New Liquidacion
+        Dim totales As New Liquidacion
         For Each r As DataRow In filas
-            t.TotalExpensas += Importe(r("ImporteExpensas"))
-            t.TotalExpensaAdicionalEslora += Importe(r("ImporteExpensaAdicionalEslora"))
-            t.TotalExpensaAdicionalAlturaTotal += Importe(r("ImporteExpensaAdicionalAlturaTotal"))
-            t.TotalAlquiler += Importe(r("ImporteAlquiler"))
-            t.TotalServicios += Importe(r("ImporteServicios"))
-            t.TotalGastosAdmin += Importe(r("ImporteGastosAdmin"))
-            t.TotalGastosIntermAlq += Importe(r("ImporteGastosIntermAlq"))
-            t.TotalLiquidacion += Importe(r("ImporteTotal"))
+            totales.TotalExpensas += Importe(r("ImporteExpensas"))
+            totales.TotalExpensaAdicionalEslora += Importe(r("ImporteExpensaAdicionalEslora"))
+            totales.TotalExpensaAdicionalAlturaTotal += Importe(r("ImporteExpensaAdicionalAlturaTotal"))
+            totales.TotalAlquiler += Importe(r("ImporteAlquiler"))
+            totales.TotalServicios += Importe(r("ImporteServicios"))
+            totales.TotalGastosAdmin += Importe(r("ImporteGastosAdmin"))
+            totales.TotalGastosIntermAlq += Importe(r("ImporteGastosIntermAlq"))
+            totales.TotalLiquidacion += Importe(r("ImporteTotal"))
             Dim acciones As Decimal = Importe(r("CantAcciones"))
-            t.CantAcciones += acciones
+            totales.CantAcciones += acciones
             If r("EsInversionista").ToString() = "S" Then
-                t.CantAccionesInversionistas += acciones
+                totales.CantAccionesInversionistas += acciones
             ElseIf Importe(r("ImporteAlquiler")) > 0 Then
-                t.CantAccionesAlquileres += acciones
+                totales.CantAccionesAlquileres += acciones
             Else
-                t.CantAccionesExpensas += acciones
+                totales.CantAccionesExpensas += acciones
             End If
         Next
         Dim procesoAlquileres As Boolean = Not tipo.HasValue OrElse tipo.Value = Liquidacion.TipoLiquidacion.Alquiler
@@ -321,20 +321,20 @@ Public Class Liquidaciones
 
         If sqlLiq.GetFechaLiqExiste(periodo, Nothing).Rows.Count = 0 Then
             Dim anterior As Liquidacion = _GetUno(CInt(PrimerDia(periodo).AddMonths(-1).ToString("yyyyMM")))
-            sqlLiq.Liquidaciones_I(periodo, Now, t.TotalExpensas, t.TotalExpensaAdicionalEslora, t.TotalExpensaAdicionalAlturaTotal, t.TotalAlquiler,
-                                   t.TotalServicios, t.TotalGastosAdmin, t.TotalGastosIntermAlq, t.TotalLiquidacion, anterior.TotalAlquiler,
-                                   totalAlquilerAnteriorCalculos, totalGastosOperativos, CInt(t.CantAcciones), CInt(t.CantAccionesExpensas),
-                                   CInt(t.CantAccionesAlquileres), CInt(t.CantAccionesInversionistas), pagoAdicionalPorAccion, pagoAdicionalPorAccionOtros,
+            sqlLiq.Liquidaciones_I(periodo, Now, totales.TotalExpensas, totales.TotalExpensaAdicionalEslora, totales.TotalExpensaAdicionalAlturaTotal, totales.TotalAlquiler,
+                                   totales.TotalServicios, totales.TotalGastosAdmin, totales.TotalGastosIntermAlq, totales.TotalLiquidacion, anterior.TotalAlquiler,
+                                   totalAlquilerAnteriorCalculos, totalGastosOperativos, CInt(totales.CantAcciones), CInt(totales.CantAccionesExpensas),
+                                   CInt(totales.CantAccionesAlquileres), CInt(totales.CantAccionesInversionistas), pagoAdicionalPorAccion, pagoAdicionalPorAccionOtros,
                                    procesoAlquileres, procesoExpensas)
         Else
-            Dim l As Liquidacion = _GetUno(periodo)
-            sqlLiq.Liquidaciones_U(periodo, l.TotalExpensas + t.TotalExpensas, l.TotalExpensaAdicionalEslora + t.TotalExpensaAdicionalEslora,
-                                   l.TotalExpensaAdicionalAlturaTotal + t.TotalExpensaAdicionalAlturaTotal, l.TotalAlquiler + t.TotalAlquiler,
-                                   l.TotalServicios + t.TotalServicios, l.TotalGastosAdmin + t.TotalGastosAdmin, l.TotalGastosIntermAlq + t.TotalGastosIntermAlq,
-                                   l.TotalLiquidacion + t.TotalLiquidacion, l.TotalAlquilerAnterior, totalAlquilerAnteriorCalculos, totalGastosOperativos,
-                                   CInt(l.CantAcciones + t.CantAcciones), CInt(l.CantAccionesExpensas + t.CantAccionesExpensas),
-                                   CInt(l.CantAccionesAlquileres + t.CantAccionesAlquileres), CInt(l.CantAccionesInversionistas + t.CantAccionesInversionistas),
-                                   pagoAdicionalPorAccion, pagoAdicionalPorAccionOtros, l.ProcesoAlquileres OrElse procesoAlquileres, l.ProcesoExpensas OrElse procesoExpensas)
+            Dim guardada As Liquidacion = _GetUno(periodo)
+            sqlLiq.Liquidaciones_U(periodo, guardada.TotalExpensas + totales.TotalExpensas, guardada.TotalExpensaAdicionalEslora + totales.TotalExpensaAdicionalEslora,
+                                   guardada.TotalExpensaAdicionalAlturaTotal + totales.TotalExpensaAdicionalAlturaTotal, guardada.TotalAlquiler + totales.TotalAlquiler,
+                                   guardada.TotalServicios + totales.TotalServicios, guardada.TotalGastosAdmin + totales.TotalGastosAdmin, guardada.TotalGastosIntermAlq + totales.TotalGastosIntermAlq,
+                                   guardada.TotalLiquidacion + totales.TotalLiquidacion, guardada.TotalAlquilerAnterior, totalAlquilerAnteriorCalculos, totalGastosOperativos,
+                                   CInt(guardada.CantAcciones + totales.CantAcciones), CInt(guardada.CantAccionesExpensas + totales.CantAccionesExpensas),
+                                   CInt(guardada.CantAccionesAlquileres + totales.CantAccionesAlquileres), CInt(guardada.CantAccionesInversionistas + totales.CantAccionesInversionistas),
+                                   pagoAdicionalPorAccion, pagoAdicionalPorAccionOtros, guardada.ProcesoAlquileres OrElse procesoAlquileres, guardada.ProcesoExpensas OrElse procesoExpensas)
         End If
 
         Dim sqlCargos As New SqlServer.Cargos(da)
@@ -423,15 +423,15 @@ Public Class Liquidaciones
                 End If
 
                 Dim sqlLiq As New SqlServer.Liquidaciones(da)
-                Dim l As Liquidacion = _GetUno(periodo)
-                Dim quedaAlquiler As Boolean = tipo.HasValue AndAlso tipo.Value = Liquidacion.TipoLiquidacion.Expensas AndAlso l.ProcesoAlquileres
-                Dim quedaExpensas As Boolean = tipo.HasValue AndAlso tipo.Value = Liquidacion.TipoLiquidacion.Alquiler AndAlso l.ProcesoExpensas
+                Dim guardada As Liquidacion = _GetUno(periodo)
+                Dim quedaAlquiler As Boolean = tipo.HasValue AndAlso tipo.Value = Liquidacion.TipoLiquidacion.Expensas AndAlso guardada.ProcesoAlquileres
+                Dim quedaExpensas As Boolean = tipo.HasValue AndAlso tipo.Value = Liquidacion.TipoLiquidacion.Alquiler AndAlso guardada.ProcesoExpensas
                 If quedaAlquiler OrElse quedaExpensas Then
-                    sqlLiq.Liquidaciones_U(periodo, l.TotalExpensas, l.TotalExpensaAdicionalEslora, l.TotalExpensaAdicionalAlturaTotal, l.TotalAlquiler,
-                                           l.TotalServicios, l.TotalGastosAdmin, l.TotalGastosIntermAlq, l.TotalLiquidacion, l.TotalAlquilerAnterior,
-                                           l.TotalAlquilerAnteriorCalculos, l.TotalGastosOperativos, CInt(l.CantAcciones), CInt(l.CantAccionesExpensas),
-                                           CInt(l.CantAccionesAlquileres), CInt(l.CantAccionesInversionistas), l.ImporteGananciasAdicPorAccion,
-                                           l.ImporteAdicionalPorAccionOtros, quedaAlquiler, quedaExpensas)
+                    sqlLiq.Liquidaciones_U(periodo, guardada.TotalExpensas, guardada.TotalExpensaAdicionalEslora, guardada.TotalExpensaAdicionalAlturaTotal, guardada.TotalAlquiler,
+                                           guardada.TotalServicios, guardada.TotalGastosAdmin, guardada.TotalGastosIntermAlq, guardada.TotalLiquidacion, guardada.TotalAlquilerAnterior,
+                                           guardada.TotalAlquilerAnteriorCalculos, guardada.TotalGastosOperativos, CInt(guardada.CantAcciones), CInt(guardada.CantAccionesExpensas),
+                                           CInt(guardada.CantAccionesAlquileres), CInt(guardada.CantAccionesInversionistas), guardada.ImporteGananciasAdicPorAccion,
+                                           guardada.ImporteAdicionalPorAccionOtros, quedaAlquiler, quedaExpensas)
                 Else
                     sqlLiq.Liquidaciones_D(periodo)
                 End If
