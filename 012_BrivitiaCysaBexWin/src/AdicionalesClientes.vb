@@ -205,7 +205,7 @@ Public Class AdicionalesClientes
         End If
     End Sub
 
-    Private Sub dgvCargos_AfterCellActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvAdicionales.AfterCellActivate
+    Private Sub dgvAdicionales_AfterCellActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvAdicionales.AfterCellActivate
         AfterCellActivate(dgvAdicionales.ActiveCell)
     End Sub
 
@@ -743,7 +743,7 @@ Public Class AdicionalesClientes
     ''' <summary>
     ''' Enter pressed during editing syncs the typed value without moving to another cell.
     ''' </summary>
-    Private Sub dgvCargos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvAdicionales.KeyDown
+    Private Sub dgvAdicionales_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvAdicionales.KeyDown
         Try
             If e.KeyCode = Keys.Enter Then
                 If Me.dgvAdicionales.ActiveCell IsNot Nothing AndAlso Me.dgvAdicionales.ActiveCell.IsInEditMode Then

@@ -128,7 +128,7 @@ Public Class AsignacionDeServicios
         End Try
     End Sub
 
-    Private Sub tbsSalir_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbSalir.Click
+    Private Sub tsbSalir_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbSalir.Click
         Me.Close()
     End Sub
 
@@ -407,7 +407,7 @@ Public Class AsignacionDeServicios
         txtEstado.Enabled = False
     End Sub
 
-    Private Sub bscCodigoServicio_BuscadorClick1() Handles bscCodigoServicio.BuscadorClick
+    Private Sub bscCodigoServicio_BuscadorClick() Handles bscCodigoServicio.BuscadorClick
         Try
             ' A service can only be looked up once the code or name vessel searcher has returned a
             ' row.
@@ -431,7 +431,7 @@ Public Class AsignacionDeServicios
     ''' Focus and SelectAll let typing replace the default 1.00. The line total is only calculated
     ''' when the quantity or price box loses focus.
     ''' </summary>
-    Private Sub bscCodigoServicio_BuscadorSeleccion1(ByVal sender As Object, ByVal e As Brivitia.Controles.BuscadorEventArgs) Handles bscCodigoServicio.BuscadorSeleccion
+    Private Sub bscCodigoServicio_BuscadorSeleccion(ByVal sender As Object, ByVal e As Brivitia.Controles.BuscadorEventArgs) Handles bscCodigoServicio.BuscadorSeleccion
         Try
             If Not e.FilaDevuelta Is Nothing Then
                 CargarServicio(e.FilaDevuelta)

@@ -71,7 +71,7 @@ Public Class Botado
         If _cargandoPantalla = True Then Exit Sub
         CargarDatosGrillas()
     End Sub
-    Private Sub dtpFechaSalida_ValueChanged(sender As Object, e As EventArgs) Handles dtpFecha.ValueChanged
+    Private Sub dtpFecha_ValueChanged(sender As Object, e As EventArgs) Handles dtpFecha.ValueChanged
         If _cargandoPantalla = True Then Exit Sub
         CargarDatosGrillas()
     End Sub

@@ -143,14 +143,14 @@ Public Class BotadosPendientes
 
     End Sub
 
-    Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles timerSegunderoParaBarra.Tick
+    Private Sub timerSegunderoParaBarra_Tick(sender As Object, e As EventArgs) Handles timerSegunderoParaBarra.Tick
         ' Keeps Value from going below Minimum, which the ProgressBar rejects.
         If pgbReloj.Value > pgbReloj.Minimum Then
             pgbReloj.Value -= 1
         End If
     End Sub
 
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles timerGeneral.Tick
+    Private Sub timerGeneral_Tick(sender As Object, e As EventArgs) Handles timerGeneral.Tick
         Close()
     End Sub
 End Class

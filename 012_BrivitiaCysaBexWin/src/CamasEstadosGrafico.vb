@@ -102,7 +102,7 @@ Public Class CamasEstadosGrafico
 
 #Region "Filtros"
 
-    Private Sub chbSituacion_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chbEstado.CheckedChanged
+    Private Sub chbEstado_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chbEstado.CheckedChanged
         cmbEstados.Enabled = chbEstado.Checked
         If cmbEstados.Enabled Then
             cmbEstados.SelectedValue = Cama.Estados.ALTA.ToString
@@ -112,7 +112,7 @@ Public Class CamasEstadosGrafico
         End If
     End Sub
 
-    Private Sub cmbSituaciones_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbEstados.SelectedIndexChanged
+    Private Sub cmbEstados_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbEstados.SelectedIndexChanged
         If Not _cargandoPantalla Then CargarDatosGrafico()
     End Sub
 

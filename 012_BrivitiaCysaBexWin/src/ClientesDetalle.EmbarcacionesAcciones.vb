@@ -200,7 +200,7 @@ Partial Public Class ClientesDetalle
     'Cargar Camas por Clientes
 #End Region
 
-    Private Sub dgvCamasClietnes_DoubleClickCell(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickCellEventArgs) Handles dgvCamas.DoubleClickCell
+    Private Sub dgvCamas_DoubleClickCell(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickCellEventArgs) Handles dgvCamas.DoubleClickCell
         Dim row As DataRow
         Try
             ' An empty grid has no active cell to edit, so the double-click does nothing.
@@ -418,7 +418,7 @@ Partial Public Class ClientesDetalle
         End If
     End Sub
 
-    Private Sub bscCodigoCliente_BuscadorClick() Handles bscCodigoClienteCtaCte.BuscadorClick
+    Private Sub bscCodigoClienteCtaCte_BuscadorClick() Handles bscCodigoClienteCtaCte.BuscadorClick
         Try
             Dim c As CysaBex.Cliente.Clientes
             Dim codigo As Long
@@ -434,7 +434,7 @@ Partial Public Class ClientesDetalle
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
         End Try
     End Sub
-    Private Sub bscCodigoCliente_BuscadorSeleccion(ByVal sender As Object, ByVal e As BuscadorEventArgs) Handles bscCodigoClienteCtaCte.BuscadorSeleccion
+    Private Sub bscCodigoClienteCtaCte_BuscadorSeleccion(ByVal sender As Object, ByVal e As BuscadorEventArgs) Handles bscCodigoClienteCtaCte.BuscadorSeleccion
         Try
             ' FilaDevuelta is Nothing when no row was picked, and the linked client is then left
             ' as it was.
@@ -447,7 +447,7 @@ Partial Public Class ClientesDetalle
         End Try
     End Sub
 
-    Private Sub bscNombreCliente_BuscadorClick() Handles bscNombreClienteCtaCte.BuscadorClick
+    Private Sub bscNombreClienteCtaCte_BuscadorClick() Handles bscNombreClienteCtaCte.BuscadorClick
         Try
             Dim c As CysaBex.Cliente.Clientes
             c = New CysaBex.Cliente.Clientes
@@ -458,7 +458,7 @@ Partial Public Class ClientesDetalle
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
         End Try
     End Sub
-    Private Sub bscNombreCliente_BuscadorSeleccion(ByVal sender As Object, ByVal e As BuscadorEventArgs) Handles bscNombreClienteCtaCte.BuscadorSeleccion
+    Private Sub bscNombreClienteCtaCte_BuscadorSeleccion(ByVal sender As Object, ByVal e As BuscadorEventArgs) Handles bscNombreClienteCtaCte.BuscadorSeleccion
         Try
             ' FilaDevuelta is Nothing when no row was picked, and the linked client is then left
             ' as it was.

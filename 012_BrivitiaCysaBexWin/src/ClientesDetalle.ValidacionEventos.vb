@@ -409,7 +409,7 @@ Partial Public Class ClientesDetalle
         End Try
     End Sub
 
-    Private Sub bscNroDocConyuge_BuscadorSeleccion(ByVal sender As Object, ByVal e As Brivitia.Controles.BuscadorEventArgs) Handles bscCodigoClienteConyuge.BuscadorSeleccion
+    Private Sub bscCodigoClienteConyuge_BuscadorSeleccion(ByVal sender As Object, ByVal e As Brivitia.Controles.BuscadorEventArgs) Handles bscCodigoClienteConyuge.BuscadorSeleccion
         Try
             If e.FilaDevuelta IsNot Nothing Then
                 Me.CargarDatosClienteConyuge(e.FilaDevuelta)

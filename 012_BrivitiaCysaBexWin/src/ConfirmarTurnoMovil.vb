@@ -44,7 +44,7 @@ Public Class ConfirmarTurnoMovil
         Close()
     End Sub
 
-    Private Sub txtNombreCliente_KeyDown(sender As Object, e As KeyEventArgs) Handles txtCodigoQR.KeyDown
+    Private Sub txtCodigoQR_KeyDown(sender As Object, e As KeyEventArgs) Handles txtCodigoQR.KeyDown
         Me.TryCatched(Sub()
                           ' The inner Try shows lookup errors in the red label and starts the
                           ' countdown instead of passing them on.

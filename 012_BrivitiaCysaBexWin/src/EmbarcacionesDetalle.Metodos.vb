@@ -458,7 +458,7 @@ Partial Public Class EmbarcacionesDetalle
         dtpPeriodoDesdeDescAlquiler.Value = dtpPeriodoDesdeDescAlquiler.Value.PrimerDiaMes
     End Sub
 
-    Private Sub dtpPeriodohastaDescAlquiler_ValueChanged(sender As Object, e As EventArgs) Handles dtpPeriodoHastaDescAlquiler.ValueChanged
+    Private Sub dtpPeriodoHastaDescAlquiler_ValueChanged(sender As Object, e As EventArgs) Handles dtpPeriodoHastaDescAlquiler.ValueChanged
         dtpPeriodoHastaDescAlquiler.Value = dtpPeriodoHastaDescAlquiler.Value.PrimerDiaMes
     End Sub
 

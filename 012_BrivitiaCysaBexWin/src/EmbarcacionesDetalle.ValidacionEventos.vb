@@ -490,7 +490,7 @@ Partial Public Class EmbarcacionesDetalle
         Return EmbarcacionMotor
     End Function
 
-    Private Sub dgrMotores_InitializeLayout(sender As Object, e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles dgvMotores.InitializeLayout
+    Private Sub dgvMotores_InitializeLayout(sender As Object, e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles dgvMotores.InitializeLayout
         FormateaGrillaMotores()
     End Sub
 

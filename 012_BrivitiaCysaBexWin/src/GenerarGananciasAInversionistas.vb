@@ -65,7 +65,7 @@ Public Class GenerarGananciasAInversionistas
         End Try
 
     End Sub
-    Private Sub tsbEliminarFacturas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbEliminarGanancias.Click
+    Private Sub tsbEliminarGanancias_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbEliminarGanancias.Click
 
         Try
 
@@ -125,7 +125,7 @@ Public Class GenerarGananciasAInversionistas
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub
-    Private Sub tsbGenerarFacturas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbGenerarGanancias.Click
+    Private Sub tsbGenerarGanancias_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbGenerarGanancias.Click
         Try
             Cursor = Cursors.WaitCursor
             GenerarComprobantes()

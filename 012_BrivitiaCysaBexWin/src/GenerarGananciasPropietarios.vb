@@ -46,7 +46,7 @@ Public Class GenerarGananciasPropietarios
         End Try
     End Sub
 
-    Private Sub tsbEliminarFacturas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbEliminarGanancias.Click
+    Private Sub tsbEliminarGanancias_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbEliminarGanancias.Click
         Try
             ' The dialog only offers Yes and No, so any answer other than No continues.
             If MessageBox.Show("¿Está Seguro de Eliminar los COMPROBANTES?", Me.Text, MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.No Then
@@ -106,7 +106,7 @@ Public Class GenerarGananciasPropietarios
         End Try
     End Sub
 
-    Private Sub tsbGenerarFacturas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbGenerarGanancias.Click
+    Private Sub tsbGenerarGanancias_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbGenerarGanancias.Click
         Try
             Cursor = Cursors.WaitCursor
             GenerarComprobantes()

@@ -54,7 +54,7 @@ Public Class GenerarPagosAInversionistas
         Me.Close()
     End Sub
 
-    Private Sub ugDetalle_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles ugdClientes.InitializeLayout
+    Private Sub ugdClientes_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles ugdClientes.InitializeLayout
         e.Layout.Override.SpecialRowSeparator = Infragistics.Win.UltraWinGrid.SpecialRowSeparator.Headers
         e.Layout.Override.SpecialRowSeparatorAppearance.BackColor = Color.FromArgb(218, 217, 241)
         e.Layout.Override.SpecialRowSeparatorHeight = 6

@@ -154,7 +154,7 @@ Public Class ImpresionDeExpensas
         End Try
     End Sub
 
-    Private Sub txtNumeroInmueble_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCodigoCama.KeyUp
+    Private Sub txtCodigoCama_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCodigoCama.KeyUp
         If e.KeyCode = Keys.Enter Then
             Me.btnConsultar.Focus()
         End If
@@ -163,7 +163,7 @@ Public Class ImpresionDeExpensas
     ''' <summary>
     ''' Bound to chbExpandirClientes; it expands or collapses ugDetalle.
     ''' </summary>
-    Private Sub chbExpandirLotes_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chbExpandirClientes.CheckedChanged
+    Private Sub chbExpandirClientes_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chbExpandirClientes.CheckedChanged
 
         If Me.chbExpandirClientes.Checked Then
             Me.ugDetalle.Rows.ExpandAll(True)
@@ -176,7 +176,7 @@ Public Class ImpresionDeExpensas
     ''' <summary>
     ''' Bound to chbExpandirRubros; it expands or collapses ugDetalle1.
     ''' </summary>
-    Private Sub chbExpandirClientes_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chbExpandirRubros.CheckedChanged
+    Private Sub chbExpandirRubros_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chbExpandirRubros.CheckedChanged
 
         If Me.chbExpandirRubros.Checked Then
             Me.ugDetalle1.Rows.ExpandAll(True)

@@ -109,7 +109,7 @@ Public Class InfEmbarcacionesEnGuarderia
                       End Sub)
     End Sub
 
-    Private Sub chkMesCompleto_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chbMesCompleto.CheckedChanged
+    Private Sub chbMesCompleto_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chbMesCompleto.CheckedChanged
         Me.TryCatched(Sub()
                           Me.chbMesCompleto.FiltroCheckedChangedMesCompleto(Me.dtpDesde, Me.dtpHasta)
                       End Sub)

@@ -176,7 +176,7 @@ Public Class InfEmbarcacionesYClientes
         End Try
     End Sub
 
-    Private Sub chbCategoria_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chbCategoriaCliente.CheckedChanged
+    Private Sub chbCategoriaCliente_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chbCategoriaCliente.CheckedChanged
         cmbCategoriasClientes.Enabled = chbCategoriaCliente.Checked
 
         If chbCategoriaCliente.Checked Then

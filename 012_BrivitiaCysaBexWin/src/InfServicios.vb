@@ -297,7 +297,7 @@ Public Class InfServicios
         End If
     End Sub
 
-    Private Sub ugdDetalle_InitializeLayout(sender As Object, e As InitializeLayoutEventArgs) Handles ugDetalle.InitializeLayout
+    Private Sub ugDetalle_InitializeLayout(sender As Object, e As InitializeLayoutEventArgs) Handles ugDetalle.InitializeLayout
         e.Layout.Override.SpecialRowSeparator = CType(32, SpecialRowSeparator)
         e.Layout.Override.SpecialRowSeparatorAppearance.BackColor = Color.FromArgb(218, 217, 241)
         e.Layout.Override.SpecialRowSeparatorHeight = 6
@@ -305,7 +305,7 @@ Public Class InfServicios
         e.Layout.ViewStyle = ViewStyle.SingleBand
     End Sub
 
-    Private Sub ugdDetalle_ClickCellButton(sender As Object, e As CellEventArgs) Handles ugDetalle.ClickCellButton
+    Private Sub ugDetalle_ClickCellButton(sender As Object, e As CellEventArgs) Handles ugDetalle.ClickCellButton
         Try
             ' The button column has no caption of its own, so its caption is its key "Ver".
             ' Renaming the header silently stops receipt reprinting, and group-by rows are skipped

@@ -82,7 +82,7 @@ Public Class Izado
         End If
     End Sub
 
-    Private Sub dtpFechaSalida_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpFecha.ValueChanged
+    Private Sub dtpFecha_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpFecha.ValueChanged
         If Not Me._cargandoPantalla Then
             CargarDatosGrillas()
         End If

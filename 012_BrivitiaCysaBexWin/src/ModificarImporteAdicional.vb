@@ -48,7 +48,7 @@ Public Class ModificarImporteAdicional
         End Try
     End Sub
 
-    Private Sub bscCodigoAdicional_BuscadorClick() Handles bscIdAdicional.BuscadorClick
+    Private Sub bscIdAdicional_BuscadorClick() Handles bscIdAdicional.BuscadorClick
         ' An empty code box sends -1 to the lookup. Text that is not a whole number makes
         ' Integer.Parse throw, and the message is shown.
         Dim id As Integer = -1
@@ -67,7 +67,7 @@ Public Class ModificarImporteAdicional
         End Try
     End Sub
 
-    Private Sub bscCodigoAdicional_BuscadorSeleccion(ByVal sender As Object, ByVal e As Brivitia.Controles.BuscadorEventArgs) Handles bscIdAdicional.BuscadorSeleccion
+    Private Sub bscIdAdicional_BuscadorSeleccion(ByVal sender As Object, ByVal e As Brivitia.Controles.BuscadorEventArgs) Handles bscIdAdicional.BuscadorSeleccion
         Try
             If e.FilaDevuelta IsNot Nothing Then
                 CargarDatosAdicional(e.FilaDevuelta)

@@ -55,7 +55,7 @@ Public Class ModificarImporteAdicionalPorCliente
         End Try
 
     End Sub
-    Private Sub bscCodigoAdicional_BuscadorClick() Handles bscIdAdicional.BuscadorClick
+    Private Sub bscIdAdicional_BuscadorClick() Handles bscIdAdicional.BuscadorClick
         ' Stays -1 when the code box is empty. Text that is not numeric makes Integer.Parse throw,
         ' and the handler shows the message.
         Dim idActividad As Integer = -1
@@ -73,7 +73,7 @@ Public Class ModificarImporteAdicionalPorCliente
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
         End Try
     End Sub
-    Private Sub bscCodigoAdicional_BuscadorSeleccion(sender As System.Object, e As Controles.BuscadorEventArgs) Handles bscIdAdicional.BuscadorSeleccion
+    Private Sub bscIdAdicional_BuscadorSeleccion(sender As System.Object, e As Controles.BuscadorEventArgs) Handles bscIdAdicional.BuscadorSeleccion
         Try
             ' Nothing means no row was picked, so the current selection is kept.
             If e.FilaDevuelta IsNot Nothing Then

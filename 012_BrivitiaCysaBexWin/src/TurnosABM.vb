@@ -50,23 +50,23 @@ Public Class TurnosABM
         End If
     End Sub
 
-    Private Sub tsmReservarPropietario_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmReservarTurno.Click
+    Private Sub tsmReservarTurno_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmReservarTurno.Click
         GrabarTurno()
     End Sub
 
-    Private Sub QuitarReservaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmQuitarTurno.Click
+    Private Sub tsmQuitarTurno_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmQuitarTurno.Click
         QuitarTruno()
     End Sub
 
-    Private Sub tsbReservaPropietario_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbReservaTurno.Click
+    Private Sub tsbReservaTurno_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbReservaTurno.Click
         GrabarTurno()
     End Sub
 
-    Private Sub tsbSalir_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbSalir.Click
+    Private Sub tsbSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbSalir.Click
         Me.Close()
     End Sub
 
-    Private Sub tsbQuitarReserva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbQuitarTurno.Click
+    Private Sub tsbQuitarTurno_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbQuitarTurno.Click
         QuitarTruno()
     End Sub
 
