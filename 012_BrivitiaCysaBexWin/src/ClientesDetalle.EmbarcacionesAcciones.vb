@@ -91,7 +91,7 @@ Partial Public Class ClientesDetalle
             Dim rowAux As DataRow ' esta variable es solo para recuperar el estado del row
             Dim CliEmb As EmbarcacionCliente
             Dim cat As CysaBex.Entidades.Categoria
-            Dim emp2 As New EmbarcacionCliente
+            Dim embClienteAnterior As New EmbarcacionCliente
             Dim EmbClienteDLG As New EmbarcacionCliente
             cat = New CysaBex.Reglas.Categorias().GetUno(CInt(cmbCategorias.SelectedValue.ToString))
 
@@ -112,10 +112,10 @@ Partial Public Class ClientesDetalle
                 .Observacion = rowAux.Field(Of String)(EmbarcacionCliente.Columnas.Observacion.ToString())
             End With
 
-            ' emp2 is a separate object from EmbClienteDLG, which is handed to the dialog. It
+            ' embClienteAnterior is a separate object from EmbClienteDLG, which is handed to the dialog. It
             ' holds the row's values as they were, so they can be restored if the edit is
             ' rejected.
-            With emp2
+            With embClienteAnterior
                 .IdCliente = EmbClienteDLG.IdCliente
                 .IdEmbarcacion = EmbClienteDLG.IdEmbarcacion
                 .Embarcacion.CodigoEmbarcacion = rowAux.Field(Of Long)(Entidades.Embarcacion.Columnas.CodigoEmbarcacion.ToString)
@@ -134,9 +134,9 @@ Partial Public Class ClientesDetalle
             Using Emp As New EmbarcacionDLG(cat)
                 Emp.EmbarcacionCliente = EmbClienteDLG
                 Emp.StateForm = StateForm.Actualizar
-                Dim x As Windows.Forms.DialogResult = Emp.ShowDialog()
+                Dim resultado As Windows.Forms.DialogResult = Emp.ShowDialog()
 
-                If x = Windows.Forms.DialogResult.OK Then
+                If resultado = Windows.Forms.DialogResult.OK Then
                     ' The edited row is deleted before the duplicate scan so that its own
                     ' IdEmbarcacion is not counted against it. An unchanged boat passes the scan
                     ' and is added back below with the dialog's values.
@@ -147,25 +147,25 @@ Partial Public Class ClientesDetalle
                         If Long.Parse(r.Cells("idEmbarcacion").Value.ToString) = Emp.EmbarcacionCliente.IdEmbarcacion Then
                             MessageBox.Show("La Embarcacion ya está Asociada.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                             ' The chosen boat is already linked on another row, so the deleted row
-                            ' is put back from emp2, the copy taken before the dialog opened, and
+                            ' is put back from embClienteAnterior, the copy taken before the dialog opened, and
                             ' nothing from the dialog is kept. Return leaves before
                             ' CalcularCamasAsignadas.
                             row = CType(dgvEmbarcaciones.DataSource, DataTable).NewRow()
 
                             'si hay q volver a la fila borrada
-                            row("IdEmbarcacion") = emp2.IdEmbarcacion
-                            row("idCliente") = emp2.IdCliente
-                            row("CodigoEmbarcacion") = emp2.Embarcacion.CodigoEmbarcacion
-                            row("NombreEmbarcacion") = emp2.Embarcacion.NombreEmbarcacion
-                            row("Matricula") = emp2.Embarcacion.Matricula
-                            row("UtilizaCamaDeCortesia") = emp2.Embarcacion.UtilizaCamaDeCortesia
-                            row("Tipo") = emp2.Tipo
-                            row("NombreTipo") = Entidades.General.getTipoResponsabilidad(emp2.Tipo)
-                            row("ResponsableCargos") = emp2.ResponsableCargos
-                            row("Activo") = emp2.Activo
-                            row("Observacion") = emp2.Observacion
-                            row("Estado") = emp2.Embarcacion.Estado
-                            row("Situacion") = emp2.Embarcacion.Situacion
+                            row("IdEmbarcacion") = embClienteAnterior.IdEmbarcacion
+                            row("idCliente") = embClienteAnterior.IdCliente
+                            row("CodigoEmbarcacion") = embClienteAnterior.Embarcacion.CodigoEmbarcacion
+                            row("NombreEmbarcacion") = embClienteAnterior.Embarcacion.NombreEmbarcacion
+                            row("Matricula") = embClienteAnterior.Embarcacion.Matricula
+                            row("UtilizaCamaDeCortesia") = embClienteAnterior.Embarcacion.UtilizaCamaDeCortesia
+                            row("Tipo") = embClienteAnterior.Tipo
+                            row("NombreTipo") = Entidades.General.getTipoResponsabilidad(embClienteAnterior.Tipo)
+                            row("ResponsableCargos") = embClienteAnterior.ResponsableCargos
+                            row("Activo") = embClienteAnterior.Activo
+                            row("Observacion") = embClienteAnterior.Observacion
+                            row("Estado") = embClienteAnterior.Embarcacion.Estado
+                            row("Situacion") = embClienteAnterior.Embarcacion.Situacion
                             CType(dgvEmbarcaciones.DataSource, DataTable).Rows.Add(row)
 
                             Return
@@ -311,7 +311,7 @@ Partial Public Class ClientesDetalle
             Dim AccionDLG As New AccionesDLG
             Dim row As DataRow
             Dim AccionClienteGrilla As New AccionCliente
-            Dim AccionCliente2 As New AccionCliente
+            Dim accionClienteAnterior As New AccionCliente
             Dim _accion As UltraGridRow
             _accion = dgvAcciones.ActiveCell.Row
             With AccionClienteGrilla
@@ -325,9 +325,9 @@ Partial Public Class ClientesDetalle
                 .NombreCategoriaAccion = _accion.Cells(CategoriaAccion.Columnas.NombreCategoriaAccion.ToString()).Value.ToString
             End With
 
-            ' AccionCliente2 is kept apart from AccionClienteGrilla, which the dialog receives, so
+            ' accionClienteAnterior is kept apart from AccionClienteGrilla, which the dialog receives, so
             ' the original values survive whatever the dialog does to that object.
-            With AccionCliente2
+            With accionClienteAnterior
                 .IdCliente = AccionClienteGrilla.IdCliente
                 .IdAccion = AccionClienteGrilla.IdAccion
                 .Accion.CodigoAccion = AccionClienteGrilla.Accion.CodigoAccion
@@ -348,16 +348,16 @@ Partial Public Class ClientesDetalle
 
                         MessageBox.Show("La Accion ya está Asociada.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                         ' The share is already linked on another row, so the original row is
-                        ' restored from AccionCliente2, which was filled before the dialog opened.
+                        ' restored from accionClienteAnterior, which was filled before the dialog opened.
                         ' Return skips CalcularAccionesAdquiridas.
                         row = CType(dgvAcciones.DataSource, DataTable).NewRow
-                        row("IdAccion") = AccionCliente2.IdAccion
-                        row("idCliente") = AccionCliente2.IdCliente
-                        row("CodigoAccion") = AccionCliente2.Accion.CodigoAccion
-                        row("SeUtilizaEnCargos") = AccionCliente2.Accion.SeUtilizaEnCargos
-                        row("Tipo") = AccionCliente2.Tipo
-                        row("NombreTipo") = AccionCliente.getTipoResponsabilidad(AccionCliente2.Tipo)
-                        row(CategoriaAccion.Columnas.NombreCategoriaAccion.ToString()) = AccionCliente2.NombreCategoriaAccion
+                        row("IdAccion") = accionClienteAnterior.IdAccion
+                        row("idCliente") = accionClienteAnterior.IdCliente
+                        row("CodigoAccion") = accionClienteAnterior.Accion.CodigoAccion
+                        row("SeUtilizaEnCargos") = accionClienteAnterior.Accion.SeUtilizaEnCargos
+                        row("Tipo") = accionClienteAnterior.Tipo
+                        row("NombreTipo") = AccionCliente.getTipoResponsabilidad(accionClienteAnterior.Tipo)
+                        row(CategoriaAccion.Columnas.NombreCategoriaAccion.ToString()) = accionClienteAnterior.NombreCategoriaAccion
                         CType(dgvAcciones.DataSource, DataTable).Rows.Add(row)
                         Return
                     End If

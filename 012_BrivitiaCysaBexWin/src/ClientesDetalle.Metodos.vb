@@ -97,27 +97,27 @@ Partial Public Class ClientesDetalle
     ''' after a second dash are ignored, and any other argument returns "".
     ''' </summary>
     Private Function getFromTxt(ByVal s As String) As String
-        Dim Carnet() As String
-        Dim Carnet1 As String = ""
+        Dim partes() As String
+        Dim parte As String = ""
 
-        Carnet = txtNumeroCarnet.Text.Split("-"c)
+        partes = txtNumeroCarnet.Text.Split("-"c)
         If s = "tipo" Then
-            If Carnet.Length > 1 Then
-                Carnet1 = Carnet(0)
+            If partes.Length > 1 Then
+                parte = partes(0)
             Else
-                Carnet1 = ""
+                parte = ""
             End If
         Else
             If s = "nro" Then
-                If Carnet.Length > 1 Then
-                    Carnet1 = Carnet(1)
+                If partes.Length > 1 Then
+                    parte = partes(1)
                 Else
-                    Carnet1 = Carnet(0)
+                    parte = partes(0)
                 End If
 
             End If
         End If
-        Return Carnet1
+        Return parte
     End Function
 
     ''' <summary>
