@@ -162,9 +162,9 @@ Partial Public Class GeneracionLiquidacionPorCama
             ugDetalleCamas.DataSource = _conceptos.Tables("CargosClientesCamas")
         Else
             Dim peridoUltimaLiq As Integer
-            Dim tipoLiq2 As Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion? = Nothing
-            If Publicos.LiquidaAlquilerExpensasSeparado = True Then tipoLiq2 = Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion.Alquiler
-            peridoUltimaLiq = (New Liquidaciones).GetUltimoPeriodoLiquidacion(tipoLiq2)
+            Dim tipoLiq As Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion? = Nothing
+            If Publicos.LiquidaAlquilerExpensasSeparado = True Then tipoLiq = Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion.Alquiler
+            peridoUltimaLiq = (New Liquidaciones).GetUltimoPeriodoLiquidacion(tipoLiq)
             ' A period of 1 or less is treated as no settlement ever made, which leaves nothing to
             ' show or delete.
             If peridoUltimaLiq <= 1 Then
