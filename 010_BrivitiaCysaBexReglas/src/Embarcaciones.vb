@@ -367,7 +367,7 @@ Partial Public Class Embarcaciones
         Dim r3 As New Brivitia.Reglas.Auditorias(da)
         Dim rEC As New SqlServer.EmbarcacionesClientes(da)
         Dim rC As New SqlServer.Clientes(da)
-        Dim r15 As New Clientes(da)
+        Dim rCli As New Clientes(da)
 
         ' This is read before the delete, so clients removed from the boat also get their
         ' share balance normalized below.
@@ -408,11 +408,11 @@ Partial Public Class Embarcaciones
         rC.ActualizarTodosConEmbarcacion()
         ' A client in both the old and the new list is normalized twice, once in each loop.
         For Each dr As DataRow In cEC.Rows
-            r15.NormalizaSaldoAcciones(Long.Parse(dr("IdCliente").ToString()), True)
+            rCli.NormalizaSaldoAcciones(Long.Parse(dr("IdCliente").ToString()), True)
         Next
         'Mantener La tabla actualizada para el cliente vinculado
         For Each Cli In en.Clientes
-            r15.NormalizaSaldoAcciones(Cli.IdCliente, True)
+            rCli.NormalizaSaldoAcciones(Cli.IdCliente, True)
         Next
     End Sub
 
@@ -423,7 +423,7 @@ Partial Public Class Embarcaciones
     Private Sub BorrarEmbarcacionClientes(ByVal en As Embarcacion)
         Dim rEC As New SqlServer.EmbarcacionesClientes(da)
         Dim rC As New SqlServer.Clientes(da)
-        Dim r15 As New Clientes(da)
+        Dim rCli As New Clientes(da)
 
         Dim cEC As DataTable = rEC.GetPorEmbarcacion(en.IdEmbarcacion)
         rEC.BorrarPorEmbarcacion(en)
@@ -431,7 +431,7 @@ Partial Public Class Embarcaciones
         rC.ActualizarEstadoSinEmbarcacion()
         rC.ActualizarTodosConEmbarcacion()
         For Each dr As DataRow In cEC.Rows
-            r15.NormalizaSaldoAcciones(Long.Parse(dr("IdCliente").ToString()), True)
+            rCli.NormalizaSaldoAcciones(Long.Parse(dr("IdCliente").ToString()), True)
         Next
     End Sub
 
@@ -493,9 +493,9 @@ Partial Public Class Embarcaciones
 
         r.GrabarFoto(recepcion.Embarcacion, Publicos.NombreBaseEmbarcacionesFotos)
 
-        Dim rEC2 As New SqlServer.EmbarcacionesClientes(da)
+        Dim rEC As New SqlServer.EmbarcacionesClientes(da)
         ' Each linked client's share balance is normalized after the reception.
-        For Each dr As DataRow In rEC2.GetPorEmbarcacion(recepcion.Embarcacion.IdEmbarcacion).Rows
+        For Each dr As DataRow In rEC.GetPorEmbarcacion(recepcion.Embarcacion.IdEmbarcacion).Rows
             Dim rCli As New Clientes(da)
             rCli.NormalizaSaldoAcciones(Long.Parse(dr("IdCliente").ToString()), True)
         Next
@@ -581,8 +581,8 @@ Partial Public Class Embarcaciones
             Dim objRdC As DataRow
             idClienteEmb = rEmbCte.GetResponsableDeCargos(retiro.Embarcacion.IdEmbarcacion)
 
-            Dim r15 As New SqlServer.Clientes(da)
-            RespDeCargos = r15.Clientes_G1(idClienteEmb)
+            Dim rCli As New SqlServer.Clientes(da)
+            RespDeCargos = rCli.Clientes_G1(idClienteEmb)
             ' When the responsible client is not found the counters are skipped, but the
             ' client audit below still uses that id.
             If RespDeCargos.Rows.Count > 0 Then
@@ -595,7 +595,7 @@ Partial Public Class Embarcaciones
                 Dim CamAsignadas As Integer = objRdC.ValorNumericoPorDefecto(Of Integer)("CamasAsignadas", 0) - 1
                 Dim SaldoAcciones As Integer = objRdC.ValorNumericoPorDefecto(Of Integer)("SaldoAcciones", 0) + 1
 
-                r15.Clientes_UAcciones(idClienteEmb, AcciAdquiridas, CamAsignadas, SaldoAcciones)
+                rCli.Clientes_UAcciones(idClienteEmb, AcciAdquiridas, CamAsignadas, SaldoAcciones)
             End If
 
             For Each dr As DataRow In rEmbCte.GetPorEmbarcacion(retiro.Embarcacion.IdEmbarcacion).Rows
