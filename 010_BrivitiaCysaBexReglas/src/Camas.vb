@@ -141,7 +141,7 @@ Public Class Camas
     ''' optional column. DBNull dates, amounts and periods become Nothing.
     ''' </summary>
     Public Shared Sub CargarUno(ByVal o As Cama, ByVal dr As DataRow)
-        With DirectCast(o, Cama)
+        With o
             .IdCama = Integer.Parse(dr(Cama.Columnas.IdCama.ToString).ToString())
             .CodigoCama = dr(Cama.Columnas.CodigoCama.ToString).ToString()
             .Estado = dr(Cama.Columnas.Estado.ToString).ToString()
