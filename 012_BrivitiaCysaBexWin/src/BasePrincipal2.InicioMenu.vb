@@ -64,7 +64,7 @@ Partial Public Class BasePrincipal2
             ' The flag file holds "True" or "False". Any other text makes Boolean.Parse throw,
             ' which the Catch turns into a failed startup.
             If IO.File.Exists(path) Then
-                miConfig = CBool(Boolean.Parse(My.Computer.FileSystem.ReadAllText(path)))
+                miConfig = Boolean.Parse(My.Computer.FileSystem.ReadAllText(path))
             Else
                 ' The first run writes "False" but still checks this time. Later runs skip the
                 ' check until the file is set to "True".

@@ -202,7 +202,7 @@ Partial Public Class EmbarcacionesDetalle
         Dim intMaxima As Long = New Brivitia.CysaBex.Cliente.Embarcaciones().GetCodigoMaximoAnual()
 
         ' Proposes the next code as the current annual maximum plus one, e.g. 2041 gives 2042.
-        Dim intProximaMatricula As Long = CType(intMaxima, Long) + 1
+        Dim intProximaMatricula As Long = intMaxima + 1
         Me.txtCodigoEmbarcacion.Text = intProximaMatricula.ToString
     End Sub
 
