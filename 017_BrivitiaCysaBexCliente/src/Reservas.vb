@@ -23,7 +23,7 @@ Public Class Reservas
     End Sub
 
     Public Sub ActualizarEstado(reserva As Reserva)
-        _wcf.ActualizarEstado(DirectCast(reserva, Reserva))
+        _wcf.ActualizarEstado(reserva)
     End Sub
 
     Public Sub ActualizarEstado2(reserva As Reserva, reservaEstado As ReservaEstado)
