@@ -881,8 +881,8 @@ Public Class Publicos
         Get
             ' The default is the member name "AreaComun", not its description "Área Común". Stored
             ' values must therefore use member names.
-            Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.ExpensasRegistraComprasPor,
-                                                           Publicos.ExpensasRegistraComprasPorEnum.AreaComun.ToString))
+            Return New Parametros().GetValorPD(Entidades.Parametro.Parametros.ExpensasRegistraComprasPor,
+                                                           Publicos.ExpensasRegistraComprasPorEnum.AreaComun.ToString)
         End Get
     End Property
 
@@ -973,38 +973,38 @@ Public Class Publicos
         End Enum
         Public Shared ReadOnly Property ExpensasImporteExpensas As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTEIMPORTEEXPENSAS.ToString, Entidades.Conceptos.EXPENSAS.ToString))
+                Return New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTEIMPORTEEXPENSAS.ToString, Entidades.Conceptos.EXPENSAS.ToString)
             End Get
         End Property
         Public Shared ReadOnly Property ExpensasImporteExpensasAdicionalEslora As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTEIMPORTEEXPENSASADICIONALESLORA.ToString, Entidades.Conceptos.EXPENSAS_ADICIONAL_ESLORA.ToString))
+                Return New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTEIMPORTEEXPENSASADICIONALESLORA.ToString, Entidades.Conceptos.EXPENSAS_ADICIONAL_ESLORA.ToString)
             End Get
         End Property
         Public Shared ReadOnly Property ExpensasImporteExpensasAdicionalAlturaTotal As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTEIMPORTEEXPENSASADICIONALALTURATOTAL.ToString, Entidades.Conceptos.EXPENSAS_ADICIONAL_ALTURA_TOTAL.ToString))
+                Return New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTEIMPORTEEXPENSASADICIONALALTURATOTAL.ToString, Entidades.Conceptos.EXPENSAS_ADICIONAL_ALTURA_TOTAL.ToString)
             End Get
         End Property
         Public Shared ReadOnly Property ExpensasImporteGastosAdministrativos As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTEIMPORTEGASTOSADMINISTRATIVOS.ToString, Entidades.Conceptos.GTOS_ADMIN_EXPENSAS_SECO.ToString))
+                Return New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTEIMPORTEGASTOSADMINISTRATIVOS.ToString, Entidades.Conceptos.GTOS_ADMIN_EXPENSAS_SECO.ToString)
             End Get
         End Property
         Public Shared ReadOnly Property ExpensasImporteServicios As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTEIMPORTESERVICIOS.ToString, Entidades.Conceptos.EXPENSAS_SERVICIOS.ToString))
+                Return New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTEIMPORTESERVICIOS.ToString, Entidades.Conceptos.EXPENSAS_SERVICIOS.ToString)
             End Get
         End Property
         Public Shared ReadOnly Property ExpensasFechaFactura As String
             Get
                 ' The default is the last day of the current period.
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSEXPENSASFECHAFACTURA.ToString, FechaFacturacionEnum.UltimoDiaPeriodoActual.ToString))
+                Return New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSEXPENSASFECHAFACTURA.ToString, FechaFacturacionEnum.UltimoDiaPeriodoActual.ToString)
             End Get
         End Property
         Public Shared ReadOnly Property ExpensasPeriodoFactura As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSEXPENSASPERIODOFACTURA.ToString, PeriodoFacturacionEnum.PeriodoActual.ToString))
+                Return New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSEXPENSASPERIODOFACTURA.ToString, PeriodoFacturacionEnum.PeriodoActual.ToString)
             End Get
         End Property
         Public Shared ReadOnly Property ExpensasFormaPago As Integer
@@ -1016,48 +1016,48 @@ Public Class Publicos
         Public Shared ReadOnly Property AlquileresTipoComprobantes As String
             Get
                 ' The default comprobante type is "ePRE-FACT".
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSALQUILERESTIPOCOMPROBANTE.ToString, "ePRE-FACT"))
+                Return New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSALQUILERESTIPOCOMPROBANTE.ToString, "ePRE-FACT")
             End Get
         End Property
         Public Shared ReadOnly Property LiquidoTipoComprobantes As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSLIQUIDOTIPOCOMPROBANTE.ToString, "LIQUIDO"))
+                Return New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSLIQUIDOTIPOCOMPROBANTE.ToString, "LIQUIDO")
             End Get
         End Property
         Public Shared ReadOnly Property ExpensasTipoComprobantes As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSEXPENSASTIPOCOMPROBANTE.ToString, "FACT-CYO"))
+                Return New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSEXPENSASTIPOCOMPROBANTE.ToString, "FACT-CYO")
             End Get
         End Property
         Public Shared ReadOnly Property AlquileresImporteAlquiler As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTAIMPORTEALQUILER.ToString, Entidades.Conceptos.UTI_AMARRE.ToString))
+                Return New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTAIMPORTEALQUILER.ToString, Entidades.Conceptos.UTI_AMARRE.ToString)
             End Get
         End Property
         Public Shared ReadOnly Property AlquileresImporteExpensasAdicionalEslora As String
             Get
                 ' Both rental surcharges default to the same UTI_AMARRE concept as the rental
                 ' amount itself.
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTAIMPORTEEXPENSASADICIONALESLORA.ToString, Entidades.Conceptos.UTI_AMARRE.ToString))
+                Return New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTAIMPORTEEXPENSASADICIONALESLORA.ToString, Entidades.Conceptos.UTI_AMARRE.ToString)
             End Get
         End Property
         Public Shared ReadOnly Property AlquileresImporteExpensasAdicionalAlturaTotal As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTAIMPORTEEXPENSASADICIONALALTURATOTAL.ToString, Entidades.Conceptos.UTI_AMARRE.ToString))
+                Return New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTAIMPORTEEXPENSASADICIONALALTURATOTAL.ToString, Entidades.Conceptos.UTI_AMARRE.ToString)
             End Get
         End Property
         Public Shared ReadOnly Property AlquileresFechaFactura As String
             Get
                 ' Rentals default to billing on the first day of the next period, while expensas
                 ' and liquido default to the last day of the current one.
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSALQUILERESFECHAFACTURA.ToString, FechaFacturacionEnum.PrimerDiaPeriodoSiguiente.ToString))
+                Return New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSALQUILERESFECHAFACTURA.ToString, FechaFacturacionEnum.PrimerDiaPeriodoSiguiente.ToString)
             End Get
         End Property
         Public Shared ReadOnly Property AlquileresPeriodoFactura As String
             Get
                 ' Rentals default to the next period, while expensas and liquido default to the
                 ' current one.
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSALQUILERESPERIODOFACTURA.ToString, PeriodoFacturacionEnum.PeriodoSiguiente.ToString))
+                Return New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSALQUILERESPERIODOFACTURA.ToString, PeriodoFacturacionEnum.PeriodoSiguiente.ToString)
             End Get
         End Property
         Public Shared ReadOnly Property AlquileresFormaPago() As Integer
@@ -1068,7 +1068,7 @@ Public Class Publicos
         End Property
         Public Shared ReadOnly Property InversionistasTipoComprobantes As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSINVERSIONISTASTIPOCOMPROBANTE.ToString, "ePRE-FACT-INV"))
+                Return New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSINVERSIONISTASTIPOCOMPROBANTE.ToString, "ePRE-FACT-INV")
             End Get
         End Property
         Public Shared ReadOnly Property InversionistasFormaPago() As Integer
@@ -1079,17 +1079,17 @@ Public Class Publicos
         End Property
         Public Shared ReadOnly Property LiquidoImporte As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTAIMPORTELIQUIDO.ToString, Entidades.Conceptos.LIQUIDO.ToString))
+                Return New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSCNPTAIMPORTELIQUIDO.ToString, Entidades.Conceptos.LIQUIDO.ToString)
             End Get
         End Property
         Public Shared ReadOnly Property LiquidoFechaFactura As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSLIQUIDOFECHAFACTURA.ToString, FechaFacturacionEnum.UltimoDiaPeriodoActual.ToString))
+                Return New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSLIQUIDOFECHAFACTURA.ToString, FechaFacturacionEnum.UltimoDiaPeriodoActual.ToString)
             End Get
         End Property
         Public Shared ReadOnly Property LiquidoPeriodoFactura As String
             Get
-                Return CStr(New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSLIQUIDOPERIODOFACTURA.ToString, PeriodoFacturacionEnum.PeriodoActual.ToString))
+                Return New Parametros().GetValorPD(Entidades.Parametro.Parametros.CARGOSLIQUIDOPERIODOFACTURA.ToString, PeriodoFacturacionEnum.PeriodoActual.ToString)
             End Get
         End Property
         Public Shared ReadOnly Property GeneraItemGastosAdministrativosCero() As Boolean
