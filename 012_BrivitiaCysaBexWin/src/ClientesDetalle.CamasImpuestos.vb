@@ -265,7 +265,7 @@ Partial Public Class ClientesDetalle
 
         ' The next code restarts per join year: if the highest code for the year in dtpFechaAlta
         ' is 57, the field shows 58.
-        codigo = clientes.GetCodigoMaximoAnual(CDate(dtpFechaAlta.Value).Year) + 1
+        codigo = clientes.GetCodigoMaximoAnual(dtpFechaAlta.Value.Year) + 1
 
         txtCodigoCliente.Text = codigo.ToString()
 

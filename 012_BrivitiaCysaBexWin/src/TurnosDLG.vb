@@ -147,7 +147,7 @@ Public Class TurnosDLG
 
             ' This literal must match the item inserted in OnLoad. Any other text takes the Salida
             ' branch.
-            If CStr(cmbTiposDeTurnos.Text) = "Recepción" Then
+            If cmbTiposDeTurnos.Text = "Recepción" Then
                 ' Reception is allowed only when Estado is OutputCliente or OutputSinaladd. The
                 ' cell's text is compared with the enum names, so the data source must return
                 ' those names.
