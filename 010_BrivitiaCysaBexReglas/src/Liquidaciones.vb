@@ -655,11 +655,11 @@ Public Class Liquidaciones
                 Dim sqlPagos As New SqlServer.LiquidacionesPagosPorAcciones(da)
                 sqlPagos.LiquidacionesPagosPorAcciones_D(periodo, -1)
                 For Each r As DataRow In dtPagoPorAccion.Rows
-                    Dim c = Function(col As LiquidacionPagoPorAccion.Columnas) Importe(r(col.ToString()))
-                    sqlPagos.LiquidacionesPagosPorAcciones_I(periodo, c(LiquidacionPagoPorAccion.Columnas.Pies), c(LiquidacionPagoPorAccion.Columnas.CoeficienteDistribucionExpensas),
-                                                             c(LiquidacionPagoPorAccion.Columnas.CantidadAcciones), c(LiquidacionPagoPorAccion.Columnas.ExpensasPorAccion),
-                                                             c(LiquidacionPagoPorAccion.Columnas.LiquidoPorAccion), c(LiquidacionPagoPorAccion.Columnas.NetoPorAccion),
-                                                             c(LiquidacionPagoPorAccion.Columnas.LiquidoPorAccionCalculado), c(LiquidacionPagoPorAccion.Columnas.LiquidoTotalPorPies))
+                    Dim valor = Function(col As LiquidacionPagoPorAccion.Columnas) Importe(r(col.ToString()))
+                    sqlPagos.LiquidacionesPagosPorAcciones_I(periodo, valor(LiquidacionPagoPorAccion.Columnas.Pies), valor(LiquidacionPagoPorAccion.Columnas.CoeficienteDistribucionExpensas),
+                                                             valor(LiquidacionPagoPorAccion.Columnas.CantidadAcciones), valor(LiquidacionPagoPorAccion.Columnas.ExpensasPorAccion),
+                                                             valor(LiquidacionPagoPorAccion.Columnas.LiquidoPorAccion), valor(LiquidacionPagoPorAccion.Columnas.NetoPorAccion),
+                                                             valor(LiquidacionPagoPorAccion.Columnas.LiquidoPorAccionCalculado), valor(LiquidacionPagoPorAccion.Columnas.LiquidoTotalPorPies))
                 Next
                 GrabarGanancias(periodo, dtDetalle, "ImporteTotalInversionista", metodo, idFuncion)
             End Sub)
