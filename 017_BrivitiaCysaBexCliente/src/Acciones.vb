@@ -7,11 +7,11 @@ Public Class Acciones
     Inherits BaseClienteReglas(Of CysaBex.Reglas.Acciones)
 
     Public Function GetTodasLasAccionesYClientes(Optional ByVal buscar As Brivitia.Entidades.Buscar = Nothing) As DataTable
-        Return _wcf.GetTodasLasAccionesYClientes(buscar)
+        Return _reglas.GetTodasLasAccionesYClientes(buscar)
     End Function
 
     Public Function GetUno(ByVal idAccion As Integer) As Accion
-        Return _wcf.GetUno(idAccion)
+        Return _reglas.GetUno(idAccion)
     End Function
 
 End Class

@@ -7,11 +7,11 @@ Public Class AccionesClientes
     Inherits BaseClienteReglas(Of CysaBex.Reglas.AccionesClientes)
 
     Public Function GetMaximaCantidadDeClientes() As Integer
-        Return _wcf.GetMaximaCantidadDeClientes()
+        Return _reglas.GetMaximaCantidadDeClientes()
     End Function
 
     Public Function GetMaximaCantidadDeClientes2(ByVal buscar As Brivitia.Entidades.Buscar) As Integer
-        Return _wcf.GetMaximaCantidadDeClientes2(buscar)
+        Return _reglas.GetMaximaCantidadDeClientes2(buscar)
     End Function
 
 End Class

@@ -7,11 +7,11 @@ Public Class AdicionalesLiquidacion
     Inherits BaseClienteReglas(Of CysaBex.Reglas.AdicionalesLiquidacion)
 
     Public Function GetUno(ByVal idAdicionalLiquidacion As Integer) As AdicionalLiquidacion
-        Return _wcf.GetUno(idAdicionalLiquidacion)
+        Return _reglas.GetUno(idAdicionalLiquidacion)
     End Function
 
     Public Function GetCodigoMaximo() As Integer
-        Return _wcf.GetCodigoMaximo()
+        Return _reglas.GetCodigoMaximo()
     End Function
 
 End Class

@@ -6,26 +6,26 @@
 Public Class BaseClienteReglas(Of T As {Brivitia.Reglas.Base, New})
     Inherits BaseCliente
 
-    Protected ReadOnly _wcf As New T
+    Protected ReadOnly _reglas As New T
 
     Public Overrides Sub Insertar(ByVal entidad As CysaBex.Entidades.Entidad)
-        CObj(_wcf).Insertar(entidad)
+        CObj(_reglas).Insertar(entidad)
     End Sub
 
     Public Overrides Sub Actualizar(ByVal entidad As CysaBex.Entidades.Entidad)
-        CObj(_wcf).Actualizar(entidad)
+        CObj(_reglas).Actualizar(entidad)
     End Sub
 
     Public Overrides Sub Borrar(ByVal entidad As CysaBex.Entidades.Entidad)
-        CObj(_wcf).Borrar(entidad)
+        CObj(_reglas).Borrar(entidad)
     End Sub
 
     Public Overrides Function Buscar(ByVal args As Brivitia.Entidades.Buscar) As DataTable
-        Return CObj(_wcf).Buscar(args)
+        Return CObj(_reglas).Buscar(args)
     End Function
 
     Public Overrides Function GetAll() As DataTable
-        Return CObj(_wcf).GetAll()
+        Return CObj(_reglas).GetAll()
     End Function
 
 End Class

@@ -8,30 +8,30 @@ Imports Brivitia.CysaBex.Entidades
 Public Class Categorias
     Inherits BaseCliente
 
-    Private _wcf As CysaBex.Reglas.Categorias
+    Private _reglas As CysaBex.Reglas.Categorias
 
     Public Sub New()
-        _wcf = New CysaBex.Reglas.Categorias()
+        _reglas = New CysaBex.Reglas.Categorias()
     End Sub
 
     Public Overloads Overrides Sub Insertar(entidad As Entidad)
-        _wcf.Insertar(DirectCast(entidad, Categoria))
+        _reglas.Insertar(DirectCast(entidad, Categoria))
     End Sub
 
     Public Overloads Overrides Sub Actualizar(entidad As Entidad)
-        _wcf.Actualizar(DirectCast(entidad, Categoria))
+        _reglas.Actualizar(DirectCast(entidad, Categoria))
     End Sub
 
     Public Overloads Overrides Sub Borrar(entidad As Entidad)
-        _wcf.Borrar(DirectCast(entidad, Categoria))
+        _reglas.Borrar(DirectCast(entidad, Categoria))
     End Sub
 
     Public Overloads Overrides Function Buscar(args As Brivitia.Entidades.Buscar) As DataTable
-        Return _wcf.Buscar(args)
+        Return _reglas.Buscar(args)
     End Function
 
     Public Overloads Overrides Function GetAll() As DataTable
-        Return _wcf.GetAll()
+        Return _reglas.GetAll()
     End Function
 
     ''' <summary>
@@ -39,18 +39,18 @@ Public Class Categorias
     ''' call.
     ''' </summary>
     Public Function GetTodas() As List(Of Categoria)
-        Return New List(Of Categoria)(_wcf.GetTodas)
+        Return New List(Of Categoria)(_reglas.GetTodas)
     End Function
 
     ''' <summary>
     ''' idCategoria is an Integer, while the other classes take Long ids.
     ''' </summary>
     Public Function GetUno(idCategoria As Integer) As Categoria
-        Return _wcf.GetUno(idCategoria)
+        Return _reglas.GetUno(idCategoria)
     End Function
 
     Public Function GetCodigoMaximo() As Integer
-        Return _wcf.GetCodigoMaximo()
+        Return _reglas.GetCodigoMaximo()
     End Function
 
 End Class

@@ -8,46 +8,46 @@ Imports Brivitia.CysaBex.Entidades
 Public Class Clientes
     Inherits BaseCliente
 
-    Private _wcf As CysaBex.Reglas.Clientes
+    Private _reglas As CysaBex.Reglas.Clientes
 
     Public Sub New()
-        _wcf = New CysaBex.Reglas.Clientes()
+        _reglas = New CysaBex.Reglas.Clientes()
     End Sub
 
     Public Overloads Overrides Sub Insertar(entidad As Entidad)
         ' DirectCast throws InvalidCastException for any entity that is not an
         ' Entidades.Cliente. Nothing passes through.
-        _wcf.Insertar(DirectCast(entidad, Entidades.Cliente))
+        _reglas.Insertar(DirectCast(entidad, Entidades.Cliente))
     End Sub
 
     Public Overloads Overrides Sub Actualizar(entidad As Entidad)
-        _wcf.Actualizar(DirectCast(entidad, Entidades.Cliente))
+        _reglas.Actualizar(DirectCast(entidad, Entidades.Cliente))
     End Sub
 
     Public Overloads Overrides Sub Borrar(entidad As Entidad)
-        _wcf.Borrar(DirectCast(entidad, Entidades.Cliente))
+        _reglas.Borrar(DirectCast(entidad, Entidades.Cliente))
     End Sub
 
     Public Overloads Overrides Function Buscar(args As Brivitia.Entidades.Buscar) As DataTable
-        Return _wcf.Buscar(args)
+        Return _reglas.Buscar(args)
     End Function
 
     Public Overloads Overrides Function GetAll() As DataTable
-        Return _wcf.GetAll()
+        Return _reglas.GetAll()
     End Function
 
     Public Function GetTodos() As List(Of Entidades.Cliente)
         ' Returns a new list each call. A Nothing result makes the List constructor throw
         ' ArgumentNullException.
-        Return New List(Of Entidades.Cliente)(_wcf.GetTodos)
+        Return New List(Of Entidades.Cliente)(_reglas.GetTodos)
     End Function
 
     Public Function GetUno(IdCliente As Long) As Entidades.Cliente
-        Return _wcf.GetUno(IdCliente)
+        Return _reglas.GetUno(IdCliente)
     End Function
 
     Public Function GetUnoPorCodigo(CodigoCliente As Long) As Entidades.Cliente
-        Return _wcf.GetUnoPorCodigo(CodigoCliente)
+        Return _reglas.GetUnoPorCodigo(CodigoCliente)
     End Function
 
     ''' <summary>
@@ -55,15 +55,15 @@ Public Class Clientes
     ''' form. nroDocumento is a Long, so leading zeros are not kept.
     ''' </summary>
     Public Function GetFiltradoPorTipoYNroDocumento(tipoDocumento As String, nroDocumento As Long, Optional BusquedaParcial As Boolean = True) As DataTable
-        Return _wcf.GetFiltradoPorTipoYNroDocumento(tipoDocumento, nroDocumento, BusquedaParcial)
+        Return _reglas.GetFiltradoPorTipoYNroDocumento(tipoDocumento, nroDocumento, BusquedaParcial)
     End Function
 
     Public Function GetFiltradoPorCUIT(cuit As String, Optional BusquedaParcial As Boolean = True) As DataTable
-        Return _wcf.GetFiltradoPorCUIT(cuit, BusquedaParcial)
+        Return _reglas.GetFiltradoPorCUIT(cuit, BusquedaParcial)
     End Function
 
     Public Function GetCodigoMaximo(Campo As String) As Long
-        Return _wcf.GetCodigoMaximo(Campo)
+        Return _reglas.GetCodigoMaximo(Campo)
     End Function
 
     ''' <summary>
@@ -71,26 +71,26 @@ Public Class Clientes
     ''' none.
     ''' </summary>
     Public Function GetCodigoMaximoAnual(Anio As Integer) As Long
-        Return _wcf.GetCodigoMaximoAnual(Anio)
+        Return _reglas.GetCodigoMaximoAnual(Anio)
     End Function
 
     Public Function GetFiltradoPorNombre(nombre As String) As DataTable
-        Return _wcf.GetFiltradoPorNombre(nombre)
+        Return _reglas.GetFiltradoPorNombre(nombre)
     End Function
 
     Public Function GetFiltradoPorNombreEmbarcacion(nombre As String, idEmbarcacion As Long) As DataTable
-        Return _wcf.GetFiltradoPorNombreEmbarcacion(nombre, idEmbarcacion)
+        Return _reglas.GetFiltradoPorNombreEmbarcacion(nombre, idEmbarcacion)
     End Function
 
     Public Function GetFiltradoPorNombreTimonel(nombre As String) As DataTable
-        Return _wcf.GetFiltradoPorNombreTimonel(nombre)
+        Return _reglas.GetFiltradoPorNombreTimonel(nombre)
     End Function
 
     ''' <summary>
     ''' tipoLike defaults to True. The same default applies to GetFiltradoPorCodigoTimonel.
     ''' </summary>
     Public Function GetFiltradoPorCodigo(codigo As Long, Optional tipoLike As Boolean = True) As DataTable
-        Return _wcf.GetFiltradoPorCodigo(codigo, tipoLike)
+        Return _reglas.GetFiltradoPorCodigo(codigo, tipoLike)
     End Function
 
     ''' <summary>
@@ -98,31 +98,31 @@ Public Class Clientes
     ''' rules layer.
     ''' </summary>
     Public Function GetFiltradoPorCodigoEmbarcacion(codigo As Long, idEmbarcacion As Long) As DataTable
-        Return _wcf.GetFiltradoPorCodigoEmbarcacion(codigo, idEmbarcacion)
+        Return _reglas.GetFiltradoPorCodigoEmbarcacion(codigo, idEmbarcacion)
     End Function
 
     Public Function GetFiltradoPorCodigoTimonel(codigo As Long, Optional tipoLike As Boolean = True) As DataTable
-        Return _wcf.GetFiltradoPorCodigoTimonel(codigo, tipoLike)
+        Return _reglas.GetFiltradoPorCodigoTimonel(codigo, tipoLike)
     End Function
 
     Public Function GetClientesSinMandatoFirmado() As DataTable
-        Return _wcf.GetClientesSinMandatoFirmado()
+        Return _reglas.GetClientesSinMandatoFirmado()
     End Function
 
     Public Function GetClientesInversionistas(Periodo As Integer, tomaFoto As Boolean) As DataTable
-        Return _wcf.GetClientesInversionistas(Periodo, tomaFoto)
+        Return _reglas.GetClientesInversionistas(Periodo, tomaFoto)
     End Function
 
     Public Function GetTodosLosClientesYEmbarcaciones(buscar As Brivitia.Entidades.Buscar) As DataTable
-        Return _wcf.GetTodosLosClientesYEmbarcaciones(buscar)
+        Return _reglas.GetTodosLosClientesYEmbarcaciones(buscar)
     End Function
 
     Public Function GetClientesSinCamaAdquirida() As DataTable
-        Return _wcf.GetClientesSinCamaAdquirida()
+        Return _reglas.GetClientesSinCamaAdquirida()
     End Function
 
     Public Sub ActualizarEstado(IdCliente As Long, Estado As String)
-        _wcf.ActualizarEstado(IdCliente, Estado)
+        _reglas.ActualizarEstado(IdCliente, Estado)
     End Sub
 
     ''' <summary>
@@ -130,19 +130,19 @@ Public Class Clientes
     ''' case-insensitive.
     ''' </summary>
     Public Function getCamasAsignadasPorCliente(IdCliente As Long) As Integer
-        Return _wcf.getCamasAsignadasPorCliente(IdCliente)
+        Return _reglas.getCamasAsignadasPorCliente(IdCliente)
     End Function
 
     Public Function GetClientesSinAccionAdquirida() As DataTable
-        Return _wcf.GetClientesSinAccionAdquirida()
+        Return _reglas.GetClientesSinAccionAdquirida()
     End Function
 
     Public Function GetClientesConDiferenciaEnSaldoAcciones() As DataTable
-        Return _wcf.GetClientesConDiferenciaEnSaldoAcciones()
+        Return _reglas.GetClientesConDiferenciaEnSaldoAcciones()
     End Function
 
     Public Function GetClientesVencimientoCarnet() As DataTable
-        Return _wcf.GetClientesVencimientoCarnet()
+        Return _reglas.GetClientesVencimientoCarnet()
     End Function
 
 End Class

@@ -7,11 +7,11 @@ Public Class CondicionesGanancias
     Inherits BaseClienteReglas(Of CysaBex.Reglas.CondicionesGanancias)
 
     Public Function GetUno(ByVal idCondicionGanancias As Short) As CondicionGanancia
-        Return _wcf.GetUno(idCondicionGanancias)
+        Return _reglas.GetUno(idCondicionGanancias)
     End Function
 
     Public Function GetCodigoMaximo() As Integer
-        Return _wcf.GetCodigoMaximo()
+        Return _reglas.GetCodigoMaximo()
     End Function
 
 End Class

@@ -7,11 +7,11 @@ Public Class CondicionesIngresosBrutos
     Inherits BaseClienteReglas(Of CysaBex.Reglas.CondicionesIngresosBrutos)
 
     Public Function GetUno(ByVal idCondicionIngresosBrutos As Short) As CondicionIngBrutos
-        Return _wcf.GetUno(idCondicionIngresosBrutos)
+        Return _reglas.GetUno(idCondicionIngresosBrutos)
     End Function
 
     Public Function GetCodigoMaximo() As Integer
-        Return _wcf.GetCodigoMaximo()
+        Return _reglas.GetCodigoMaximo()
     End Function
 
 End Class

@@ -7,36 +7,36 @@ Imports Brivitia.CysaBex.Entidades
 Public Class Camas
 	Inherits BaseCliente
 
-	Private _wcf As CysaBex.Reglas.Camas
+	Private _reglas As CysaBex.Reglas.Camas
 
 	Public Sub New()
-		_wcf = New CysaBex.Reglas.Camas
+		_reglas = New CysaBex.Reglas.Camas
 	End Sub
 
 #Region " GENERADO "
 
 	Public Overrides Sub Insertar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Insertar(entidad)
+		_reglas.Insertar(entidad)
 	End Sub
 
 	Public Overrides Sub Actualizar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Actualizar(entidad)
+		_reglas.Actualizar(entidad)
 
 	End Sub
 
 	Public Overrides Sub Borrar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Borrar(entidad)
+		_reglas.Borrar(entidad)
 
 	End Sub
 
 	Public Overrides Function Buscar(ByVal args As Brivitia.Entidades.Buscar) As System.Data.DataTable
-		Return _wcf.Buscar(args)
+		Return _reglas.Buscar(args)
 
 	End Function
 
 	Public Overrides Function GetAll() As System.Data.DataTable
 		' Reads Camas_GA on the rules object, not a member named GetAll as the other classes do.
-		Return _wcf.Camas_GA
+		Return _reglas.Camas_GA
 	End Function
 
 	''' <summary>
@@ -44,11 +44,11 @@ Public Class Camas
 	''' throw ArgumentNullException. The same holds for every GetTodas and GetTodos below.
 	''' </summary>
 	Public Function GetTodas() As List(Of Cama)
-		Return New List(Of Cama)(_wcf.GetTodas)
+		Return New List(Of Cama)(_reglas.GetTodas)
 	End Function
 
 	Public Function GetUno(ByVal idCama As Integer) As Cama
-		Return _wcf.GetUno(idCama)
+		Return _reglas.GetUno(idCama)
 	End Function
 
 	''' <summary>
@@ -56,13 +56,13 @@ Public Class Camas
 	''' to evaluate and passes it through unchanged.
 	''' </summary>
 	Public Function GetCodigoMaximo(ByVal campo As String) As Integer
-		Return _wcf.GetCodigoMaximo(campo)
+		Return _reglas.GetCodigoMaximo(campo)
 	End Function
 
 #End Region
 
 	Public Function GetPorEstados(ByVal Situacion As String) As System.Data.DataTable
-		Return _wcf.GetPorEstados(Situacion)
+		Return _reglas.GetPorEstados(Situacion)
 
 	End Function
 
@@ -70,11 +70,11 @@ Public Class Camas
 	''' Returns only presence as a Boolean. GetPorCodigoCama returns the matching rows as a table.
 	''' </summary>
 	Public Function ExistePorCodigoCama(ByVal codigoCama As String) As Boolean
-		Return _wcf.ExistePorCodigoCama(codigoCama)
+		Return _reglas.ExistePorCodigoCama(codigoCama)
 	End Function
 
 	Public Function GetPorCodigoCama(ByVal codigoCama As String) As System.Data.DataTable
-		Return _wcf.GetPorCodigoCama(codigoCama)
+		Return _reglas.GetPorCodigoCama(codigoCama)
 	End Function
 
 End Class
@@ -82,10 +82,10 @@ End Class
 Public Class Alertas
 	Inherits BaseCliente
 
-	Private _wcf As Reglas.Alertas
+	Private _reglas As Reglas.Alertas
 
 	Public Sub New()
-		_wcf = New CysaBex.Reglas.Alertas
+		_reglas = New CysaBex.Reglas.Alertas
 	End Sub
 
 	''' <summary>
@@ -96,54 +96,54 @@ Public Class Alertas
 		' Copies the result into a new list, so callers can add or remove items without altering
 		' the sequence the rules layer returned. If that call returns Nothing, the List
 		' constructor throws ArgumentNullException.
-		Return New List(Of Brivitia.Entidades.Alerta)(_wcf.GetPorSucursal(idUsuario, idSucursal))
+		Return New List(Of Brivitia.Entidades.Alerta)(_reglas.GetPorSucursal(idUsuario, idSucursal))
 	End Function
 End Class
 
 Public Class CategoriasCamas
 	Inherits BaseCliente
 
-	Private _wcf As CysaBex.Reglas.CategoriasCamas
+	Private _reglas As CysaBex.Reglas.CategoriasCamas
 
 	Public Sub New()
-		_wcf = New CysaBex.Reglas.CategoriasCamas
+		_reglas = New CysaBex.Reglas.CategoriasCamas
 	End Sub
 
 #Region " GENERADO "
 
 	Public Overrides Sub Insertar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Insertar(entidad)
+		_reglas.Insertar(entidad)
 	End Sub
 
 	Public Overrides Sub Actualizar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Actualizar(entidad)
+		_reglas.Actualizar(entidad)
 
 	End Sub
 
 	Public Overrides Sub Borrar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Borrar(entidad)
+		_reglas.Borrar(entidad)
 
 	End Sub
 
 	Public Overrides Function Buscar(ByVal args As Brivitia.Entidades.Buscar) As System.Data.DataTable
-		Return _wcf.Buscar(args)
+		Return _reglas.Buscar(args)
 
 	End Function
 
 	Public Overrides Function GetAll() As System.Data.DataTable
-		Return _wcf.GetAll
+		Return _reglas.GetAll
 	End Function
 
 	Public Function GetTodas() As List(Of CategoriaCama)
-		Return New List(Of CategoriaCama)(_wcf.GetTodas)
+		Return New List(Of CategoriaCama)(_reglas.GetTodas)
 	End Function
 
 	Public Function GetUno(ByVal idCategoriaCama As Integer) As CategoriaCama
-		Return _wcf.GetUno(idCategoriaCama)
+		Return _reglas.GetUno(idCategoriaCama)
 	End Function
 
 	Public Function GetCodigoMaximo() As Integer
-		Return _wcf.GetCodigoMaximo
+		Return _reglas.GetCodigoMaximo
 	End Function
 
 #End Region
@@ -153,18 +153,18 @@ End Class
 Public Class Cargos
 	Inherits BaseCliente
 
-	Private _wcf As CysaBex.Reglas.Cargos
+	Private _reglas As CysaBex.Reglas.Cargos
 
 	Public Sub New()
-		_wcf = New CysaBex.Reglas.Cargos
+		_reglas = New CysaBex.Reglas.Cargos
 	End Sub
 
 	Public Function GetAll(ByVal Periodo As Integer) As System.Data.DataTable
-		Return _wcf.GetAll()
+		Return _reglas.GetAll()
 	End Function
 
 	Public Overrides Function Buscar(ByVal args As Brivitia.Entidades.Buscar) As System.Data.DataTable
-		Return _wcf.Buscar(args)
+		Return _reglas.Buscar(args)
 	End Function
 
 	''' <summary>
@@ -172,7 +172,7 @@ Public Class Cargos
 	''' which this class does not override.
 	''' </summary>
 	Public Sub Insertar(ByVal Periodo As Integer)
-		_wcf.Insertar(Periodo)
+		_reglas.Insertar(Periodo)
 	End Sub
 
 	''' <summary>
@@ -180,7 +180,7 @@ Public Class Cargos
 	''' override.
 	''' </summary>
 	Public Sub Borrar(ByVal Periodo As Integer)
-		_wcf.Borrar(Periodo)
+		_reglas.Borrar(Periodo)
 	End Sub
 
 	''' <summary>
@@ -188,7 +188,7 @@ Public Class Cargos
 	''' filters pass through positionally in this order.
 	''' </summary>
 	Public Function GetPorRangoFechas(ByVal PeriodoDesde As Integer, ByVal PeriodoHasta As Integer, ByVal NombreCategoria As String, ByVal CodigoCliente As Long, ByVal TipoLiquidacion As String) As System.Data.DataTable
-		Return _wcf.GetPorRangoFechas(PeriodoDesde, PeriodoHasta, NombreCategoria, CodigoCliente, TipoLiquidacion)
+		Return _reglas.GetPorRangoFechas(PeriodoDesde, PeriodoHasta, NombreCategoria, CodigoCliente, TipoLiquidacion)
 
 	End Function
 
@@ -210,7 +210,7 @@ Public Class Cargos
 		' The rules call is positional. It carries ten values, with idSucursal placed between
 		' TipoCargo and idTipoComprobante. Because several neighbouring parameters share Integer
 		' or Long types, a reorder of the rules signature would still compile.
-		_wcf.ActualizarComprobante(IdCargo, Periodo, IdCliente, IdEmbarcacion, TipoCargo, idSucursal, idTipoComprobante, letra, centroEmisor, numeroComprobante)
+		_reglas.ActualizarComprobante(IdCargo, Periodo, IdCliente, IdEmbarcacion, TipoCargo, idSucursal, idTipoComprobante, letra, centroEmisor, numeroComprobante)
 
 	End Sub
 
@@ -226,20 +226,20 @@ Public Class Cargos
 	Public Function GetCargosParaBanco(ByVal idCobrador As Integer, ByVal tomaFoto As Boolean) As DataTable
 		' tomaFoto reaches the rules layer unchanged. The table comes back exactly as the rules
 		' layer built it.
-		Return _wcf.GetCargosParaBanco(idCobrador, tomaFoto)
+		Return _reglas.GetCargosParaBanco(idCobrador, tomaFoto)
 	End Function
 
 	''' <summary>
 	''' The categorias array is handed on as is, with no check here for Nothing or an empty array.
 	''' </summary>
 	Public Function GetCargosParaPMC(ByVal IdSucursal As Integer, ByVal categorias As Categoria(), ByVal tomaFoto As Boolean) As DataTable
-		Return _wcf.GetCargosParaPMC(IdSucursal, categorias, tomaFoto)
+		Return _reglas.GetCargosParaPMC(IdSucursal, categorias, tomaFoto)
 	End Function
 	''' <summary>
 	''' The card is identified by a string and forwarded unchanged, together with tomaFoto.
 	''' </summary>
 	Public Function GetCargosDebitosTarjetas(ByVal tarjeta As String, ByVal tomaFoto As Boolean) As DataTable
-		Return _wcf.GetCargosDebitosTarjetas(tarjeta, tomaFoto)
+		Return _reglas.GetCargosDebitosTarjetas(tarjeta, tomaFoto)
 	End Function
 
 End Class
@@ -247,10 +247,10 @@ End Class
 Public Class Documentos
 	Inherits BaseCliente
 
-	Private _wcf As CysaBex.Reglas.Documentos
+	Private _reglas As CysaBex.Reglas.Documentos
 
 	Public Sub New()
-		_wcf = New CysaBex.Reglas.Documentos
+		_reglas = New CysaBex.Reglas.Documentos
 	End Sub
 
 	''' <summary>
@@ -258,38 +258,38 @@ Public Class Documentos
 	''' takes an entity.
 	''' </summary>
 	Public Sub GrabarDocumento(ByVal doc As String)
-		_wcf.GrabarDocumento(doc)
+		_reglas.GrabarDocumento(doc)
 	End Sub
 	''' <summary>
 	''' The document id is Long here, while GetUno below takes an Integer.
 	''' </summary>
 	Public Sub ExportarDocumento(ByVal idDocumento As Long, ByVal path As String)
-		_wcf.ExportarDocumento(idDocumento, path)
+		_reglas.ExportarDocumento(idDocumento, path)
 	End Sub
 
 	Public Function GetUno(ByVal idDocumento As Integer) As CysaBex.Entidades.Documento
-		Return _wcf.GetUno(idDocumento)
+		Return _reglas.GetUno(idDocumento)
 	End Function
 
 	Public Overrides Function GetAll() As System.Data.DataTable
-		Return _wcf.GetAll
+		Return _reglas.GetAll
 	End Function
 
 	Public Overrides Function Buscar(ByVal args As Brivitia.Entidades.Buscar) As System.Data.DataTable
-		Return _wcf.Buscar(args)
+		Return _reglas.Buscar(args)
 	End Function
 
 	Public Overrides Sub Insertar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Insertar(entidad)
+		_reglas.Insertar(entidad)
 	End Sub
 
 	Public Overrides Sub Actualizar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Actualizar(entidad)
+		_reglas.Actualizar(entidad)
 
 	End Sub
 
 	Public Overrides Sub Borrar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Borrar(entidad)
+		_reglas.Borrar(entidad)
 
 	End Sub
 
@@ -298,39 +298,39 @@ End Class
 Public Class RubrosServiciosEmbarcaciones
 	Inherits BaseCliente
 
-	Private _wcf As CysaBex.Reglas.RubrosServiciosEmbarcaciones
+	Private _reglas As CysaBex.Reglas.RubrosServiciosEmbarcaciones
 
 	Public Sub New()
-		_wcf = New CysaBex.Reglas.RubrosServiciosEmbarcaciones
+		_reglas = New CysaBex.Reglas.RubrosServiciosEmbarcaciones
 	End Sub
 
 #Region " GENERADO "
 
 	Public Overrides Sub Insertar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Insertar(entidad)
+		_reglas.Insertar(entidad)
 	End Sub
 
 	Public Overrides Sub Actualizar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Actualizar(entidad)
+		_reglas.Actualizar(entidad)
 
 	End Sub
 
 	Public Overrides Sub Borrar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Borrar(entidad)
+		_reglas.Borrar(entidad)
 
 	End Sub
 
 	Public Overrides Function Buscar(ByVal args As Brivitia.Entidades.Buscar) As System.Data.DataTable
-		Return _wcf.Buscar(args)
+		Return _reglas.Buscar(args)
 
 	End Function
 
 	Public Overrides Function GetAll() As System.Data.DataTable
-		Return _wcf.GetAll
+		Return _reglas.GetAll
 	End Function
 
 	Public Function GetUno(ByVal idRSE As Integer) As RubroServicioEmbarcacion
-		Return _wcf.GetUno(idRSE)
+		Return _reglas.GetUno(idRSE)
 	End Function
 
 	''' <summary>
@@ -338,7 +338,7 @@ Public Class RubrosServiciosEmbarcaciones
 	''' file.
 	''' </summary>
 	Public Function GetCodigoMaximo() As Long
-		Return _wcf.GetCodigoMaximo
+		Return _reglas.GetCodigoMaximo
 	End Function
 
 #End Region
@@ -348,40 +348,40 @@ End Class
 Public Class ServiciosEmbarcaciones
 	Inherits BaseCliente
 
-	Private _wcf As CysaBex.Reglas.ServiciosEmbarcaciones
+	Private _reglas As CysaBex.Reglas.ServiciosEmbarcaciones
 
 	Public Sub New()
-		_wcf = New CysaBex.Reglas.ServiciosEmbarcaciones
+		_reglas = New CysaBex.Reglas.ServiciosEmbarcaciones
 	End Sub
 
 #Region " GENERADO "
 
 	Public Overrides Sub Insertar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Insertar(entidad)
+		_reglas.Insertar(entidad)
 	End Sub
 
 	Public Overrides Sub Actualizar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Actualizar(entidad)
+		_reglas.Actualizar(entidad)
 	End Sub
 
 	Public Overrides Sub Borrar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Borrar(entidad)
+		_reglas.Borrar(entidad)
 	End Sub
 
 	Public Overrides Function Buscar(ByVal args As Brivitia.Entidades.Buscar) As System.Data.DataTable
-		Return _wcf.Buscar(args)
+		Return _reglas.Buscar(args)
 	End Function
 
 	Public Overrides Function GetAll() As System.Data.DataTable
-		Return _wcf.GetAll
+		Return _reglas.GetAll
 	End Function
 
 	Public Function GetUno(ByVal idServicio As Integer) As ServicioEmbarcacion
-		Return _wcf.GetUno(idServicio)
+		Return _reglas.GetUno(idServicio)
 	End Function
 
 	Public Function GetCodigoMaximo() As Long
-		Return _wcf.GetCodigoMaximo
+		Return _reglas.GetCodigoMaximo
 	End Function
 
 #End Region
@@ -395,11 +395,11 @@ Public Class ServiciosEmbarcaciones
 	''' The code is passed as a string, even though the parameter name reads like an id.
 	''' </summary>
 	Public Function GetPorCodigo(ByVal IdServicioEmbarcacion As String) As DataTable
-		Return _wcf.GetPorCodigo(IdServicioEmbarcacion)
+		Return _reglas.GetPorCodigo(IdServicioEmbarcacion)
 	End Function
 
 	Public Function GetPorNombre(ByVal nombre As String) As DataTable
-		Return _wcf.GetPorNombre(nombre)
+		Return _reglas.GetPorNombre(nombre)
 	End Function
 
 	''' <summary>
@@ -407,7 +407,7 @@ Public Class ServiciosEmbarcaciones
 	''' positionally.
 	''' </summary>
 	Public Function GetPorRangoFechas(ByVal Desde As Date, ByVal Hasta As Date, ByVal Periodo As Integer, ByVal CodigoEmbarcacion As Long) As DataTable
-		Return _wcf.GetPorRangoFechas(Desde, Hasta, Periodo, CodigoEmbarcacion)
+		Return _reglas.GetPorRangoFechas(Desde, Hasta, Periodo, CodigoEmbarcacion)
 	End Function
 
 #End Region
@@ -417,47 +417,47 @@ End Class
 Public Class MotivosRetiros
 	Inherits BaseCliente
 
-	Private _wcf As CysaBex.Reglas.MotivosRetiros
+	Private _reglas As CysaBex.Reglas.MotivosRetiros
 
 	Public Sub New()
-		_wcf = New CysaBex.Reglas.MotivosRetiros
+		_reglas = New CysaBex.Reglas.MotivosRetiros
 	End Sub
 
 #Region " GENERADO "
 
 	Public Overrides Sub Insertar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Insertar(entidad)
+		_reglas.Insertar(entidad)
 	End Sub
 
 	Public Overrides Sub Actualizar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Actualizar(entidad)
+		_reglas.Actualizar(entidad)
 
 	End Sub
 
 	Public Overrides Sub Borrar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Borrar(entidad)
+		_reglas.Borrar(entidad)
 
 	End Sub
 
 	Public Overrides Function Buscar(ByVal args As Brivitia.Entidades.Buscar) As System.Data.DataTable
-		Return _wcf.Buscar(args)
+		Return _reglas.Buscar(args)
 
 	End Function
 
 	Public Overrides Function GetAll() As System.Data.DataTable
-		Return _wcf.GetAll
+		Return _reglas.GetAll
 	End Function
 
 	Public Function GetTodas() As List(Of MotivoRetiro)
-		Return New List(Of MotivoRetiro)(_wcf.GetTodas)
+		Return New List(Of MotivoRetiro)(_reglas.GetTodas)
 	End Function
 
 	Public Function GetUno(ByVal idMotivoRetiro As Integer) As MotivoRetiro
-		Return _wcf.GetUno(idMotivoRetiro)
+		Return _reglas.GetUno(idMotivoRetiro)
 	End Function
 
 	Public Function GetCodigoMaximo() As Integer
-		Return _wcf.GetCodigoMaximo
+		Return _reglas.GetCodigoMaximo
 	End Function
 
 #End Region
@@ -470,37 +470,37 @@ End Class
 Public Class Recepciones
 	Inherits BaseCliente
 
-	Private _wcf As CysaBex.Reglas.Recepciones
+	Private _reglas As CysaBex.Reglas.Recepciones
 
 	Public Sub New()
-		_wcf = New CysaBex.Reglas.Recepciones
+		_reglas = New CysaBex.Reglas.Recepciones
 	End Sub
 
 	Public Overrides Sub Actualizar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Actualizar(entidad)
+		_reglas.Actualizar(entidad)
 	End Sub
 
 	Public Overrides Sub Borrar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Borrar(entidad)
+		_reglas.Borrar(entidad)
 	End Sub
 
 	Public Overrides Function Buscar(ByVal args As Brivitia.Entidades.Buscar) As System.Data.DataTable
-		Return _wcf.Buscar(args)
+		Return _reglas.Buscar(args)
 	End Function
 
 	Public Overrides Function GetAll() As System.Data.DataTable
-		Return _wcf.GetAll()
+		Return _reglas.GetAll()
 	End Function
 
 	Public Overrides Sub Insertar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Insertar(entidad)
+		_reglas.Insertar(entidad)
 	End Sub
 
 	''' <summary>
 	''' Client and boat codes are Long. Both dates and codes are passed positionally in this order.
 	''' </summary>
 	Public Function GetPorRangoFechas(ByVal Desde As Date, ByVal Hasta As Date, ByVal codigoCliente As Long, ByVal codigoEmbarcacion As Long) As DataTable
-		Return _wcf.GetPorRangoFechas(Desde, Hasta, codigoCliente, codigoEmbarcacion)
+		Return _reglas.GetPorRangoFechas(Desde, Hasta, codigoCliente, codigoEmbarcacion)
 	End Function
 
 End Class
@@ -508,30 +508,30 @@ End Class
 Public Class Retiros
 	Inherits BaseCliente
 
-	Private _wcf As CysaBex.Reglas.Retiros
+	Private _reglas As CysaBex.Reglas.Retiros
 
 	Public Sub New()
-		_wcf = New CysaBex.Reglas.Retiros
+		_reglas = New CysaBex.Reglas.Retiros
 	End Sub
 
 	Public Overrides Sub Actualizar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Actualizar(entidad)
+		_reglas.Actualizar(entidad)
 	End Sub
 
 	Public Overrides Sub Borrar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Borrar(entidad)
+		_reglas.Borrar(entidad)
 	End Sub
 
 	Public Overrides Function Buscar(ByVal args As Brivitia.Entidades.Buscar) As System.Data.DataTable
-		Return _wcf.Buscar(args)
+		Return _reglas.Buscar(args)
 	End Function
 
 	Public Overrides Function GetAll() As System.Data.DataTable
-		Return _wcf.GetAll()
+		Return _reglas.GetAll()
 	End Function
 
 	Public Overrides Sub Insertar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Insertar(entidad)
+		_reglas.Insertar(entidad)
 	End Sub
 
 	''' <summary>
@@ -539,7 +539,7 @@ Public Class Retiros
 	''' reason an Integer id.
 	''' </summary>
 	Public Function GetPorRangoFechas(ByVal Desde As Date, ByVal Hasta As Date, ByVal codigoCliente As Long, ByVal codigoEmbarcacion As Long, ByVal idTipoRetiro As String, ByVal idMotivoRetiro As Integer) As DataTable
-		Return _wcf.GetPorRangoFechas(Desde, Hasta, codigoCliente, codigoEmbarcacion, idTipoRetiro, idMotivoRetiro)
+		Return _reglas.GetPorRangoFechas(Desde, Hasta, codigoCliente, codigoEmbarcacion, idTipoRetiro, idMotivoRetiro)
 	End Function
 
 End Class
@@ -547,59 +547,59 @@ End Class
 Public Class NovedadesEstados
 	Inherits BaseCliente
 
-	Private _wcf As CysaBex.Reglas.NovedadesEstados
+	Private _reglas As CysaBex.Reglas.NovedadesEstados
 
 	Public Sub New()
-		_wcf = New CysaBex.Reglas.NovedadesEstados
+		_reglas = New CysaBex.Reglas.NovedadesEstados
 	End Sub
 
 #Region " GENERADO "
 
 	Public Overrides Sub Insertar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Insertar(entidad)
+		_reglas.Insertar(entidad)
 	End Sub
 
 	Public Overrides Sub Actualizar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Actualizar(entidad)
+		_reglas.Actualizar(entidad)
 
 	End Sub
 
 	Public Overrides Sub Borrar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Borrar(entidad)
+		_reglas.Borrar(entidad)
 
 	End Sub
 
 	Public Overrides Function Buscar(ByVal args As Brivitia.Entidades.Buscar) As System.Data.DataTable
-		Return _wcf.Buscar(args)
+		Return _reglas.Buscar(args)
 
 	End Function
 
 	Public Overrides Function GetAll() As System.Data.DataTable
-		Return _wcf.GetAll
+		Return _reglas.GetAll
 	End Function
 
 	Public Function GetTodos() As List(Of NovedadEstado)
-		Return New List(Of NovedadEstado)(_wcf.GetTodos)
+		Return New List(Of NovedadEstado)(_reglas.GetTodos)
 	End Function
 
 	''' <summary>
 	''' State ids in this class are strings, unlike the Integer ids used by most other classes here.
 	''' </summary>
 	Public Function GetUno(ByVal IdEstadoNovedad As String) As NovedadEstado
-		Return _wcf.GetUno(IdEstadoNovedad)
+		Return _reglas.GetUno(IdEstadoNovedad)
 	End Function
 
 #End Region
 
 	Public Function GetPorNombre(ByVal nombreNovedadEstado As String) As DataTable
-		Return _wcf.GetPorNombre(nombreNovedadEstado)
+		Return _reglas.GetPorNombre(nombreNovedadEstado)
 	End Function
 
 	''' <summary>
 	''' Returns a DataTable for one state id, whereas GetUno returns a NovedadEstado entity.
 	''' </summary>
 	Public Function Get1(ByVal idNovedadEstado As String) As DataTable
-		Return _wcf.Get1(idNovedadEstado)
+		Return _reglas.Get1(idNovedadEstado)
 	End Function
 
 End Class
@@ -607,46 +607,46 @@ End Class
 Public Class Novedades
 	Inherits BaseCliente
 
-	Private _wcf As CysaBex.Reglas.Novedades
+	Private _reglas As CysaBex.Reglas.Novedades
 
 	Public Sub New()
-		_wcf = New CysaBex.Reglas.Novedades
+		_reglas = New CysaBex.Reglas.Novedades
 	End Sub
 
 #Region " GENERADO "
 
 	Public Overrides Sub Insertar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Insertar(entidad)
+		_reglas.Insertar(entidad)
 	End Sub
 
 	Public Overrides Sub Actualizar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Actualizar(entidad)
+		_reglas.Actualizar(entidad)
 
 	End Sub
 
 	Public Overrides Sub Borrar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Borrar(entidad)
+		_reglas.Borrar(entidad)
 
 	End Sub
 
 	Public Overrides Function Buscar(ByVal args As Brivitia.Entidades.Buscar) As System.Data.DataTable
-		Return _wcf.Buscar(args)
+		Return _reglas.Buscar(args)
 
 	End Function
 
 	Public Overrides Function GetAll() As System.Data.DataTable
-		Return _wcf.GetAll
+		Return _reglas.GetAll
 	End Function
 
 	Public Function GetTodos() As List(Of Novedad)
-		Return New List(Of Novedad)(_wcf.GetTodos)
+		Return New List(Of Novedad)(_reglas.GetTodos)
 	End Function
 
 	''' <summary>
 	''' Named GetUna here, not GetUno as in the other classes.
 	''' </summary>
 	Public Function GetUna(ByVal IdNovedad As Integer) As Novedad
-		Return _wcf.GetUna(IdNovedad)
+		Return _reglas.GetUna(IdNovedad)
 	End Function
 
 #End Region
@@ -655,14 +655,14 @@ Public Class Novedades
 	''' Returns a DataTable for one news id, whereas GetUna returns a Novedad entity.
 	''' </summary>
 	Public Function Get1(ByVal IdNovedad As Integer) As DataTable
-		Return _wcf.Get1(IdNovedad)
+		Return _reglas.Get1(IdNovedad)
 	End Function
 
 	''' <summary>
 	''' Named GetIdMaximo here, while the other classes use GetCodigoMaximo.
 	''' </summary>
 	Public Function GetIdMaximo() As Integer
-		Return _wcf.GetIdMaximo()
+		Return _reglas.GetIdMaximo()
 	End Function
 
 End Class
@@ -674,16 +674,16 @@ End Class
 Public Class EmbarcacionesClientes
 	Inherits BaseCliente
 
-	Private _wcf As CysaBex.Reglas.EmbarcacionesClientes
+	Private _reglas As CysaBex.Reglas.EmbarcacionesClientes
 
 	Public Sub New()
-		_wcf = New CysaBex.Reglas.EmbarcacionesClientes
+		_reglas = New CysaBex.Reglas.EmbarcacionesClientes
 	End Sub
 
 #Region " GENERADO "
 
 	Public Overrides Sub Insertar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Insertar(entidad)
+		_reglas.Insertar(entidad)
 	End Sub
 
 	''' <summary>
@@ -692,25 +692,25 @@ Public Class EmbarcacionesClientes
 	''' order they arrive.
 	''' </summary>
 	Public Overloads Sub Actualizar(ByVal entidadU As CysaBex.Entidades.Entidad, ByVal entidadD As CysaBex.Entidades.Entidad)
-		_wcf.Actualizar(entidadU, entidadD)
+		_reglas.Actualizar(entidadU, entidadD)
 
 	End Sub
 
 	Public Overrides Sub Borrar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Borrar(entidad)
+		_reglas.Borrar(entidad)
 
 	End Sub
 
 	Public Function GetPorEmbarcacion(ByVal idEmbarcacion As Long) As System.Data.DataTable
-		Return _wcf.GetPorEmbarcacion(idEmbarcacion)
+		Return _reglas.GetPorEmbarcacion(idEmbarcacion)
 	End Function
 
 	Public Function GetPorCliente(ByVal idCliente As Long) As System.Data.DataTable
-		Return _wcf.GetPorCliente(idCliente)
+		Return _reglas.GetPorCliente(idCliente)
 	End Function
 
 	Public Function GetTitular(ByVal idEmbarcacion As Long, ByVal idCliente As Long) As System.Data.DataTable
-		Return _wcf.GetTitular(idEmbarcacion, idCliente)
+		Return _reglas.GetTitular(idEmbarcacion, idCliente)
 	End Function
 
 	''' <summary>
@@ -718,18 +718,18 @@ Public Class EmbarcacionesClientes
 	''' single Long.
 	''' </summary>
 	Public Function GetResponsablesDeCargos(ByVal idEmbarcacion As Long) As System.Data.DataTable
-		Return _wcf.GetResponsablesDeCargos(idEmbarcacion)
+		Return _reglas.GetResponsablesDeCargos(idEmbarcacion)
 	End Function
 
 	Public Function GetResponsableDeCargos(ByVal idEmbarcacion As Long) As Long
-		Return _wcf.GetResponsableDeCargos(idEmbarcacion)
+		Return _reglas.GetResponsableDeCargos(idEmbarcacion)
 	End Function
 
 	''' <summary>
 	''' Keyed by a client id, not a boat id, even though the class links both.
 	''' </summary>
 	Public Function GetUno(ByVal idCliente As Long) As EmbarcacionCliente
-		Return _wcf.GetUno(idCliente)
+		Return _reglas.GetUno(idCliente)
 	End Function
 
 #End Region
@@ -739,47 +739,47 @@ End Class
 Public Class Nacionalidades
 	Inherits BaseCliente
 
-	Private _wcf As CysaBex.Reglas.Nacionalidades
+	Private _reglas As CysaBex.Reglas.Nacionalidades
 
 	Public Sub New()
-		_wcf = New CysaBex.Reglas.Nacionalidades
+		_reglas = New CysaBex.Reglas.Nacionalidades
 	End Sub
 
 #Region " GENERADO "
 
 	Public Overrides Sub Insertar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Insertar(entidad)
+		_reglas.Insertar(entidad)
 	End Sub
 
 	Public Overrides Sub Actualizar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Actualizar(entidad)
+		_reglas.Actualizar(entidad)
 
 	End Sub
 
 	Public Overrides Sub Borrar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Borrar(entidad)
+		_reglas.Borrar(entidad)
 
 	End Sub
 
 	Public Overrides Function Buscar(ByVal args As Brivitia.Entidades.Buscar) As System.Data.DataTable
-		Return _wcf.Buscar(args)
+		Return _reglas.Buscar(args)
 
 	End Function
 
 	Public Overrides Function GetAll() As System.Data.DataTable
-		Return _wcf.GetAll
+		Return _reglas.GetAll
 	End Function
 
 	Public Function GetTodas() As List(Of Nacionalidad)
-		Return New List(Of Nacionalidad)(_wcf.GetTodas)
+		Return New List(Of Nacionalidad)(_reglas.GetTodas)
 	End Function
 
 	Public Function GetUno(ByVal idNacionalidad As Integer) As Nacionalidad
-		Return _wcf.GetUno(idNacionalidad)
+		Return _reglas.GetUno(idNacionalidad)
 	End Function
 
 	Public Function GetCodigoMaximo() As Integer
-		Return _wcf.GetCodigoMaximo
+		Return _reglas.GetCodigoMaximo
 	End Function
 
 #End Region
@@ -795,47 +795,47 @@ Public Class EstadosCiviles
 
 	Inherits BaseCliente
 
-	Private _wcf As CysaBex.Reglas.EstadosCiviles
+	Private _reglas As CysaBex.Reglas.EstadosCiviles
 
 	Public Sub New()
-		_wcf = New CysaBex.Reglas.EstadosCiviles
+		_reglas = New CysaBex.Reglas.EstadosCiviles
 	End Sub
 
 #Region " GENERADO "
 
 	Public Overrides Sub Insertar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Insertar(entidad)
+		_reglas.Insertar(entidad)
 	End Sub
 
 	Public Overrides Sub Actualizar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Actualizar(entidad)
+		_reglas.Actualizar(entidad)
 
 	End Sub
 
 	Public Overrides Sub Borrar(ByVal entidad As CysaBex.Entidades.Entidad)
-		_wcf.Borrar(entidad)
+		_reglas.Borrar(entidad)
 
 	End Sub
 
 	Public Overrides Function Buscar(ByVal args As Brivitia.Entidades.Buscar) As System.Data.DataTable
-		Return _wcf.Buscar(args)
+		Return _reglas.Buscar(args)
 
 	End Function
 
 	Public Overrides Function GetAll() As System.Data.DataTable
-		Return _wcf.GetAll
+		Return _reglas.GetAll
 	End Function
 
 	Public Function GetTodas() As List(Of EstadoCivil)
-		Return New List(Of EstadoCivil)(_wcf.GetTodas)
+		Return New List(Of EstadoCivil)(_reglas.GetTodas)
 	End Function
 
 	Public Function GetUno(ByVal idEstadoCivil As Integer) As EstadoCivil
-		Return _wcf.GetUno(idEstadoCivil)
+		Return _reglas.GetUno(idEstadoCivil)
 	End Function
 
 	Public Function GetCodigoMaximo() As Integer
-		Return _wcf.GetCodigoMaximo
+		Return _reglas.GetCodigoMaximo
 	End Function
 
 #End Region

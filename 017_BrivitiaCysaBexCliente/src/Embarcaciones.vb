@@ -8,72 +8,72 @@ Imports Brivitia.CysaBex.Entidades
 Public Class Embarcaciones
     Inherits BaseCliente
 
-    Private _wcf As CysaBex.Reglas.Embarcaciones
+    Private _reglas As CysaBex.Reglas.Embarcaciones
 
     Public Sub New()
-        _wcf = New CysaBex.Reglas.Embarcaciones()
+        _reglas = New CysaBex.Reglas.Embarcaciones()
     End Sub
 
     Public Overloads Overrides Sub Insertar(entidad As Entidad)
-        _wcf.Insertar(DirectCast(entidad, Embarcacion))
+        _reglas.Insertar(DirectCast(entidad, Embarcacion))
     End Sub
 
     Public Overloads Overrides Sub Actualizar(entidad As Entidad)
-        _wcf.Actualizar(DirectCast(entidad, Embarcacion))
+        _reglas.Actualizar(DirectCast(entidad, Embarcacion))
     End Sub
 
     Public Overloads Overrides Sub Borrar(entidad As Entidad)
-        _wcf.Borrar(DirectCast(entidad, Embarcacion))
+        _reglas.Borrar(DirectCast(entidad, Embarcacion))
     End Sub
 
     Public Overloads Overrides Function Buscar(args As Brivitia.Entidades.Buscar) As DataTable
-        Return _wcf.Buscar(args)
+        Return _reglas.Buscar(args)
     End Function
 
     Public Overloads Overrides Function GetAll() As DataTable
-        Return _wcf.GetAll()
+        Return _reglas.GetAll()
     End Function
 
     Public Function GetTodos() As List(Of Embarcacion)
         ' Copies the result into a new list on every call. A Nothing result makes the List
         ' constructor throw ArgumentNullException.
-        Return New List(Of Embarcacion)(_wcf.GetTodos)
+        Return New List(Of Embarcacion)(_reglas.GetTodos)
     End Function
 
     Public Function GetUno(idEmbarcacion As Long) As Embarcacion
         ' The second argument is always False, and callers of this wrapper cannot choose it.
-        Return _wcf.GetUno(idEmbarcacion, False)
+        Return _reglas.GetUno(idEmbarcacion, False)
     End Function
 
     Public Function GetCodigoMaximo(Campo As String) As Long
-        Return _wcf.GetCodigoMaximo(Campo)
+        Return _reglas.GetCodigoMaximo(Campo)
     End Function
 
     ''' <summary>
     ''' Takes no year, unlike Clientes.GetCodigoMaximoAnual, which requires the year explicitly.
     ''' </summary>
     Public Function GetCodigoMaximoAnual() As Long
-        Return _wcf.GetCodigoMaximoAnual()
+        Return _reglas.GetCodigoMaximoAnual()
     End Function
 
     Public Function GetFiltradoPorNombre(nombre As String) As DataTable
-        Return _wcf.GetFiltradoPorNombre(nombre)
+        Return _reglas.GetFiltradoPorNombre(nombre)
     End Function
 
     Public Function GetPorMatricula(Matricula As String) As DataTable
-        Return _wcf.GetPorMatricula(Matricula)
+        Return _reglas.GetPorMatricula(Matricula)
     End Function
 
     Public Function GetPorCodigo(Codigo As String) As DataTable
-        Return _wcf.GetPorCodigo(Codigo)
+        Return _reglas.GetPorCodigo(Codigo)
     End Function
 
     Public Function GetEmbarcacionesSinRetorno() As DataTable
-        Return _wcf.GetEmbarcacionesSinRetorno()
+        Return _reglas.GetEmbarcacionesSinRetorno()
     End Function
 
     Public Function GetEmbarcacionesSinFoto(base As String) As DataTable
-        Return _wcf.GetEmbarcacionesSinFoto(base)
+        Return _reglas.GetEmbarcacionesSinFoto(base)
     End Function
 
     ''' <summary>The clients linked to the boat, as the boat-client rules list them.</summary>
@@ -82,22 +82,22 @@ Public Class Embarcaciones
     End Function
 
     Public Function GetClientesSinEmbarcacion() As DataTable
-        Return _wcf.GetClientesSinEmbarcacion()
+        Return _reglas.GetClientesSinEmbarcacion()
     End Function
 
     ''' <summary>
     ''' activo is nullable and Nothing is forwarded unchanged.
     ''' </summary>
     Public Function GetPorCodigoCliente(codigoCliente As Long, Situacion As String, activo As Boolean?) As DataTable
-        Return _wcf.GetPorCodigoCliente(codigoCliente, Situacion, activo)
+        Return _reglas.GetPorCodigoCliente(codigoCliente, Situacion, activo)
     End Function
 
     Public Function GetPorEstados(Situacion As String) As DataTable
-        Return _wcf.GetPorEstados(Situacion)
+        Return _reglas.GetPorEstados(Situacion)
     End Function
 
     Public Function GetBotadasPorNave(desdeFecha As Date, hastaFecha As Date, IdNave As Integer) As DataTable
-        Return _wcf.GetBotadasPorNave(desdeFecha, hastaFecha, IdNave)
+        Return _reglas.GetBotadasPorNave(desdeFecha, hastaFecha, IdNave)
     End Function
 
     ''' <summary>
@@ -105,70 +105,70 @@ Public Class Embarcaciones
     ''' not call the other here.
     ''' </summary>
     Public Sub ActualizarEstado(IdEmbarcacion As Long, Estado As String)
-        _wcf.ActualizarEstado(IdEmbarcacion, Estado)
+        _reglas.ActualizarEstado(IdEmbarcacion, Estado)
     End Sub
 
     Public Sub ActualizarSituacion(IdEmbarcacion As Long, Situacion As String)
-        _wcf.ActualizarSituacion(IdEmbarcacion, Situacion)
+        _reglas.ActualizarSituacion(IdEmbarcacion, Situacion)
     End Sub
 
     Public Sub GrabarRecepcion(recepcion As Recepcion, Situacion As String, tipoRetiro As String)
-        _wcf.GrabarRecepcion(recepcion, Situacion, tipoRetiro)
+        _reglas.GrabarRecepcion(recepcion, Situacion, tipoRetiro)
     End Sub
 
     Public Function GetRecepcionPorEmbarcacion(idEmbarcacion As Long) As Recepcion
-        Return _wcf.GetRecepcionPorEmbarcacion(idEmbarcacion)
+        Return _reglas.GetRecepcionPorEmbarcacion(idEmbarcacion)
     End Function
 
     ''' <summary>
     ''' TipoControlDeuda is the enum nested in Retiro, so its values come from that type.
     ''' </summary>
     Public Sub GrabarRetiro(recepcion As Retiro, Estado As String, tipoRetiro As String, TipoControlDeuda As Retiro.ControlaDeuda)
-        _wcf.GrabarRetiro(recepcion, Estado, tipoRetiro, TipoControlDeuda)
+        _reglas.GrabarRetiro(recepcion, Estado, tipoRetiro, TipoControlDeuda)
     End Sub
 
     Public Function GetRetiroPorEmbarcacion(idEmbarcacion As Long) As Retiro
-        Return _wcf.GetRetiroPorEmbarcacion(idEmbarcacion)
+        Return _reglas.GetRetiroPorEmbarcacion(idEmbarcacion)
     End Function
 
     Public Function GetMaximaCantidadDeEmbarcaciones() As Integer
-        Return _wcf.GetMaximaCantidadDeEmbarcaciones()
+        Return _reglas.GetMaximaCantidadDeEmbarcaciones()
     End Function
 
     Public Function GetMaximaCantidadDeEmbarcaciones2(buscar As Brivitia.Entidades.Buscar) As Integer
-        Return _wcf.GetMaximaCantidadDeEmbarcaciones2(buscar)
+        Return _reglas.GetMaximaCantidadDeEmbarcaciones2(buscar)
     End Function
 
     Public Function GetTodosLosMotoresEmbarcaciones2(buscar As Brivitia.Entidades.Buscar) As DataTable
-        Return _wcf.GetTodosLosMotoresEmbarcaciones2(buscar)
+        Return _reglas.GetTodosLosMotoresEmbarcaciones2(buscar)
     End Function
 
     Public Function GetTodosLosMotoresEmbarcacionesGerencia(buscar As Brivitia.Entidades.Buscar) As DataTable
-        Return _wcf.GetTodosLosMotoresEmbarcacionesGerencia(buscar)
+        Return _reglas.GetTodosLosMotoresEmbarcacionesGerencia(buscar)
     End Function
 
     Public Function GetMaximaCantidadDeMotores2(buscar As Brivitia.Entidades.Buscar) As Integer
-        Return _wcf.GetMaximaCantidadDeMotores2(buscar)
+        Return _reglas.GetMaximaCantidadDeMotores2(buscar)
     End Function
 
     Public Function GetAccionesUtilizadas(IdEmbarcacion As Long) As Integer
-        Return _wcf.GetAccionesUtilizadas(IdEmbarcacion)
+        Return _reglas.GetAccionesUtilizadas(IdEmbarcacion)
     End Function
 
     Public Function GetCamasAsignadasMultiples() As DataTable
-        Return _wcf.GetCamasAsignadasMultiples()
+        Return _reglas.GetCamasAsignadasMultiples()
     End Function
 
     Public Function GetEmbarcacionesConInconsistenciaEnFechaRecepcion() As DataTable
-        Return _wcf.GetEmbarcacionesConInconsistenciaEnFechaRecepcion()
+        Return _reglas.GetEmbarcacionesConInconsistenciaEnFechaRecepcion()
     End Function
 
     Public Function GetEmbarcacionesConInconsistenciaEnFechaRetiro() As DataTable
-        Return _wcf.GetEmbarcacionesConInconsistenciaEnFechaRetiro()
+        Return _reglas.GetEmbarcacionesConInconsistenciaEnFechaRetiro()
     End Function
 
     Public Function GetEmbarcacionesSinResponsableDeCargos() As DataTable
-        Return _wcf.GetEmbarcacionesSinResponsableDeCargos()
+        Return _reglas.GetEmbarcacionesSinResponsableDeCargos()
     End Function
 
     ''' <summary>
@@ -177,7 +177,7 @@ Public Class Embarcaciones
     ''' </summary>
     Public Function GetRecepcionesYRetiros(Desde As Date, Hasta As Date, idCliente As Long, idEmbarcacion As Long, idTipoRetiro As String, idMotivoRetiro As Integer) As DataTable
 
-        Return _wcf.GetRecepcionesYRetiros(Desde, Hasta, idCliente, idEmbarcacion, idTipoRetiro, idMotivoRetiro)
+        Return _reglas.GetRecepcionesYRetiros(Desde, Hasta, idCliente, idEmbarcacion, idTipoRetiro, idMotivoRetiro)
 
     End Function
 
@@ -186,11 +186,11 @@ Public Class Embarcaciones
     ''' then.
     ''' </summary>
     Public Function GetInformeVencimientos(idCliente As Long, idEmbarcacion As Long, vencidos As Boolean?, fechaVencimiento As Date) As DataTable
-        Return _wcf.GetInformeVencimientos(idCliente, idEmbarcacion, vencidos, fechaVencimiento)
+        Return _reglas.GetInformeVencimientos(idCliente, idEmbarcacion, vencidos, fechaVencimiento)
     End Function
 
     Public Function GetInformeEmbarcacionesYClientes(IdCliente As Long, IdEmbarcacion As Long, ClienteActivo As String, IdCategoriaCliente As Integer, IdCategoriaEmbarcacion As Integer, EmbarcacionActivo As String, Situacion As String, ResponsableDeCargos As String) As DataTable
-        Return _wcf.GetInformeEmbarcacionesYClientes(IdCliente, IdEmbarcacion, ClienteActivo, IdCategoriaCliente, IdCategoriaEmbarcacion, EmbarcacionActivo, Situacion, ResponsableDeCargos)
+        Return _reglas.GetInformeEmbarcacionesYClientes(IdCliente, IdEmbarcacion, ClienteActivo, IdCategoriaCliente, IdCategoriaEmbarcacion, EmbarcacionActivo, Situacion, ResponsableDeCargos)
     End Function
 
     ''' <summary>
@@ -200,7 +200,7 @@ Public Class Embarcaciones
     Public Function GetInformeEnvioMasivoDeVencimientos(idCliente As Long, idEmbarcacion As Long, fechaVto As Date, fechaVtoMatricula As Date, fechaVtoCarnet As Date,
 fechaVtoElemSeguridad As Date, FechaVtoPoliza As Date, configMail As String,
 vencidos As Boolean?, recibeNotificaciones As String) As DataTable
-        Return _wcf.GetInformeEnvioMasivoDeVencimientos(idCliente, idEmbarcacion, fechaVto, fechaVtoMatricula, fechaVtoCarnet, fechaVtoElemSeguridad, FechaVtoPoliza, configMail, vencidos, recibeNotificaciones)
+        Return _reglas.GetInformeEnvioMasivoDeVencimientos(idCliente, idEmbarcacion, fechaVto, fechaVtoMatricula, fechaVtoCarnet, fechaVtoElemSeguridad, FechaVtoPoliza, configMail, vencidos, recibeNotificaciones)
     End Function
 
     ''' <summary>
@@ -209,19 +209,19 @@ vencidos As Boolean?, recibeNotificaciones As String) As DataTable
     ''' side does not rename the other.
     ''' </summary>
     Public Function GetEmbarcacionesVencimientoMatricula() As DataTable
-        Return _wcf.GetEmbarcacionesMatriculasVencidas()
+        Return _reglas.GetEmbarcacionesMatriculasVencidas()
     End Function
 
     Public Function GetEmbarcacionesVencimientoPoliza() As DataTable
-        Return _wcf.GetEmbarcacionesPolizasVencidas()
+        Return _reglas.GetEmbarcacionesPolizasVencidas()
     End Function
 
     Public Function GetEmbarcacionesAVencerMatricula() As DataTable
-        Return _wcf.GetEmbarcacionesMatriculaAVencer()
+        Return _reglas.GetEmbarcacionesMatriculaAVencer()
     End Function
 
     Public Function GetEmbarcacionesAVencerPoliza() As DataTable
-        Return _wcf.GetEmbarcacionesPolizasAVencer()
+        Return _reglas.GetEmbarcacionesPolizasAVencer()
     End Function
 
     ''' <summary>
@@ -229,12 +229,12 @@ vencidos As Boolean?, recibeNotificaciones As String) As DataTable
     ''' contract periods still to expire.
     ''' </summary>
     Public Function GetEmbarcacionesVencimientoPeriodoContrato() As DataTable
-        Return _wcf.GetEmbarcacionesPorPeriodoContratoVencido()
+        Return _reglas.GetEmbarcacionesPorPeriodoContratoVencido()
     End Function
 
 
     Public Function GetEmbarcacionesAVencerPeriodoContrato() As DataTable
-        Return _wcf.GetEmbarcacionesPorPeriodoContratoAVencer()
+        Return _reglas.GetEmbarcacionesPorPeriodoContratoAVencer()
     End Function
 
 End Class

@@ -8,55 +8,55 @@ Public Class Liquidaciones
     Inherits BaseClienteReglas(Of CysaBex.Reglas.Liquidaciones)
 
     Public Function GetUltimoPeriodoLiquidacion(Optional ByVal tipo As Liquidacion.TipoLiquidacion? = Nothing) As Integer
-        Return _wcf.GetUltimoPeriodoLiquidacion(tipo)
+        Return _reglas.GetUltimoPeriodoLiquidacion(tipo)
     End Function
 
     Public Function GetUno(ByVal periodo As Integer) As Liquidacion
-        Return _wcf.GetUno(periodo)
+        Return _reglas.GetUno(periodo)
     End Function
 
     Public Function GetFechaLiqExiste(ByVal periodo As Integer, ByVal tipo As Liquidacion.TipoLiquidacion?) As DataTable
-        Return _wcf.GetFechaLiqExiste(periodo, tipo)
+        Return _reglas.GetFechaLiqExiste(periodo, tipo)
     End Function
 
     Public Function GetNuevaLiquidacion(ByVal periodo As Integer, ByVal tipo As Liquidacion.TipoLiquidacion?, ByVal totalGastosOperativos As Decimal,
                                         ByVal tomaFoto As Boolean) As DataTable
-        Return _wcf.GetNuevaLiquidacion(periodo, tipo, totalGastosOperativos, tomaFoto)
+        Return _reglas.GetNuevaLiquidacion(periodo, tipo, totalGastosOperativos, tomaFoto)
     End Function
 
     Public Function GetLiquidacion(ByVal periodo As Integer, ByVal tipo As Liquidacion.TipoLiquidacion?) As DataTable
-        Return _wcf.GetLiquidacion(periodo, tipo)
+        Return _reglas.GetLiquidacion(periodo, tipo)
     End Function
 
     Public Sub GrabarLiquidacionYCargos(ByVal periodo As Integer, ByVal dtCargos As DataTable, ByVal totalGastosOperativos As Decimal,
                                         ByVal totalAlquilerAnteriorCalculos As Decimal, ByVal pagoAdicionalPorAccion As Decimal,
                                         ByVal pagoAdicionalPorAccionOtros As Decimal, ByVal tipo As Liquidacion.TipoLiquidacion?)
-        _wcf.GrabarLiquidacionYCargos(periodo, dtCargos, totalGastosOperativos, totalAlquilerAnteriorCalculos, pagoAdicionalPorAccion, pagoAdicionalPorAccionOtros, tipo)
+        _reglas.GrabarLiquidacionYCargos(periodo, dtCargos, totalGastosOperativos, totalAlquilerAnteriorCalculos, pagoAdicionalPorAccion, pagoAdicionalPorAccionOtros, tipo)
     End Sub
 
     Public Sub EliminarLiquidacionYCargos(ByVal periodo As Integer, ByVal tipo As Liquidacion.TipoLiquidacion?)
-        _wcf.EliminarLiquidacionYCargos(periodo, tipo)
+        _reglas.EliminarLiquidacionYCargos(periodo, tipo)
     End Sub
 
     Public Function GetLiquidacionParaFacturar(ByVal periodo As Integer) As DataTable
-        Return _wcf.GetLiquidacionParaFacturar(periodo)
+        Return _reglas.GetLiquidacionParaFacturar(periodo)
     End Function
 
     Public Function TotalesIVAs(ByVal periodo As Integer) As DataTable
-        Return _wcf.TotalesIVAs(periodo)
+        Return _reglas.TotalesIVAs(periodo)
     End Function
 
     Public Function TotalesNetos(ByVal periodo As Integer) As DataTable
-        Return _wcf.TotalesNetos(periodo)
+        Return _reglas.TotalesNetos(periodo)
     End Function
 
     Public Function GetLiquidacionImprimir(ByVal periodo As Integer, ByVal codigoCliente As Long, ByVal idCategoriaCliente As Integer, ByVal idCategoriaEmbarcacion As Integer,
                                            ByVal tomaFoto As Boolean, ByVal idAreaComun As String, ByVal incluirIVA As Boolean) As DataTable
-        Return _wcf.GetLiquidacionImprimir(periodo, codigoCliente, idCategoriaCliente, idCategoriaEmbarcacion, tomaFoto, idAreaComun, incluirIVA)
+        Return _reglas.GetLiquidacionImprimir(periodo, codigoCliente, idCategoriaCliente, idCategoriaEmbarcacion, tomaFoto, idAreaComun, incluirIVA)
     End Function
 
     Public Function TotalesNetosMultiNave(ByVal periodo As Integer) As DataTable
-        Return _wcf.TotalesNetosMultiNave(periodo)
+        Return _reglas.TotalesNetosMultiNave(periodo)
     End Function
 
     Public Sub GrabarFacturasDeCargos(ByVal periodo As Integer, ByVal totalGastosNoGravado As Decimal,
@@ -65,46 +65,46 @@ Public Class Liquidaciones
                                       ByVal totalGastosIVA270 As Decimal, ByVal totalGastosNeto270 As Decimal,
                                       ByVal dtCargos As DataTable, ByVal metodo As Brivitia.Entidades.Entidad.MetodoGrabacion, ByVal idFuncion As String,
                                       Optional ByVal dtRecupero As DataTable = Nothing)
-        _wcf.GrabarFacturasDeCargos(periodo, totalGastosNoGravado, totalGastosIVA105, totalGastosNeto105, totalGastosIVA210, totalGastosNeto210,
+        _reglas.GrabarFacturasDeCargos(periodo, totalGastosNoGravado, totalGastosIVA105, totalGastosNeto105, totalGastosIVA210, totalGastosNeto210,
                                     totalGastosIVA270, totalGastosNeto270, dtCargos, metodo, idFuncion, dtRecupero)
     End Sub
 
     Public Sub EliminarFacturasDeCargos(ByVal periodo As Integer, ByVal metodo As Brivitia.Entidades.Entidad.MetodoGrabacion, ByVal idFuncion As String)
-        _wcf.EliminarFacturasDeCargos(periodo, metodo, idFuncion)
+        _reglas.EliminarFacturasDeCargos(periodo, metodo, idFuncion)
     End Sub
 
     Public Function GetLiquidacionParaInversionistas(ByVal periodo As Integer, ByVal tomaFoto As Boolean) As DataTable
-        Return _wcf.GetLiquidacionParaInversionistas(periodo, tomaFoto)
+        Return _reglas.GetLiquidacionParaInversionistas(periodo, tomaFoto)
     End Function
 
     Public Function GetPagoInversionistaPorAccion(ByVal periodo As Integer, ByVal tomaFoto As Boolean, ByVal dtInversionistas As DataTable) As CysaBex.Reglas.Liquidaciones.GetPagoInversionistaPorAccionResult
-        Return _wcf.GetPagoInversionistaPorAccion(periodo, tomaFoto, dtInversionistas)
+        Return _reglas.GetPagoInversionistaPorAccion(periodo, tomaFoto, dtInversionistas)
     End Function
 
     Public Sub GrabarGananciasAInversionistas(ByVal periodo As Integer, ByVal dtDetalle As DataTable, ByVal dtPagoPorAccion As DataTable,
                                               ByVal metodo As Brivitia.Entidades.Entidad.MetodoGrabacion, ByVal idFuncion As String)
-        _wcf.GrabarGananciasAInversionistas(periodo, dtDetalle, dtPagoPorAccion, metodo, idFuncion)
+        _reglas.GrabarGananciasAInversionistas(periodo, dtDetalle, dtPagoPorAccion, metodo, idFuncion)
     End Sub
 
     Public Sub GrabarGananciasAPropietarios(ByVal periodo As Integer, ByVal dtDetalle As DataTable, ByVal metodo As Brivitia.Entidades.Entidad.MetodoGrabacion,
                                             ByVal idFuncion As String)
-        _wcf.GrabarGananciasAPropietarios(periodo, dtDetalle, metodo, idFuncion)
+        _reglas.GrabarGananciasAPropietarios(periodo, dtDetalle, metodo, idFuncion)
     End Sub
 
     Public Sub EliminarGananciasAInversionistas(ByVal periodo As Integer, ByVal metodo As Brivitia.Entidades.Entidad.MetodoGrabacion, ByVal idFuncion As String)
-        _wcf.EliminarGananciasAInversionistas(periodo, metodo, idFuncion)
+        _reglas.EliminarGananciasAInversionistas(periodo, metodo, idFuncion)
     End Sub
 
     Public Function ExisteFoto(ByVal periodo As Integer, ByVal tipo As Liquidacion.TipoLiquidacion?) As Boolean
-        Return _wcf.ExisteFoto(periodo, tipo)
+        Return _reglas.ExisteFoto(periodo, tipo)
     End Function
 
     Public Function GetLiquidacionParaPropietarios(ByVal periodo As Integer) As DataTable
-        Return _wcf.GetLiquidacionParaPropietarios(periodo)
+        Return _reglas.GetLiquidacionParaPropietarios(periodo)
     End Function
 
     Public Function GetLiquidacionParaPropietariosTotales(ByVal periodo As Integer) As DataTable
-        Return _wcf.GetLiquidacionParaPropietariosTotales(periodo)
+        Return _reglas.GetLiquidacionParaPropietariosTotales(periodo)
     End Function
 
 End Class

@@ -7,7 +7,7 @@ Public Class MovimientosServicios
     Inherits BaseClienteReglas(Of CysaBex.Reglas.MovimientosServicios)
 
     Public Function GetUno(ByVal idMovimientoServicio As Integer) As MovimientoServicio
-        Return _wcf.GetUno(idMovimientoServicio)
+        Return _reglas.GetUno(idMovimientoServicio)
     End Function
 
 End Class

@@ -7,34 +7,34 @@ Imports Brivitia.CysaBex.Entidades
 Public Class Parametros
     Inherits BaseCliente
 
-    Private _wcf As CysaBex.Reglas.Parametros
+    Private _reglas As CysaBex.Reglas.Parametros
 
     Public Sub New()
-        _wcf = New CysaBex.Reglas.Parametros()
+        _reglas = New CysaBex.Reglas.Parametros()
     End Sub
 
     Public Overloads Overrides Function Buscar(args As Brivitia.Entidades.Buscar) As DataTable
-        Return _wcf.Buscar(args)
+        Return _reglas.Buscar(args)
     End Function
 
     Public Overloads Overrides Function GetAll() As DataTable
-        Return _wcf.GetAll()
+        Return _reglas.GetAll()
     End Function
 
     ''' <summary>
     ''' Returns the rules layer's string unchanged, with no conversion or default applied here.
     ''' </summary>
     Public Function GetValor(idParametro As String) As String
-        Return _wcf.GetValor(idParametro)
+        Return _reglas.GetValor(idParametro)
     End Function
 
     ''' <summary>The value of the parameter, or porDefecto when it does not exist.</summary>
     Public Function GetValorPD(idParametro As String, porDefecto As String) As String
-        Return _wcf.GetValorPD(idParametro, porDefecto)
+        Return _reglas.GetValorPD(idParametro, porDefecto)
     End Function
 
     Public Sub SetValor(idParametro As String, ValorParametro As String)
-        _wcf.SetValor(idParametro, ValorParametro)
+        _reglas.SetValor(idParametro, ValorParametro)
     End Sub
 
 

@@ -8,10 +8,10 @@ Imports Brivitia.CysaBex.Entidades
 Public Class Reservas
     Inherits BaseCliente
 
-    Private _wcf As CysaBex.Reglas.Reservas
+    Private _reglas As CysaBex.Reglas.Reservas
 
     Public Sub New()
-        _wcf = New CysaBex.Reglas.Reservas()
+        _reglas = New CysaBex.Reglas.Reservas()
     End Sub
 
     ''' <summary>
@@ -19,27 +19,27 @@ Public Class Reservas
     ''' entity passes through uncast. Borrar and Insertar below behave the same way.
     ''' </summary>
     Public Overloads Overrides Sub Actualizar(entidad As Entidad)
-        _wcf.Actualizar(DirectCast(entidad, Reserva))
+        _reglas.Actualizar(DirectCast(entidad, Reserva))
     End Sub
 
     Public Sub ActualizarEstado(reserva As Reserva)
-        _wcf.ActualizarEstado(reserva)
+        _reglas.ActualizarEstado(reserva)
     End Sub
 
     Public Sub ActualizarEstado2(reserva As Reserva, reservaEstado As ReservaEstado)
-        _wcf.ActualizarEstado2(reserva, reservaEstado)
+        _reglas.ActualizarEstado2(reserva, reservaEstado)
     End Sub
 
     Public Overloads Overrides Sub Borrar(entidad As Entidad)
-        _wcf.Borrar(DirectCast(entidad, Reserva))
+        _reglas.Borrar(DirectCast(entidad, Reserva))
     End Sub
 
     Public Overloads Overrides Function Buscar(args As Brivitia.Entidades.Buscar) As DataTable
-        Return _wcf.Buscar(args)
+        Return _reglas.Buscar(args)
     End Function
 
     Public Overloads Overrides Function GetAll() As DataTable
-        Return _wcf.GetAll()
+        Return _reglas.GetAll()
     End Function
 
     ''' <summary>
@@ -48,23 +48,23 @@ Public Class Reservas
     ''' ArgumentNullException.
     ''' </summary>
     Public Function GetTodos() As List(Of Reserva)
-        Return New List(Of Reserva)(_wcf.GetTodos)
+        Return New List(Of Reserva)(_reglas.GetTodos)
     End Function
 
     Public Function GetUno(id As Long) As Reserva
-        Return _wcf.GetUno(id)
+        Return _reglas.GetUno(id)
     End Function
 
     Public Overloads Overrides Sub Insertar(entidad As Entidad)
-        _wcf.Insertar(DirectCast(entidad, Reserva))
+        _reglas.Insertar(DirectCast(entidad, Reserva))
     End Sub
 
     Public Function GetPorEmbarcacion(idEmbarcacion As Long) As DataTable
-        Return _wcf.GetPorEmbarcacion(idEmbarcacion)
+        Return _reglas.GetPorEmbarcacion(idEmbarcacion)
     End Function
 
     Public Function GetPorCliente(idCliente As Long) As DataTable
-        Return _wcf.GetPorCliente(idCliente)
+        Return _reglas.GetPorCliente(idCliente)
     End Function
 
     ''' <summary>
@@ -72,23 +72,23 @@ Public Class Reservas
     ''' is chosen only when no dates are passed.
     ''' </summary>
     Public Function GetPorCliente(idCliente As Long, fechaDesde As Date?, fechaHasta As Date?) As DataTable
-        Return _wcf.GetPorCliente(idCliente, fechaDesde, fechaHasta)
+        Return _reglas.GetPorCliente(idCliente, fechaDesde, fechaHasta)
     End Function
 
     Public Function GetParaBotar(idNave As Short, FechaHoraSalida As Date) As DataTable
-        Return _wcf.GetParaBotar(idNave, FechaHoraSalida)
+        Return _reglas.GetParaBotar(idNave, FechaHoraSalida)
     End Function
 
     Public Function GetParaIzar(idNave As Short, FechaHoraSalida As Date) As DataTable
-        Return _wcf.GetParaIzar(idNave, FechaHoraSalida)
+        Return _reglas.GetParaIzar(idNave, FechaHoraSalida)
     End Function
 
     Public Sub GrabarBotado(IdReserva As Long)
-        _wcf.GrabarBotado(IdReserva)
+        _reglas.GrabarBotado(IdReserva)
     End Sub
 
     Public Sub GrabarIzado(IdReserva As Long)
-        _wcf.GrabarIzado(IdReserva)
+        _reglas.GrabarIzado(IdReserva)
     End Sub
 
     ''' <summary>
@@ -97,28 +97,28 @@ Public Class Reservas
     ''' are positional, so swapping them compiles silently.
     ''' </summary>
     Public Function GetPorRangoFechas(Desde As Date, Hasta As Date, TipoFecha As String, IdNave As Integer, codigoCliente As Long, codigoEmbarcacion As Long, IdDestino As Short, Estado As String) As DataTable
-        Return _wcf.GetPorRangoFechas(Desde, Hasta, TipoFecha, IdNave, codigoCliente, codigoEmbarcacion, IdDestino, Estado)
+        Return _reglas.GetPorRangoFechas(Desde, Hasta, TipoFecha, IdNave, codigoCliente, codigoEmbarcacion, IdDestino, Estado)
     End Function
 
     Public Function GetPorRangoFechas(Desde As Date, Hasta As Date, TipoFecha As String, IdNave As Integer, codigoCliente As Long,
                                       codigoEmbarcacion As Long, IdDestino As Short, Estado As List(Of String)) As DataTable
-        Return _wcf.GetPorRangoFechas(Desde, Hasta, TipoFecha, IdNave, codigoCliente, codigoEmbarcacion, IdDestino, Estado)
+        Return _reglas.GetPorRangoFechas(Desde, Hasta, TipoFecha, IdNave, codigoCliente, codigoEmbarcacion, IdDestino, Estado)
     End Function
 
     Public Function GetInfReservasEstados(Desde As Date, Hasta As Date, TipoFecha As String, IdCliente As Long, IdEmbarcacion As Long, IdDestino As Short, IdReserva As Long, IdEstado As String) As DataTable
-        Return _wcf.GetInfReservasEstados(Desde, Hasta, TipoFecha, IdCliente, IdEmbarcacion, IdDestino, IdReserva, IdEstado)
+        Return _reglas.GetInfReservasEstados(Desde, Hasta, TipoFecha, IdCliente, IdEmbarcacion, IdDestino, IdReserva, IdEstado)
     End Function
 
     Public Sub VencerReservas()
-        _wcf.VencerReservas()
+        _reglas.VencerReservas()
     End Sub
 
     Public Function GetSemaforoPorDeuda(idSucursal As Integer, idCliente As Long) As String
-        Return _wcf.GetSemaforoPorDeuda(idSucursal, idCliente)
+        Return _reglas.GetSemaforoPorDeuda(idSucursal, idCliente)
     End Function
 
     Public Function GetSemaforoPorDeudaEmbarcacion(idSucursal As Integer, idEmbarcacion As Long) As String
-        Return _wcf.GetSemaforoPorDeudaEmbarcacion(idSucursal, idEmbarcacion)
+        Return _reglas.GetSemaforoPorDeudaEmbarcacion(idSucursal, idEmbarcacion)
     End Function
 
     ''' <summary>
@@ -126,7 +126,7 @@ Public Class Reservas
     ''' layer.
     ''' </summary>
     Public Function GetParaTableroPartidas(fecha As Date, idNave As Integer) As DataTable
-        Return _wcf.GetParaTableroPartidas(fecha, idNave)
+        Return _reglas.GetParaTableroPartidas(fecha, idNave)
     End Function
 
 End Class

@@ -7,11 +7,11 @@ Public Class TiposCombustibles
     Inherits BaseClienteReglas(Of CysaBex.Reglas.TiposCombustibles)
 
     Public Function GetUno(ByVal idTipoCombustible As Integer) As TipoCombustible
-        Return _wcf.GetUno(idTipoCombustible)
+        Return _reglas.GetUno(idTipoCombustible)
     End Function
 
     Public Function GetCodigoMaximo() As Integer
-        Return _wcf.GetCodigoMaximo()
+        Return _reglas.GetCodigoMaximo()
     End Function
 
 End Class

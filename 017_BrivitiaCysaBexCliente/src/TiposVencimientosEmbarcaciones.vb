@@ -7,11 +7,11 @@ Public Class TiposVencimientosEmbarcaciones
     Inherits BaseClienteReglas(Of CysaBex.Reglas.TiposVencimientosEmbarcaciones)
 
     Public Function GetUno(ByVal idTipoVencimientoEmbarcacion As Integer) As TipoVencimientoEmbarcacion
-        Return _wcf.GetUno(idTipoVencimientoEmbarcacion)
+        Return _reglas.GetUno(idTipoVencimientoEmbarcacion)
     End Function
 
     Public Function GetCodigoMaximo() As Integer
-        Return _wcf.GetCodigoMaximo()
+        Return _reglas.GetCodigoMaximo()
     End Function
 
 End Class

@@ -7,26 +7,26 @@ Imports Brivitia.CysaBex.Entidades
 Public Class Turnos
     Inherits BaseCliente
 
-    Private _wcf As CysaBex.Reglas.Turnos
+    Private _reglas As CysaBex.Reglas.Turnos
 
     Public Sub New()
-        _wcf = New CysaBex.Reglas.Turnos()
+        _reglas = New CysaBex.Reglas.Turnos()
     End Sub
 
     Public Overloads Overrides Sub Insertar(entidad As Entidad)
-        _wcf.Insertar(DirectCast(entidad, Turno))
+        _reglas.Insertar(DirectCast(entidad, Turno))
     End Sub
 
     Public Overloads Overrides Function Buscar(args As Brivitia.Entidades.Buscar) As DataTable
-        Return _wcf.Buscar(args)
+        Return _reglas.Buscar(args)
     End Function
 
     Public Overloads Overrides Function GetAll() As DataTable
-        Return _wcf.GetAll()
+        Return _reglas.GetAll()
     End Function
 
     Public Function GetPorRangoFechas(Desde As Date, Hasta As Date) As DataTable
-        Return _wcf.GetPorRangoFechas(Desde, Hasta)
+        Return _reglas.GetPorRangoFechas(Desde, Hasta)
     End Function
 
     ''' <summary>
@@ -34,7 +34,7 @@ Public Class Turnos
     ''' swapping them still compiles.
     ''' </summary>
     Public Function GetPorRangoFechas2(Desde As Date, Hasta As Date, codEmbarcacion As Long, codCliente As Long, tipoTurno As String, esEfectivo As String) As DataTable
-        Return _wcf.GetPorRangoFechas2(Desde, Hasta, codEmbarcacion, codCliente, tipoTurno, esEfectivo)
+        Return _reglas.GetPorRangoFechas2(Desde, Hasta, codEmbarcacion, codCliente, tipoTurno, esEfectivo)
     End Function
 
 End Class
