@@ -114,10 +114,10 @@ Public Class AccionesDetalle
     Private Sub tsbAgregarCliente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbAgregarCliente.Click
         Using dialog As New ClienteAccionDLG
             If dialog.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                Dim categorias As New Brivitia.CysaBex.Cliente.Clientes
+                Dim reglasClientes As New Brivitia.CysaBex.Cliente.Clientes
                 ' Only "N" blocks adding the client; any other value of AdquiereAcciones is
                 ' accepted.
-                If categorias.GetUno(dialog.AccionCliente.IdCliente).Categoria.AdquiereAcciones = "N" Then
+                If reglasClientes.GetUno(dialog.AccionCliente.IdCliente).Categoria.AdquiereAcciones = "N" Then
                     MessageBox.Show("El Cliente elegido NO Puede ser Asociado a una Accion.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Exit Sub
                 End If
@@ -212,8 +212,8 @@ Public Class AccionesDetalle
                 dialogo.AccionCliente = CAnuevo
                 dialogo.StateForm = Brivitia.Win.StateForm.Actualizar
                 If dialogo.ShowDialog = Windows.Forms.DialogResult.OK Then
-                    Dim categorias As New Brivitia.CysaBex.Cliente.Clientes
-                    If categorias.GetUno(dialogo.AccionCliente.IdCliente).Categoria.AdquiereAcciones = "N" Then
+                    Dim reglasClientes As New Brivitia.CysaBex.Cliente.Clientes
+                    If reglasClientes.GetUno(dialogo.AccionCliente.IdCliente).Categoria.AdquiereAcciones = "N" Then
                         MessageBox.Show("El Cliente elegido NO Puede ser Asociado a una Accion.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Exit Sub
                     End If

@@ -93,10 +93,10 @@ Public Class BotadosPendientes
     Private Sub CargaGrillaDetalle()
         Try
             Cursor = Cursors.WaitCursor
-            Dim naves As New Cliente.Reservas
+            Dim reservas As New Cliente.Reservas
             ' The launch point id must fit in a Short; a larger value throws here and is reported
             ' in the message box.
-            ugBotado.DataSource = naves.GetParaBotar(Short.Parse(_idNave.ToString), _fechaSalida)
+            ugBotado.DataSource = reservas.GetParaBotar(Short.Parse(_idNave.ToString), _fechaSalida)
 
             ActualizaOrden()
             AjustarColumnasGrilla()

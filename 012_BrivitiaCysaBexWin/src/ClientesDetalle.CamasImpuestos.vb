@@ -417,8 +417,8 @@ Partial Public Class ClientesDetalle
 
     Private Sub RecuperarEmbarcaciones(idCliente As Long)
         Try
-            Dim _tramiteMgr As New Reglas.EmbarcacionesClientes
-            dgvEmbarcaciones.DataSource = _tramiteMgr.GetPorCliente(idCliente)
+            Dim reglasEmbCli As New Reglas.EmbarcacionesClientes
+            dgvEmbarcaciones.DataSource = reglasEmbCli.GetPorCliente(idCliente)
             FormatearGrillaEmbarcaciones()
 
         Catch ex As Exception
@@ -430,8 +430,8 @@ Partial Public Class ClientesDetalle
     Private Sub RecuperarCamas(idCliente As Long)
 
         Try
-            Dim _tramiteMgr As New Reglas.CamasClientes
-            dgvCamas.DataSource = _tramiteMgr.GetPorCliente(idCliente)
+            Dim reglasCamasCli As New Reglas.CamasClientes
+            dgvCamas.DataSource = reglasCamasCli.GetPorCliente(idCliente)
             FormatearGrillaCamas()
 
         Catch ex As Exception

@@ -443,13 +443,13 @@ Partial Public Class ClientesDetalle
 
     Private Sub lnkLocalidad_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkLocalidad.LinkClicked
         Try
-            Dim lSucursad As New Brivitia.Win.LocalidadesDetalle(New Brivitia.Entidades.Localidad)
-            lSucursad.StateForm = Brivitia.Win.StateForm.Insertar
-            lSucursad.CierraAutomaticamente = True
+            Dim detalleLocalidad As New Brivitia.Win.LocalidadesDetalle(New Brivitia.Entidades.Localidad)
+            detalleLocalidad.StateForm = Brivitia.Win.StateForm.Insertar
+            detalleLocalidad.CierraAutomaticamente = True
             ' On OK, the new locality's id is put in the code box and its search button is
             ' pressed, so it is loaded like a typed code.
-            If lSucursad.ShowDialog = Windows.Forms.DialogResult.OK Then
-                Me.bscCodigoLocalidad.Text = lSucursad.txtIdLocalidad.Text
+            If detalleLocalidad.ShowDialog = Windows.Forms.DialogResult.OK Then
+                Me.bscCodigoLocalidad.Text = detalleLocalidad.txtIdLocalidad.Text
                 Me.bscCodigoLocalidad.PresionarBoton()
             End If
         Catch ex As Exception

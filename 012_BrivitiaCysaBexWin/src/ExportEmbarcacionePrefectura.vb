@@ -184,9 +184,9 @@ Public Class ExportEmbarcacionePrefectura
 
     Private Sub bscNombreEmbarcacion_BuscadorClick() Handles bscNombreEmbarcacion.BuscadorClick
         Try
-            Dim objReglasPresupuestaria As New Cliente.Embarcaciones
+            Dim reglasEmbarcaciones As New Cliente.Embarcaciones
             _publicos.PreparaGrillaEmbarcaciones(bscNombreEmbarcacion)
-            bscNombreEmbarcacion.Datos = objReglasPresupuestaria.GetFiltradoPorNombre(bscNombreEmbarcacion.Text)
+            bscNombreEmbarcacion.Datos = reglasEmbarcaciones.GetFiltradoPorNombre(bscNombreEmbarcacion.Text)
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -27,7 +27,7 @@ Partial Public Class GeneracionLiquidacionPorCama
             ' open.
             FechaLiquidacion()
             _publicos = New Publicos
-            Dim daTipoinmueble As New Brivitia.Reglas.Usuarios
+            Dim reglasUsuarios As New Brivitia.Reglas.Usuarios
             ' The supplier grid has its columns in the designer, so its totals and filter are
             ' added once here. The client and bed grids get theirs after each query.
             Ayudante.Grilla.AgregarTotalesSuma(Me.ugDetalleProveedores, New String() {"Importe", "ImporteDistribuido"})
