@@ -118,18 +118,18 @@ Public Class AdicionalesLiquidacion
         ' The conversion and the SqlServer object are made before the Try. A wrong entity type
         ' throws before any connection or transaction is opened.
         Dim o As AdicionalLiquidacion = entidad
-        Dim ADAD As New SqlServer.AdicionalesLiquidacion(da)
+        Dim sqlAdicionales As New SqlServer.AdicionalesLiquidacion(da)
         Try
             da.OpenConection()
             da.BeginTransaction()
 
             Select Case tipo
                 Case TipoSP.Insertar
-                    ADAD.AdicionalesLiquidacion_I(o)
+                    sqlAdicionales.AdicionalesLiquidacion_I(o)
 
                 Case TipoSP.Actualizar
 
-                    ADAD.AdicionalesLiquidacion_U(o)
+                    sqlAdicionales.AdicionalesLiquidacion_U(o)
 
                     ' When ModificaImporte is False, the new Monto is also written to
                     ' AdicionalesCamas in the same transaction, so both change together or not
@@ -139,7 +139,7 @@ Public Class AdicionalesLiquidacion
                     End If
 
                 Case TipoSP.Borrar
-                    ADAD.AdicionalesLiquidacion_D(o)
+                    sqlAdicionales.AdicionalesLiquidacion_D(o)
 
             End Select
 

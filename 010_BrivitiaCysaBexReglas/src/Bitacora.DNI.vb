@@ -192,10 +192,9 @@ Public Class BitacoraLecturasDNI
 
     Public Function GetTodos() As List(Of CysaBex.Entidades.BitacoraLecturaDNI)
         Dim dt As DataTable
-        Dim entidad As New CysaBex.SqlServer.BitacoraLecturasDNI(da)
-        dt = entidad.BitacoraLecturasDNI_GA()
-        Dim lista As List(Of CysaBex.Entidades.BitacoraLecturaDNI) = CargaLista(Of CysaBex.Entidades.BitacoraLecturaDNI)(dt, AddressOf CargarUno, Function() New CysaBex.Entidades.BitacoraLecturaDNI)
-        Return lista
+        Dim sqlBitacora As New CysaBex.SqlServer.BitacoraLecturasDNI(da)
+        dt = sqlBitacora.BitacoraLecturasDNI_GA()
+        Return CargaLista(Of CysaBex.Entidades.BitacoraLecturaDNI)(dt, AddressOf CargarUno, Function() New CysaBex.Entidades.BitacoraLecturaDNI)
     End Function
 
 #End Region

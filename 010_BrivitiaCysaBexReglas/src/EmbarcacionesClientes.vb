@@ -104,7 +104,7 @@ Public Class EmbarcacionesClientes
 
     Public Function GetLiquidacionesEmbarcacionesClientes(ByVal Tabla As String, ByVal PeriodoDesde As Integer, ByVal PeriodoHasta As Integer, ByVal tipo As Entidades.Liquidacion.TipoLiquidacion?) As DataTable
         Return EjecutaConConexion(Function()
-                                      Dim strPlan As New SqlServer.LiquidacionesTablas(Me.da)
+                                      Dim sqlTablas As New SqlServer.LiquidacionesTablas(Me.da)
                                       Dim strTipoLiq As String = String.Empty
 
                                       ' When tipo is Nothing or has no mapping here,
@@ -120,7 +120,7 @@ Public Class EmbarcacionesClientes
                                           End If
                                       End If
 
-                                      Return strPlan.LiquidacionesTablas_GetxPeriodosEmbarcacionesClientes(Tabla, PeriodoDesde, PeriodoHasta, strTipoLiq)
+                                      Return sqlTablas.LiquidacionesTablas_GetxPeriodosEmbarcacionesClientes(Tabla, PeriodoDesde, PeriodoHasta, strTipoLiq)
                                   End Function)
     End Function
 
