@@ -245,7 +245,7 @@ Public Class GenerarLiquidacionDeCargos
 
     End Sub
 
-    Private Sub ugDetalle_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles ugCargosDetalle.InitializeLayout
+    Private Sub ugCargosDetalle_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles ugCargosDetalle.InitializeLayout
         ' The summary row is set apart by a 6-pixel raised separator.
         e.Layout.Override.SpecialRowSeparator = SpecialRowSeparator.SummaryRow
         e.Layout.Override.SpecialRowSeparatorAppearance.BackColor = Color.FromArgb(218, 217, 241)

@@ -67,7 +67,7 @@ Public Class SociosDebitosDirectos
         Me.Close()
     End Sub
 
-    Private Sub ugDetalle_InitializeLayout(ByVal sender As Object, _
+    Private Sub ugdDebitosDirectos_InitializeLayout(ByVal sender As Object, _
                                  ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles ugdDebitosDirectos.InitializeLayout
         With e.Layout.Override
             .SpecialRowSeparator = Infragistics.Win.UltraWinGrid.SpecialRowSeparator.SummaryRow

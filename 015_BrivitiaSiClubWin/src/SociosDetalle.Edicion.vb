@@ -615,7 +615,7 @@ Partial Public Class SociosDetalle
                       End Sub)
     End Sub
 
-    Private Sub ugGrupoFamiliar_DoubleClickCell(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles dgvGrupoFamiliar.CellDoubleClick
+    Private Sub dgvGrupoFamiliar_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles dgvGrupoFamiliar.CellDoubleClick
         If e.RowIndex < 0 Then Exit Sub
         Dim fila = CType(dgvGrupoFamiliar.Rows(e.RowIndex).DataBoundItem, DataRowView)
         bscCodigoGrupoFamiliar.Text = fila("CodigoSocio").ToString
