@@ -207,7 +207,7 @@ Public Class InfAuditoriaSocios
 
     Private Sub CargarDatosSocio(dr As DataGridViewRow)
 
-        ' The returned row must have cells named NombreSocio, NroDocSocio and TipoDocSocio, or
+        ' The returned row must have cells named NombreCliente, NroDocCliente and TipoDocCliente, or
         ' this throws.
         bscSocio.Text = dr.Cells("NombreCliente").Value.ToString
         bscNroDoc.Text = dr.Cells("NroDocCliente").Value.ToString
@@ -301,8 +301,6 @@ Public Class InfAuditoriaSocios
                 ' throw like the other dates.
                 rowAgregar.FechaBaja = dr("FechaBaja").ToString()
                 rowAgregar.NombreCategoriaSocio = dr("NombreCategoria").ToString()
-                ' The grid and report column NombreCobrador is filled from the source column
-                ' NombreEmpleado.
                 rowAgregar.NombreCobrador = dr("NombreCobrador").ToString()
                 rowAgregar.NombreMotivoBaja = dr("NombreMotivoBaja").ToString()
                 rowAgregar.Observacion = dr("Observacion").ToString()

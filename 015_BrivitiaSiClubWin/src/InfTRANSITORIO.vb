@@ -187,7 +187,7 @@ Public Class InfTRANSITORIO
     End Sub
 
     ''' <summary>
-    ''' The returned row must have cells named NombreSocio, NroDocSocio and TipoDocSocio, or the
+    ''' The returned row must have cells named NombreCliente, NroDocCliente and TipoDocCliente, or the
     ''' lookup throws. The fields are then locked. To pick another member, the check box must be
     ''' turned off and back on.
     ''' </summary>
