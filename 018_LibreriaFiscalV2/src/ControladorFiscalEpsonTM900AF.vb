@@ -136,7 +136,7 @@ Public Class ControladorFiscalEpsonTM900AF : Inherits ControladorFiscal
             ' Fields are joined with the 0x1C separator, with none after the last, so
             ' EvaluarRespuesta can split them back. The length reported by the library must not
             ' exceed the buffer text, or Substring throws.
-            result &= answer.ToString.Substring(0, buffer_size) & IIf(i = campos - 1, "", Chr(&H1C))
+            result &= answer.ToString.Substring(0, buffer_size) & IIf(i = campos - 1, "", F_SEP)
         Next
         Return result
     End Function
@@ -179,7 +179,7 @@ Public Class ControladorFiscalEpsonTM900AF : Inherits ControladorFiscal
 
         ' When the printer returned no fields, Split yields one empty string, so the package still
         ' gets one empty field after the two status fields.
-        For Each unCampo As String In sAnswer.Split(Chr(&H1C))
+        For Each unCampo As String In sAnswer.Split(F_SEP)
             paquete.AgregarCampo(unCampo)
         Next
 

@@ -8,7 +8,7 @@ Public Class ControladorFiscalEpson
 
     ''' <summary>
     ''' Three slots (indices 0 to 2) hold fiscal text for the next item on documents other than
-    ''' TICKET_C. ChrW(127) marks a slot as free.
+    ''' TICKET_C. F_DEL marks a slot as free.
     ''' </summary>
     Protected m_fiscalLines(2) As String
     ''' <summary>
@@ -18,10 +18,10 @@ Public Class ControladorFiscalEpson
 
     'CONSTRUCTOR
     Friend Sub New(ByVal Modelo As ModelosFiscales)
-        ' Every slot must start as ChrW(127), because ImprimirTextoFiscal only fills slots holding
+        ' Every slot must start as F_DEL, because ImprimirTextoFiscal only fills slots holding
         ' that value and each item sends all three.
         For i As Integer = 0 To (m_fiscalLines.Length - 1)
-            m_fiscalLines(i) = ChrW(127)
+            m_fiscalLines(i) = F_DEL
         Next
 
         Me.Modelo = Modelo
@@ -141,17 +141,17 @@ Public Class ControladorFiscalEpson
                 p.AgregarCampo(EpsonTiposDeResponsabilidad.Tipo(Me.TipoResponsabilidadEmisor))      'char* ResponsabilidadIVAEmisor
                 p.AgregarCampo(EpsonTiposDeResponsabilidad.Tipo(Me.EnteFiscal.ResponsabilidadIVA))                      'char* ResponsabilidadIVADestinatario
                 p.AgregarCampo(Me.EnteFiscal.Nombre) 'char* NombreDestinatario
-                p.AgregarCampo(ChrW(127)) 'char* NombresAdicionales
+                p.AgregarCampo(F_DEL) 'char* NombresAdicionales
                 p.AgregarCampo(EpsonTipoDeDocumento.Tipo(Me.EnteFiscal.TipoDocumento)) 'char* TipoDocumento
                 p.AgregarCampo(Me.EnteFiscal.Documento) 'char* NumeroDocumento
                 p.AgregarCampo("N") 'char* Cotizacion
                 p.AgregarCampo(Me.EnteFiscal.Domicilio)
-                p.AgregarCampo(ChrW(127)) 'char auxsLn1= 0x7F;
-                p.AgregarCampo(ChrW(127)) 'char auxsLn2= 0x7F;
+                p.AgregarCampo(F_DEL) 'char auxsLn1= 0x7F;
+                p.AgregarCampo(F_DEL) 'char auxsLn2= 0x7F;
                 ' The pending remito number, or "R - 000000" when none was set.
                 ' CerrarComprobanteFiscal clears it afterwards.
                 p.AgregarCampo(IIf(m_remito.Length > 0, m_remito, "R - 000000"))
-                p.AgregarCampo(ChrW(127)) 'char auxsLn8= 0x7F;
+                p.AgregarCampo(F_DEL) 'char auxsLn8= 0x7F;
                 p.AgregarCampo("C") 'char* Modo
 
         End Select
@@ -175,7 +175,7 @@ Public Class ControladorFiscalEpson
             ' until an item or discount frees the slots.
             For i As Integer = 0 To (m_fiscalLines.Length - 1)
 
-                If m_fiscalLines(i) = ChrW(127) Then
+                If m_fiscalLines(i) = F_DEL Then
                     m_fiscalLines(i) = Texto
                     Exit For
                 End If
@@ -236,12 +236,12 @@ Public Class ControladorFiscalEpson
                 p.AgregarCampo("0") 'typUnitMeasure UnitMeasure;
                 p.AgregarCampo("0") 'typImpIntVat ImpIntVat;
 
-                ' Sends every slot, free ones as ChrW(127), and frees each slot so the text lines
+                ' Sends every slot, free ones as F_DEL, and frees each slot so the text lines
                 ' attach to this item only.
                 For i = 0 To (m_fiscalLines.Length - 1)    'char auxsLn1 [20]; ..8
 
                     p.AgregarCampo(m_fiscalLines.GetValue(i)) ' 8 Campos
-                    m_fiscalLines(i) = ChrW(127)
+                    m_fiscalLines(i) = F_DEL
 
                 Next
 
@@ -297,7 +297,7 @@ Public Class ControladorFiscalEpson
                 For i = 0 To (m_fiscalLines.Length - 1)    'char auxsLn1 [20]; ..8
 
                     p.AgregarCampo(m_fiscalLines.GetValue(i)) ' 8 Campos
-                    m_fiscalLines(i) = ChrW(127)
+                    m_fiscalLines(i) = F_DEL
 
                 Next
 
@@ -332,7 +332,7 @@ Public Class ControladorFiscalEpson
         ' The extended subtotal command is used for every document type.
         Dim p As PaqueteFiscal = Me.CrearPaquete(ComandosFiscales.SUBTOTAL_X)
 
-        p.AgregarCampo(IIf(Imprime, "P", "N")).AgregarCampo(ChrW(127)) 'char Display; char auxsLn2;
+        p.AgregarCampo(IIf(Imprime, "P", "N")).AgregarCampo(F_DEL) 'char Display; char auxsLn2;
         Return MyBase.Enviar(p)
 
     End Function
@@ -373,7 +373,7 @@ Public Class ControladorFiscalEpson
             p.AgregarCampo(EpsonDocumentosFiscales.DocumentoTipo(Me.DocumentoFiscal)) 'Tipo
             p.AgregarCampo(EpsonDocumentosFiscales.Letra(Me.DocumentoFiscal)) 'Letra
 
-            p.AgregarCampo(ChrW(127)) 'char Comentario
+            p.AgregarCampo(F_DEL) 'char Comentario
             Return MyBase.Enviar(p)
         End If
 
@@ -484,7 +484,7 @@ Public Class ControladorFiscalEpsonPrev
                 For i = 0 To (m_fiscalLines.Length - 1)    'char auxsLn1 [20]; ..8
 
                     p.AgregarCampo(m_fiscalLines.GetValue(i)) ' 8 Campos
-                    m_fiscalLines(i) = ChrW(127)
+                    m_fiscalLines(i) = F_DEL
 
                 Next
 
