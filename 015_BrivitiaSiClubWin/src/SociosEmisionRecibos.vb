@@ -271,8 +271,8 @@ Public Class SociosEmisionRecibos
                 Dim sActividades As String = String.Empty
                 ' Activities are queried once per member. Each one adds "name category - ", so the
                 ' text always ends with " - " when there is at least one activity.
-                Dim dr1 As DataTable = New Brivitia.SiClub.Reglas.SociosActividades().GetSociosActividades(Long.Parse(dr("IdCliente").ToString))
-                For Each a_row As DataRow In dr1.Rows
+                Dim dtActividades As DataTable = New Brivitia.SiClub.Reglas.SociosActividades().GetSociosActividades(Long.Parse(dr("IdCliente").ToString))
+                For Each a_row As DataRow In dtActividades.Rows
                     sActividades &= a_row("NombreActividad").ToString & " " & a_row("NombreCategoriaActividad").ToString & " - "
                 Next
 
