@@ -83,9 +83,8 @@ Public Class Familias
 #Region "Metodos Generador"
 
     Private Sub EjecutaSP(ByVal entidad As Brivitia.Entidades.Entidad, ByVal tipo As Reglas.Base.TipoSP)
-        ' The cast through Object lets the compiler accept the conversion. At run time any entity
-        ' that is not a Familia throws InvalidCastException.
-        Dim obj As Entidades.Familia = DirectCast(DirectCast(entidad, Object), Entidades.Familia)
+        ' At run time any entity that is not a Familia throws InvalidCastException.
+        Dim obj As Entidades.Familia = DirectCast(entidad, Entidades.Familia)
         Dim sp As New SqlServer.Familias(da)
         ' A tipo other than _I, _U or _D does nothing.
         Select Case tipo
