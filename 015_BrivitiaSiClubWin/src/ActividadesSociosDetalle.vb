@@ -28,7 +28,7 @@ Public Class ActividadesSociosDetalle
 
     Public ReadOnly Property ActividadSocio() As ActividadSocio
         Get
-            Return DirectCast(DirectCast(_entidad, Object), ActividadSocio)
+            Return DirectCast(_entidad, ActividadSocio)
         End Get
     End Property
 
