@@ -78,23 +78,23 @@ Public Class ClientesDescuentosRubros
             Dim daClientesDescuentosSubRubros As New BrasaVel.SqlServer.ClientesDescuentosSubRubros(Me.da)
             Dim dt As DataTable = daClientesDescuentosSubRubros.Get1(idCliente, idSubRubro)
 
-            Dim cliente As New Brivitia.Entidades.SubRubro
+            Dim descuentoSubRubro As New Brivitia.Entidades.SubRubro
             If (dt.Rows.Count > 0) Then
                 Dim dr As DataRow = dt.Rows(0)
-                With cliente
+                With descuentoSubRubro
                     .IdSubRubro = Integer.Parse(dr("IdSubRubro").ToString)
                     .NombreSubRubro = dr("NombreSubRubro").ToString
                     .DescuentoRecargo = Decimal.Parse(dr("DescuentoRecargo").ToString)
                 End With
             Else
-                With cliente
+                With descuentoSubRubro
                     .IdSubRubro = 0
                     .NombreSubRubro = ""
                     .DescuentoRecargo = 0
                 End With
             End If
 
-            Return cliente
+            Return descuentoSubRubro
         Catch ex As Exception
             Throw
         Finally
