@@ -57,8 +57,7 @@ Public Class ClientesDescuentosMarcas
             Me.da.OpenConection()
 
             Dim daClientesDescuentosSubRubros As New Brivitia.BrasaVel.SqlServer.ClientesDescuentosMarcas(Me.da)
-            Dim dt As DataTable = daClientesDescuentosSubRubros.GetClientesDescuentosMarcas(idCliente)
-            Return dt
+            Return daClientesDescuentosSubRubros.GetClientesDescuentosMarcas(idCliente)
         Catch ex As Exception
             Throw
         Finally

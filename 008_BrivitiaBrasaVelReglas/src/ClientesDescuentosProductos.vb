@@ -57,8 +57,7 @@ Public Class ClientesDescuentosProductos
             Me.da.OpenConection()
 
             Dim daClientesDescuentosSubRubros As New Brivitia.BrasaVel.SqlServer.ClientesDescuentosProductos(Me.da)
-            Dim dt As DataTable = daClientesDescuentosSubRubros.GetClientesDescuentosProductos(idCliente)
-            Return dt
+            Return daClientesDescuentosSubRubros.GetClientesDescuentosProductos(idCliente)
         Catch ex As Exception
             Throw
         Finally

@@ -58,8 +58,7 @@ Public Class ClientesDescuentosRubros
             Me.da.OpenConection()
 
             Dim dpp As New Brivitia.BrasaVel.SqlServer.ClientesDescuentosRubros(Me.da)
-            Dim dt As DataTable = dpp.GetClientesDescuentosRubros(idCliente)
-            Return dt
+            Return dpp.GetClientesDescuentosRubros(idCliente)
         Catch ex As Exception
             Throw
         Finally
