@@ -406,8 +406,7 @@ Public Class CuentasCorrientesSocios
             .AppendLine(" ORDER BY MOV.IdCategoria")
 
         End With
-        Dim dt As DataTable = da.GetDataTable(strb.ToString)
-        Return dt
+        Return da.GetDataTable(strb.ToString)
     End Function
     ''' <summary>
     ''' The date range is applied only when Desde is set, and then Hasta is applied too, so a caller
