@@ -56,8 +56,8 @@ Public Class ClientesDescuentosMarcas
         Try
             Me.da.OpenConection()
 
-            Dim daClientesDescuentosSubRubros As New Brivitia.BrasaVel.SqlServer.ClientesDescuentosMarcas(Me.da)
-            Return daClientesDescuentosSubRubros.GetClientesDescuentosMarcas(idCliente)
+            Dim daClientesDescuentosMarcas As New Brivitia.BrasaVel.SqlServer.ClientesDescuentosMarcas(Me.da)
+            Return daClientesDescuentosMarcas.GetClientesDescuentosMarcas(idCliente)
         Catch ex As Exception
             Throw
         Finally

@@ -56,8 +56,8 @@ Public Class ClientesDescuentosProductos
         Try
             Me.da.OpenConection()
 
-            Dim daClientesDescuentosSubRubros As New Brivitia.BrasaVel.SqlServer.ClientesDescuentosProductos(Me.da)
-            Return daClientesDescuentosSubRubros.GetClientesDescuentosProductos(idCliente)
+            Dim daClientesDescuentosProductos As New Brivitia.BrasaVel.SqlServer.ClientesDescuentosProductos(Me.da)
+            Return daClientesDescuentosProductos.GetClientesDescuentosProductos(idCliente)
         Catch ex As Exception
             Throw
         Finally

@@ -57,8 +57,8 @@ Public Class ClientesDescuentosRubros
         Try
             Me.da.OpenConection()
 
-            Dim dpp As New Brivitia.BrasaVel.SqlServer.ClientesDescuentosRubros(Me.da)
-            Return dpp.GetClientesDescuentosRubros(idCliente)
+            Dim daClientesDescuentosRubros As New Brivitia.BrasaVel.SqlServer.ClientesDescuentosRubros(Me.da)
+            Return daClientesDescuentosRubros.GetClientesDescuentosRubros(idCliente)
         Catch ex As Exception
             Throw
         Finally
