@@ -1,5 +1,5 @@
 ''' <summary>
-''' The rest of Localidades: every locality.
+''' Every locality.
 ''' </summary>
 Partial Public Class Localidades
 
