@@ -1,5 +1,5 @@
 ''' <summary>
-''' The rest of Localidades: every locality (IdLocalidad, NombreLocalidad, IdProvincia), by name, for the combos.
+''' Every locality (IdLocalidad, NombreLocalidad, IdProvincia), by name, for the combos.
 ''' </summary>
 Partial Public Class Localidades
 
