@@ -30,8 +30,7 @@ Public Module DateTimeExtensions
     <Extension()>
     Public Function PrimerDiaMes(ByVal fecha As Date) As Date
         ' The time of day is dropped.
-        Dim resultado As Date = New Date(fecha.Year, fecha.Month, 1)
-        Return resultado
+        Return New Date(fecha.Year, fecha.Month, 1)
     End Function
     ''' <summary>
     ''' El mismo día a las 23:59:59, para acotar un rango que incluye todo el día.
