@@ -53,8 +53,7 @@ namespace Infragistics.Documents.Excel
             using (var f = File.OpenRead(fileName))
             {
                 var inner = WorkbookFactory.Create(f);
-                var wb = new Workbook(inner is XSSFWorkbook ? WorkbookFormat.Excel2007 : WorkbookFormat.Excel97To2003, inner);
-                return wb;
+                return new Workbook(inner is XSSFWorkbook ? WorkbookFormat.Excel2007 : WorkbookFormat.Excel97To2003, inner);
             }
         }
 
