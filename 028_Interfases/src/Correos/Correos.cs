@@ -378,18 +378,18 @@ namespace Correos
 
         private bool VerificaLesturaMensage(UniqueId uid, string bandeja)
         {
-            bool bVer = false;
+            bool noLeido = false;
 
             var mensaje = _client.GetFolder(bandeja).Fetch(new[] { uid }, MessageSummaryItems.Flags).FirstOrDefault();
             if(mensaje != null)
             {
                 if (!mensaje.Flags.Value.HasFlag(MessageFlags.Seen))
                 {
-                    bVer = true;
+                    noLeido = true;
                 }
             }
 
-            return bVer;
+            return noLeido;
         }
 
         public void _GetMensajesBandejas(string bandeja, string ruta)
@@ -696,10 +696,10 @@ namespace Correos
         public Pop3Client _client;
 
         #region Constructores
-        public Pop3(string imapServer, int port, string username, string password)
+        public Pop3(string pop3Server, int port, string username, string password)
         {
             _client = new Pop3Client();
-            _Servidor = imapServer;
+            _Servidor = pop3Server;
             _portServ = port;
             _username = username;
             _password = password;
