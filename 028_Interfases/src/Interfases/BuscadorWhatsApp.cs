@@ -172,13 +172,13 @@ namespace Interfases
                     // The name filter also matches any part of the name, ignoring case. For
                     // example, "per" finds "López Pérez" only if the accents match, since ordinal
                     // comparison does not fold them.
-                    ugDestinatario.DataSource = eClientes.Where(x => x.NombreCliente.ToString().IndexOf(nombreCliente, StringComparison.OrdinalIgnoreCase) >= 0).OrderBy(x => x.NombreCliente).ToList();
+                    ugDestinatario.DataSource = eClientes.Where(x => x.NombreCliente.IndexOf(nombreCliente, StringComparison.OrdinalIgnoreCase) >= 0).OrderBy(x => x.NombreCliente).ToList();
                     FormatearGrillaDatosClientes();
                     break;
 
                 case ("PRV"):
                     String nombreProveedor = uteNombreDestinatario.Value?.ToString() ?? string.Empty;
-                    ugDestinatario.DataSource = eProveedor.Where(x => x.NombreProveedor.ToString().IndexOf(nombreProveedor, StringComparison.OrdinalIgnoreCase) >= 0).OrderBy(x => x.NombreProveedor).ToList();
+                    ugDestinatario.DataSource = eProveedor.Where(x => x.NombreProveedor.IndexOf(nombreProveedor, StringComparison.OrdinalIgnoreCase) >= 0).OrderBy(x => x.NombreProveedor).ToList();
                     FormatearGrillaDatosProveedor();
                     break;
             }
