@@ -4,7 +4,7 @@ Imports Infragistics.Win.UltraWinGrid
 ''' <summary>
 ''' The add-ons per rack as their menu row opens them (AdicionalesCamas): an add-on ticked for a rack and saved.
 ''' </summary>
-<Collection("cysabex22_procesos")>
+<Collection("cysabex_procesos")>
 Public Class AdicionalesCamasTests
 
     <Fact>

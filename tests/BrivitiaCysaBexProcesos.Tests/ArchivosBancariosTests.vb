@@ -5,7 +5,7 @@ Imports Brivitia.CysaBex.Win
 ''' IDebitosDirectosProceso, the Macro payment files as GenerarPagosAInversionistas hands them its grids' tables,
 ''' and the replies (Pago Mis Cuentas collections, Macro CSV) read back.
 ''' </summary>
-<Collection("cysabex22_procesos")>
+<Collection("cysabex_procesos")>
 Public Class ArchivosBancariosTests
 
     Private Shared Function Tabla(ByVal columnas As String, ParamArray filas()() As Object) As DataTable

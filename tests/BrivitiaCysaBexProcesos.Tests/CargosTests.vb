@@ -5,7 +5,7 @@ Imports Infragistics.Win.UltraWinGrid
 ''' The add-on charges as their menu rows open them: the bulk change of an add-on's amount over the racks, or the clients,
 ''' that carry it.
 ''' </summary>
-<Collection("cysabex22_procesos")>
+<Collection("cysabex_procesos")>
 Public Class CargosTests
 
     ''' <summary>A new add-on whose amount may be changed, at monto.</summary>

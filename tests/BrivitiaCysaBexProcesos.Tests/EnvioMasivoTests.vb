@@ -6,7 +6,7 @@ Imports Brivitia.CysaBex.Win
 ''' against the local mail server of .ci/mail.sh on 127.0.0.1:25: postfix delivers root@localhost to /var/mail/root, or,
 ''' where postfix hands local mail to dovecot (mailbox_transport lmtp), the tests' mailbox pruebas@localhost to its Maildir.
 ''' </summary>
-<Collection("cysabex22_procesos")>
+<Collection("cysabex_procesos")>
 Public Class EnvioMasivoTests
 
     ''' <summary>The address the local server delivers and where its mails land.</summary>

@@ -5,11 +5,11 @@ Imports Brivitia.CysaBex.Win
 ''' ExportarPDF's jobs: each renders its report template through the report viewer stand-in to a PDF file, whose
 ''' document title is the template's name.
 ''' </summary>
-<Collection("cysabex22_procesos")>
+<Collection("cysabex_procesos")>
 Public Class ExportarPDFTests
 
     Private Shared Function Carpeta() As String
-        Dim ruta As String = Path.Combine(Path.GetTempPath(), "proc22_pdf_" & Guid.NewGuid().ToString("N").Substring(0, 8))
+        Dim ruta As String = Path.Combine(Path.GetTempPath(), "pdf_cargos_" & Guid.NewGuid().ToString("N").Substring(0, 8))
         Directory.CreateDirectory(ruta)
         Return ruta
     End Function

@@ -4,7 +4,7 @@ Imports Infragistics.Win.UltraWinGrid
 ''' <summary>
 ''' The clients' and boats' reports and their audits as their menu rows open them: what their grid holds.
 ''' </summary>
-<Collection("cysabex22_procesos")>
+<Collection("cysabex_procesos")>
 Public Class InformesClientesEmbarcacionesTests
 
     Private Shared Function Grilla(ByVal pantalla As Form) As DataTable

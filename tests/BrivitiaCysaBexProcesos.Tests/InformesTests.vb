@@ -3,7 +3,7 @@ Imports Infragistics.Win.UltraWinGrid
 ''' <summary>
 ''' The charts and reports as their menu rows open them: what their chart or grid holds.
 ''' </summary>
-<Collection("cysabex22_procesos")>
+<Collection("cysabex_procesos")>
 Public Class InformesTests
 
     ''' <summary>A launch booking of the boat's holder for today from 10 to 14, saved as the booking screen saves it.</summary>
@@ -84,7 +84,7 @@ Public Class InformesTests
     Public Sub ElInformeDeEmbarcacionesEnGuarderiaMuestraLaRecibidaConSuTitularYSeExportaAPdf()
         Dim emb = BaseProcesos.NuevaEmbarcacion("Guarda " & Guid.NewGuid().ToString("N").Substring(0, 6))
         BaseCysaBex.Ejecutar("UPDATE Embarcaciones SET Situacion = 'ENGUARDERIA', FechaRecepcion = @p0 WHERE IdEmbarcacion = @p1", Today, emb.IdEmbarcacion)
-        Dim pdf = Path.Combine(Path.GetTempPath(), "cysabex22_guarderia.pdf")
+        Dim pdf = Path.Combine(Path.GetTempPath(), "cysabex_guarderia.pdf")
         File.Delete(pdf)
 
         Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("InfEmbarcacionesEnGuarderia")
@@ -170,7 +170,7 @@ End Class
 ''' <summary>
 ''' The audit of boat-client links: the link that saving a boat with its holder records.
 ''' </summary>
-<Collection("cysabex22_procesos")>
+<Collection("cysabex_procesos")>
 Public Class AuditoriaTests
 
     <Fact>

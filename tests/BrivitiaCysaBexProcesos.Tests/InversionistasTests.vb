@@ -6,7 +6,7 @@ Imports Infragistics.Win.UltraWinGrid
 ''' The settlement's jobs as their menu rows open them (invoices, charges print, investors' earnings and payment files), over
 ''' a period settled with an investor's shares.
 ''' </summary>
-<Collection("cysabex22_procesos")>
+<Collection("cysabex_procesos")>
 Public Class InversionistasTests
 
     ''' <summary>Answers the screen's next file dialogs (Mono's own), one path each, in order.</summary>

@@ -4,7 +4,7 @@ Imports Brivitia.CysaBex.Entidades
 ''' The charges of the per-rack settlement, made from its screen, in the jobs that follow as their menu rows open them: the
 ''' invoices of the charges (historic) and the expense print with taxes.
 ''' </summary>
-<Collection("cysabex22_procesos")>
+<Collection("cysabex_procesos")>
 Public Class LiquidacionPorCamaTests
 
     ''' <summary>

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The period settlement of charges as its menu row opens it (GeneracionLiquidacion): generated over an investor's held boat and deleted.
 ''' </summary>
-<Collection("cysabex22_procesos")>
+<Collection("cysabex_procesos")>
 Public Class LiquidacionTests
 
     <Fact>

@@ -6,7 +6,7 @@ Imports Infragistics.Win.UltraWinGrid
 ''' The Banco Macro reply to the investors' payments as its menu row opens it: the file read and its paid rows posted as
 ''' receipts on the investors' current accounts.
 ''' </summary>
-<Collection("cysabex22_procesos")>
+<Collection("cysabex_procesos")>
 Public Class RecepcionPagosTests
 
     <Fact>
@@ -18,7 +18,7 @@ Public Class RecepcionPagosTests
         ' What the settlement owes the investor (the collector that pays by bank is the shipped one).
         BaseCysaBex.Ejecutar("INSERT INTO CuentasCorrientes (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, IdCliente, Fecha, ImporteTotal, Saldo) VALUES (1, 'LIQUIDO', 'X', 1, @p0, @p1, @p2, -1000, -1000)",
                              idCargo, c.IdCliente, Date.Today)
-        Dim csv = Path.Combine(Path.GetTempPath(), "cys22d_respuesta_macro.csv")
+        Dim csv = Path.Combine(Path.GetTempPath(), "cysabex_respuesta_macro.csv")
         File.WriteAllLines(csv, {"Nro de envío,Estado,Id,Cod. OPG cliente,Fecha de envío,Fecha Pago,Beneficiario,Forma de Pago,Importe",
                                  "15,PAGADA,1,Cargo " & idCargo & ",05/01/2035,06/01/2035," & c.NombreCliente & ",Transferencia,""$ 800,00"""}, Encoding.UTF8)
 

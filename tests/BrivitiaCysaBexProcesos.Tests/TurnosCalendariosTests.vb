@@ -3,7 +3,7 @@ Imports Infragistics.Win.UltraWinGrid
 ''' <summary>
 ''' The turns report as its menu row opens it: the day's turns of the boat picked in its own filter.
 ''' </summary>
-<Collection("cysabex22_procesos")>
+<Collection("cysabex_procesos")>
 Public Class TurnosCalendariosTests
 
     <Fact>
