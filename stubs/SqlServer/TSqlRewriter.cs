@@ -15,15 +15,15 @@ using System.Text.RegularExpressions;
 
 namespace SqlServerStandIn
 {
-    internal enum K { Ws, Comment, Str, Ident, QIdent, Num, Var, Op, LParen, RParen, Comma, Semi, Dot }
+    internal enum TokKind { Ws, Comment, Str, Ident, QIdent, Num, Var, Op, LParen, RParen, Comma, Semi, Dot }
 
     internal sealed class Tok
     {
-        public K Kind;
+        public TokKind Kind;
         public string Text;   // as written
         public string Value;  // identifier without brackets, literal without N prefix
-        public Tok(K kind, string text, string value = null) { Kind = kind; Text = text; Value = value ?? text; }
-        public bool Is(string word) => (Kind == K.Ident) && string.Equals(Value, word, StringComparison.OrdinalIgnoreCase);
+        public Tok(TokKind kind, string text, string value = null) { Kind = kind; Text = text; Value = value ?? text; }
+        public bool Is(string word) => (Kind == TokKind.Ident) && string.Equals(Value, word, StringComparison.OrdinalIgnoreCase);
         public override string ToString() => Text;
     }
 
@@ -70,31 +70,31 @@ namespace SqlServerStandIn
             {
                 char c = sql[i];
                 int s = i;
-                if (char.IsWhiteSpace(c)) { while (i < n && char.IsWhiteSpace(sql[i])) i++; list.Add(new Tok(K.Ws, sql.Substring(s, i - s))); }
-                else if (c == '-' && i + 1 < n && sql[i + 1] == '-') { while (i < n && sql[i] != '\n') i++; list.Add(new Tok(K.Comment, sql.Substring(s, i - s))); }
-                else if (c == '/' && i + 1 < n && sql[i + 1] == '*') { int e = sql.IndexOf("*/", i + 2, StringComparison.Ordinal); i = e < 0 ? n : e + 2; list.Add(new Tok(K.Comment, sql.Substring(s, i - s))); }
+                if (char.IsWhiteSpace(c)) { while (i < n && char.IsWhiteSpace(sql[i])) i++; list.Add(new Tok(TokKind.Ws, sql.Substring(s, i - s))); }
+                else if (c == '-' && i + 1 < n && sql[i + 1] == '-') { while (i < n && sql[i] != '\n') i++; list.Add(new Tok(TokKind.Comment, sql.Substring(s, i - s))); }
+                else if (c == '/' && i + 1 < n && sql[i + 1] == '*') { int e = sql.IndexOf("*/", i + 2, StringComparison.Ordinal); i = e < 0 ? n : e + 2; list.Add(new Tok(TokKind.Comment, sql.Substring(s, i - s))); }
                 else if (c == '\'' || ((c == 'N' || c == 'n') && i + 1 < n && sql[i + 1] == '\''))
                 {
                     if (c != '\'') i++;
                     int b = i; i++;
                     while (i < n) { if (sql[i] == '\'') { if (i + 1 < n && sql[i + 1] == '\'') { i += 2; continue; } i++; break; } i++; }
-                    list.Add(new Tok(K.Str, sql.Substring(s, i - s), sql.Substring(b, i - b)));
+                    list.Add(new Tok(TokKind.Str, sql.Substring(s, i - s), sql.Substring(b, i - b)));
                 }
-                else if (c == '[') { int e = sql.IndexOf(']', i + 1); while (e >= 0 && e + 1 < n && sql[e + 1] == ']') e = sql.IndexOf(']', e + 2); i = e < 0 ? n : e + 1; list.Add(new Tok(K.QIdent, sql.Substring(s, i - s), sql.Substring(s + 1, Math.Max(0, i - s - 2)).Replace("]]", "]"))); }
-                else if (c == '"') { int e = sql.IndexOf('"', i + 1); i = e < 0 ? n : e + 1; list.Add(new Tok(K.QIdent, sql.Substring(s, i - s), sql.Substring(s + 1, Math.Max(0, i - s - 2)))); }
-                else if (c == '@') { i++; while (i < n && (sql[i] == '@' || char.IsLetterOrDigit(sql[i]) || sql[i] == '_')) i++; list.Add(new Tok(K.Var, sql.Substring(s, i - s))); }
-                else if (char.IsDigit(c) || (c == '.' && i + 1 < n && char.IsDigit(sql[i + 1]))) { while (i < n && (char.IsDigit(sql[i]) || sql[i] == '.')) i++; if (i < n && (sql[i] == 'e' || sql[i] == 'E')) { i++; if (i < n && (sql[i] == '+' || sql[i] == '-')) i++; while (i < n && char.IsDigit(sql[i])) i++; } list.Add(new Tok(K.Num, sql.Substring(s, i - s))); }
-                else if (char.IsLetter(c) || c == '_' || c == '#') { i++; while (i < n && (char.IsLetterOrDigit(sql[i]) || sql[i] == '_' || sql[i] == '#' || sql[i] == '$')) i++; list.Add(new Tok(K.Ident, sql.Substring(s, i - s))); }
-                else if (c == '(') { i++; list.Add(new Tok(K.LParen, "(")); }
-                else if (c == ')') { i++; list.Add(new Tok(K.RParen, ")")); }
-                else if (c == ',') { i++; list.Add(new Tok(K.Comma, ",")); }
-                else if (c == ';') { i++; list.Add(new Tok(K.Semi, ";")); }
-                else if (c == '.') { i++; list.Add(new Tok(K.Dot, ".")); }
+                else if (c == '[') { int e = sql.IndexOf(']', i + 1); while (e >= 0 && e + 1 < n && sql[e + 1] == ']') e = sql.IndexOf(']', e + 2); i = e < 0 ? n : e + 1; list.Add(new Tok(TokKind.QIdent, sql.Substring(s, i - s), sql.Substring(s + 1, Math.Max(0, i - s - 2)).Replace("]]", "]"))); }
+                else if (c == '"') { int e = sql.IndexOf('"', i + 1); i = e < 0 ? n : e + 1; list.Add(new Tok(TokKind.QIdent, sql.Substring(s, i - s), sql.Substring(s + 1, Math.Max(0, i - s - 2)))); }
+                else if (c == '@') { i++; while (i < n && (sql[i] == '@' || char.IsLetterOrDigit(sql[i]) || sql[i] == '_')) i++; list.Add(new Tok(TokKind.Var, sql.Substring(s, i - s))); }
+                else if (char.IsDigit(c) || (c == '.' && i + 1 < n && char.IsDigit(sql[i + 1]))) { while (i < n && (char.IsDigit(sql[i]) || sql[i] == '.')) i++; if (i < n && (sql[i] == 'e' || sql[i] == 'E')) { i++; if (i < n && (sql[i] == '+' || sql[i] == '-')) i++; while (i < n && char.IsDigit(sql[i])) i++; } list.Add(new Tok(TokKind.Num, sql.Substring(s, i - s))); }
+                else if (char.IsLetter(c) || c == '_' || c == '#') { i++; while (i < n && (char.IsLetterOrDigit(sql[i]) || sql[i] == '_' || sql[i] == '#' || sql[i] == '$')) i++; list.Add(new Tok(TokKind.Ident, sql.Substring(s, i - s))); }
+                else if (c == '(') { i++; list.Add(new Tok(TokKind.LParen, "(")); }
+                else if (c == ')') { i++; list.Add(new Tok(TokKind.RParen, ")")); }
+                else if (c == ',') { i++; list.Add(new Tok(TokKind.Comma, ",")); }
+                else if (c == ';') { i++; list.Add(new Tok(TokKind.Semi, ";")); }
+                else if (c == '.') { i++; list.Add(new Tok(TokKind.Dot, ".")); }
                 else
                 {
                     i++;
                     if (i < n && "<>!=".IndexOf(c) >= 0 && "<>=".IndexOf(sql[i]) >= 0) i++;
-                    list.Add(new Tok(K.Op, sql.Substring(s, i - s)));
+                    list.Add(new Tok(TokKind.Op, sql.Substring(s, i - s)));
                 }
             }
             return list;
@@ -113,7 +113,7 @@ namespace SqlServerStandIn
             var toks = Tokenize(sql);
             // T-SQL reads a number written against the next word ("= 7402ORDER BY") as two tokens.
             for (int i = toks.Count - 1; i > 0; i--)
-                if (toks[i - 1].Kind == K.Num && toks[i].Kind == K.Ident) toks.Insert(i, new Tok(K.Ws, " "));
+                if (toks[i - 1].Kind == TokKind.Num && toks[i].Kind == TokKind.Ident) toks.Insert(i, new Tok(TokKind.Ws, " "));
             var w = new Writer { Created = created };
             w.Range(toks, 0, toks.Count, true);
             return w.Sb.ToString();
@@ -233,7 +233,7 @@ namespace SqlServerStandIn
         public static void CollectNames(string sql, IDictionary<string, string> names)
         {
             foreach (var t in Tokenize(sql))
-                if ((t.Kind == K.Ident || t.Kind == K.QIdent) && !names.ContainsKey(t.Value.ToLowerInvariant()))
+                if ((t.Kind == TokKind.Ident || t.Kind == TokKind.QIdent) && !names.ContainsKey(t.Value.ToLowerInvariant()))
                     names[t.Value.ToLowerInvariant()] = t.Value;
         }
 
@@ -284,15 +284,15 @@ namespace SqlServerStandIn
             public StringBuilder Sb = new StringBuilder();
             public List<CreatedTable> Created;
 
-            static int Next(List<Tok> t, int i, int end) { while (i < end && (t[i].Kind == K.Ws || t[i].Kind == K.Comment)) i++; return i; }
+            static int Next(List<Tok> t, int i, int end) { while (i < end && (t[i].Kind == TokKind.Ws || t[i].Kind == TokKind.Comment)) i++; return i; }
 
             static int Match(List<Tok> t, int open, int end)
             {
                 int depth = 0;
                 for (int i = open; i < end; i++)
                 {
-                    if (t[i].Kind == K.LParen) depth++;
-                    else if (t[i].Kind == K.RParen && --depth == 0) return i;
+                    if (t[i].Kind == TokKind.LParen) depth++;
+                    else if (t[i].Kind == TokKind.RParen && --depth == 0) return i;
                 }
                 return end - 1;
             }
@@ -303,9 +303,9 @@ namespace SqlServerStandIn
                 int depth = 0, s = open + 1;
                 for (int i = open + 1; i < close; i++)
                 {
-                    if (t[i].Kind == K.LParen) depth++;
-                    else if (t[i].Kind == K.RParen) depth--;
-                    else if (t[i].Kind == K.Comma && depth == 0) { res.Add((s, i)); s = i + 1; }
+                    if (t[i].Kind == TokKind.LParen) depth++;
+                    else if (t[i].Kind == TokKind.RParen) depth--;
+                    else if (t[i].Kind == TokKind.Comma && depth == 0) { res.Add((s, i)); s = i + 1; }
                 }
                 if (s < close || res.Count > 0) res.Add((s, close));
                 return res;
@@ -333,7 +333,7 @@ namespace SqlServerStandIn
                 if (i >= e) return "";
                 string name = t[i].Value;
                 int j = Next(t, i + 1, e);
-                string args = j < e && t[j].Kind == K.LParen ? Raw(t, j, Match(t, j, e) + 1) : null;
+                string args = j < e && t[j].Kind == TokKind.LParen ? Raw(t, j, Match(t, j, e) + 1) : null;
                 return MapType(name, args);
             }
 
@@ -345,7 +345,7 @@ namespace SqlServerStandIn
             /// <summary>Whether this depth-0 keyword begins a new statement.</summary>
             bool StartsStatement(Tok k)
             {
-                if (k.Kind != K.Ident || _prevSig == null || _prevSig.Kind == K.Semi) return false;
+                if (k.Kind != TokKind.Ident || _prevSig == null || _prevSig.Kind == TokKind.Semi) return false;
                 if (_prevSig.Is("ON")) return false;
                 // MERGE ... WHEN MATCHED THEN UPDATE SET ... WHEN NOT MATCHED THEN INSERT ...; ends only at its ';'
                 if (_verb == "MERGE") return false;
@@ -361,7 +361,7 @@ namespace SqlServerStandIn
 
             static Tok PrevSig(List<Tok> t, int i, int start)
             {
-                for (int j = i - 1; j >= start; j--) if (t[j].Kind != K.Ws && t[j].Kind != K.Comment) return t[j];
+                for (int j = i - 1; j >= start; j--) if (t[j].Kind != TokKind.Ws && t[j].Kind != TokKind.Comment) return t[j];
                 return null;
             }
 
@@ -371,17 +371,17 @@ namespace SqlServerStandIn
                 for (int j = i - 1; j >= start; j--)
                 {
                     if (t[j].Is("SET")) return true;
-                    if (t[j].Is("WHEN") || t[j].Kind == K.Semi) return false;
+                    if (t[j].Is("WHEN") || t[j].Kind == TokKind.Semi) return false;
                 }
                 return false;
             }
 
             void Track(Tok k, bool starts)
             {
-                if (k.Kind == K.Ws || k.Kind == K.Comment) return;
-                if (k.Kind == K.Semi || starts || _prevSig == null || _prevSig.Kind == K.Semi)
+                if (k.Kind == TokKind.Ws || k.Kind == TokKind.Comment) return;
+                if (k.Kind == TokKind.Semi || starts || _prevSig == null || _prevSig.Kind == TokKind.Semi)
                 {
-                    _verb = k.Kind == K.Ident ? k.Value.ToUpperInvariant() : null;
+                    _verb = k.Kind == TokKind.Ident ? k.Value.ToUpperInvariant() : null;
                     _sawValues = _sawSet = false;
                 }
                 if (k.Is("VALUES")) _sawValues = true;
@@ -397,19 +397,19 @@ namespace SqlServerStandIn
                 {
                     var k = t[i];
                     int nx = Next(t, i + 1, end);
-                    bool call = nx < end && t[nx].Kind == K.LParen && k.Kind == K.Ident;
+                    bool call = nx < end && t[nx].Kind == TokKind.LParen && k.Kind == TokKind.Ident;
 
                     bool starts = StartsStatement(k);
                     Track(k, starts);
-                    if (starts || k.Kind == K.Semi)
+                    if (starts || k.Kind == TokKind.Semi)
                     {
                         if (pendingLimit != null) { Sb.Append(" LIMIT ").Append(pendingLimit); pendingLimit = null; }
                         sawUnion = orderAfterUnion = false;
                         Sb.Append(';');
-                        if (k.Kind == K.Semi) continue;
+                        if (k.Kind == TokKind.Semi) continue;
                         Sb.Append('\n');
                     }
-                    if (k.Kind == K.LParen)
+                    if (k.Kind == TokKind.LParen)
                     {
                         int close = Match(t, i, end);
                         string agg = ForXmlPath(t, i, close);
@@ -418,29 +418,29 @@ namespace SqlServerStandIn
                         _prevSig = t[close];
                         continue;
                     }
-                    if (k.Kind == K.Str) { Sb.Append('\'').Append(k.Value.Substring(1)); continue; }
+                    if (k.Kind == TokKind.Str) { Sb.Append('\'').Append(k.Value.Substring(1)); continue; }
                     // after UNION, ORDER BY names the result's columns: a table qualifier (R.Estado) is dropped, as PostgreSQL refuses it
                     if (k.Is("UNION")) sawUnion = true;
                     if (sawUnion && k.Is("ORDER")) orderAfterUnion = true;
-                    if (orderAfterUnion && (k.Kind == K.Ident || k.Kind == K.QIdent) && nx < end && t[nx].Kind == K.Dot) { i = nx; continue; }
+                    if (orderAfterUnion && (k.Kind == TokKind.Ident || k.Kind == TokKind.QIdent) && nx < end && t[nx].Kind == TokKind.Dot) { i = nx; continue; }
                     // dbo.X -> X
-                    if ((k.Kind == K.Ident || k.Kind == K.QIdent) && k.Value.Equals("dbo", StringComparison.OrdinalIgnoreCase) && nx < end && t[nx].Kind == K.Dot) { i = nx; continue; }
-                    if (k.Kind == K.QIdent) { Sb.Append(Name(k.Value)); continue; }
-                    if (k.Kind == K.Var)
+                    if ((k.Kind == TokKind.Ident || k.Kind == TokKind.QIdent) && k.Value.Equals("dbo", StringComparison.OrdinalIgnoreCase) && nx < end && t[nx].Kind == TokKind.Dot) { i = nx; continue; }
+                    if (k.Kind == TokKind.QIdent) { Sb.Append(Name(k.Value)); continue; }
+                    if (k.Kind == TokKind.Var)
                     {
                         if (k.Text.Equals("@@IDENTITY", StringComparison.OrdinalIgnoreCase)) Sb.Append("lastval()");
                         else Sb.Append(k.Text);
                         continue;
                     }
-                    if (k.Kind != K.Ident) { Sb.Append(k.Text); continue; }
+                    if (k.Kind != TokKind.Ident) { Sb.Append(k.Text); continue; }
                     // MERGE's UPDATE SET alias.column = ...: PostgreSQL takes the target column unqualified
-                    if (_verb == "MERGE" && _prevSig != null && nx < end && t[nx].Kind == K.Dot && PrevSig(t, i, start) is Tok before && (before.Is("SET") || before.Kind == K.Comma) && InMergeSet(t, i, start))
+                    if (_verb == "MERGE" && _prevSig != null && nx < end && t[nx].Kind == TokKind.Dot && PrevSig(t, i, start) is Tok before && (before.Is("SET") || before.Kind == TokKind.Comma) && InMergeSet(t, i, start))
                     { i = nx; continue; }
 
                     // INFORMATION_SCHEMA keeps the names as the scripts wrote them
-                    if (k.Is("INFORMATION_SCHEMA") && nx < end && t[nx].Kind == K.Dot) { Sb.Append("standin_information_schema"); continue; }
+                    if (k.Is("INFORMATION_SCHEMA") && nx < end && t[nx].Kind == TokKind.Dot) { Sb.Append("standin_information_schema"); continue; }
                     // AS 'alias'
-                    if (k.Is("AS") && nx < end && t[nx].Kind == K.Str)
+                    if (k.Is("AS") && nx < end && t[nx].Kind == TokKind.Str)
                     {
                         Sb.Append("AS ").Append("\"" + t[nx].Value.Trim('\'').Replace("''", "'").Replace("\"", "\"\"") + "\"");
                         i = nx; continue;
@@ -448,17 +448,17 @@ namespace SqlServerStandIn
                     if (k.Is("LIKE")) { Sb.Append("ILIKE"); continue; }
                     if (k.Is("CLUSTERED") || k.Is("NONCLUSTERED")) continue;
                     // WITH (NOLOCK) and other table hints
-                    if (k.Is("WITH") && nx < end && t[nx].Kind == K.LParen)
+                    if (k.Is("WITH") && nx < end && t[nx].Kind == TokKind.LParen)
                     {
                         int close = Match(t, nx, end);
                         string inner = Raw(t, nx + 1, close).ToUpperInvariant();
                         if (Regex.IsMatch(inner, @"^(NOLOCK|READUNCOMMITTED|ROWLOCK|UPDLOCK|HOLDLOCK|NOWAIT|READPAST|TABLOCK|PAGLOCK|XLOCK)(\s*,\s*\w+)*$")) { i = close; continue; }
                     }
                     // SET NOCOUNT ON, SET IDENTITY_INSERT t ON, SET DATEFORMAT dmy, SET ANSI_NULLS ON...
-                    if (k.Is("SET") && nx < end && t[nx].Kind == K.Ident && Regex.IsMatch(t[nx].Value, "^(NOCOUNT|IDENTITY_INSERT|DATEFORMAT|ANSI_NULLS|QUOTED_IDENTIFIER|ANSI_PADDING|ARITHABORT|LANGUAGE|XACT_ABORT)$", RegexOptions.IgnoreCase))
+                    if (k.Is("SET") && nx < end && t[nx].Kind == TokKind.Ident && Regex.IsMatch(t[nx].Value, "^(NOCOUNT|IDENTITY_INSERT|DATEFORMAT|ANSI_NULLS|QUOTED_IDENTIFIER|ANSI_PADDING|ARITHABORT|LANGUAGE|XACT_ABORT)$", RegexOptions.IgnoreCase))
                     {
                         int j = nx;
-                        while (j < end && t[j].Kind != K.Semi && !(t[j].Kind == K.Ws && t[j].Text.Contains("\n"))) j++;
+                        while (j < end && t[j].Kind != TokKind.Semi && !(t[j].Kind == TokKind.Ws && t[j].Text.Contains("\n"))) j++;
                         i = j - 1; continue;
                     }
                     // SELECT [DISTINCT] TOP n
@@ -470,7 +470,7 @@ namespace SqlServerStandIn
                         if (j < end && t[j].Is("TOP"))
                         {
                             int v = Next(t, j + 1, end);
-                            if (t[v].Kind == K.LParen) { int c = Match(t, v, end); pendingLimit = "(" + Sub(t, v + 1, c) + ")"; v = c; }
+                            if (t[v].Kind == TokKind.LParen) { int c = Match(t, v, end); pendingLimit = "(" + Sub(t, v + 1, c) + ")"; v = c; }
                             else pendingLimit = t[v].Text;
                             int p = Next(t, v + 1, end);
                             // TOP 100 PERCENT only lets a derived table keep its ORDER BY
@@ -481,10 +481,10 @@ namespace SqlServerStandIn
                         continue;
                     }
                     // DELETE table WHERE ... (T-SQL lets FROM out)
-                    if (k.Is("DELETE") && nx < end && (t[nx].Kind == K.Ident || t[nx].Kind == K.QIdent) && !t[nx].Is("FROM"))
+                    if (k.Is("DELETE") && nx < end && (t[nx].Kind == TokKind.Ident || t[nx].Kind == TokKind.QIdent) && !t[nx].Is("FROM"))
                     {
                         int after = Next(t, nx + 1, end);
-                        while (after < end && t[after].Kind == K.Dot) after = Next(t, Next(t, after + 1, end) + 1, end);
+                        while (after < end && t[after].Kind == TokKind.Dot) after = Next(t, Next(t, after + 1, end) + 1, end);
                         if (after >= end || !t[after].Is("FROM")) { Sb.Append(k.Text).Append(" FROM"); continue; }
                     }
                     if (k.Is("CREATE") && nx < end && t[nx].Is("TABLE")) { i = CreateTable(t, nx, end); _prevSig = t[i]; continue; }
@@ -518,8 +518,8 @@ namespace SqlServerStandIn
                 if (sel >= close || !t[sel].Is("SELECT")) return null;
                 for (int i = open + 1; i < close; i++)
                 {
-                    if (t[i].Kind == K.LParen) depth++;
-                    else if (t[i].Kind == K.RParen) depth--;
+                    if (t[i].Kind == TokKind.LParen) depth++;
+                    else if (t[i].Kind == TokKind.RParen) depth--;
                     else if (depth == 0 && fromAt < 0 && t[i].Is("FROM")) fromAt = i;
                     else if (depth == 0 && t[i].Is("FOR") && t[Next(t, i + 1, close)].Is("XML")) forAt = i;
                 }
@@ -529,8 +529,8 @@ namespace SqlServerStandIn
 
             bool IsNumberLiteral(List<Tok> t, (int s, int e) r)
             {
-                var toks = t.Skip(r.s).Take(r.e - r.s).Where(x => x.Kind != K.Ws && x.Kind != K.Comment).ToList();
-                return toks.Count == 1 && toks[0].Kind == K.Num;
+                var toks = t.Skip(r.s).Take(r.e - r.s).Where(x => x.Kind != TokKind.Ws && x.Kind != TokKind.Comment).ToList();
+                return toks.Count == 1 && toks[0].Kind == TokKind.Num;
             }
 
             string Function(string name, List<Tok> t, List<(int s, int e)> a, int open, int close)
@@ -586,8 +586,8 @@ namespace SqlServerStandIn
                             int asAt = -1, depth = 0;
                             for (int i = open + 1; i < close; i++)
                             {
-                                if (t[i].Kind == K.LParen) depth++;
-                                else if (t[i].Kind == K.RParen) depth--;
+                                if (t[i].Kind == TokKind.LParen) depth++;
+                                else if (t[i].Kind == TokKind.RParen) depth--;
                                 else if (depth == 0 && t[i].Is("AS")) asAt = i;
                             }
                             if (asAt < 0) return null;
@@ -622,9 +622,9 @@ namespace SqlServerStandIn
                 var ct = new CreatedTable();
                 // name, possibly schema-qualified
                 string name = null;
-                while (i < end && t[i].Kind != K.LParen)
+                while (i < end && t[i].Kind != TokKind.LParen)
                 {
-                    if (t[i].Kind == K.Ident || t[i].Kind == K.QIdent) name = t[i].Value;
+                    if (t[i].Kind == TokKind.Ident || t[i].Kind == TokKind.QIdent) name = t[i].Value;
                     i++;
                 }
                 ct.Name = name;
@@ -643,7 +643,7 @@ namespace SqlServerStandIn
                     ct.Columns.Add(col);
                     int ty = Next(t, f + 1, e);
                     int after = Next(t, ty + 1, e);
-                    if (after < e && t[after].Kind == K.LParen) after = Match(t, after, e) + 1;
+                    if (after < e && t[after].Kind == TokKind.LParen) after = Match(t, after, e) + 1;
                     var sb = new StringBuilder(Name(col)).Append(' ').Append(TypeOf(t, ty, e));
                     // the rest: IDENTITY(a,b), NULL/NOT NULL, DEFAULT, PRIMARY KEY, COLLATE x
                     for (int j = after; j < e; j++)
@@ -653,7 +653,7 @@ namespace SqlServerStandIn
                             ct.IdentityColumns.Add(col);
                             sb.Append(" GENERATED BY DEFAULT AS IDENTITY");
                             int p = Next(t, j + 1, e);
-                            if (p < e && t[p].Kind == K.LParen) j = Match(t, p, e);
+                            if (p < e && t[p].Kind == TokKind.LParen) j = Match(t, p, e);
                             continue;
                         }
                         if (t[j].Is("COLLATE")) { j = Next(t, j + 1, e); continue; }
@@ -669,7 +669,7 @@ namespace SqlServerStandIn
                 Sb.Append("CREATE TABLE ").Append(Name(name)).Append(" (\n  ").Append(string.Join(",\n  ", cols)).Append("\n)");
                 // skip ON [PRIMARY], TEXTIMAGE_ON, WITH (...) up to the end of the statement
                 int k = close + 1;
-                while (k < end && t[k].Kind != K.Semi) k++;
+                while (k < end && t[k].Kind != TokKind.Semi) k++;
                 return k - 1;
             }
         }
