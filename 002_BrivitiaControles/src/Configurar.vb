@@ -32,9 +32,9 @@ Public Class Configurar
         If Not vacio Then Return ""
 
         If seteo.LabelAsoc IsNot Nothing Then
-            Return seteo.LabelAsoc.Text & " es requerido." & Convert.ToChar(13)
+            Return seteo.LabelAsoc.Text & " es requerido." & ControlChars.Cr
         End If
-        Return control.Name & " es requerido." & Convert.ToChar(13)
+        Return control.Name & " es requerido." & ControlChars.Cr
     End Function
 
 End Class
