@@ -128,7 +128,7 @@ Public Class TextBox
 
         If Me.IsNumber Then
             ' Char 8 is backspace; it must pass or the user could not erase.
-            If Not Char.IsNumber(e.KeyChar) And e.KeyChar <> System.Convert.ToChar(8) Then
+            If Not Char.IsNumber(e.KeyChar) And e.KeyChar <> System.Convert.ToChar(Keys.Back) Then
                 If Me.IsDecimal Then
                     If e.KeyChar <> System.Convert.ToChar(".") Then
                         If e.KeyChar <> System.Convert.ToChar("-") Then
