@@ -11,7 +11,7 @@ Public Class CodigoBarraDocumento
     Public Shared Function TryParse(ByVal texto As String, ByRef resultado As CodigoBarraDocumento) As Boolean
         resultado = Nothing
         If String.IsNullOrWhiteSpace(texto) Then Return False
-        Dim campos As String() = texto.Trim().Split("@"c, Chr(34))
+        Dim campos As String() = texto.Trim().Split("@"c, ControlChars.Quote)
         Dim documento As Long, tramite As Long
         If campos(0) = "" Then
             If campos.Length < 2 OrElse Not Long.TryParse(campos(1).Trim(), documento) Then Return False
