@@ -42,7 +42,7 @@ Public Class ReservasTests
         SocioConEmbarcacion(740, "Socio Kiosco", 623, 940, "Cormoran")
         Consultar("UPDATE Clientes SET IdentificacionCred = NULL WHERE IdCliente = 740; DELETE FROM BitacoraLecturasDNI WHERE IdCliente = 740")
         ' The reader types the card's "@" separators as double quotes.
-        Dim codigo As String = String.Join(Chr(34), {"00512345678", "SOCIO", "KIOSCO", "M", "30000740", "A", "01/01/1980", "01/01/2015", "200"})
+        Dim codigo As String = String.Join(ControlChars.Quote, {"00512345678", "SOCIO", "KIOSCO", "M", "30000740", "A", "01/01/1980", "01/01/2015", "200"})
         Using mensajes As New Mensajes(), seleccion = Abrir(Of ReservasDeBotadoSeleccion)("ReservasDeBotadoSeleccion")
             AlAbrir(Of ReservasDeBotadoTactil)(Sub(kiosco)
                                                    Dim documento = Ctl(Of Brivitia.Controles.Buscador)(kiosco, "bscNroDocCliente")
