@@ -1,5 +1,5 @@
 #!/usr/bin/env bash
-# The local mail server that 028's mail jobs (Correos.Imap, Pop3, Smtp) talk to, from Debian's packages, on 127.0.0.1
+# The local mail server that Interfases' mail jobs (Correos.Imap, Pop3, Smtp) talk to, from Debian's packages, on 127.0.0.1
 # only: dovecot (IMAP with SSL on 993, POP3 with SSL on 995) with the mailboxes prueba/prueba (the README's example)
 # and pruebas/pruebas (the tests), each with an inbox and a Sent folder, dominios/dominios (Dominios' mail), and
 # postfix (SMTP on 25, STARTTLS, logins checked by dovecot, mail to <mailbox>@localhost handed to dovecot's LMTP).

@@ -82,7 +82,7 @@ INSERT INTO UsuariosRoles (IdUsuario, IdRol, IdSucursal) VALUES ('admin', 'ADMIN
 
 INSERT INTO Parametros (IdEmpresa, IdParametro, DescripcionParametro, ValorParametro) VALUES (1, 'NOMBREEMPRESA', 'Nombre de la empresa', 'Empresa');
 
--- Correo (028 Interfases): las bandejas que se copian del servidor (IdBandeja es la clave de sus
+-- Correo (Interfases): las bandejas que se copian del servidor (IdBandeja es la clave de sus
 -- mensajes, RutaBandeja la carpeta del servidor), los mensajes copiados con su vínculo a un
 -- cliente (CLI) o proveedor (PRV), los nombres de sus adjuntos y los correos de los contactos de
 -- los clientes.

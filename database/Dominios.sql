@@ -1,5 +1,5 @@
--- Dominios (municipal debt collection): the tables and columns that the SQL of parts 019, 014 and
--- 003 uses, in SQL Server's dialect. Run after database/Brivitia.sql. Debtors: vehicles (Datos with
+-- Dominios (municipal debt collection): the tables and columns that the SQL of parts Brivitia.Dominios.SqlServer, Brivitia.Dominios.Reglas and
+-- Brivitia.Dominios.Win uses, in SQL Server's dialect. Run after database/Brivitia.sql. Debtors: vehicles (Datos with
 -- their periods in Pagos), tax accounts (Cuentas with Deudas or DeudasGenericas), real estate
 -- (Inmobiliario with InmobiliarioDeuda) and traffic fines (Multas); each with its gestiones, alerts
 -- and payment plans. The shared Localidades and TiposDocumento tables are made here as in the other

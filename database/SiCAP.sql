@@ -1,5 +1,5 @@
 -- Tablas de SiCAP (control de accesos, expensas, infracciones, canchas): las tablas y columnas
--- que usa el SQL de Brivitia.SiCAP.SqlServer (005). Se crea después de Brivitia.sql.
+-- que usa el SQL de Brivitia.SiCAP.SqlServer. Se crea después de Brivitia.sql.
 
 CREATE TABLE AccesosVisitantes (
     NrodocVisitante bigint NULL,

@@ -1,4 +1,4 @@
--- SiClub (club and golf management): the tables and columns that the SQL of parts 021 and 020 uses.
+-- SiClub (club and golf management): the tables and columns that the SQL of parts Brivitia.SiClub.SqlServer and Brivitia.SiClub.Reglas uses.
 -- Run after database/Brivitia.sql. Members live in the shared Clientes table; Socios and Categorias
 -- are views that give the member and category rows the names part of the SQL reads them under.
 -- The shared tables (Localidades, Empleados, Bancos, TiposDocumento, CategoriasFiscales, Productos,

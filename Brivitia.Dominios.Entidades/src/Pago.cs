@@ -29,7 +29,7 @@ namespace Brivitia.Dominios.Entidades
         {
             DarDeBaja,
             Documento,
-            FechaActualizadoAl = 8, // its column's place in the payments' SELECT, where 014's Pagos.CargarUno reads it by number
+            FechaActualizadoAl = 8, // its column's place in the payments' SELECT, where Brivitia.Dominios.Reglas' Pagos.CargarUno reads it by number
             FechaCarta1,
             FechaCarta2,
             FechaCarta3,

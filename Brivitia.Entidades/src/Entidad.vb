@@ -2,7 +2,7 @@ Imports System.Runtime.Serialization
 
 ''' <summary>
 ''' Base de todas las entidades. Las de cada vertical la heredan (007/026 Entidad.vb) y pueden
-''' declarar otra vez Usuario (007 lo sobrescribe), Password e IdSucursal.
+''' declarar otra vez Usuario (Brivitia.BrasaVel.Entidades lo sobrescribe), Password e IdSucursal.
 ''' </summary>
 <Serializable()>
 <DataContract()>

@@ -11,7 +11,7 @@ namespace Brivitia.Win
     /// <summary>
     /// Prints a sales voucher again: a non-fiscal one through the report viewer (its lines as the data, its header as
     /// parameters); a fiscal one, which the fiscal printer cannot issue twice, as a non-fiscal copy on the fiscal printer
-    /// (018 LibreriaFiscalV2) whose model and serial port the parameters IMPRESORAFISCALMODELO (a ModelosFiscales name)
+    /// (LibreriaFiscalV2) whose model and serial port the parameters IMPRESORAFISCALMODELO (a ModelosFiscales name)
     /// and IMPRESORAFISCALPUERTO name.
     /// </summary>
     public class Impresion

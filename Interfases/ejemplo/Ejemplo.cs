@@ -1,4 +1,4 @@
-// The README's example of 028's mail jobs: counts a mailbox's mails over IMAP and POP3, copies the mailboxes that
+// The README's example of Interfases' mail jobs: counts a mailbox's mails over IMAP and POP3, copies the mailboxes that
 // table Bandejas names into table Mensajes, and validates the SMTP server. The server and mailbox come from App.config.
 using System;
 using System.Configuration;

@@ -1,7 +1,7 @@
 // Stand-in for Actualizador.exe, the outside updater program that the programs' start runs from their folder through
 // Brivitia.Ayudantes.Actualizador.Common.CheckVersion:
 //     Actualizador.exe <application> <module> MODULE <module path> <service url>
-// It reads the module's version (Common.GetAssemblyName) and asks the update service, through 023's client
+// It reads the module's version (Common.GetAssemblyName) and asks the update service, through WSUpdater's client
 // (WSUpdater.Actualizador.GetUpdateInfo), whether a newer version is published. When none is, it answers "false" on
 // standard output and the start goes on. When one is, it fetches that version's files from the service into the
 // module's folder and answers the new version's number, which stops the start. A failure is written to standard

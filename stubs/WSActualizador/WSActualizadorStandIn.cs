@@ -2,7 +2,7 @@
 // program's ServidorActualizacion.sin), an outside server that can't be had here. A small SOAP 1.1 server listening on
 // 127.0.0.1 that answers from a folder of published versions on this machine:
 //     <folder>/<application>/<module>/<major.minor.build>/<files>
-// It offers what Actualizador.exe asks through 023's client (WSUpdater.Actualizador): GetUpdateInfo(appName,
+// It offers what Actualizador.exe asks through WSUpdater's client (WSUpdater.Actualizador): GetUpdateInfo(appName,
 // moduleName, maj, min, bld) tells whether a version newer than maj.min.bld is published for the module and, when one
 // is, gives its number, the address of its files (Url) and their names (dsUpgrades, table Archivos, column Nombre).
 // The files are served by HTTP GET under /Versiones/. Any other operation answers a SOAP fault. The answer is written

@@ -1,4 +1,4 @@
-// Stand-in for the Android Debug Bridge command line (adb) and the handheld it reaches, for Sync (030). The device is
+// Stand-in for the Android Debug Bridge command line (adb) and the handheld it reaches, for Sync. The device is
 // a folder of this machine, named by the environment variable ADB_DEVICE_STORAGE (default: "device" beside this
 // program), which is its external storage /sdcard; while the folder exists the device is connected. It does what
 // Sync asks of adb: shell getprop/echo/ls/rm, push, pull and kill-server. Shell output ends its lines with CR CR LF,

@@ -1,7 +1,7 @@
 Imports Brivitia.CysaBex.Win
 
 ''' <summary>
-''' The bank files as the program builds and reads them: the direct-debit processes through 013's
+''' The bank files as the program builds and reads them: the direct-debit processes through Brivitia.Win's
 ''' IDebitosDirectosProceso, the Macro payment files as GenerarPagosAInversionistas hands them its grids' tables,
 ''' and the replies (Pago Mis Cuentas collections, Macro CSV) read back.
 ''' </summary>

@@ -1,7 +1,7 @@
 Imports Brivitia.CysaBex.Entidades
 
 ''' <summary>
-''' The monthly settlement as its screens call it through 017: charges generated and written to the
+''' The monthly settlement as its screens call it through Brivitia.CysaBex.Cliente: charges generated and written to the
 ''' current accounts, their invoices, and the investors' earnings per share. The boats charged here
 ''' are of a category with amounts of their own (the shipped one has none), so other tests' boats
 ''' stay out of these periods.

@@ -54,7 +54,7 @@ Public Module PantallaMenu
         Next
     End Sub
 
-    ''' <summary>The control of a screen by its name (the designers' fields are Friend to 003).</summary>
+    ''' <summary>The control of a screen by its name (the designers' fields are Friend to Brivitia.Dominios.Win).</summary>
     Public Function Ctl(Of T As Control)(ByVal f As Control, ByVal nombre As String) As T
         Return f.Controls.Find(nombre, True).OfType(Of T)().Single()
     End Function

@@ -3,14 +3,14 @@ Imports Brivitia.Datos
 Imports Brivitia.SiCAP.SqlServer
 
 ''' <summary>
-''' 005's SQL builders on one real DataAccess, run through the SQL Server stand-in.
+''' Brivitia.SiCAP.SqlServer's SQL builders on one real DataAccess, run through the SQL Server stand-in.
 ''' </summary>
 <Collection("sicap")>
 Public Class SqlServerSiCAPTests
 
     Private ReadOnly da As New DataAccess()
 
-    ''' <summary>Fixture rows for tables that 005 reads but does not write.</summary>
+    ''' <summary>Fixture rows for tables that Brivitia.SiCAP.SqlServer reads but does not write.</summary>
     Private Sub Insertar(sql As String, ParamArray valores() As Object)
         da.Command.CommandText = sql
         For i As Integer = 0 To valores.Length - 1

@@ -1,7 +1,7 @@
 Imports Brivitia.SiClub.Win
 
 ''' <summary>
-''' Banco Santa Fe files of 015: the 42-digit collection line with its check digit, the collection file, and the
+''' Banco Santa Fe files of Brivitia.SiClub.Win: the 42-digit collection line with its check digit, the collection file, and the
 ''' 225-wide direct-debit presentation file.
 ''' </summary>
 <Collection("siclub_win")>

@@ -71,7 +71,7 @@ Public Class CuotasTests
         Return timer
     End Function
 
-    ''' <summary>The first data source the report viewer shows (015's VisorReportes on the report stand-in).</summary>
+    ''' <summary>The first data source the report viewer shows (Brivitia.SiClub.Win's VisorReportes on the report stand-in).</summary>
     Private Shared Function Reporte(ByRef nombre As String) As DataTable
         Dim visor = Application.OpenForms.OfType(Of VisorReportes)().Last()
         Dim rv As Object = visor.Controls.Find("rvReporte", True)(0)

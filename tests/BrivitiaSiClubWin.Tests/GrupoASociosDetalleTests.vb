@@ -132,7 +132,7 @@ Public Class GrupoASociosDetalleTests
     End Sub
 
     ''' <summary>
-    ''' Records each report viewer (015's VisorReportes on the report stand-in) that opens, as its report name and the
+    ''' Records each report viewer (Brivitia.SiClub.Win's VisorReportes on the report stand-in) that opens, as its report name and the
     ''' NombreCliente of the parameters it shows, and closes it.
     ''' </summary>
     Private Shared Function Visores(ByVal vistos As List(Of String)) As Timer

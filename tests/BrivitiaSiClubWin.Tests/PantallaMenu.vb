@@ -12,7 +12,7 @@ Public Module PantallaMenu
 End Module
 
 Public Module Controles
-    ''' <summary>The control of a screen by its name (the designers' fields are Friend to 015).</summary>
+    ''' <summary>The control of a screen by its name (the designers' fields are Friend to Brivitia.SiClub.Win).</summary>
     Public Function Ctl(Of T As Control)(ByVal f As Control, ByVal nombre As String) As T
         Return f.Controls.Find(nombre, True).OfType(Of T)().Single()
     End Function

@@ -1,5 +1,5 @@
--- Customers and suppliers in the columns that 028 reads (code, name, WhatsApp, mobile, phone, mail).
--- The vertical that runs 028 holds these tables in its own script; no script in database/ has the
+-- Customers and suppliers in the columns that Interfases reads (code, name, WhatsApp, mobile, phone, mail).
+-- The vertical that runs Interfases holds these tables in its own script; no script in database/ has the
 -- WhatsApp column yet, so the tests create them here, with the contacts' mails of ClientesContactos
 -- (database/Brivitia.sql).
 CREATE TABLE Clientes (

@@ -2,8 +2,8 @@ Imports System.Net
 Imports System.Net.Sockets
 
 ' The update check against the update service stand-in (stubs/WSActualizador) started here on a free port of
-' 127.0.0.1, answering from a folder of published versions: 001's CheckVersion as a program's start calls it (it runs
-' Actualizador.exe from the program's folder), and 023's client asked what Actualizador.exe asks. The module checked is
+' 127.0.0.1, answering from a folder of published versions: Brivitia.Ayudantes's CheckVersion as a program's start calls it (it runs
+' Actualizador.exe from the program's folder), and WSUpdater's client asked what Actualizador.exe asks. The module checked is
 ' a library of the program's folder, version 0.0.0.0.
 Public Class ActualizacionTests
     Implements IDisposable

@@ -1,7 +1,7 @@
 Namespace My
 
     ''' <summary>
-    ''' 008's settings: the address of the tax authority's login service (WSAA). The shipped value
+    ''' Brivitia.BrasaVel.Reglas's settings: the address of the tax authority's login service (WSAA). The shipped value
     ''' points at the stand-in on this machine (stubs/Afip).
     ''' </summary>
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "10.0.0.0"),  _

@@ -1,5 +1,5 @@
 // Stand-in for the suite's print preview event arguments (Infragistics.Win.Printing), which the delegates of
-// part 025 name: raised by the preview dialog before it prints and before it shows the page setup dialog.
+// the vendor files in the Infragistics folder name: raised by the preview dialog before it prints and before it shows the page setup dialog.
 using System.ComponentModel;
 using System.Windows.Forms;
 
