@@ -1,11 +1,11 @@
 Imports Brivitia.CysaBex.Win
 
 ''' <summary>
-''' The bank files as the program builds and reads them: the direct-debit processes through 013's
+''' The bank files as the program builds and reads them: the direct-debit processes through Brivitia.Win's
 ''' IDebitosDirectosProceso, the Macro payment files as GenerarPagosAInversionistas hands them its grids' tables,
 ''' and the replies (Pago Mis Cuentas collections, Macro CSV) read back.
 ''' </summary>
-<Collection("cysabex22_procesos")>
+<Collection("cysabex_procesos")>
 Public Class ArchivosBancariosTests
 
     Private Shared Function Tabla(ByVal columnas As String, ParamArray filas()() As Object) As DataTable
