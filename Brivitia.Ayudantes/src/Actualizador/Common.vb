@@ -102,7 +102,7 @@ Public Class Common
         End If
 
         Dim p As New Process
-        Dim myStartInfo As New ProcessStartInfo(pathUpdater, appName + " " + moduleName + " " + appType + " " + modulePath + " " + url)
+        Dim myStartInfo As New ProcessStartInfo(pathUpdater, appName + " " + moduleName + " " + appType + " " + Chr(34) + modulePath + Chr(34) + " " + url)
         myStartInfo.UseShellExecute = False
         myStartInfo.RedirectStandardOutput = True
         p.StartInfo = myStartInfo
