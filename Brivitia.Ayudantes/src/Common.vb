@@ -136,7 +136,8 @@ Public Class Criptografia
             _enc.IV = iv 'Le pasamos el IV en el array de bytes al objeto encriptador.
             final = System.Text.Encoding.UTF8.GetString(_enc.CreateDecryptor().TransformFinalBlock(encriptada, 0, encriptada.Length))
         Catch ex As Exception
-            'Si se produjera una excepción no se hace nada.
+            'Si hay error lanzamos una excepción.
+            Throw
         Finally
             _enc.Clear()
         End Try
@@ -207,6 +208,7 @@ Public Class Criptografia
             objCryptoStream.Close()
 
         Catch
+            Throw
         End Try
 
         Return Convert.ToBase64String(bytEncrypted)
@@ -269,6 +271,8 @@ Public Class Criptografia
             objMemoryStream.Close()
             objCryptoStream.Close()
 
+        Catch ex As Security.Cryptography.CryptographicException
+            Throw
         Catch ex As Exception
         End Try
 
@@ -352,7 +356,9 @@ Public Class BrivitiaTrace
             Trace.WriteLine("Termina Trace-----------------------------------------------------------------------------------")
             Trace.Flush()
 
+            Dim listener As TraceListener = Trace.Listeners(nombreTrace)
             Trace.Listeners.Remove(nombreTrace)
+            If listener IsNot Nothing Then listener.Close()
         End If
     End Sub
 

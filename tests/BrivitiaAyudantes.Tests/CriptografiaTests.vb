@@ -30,7 +30,7 @@ Public Class CriptografiaTests
     Public Sub Cifrado128BitConOtraClaveNoDevuelveElTexto()
         Dim c As New Criptografia()
         Dim cifrado = c.EncryptString128Bit("texto reservado", "clave uno")
-        Assert.NotEqual("texto reservado", c.DecryptString128Bit(cifrado, "clave dos"))
+        Assert.Throws(Of System.Security.Cryptography.CryptographicException)(Function() c.DecryptString128Bit(cifrado, "clave dos"))
     End Sub
 
 End Class
