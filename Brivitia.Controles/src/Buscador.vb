@@ -376,8 +376,11 @@ Public Class Buscador
                     ' Handlers of BuscadorSeleccion usually write the chosen value into Text. This
                     ' flag keeps that write from clearing Selecciono or raising TextChange.
                     _seleccionando = True
-                    RaiseEvent BuscadorSeleccion(Me, args)
-                    _seleccionando = False
+                    Try
+                        RaiseEvent BuscadorSeleccion(Me, args)
+                    Finally
+                        _seleccionando = False
+                    End Try
                 Else
                     'aqui no encontro nada por lo tanto notifico
                     MessageBox.Show("No se encontraron registros", "Busqueda", MessageBoxButtons.OK, _
