@@ -446,8 +446,11 @@ Public Class Buscador2
                     ' While the selection event runs, text set by handlers is not treated as a
                     ' user edit. Selecciono keeps its value and TextChange is not raised.
                     _seleccionando = True
-                    RaiseEvent BuscadorSeleccion(Me, evento)
-                    _seleccionando = False
+                    Try
+                        RaiseEvent BuscadorSeleccion(Me, evento)
+                    Finally
+                        _seleccionando = False
+                    End Try
                 Else
                     ' With no rows only this message appears and no event is raised. With Datos
                     ' set to Nothing nothing happens at all.
