@@ -130,7 +130,11 @@ Public Class TextBox
             ' Char 8 is backspace; it must pass or the user could not erase.
             If Not Char.IsNumber(e.KeyChar) And e.KeyChar <> System.Convert.ToChar(Keys.Back) Then
                 If Me.IsDecimal Then
-                    If e.KeyChar <> System.Convert.ToChar(".") Then
+                    ' The "." key writes the current culture's decimal separator, the one that
+                    ' OnLostFocus and the callers parse the value with.
+                    Dim separador As Char = System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator.Chars(0)
+                    If e.KeyChar = "."c Then e.KeyChar = separador
+                    If e.KeyChar <> separador Then
                         If e.KeyChar <> System.Convert.ToChar("-") Then
                             e.Handled = True
                         Else
@@ -149,8 +153,9 @@ Public Class TextBox
                             End If
                         End If
                     Else
-                        ' Only one "." is accepted, wherever it already sits.
-                        If Me.Text.IndexOf(".") > -1 Then 'Si ya se ha escrito . salgo
+                        ' Only one separator is accepted, wherever it already sits, unless the
+                        ' selection being replaced contains it.
+                        If Me.Text.IndexOf(separador) > -1 And Me.SelectedText.IndexOf(separador) = -1 Then 'Si ya se ha escrito . salgo
                             e.Handled = True              'ya que no debe tener doble .
                         End If
                     End If
@@ -265,7 +270,11 @@ Public Class TextBox
         MyBase.OnTextChanged(e)
         ' Setting Text re-enters this method; the new text has no "'" left, so the second pass
         ' changes nothing. E.g. "O'Brien" becomes "O`Brien".
-        Me.Text = Me.Text.Replace("'", "`")
+        If Me.Text.IndexOf("'") > -1 Then
+            Dim pos As Integer = Me.SelectionStart
+            Me.Text = Me.Text.Replace("'", "`")
+            Me.SelectionStart = pos
+        End If
 
     End Sub
 

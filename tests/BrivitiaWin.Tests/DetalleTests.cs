@@ -71,5 +71,31 @@ namespace Brivitia.Win.Tests
             }
             Assert.Equal("42", new Brivitia.Reglas.Parametros().GetValor("PRUEBA_DETALLE"));
         }
+
+        [Fact]
+        public void UnImporteEscritoConPuntoSeLeeConElSeparadorDecimalDelUsuario()
+        {
+            var cultura = System.Threading.Thread.CurrentThread.CurrentCulture;
+            System.Threading.Thread.CurrentThread.CurrentCulture = new System.Globalization.CultureInfo("es-AR");
+            try
+            {
+                using (var caja = new Brivitia.Controles.TextBox { IsNumber = true, IsDecimal = true, Formato = "0.00" })
+                {
+                    var flags = System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic;
+                    foreach (char tecla in "12.5")
+                    {
+                        var e = new KeyPressEventArgs(tecla);
+                        typeof(Control).GetMethod("OnKeyPress", flags).Invoke(caja, new object[] { e });
+                        if (!e.Handled) caja.SelectedText = e.KeyChar.ToString();
+                    }
+                    typeof(Control).GetMethod("OnLostFocus", flags).Invoke(caja, new object[] { EventArgs.Empty });
+                    Assert.Equal(12.5m, decimal.Parse(caja.Text));
+                }
+            }
+            finally
+            {
+                System.Threading.Thread.CurrentThread.CurrentCulture = cultura;
+            }
+        }
     }
 }
