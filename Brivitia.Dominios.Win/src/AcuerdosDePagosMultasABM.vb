@@ -130,6 +130,9 @@ Public Class AcuerdosDePagosMultasABM : Inherits BaseABM2
                     Throw New Exception("Solo puede haber una promesa de pago activa.")
                 End If
             Loop
+            Dim nuevo As New Dominios.Entidades.AcuerdoMulta
+            nuevo.Multa = DirectCast(Me._entidad, Dominios.Entidades.AcuerdoMulta).Multa
+            Return New AcuerdosDePagosMultasDetalle(nuevo)
         End If
         Return New AcuerdosDePagosMultasDetalle(DirectCast(Me.GetEntidad(), Dominios.Entidades.AcuerdoMulta))
     End Function

@@ -107,6 +107,21 @@ Public Class MultasTests
     End Sub
 
     <Fact>
+    Public Sub UnAcuerdoNuevoDeUnaMultaSeArmaAunqueListeUnoQuebrado()
+        Multa(407, 7407)
+        BaseDominiosWin.Consultar("UPDATE Multas SET Contado = 4000, Cuotas2 = 4200, Cuotas3 = 4300, Cuotas4 = 4400, Cuotas5 = 4500, Cuotas6 = 4600, FechaHasta = '20240415' WHERE IdMulta = 407; " &
+                                  "DELETE FROM AcuerdosMultas WHERE IdMulta = 407; DELETE FROM AcuerdosMultasDetalle WHERE IdMulta = 407; " &
+                                  "INSERT INTO AcuerdosMultas (IdPromesaDePago, IdMulta, FechaCreacion, IdUsuario, Estado, CantidadCuotas, CantidadPeriodos, FormaVencimiento, ImporteTotal, TipoPromesa, PrimerVencimiento) VALUES (1, 407, '20240201', 'admin', 'QUEBRADA', 2, 1, 'MENSUAL', 4000, 'O', '20240301')")
+        ' The fine's file opens its agreements this way (Acuerdos); the broken one is listed, no row is chosen.
+        Using dialogos As New Dialogos(), abm = Mostrar(New Brivitia.Dominios.Win.AcuerdosDePagosMultasABM(New Brivitia.Dominios.Entidades.AcuerdoMulta With {.Multa = New Brivitia.Dominios.Reglas.Multas().GetUno(407)}))
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.AcuerdosDePagosMultasDetalle)(Sub(det) ArmarPlan(det, 2))
+            Presionar(abm, "tsbNuevo")
+            Assert.Contains("Se ingreso el registro.", dialogos.Mensajes)
+        End Using
+        Assert.Equal({"ACTIVA", "QUEBRADA"}, BaseDominiosWin.Consultar("SELECT Estado FROM AcuerdosMultas WHERE IdMulta = 407 ORDER BY Estado").Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString()).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub UnAcuerdoNuevoDeUnaMultaSeArmaEnDosCuotas()
         Multa(405, 7405)
         ' The fines' file gives each fine its amounts in cash and in 2 to 6 installments.
