@@ -411,7 +411,7 @@ Partial Class AcuerdosDetalle
         Me.txtLocalidad.IsPK = False
         Me.txtLocalidad.IsRequired = False
         Me.txtLocalidad.Key = ""
-        Me.txtLocalidad.LabelAsoc = Me.lblTelefono2
+        Me.txtLocalidad.LabelAsoc = Me.lblLocalidad2
         Me.txtLocalidad.Location = New System.Drawing.Point(453, 40)
         Me.txtLocalidad.MaxLength = 30
         Me.txtLocalidad.Name = "txtLocalidad"
