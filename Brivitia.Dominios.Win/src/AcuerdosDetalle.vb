@@ -196,10 +196,10 @@ Public Class AcuerdosDetalle
 
 
             'GENERAR LA ENTIDAD ACUERDO
-            CType(_entidad, Acuerdo).FechaCreacion = Now()
+            If Me.StateForm <> Brivitia.Win.StateForm.Actualizar Then CType(_entidad, Acuerdo).FechaCreacion = Now()
             CType(_entidad, Acuerdo).IdUsuario = Usuario.Actual.Nombre
             CType(_entidad, Acuerdo).Cuenta = CType(_entidad, Acuerdo).Cuenta
-            CType(_entidad, Acuerdo).Estado = "ACTIVA"
+            If Me.StateForm <> Brivitia.Win.StateForm.Actualizar Then CType(_entidad, Acuerdo).Estado = "ACTIVA"
             CType(_entidad, Acuerdo).CantidadCuotas = Short.Parse(txtNroCuotas.Text)
             CType(_entidad, Acuerdo).CantidadPeriodos = Short.Parse(Me.ugvPromesaDePago.Rows.Count.ToString)
             CType(_entidad, Acuerdo).FormaVencimiento = IIf(rabFinDeMes.Checked, "M", "D").ToString
@@ -261,9 +261,9 @@ Public Class AcuerdosDetalle
             End If
             recalcularImporteDeCuota()
         Else
-            ' The percentage text becomes the decimal digits after "1.". So "15" gives a factor of
+            ' The percentage is added to one as a fraction of 100. So "15" gives a factor of
             ' 1.15, and an average of 100 gives a target of 115 per instalment.
-            Dim ImporteCuota As Decimal = Decimal.Parse(txtPromedio.Text) * Decimal.Parse("1." & txtPromesaPagoPorcCalculoPorMonto.Text)
+            Dim ImporteCuota As Decimal = Decimal.Parse(txtPromedio.Text) * (1D + Decimal.Parse(txtPromesaPagoPorcCalculoPorMonto.Text) / 100D)
             Dim ImporteAcumulado As Decimal = 0
             Dim pila As New Stack(Of String)
             If Me.dgvPeriodosAdeudados.Rows.Count > 0 Then

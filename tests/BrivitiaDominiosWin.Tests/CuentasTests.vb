@@ -133,6 +133,32 @@ Public Class CuentasTests
     End Sub
 
     <Fact>
+    Public Sub UnAcuerdoPorMontoAgrupaLosPeriodosHastaElPromedioMasSuPorcentaje()
+        ' Six periods of 10 in two installments: an average of 30 and, with 5 %, a limit of 31.50 per installment.
+        Dim hasta As String = "'" & Date.Today.AddDays(365).ToString("yyyyMMdd") & "'"
+        BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8303; DELETE FROM Deudas WHERE Cuenta = 8303; DELETE FROM Acuerdos WHERE Cuenta = 8303; DELETE FROM AcuerdosDetalle WHERE Cuenta = 8303; " &
+            "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno, Calle) VALUES (8303, 1, 1, 'LOPEZ ANA', 20555668, 16, 2000, 0, 1, 0, 'JUNIN'); " &
+            "INSERT INTO Deudas (Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe1, Actualizacion1, DarDeBaja) VALUES " &
+            String.Join(", ", Enumerable.Range(1, 6).Select(Function(m) "(8303, 1, 1, '2023/00" & m & "', 10, " & hasta & ", 0)")))
+        Using dialogos As New Dialogos(), abm = Mostrar(New Brivitia.Dominios.Win.AcuerdosABM(New Brivitia.Dominios.Entidades.Acuerdo With {.Cuenta = New Brivitia.Dominios.Reglas.Cuentas().GetUno(8303, 1, 1)}))
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.AcuerdosDetalle)(
+                Sub(det)
+                    Ctl(Of Brivitia.Controles.TextBox)(det, "txtNroCuotas").Text = "2"
+                    Ctl(Of CheckBox)(det, "chbTodos").Checked = True
+                    Ctl(Of RadioButton)(det, "rabMonto").Checked = True
+                    Ctl(Of Brivitia.Controles.TextBox)(det, "txtPromesaPagoPorcCalculoPorMonto").Text = "5"
+                    Ctl(Of RadioButton)(det, "rabOnline").Checked = True
+                    Ctl(Of Button)(det, "btnInsertar").PerformClick()
+                    Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                End Sub)
+            Presionar(abm, "tsbNuevo")
+            Assert.Contains("Se ingreso el registro.", dialogos.Mensajes)
+        End Using
+        Dim cuotas = BaseDominiosWin.Consultar("SELECT NumeroCuota FROM AcuerdosDetalle WHERE Cuenta = 8303 ORDER BY Periodo")
+        Assert.Equal({1, 1, 1, 2, 2, 2}, cuotas.Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub LaNotificacionDeUnaCuentaLlevaSuCodigoDeBarrasYQuedaRegistrada()
         BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8401; DELETE FROM Deudas WHERE Cuenta = 8401; " &
             "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, Titular2, Calle2, NroDoc, Nro, Nro2, CP, CP2, Vigente, NumeroAcuerdoExterno, Localidad2) VALUES (8401, 2, 1, 'RIOS ANA', 'RIOS ANA', 'SALTA', 20666777, 1, 15, 2000, 2000, 1, 0, 'ROSARIO'); " &
