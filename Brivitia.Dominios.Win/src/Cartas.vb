@@ -296,6 +296,7 @@ Public Class Cartas
             End If
 
         End If
+        f.Dispose()
 
 
     End Sub
