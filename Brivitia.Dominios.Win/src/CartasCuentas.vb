@@ -383,34 +383,20 @@ Public Class CartasCuentas
                         deudaTotal += Decimal.Parse(row.Item("Importe3").ToString)
                     ElseIf Date.Today <= Date.Parse(_dtDeuda.Rows(0)("Actualizacion4").ToString) Then
                         deudaTotal += Decimal.Parse(row.Item("Importe4").ToString)
-                    ElseIf Not String.IsNullOrEmpty(_dtDeuda.Rows(0)("Actualizacion5").ToString) Then
-                        If Date.Today <= Date.Parse(_dtDeuda.Rows(0)("Actualizacion5").ToString) Then
-                            deudaTotal += Decimal.Parse(row.Item("Importe5").ToString)
-                        End If
-                    ElseIf Not String.IsNullOrEmpty(_dtDeuda.Rows(0)("Actualizacion6").ToString) Then
-                        If Date.Today <= Date.Parse(_dtDeuda.Rows(0)("Actualizacion6").ToString) Then
-                            deudaTotal += Decimal.Parse(row.Item("Importe6").ToString)
-                        End If
-                    ElseIf Not String.IsNullOrEmpty(_dtDeuda.Rows(0)("Actualizacion7").ToString) Then
-                        If Date.Today <= Date.Parse(_dtDeuda.Rows(0)("Actualizacion7").ToString) Then
-                            deudaTotal += Decimal.Parse(row.Item("Importe7").ToString)
-                        End If
-                    ElseIf Not String.IsNullOrEmpty(_dtDeuda.Rows(0)("Actualizacion8").ToString) Then
-                        If Date.Today <= Date.Parse(_dtDeuda.Rows(0)("Actualizacion8").ToString) Then
-                            deudaTotal += Decimal.Parse(row.Item("Importe8").ToString)
-                        End If
-                    ElseIf Not String.IsNullOrEmpty(_dtDeuda.Rows(0)("Actualizacion9").ToString) Then
-                        If Date.Today <= Date.Parse(_dtDeuda.Rows(0)("Actualizacion9").ToString) Then
-                            deudaTotal += Decimal.Parse(row.Item("Importe9").ToString)
-                        End If
-                    ElseIf Not String.IsNullOrEmpty(_dtDeuda.Rows(0)("Actualizacion10").ToString) Then
-                        If Date.Today <= Date.Parse(_dtDeuda.Rows(0)("Actualizacion10").ToString) Then
-                            deudaTotal += Decimal.Parse(row.Item("Importe10").ToString)
-                        End If
-                    ElseIf Not String.IsNullOrEmpty(_dtDeuda.Rows(0)("Actualizacion11").ToString) Then
-                        If Date.Today <= Date.Parse(_dtDeuda.Rows(0)("Actualizacion11").ToString) Then
-                            deudaTotal += Decimal.Parse(row.Item("Importe11").ToString)
-                        End If
+                    ElseIf Not String.IsNullOrEmpty(_dtDeuda.Rows(0)("Actualizacion5").ToString) AndAlso Date.Today <= Date.Parse(_dtDeuda.Rows(0)("Actualizacion5").ToString) Then
+                        deudaTotal += Decimal.Parse(row.Item("Importe5").ToString)
+                    ElseIf Not String.IsNullOrEmpty(_dtDeuda.Rows(0)("Actualizacion6").ToString) AndAlso Date.Today <= Date.Parse(_dtDeuda.Rows(0)("Actualizacion6").ToString) Then
+                        deudaTotal += Decimal.Parse(row.Item("Importe6").ToString)
+                    ElseIf Not String.IsNullOrEmpty(_dtDeuda.Rows(0)("Actualizacion7").ToString) AndAlso Date.Today <= Date.Parse(_dtDeuda.Rows(0)("Actualizacion7").ToString) Then
+                        deudaTotal += Decimal.Parse(row.Item("Importe7").ToString)
+                    ElseIf Not String.IsNullOrEmpty(_dtDeuda.Rows(0)("Actualizacion8").ToString) AndAlso Date.Today <= Date.Parse(_dtDeuda.Rows(0)("Actualizacion8").ToString) Then
+                        deudaTotal += Decimal.Parse(row.Item("Importe8").ToString)
+                    ElseIf Not String.IsNullOrEmpty(_dtDeuda.Rows(0)("Actualizacion9").ToString) AndAlso Date.Today <= Date.Parse(_dtDeuda.Rows(0)("Actualizacion9").ToString) Then
+                        deudaTotal += Decimal.Parse(row.Item("Importe9").ToString)
+                    ElseIf Not String.IsNullOrEmpty(_dtDeuda.Rows(0)("Actualizacion10").ToString) AndAlso Date.Today <= Date.Parse(_dtDeuda.Rows(0)("Actualizacion10").ToString) Then
+                        deudaTotal += Decimal.Parse(row.Item("Importe10").ToString)
+                    ElseIf Not String.IsNullOrEmpty(_dtDeuda.Rows(0)("Actualizacion11").ToString) AndAlso Date.Today <= Date.Parse(_dtDeuda.Rows(0)("Actualizacion11").ToString) Then
+                        deudaTotal += Decimal.Parse(row.Item("Importe11").ToString)
                     ElseIf Not String.IsNullOrEmpty(row.Item("Importe12").ToString) Then
                         deudaTotal += Decimal.Parse(row.Item("Importe12").ToString)
 
@@ -766,12 +752,12 @@ Public Class CartasCuentas
                         ' The 53 characters come from fixed widths. There is a 17-character
                         ' prefix, then the account padded to 7, then nroAcuerdoExterno as 4 digits
                         ' and "1". Next come the Julian day as 4 characters and the amount as 8,
-                        ' and then the day and amount again. The amount is padded to 9 and then
-                        ' loses its ".", so 1234.50 becomes "001234.50" and then "00123450". Three
-                        ' things change the length and make GetDVCodigoBarrasParaSIAP throw: an
-                        ' account longer than 7 digits, an agreement number past four digits, or
-                        ' amount text with no ".".
-                        Dim numero2 As String = String.Concat("00004811000000002", ddr.Cells("Cuenta").Value.ToString.PadLeft(7, "0"), nroAcuerdoExterno.ToString, "1", diaJuliano.PadLeft(4, "0"), dr.ImporteTotal.ToString.PadLeft(9, "0").Replace(".", ""), diaJuliano.PadLeft(4, "0"), dr.ImporteTotal.ToString.PadLeft(9, "0").Replace(".", ""))
+                        ' and then the day and amount again. The amount is written with six whole
+                        ' digits and two decimals and then loses its ".", so 1234.50 becomes
+                        ' "001234.50" and then "00123450". Three things change the length and make
+                        ' GetDVCodigoBarrasParaSIAP throw: an account longer than 7 digits, an
+                        ' agreement number past four digits, or an amount of a million or more.
+                        Dim numero2 As String = String.Concat("00004811000000002", ddr.Cells("Cuenta").Value.ToString.PadLeft(7, "0"), nroAcuerdoExterno.ToString, "1", diaJuliano.PadLeft(4, "0"), dr.ImporteTotal.ToString("000000.00", System.Globalization.CultureInfo.InvariantCulture).Replace(".", ""), diaJuliano.PadLeft(4, "0"), dr.ImporteTotal.ToString("000000.00", System.Globalization.CultureInfo.InvariantCulture).Replace(".", ""))
 
                         Dim _dvcode As Long = GetDVCodigoBarrasParaSIAP(numero2)
                         dr.CodigoBarra = String.Concat(numero2, _dvcode)
@@ -820,11 +806,13 @@ Public Class CartasCuentas
                 frm.DisplayModeInicial = DisplayMode.PrintLayout
                 frm.Text = Me.cmbTipoCarta.Text
                 frm.ShowDialog()
+                frm.Dispose()
                 ' Reloads the grid with the current filters. Buscar also sets every Check back to
                 ' False.
                 Buscar()
             End If
         End If
+        _c.Dispose()
     End Sub
 
     Private Sub EmitirCartasInmobiliario()
@@ -889,6 +877,7 @@ Public Class CartasCuentas
                     frm.rvReporte.ZoomMode = ZoomMode.Percent
                     frm.Text = Me.cmbTipoCarta.Text
                     frm.ShowDialog()
+                    frm.Dispose()
                     Buscar()
                 End If
 
@@ -900,6 +889,7 @@ Public Class CartasCuentas
             End Try
 
         End If
+        _c.Dispose()
     End Sub
 
     Private Sub EmitirCartasGenericas()
@@ -988,10 +978,12 @@ Public Class CartasCuentas
                 Dim _f As New VisorReportes("Brivitia.Dominios.Win.CartasGenericas.rdlc", "DominiosDS_Cartas", dt)
                 _f.Text = Me.cmbTipoCarta.Text
                 _f.ShowDialog()
+                _f.Dispose()
 
                 Me.Buscar()
             End If
         End If
+        _c.Dispose()
     End Sub
 
     Private Sub EmitirCartasTasa()
@@ -1074,10 +1066,12 @@ Public Class CartasCuentas
                 _f.rvReporte.ZoomMode = ZoomMode.Percent
                 _f.Text = Me.cmbTipoCarta.Text
                 _f.ShowDialog()
+                _f.Dispose()
 
                 Me.Buscar()
             End If
         End If
+        _c.Dispose()
     End Sub
 
     Private Sub EmitirCartaGenerica()
@@ -1203,10 +1197,12 @@ Public Class CartasCuentas
                 _f.rvReporte.ZoomMode = ZoomMode.Percent
                 _f.Text = Me.cmbTipoCarta.Text
                 _f.ShowDialog()
+                _f.Dispose()
 
                 Me.Buscar()
             End If
         End If
+        _c.Dispose()
     End Sub
 
 #End Region

@@ -224,6 +224,64 @@ Public Class CuentasTests
     End Sub
 
     <Fact>
+    Public Sub LaDeudaDeUnaCuentaTomaElSextoImporteCuandoElQuintoVencimientoYaPaso()
+        ' Five update dates past and the sixth ahead: each of the two periods owes its Importe6.
+        Dim dia = Function(d As Integer) "'" & Date.Today.AddDays(d).ToString("yyyyMMdd") & "'"
+        Dim importes = "100, " & dia(-50) & ", 110, " & dia(-40) & ", 120, " & dia(-30) & ", 130, " & dia(-20) & ", 140, " & dia(-10) & ", 150, " & dia(20) & ", 0)"
+        BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8802; DELETE FROM Deudas WHERE Cuenta = 8802; " &
+            "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, Titular2, Calle2, NroDoc, Nro, Nro2, CP, CP2, Vigente, NumeroAcuerdoExterno, Localidad2, Seccion, Fila, Numero, TipoSepultura) " &
+            "VALUES (8802, 1, 1, 'MEDINA ROSA', 'MEDINA ROSA', 'TUCUMAN', 20888998, 1, 31, 2000, 2000, 1, 0, 'ROSARIO', 'A', '3', '13', 'NICHO'); " &
+            "INSERT INTO Deudas (Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe1, Actualizacion1, Importe2, Actualizacion2, Importe3, Actualizacion3, Importe4, Actualizacion4, Importe5, Actualizacion5, Importe6, Actualizacion6, DarDeBaja) " &
+            "VALUES (8802, 1, 1, '2023/011', " & importes & ", (8802, 1, 1, '2023/012', " & importes)
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("CartasCuentas")
+            Ctl(Of ComboBox)(f, "cmbTipoCuenta").SelectedValue = 1
+            Ctl(Of ComboBox)(f, "cmbLocalidades").SelectedValue = 1
+            Ctl(Of ComboBox)(f, "cmbTipoCarta").SelectedValue = 50
+            Ctl(Of CheckBox)(f, "chbRebeldia").Checked = True
+            Ctl(Of TextBox)(f, "txtCuenta").Text = "8802"
+            Ctl(Of Button)(f, "btnConsultar").PerformClick()
+            Assert.Empty(dialogos.Mensajes)
+            Assert.Equal(300D, CDec(Ctl(Of UltraGrid)(f, "ugDetalle").Rows(0).Cells("Deuda").Value))
+        End Using
+        ' The account's file shows the same total.
+        Using dialogos As New Dialogos(), ficha = Mostrar(New Brivitia.Dominios.Win.GestionCuentasDetalle(New Brivitia.Dominios.Reglas.Cuentas().GetUno(8802, 1, 1)) With {.StateForm = Brivitia.Win.StateForm.Update})
+            Assert.Empty(dialogos.Mensajes)
+            Assert.Equal(300D, Decimal.Parse(Ctl(Of Brivitia.Controles.TextBox)(ficha, "txtTotalDeuda").Text))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LasCartasDeCementerioSeEmitenConLaConfiguracionRegionalDeLosUsuarios()
+        BaseDominiosWin.Consultar(("DELETE FROM Cuentas WHERE Cuenta = 8803; DELETE FROM Deudas WHERE Cuenta = 8803; " &
+            "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, Titular2, Calle2, NroDoc, Nro, Nro2, CP, CP2, Vigente, NumeroAcuerdoExterno, Localidad2, Seccion, Fila, Numero, TipoSepultura) " &
+            "VALUES (8803, 1, 1, 'SILVA NOE', 'SILVA NOE', 'TUCUMAN', 20888997, 1, 32, 2000, 2000, 1, 0, 'ROSARIO', 'A', '3', '14', 'NICHO'); " &
+            "INSERT INTO Deudas (Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe1, Actualizacion1, DarDeBaja) VALUES (8803, 1, 1, '2023/012', 750.50, @hasta, 0)").Replace("@hasta", "'" & Date.Today.AddDays(30).ToString("yyyyMMdd") & "'"))
+        Dim codigo As String = Nothing
+        ' The users' locale, Spanish (Argentina), writes amounts with a decimal comma.
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-AR")
+        Try
+            Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("CartasCuentas")
+                Ctl(Of ComboBox)(f, "cmbTipoCuenta").SelectedValue = 1
+                Ctl(Of ComboBox)(f, "cmbLocalidades").SelectedValue = 1
+                Ctl(Of ComboBox)(f, "cmbTipoCarta").SelectedValue = 50
+                Ctl(Of CheckBox)(f, "chbRebeldia").Checked = True
+                Ctl(Of TextBox)(f, "txtCuenta").Text = "8803"
+                Ctl(Of Button)(f, "btnConsultar").PerformClick()
+                Ctl(Of UltraGrid)(f, "ugDetalle").Rows(0).Cells("Check").Value = True
+                Dialogos.AlAbrir(Of Brivitia.Dominios.Win.CartasFechas)(Sub(c) Ctl(Of Button)(c, "btnAceptar").PerformClick())
+                Dialogos.AlAbrir(Of Brivitia.Win.VisorReportes)(Sub(v) codigo = CType(v.rvReporte.LocalReport.DataSources(0).Value, DataTable).Rows(0)("CodigoBarra").ToString())
+                Presionar(f, "tsbEmitirCartas")
+                Assert.Empty(dialogos.Mensajes)
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+        End Try
+        ' Julian day and amount in cents (6 + 2 digits) twice, then the check digit: 54 digits.
+        Assert.Matches("^00004811000000002000880380001([0-9]{4}00075050){2}[0-9]$", codigo)
+    End Sub
+
+    <Fact>
     Public Sub ElCorreoDeLaFichaDeLaCuentaLlegaAlBuzonYQuedaComoGestion()
         BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8901; DELETE FROM GestionesCuentas WHERE Cuenta = 8901; " &
             "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno, CorreoElectronico) VALUES (8901, 1, 1, 'PEREYRA SOL', 20999000, 1, 2000, 0, 1, 0, 'dominios@localhost')")
