@@ -485,14 +485,14 @@ Public Class CartasMultas
                     Dim FechaVencCB As String = String.Empty
 
                     If (IdAcuerdoMultas <> -1) Then
-                        ' Widths are 17 + 7 + 5 + 4 + 8 + 4 + 8 = 53. The amount is padded to 9
-                        ' before its "." is removed, so "1500.00" becomes "001500.00" and then
-                        ' "00150000". An amount without a dot, or longer than 9 characters, breaks
+                        ' Widths are 17 + 7 + 5 + 4 + 8 + 4 + 8 = 53. The amount is written with six
+                        ' whole digits and two decimals before its "." is removed, so 1500 becomes
+                        ' "001500.00" and then "00150000". An amount of a million or more breaks
                         ' the 53-character length. CStr(NumeroAcuerdoExterno) plus "1" is 5
                         ' characters only while the external agreement number is below 1000.
-                        FechaVencCB = "00004811000000011" + MultasDR.Rebeldia.PadLeft(7, "0"c) + CStr(NumeroAcuerdoExterno) + "1" + JulianoFechaHasta.PadLeft(4, "0"c) + MultasDR.ImporteMulta.PadLeft(9, "0"c).Replace(".", "") + JulianoFechaHasta.PadLeft(4, "0"c) + MultasDR.ImporteMulta.PadLeft(9, "0"c).Replace(".", "")
+                        FechaVencCB = "00004811000000011" + MultasDR.Rebeldia.PadLeft(7, "0"c) + CStr(NumeroAcuerdoExterno) + "1" + JulianoFechaHasta.PadLeft(4, "0"c) + Decimal.Parse(MultasDR.ImporteMulta).ToString("000000.00", Globalization.CultureInfo.InvariantCulture).Replace(".", "") + JulianoFechaHasta.PadLeft(4, "0"c) + Decimal.Parse(MultasDR.ImporteMulta).ToString("000000.00", Globalization.CultureInfo.InvariantCulture).Replace(".", "")
                     Else
-                        FechaVencCB = "00004811000000011" + MultasDR.Rebeldia.PadLeft(7, "0"c) + "90001" + JulianoFechaHasta.PadLeft(4, "0"c) + MultasDR.ImporteMulta.PadLeft(9, "0"c).Replace(".", "") + JulianoFechaHasta.PadLeft(4, "0"c) + MultasDR.ImporteMulta.PadLeft(9, "0"c).Replace(".", "")
+                        FechaVencCB = "00004811000000011" + MultasDR.Rebeldia.PadLeft(7, "0"c) + "90001" + JulianoFechaHasta.PadLeft(4, "0"c) + Decimal.Parse(MultasDR.ImporteMulta).ToString("000000.00", Globalization.CultureInfo.InvariantCulture).Replace(".", "") + JulianoFechaHasta.PadLeft(4, "0"c) + Decimal.Parse(MultasDR.ImporteMulta).ToString("000000.00", Globalization.CultureInfo.InvariantCulture).Replace(".", "")
                     End If
 
                     Dim DV As Long = GetDVCodigoBarrasParaSIAP(FechaVencCB)
@@ -541,11 +541,13 @@ Public Class CartasMultas
                 vi.DisplayModeInicial = DisplayMode.PrintLayout
                 vi.Text = Me.cmbTipoCarta.Text
                 vi.ShowDialog()
+                vi.Dispose()
                 ' The search runs again so that the Envío filter reflects the fines just recorded.
                 Buscar()
             End If
 
         End If
+        frm.Dispose()
 
     End Sub
     Public Function TotalAdeudado(ByVal pagos As List(Of Pago), ByVal MiraAnoEnCurso As Boolean) As Decimal

@@ -87,6 +87,33 @@ Public Class MultasTests
     End Sub
 
     <Fact>
+    Public Sub LaCarta1DeUnaMultaSeEmiteConLaConfiguracionRegionalDeLosUsuarios()
+        BaseDominiosWin.Consultar("DELETE FROM Multas WHERE IdMulta = 406; INSERT INTO Multas (IdMulta, IdOrigen, NumeroActa, Dominio, Infractor, ImporteMulta, Pago, EsConstancia, FechaEmision, FechaHasta, Rebeldia, Localidad, Calle) " &
+                                  "VALUES (406, '01', 7406, 'AB406', 'INFRACTOR 406', 4000, 0, 0, '20240110', '20240415', 13, 'Rosario', 'ALEM')")
+        Dim codigo As String = Nothing
+        ' The users' locale, Spanish (Argentina), writes amounts with a decimal comma.
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-AR")
+        Try
+            Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("CartasMultas")
+                Ctl(Of ComboBox)(f, "cmbTipoCarta").SelectedValue = 21
+                Ctl(Of CheckBox)(f, "chbNroActa").Checked = True
+                Ctl(Of TextBox)(f, "txtNroActa").Text = "7406"
+                Ctl(Of Button)(f, "btnConsultar").PerformClick()
+                Ctl(Of UltraGrid)(f, "ugDetalle").Rows(0).Cells("Check").Value = True
+                Dialogos.AlAbrir(Of Brivitia.Dominios.Win.CartasFechas)(Sub(c) Ctl(Of Button)(c, "btnAceptar").PerformClick())
+                Dialogos.AlAbrir(Of Brivitia.Win.VisorReportes)(Sub(v) codigo = CType(v.rvReporte.LocalReport.DataSources(0).Value, DataTable).Rows(0)("CodigoBarra").ToString())
+                Presionar(f, "tsbEmitirCartas")
+                Assert.Empty(dialogos.Mensajes)
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+        End Try
+        ' Julian day and amount in cents (6 + 2 digits) twice, then the check digit: 54 digits.
+        Assert.Matches("^00004811000000011000001390001([0-9]{4}00400000){2}[0-9]$", codigo)
+    End Sub
+
+    <Fact>
     Public Sub LasCuotasDeLosAcuerdosDeMultasSeExportanAlArchivoSIAP()
         Multa(404, 7404)
         BaseDominiosWin.Consultar("UPDATE Multas SET Rebeldia = 321 WHERE IdMulta = 404; DELETE FROM AcuerdosMultas WHERE IdMulta = 404; DELETE FROM AcuerdosMultasDetalle WHERE IdMulta = 404; " &
