@@ -410,7 +410,7 @@ Public Class ConsultarArchivos
         Me.ugDetalle.DisplayLayout.Bands(0).Summaries.Clear()
         ' Totals are shown in the footer of each group-by row as well as for the whole band.
         ' Grouping by a column gives a subtotal per group.
-        Me.ugDetalle.DisplayLayout.Override.SummaryDisplayArea = Infragistics.Win.UltraWinGrid.SummaryDisplayAreas.GroupByRowsFooter
+        Me.ugDetalle.DisplayLayout.Override.SummaryDisplayArea = Infragistics.Win.UltraWinGrid.SummaryDisplayAreas.GroupByRowsFooter Or Infragistics.Win.UltraWinGrid.SummaryDisplayAreas.Bottom
         If tipoImpuesto.IdTipoImpuesto = 1 Then
             If Me.cmbArchivos.SelectedIndex = 1 Then
                 Dim columnaImporte As UltraGridColumn = Me.ugDetalle.DisplayLayout.Bands(0).Columns("Importe1")
