@@ -351,6 +351,7 @@ Public Class ConsultarPadronMultas
             ' Only the rows are cleared, so the columns, layout and summary stay in place. The
             ' cast expects the DataTable set by CargaGrillaDetalle.
             CType(ugDetalle.DataSource, DataTable).Rows.Clear()
+            tssRegistros.Text = ""
         End If
 
     End Sub
@@ -438,9 +439,8 @@ Public Class ConsultarPadronMultas
             tssRegistros.Text = ugDetalle.Rows.Count.ToString + " Registros"
 
         Catch ex As Exception
-            ' Errors are shown here and not rethrown, so btnConsultar still goes on to its row
-            ' count check.
-            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            ' Errors are rethrown, so btnConsultar shows them and skips its row count check.
+            Throw
             ' Salgo porque hubo problemas
         Finally
             Me.Cursor = Cursors.Default
