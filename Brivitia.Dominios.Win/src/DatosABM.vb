@@ -55,6 +55,7 @@ Public Class DatosABM
             Cursor = Cursors.Default
         Catch ex As Exception
             ' Report errors are shown to the user, not rethrown.
+            Cursor = Cursors.Default
             MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub
