@@ -37,9 +37,9 @@ Public Class DominiosBuscar
         Dim documento As String = String.Empty
         Dim patente As String = String.Empty
 
-        If Me.cmbTipoDeVehiculo.SelectedIndex >= 0 Then
-            ' Only the selection is checked here, not the check box; unchecking the box clears the
-            ' selection, which leaves 0.
+        If Me.chbTipoDeVehiculo.Checked AndAlso Me.cmbTipoDeVehiculo.SelectedIndex >= 0 Then
+            ' Both the check box and the selection are checked here; with the box unchecked the
+            ' value stays 0.
             idTipoVehiculo = Integer.Parse(Me.cmbTipoDeVehiculo.SelectedValue.ToString())
         End If
         If Me.chbPorLocalidad.Checked Then
@@ -186,7 +186,7 @@ Public Class DominiosBuscar
     ''' KeyPreview is on, so these keys work from any control. Enter searches with the same checks
     ''' as the button.
     ''' </summary>
-    Private Sub DominiosBuscar_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyUp
+    Private Sub DominiosBuscar_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F5 Then
             Me.tsbRefrescar_Click(tsbRefrescar, New EventArgs())
         End If
