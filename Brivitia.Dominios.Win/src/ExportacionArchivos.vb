@@ -145,15 +145,15 @@ Public Class ExportacionArchivos
 
             ' Each grid row becomes one line, and the count in the final message is the number of
             ' rows.
-            For Each miUgRow In Me.ugDetalle.Rows
+            For Each miUgRow In Me.ugDetalle.Rows.GetAllNonGroupByRows()
 
                 pago = _Acuerdos.GetLinea
 
                 pago.Cuenta.Cuenta = Long.Parse(miUgRow.Cells("Cuenta").Value.ToString)
 
-                ' The value is parsed as Integer before being widened to Int64. A number outside
-                ' the Integer range throws here, and the export stops before any file is written.
-                idAcuerdo = Integer.Parse(miUgRow.Cells("NumeroAcuerdoExterno").Value.ToString)
+                ' The value is parsed as Int64. A number outside the Int64 range throws here, and
+                ' the export stops before any file is written.
+                idAcuerdo = Long.Parse(miUgRow.Cells("NumeroAcuerdoExterno").Value.ToString)
 
                 pago.IdPromesaDePago = idAcuerdo
 
@@ -199,14 +199,15 @@ Public Class ExportacionArchivos
 
             Me.Cursor = Cursors.Default
 
-            Dim _gestionCuentaDetalle = New GestionCuentasDetalle(cuenta)
-            _gestionCuentaDetalle.StateForm = Brivitia.Win.StateForm.Update
-            _gestionCuentaDetalle.ShowDialog()
-            If _gestionCuentaDetalle.DialogResult = Windows.Forms.DialogResult.OK Then
-                ' OK from the detail dialog re-runs the search through the same validation as the
-                ' button.
-                Me.btnConsultar.PerformClick()
-            End If
+            Using _gestionCuentaDetalle As New GestionCuentasDetalle(cuenta)
+                _gestionCuentaDetalle.StateForm = Brivitia.Win.StateForm.Update
+                _gestionCuentaDetalle.ShowDialog()
+                If _gestionCuentaDetalle.DialogResult = Windows.Forms.DialogResult.OK Then
+                    ' OK from the detail dialog re-runs the search through the same validation as
+                    ' the button.
+                    Me.btnConsultar.PerformClick()
+                End If
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -332,10 +333,12 @@ Public Class ExportacionArchivos
         ' name.
         Me.ugDetalle.DataSource = dt
 
-        CargarColumnasASumar()
-        'CALCULAR SUMA 
+        If dt.Columns.Count > 0 Then
+            CargarColumnasASumar()
+            'CALCULAR SUMA 
 
-        ConfigurarGrilla()
+            ConfigurarGrilla()
+        End If
 
         Me.tssRegistros.Text = Me.ugDetalle.Rows.Count.ToString & " Registros"
 
