@@ -127,9 +127,9 @@ Public Class ExportacionArchivosMultas
 
             ' Cells are read by column name, so Rebeldia, NumeroCuota, FechaCuota and Importe must
             ' exist in the bound table even though some are hidden.
-            Dim recorridoFilas = ugDetalle.Rows.GetEnumerator
+            Dim recorridoFilas = ugDetalle.Rows.GetAllNonGroupByRows().GetEnumerator
             While recorridoFilas.MoveNext()
-                Dim fila = recorridoFilas.Current
+                Dim fila As UltraGridRow = CType(recorridoFilas.Current, UltraGridRow)
                 _linea = _Acuerdos.GetLinea
                 ' An empty or non-numeric cell makes Parse throw. The Catch then skips
                 ' GrabarArchivo, so a single bad row means no file is written at all.
@@ -173,13 +173,15 @@ Public Class ExportacionArchivosMultas
             Dim cuentaSeleccionada As Cuenta = (New Cuentas).GetUno(Long.Parse(ugDetalle.ActiveRow.Cells("Cuenta").Value.ToString), Integer.Parse(ugDetalle.ActiveRow.Cells("IdTipoImpuesto").Value.ToString), Integer.Parse(ugDetalle.ActiveRow.Cells("IdMunicipio").Value.ToString))
             Me.Cursor = Cursors.Default
 
-            Dim _detalleCuenta = New GestionCuentasDetalle(cuentaSeleccionada)
-            _detalleCuenta.StateForm = Brivitia.Win.StateForm.Disconformity
-            _detalleCuenta.ShowDialog()
-            If _detalleCuenta.DialogResult = Windows.Forms.DialogResult.OK Then
-                ' The search is re-run so the grid reflects any change saved in the detail dialog.
-                btnConsultar.PerformClick()
-            End If
+            Using _detalleCuenta As New GestionCuentasDetalle(cuentaSeleccionada)
+                _detalleCuenta.StateForm = Brivitia.Win.StateForm.Disconformity
+                _detalleCuenta.ShowDialog()
+                If _detalleCuenta.DialogResult = Windows.Forms.DialogResult.OK Then
+                    ' The search is re-run so the grid reflects any change saved in the detail
+                    ' dialog.
+                    btnConsultar.PerformClick()
+                End If
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
