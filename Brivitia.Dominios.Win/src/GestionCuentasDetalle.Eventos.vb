@@ -135,6 +135,7 @@ Partial Public Class GestionCuentasDetalle
             ' The debts are reloaded after the dialog whatever it returned, so changes saved there
             ' show up. The total and the promise label are then recomputed from the new list.
             frm.ShowDialog()
+            frm.Dispose()
 
             CType(_entidad, Dominios.Entidades.Cuenta).Deudas = (New Deudas).GetDeUnDato(CType(_entidad, Dominios.Entidades.Cuenta).Cuenta, CType(_entidad, Dominios.Entidades.Cuenta).IdTipoImpuesto, CType(_entidad, Dominios.Entidades.Cuenta).IdMunicipio)
             dgvPlanPagos.DataSource = CType(_entidad, Dominios.Entidades.Cuenta).Deudas
@@ -252,6 +253,7 @@ Partial Public Class GestionCuentasDetalle
 
             Dim num As New NotificacionesCuentas(CType(_entidad, Dominios.Entidades.Cuenta))
             num.ShowDialog()
+            num.Dispose()
 
             ' Refreshed again once the dialog closes, so changes made in it show up.
             RefrescarPGA()
