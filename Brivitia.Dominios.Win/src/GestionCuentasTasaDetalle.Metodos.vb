@@ -187,7 +187,7 @@ Partial Public Class GestionCuentasTasaDetalle
         myReq.Method = "GET"
 
         Try
-            myReq.GetResponse()
+            myReq.GetResponse().Close()
         Catch ex As WebException
             ' Only a WebException without a response means the service could not be reached (no
             ' connection, name lookup failure, timeout). An HTTP error status still carries a
@@ -195,6 +195,8 @@ Partial Public Class GestionCuentasTasaDetalle
             ' not caught here.
             If ex.Response Is Nothing Then
                 MessageBox.Show(404 & "-No hay conexión con TELEPROM", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Else
+                ex.Response.Close()
             End If
         End Try
     End Sub
