@@ -237,19 +237,23 @@ Public Class GestionMultas
     End Sub
 
     Private Sub tsbGestion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbGestion.Click
+        Try
 
-        Dim multa As Brivitia.Dominios.Entidades.Multa = New Reglas.Multas().GetUno(Integer.Parse(ugDetalle.ActiveRow.Cells("IdMulta").Value.ToString()))
-        Me.Cursor = Cursors.Default
+            Dim multa As Brivitia.Dominios.Entidades.Multa = New Reglas.Multas().GetUno(Integer.Parse(ugDetalle.ActiveRow.Cells("IdMulta").Value.ToString()))
+            Me.Cursor = Cursors.Default
 
-        Dim fgestion As New GestionMultasDetalle(multa) With {.StateForm = Brivitia.Win.StateForm.Update}
-        fgestion.ShowDialog()
+            Dim fgestion As New GestionMultasDetalle(multa) With {.StateForm = Brivitia.Win.StateForm.Update}
+            fgestion.ShowDialog()
 
-        ' The search is re-run through the button so the same validation and current filters apply
-        ' to the refreshed list.
-        If fgestion.DialogResult = Windows.Forms.DialogResult.OK Then
-            btnConsultar.PerformClick()
-        End If
+            ' The search is re-run through the button so the same validation and current filters
+            ' apply to the refreshed list.
+            If fgestion.DialogResult = Windows.Forms.DialogResult.OK Then
+                btnConsultar.PerformClick()
+            End If
 
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End Try
     End Sub
 
     Private Sub ugDetalle_DoubleClickCell(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickCellEventArgs) Handles ugDetalle.DoubleClickCell
