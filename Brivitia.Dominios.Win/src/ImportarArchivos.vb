@@ -139,7 +139,7 @@ Public Class ImportarArchivos
     ''' <param name="e"></param>
     Private Sub ClientesRecepDebitosAutomaticos_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         ' F5 reaches the form because KeyPreview is True in the designer.
-        If (e.KeyCode = Keys.F5) Then
+        If (e.KeyCode = Keys.F5) AndAlso tsbRefrescar.Enabled Then
 
             tsbRefrescar_Click(tsbRefrescar, New EventArgs)
 
@@ -196,9 +196,12 @@ Public Class ImportarArchivos
 
         Dim Partida As String = String.Empty
 
-        ' Only the property list is cleared here. _Cuentas, _Deudas and _Informe are cleared by
-        ' RefrescarDatosGrilla.
+        ' The lists a read appends to are cleared here, so rows left by an earlier read are not
+        ' kept. RefrescarDatosGrilla also clears _Cuentas, _Deudas and _Informe.
         _inmobiliario.Clear()
+        _Cuentas.Clear()
+        _Deudas.Clear()
+        _Informe.Clear()
 
         Try
             RCuentas = New Cuentas()
@@ -344,9 +347,13 @@ Public Class ImportarArchivos
                     Else
                         ' Exit Sub here still runs both Finally blocks, which close the reader and
                         ' restore the cursor.
-                        If txtArchivo.Text.Trim() = "" Then Exit Sub
+                        If txtArchivo.Text.Trim() = "" Then
+                            grbFiltros.Enabled = True
+                            Exit Sub
+                        End If
                         If Not My.Computer.FileSystem.FileExists(txtArchivo.Text) Then
                             MessageBox.Show("ATENCION: El archivo a Importar NO Existe", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            grbFiltros.Enabled = True
                             Exit Sub
                         End If
 
@@ -362,11 +369,14 @@ Public Class ImportarArchivos
                         ' are reported by the "FROM" check in the Mostrar methods.
                         If RangoExcel = "" Or RangoExcel = "[An:Mn]" Then
                             MsgBox("Debe indicar el rango de celdas a leer del archivo Excel")
+                            grbFiltros.Enabled = True
                             txtRangoCeldas.Focus()
                             Exit Sub
                         End If
 
                         Me.Cursor = Cursors.WaitCursor
+                        tsbLeerArchivo.Enabled = False
+                        tsbRefrescar.Enabled = False
 
                         ' A type that is both generic and generic-letter is read with the same
                         ' routines as type 3. Plain generic types use the wider account and period
@@ -422,8 +432,8 @@ Public Class ImportarArchivos
                             tssRegistros.Text = ugDetalle.Rows.Count.ToString() & " Registros"
                         End If
                     End If
-                    ' This runs even when an Excel reader showed an error, because those readers
-                    ' handle their own exceptions.
+                    ' This runs only when the read finished. An Excel reader that fails shows its
+                    ' error and rethrows it, so this is skipped.
                     tsbGrabarArchivo.Enabled = True
                     tsbLeerArchivo.Enabled = False
 
@@ -440,10 +450,14 @@ Public Class ImportarArchivos
 
                 Catch ex As Exception
                     grbFiltros.Enabled = True
+                    tsbLeerArchivo.Enabled = True
+                    tsbGrabarArchivo.Enabled = False
                     MessageBox.Show("ATENCION: No se puede leer el archivo. No tiene el formato correcto. Error: " & ex.Message & "-" & Partida)
                 Finally
                     ' sr is still Nothing if the StreamReader constructor threw.
                     If Not sr Is Nothing Then sr.Close()
+                    If Not ConexionExcel Is Nothing Then ConexionExcel.Close()
+                    tsbRefrescar.Enabled = True
 
                 End Try
             Else
@@ -1389,7 +1403,8 @@ Public Class ImportarArchivos
     ''' </summary>
     Private Sub ConfigurarColumnasDeGrilla()
 
-        ' Type 3 is tested before EsGenerico, so it always gets the Cuentas and Periodos layouts.
+        ' Type 3 and types that are both generic and generic-letter are tested before EsGenerico,
+        ' so they get the Cuentas and Periodos layouts, as they are read with the type 3 readers.
         ' Only other generic types get the generic ones. The column keys each layout uses must
         ' exist in the source bound by the matching reader.
         Dim tipo As TipoImpuesto = New TiposImpuestos().GetUno(Integer.Parse(cmbTipoCuenta.SelectedValue.ToString))
@@ -1404,7 +1419,7 @@ Public Class ImportarArchivos
             ElseIf cmbArchivos.SelectedIndex = 2 Then
                 ArmaFormatoGrillaParaInforme()
             End If
-        ElseIf tipo.IdTipoImpuesto = 3 Then
+        ElseIf tipo.IdTipoImpuesto = 3 Or (tipo.EsGenerico And tipo.CartaGenerica) Then
             If cmbArchivos.SelectedIndex = 0 Then
                 ArmaFormatoGrillaParaCuentas()
             Else
@@ -1471,7 +1486,7 @@ Public Class ImportarArchivos
     ''' <param name="ArchivoXLS"></param>
     Public Sub AbrirExcel(ByVal ArchivoXLS As String)
         ' Leaves the connection open in ConexionExcel. Each Mostrar method closes it after its
-        ' loop, and only on the path that finishes without an exception.
+        ' loop, and LeerArchivo closes it again when the read ends, on every path.
         Dim CadenaConexion As String
         'Aqui tenemos la ruta del archivo
 
@@ -1493,7 +1508,7 @@ Public Class ImportarArchivos
 
     ''' <summary>
     ''' Reads the account holders range for type 3 and generic-letter types into a CrearDT table and
-    ''' binds it. Errors are shown here and not rethrown, so the caller carries on.
+    ''' binds it. Errors are shown here and then rethrown, so the caller stops the read.
     ''' </summary>
     Private Sub Mostrar()
         Try
@@ -1636,10 +1651,11 @@ Public Class ImportarArchivos
             Else
                 MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             End If
+            Throw
 
         Finally
             Me.Cursor = Cursors.Default
-            ' Importar is re-enabled even after a failed read.
+            ' Importar is re-enabled here. After a failed read LeerArchivo disables it again.
             tsbGrabarArchivo.Enabled = True
             tsbSalir.Enabled = True
         End Try
@@ -1777,6 +1793,7 @@ Public Class ImportarArchivos
             Else
                 MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             End If
+            Throw
 
         Finally
             Me.Cursor = Cursors.Default
@@ -1894,6 +1911,7 @@ Public Class ImportarArchivos
             Else
                 MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             End If
+            Throw
 
         Finally
             Me.Cursor = Cursors.Default
@@ -2004,6 +2022,7 @@ Public Class ImportarArchivos
             Else
                 MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             End If
+            Throw
 
         Finally
             Me.Cursor = Cursors.Default
@@ -2124,6 +2143,7 @@ Public Class ImportarArchivos
             Else
                 MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             End If
+            Throw
 
         Finally
             Me.Cursor = Cursors.Default

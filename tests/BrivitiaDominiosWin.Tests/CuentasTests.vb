@@ -86,6 +86,34 @@ Public Class CuentasTests
     End Sub
 
     <Fact>
+    Public Sub UnArchivoTxtLeidoDeNuevoTrasUnErrorTraeSoloSusFilas()
+        Dim campo = Function(v As Object, ancho As Integer, numero As Boolean) If(numero, v.ToString().PadLeft(ancho, "0"c), v.ToString().PadRight(ancho))
+        Dim linea As String = campo(8203, 10, True) & campo("LEDESMA INES", 40, False) & campo("DNI", 3, False) & campo(27333444, 11, True) &
+                              campo("ALEM", 30, False) & campo(15, 6, True) & campo("", 6, False) & campo(2000, 4, True) & campo("ROSARIO", 25, False)
+        Dim archivo As String = Path.Combine(Path.GetTempPath(), "dominios_titulares_error.txt")
+        File.WriteAllLines(archivo, {"TITULARES", "CUENTA NOMBRE ...", linea, "CUENTA MAL" & linea.Substring(10)})
+        BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8203")
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("ImportarArchivos")
+            Ctl(Of ComboBox)(f, "cmbTipoCuenta").SelectedValue = 1
+            Ctl(Of ComboBox)(f, "cmbLocalidades").SelectedValue = 1
+            Ctl(Of ComboBox)(f, "cmbArchivos").SelectedIndex = 0
+            Using ElegirArchivo(archivo)
+                Presionar(f, "tsbLeerArchivo")
+            End Using
+            Assert.Single(dialogos.Mensajes)
+            ' The bad line is put right and the same file is read again.
+            File.WriteAllLines(archivo, {"TITULARES", "CUENTA NOMBRE ...", linea})
+            Using ElegirArchivo(archivo)
+                Presionar(f, "tsbLeerArchivo")
+            End Using
+            Assert.Equal(1, Ctl(Of UltraGrid)(f, "ugDetalle").Rows.Count)
+            Presionar(f, "tsbGrabarArchivo")
+            Assert.Contains("Se grabaron exitosamente los registros.", dialogos.Mensajes)
+        End Using
+        Assert.Equal(1, BaseDominiosWin.Consultar("SELECT Nombre FROM Cuentas WHERE Cuenta = 8203").Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub UnAcuerdoSeArmaConLosPeriodosElegidosYLuegoSeQuiebraConSuMotivo()
         BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8301; DELETE FROM Deudas WHERE Cuenta = 8301; DELETE FROM Acuerdos WHERE Cuenta = 8301; DELETE FROM AcuerdosDetalle WHERE Cuenta = 8301; " &
             "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno, Calle) VALUES (8301, 1, 1, 'VEGA LIA', 20555666, 12, 2000, 0, 1, 10, 'JUNIN'); " &
