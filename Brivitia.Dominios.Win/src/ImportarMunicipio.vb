@@ -350,7 +350,7 @@ Public Class ImportarMunicipio
                             SQLRegistro += " WHERE IdDato = " & lngIdDato.ToString
                         End If
                     Else
-                        strPeriodo = pDatos(18 + (4 * IdPeriodo)).ToString & "-" & pDatos(19 + (4 * IdPeriodo)).ToString
+                        strPeriodo = pDatos(18 + (4 * IdPeriodo)).ToString.Trim & "-" & pDatos(19 + (4 * IdPeriodo)).ToString.Trim
 
                         lngIdPago = oPagos.Existe(lngIdDato, strPeriodo)
 
@@ -545,6 +545,7 @@ Public Class ImportarMunicipio
 
         Catch ex As Exception
             MsgBox("Problemas: " & ex.Message)
+            Throw
         End Try
 
         xString = Query1 & Query2 & ")"

@@ -187,4 +187,22 @@ Public Class VehiculosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub UnPadronConBlancosEnSusPeriodosImportadoDosVecesNoDuplicaLosPagos()
+        Dim origen As String = Path.Combine(Path.GetTempPath(), "dominios_importar_blancos.txt")
+        File.WriteAllLines(origen, {LineaPadron("XY988", "ROJAS NORA", " 2024/01 /120050")})
+        BaseDominiosWin.Consultar("DELETE FROM Pagos WHERE IdDato IN (SELECT IdDato FROM Datos WHERE PatenteVehiculo = 'XY988'); DELETE FROM Datos WHERE PatenteVehiculo = 'XY988'")
+        For vez As Integer = 1 To 2
+            Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("ImportarMunicipio")
+                Ctl(Of TextBox)(f, "txtArchivoOrigen").Text = origen
+                Presionar(f, "tsbIniciar")
+                Assert.Equal("!!! Proceso Finalizado EXITOSAMENTE !!!", dialogos.Mensajes.Last())
+            End Using
+        Next
+        Dim pagos = BaseDominiosWin.Consultar("SELECT P.Periodo, P.FechaCobro FROM Pagos P INNER JOIN Datos D ON D.IdDato = P.IdDato WHERE D.PatenteVehiculo = 'XY988'")
+        Assert.Equal(1, pagos.Rows.Count)
+        Assert.Equal("2024-01", pagos.Rows(0)("Periodo"))
+        Assert.True(IsDBNull(pagos.Rows(0)("FechaCobro")))
+    End Sub
+
 End Class
