@@ -933,8 +933,9 @@ Public Class InfFaltantesCoparticipacion
     ''' </summary>
     Private Sub CargarColumnasASumar()
 
-        ' The MesActual summary marks that totals are already set up. The block runs only while
-        ' that key is missing, so repeated queries do not add the same summary keys again.
+        ' Existing summaries are cleared first, so each query sets up totals for its own month
+        ' columns and repeated queries do not add the same summary keys again.
+        Me.ugDetalle.DisplayLayout.Bands(0).Summaries.Clear()
         If Not Me.ugDetalle.DisplayLayout.Bands(0).Summaries.Exists("MesActual") Then
 
             ' Keeps the totals row fixed at the bottom of the grid while the rows scroll.
