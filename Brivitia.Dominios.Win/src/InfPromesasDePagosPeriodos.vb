@@ -105,6 +105,12 @@ Public Class InfPromesasDePagosPeriodos
             If chbCuota.Checked Then
                 strFiltros = strFiltros & " / Estado Cuota: " & cmbEstadoCuota.Text
             End If
+            If chbLocalidad.Checked Then
+                strFiltros = strFiltros & " / Localidad: " & cmbLocalidad.Text
+            End If
+            If chbTipoDePromesa.Checked Then
+                strFiltros = strFiltros & " / Tipo de Promesa: " & cmbTipoDePromesa.Text
+            End If
             Dim strHeader As String = Brivitia.Win.Publicos.NombreEmpresa & Environment.NewLine _
                 & Environment.NewLine & Me.Text & Environment.NewLine & Environment.NewLine & strFiltros
 
@@ -373,6 +379,8 @@ Public Class InfPromesasDePagosPeriodos
         chbNroCuota.Checked = False
         chbPeriodo.Checked = False
         chbCuota.Checked = False
+        chbLocalidad.Checked = False
+        chbTipoDePromesa.Checked = False
         chkExpandAll.Checked = False
         chkExpandAll.Enabled = False
 
@@ -428,7 +436,7 @@ Public Class InfPromesasDePagosPeriodos
             ' The count shown in the status bar always comes from the newly bound rows.
             tssRegistros.Text = ugDetalle.Rows.Count.ToString & " Registros"
         Catch ex As Exception
-            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Throw
         Finally
             Cursor = Cursors.Default
         End Try
