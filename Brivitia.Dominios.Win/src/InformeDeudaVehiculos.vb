@@ -100,7 +100,11 @@ Public Class InformeDeudaVehiculos
             Dim sfiltros As String = "Localidad: " & cmbLocalidades.Text
             sfiltros = sfiltros & " - Deuda: " & cmbDeuda.Text
             sfiltros = sfiltros & " - Tipo de Vehiculo: " & cmbTipoDeVehiculo.Text
-            sfiltros = sfiltros & " - Periodo: " & cmbFiltrosPeriodos.Text & " " & txtPeriodo.Text & "-" & txtLetra.Text
+            If chbHasta.Checked Then
+                sfiltros = sfiltros & " - Periodo: " & txtPeriodo.Text & "-" & txtLetra.Text & " a " & txtPeriodoHasta.Text & "-" & txtLetraHasta.Text
+            Else
+                sfiltros = sfiltros & " - Periodo: " & cmbFiltrosPeriodos.Text & " " & txtPeriodo.Text & "-" & txtLetra.Text
+            End If
 
             ListaParametros.Add(New ReportParameter("Filtros", sfiltros))
 
@@ -112,6 +116,8 @@ Public Class InformeDeudaVehiculos
 
         Catch ex As System.Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Finally
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
 #End Region
@@ -132,9 +138,10 @@ Public Class InformeDeudaVehiculos
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim datReglas As New Dominios.Reglas.Datos
-            ' The record is looked up by plate together with the locality selected in the combo,
-            ' not with the locality of the row.
-            Dim IdDato As Int64 = datReglas.Existe(ugDetalle.ActiveRow.Cells("PatenteVehiculo").Value.ToString(), Integer.Parse(cmbLocalidades.SelectedValue.ToString()))
+            ' The record is looked up by plate together with the locality named in the row.
+            Dim item As Object = cmbLocalidades.Items(cmbLocalidades.FindStringExact(ugDetalle.ActiveRow.Cells("NombreLocalidad").Value.ToString()))
+            Dim idLoc As Integer = Integer.Parse(System.ComponentModel.TypeDescriptor.GetProperties(item)(cmbLocalidades.ValueMember).GetValue(item).ToString())
+            Dim IdDato As Int64 = datReglas.Existe(ugDetalle.ActiveRow.Cells("PatenteVehiculo").Value.ToString(), idLoc)
             Dim datEntidad As Dato = datReglas.GetUno(IdDato)
             ' Payments, actions and alerts are loaded before the detail form opens.
             datEntidad.Pagos = (New Dominios.Reglas.Pagos()).GetDeUnDato(datEntidad.IdDato)

@@ -291,4 +291,23 @@ Public Class InformesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ElInformeDeDeudaDeVehiculosDeTodasLasLocalidadesAbreElVehiculo()
+        VehiculoConDeuda(811, "QQ811QQ")
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("InformeDeudaVehiculos")
+            Ctl(Of CheckBox)(f, "chbLocalidades").Checked = False
+            Ctl(Of ComboBox)(f, "cmbDeuda").SelectedIndex = 0
+            Ctl(Of ComboBox)(f, "cmbTipoDeVehiculo").SelectedValue = 2
+            Ctl(Of TextBox)(f, "txtPeriodo").Text = "2099"
+            Ctl(Of Button)(f, "btnBuscar2").PerformClick()
+            Dim grilla = Ctl(Of UltraGrid)(f, "ugDetalle")
+            grilla.ActiveRow = grilla.Rows.Cast(Of UltraGridRow)().Single(Function(r) r.Cells("PatenteVehiculo").Value.ToString() = "QQ811QQ")
+            grilla.GetType().GetMethod("RaiseDoubleClickCell", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grilla, {grilla.ActiveRow.Cells(0)})
+            Assert.Empty(dialogos.Mensajes)
+            Dim ficha = Application.OpenForms.OfType(Of Brivitia.Dominios.Win.DatosDetalle)().Single()
+            Assert.Equal("TITULAR 811", Ctl(Of Brivitia.Controles.TextBox)(ficha, "txtTitular").Text)
+            ficha.Close()
+        End Using
+    End Sub
+
 End Class
