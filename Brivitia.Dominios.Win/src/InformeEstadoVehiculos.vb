@@ -9,6 +9,8 @@ Namespace Brivitia.Dominios.Win
 Public Class InformeEstadoVehiculos
     Inherits BaseForm
 
+    Private _idLocalidadCargada As Integer = 0
+
 #Region "Inicializacion"
 
     Protected Overrides Sub OnLoad(ByVal e As EventArgs)
@@ -116,6 +118,7 @@ Public Class InformeEstadoVehiculos
 
             Cursor = Cursors.Default
         Catch ex As Exception
+            Cursor = Cursors.Default
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub
@@ -128,9 +131,8 @@ Public Class InformeEstadoVehiculos
             Dim nroDato As Long
             Dim Forma As DatosDetalle
 
-            ' The row is found by plate plus the locality selected in the combo at click time, not
-            ' the locality the grid was loaded with.
-            nroDato = objDatos.Existe(dgvDatos.SelectedRows(0).Cells("gPatenteVehiculo").Value.ToString, Integer.Parse(cmbLocalidades.SelectedValue.ToString))
+            ' The row is found by plate plus the locality the grid was loaded with.
+            nroDato = objDatos.Existe(dgvDatos.SelectedRows(0).Cells("gPatenteVehiculo").Value.ToString, _idLocalidadCargada)
             objDato = objDatos.GetUno(nroDato)
 
 
@@ -235,6 +237,7 @@ Public Class InformeEstadoVehiculos
             If cmbTipoDeVehiculo.SelectedIndex >= 0 Then tipoVehiculo = Integer.Parse(cmbTipoDeVehiculo.SelectedValue.ToString)
 
             dgvDatos.DataSource = objDatos.GetEstadoVehiculos(localidad, estado, tipoVehiculo, cmbFiltrosPeriodos.Text, txtPeriodoLimpio)
+            _idLocalidadCargada = localidad
 
             'Calculo el total
             For Each myRow As DataGridViewRow In dgvDatos.Rows
