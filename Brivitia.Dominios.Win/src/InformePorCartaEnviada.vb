@@ -5,6 +5,8 @@ Imports Brivitia.Win
 Namespace Brivitia.Dominios.Win
 Public Class InformePorCartaEnviada
 
+    Private _idLocalidadCargada As Integer = 0
+
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
 
         MyBase.OnLoad(e)
@@ -154,6 +156,8 @@ Public Class InformePorCartaEnviada
             Me.Cursor = Cursors.Default
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Finally
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
 
@@ -169,10 +173,8 @@ Public Class InformePorCartaEnviada
             Dim rGestiones As New Reglas.Gestiones
             Dim rAlertas As New Reglas.Alertas
 
-            ' The record is looked up by plate plus the locality currently selected in the combo,
-            ' not a value stored in the row. Changing the combo after searching changes which
-            ' locality is used.
-            idDatos = rDatos.Existe(dgvDatos.SelectedRows(0).Cells("gPatenteVehiculo").Value.ToString, Int32.Parse(cmbLocalidades.SelectedValue.ToString))
+            ' The record is looked up by plate plus the locality the grid was loaded with.
+            idDatos = rDatos.Existe(dgvDatos.SelectedRows(0).Cells("gPatenteVehiculo").Value.ToString, _idLocalidadCargada)
             datos = rDatos.GetUno(idDatos)
             datos.Pagos = rPagos.GetDeUnDato(idDatos)
             datos.Gestiones = rGestiones.GetDeUnDato(idDatos)
@@ -244,6 +246,7 @@ Public Class InformePorCartaEnviada
             End If
 
             dgvDatos.DataSource = rDatos.GetPorCartaEnviada(localidad, tipoCarta, dtpFechaDesde.Value, dtpFechaHasta.Value, estado, tipoDeVehiculo)
+            _idLocalidadCargada = localidad
 
             Dim r As DataGridViewRow
             For Each r In dgvDatos.Rows
