@@ -3,6 +3,9 @@ Imports Brivitia.Dominios.Win
   Namespace Brivitia.Dominios.Win
   Public Class InformePorTipoVehiculos
 
+    Private mIdLocalidadCargada As Integer = 0
+    Private mFiltrosCargados As String = String.Empty
+
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
       MyBase.OnLoad(e)
 
@@ -104,12 +107,9 @@ Imports Brivitia.Dominios.Win
     par.Add(New Microsoft.Reporting.WinForms.ReportParameter("NombreEmpresa", Brivitia.Win.Publicos.NombreEmpresa))
     par.Add(New Microsoft.Reporting.WinForms.ReportParameter("Fecha", Date.Now.ToString))
     
-    ' The caption reads the controls as they are now, which may differ from the filters of the
-    ' last load.
+    ' The caption describes the filters of the last load.
     Dim TextoParaFiltros As String
-    TextoParaFiltros = "Localidad: " & cmbLocalidades.Text
-    TextoParaFiltros &= " - Tipo de Vehiculo: " & cmbTipoDeVehiculo.Text
-    TextoParaFiltros &= " - Periodo: " & cmbFiltrosPeriodos.Text & " " & txtPeriodo.Text & "-" & txtLetra.Text
+    TextoParaFiltros = mFiltrosCargados
     par.Add(New Microsoft.Reporting.WinForms.ReportParameter("Filtros", TextoParaFiltros))
 
     Dim visor As New VisorReportes("Brivitia.Dominios.Win.InformePorTipoVehiculos.rdlc", "DominiosDS_TipoDeVehiculos", ds, par)
@@ -131,9 +131,8 @@ Imports Brivitia.Dominios.Win
       Me.Cursor = Cursors.WaitCursor
       Dim datos As New Reglas.Datos
       Dim idDato As Long
-      ' The record is found by plate plus the locality currently selected, so the combo must still
-      ' match the one used to load the grid.
-      idDato = datos.Existe(Me.dgvDatos.SelectedRows(0).Cells("gPatenteVehiculo").Value.ToString, Integer.Parse(Me.cmbLocalidades.SelectedValue.ToString))
+      ' The record is found by plate plus the locality used to load the grid.
+      idDato = datos.Existe(Me.dgvDatos.SelectedRows(0).Cells("gPatenteVehiculo").Value.ToString, mIdLocalidadCargada)
       Dim dato As Dominios.Entidades.Dato = datos.GetUno(idDato)
 
       Dim oPagos As New Reglas.Pagos
@@ -199,6 +198,10 @@ Imports Brivitia.Dominios.Win
 
         ' The operator travels as its displayed text ("<", "<=", "=", ">=", ">").
         dgvDatos.DataSource = datos.GetTipoDeVehiculos(idLocalidad, idRubro, Me.cmbFiltrosPeriodos.Text, anioLetra)
+        mIdLocalidadCargada = idLocalidad
+        mFiltrosCargados = "Localidad: " & cmbLocalidades.Text
+        mFiltrosCargados &= " - Tipo de Vehiculo: " & cmbTipoDeVehiculo.Text
+        mFiltrosCargados &= " - Periodo: " & cmbFiltrosPeriodos.Text & " " & txtPeriodo.Text & "-" & txtLetra.Text
 
         ' The total is summed from the bound rows, so it always matches what the grid shows.
         For Each row As DataGridViewRow In dgvDatos.Rows
