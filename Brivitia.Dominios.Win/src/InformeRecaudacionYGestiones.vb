@@ -251,6 +251,8 @@ Public Class InformeRecaudacionYGestiones
             img = System.Drawing.Image.FromStream(ms)
             listParams.Add(New Microsoft.Reporting.WinForms.ReportParameter("Logo", img.ConvertImageToBase64()))
             listParams.Add(New Microsoft.Reporting.WinForms.ReportParameter("LogoMime", img.MimeType))
+            img.Dispose()
+            ms.Dispose()
 
             Dim ms2 As New MemoryStream()
             Dim img2 As System.Drawing.Image
@@ -258,6 +260,8 @@ Public Class InformeRecaudacionYGestiones
             img2 = System.Drawing.Image.FromStream(ms2)
             listParams.Add(New Microsoft.Reporting.WinForms.ReportParameter("Logo2", img2.ConvertImageToBase64()))
             listParams.Add(New Microsoft.Reporting.WinForms.ReportParameter("LogoMime2", img2.MimeType))
+            img2.Dispose()
+            ms2.Dispose()
 
             Dim dtTabla As DataTable = CType(ugDatos.DataSource, DataTable)
 
@@ -381,6 +385,7 @@ Public Class InformeRecaudacionYGestiones
             ' non-period columns out of the list. Each entry ends in " / ", so periods P1 and P2
             ' give "P1 / P2 / ".
             For Each col As DataColumn In rCopPeriodos.Columns
+                coparFaltante = False
                 For Each row As DataRow In rFaltantes.Rows
                     If col.Caption = row("Periodo").ToString Then
                         coparFaltante = True
