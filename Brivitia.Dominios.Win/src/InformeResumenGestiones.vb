@@ -211,9 +211,9 @@ Public Class InformeResumenGestiones
             Dim filtros As String = String.Empty
 
             filtros = "Filtros: "
-            ' The yyyyMM format prints only the year and month of each date; the day is not shown
-            ' in the print header.
-            filtros &= " Rango de Fechas: desde el " & dtpFechaDesde.Value.ToString("yyyyMM") & " hasta el " & dtpFechaHasta.Value.ToString("yyyyMM")
+            ' The dd/MM/yyyy format prints the day, month and year of each date in the print
+            ' header.
+            filtros &= " Rango de Fechas: desde el " & dtpFechaDesde.Value.ToString("dd/MM/yyyy") & " hasta el " & dtpFechaHasta.Value.ToString("dd/MM/yyyy")
             If chbUsuarios.Checked Then
                 filtros = filtros & " / Usuario: " & cmbUsuarios.Text
             End If
