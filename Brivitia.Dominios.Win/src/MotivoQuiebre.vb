@@ -14,6 +14,7 @@ Public Class MotivoQuiebre
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnAceptar.Click
+        _Cancelar = False
         Me.Close()
     End Sub
 
@@ -26,13 +27,14 @@ Public Class MotivoQuiebre
     Public Function Response() As Integer
 
         Dim res As Integer = -1
+        _Cancelar = True
         Me.ShowDialog()
         If Me.cmbMotivoQuiebre.SelectedIndex >= 0 Then
             ' Throws if the selected value is not an integer.
             res = Int32.Parse(Me.cmbMotivoQuiebre.SelectedValue.ToString)
         End If
-        ' Only the Cancelar button sets this flag, so closing the window any other way still
-        ' returns the selected reason.
+        ' Only the Aceptar button clears this flag, so closing the window any other way
+        ' returns -1.
         If _Cancelar Then
             res = -1
         End If

@@ -512,4 +512,42 @@ Public Class CuentasTests
         Assert.Equal(New Date(2024, 3, 15), CDate(deuda("FechaPago")).Date)
     End Sub
 
+    <Fact>
+    Public Sub LaNotificacionDeUnaCuentaSeEmiteConElImporteDeLaCuartaActualizacion()
+        BaseDominiosWin.Consultar(("DELETE FROM Cuentas WHERE Cuenta = 8402; DELETE FROM Deudas WHERE Cuenta = 8402; " &
+            "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, Titular2, Calle2, NroDoc, Nro, Nro2, CP, CP2, Vigente, NumeroAcuerdoExterno, Localidad2) VALUES (8402, 2, 1, 'PAZ ELSA', 'PAZ ELSA', 'SALTA', 20666778, 1, 16, 2000, 2000, 1, 0, 'ROSARIO'); " &
+            "INSERT INTO Deudas (Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe1, Actualizacion1, Importe2, Actualizacion2, Importe3, Actualizacion3, Importe4, Actualizacion4, DarDeBaja) " &
+            "VALUES (8402, 2, 1, '2023/012', 500, @antes, 510, @antes, 520, @antes, 530, @hasta, 0)").Replace("@antes", "'" & Date.Today.AddDays(-30).ToString("yyyyMMdd") & "'").Replace("@hasta", "'" & Date.Today.AddDays(30).ToString("yyyyMMdd") & "'"))
+        Dim cuenta = New Brivitia.Dominios.Reglas.Cuentas().GetUno(8402, 2, 1)
+        cuenta.Deudas = New Brivitia.Dominios.Reglas.Deudas().GetDeUnDato(8402, 2, 1)
+        Dim importe As Decimal = 0
+        Using dialogos As New Dialogos(), f = Mostrar(New Brivitia.Dominios.Win.NotificacionesCuentas(cuenta))
+            Ctl(Of ComboBox)(f, "cmbTipoCarta").SelectedValue = 50
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.CartasFechas)(Sub(c) Ctl(Of Button)(c, "btnAceptar").PerformClick())
+            Dialogos.AlAbrir(Of Brivitia.Win.VisorReportes)(Sub(v) importe = CDec(CType(v.rvReporte.LocalReport.DataSources(0).Value, DataTable).Rows(0)("ImporteTotal")))
+            Presionar(f, "tsbEmitirCarta")
+            Assert.Empty(dialogos.Mensajes)
+        End Using
+        Assert.Equal(530D, importe)
+        Assert.Equal(Date.Today, CDate(BaseDominiosWin.Consultar("SELECT FechaCarta1 FROM Deudas WHERE Cuenta = 8402").Rows(0)(0)).Date)
+    End Sub
+
+    <Fact>
+    Public Sub UnAcuerdoNoSeQuiebraSiSuMotivoSeCierraSinAceptar()
+        BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8303; DELETE FROM Acuerdos WHERE Cuenta = 8303; DELETE FROM AcuerdosDetalle WHERE Cuenta = 8303; " &
+            "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno, Calle) VALUES (8303, 1, 1, 'ROCA TEO', 20555668, 16, 2000, 0, 1, 0, 'JUNIN'); " &
+            "INSERT INTO Acuerdos (IdPromesaDePago, Cuenta, IdTipoImpuesto, IdMunicipio, FechaCreacion, IdUsuario, Estado, CantidadCuotas, CantidadPeriodos, FormaVencimiento, ImporteTotal, TipoPromesa, PrimerVencimiento) " &
+            "VALUES (8303, 8303, 1, 1, '20240105', 'admin', 'ACTIVA', 1, 1, 'MENSUAL', 100, 'O', '20240210'); " &
+            "INSERT INTO AcuerdosDetalle (IdPromesaDePago, Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe, NumeroCuota, FechaCuota, IdUsuario, NumeroAcuerdoExterno) VALUES (8303, 8303, 1, 1, '2023/010', 100, 1, '20240210', 'admin', 1)")
+        Dim cuenta = New Brivitia.Dominios.Reglas.Cuentas().GetUno(8303, 1, 1)
+        Using dialogos As New Dialogos(), abm = Mostrar(New Brivitia.Dominios.Win.AcuerdosABM(New Brivitia.Dominios.Entidades.Acuerdo With {.Cuenta = cuenta}))
+            Dim grilla = Ctl(Of Infragistics.Win.UltraWinGrid.UltraGrid)(abm, "dgvDatos")
+            grilla.ActiveRow = grilla.Rows(0)
+            ' The reason is picked and the window closed with its close box, not with Aceptar.
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.MotivoQuiebre)(Sub(m) Ctl(Of Brivitia.Controles.ComboBox)(m, "cmbMotivoQuiebre").SelectedValue = 1)
+            Presionar(abm, "Quebrar")
+        End Using
+        Assert.Equal("ACTIVA", BaseDominiosWin.Consultar("SELECT Estado FROM Acuerdos WHERE Cuenta = 8303").Rows(0)(0))
+    End Sub
+
 End Class
