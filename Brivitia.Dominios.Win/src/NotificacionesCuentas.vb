@@ -70,8 +70,9 @@ Public Class NotificacionesCuentas
                 EmitirCartaGenerica(False)
             End If
 
-            ' VerificarDatos reads the dates cached in _dato, and only CancelarCarta refreshes
-            ' them through ReCargarDatos.
+            ' VerificarDatos reads the dates cached in _dato, so they are refreshed first
+            ' through ReCargarDatos.
+            ReCargarDatos()
             VerificarDatos()
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -366,7 +367,7 @@ Public Class NotificacionesCuentas
             _r.Titular = _dato.Nombre
             _r.DominicilioEnvio = _dato.Calle2
             _r.LocalidadEnvio = _dato.Localidad2
-            If _dato.CP2 > 4 Then
+            If _dato.CP2.ToString.Length > 4 Then
                 _r.CP2 = _dato.CP2.ToString.Substring(0, 4)
             Else
                 _r.CP2 = _dato.CP2.ToString
@@ -464,7 +465,7 @@ Public Class NotificacionesCuentas
             _r.Titular = _dato.Nombre
             _r.DominicilioEnvio = _dato.Calle2
             _r.LocalidadEnvio = _dato.Localidad2
-            If _dato.CP2 > 4 Then
+            If _dato.CP2.ToString.Length > 4 Then
                 _r.CP2 = _dato.CP2.ToString.Substring(0, 4)
             Else
                 _r.CP2 = _dato.CP2.ToString
@@ -584,7 +585,7 @@ Public Class NotificacionesCuentas
 
         ' The dialog's dates are preset before it opens, so the user sees them as defaults.
         _carta.dtpFechaLiquidacion.Value = DateTime.Now
-        _carta.dtpFechaAlertaLlamado.Value = DateTime.Now.AddDays(IdEstadoaCambiar)
+        _carta.dtpFechaAlertaLlamado.Value = DateTime.Now.AddDays(diasParaSiguienteCarta)
 
         If (_carta.ShowDialog() = Windows.Forms.DialogResult.Yes) Then
 
@@ -702,7 +703,7 @@ Public Class NotificacionesCuentas
                         impTotal = impTotal + Decimal.Parse(row("Importe3").ToString())
                     ElseIf DateTime.Today <=
                            DateTime.Parse(dtDeuda.Rows(0)("Actualizacion4").ToString()) Then
-                        impTotal = impTotal + Decimal.Parse(row("Import4").ToString())
+                        impTotal = impTotal + Decimal.Parse(row("Importe4").ToString())
                     ElseIf DateTime.Today <=
                            DateTime.Parse(dtDeuda.Rows(0)("Actualizacion5").ToString()) Then
                         impTotal = impTotal + Decimal.Parse(row("Importe5").ToString())
@@ -751,7 +752,7 @@ Public Class NotificacionesCuentas
 
             '0000 48 1 1000 0000 00  0000 000011682 11 1 1289 0000128300 1289 0000128300
 
-            Dim NumAInformar As String = String.Concat("00004811000000002", _dato.Cuenta.ToString.PadLeft(7, "0"), numeroAcuerdoExterno.ToString(), "1", diaJuliano.PadLeft(4, "0"), r.ImporteTotal.ToString.PadLeft(9, "0").Replace(".", ""), diaJuliano.PadLeft(4, "0"), r.ImporteTotal.ToString.PadLeft(9, "0").Replace(".", ""))
+            Dim NumAInformar As String = String.Concat("00004811000000002", _dato.Cuenta.ToString.PadLeft(7, "0"), numeroAcuerdoExterno.ToString(), "1", diaJuliano.PadLeft(4, "0"), r.ImporteTotal.ToString("000000.00", System.Globalization.CultureInfo.InvariantCulture).Replace(".", ""), diaJuliano.PadLeft(4, "0"), r.ImporteTotal.ToString("000000.00", System.Globalization.CultureInfo.InvariantCulture).Replace(".", ""))
             Dim dv As Long = GetDVCodigoBarrasParaSIAP(NumAInformar)
 
             ' The check digit is appended, giving 54 digits. Interleaved 2 of 5 encodes digits in
@@ -836,7 +837,7 @@ Public Class NotificacionesCuentas
         Dim _carta As New CartasFechas(idCarta, IdEstadoaCambiar, diasParaSiguienteCarta)
 
         _carta.dtpFechaLiquidacion.Value = DateTime.Now
-        _carta.dtpFechaAlertaLlamado.Value = DateTime.Now.AddDays(IdEstadoaCambiar)
+        _carta.dtpFechaAlertaLlamado.Value = DateTime.Now.AddDays(diasParaSiguienteCarta)
 
         If (_carta.ShowDialog() = Windows.Forms.DialogResult.Yes) Then
 
@@ -933,7 +934,7 @@ Public Class NotificacionesCuentas
                         impTotal = impTotal + Decimal.Parse(row("Importe3").ToString())
                     ElseIf DateTime.Today <=
                            DateTime.Parse(dtDeuda.Rows(0)("Actualizacion4").ToString()) Then
-                        impTotal = impTotal + Decimal.Parse(row("Import4").ToString())
+                        impTotal = impTotal + Decimal.Parse(row("Importe4").ToString())
                     ElseIf DateTime.Today <=
                            DateTime.Parse(dtDeuda.Rows(0)("Actualizacion5").ToString()) Then
                         impTotal = impTotal + Decimal.Parse(row("Importe5").ToString())
@@ -980,7 +981,7 @@ Public Class NotificacionesCuentas
 
             '0000 48 1 1000 0000 00  0000 000011682 11 1 1289 0000128300 1289 0000128300
 
-            Dim NumAInformar As String = String.Concat("00004811000000002", _dato.Cuenta.ToString.PadLeft(7, "0"), numeroAcuerdoExterno.ToString(), "1", diaJuliano.PadLeft(4, "0"), r.ImporteTotal.ToString.PadLeft(9, "0").Replace(".", ""), diaJuliano.PadLeft(4, "0"), r.ImporteTotal.ToString.PadLeft(9, "0").Replace(".", ""))
+            Dim NumAInformar As String = String.Concat("00004811000000002", _dato.Cuenta.ToString.PadLeft(7, "0"), numeroAcuerdoExterno.ToString(), "1", diaJuliano.PadLeft(4, "0"), r.ImporteTotal.ToString("000000.00", System.Globalization.CultureInfo.InvariantCulture).Replace(".", ""), diaJuliano.PadLeft(4, "0"), r.ImporteTotal.ToString("000000.00", System.Globalization.CultureInfo.InvariantCulture).Replace(".", ""))
             Dim dv As Long = GetDVCodigoBarrasParaSIAP(NumAInformar)
 
             r.CodigoBarra = String.Concat(NumAInformar, dv)
@@ -1078,7 +1079,7 @@ Public Class NotificacionesCuentas
             _r.Titular = _dato.Nombre
             _r.DominicilioEnvio = _dato.Calle2
             _r.LocalidadEnvio = _dato.Localidad2
-            If _dato.CP2 > 4 Then
+            If _dato.CP2.ToString.Length > 4 Then
                 _r.CP2 = _dato.CP2.ToString.Substring(0, 4)
             Else
                 _r.CP2 = _dato.CP2.ToString
