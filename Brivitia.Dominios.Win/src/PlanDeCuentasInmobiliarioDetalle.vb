@@ -81,9 +81,9 @@ Public Class PlanDeCuentasInmobiliarioDetalle
             Else
                 ' Unticking sets the paid amount back to zero and unchecks the payment date.
                 dtpFechaCobro.Value = dtpFechaCobro.MinDate
-                dtpFechaCobro.Checked = False
                 txtImporteCobrado.Text = "0.00"
                 dtpFechaCobro.Value = Date.Now
+                dtpFechaCobro.Checked = False
             End If
         Catch ex As Exception
             ' Failures, such as a Partida that doesn't parse as Long, are shown to the user rather
