@@ -183,6 +183,12 @@ Public Class PromesasDePagosABM
             Next
         End If
 
+        If estado = StateForm.Alta Then
+            Dim nueva As New PromesaDePago
+            nueva.Dato = CType(Me._entidad, PromesaDePago).Dato
+            Return New PromesasDePagosDetalle(nueva)
+        End If
+
         Return New PromesasDePagosDetalle(GetEntidad())
     End Function
 
