@@ -60,7 +60,7 @@ Public Class Publicos
     ''' negatives, come back unchanged in "B". Math.Min keeps the index inside _unidadTamano.
     ''' </summary>
     Private Shared Function GetTamanioArchivoFormateado(ByVal tamano As Decimal, ByVal unidadIndex As Integer) As TamanioArchivoFormateado
-        If (tamano < 1024 Or unidadIndex > _unidadTamano.Length - 1) Then
+        If (tamano < 1024 Or unidadIndex >= _unidadTamano.Length - 1) Then
             Return New TamanioArchivoFormateado(tamano, _unidadTamano(Math.Min(unidadIndex, _unidadTamano.Length - 1)))
         Else
             unidadIndex += 1
@@ -410,7 +410,7 @@ Public Class Publicos
 
         'This is an invisible browser that allows copying from the 
         'textbox directly to the rich text box
-        Dim oBrowse As New System.Windows.Forms.WebBrowser
+        Using oBrowse As New System.Windows.Forms.WebBrowser
 
 
         'Copy what you want to copy to the browser using a string
@@ -431,6 +431,7 @@ Public Class Publicos
 
         'paste it on the rich text box
         BoxPaste.Paste()
+        End Using
 
     End Sub
 
@@ -470,7 +471,7 @@ Public Class Publicos
 
 
         ' Open the first style
-        strColor = Box.SelectionColor.ToKnownColor.ToString
+        strColor = System.Drawing.ColorTranslator.ToHtml(Box.SelectionColor)
         ' The first character's style seeds the state that every later character is compared with.
         bolBold = Box.SelectionFont.Bold
         bolItalic = Box.SelectionFont.Italic
@@ -493,7 +494,7 @@ Public Class Publicos
 
         ' The first character is written here, which is why the loop starts at position 2. CurrPos
         ' is 1-based for Mid$, so Select and Substring use CurrPos - 1.
-        strHTML += (Box.Text.Substring(0, 1))
+        strHTML += (System.Net.WebUtility.HtmlEncode(Box.Text.Substring(0, 1)))
 
         ' Loop through the string
         For CurrPos = 2 To Box.Text.Length
@@ -510,13 +511,13 @@ Public Class Publicos
             End If
 
             ' Check if color has changed
-            If Box.SelectionColor.ToKnownColor.ToString <> strColor Or _
+            If System.Drawing.ColorTranslator.ToHtml(Box.SelectionColor) <> strColor Or _
                     Box.SelectionFont.FontFamily.Name <> strFont Or Not Box.SelectionFont.Size = intSize Then
                 ' Change styles
                 strHTML += ("</span>" & "<span style=" & Chr(34) & _
                             "font-family: " & Box.SelectionFont.FontFamily.Name & _
                             "; font-size: " & Box.SelectionFont.Size & "pt; color: " & _
-                            Box.SelectionColor.ToKnownColor.ToString & Chr(34) & ">")
+                            System.Drawing.ColorTranslator.ToHtml(Box.SelectionColor) & Chr(34) & ">")
             End If
 
             ' Check if bold has changed
@@ -541,10 +542,10 @@ Public Class Publicos
             End If
 
             ' Add character
-            strHTML += (Mid$(Box.Text, CurrPos, 1))
+            strHTML += (System.Net.WebUtility.HtmlEncode(Mid$(Box.Text, CurrPos, 1)))
 
             ' Save current style
-            strColor = Box.SelectionColor.ToKnownColor.ToString
+            strColor = System.Drawing.ColorTranslator.ToHtml(Box.SelectionColor)
             ' Saving the style after each character makes the next pass compare against this one.
             bolBold = Box.SelectionFont.Bold
             bolItalic = Box.SelectionFont.Italic
@@ -554,10 +555,10 @@ Public Class Publicos
         Next CurrPos
 
         If bolBold Then
-            strHTML += ("")
+            strHTML += ("</b>")
         End If
         If bolItalic Then
-            strHTML += ("")
+            strHTML += ("</i>")
         End If
 
         strHTML += ("</span></html>")
