@@ -73,7 +73,7 @@ Namespace Brivitia.Dominios.Win
             End If
 
             'font-size
-            fontstyle = fontstyle & fnt.SizeInPoints & "pt/" & "normal "
+            fontstyle = fontstyle & fnt.SizeInPoints.ToString(System.Globalization.CultureInfo.InvariantCulture) & "pt/" & "normal "
 
             'font-family
             fontstyle = fontstyle & fnt.FontFamily.Name
@@ -106,8 +106,11 @@ Namespace Brivitia.Dominios.Win
                     curColor = _rtfSource.SelectionColor
                 Else
                     If Not _rtfSource.SelectionColor = curColor Then
-                        _rtfConvert = _rtfConvert & "</span>"
+                        _rtfConvert = _rtfConvert & "</p></span></span></span>"
                         _rtfConvert = _rtfConvert & "<span style=""color:" & HtmlColorFromColor(_rtfSource.SelectionColor) & """>"
+                        _rtfConvert = _rtfConvert & "<span style=""background-color:" & HtmlColorFromColor(curbackColor) & """>"
+                        _rtfConvert = _rtfConvert & "<span style=""font:" & HtmlFontStyleFromFont(curFont) & """>"
+                        _rtfConvert = _rtfConvert & "<p style=""text-align:" & curAlignment.ToString & """>"
                         curColor = _rtfSource.SelectionColor
                     End If
                 End If
@@ -118,8 +121,10 @@ Namespace Brivitia.Dominios.Win
                     curbackColor = _rtfSource.SelectionBackColor
                 Else
                     If Not _rtfSource.SelectionBackColor = curbackColor Then
-                        _rtfConvert = _rtfConvert & "</span>"
+                        _rtfConvert = _rtfConvert & "</p></span></span>"
                         _rtfConvert = _rtfConvert & "<span style=""background-color:" & HtmlColorFromColor(_rtfSource.SelectionBackColor) & """>"
+                        _rtfConvert = _rtfConvert & "<span style=""font:" & HtmlFontStyleFromFont(curFont) & """>"
+                        _rtfConvert = _rtfConvert & "<p style=""text-align:" & curAlignment.ToString & """>"
                         curbackColor = _rtfSource.SelectionBackColor
                     End If
                 End If
@@ -129,11 +134,12 @@ Namespace Brivitia.Dominios.Win
                     _rtfConvert = _rtfConvert & "<span style=""font:" & HtmlFontStyleFromFont(_rtfSource.SelectionFont) & """>"
                     curFont = _rtfSource.SelectionFont
                 Else
-                    ' Fonts are compared by hash code, so a new span opens only when the hash
+                    ' Fonts are compared with Equals, so a new span opens only when the font
                     ' differs.
-                    If Not _rtfSource.SelectionFont.GetHashCode = curFont.GetHashCode Then
-                        _rtfConvert = _rtfConvert & "</span>"
+                    If Not _rtfSource.SelectionFont.Equals(curFont) Then
+                        _rtfConvert = _rtfConvert & "</p></span>"
                         _rtfConvert = _rtfConvert & "<span style=""font:" & HtmlFontStyleFromFont(_rtfSource.SelectionFont) & """>"
+                        _rtfConvert = _rtfConvert & "<p style=""text-align:" & curAlignment.ToString & """>"
                         curFont = _rtfSource.SelectionFont
                     End If
                 End If
@@ -149,16 +155,19 @@ Namespace Brivitia.Dominios.Win
                         curAlignment = _rtfSource.SelectionAlignment
                     End If
                 End If
-                _rtfConvert = _rtfConvert & _rtfSource.Text.Substring(i, 1)
+                _rtfConvert = _rtfConvert & System.Net.WebUtility.HtmlEncode(_rtfSource.Text.Substring(i, 1))
             Next
 
-            ' These three closings match the colour, background and font spans that are opened
-            ' when i = 0.
-            _rtfConvert = _rtfConvert & "</span>" 'color and font
-            _rtfConvert = _rtfConvert & "</span>" 'color and font
-            _rtfConvert = _rtfConvert & "</span>" 'color and font
+            If _rtfSource.Text.Length > 0 Then
+                _rtfConvert = _rtfConvert & "</p>"
 
-            _rtfConvert = _rtfConvert & "</p>"
+                ' These three closings match the colour, background and font spans that are opened
+                ' when i = 0.
+                _rtfConvert = _rtfConvert & "</span>" 'color and font
+                _rtfConvert = _rtfConvert & "</span>" 'color and font
+                _rtfConvert = _rtfConvert & "</span>" 'color and font
+            End If
+
             _rtfConvert = _rtfConvert & "</div>"
 
             'line feeds become BR tags
