@@ -14,6 +14,11 @@ Public Class RecepcionPagoMultas
     ''' </summary>
     Dim _Multas As New List(Of Multa)
 
+    ''' <summary>
+    ''' Combo index of the layout the rows in _Multas were read with. It chooses the save routine.
+    ''' </summary>
+    Dim _TipoArchivoLeido As Integer = 0
+
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
         MyBase.OnLoad(e)
 
@@ -156,6 +161,7 @@ Public Class RecepcionPagoMultas
 
                     ' Reading is blocked until a save or refresh, because _Multas is not cleared
                     ' before a read and a second file would be appended to the first.
+                    _TipoArchivoLeido = cmbArchivos.SelectedIndex
                     tsbGrabarArchivo.Enabled = True
                     tsbLeerArchivo.Enabled = False
 
@@ -179,6 +185,7 @@ Public Class RecepcionPagoMultas
                     CargarColumnasASumar()
 
                 Catch ex As Exception
+                    RefrescarDatosGrilla()
                     MessageBox.Show("ATENCION: No se puede leer el archivo. Error: " + ex.Message)
                 Finally
                     ' Runs even when a line fails to parse, so the file is not left locked.
@@ -259,9 +266,9 @@ Public Class RecepcionPagoMultas
             Dim oLogGral As New Brivitia.Dominios.Reglas.Multas
             oLogGral.GetProximoId()
 
-            ' The current combo selection chooses the save routine, so it must still match the
-            ' layout of the file that was read.
-            If cmbArchivos.SelectedIndex = 0 Then
+            ' The layout of the file that was read chooses the save routine, whatever the combo
+            ' shows now.
+            If _TipoArchivoLeido = 0 Then
                 oLogGral.ActualizaPago(_Multas)
             Else
                 oLogGral.ActualizaInformeMultas(_Multas)

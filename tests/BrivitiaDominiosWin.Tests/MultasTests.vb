@@ -29,6 +29,28 @@ Public Class MultasTests
     End Sub
 
     <Fact>
+    Public Sub LosPagosLeidosSeGrabanComoPagosAunqueLuegoSeElijaElInforme()
+        Multa(404, 7404)
+        BaseDominiosWin.Consultar("DELETE FROM AcuerdosMultas WHERE IdMulta = 404; DELETE FROM AcuerdosMultasDetalle WHERE IdMulta = 404; " &
+                                  "INSERT INTO AcuerdosMultas (IdPromesaDePago, IdMulta, FechaCreacion, IdUsuario, Estado, CantidadCuotas, CantidadPeriodos, FormaVencimiento, ImporteTotal, TipoPromesa, PrimerVencimiento) VALUES (4, 404, '20240201', 'admin', 'ACTIVA', 1, 1, 'MENSUAL', 2500, 'P', '20240301'); " &
+                                  "INSERT INTO AcuerdosMultasDetalle (IdPromesaDePago, IdMulta, Periodo, Importe, NumeroCuota, FechaCuota) VALUES (4, 404, '1', 2500, 1, '20240301')")
+        Dim archivo As String = Path.Combine(Path.GetTempPath(), "PAGOS20240305.txt")
+        ' Type, origin, acta, installment, amount in cents and payment date.
+        File.WriteAllLines(archivo, {"PAGOS", "----------", "P01" & "00007404" & "01" & "0000000250000" & "20240305"})
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("RecepcionPagoMultas")
+            Ctl(Of ComboBox)(f, "cmbArchivos").SelectedIndex = 0
+            Using ElegirArchivo(archivo)
+                Presionar(f, "tsbLeerArchivo")
+            End Using
+            Assert.Equal(1, Ctl(Of UltraGrid)(f, "ugDetalle").Rows.Count)
+            Ctl(Of ComboBox)(f, "cmbArchivos").SelectedIndex = 1
+            Presionar(f, "tsbGrabarArchivo")
+            Assert.Contains("Se grabaron exitosamente los registros.", dialogos.Mensajes)
+        End Using
+        Assert.Equal(#3/5/2024#, CDate(BaseDominiosWin.Consultar("SELECT FechaPago FROM AcuerdosMultasDetalle WHERE IdMulta = 404 AND NumeroCuota = 1").Rows(0)(0)))
+    End Sub
+
+    <Fact>
     Public Sub UnaMultaSeAbreDesdeLaBusquedaYMuestraSusAcuerdos()
         Multa(402, 7402)
         BaseDominiosWin.Consultar("DELETE FROM AcuerdosMultas WHERE IdMulta = 402; INSERT INTO AcuerdosMultas (IdPromesaDePago, IdMulta, FechaCreacion, IdUsuario, Estado, CantidadCuotas, CantidadPeriodos, FormaVencimiento, ImporteTotal, TipoPromesa, PrimerVencimiento) VALUES (1, 402, '20240201', 'admin', 'ACTIVA', 2, 1, 'MENSUAL', 4000, 'O', '20240301')")
