@@ -385,10 +385,12 @@ Public Class SeguimientoDeRecupero
     End Sub
 
     Private Sub ugDetalle_InitializeLayout(sender As System.Object, e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles ugDetalle.InitializeLayout
-        ' Formula summaries need a calc manager on the grid. A new one is attached each time the
-        ' layout initializes, which includes every new DataSource.
-        Dim calcMgr As New Infragistics.Win.UltraWinCalcManager.UltraCalcManager(Me.Container)
-        e.Layout.Grid.CalcManager = calcMgr
+        ' Formula summaries need a calc manager on the grid. One is attached the first time the
+        ' layout initializes and kept for every later DataSource.
+        If e.Layout.Grid.CalcManager Is Nothing Then
+            Dim calcMgr As New Infragistics.Win.UltraWinCalcManager.UltraCalcManager(Me.Container)
+            e.Layout.Grid.CalcManager = calcMgr
+        End If
     End Sub
 
     Private Sub ugDetalle_InitializeGroupByRow(sender As System.Object, e As Infragistics.Win.UltraWinGrid.InitializeGroupByRowEventArgs) Handles ugDetalle.InitializeGroupByRow
@@ -535,8 +537,8 @@ Public Class SeguimientoDeRecupero
                 Next
             End If
 
-            ' Assigning the DataSource raises InitializeLayout, which attaches a new calc manager
-            ' before the formulas are evaluated.
+            ' Assigning the DataSource raises InitializeLayout, which makes sure a calc manager is
+            ' attached before the formulas are evaluated.
             Me.ugDetalle.DataSource = dt
             Me.FormatearGrilla()
             Me.CargarColumnasASumar()
