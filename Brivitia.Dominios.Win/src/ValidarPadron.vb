@@ -23,6 +23,7 @@ Public Class ValidarPadron
         ' closing the form during the process. Every exit path turns them back on.
         Me.tsbIniciar.Enabled = False
         Me.tsbSalir.Enabled = False
+        Dim pArchivoEscritura As System.IO.StreamWriter = Nothing
 
         Try
 
@@ -68,7 +69,7 @@ Public Class ValidarPadron
             lngRegistroActual = 0
             ' Opening the writer creates the destination file. The earlier check makes sure it
             ' does not overwrite an existing one.
-            Dim pArchivoEscritura As New System.IO.StreamWriter(txtArchivoDestino.Text)
+            pArchivoEscritura = New System.IO.StreamWriter(txtArchivoDestino.Text)
 
             Using oArchivoLectura As New System.IO.StreamReader(txtArchivoOrigen.Text)
 
@@ -123,6 +124,10 @@ Public Class ValidarPadron
             Close()
 
         Catch myException As Exception
+            If pArchivoEscritura IsNot Nothing Then
+                pArchivoEscritura.Close()
+                pArchivoEscritura = Nothing
+            End If
             System.Windows.Forms.Application.DoEvents()
             Me.Cursor = Cursors.Arrow
             Windows.Forms.MessageBox.Show("Problemas: " + myException.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
