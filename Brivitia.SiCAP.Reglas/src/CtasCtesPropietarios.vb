@@ -94,6 +94,8 @@ Public Class CtasCtesPropietarios
             ' En caso de traer con fecha, los saldos se calculan sobre los comprobantes, sin tener en cuenta los pagos
             If Desde > Date.Parse("01/01/1901") Then
                 .AppendLine("    AND CONVERT(varchar(11), CC.Fecha, 120) >= '" & Desde.ToString("yyyy-MM-dd") & "'")
+            End If
+            If Hasta > Date.Parse("01/01/1901") Then
                 .AppendLine("    AND CONVERT(varchar(11), CC.Fecha, 120) <= '" & Hasta.ToString("yyyy-MM-dd") & "'")
             End If
             If IdCliente <> 0 Then
