@@ -362,14 +362,14 @@ Public Class MovimientosInfracciones
                 .Fecha = Date.Parse(dt.Rows(0)("Fecha").ToString)
                 .idCliente = Long.Parse(dt.Rows(0)("idCliente").ToString)
                 .ImporteTotal = Decimal.Parse(dt.Rows(0)("ImporteTotal").ToString)
-                If .TipoDocVisitante Is Nothing Then
+                If dt.Rows(0).IsNull("TipoDocVisitante") Then
                     .TipoDocVisitante = ""
                     .NroDocVisitante = -1
                 Else
                     .TipoDocVisitante = dt.Rows(0)("TipoDocVisitante").ToString
                     .NroDocVisitante = Integer.Parse(dt.Rows(0)("NroDocVisitante").ToString)
                 End If
-                If .PatenteVehiculo Is Nothing Then
+                If dt.Rows(0).IsNull("PatenteVehiculo") Then
                     .PatenteVehiculo = ""
                 Else
                     .PatenteVehiculo = dt.Rows(0)("PatenteVehiculo").ToString
