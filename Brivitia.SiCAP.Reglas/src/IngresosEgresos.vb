@@ -496,10 +496,11 @@ Public Class IngresosEgresos
                 Dim horasDecimal = Convert.ToDecimal(dr("Tiempo"))
                 dr("Horas") = horasDecimal
 
-                ' Truncate keeps the whole hours. The fraction times 60 gives the minutes, which
-                ' the format string rounds to two digits.
-                Dim enteros = Math.Truncate(horasDecimal)
-                Dim decimales = (horasDecimal - enteros) * 60
+                ' The time is rounded to whole minutes first, so sixty minutes carry into the
+                ' next hour. Truncate then keeps the whole hours and the rest are the minutes.
+                Dim totalMinutos = Math.Round(horasDecimal * 60, MidpointRounding.AwayFromZero)
+                Dim enteros = Math.Truncate(totalMinutos / 60)
+                Dim decimales = totalMinutos - enteros * 60
                 dr("HorasMostrar") = String.Format("{0:00}:{1:00}", enteros, decimales)
             Next
             Return dt
