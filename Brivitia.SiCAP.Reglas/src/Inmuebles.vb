@@ -127,7 +127,7 @@ Public Class Inmuebles
 #Region "Metodos Generador"
 
     ''' <summary>
-    ''' Each row costs one extra query to load its Sector. NumeroCatastro is not read.
+    ''' Each row costs one extra query to load its Sector. NumeroCatastro is read as text.
     ''' pagaExpensas must hold text that Boolean.Parse accepts.
     ''' </summary>
     Private Sub CargarUno(o As Inmueble, dr As DataRow)
@@ -139,6 +139,7 @@ Public Class Inmuebles
             .TipoInmueble.IdTipoInmueble = dr(Inmueble.Columnas.IdTipoInmueble.ToString).ToString
             .Sector = New Sectores(da).GetUno(dr(Inmueble.Columnas.IdSector.ToString).ToString)
             .PagaExpensas = Boolean.Parse(dr(Inmueble.Columnas.pagaExpensas.ToString).ToString)
+            .NumeroCatastro = dr("NumeroCatastro").ToString
 
         End With
     End Sub

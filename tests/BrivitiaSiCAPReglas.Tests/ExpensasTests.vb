@@ -18,6 +18,12 @@ Public Class ExpensasTests
         Assert.Equal("Dueño Lote", New InmueblesPropietarios().GetPropietario(lote.IdInmueble).Rows(0)("NombrePropietario"))
         Assert.Equal(750D, New InmueblesAdicionales().GetUno(lote.IdInmueble, adicional.IdAdicional).Monto)
         Assert.Equal("Manzana 1", New Inmuebles().GetUno(lote.IdInmueble).Direccion)
+
+        ' The lot screen saves the lot it loaded: a changed address keeps the cadastre number.
+        Dim leido = New Inmuebles().GetUno(lote.IdInmueble)
+        leido.Direccion = "Manzana 2"
+        Call New Inmuebles().Actualizar(leido)
+        Assert.Equal("C-1", SqlPrueba.Consultar("SELECT NumeroCatastro FROM Inmuebles WHERE IdInmueble = " & lote.IdInmueble).Rows(0)(0))
     End Sub
 
     ''' <summary>
