@@ -600,7 +600,7 @@ Public Class Personas
             If (nroDocumento >= 0) Then
                 .AppendFormat(" AND" + vbTab + "P.NroDocPersona ='" + nroDocumento.ToString() + "' ")
             End If
-            .AppendLine("   AND P.NroDocProveedor = " & IdProveedor)
+            .AppendLine("   AND P.IdProveedor = " & IdProveedor)
             .AppendLine(" ORDER BY P.NombrePersona ")
         End With
         Dim s As String = stb.ToString()
