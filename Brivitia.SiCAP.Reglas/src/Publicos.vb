@@ -91,7 +91,7 @@ Public Class Publicos
             .CuentaBancaria = _cheque.CuentaBancaria
             .EsPropio = True
             .IdCajaIngreso = _cheque.IdCajaIngreso
-            .IdCajaEgreso = _cheque.IdCajaIngreso
+            .IdCajaEgreso = _cheque.IdCajaEgreso
             .NroPlanillaEgreso = _cheque.NroPlanillaEgreso
             .NroPlanillaIngreso = _cheque.NroPlanillaIngreso
             .NroMovimientoEgreso = _cheque.NroMovimientoEgreso
@@ -167,12 +167,12 @@ Public Class Publicos
       Dim codBarrasNuevo As Long = 0
       Dim Cadena As String = "13579357935793579357935793579357935793579357935793579"
       Dim Total As Decimal = 0
-      ' The loop starts at index 1, so the first character never enters the sum. Each digit is
+      ' The loop starts at index 0, so every character enters the sum. Each digit is
       ' weighted by the Cadena digit at the same index.
-      For i As Integer = 1 To numero.Length - 1
+      For i As Integer = 0 To numero.Length - 1
          Total += Decimal.Parse(numero(i)) * Decimal.Parse(Cadena(i))
       Next
-      Total = Total / 2
+      Total = Decimal.Truncate(Total / 2)
 
       ' The remainder of dividing by 10 is the last digit, for example a halved total of 137
       ' returns 7.
