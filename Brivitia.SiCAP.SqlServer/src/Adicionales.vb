@@ -37,7 +37,7 @@ Public Class Adicionales
             .AppendLine(") VALUES (")
             .AppendLine(idAdicional.ToString & ", ")
             .AppendLine("'" & Replace(nombreAdicional, "'", "''") & "', ")
-            .AppendLine(Monto.ToString)
+            .AppendLine(Monto.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendFormat(" ,{0}", GetStringFromBoolean(activo))
             .AppendFormat(" ,{0}", GetStringFromBoolean(imprimeVoucher))
             If cantidadMeses > 0 Then
@@ -75,7 +75,7 @@ Public Class Adicionales
             'Armo la sentencia
             .AppendLine("UPDATE AdicionalesLiquidacion SET ")
             .AppendLine("   NombreAdicional = '" & Replace(nombreAdicional, "'", "''") & "'")
-            .AppendLine("  ,Monto = " & Monto.ToString)
+            .AppendLine("  ,Monto = " & Monto.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendLine("  ,Activo = '" & activo.ToString & "'")
             .AppendLine("  ,ImprimeVoucher = '" & imprimeVoucher.ToString & "'")
             If cantidadMeses > 0 Then

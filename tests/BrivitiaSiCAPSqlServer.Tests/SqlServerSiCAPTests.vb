@@ -119,6 +119,69 @@ Public Class SqlServerSiCAPTests
         da.CloseConection()
     End Sub
 
+    ''' <summary>Runs escribir under Spanish (Argentina), whose decimal separator is a comma, as the programs run.</summary>
+    Private Sub EnCulturaConComa(ByVal escribir As Action)
+        Dim cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-AR")
+        da.OpenConection()
+        Try
+            escribir()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+            da.CloseConection()
+        End Try
+    End Sub
+
+    Private Function Valor(ByVal sql As String) As Decimal
+        da.OpenConection()
+        Try
+            Return CDec(da.GetDataTable(sql).Rows(0)(0))
+        Finally
+            da.CloseConection()
+        End Try
+    End Function
+
+    <Fact>
+    Public Sub Maestros_ImportesConCentavosBajoCulturaConComa()
+        EnCulturaConComa(Sub()
+                             Dim adicionales As New Adicionales(da)
+                             adicionales.Adicionales_I(40, "Vigilancia", 150.5D, True, False, 0, False, 0)
+                             adicionales.Adicionales_U(40, "Vigilancia", 175.25D, True, False, 0, False, 0, 0)
+                             Dim inmuebles As New Inmuebles(da)
+                             inmuebles.Inmuebles_I(40, "Lote 40", 600.5D, 0.0125D, "LOTE", "NORTE", True, "")
+                             inmuebles.Inmuebles_U(40, "Lote 40", 650.75D, 0.0135D, "LOTE", "NORTE", True, "")
+                             inmuebles.CoefParticipacion_U(40, 0.0145D)
+                             Dim inmueblesAdicionales As New InmueblesAdicionales(da)
+                             inmueblesAdicionales.InmueblesAdicionales_I(40, 40, 10.5D)
+                             inmueblesAdicionales.InmueblesAdicionales_U(40, 40, 11.5D)
+                             inmueblesAdicionales.InmueblesAdicionales_UPorAdicional(40, 12.5D)
+                             Dim tarifas As New Tarifas(da)
+                             tarifas.Tarifa_I(40, "08:00", "09:00", 1, 1500.5D, 2000.5D)
+                             tarifas.Tarifa_U(40, "08:00", "09:00", 1, 1600.25D, 2100.25D)
+                             Dim infracciones As New Infracciones(da)
+                             infracciones.Infracciones_I(40, "Ruidos molestos", 1, 2500.5D, True)
+                             infracciones.Infracciones_U(40, "Ruidos molestos", 1, 2600.75D, True)
+                             Dim servicios As New ServiciosEmbarcaciones(da)
+                             servicios.ServiciosEmbarcaciones_I(40, "Botada", 1, 300.5D, True)
+                             servicios.ServiciosEmbarcaciones_U(40, "Botada", 1, 310.25D, True)
+                             Call New MovimientosInfracciones(da).MovimientosInfracciones_I(40, New Date(2024, 5, 2), 1, 3901.13D, Nothing, 0, "", "", "")
+                             Call New MovimientosInfraccionesDetalles(da).MovimientosInfraccionDetalle_I(40, 40, 1.5D, 2600.75D, 3901.13D)
+                             Call New IngresosEgresos(da).IngresosEgresos_I(40, New Date(2024, 5, 2, 9, 0, 0), "DNI", 20555666, False, "AB123CD", "", 0, Nothing, False, "", "", True, "",
+                                                                            "admin", "PRINCIPAL", "PLANTA", 1, "", "CONTRATISTA", "Arena", 0, "", 0, "", 0, 1250.5D, 0)
+                         End Sub)
+
+        Assert.Equal(175.25D, Valor("SELECT Monto FROM AdicionalesLiquidacion WHERE IdAdicional = 40"))
+        Assert.Equal(650.75D, Valor("SELECT Superficie FROM Inmuebles WHERE IdInmueble = 40"))
+        Assert.Equal(0.0145D, Valor("SELECT CoefParticipacion FROM Inmuebles WHERE IdInmueble = 40"))
+        Assert.Equal(12.5D, Valor("SELECT Monto FROM InmueblesAdicionales WHERE IdInmueble = 40"))
+        Assert.Equal(2100.25D, Valor("SELECT MontoVisitante FROM tarifaCancha WHERE idTarifa = 40"))
+        Assert.Equal(2600.75D, Valor("SELECT Precio FROM Infracciones WHERE IdInfraccion = 40"))
+        Assert.Equal(310.25D, Valor("SELECT Precio FROM ServiciosEmbarcaciones WHERE IdServicioEmbarcacion = 40"))
+        Assert.Equal(3901.13D, Valor("SELECT ImporteTotal FROM MovimientosInfracciones WHERE IdMovimientoInfraccion = 40"))
+        Assert.Equal(1.5D, Valor("SELECT Cantidad FROM MovimientosInfraccionesDetalles WHERE IdMovimientoInfraccion = 40"))
+        Assert.Equal(1250.5D, Valor("SELECT Kilos FROM IngresosEgresos WHERE NumeroIngresoEgreso = 40"))
+    End Sub
+
     <Fact>
     Public Sub Transaccion_RevertidaNoDejaFilas()
         Dim sql As New MotivosIngreso(da)
