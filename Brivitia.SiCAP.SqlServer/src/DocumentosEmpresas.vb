@@ -196,10 +196,10 @@ Public Class DocumentosEmpresas
             ' False, FechaHasta, the expiry, must fall inside that period.
             If rango Then
                 .AppendFormatLine("   AND DE.FechaDesde <= '{0}'", ObtenerFecha(hasta, False, False))
-                ' desde.Date.AddDays(1).AddSeconds(-1) moves desde to 23:59:59 of its own day,
-                ' whatever time it carried. The same step on hasta makes the whole of its day
+                ' desde is compared from the start of its own day. Below,
+                ' hasta.Date.AddDays(1).AddSeconds(-1) makes the whole of the hasta day
                 ' inclusive.
-                .AppendFormatLine("   AND DE.FechaHasta >= '{0}'", ObtenerFecha(desde.Date.AddDays(1).AddSeconds(-1), True, False))
+                .AppendFormatLine("   AND DE.FechaHasta >= '{0}'", ObtenerFecha(desde, False, False))
             Else
                 .AppendFormatLine("   AND DE.FechaHasta >= '{0}'", ObtenerFecha(desde, False, False))
                 .AppendFormatLine("   AND DE.FechaHasta <= '{0}'", ObtenerFecha(hasta.Date.AddDays(1).AddSeconds(-1), True, False))

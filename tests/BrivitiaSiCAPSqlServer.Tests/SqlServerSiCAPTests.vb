@@ -183,6 +183,19 @@ Public Class SqlServerSiCAPTests
     End Sub
 
     <Fact>
+    Public Sub DocumentosEmpresas_RangoIncluyeElQueVenceElPrimerDia()
+        Insertar("INSERT INTO Proveedores (IdProveedor, NombreProveedor) VALUES (@p0, @p1)", 8, "Fumigaciones SRL")
+        Dim desde As New Date(2024, 9, 2, 9, 30, 0)
+        da.OpenConection()
+        Call New TiposDocumentosControl(da).TiposDocumentosControl_I(4, "ART", "E")
+        Dim documentos As New DocumentosEmpresas(da)
+        documentos.DocumentosEmpresas_I(2, "4", 8, desde.AddDays(-40), desde.AddDays(-30), desde.Date.AddHours(18), "Seguro vencido el 2/9", "admin")
+
+        Assert.Equal(1, documentos.DocumentosEmpresas_GDocumentosEmpresas(8, desde, desde.AddDays(10), "", 0, True).Rows.Count)
+        da.CloseConection()
+    End Sub
+
+    <Fact>
     Public Sub Transaccion_RevertidaNoDejaFilas()
         Dim sql As New MotivosIngreso(da)
         da.OpenConection()
