@@ -34,7 +34,7 @@ Public Class Infracciones
             ' 'O''Neil'.
             .AppendLine("'" & If(NombreInfraccion, "").Replace("'", "''") & "', ")
             .AppendLine(idTipoInfraccion & ", ")
-            .AppendLine(Precio & ", ")
+            .AppendLine(Precio.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", ")
             .AppendLine(GetStringFromBoolean(Activo) & ") ")
         End With
         Execute(stb.ToString)
@@ -77,7 +77,7 @@ Public Class Infracciones
             .AppendLine("UPDATE Infracciones SET ")
             .AppendLine("   NombreInfraccion = '" & If(NombreInfraccion, "").Replace("'", "''") & "', ")
             .AppendLine("   idTipoInfraccion = " & idTipoInfraccion & ", ")
-            .AppendLine("   Precio = " & Precio & ", ")
+            .AppendLine("   Precio = " & Precio.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", ")
             .AppendLine("   Activo = " & GetStringFromBoolean(Activo) & " ")
             .AppendLine(" WHERE IdInfraccion = " & IdInfraccion)
         End With
