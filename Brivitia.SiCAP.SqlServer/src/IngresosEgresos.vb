@@ -201,7 +201,11 @@ Public Class IngresosEgresos
             .AppendLine(", '" & TextoSql(IdPorteriaIngreso) & "' ")
             .AppendLine(", '" & TextoSql(IdAreaComun) & "' ")
             .AppendLine(", " & CantidadPersonas.ToString)
-            .AppendLine(", null ")
+            If Not String.IsNullOrEmpty(IdPorteriaEgreso) Then
+                .AppendLine(", '" & TextoSql(IdPorteriaEgreso) & "' ")
+            Else
+                .AppendLine(", null ")
+            End If
             .AppendLine(", '" & TextoSql(IdTipoAcceso) & "' ")
             If Not String.IsNullOrEmpty(carga) Then
                 .AppendFormat(", '{0}'", TextoSql(carga))
@@ -231,7 +235,7 @@ Public Class IngresosEgresos
                 .AppendLine(", NULL ")
             End If
             If kilos <> 0 Then
-                .AppendFormat(", {0}", kilos)
+                .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, ", {0}", kilos)
             Else
                 .AppendLine(", NULL ")
             End If
@@ -306,7 +310,7 @@ Public Class IngresosEgresos
             .AppendLine("      ,IE.IdAreaComun")
             .AppendLine("      ,AC.NombreAreaComun")
             .AppendLine("      ,IE.IdPorteriaEgreso")
-            .AppendLine("      ,PI.NombrePorteria AS NombrePorteriaEgreso")
+            .AppendLine("      ,PE.NombrePorteria AS NombrePorteriaEgreso")
             .AppendLine("      ,IE.Carga")
             .AppendLine("      ,IE.NroRemito")
             .AppendLine("      ,IE.TipoDocEntrevistante")
@@ -324,6 +328,7 @@ Public Class IngresosEgresos
             .AppendLine("    ,IE.IdCliente")
             .AppendLine(" FROM IngresosEgresos IE")
             .AppendLine(" LEFT JOIN Porterias PI ON PI.IdPorteria = IE.IdPorteriaIngreso ")
+            .AppendLine(" LEFT JOIN Porterias PE ON PE.IdPorteria = IE.IdPorteriaEgreso ")
             .AppendLine(" LEFT JOIN TiposAccesos TA ON TA.IdTipoAcceso = IE.IdTipoAcceso ")
             .AppendLine(" LEFT JOIN AreasComunes AC ON AC.IdAreaComun = IE.IdAreaComun")
             .AppendLine(" LEFT JOIN Personas PP ON PP.TipoDocPersona = IE.TipoDocPersona AND PP.NroDocPersona = IE.NroDocPersona")
@@ -501,7 +506,7 @@ Public Class IngresosEgresos
             ' The bounds take only the date parts of Desde and Hasta. This query has no ORDER
             ' BY, so rows come back in whatever order the server returns them.
             .AppendFormat("  WHERE IE.FechaIngreso >= '" & Desde.ToString("yyyyMMdd 00:00:000") & "'")
-            .AppendFormat("  AND IE.FechaIngreso <= '" & Hasta.ToString("yyyyMMdd 23:59:000") & "'")
+            .AppendFormat("  AND IE.FechaIngreso <= '" & Hasta.ToString("yyyyMMdd") & " 23:59:59.997'")
             ' The number filter is added only together with its type. When the type is given,
             ' a number of 0 is still compared as 0.
             If Not String.IsNullOrEmpty(TipoDocPersona) Then
@@ -548,7 +553,7 @@ Public Class IngresosEgresos
             .Length = 0
             SelectTexto(Query)
             .AppendFormat("  WHERE IE.FechaIngreso >= '" & Desde.ToString("yyyyMMdd 00:00:000") & "'")
-            .AppendFormat("  AND IE.FechaIngreso <= '" & Hasta.ToString("yyyyMMdd 23:59:000") & "'")
+            .AppendFormat("  AND IE.FechaIngreso <= '" & Hasta.ToString("yyyyMMdd") & " 23:59:59.997'")
             If Not String.IsNullOrEmpty(TipoDocPersona) Then
                 .AppendLine(" AND IE.TipoDocPersona = '" & TextoSql(TipoDocPersona) & "'")
                 .AppendFormat("    AND IE.NroDocPersona = " & NroDocPersona)

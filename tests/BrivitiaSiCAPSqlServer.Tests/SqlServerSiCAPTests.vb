@@ -183,6 +183,21 @@ Public Class SqlServerSiCAPTests
     End Sub
 
     <Fact>
+    Public Sub IngresosEgresos_PorteriaDeSalidaYUltimoMinutoDelDia()
+        Insertar("INSERT INTO Porterias (IdPorteria, NombrePorteria) VALUES (@p0, @p1)", "NORTE", "Norte")
+        Dim sql As New IngresosEgresos(da)
+        Dim dia As New Date(2024, 4, 8)
+        da.OpenConection()
+        sql.IngresosEgresos_I(41, dia.AddHours(23).AddMinutes(59).AddSeconds(30), "DNI", 20444555, True, "", "", 0, dia.AddDays(1).AddHours(1), True, "", "", True, "",
+                              "admin", "PRINCIPAL", "PLANTA", 1, "NORTE", "CONTRATISTA", "", 0, "", 0, "", 0, 0D, 0)
+
+        Dim fila As DataRow = sql.GetIngresosEgresos(dia, dia, "DNI", 20444555, "", 0, False, False, "", "", True).Rows.Cast(Of DataRow)().Single()
+        Assert.Equal("Principal", fila("NombrePorteriaIngreso"))
+        Assert.Equal("Norte", fila("NombrePorteriaEgreso"))
+        da.CloseConection()
+    End Sub
+
+    <Fact>
     Public Sub DocumentosEmpresas_RangoIncluyeElQueVenceElPrimerDia()
         Insertar("INSERT INTO Proveedores (IdProveedor, NombreProveedor) VALUES (@p0, @p1)", 8, "Fumigaciones SRL")
         Dim desde As New Date(2024, 9, 2, 9, 30, 0)
