@@ -1,5 +1,6 @@
 Imports Brivitia.Datos
 Imports System.Text
+Imports System.Globalization
 
 ''' <summary>
 ''' Builds SQL text for the Inmuebles table and its related tables, and runs it through the
@@ -43,8 +44,8 @@ Public Class Inmuebles
             .AppendLine(" ) VALUES ( ")
             .AppendLine("   " & idInmueble.ToString)
             .AppendLine("   ,'" & Replace(direccion, "'", "''") & "'")
-            .AppendLine("   ," & superficie.ToString)
-            .AppendLine("   ," & coef.ToString)
+            .AppendLine("   ," & superficie.ToString(CultureInfo.InvariantCulture))
+            .AppendLine("   ," & coef.ToString(CultureInfo.InvariantCulture))
             .AppendLine("   ,'" & Replace(idTipoInmueble, "'", "''") & "'")
             .AppendLine("   ,'" & Replace(idSector, "'", "''") & "'")
             ' The other queries compare PagaExpensas with 1 and 0. Boolean.ToString gives 'True'
@@ -70,8 +71,8 @@ Public Class Inmuebles
         With stb
             .AppendLine("UPDATE Inmuebles SET ")
             .AppendLine("   Direccion = '" & Replace(direccion, "'", "''") & "'")
-            .AppendLine("   ,Superficie = " & superficie.ToString)
-            .AppendLine("   ,CoefParticipacion = " & coef.ToString)
+            .AppendLine("   ,Superficie = " & superficie.ToString(CultureInfo.InvariantCulture))
+            .AppendLine("   ,CoefParticipacion = " & coef.ToString(CultureInfo.InvariantCulture))
             .AppendLine("   ,IdTipoInmueble = '" & Replace(idTipoInmueble, "'", "''") & "'")
             .AppendLine("   ,IdSector = '" & Replace(idSector, "'", "''") & "'")
             .AppendLine("   ,PagaExpensas = '" & pagaExpensas.ToString & "'")
@@ -305,7 +306,7 @@ Public Class Inmuebles
         stb.Length = 0
         With stb
             .AppendLine("UPDATE Inmuebles SET ")
-            .AppendLine("CoefParticipacion = " & coef.ToString)
+            .AppendLine("CoefParticipacion = " & coef.ToString(CultureInfo.InvariantCulture))
             .AppendLine(" WHERE idInmueble = " & idInmueble.ToString)
         End With
         MyBase.Execute(stb.ToString)
