@@ -98,9 +98,9 @@ Public Class InmueblesPropietarios
     Public Function Buscar(ByVal columna As String, ByVal valor As String) As DataTable
 
         columna = "PP.[" & columna.Replace("]", "]]") & "]"
-        ' Only the exact name NombrePropietario is searched on the Clientes alias P. The
-        ' comparison uses the bracketed form built above.
-        If columna = "PP.[NombrePropietario]" Then columna = columna.Replace("PP.", "P.")
+        ' Only the exact names NombrePropietario and NombreCliente are searched on the Clientes
+        ' alias P. The comparison uses the bracketed form built above.
+        If columna = "PP.[NombrePropietario]" OrElse columna = "PP.[NombreCliente]" Then columna = columna.Replace("PP.", "P.")
 
         Dim stb As New StringBuilder("")
 
