@@ -16,7 +16,7 @@ Public Class Liquidaciones
             .AppendFormatLine("           ,FechaLiquidacion")
             .AppendFormatLine("          ) VALUES ")
             .AppendFormatLine("           ( {0} ", periodoLiquidacion)
-            .AppendFormatLine("           , {0} ", totalLiquidacion)
+            .AppendFormatLine("           , {0} ", totalLiquidacion.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendFormatLine("           ,'{0}'", Me.ObtenerFecha(fechaLiquidacion, True, False))
             .AppendFormatLine(")")
         End With
