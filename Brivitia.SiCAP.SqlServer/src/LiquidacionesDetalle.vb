@@ -33,7 +33,7 @@ Public Class LiquidacionesDetalle
             .AppendLine(" , " & IdConcepto.ToString)
             .AppendLine(" , '" & IdRubroConcepto & "'")
             .AppendLine(" , " & IdProveedor)
-            .AppendLine(" , " & ImporteConcepto.ToString)
+            .AppendLine(" , " & ImporteConcepto.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendLine(" , '" & Replace(NombreConcepto, "'", "''") & "'")
             .AppendLine(" , '" & Replace(NombreRubroConcepto, "'", "''") & "'")
             .AppendLine(" , '" & Replace(NombreProveedor, "'", "''") & "'")
