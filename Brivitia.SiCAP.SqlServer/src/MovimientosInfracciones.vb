@@ -43,7 +43,7 @@ Public Class MovimientosInfracciones
             .AppendFormat(" {0}", IdMovimientoInfraccion)
             .AppendFormat(" ,'{0}'", ObtenerFecha(Fecha, True))
             .AppendFormat(" ,{0}", idCliente)
-            .AppendFormat(" ,{0}", ImporteTotal)
+            .AppendFormat(" ,{0}", ImporteTotal.ToString(System.Globalization.CultureInfo.InvariantCulture))
             ' A Nothing TipoDocVisitante writes null to both visitor columns and ignores
             ' NroDocVisitante, so the pair is either fully set or fully null.
             If TipoDocVisitante IsNot Nothing Then
