@@ -29,9 +29,9 @@ Public Class MovimientosInfraccionesDetalles
             .Append(") VALUES (")
             .AppendFormat(" {0}", IdMovimientoInfraccion)
             .AppendFormat(" , {0}", idInfraccion)
-            .AppendFormat(" , {0}", Cantidad)
-            .AppendFormat(" , {0}", importeUnitario)
-            .AppendFormat(" , {0}", ImporteTotal)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, " , {0}", Cantidad)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, " , {0}", importeUnitario)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, " , {0}", ImporteTotal)
             .Append(")")
         End With
         Execute(stb.ToString)
