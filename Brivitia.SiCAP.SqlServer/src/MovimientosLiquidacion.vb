@@ -50,7 +50,7 @@ Public Class MovimientosLiquidacion
             .Append(" , " & idProveedor)
             .Append(" , " & Orden)
             .Append(" , " & IdConcepto.ToString)
-            .Append(" , " & ImporteALiquidar.ToString)
+            .Append(" , " & ImporteALiquidar.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendLine(", NULL ")
             .AppendFormat(" ,{0}", GetStringFromBoolean(Liquidado))
             .Append(" , NULL")
@@ -317,6 +317,7 @@ Public Class MovimientosLiquidacion
             .AppendLine("   AND Letra = '" & Replace(Letra, "'", "''") & "'")
             .AppendLine("   AND CentroEmisor = " & CentroEmisor.ToString)
             .AppendLine("   AND NumeroComprobante = " & NumeroComprobante.ToString)
+            .AppendLine("   AND idProveedor = " & idProveedor.ToString)
             .AppendLine("   AND Orden = " & Orden.ToString)
             .AppendLine("   AND IdConcepto = " & IdConcepto.ToString)
         End With
