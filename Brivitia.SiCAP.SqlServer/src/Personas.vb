@@ -206,8 +206,8 @@ Public Class Personas
 	End Sub
 
 	''' <summary>
-	''' Stores the image bytes in the format the image was loaded in (RawFormat). A Nothing image
-	''' clears Foto instead.
+	''' Stores the image bytes in the format the image was loaded in (RawFormat), or as PNG when the
+	''' image was created in memory. A Nothing image clears Foto instead.
 	''' </summary>
 	Public Sub GrabarFoto(ByVal imagen As Image, _
 						 ByVal tipoDocPersona As String, _
@@ -218,7 +218,11 @@ Public Class Personas
 		If Not imagen Is Nothing Then
 			Dim bytes() As Byte
 			Using ms As New MemoryStream()
-				imagen.Save(ms, imagen.RawFormat)
+				Dim formato As System.Drawing.Imaging.ImageFormat = imagen.RawFormat
+				If formato.Equals(System.Drawing.Imaging.ImageFormat.MemoryBmp) Then
+					formato = System.Drawing.Imaging.ImageFormat.Png
+				End If
+				imagen.Save(ms, formato)
 				bytes = ms.ToArray()
 			End Using
 
@@ -449,6 +453,10 @@ Public Class Personas
 
 		If columna = "NombreProveedor" Then
 			prefijo = "PR"
+		End If
+
+		If columna = "NombreAreaComun" Then
+			prefijo = "AC"
 		End If
 		columna = SqlColumna(prefijo, columna)
 		Dim strSQL As New Text.StringBuilder("")

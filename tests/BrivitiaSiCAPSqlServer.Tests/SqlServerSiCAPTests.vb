@@ -198,6 +198,22 @@ Public Class SqlServerSiCAPTests
     End Sub
 
     <Fact>
+    Public Sub Buscar_PorNombresDeTablasUnidas()
+        Insertar("INSERT INTO Clientes (IdCliente, NombreCliente) VALUES (@p0, @p1)", 45, "Suarez Marta")
+        da.OpenConection()
+        Call New Personas(da).Personas_I("DNI", 30222333, "Lopez Ana", "", 1, "", "", "", New Date(1985, 2, 1), New Date(2024, 1, 2), "", True, "EMPLEADO", "", 0, "PLANTA", Nothing, 0)
+        Call New MarcasVehiculos(da).MarcasVehiculos_I(45, "Fiat")
+        Call New ModelosVehiculos(da).ModelosVehiculos_I(45, "Cronos", 45)
+        Call New Vehiculos(da).Vehiculos_I("AA045BB", 45, 45, "Gris", New Date(2025, 1, 1), "EMPLEADO", 0, "", 0, False, Nothing, Nothing, True, "DNI", 30222333)
+        Call New InmueblesPropietarios(da).InmueblesPropietarios_I(45, 45, True)
+
+        Assert.Contains(New Personas(da).Buscar("NombreAreaComun", "Plant").Rows.Cast(Of DataRow)(), Function(r) CLng(r("NroDocPersona")) = 30222333)
+        Assert.Equal("AA045BB", New Vehiculos(da).Buscar("NombrePersona", "Lopez A").Rows(0)("PatenteVehiculo"))
+        Assert.Equal(45, CInt(New InmueblesPropietarios(da).Buscar("NombreCliente", "Suarez").Rows(0)("IdInmueble")))
+        da.CloseConection()
+    End Sub
+
+    <Fact>
     Public Sub DocumentosEmpresas_RangoIncluyeElQueVenceElPrimerDia()
         Insertar("INSERT INTO Proveedores (IdProveedor, NombreProveedor) VALUES (@p0, @p1)", 8, "Fumigaciones SRL")
         Dim desde As New Date(2024, 9, 2, 9, 30, 0)
