@@ -27,7 +27,7 @@ Public Class ServiciosEmbarcaciones
             .AppendLine(idServicioEmbarcacion.ToString & ", ")
             .AppendLine("'" & If(nombreServicioEmbarcacion, "").Replace("'", "''") & "', ")
             .AppendLine(idRubroServicioEmbarcacion.ToString & ", ")
-            .AppendLine(precio.ToString & ", ")
+            .AppendLine(precio.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", ")
             ' Activo is written as the quoted text 'True' or 'False' from Boolean.ToString. SQL
             ' Server converts these strings to bit 1 or 0.
             .AppendLine("'" & activo.ToString & "' ")
@@ -48,7 +48,7 @@ Public Class ServiciosEmbarcaciones
             .AppendLine("UPDATE ServiciosEmbarcaciones ")
             .AppendLine("   SET NombreServicioEmbarcacion = '" & If(nombreServicioEmbarcacion, "").Replace("'", "''") & "'")
             .AppendLine("      ,IdRubroServicioEmbarcacion = " & idRubroServicioEmbarcacion.ToString)
-            .AppendLine("      ,Precio = " & precio.ToString)
+            .AppendLine("      ,Precio = " & precio.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendLine("      ,Activo = '" & activo.ToString & "' ")
             .AppendLine(" WHERE IdServicioEmbarcacion = " & idServicioEmbarcacion.ToString)
         End With
