@@ -1,5 +1,6 @@
 Imports Brivitia.Datos
 Imports System.Text
+Imports System.Globalization
 
 ''' <summary>
 ''' Builds SQL text for tarifaCancha, the hourly rates per court, joined to Canchas for the court
@@ -39,8 +40,8 @@ Public Class Tarifas
             .AppendLine("   ,'" & Replace(horaDesde, "'", "''") & "'")
             .AppendLine("   ,'" & Replace(HoraHasta, "'", "''") & "'")
             .AppendLine("   ," & idCancha.ToString)
-            .AppendLine("   ," & monto.ToString)
-            .AppendLine("   ," & MontoVisitante.ToString)
+            .AppendLine("   ," & monto.ToString(CultureInfo.InvariantCulture))
+            .AppendLine("   ," & MontoVisitante.ToString(CultureInfo.InvariantCulture))
             .AppendLine(")")
         End With
         MyBase.Execute(stb.ToString)
@@ -61,8 +62,8 @@ Public Class Tarifas
             .AppendLine("   horaDesde = '" & Replace(horaDesde, "'", "''") & "'")
             .AppendLine("   ,horaHasta = '" & Replace(HoraHasta, "'", "''") & "'")
             .AppendLine("   ,idCancha = " & idCancha.ToString)
-            .AppendLine("   ,monto = " & monto.ToString)
-            .AppendLine("  ,MontoVisitante =  " & MontoVisitante.ToString)
+            .AppendLine("   ,monto = " & monto.ToString(CultureInfo.InvariantCulture))
+            .AppendLine("  ,MontoVisitante =  " & MontoVisitante.ToString(CultureInfo.InvariantCulture))
             .AppendLine(" WHERE idtarifa = " & idTarifa.ToString)
         End With
         MyBase.Execute(stb.ToString)
