@@ -126,9 +126,11 @@ Public Class TiposAccesosDocumentos
             .AppendLine("      ,TDC.Tipo")
             .AppendLine(" FROM TiposAccesosDocumentos TAD ")
             .AppendLine(" INNER JOIN TiposDocumentosControl TDC ON TDC.IdTipoDocumentoControl = TAD.IdTipoDocumentoControl")
+            .AppendLine(" WHERE TAD.IdTipoAcceso = @idTipoAcceso")
+            .AppendLine("   AND TAD.IdTipoDocumentoControl = @idTipoDocumentoControl")
         End With
 
-        Return Me.GetDataTable(sql.ToString)
+        Return Consultar(_da, sql.ToString, "@idTipoAcceso", IdTipoAcceso, "@idTipoDocumentoControl", IdTipoDocumentoControl)
 
 
     End Function
