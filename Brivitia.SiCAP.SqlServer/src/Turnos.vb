@@ -66,9 +66,9 @@ Public Class Turnos
                 SqlStr.Length = 0
                 With SqlStr
                     .AppendLine(" Insert into turnocancha ")
-                    ' Only these seven columns are carried over. Any other column of the new row
+                    ' Only these nine columns are carried over. Any other column of the new row
                     ' takes the table default.
-                    .AppendLine(" (idCancha, fechaturno, horario, TipoDocSocio, NroDocSocio, TipoDocVisitante, NroDocVisitante) ")
+                    .AppendLine(" (idCancha, fechaturno, horario, TipoDocSocio, NroDocSocio, TipoDocVisitante, NroDocVisitante, idCliente, TurnoFijo) ")
                     .AppendLine(" VALUES (")
                     .AppendLine("   " & Numero(dr("idCancha").ToString))
                     .AppendLine("   ,'" & ObtenerFecha(fechaCopiar, False, False) & "'")
@@ -77,6 +77,8 @@ Public Class Turnos
                     .AppendLine("   ," & Numero(dr("NroDocSocio").ToString))
                     .AppendLine("   ,'" & Texto(dr("TipoDocVisitante").ToString) & "'")
                     .AppendLine("   ," & Numero(dr("NroDocVisitante").ToString))
+                    .AppendLine("   ," & Numero(dr("idCliente").ToString))
+                    .AppendLine("   ," & If(dr.IsNull("TurnoFijo"), "NULL", "'" & dr("TurnoFijo").ToString & "'"))
                     .AppendLine(")")
                 End With
 

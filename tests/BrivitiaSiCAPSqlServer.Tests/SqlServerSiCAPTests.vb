@@ -198,6 +198,20 @@ Public Class SqlServerSiCAPTests
     End Sub
 
     <Fact>
+    Public Sub Turnos_DuplicarSemanaConservaElSocio()
+        Dim sql As New Turnos(da)
+        Dim lunes As New Date(2024, 7, 1)
+        da.OpenConection()
+        sql.GrabarTurno(9, lunes, "10:00", False, 44, "", "")
+        sql.duplicarSemana(lunes, lunes, 9)
+
+        Dim copia As DataRow = sql.RecuperarTurnos(lunes.AddDays(7), 9).Rows.Cast(Of DataRow)().Single()
+        Assert.Equal(44L, CLng(copia("idCliente")))
+        Assert.False(CBool(copia("TurnoFijo")))
+        da.CloseConection()
+    End Sub
+
+    <Fact>
     Public Sub Buscar_PorNombresDeTablasUnidas()
         Insertar("INSERT INTO Clientes (IdCliente, NombreCliente) VALUES (@p0, @p1)", 45, "Suarez Marta")
         da.OpenConection()
