@@ -14,7 +14,7 @@ Public Class InmueblesAdicionales
             .AppendLine(" ) VALUES ( ")
             .AppendLine("   " + idInmueble.ToString)
             .AppendLine("  ," + IdAdicional.ToString)
-            .AppendLine("  ," + Monto.ToString)
+            .AppendLine("  ," + Monto.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendLine(")")
         End With
         Me.Execute(stb.ToString())
@@ -25,7 +25,7 @@ Public Class InmueblesAdicionales
         stb.Length = 0
         With stb
             .AppendLine("UPDATE InmueblesAdicionales")
-            .AppendLine("   SET Monto = " + Monto.ToString)
+            .AppendLine("   SET Monto = " + Monto.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendLine(" WHERE IdInmueble = " + idInmueble.ToString)
             .AppendLine("   AND IdAdicional = " + IdAdicional.ToString)
         End With
@@ -36,7 +36,7 @@ Public Class InmueblesAdicionales
         stb.Length = 0
         With stb
             .AppendLine("UPDATE InmueblesAdicionales")
-            .AppendLine("   SET Monto = " + Monto.ToString)
+            .AppendLine("   SET Monto = " + Monto.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendLine(" WHERE IdAdicional = " + IdAdicional.ToString)
         End With
         Me.Execute(stb.ToString())
