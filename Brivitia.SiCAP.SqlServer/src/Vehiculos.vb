@@ -571,10 +571,13 @@ Public Class Vehiculos
             columna = columna.Replace("V.", "TA.")
         End If
         If columna = "V.NombrePropietario" Then
-            columna = columna.Replace("V.", "C.")
+            columna = "C.NombreCliente"
         End If
         If columna = "V.NombreVisitante" Then
             columna = columna.Replace("V.", "Vs.")
+        End If
+        If columna = "V.NombrePersona" Then
+            columna = columna.Replace("V.", "P.")
         End If
 
         Dim sql As New StringBuilder("")
