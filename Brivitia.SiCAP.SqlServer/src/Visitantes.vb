@@ -191,7 +191,7 @@ Public Class Visitantes
             'Convierte la longitud a entero
             Dim tam As Integer = Convert.ToInt32(MyFileStream.Length)
             'crea el buffer
-            Dim MyDatos As Byte() = New Byte(Int32.Parse(MyFileStream.Length.ToString)) {}
+            Dim MyDatos As Byte() = New Byte(tam - 1) {}
             'pasa el archivo a cadena de bites
             MyFileStream.Read(MyDatos, 0, tam)
             'cierra de nuevo el archivo
