@@ -163,10 +163,12 @@ Public Class ABMTurnos
     End Sub
 
     Private Sub tsbRefrescar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbRefrescar.Click
-        ' The grid reloads through the SelectedIndexChanged and DateChanged handlers that these
-        ' changes raise.
+        ' The grid is reloaded here as well, since these changes raise no SelectedIndexChanged or
+        ' DateChanged when the values are already selected.
         Me.cmbCancha.SelectedIndex = 0
         dtpFEcha.SetDate(Date.Now)
+        inicializarGrilla()
+        cargarTurnosDados()
     End Sub
 
     Private Sub dtpFEcha_DateChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles dtpFEcha.DateChanged
@@ -673,7 +675,7 @@ Public Class ABMTurnos
                 Dim dr As DataRow = dtgrilla.NewRow()
                 'Agregar la línea a la tabla.
                 dr("idCancha") = cmbCancha.SelectedValue
-                dr("fecha") = dtpFEcha.SelectionRange.End
+                dr("fecha") = dtpFEcha.SelectionRange.Start
                 dr("cancha") = String.Empty
                 ' horarioGrabar is the slot key. It is "H:30" for the first half of hour H and
                 ' "H:60" for the second, so 9 o'clock gives "9:30" and "9:60". Bookings are saved
