@@ -87,7 +87,7 @@ Partial Public Class AdminIngresoEgreso
                     btnAccesoPermitido.Enabled = True
                 Else
                     btnAccesoDenegado.Visible = True
-                    btnAccesoPermitido.Enabled = True
+                    btnAccesoDenegado.Enabled = True
                 End If
 
                 cmbTipoDocPersona.Enabled = False
