@@ -202,6 +202,7 @@ Partial Public Class AdminIngresoEgreso
 
 
         Me.Cursor = Cursors.WaitCursor
+        Try
 
         Dim parameters As New List(Of ReportParameter)
         parameters.Add(New ReportParameter("NombreEmpresa", Publicos.NombreEmpresa))
@@ -230,12 +231,15 @@ Partial Public Class AdminIngresoEgreso
             b.ShowDialog()
         End Using
 
+        Finally
         Me.Cursor = Cursors.Default
+        End Try
 
     End Sub
 
     Private Sub ImprimirPaseVisita(ByVal IngEgr As Long)
         Me.Cursor = Cursors.WaitCursor
+        Try
 
 
         Dim _ie As IngresoEgreso
@@ -287,7 +291,9 @@ Partial Public Class AdminIngresoEgreso
             b.WindowState = FormWindowState.Maximized
             b.ShowDialog()
         End Using
+        Finally
         Me.Cursor = Cursors.Default
+        End Try
     End Sub
 
 
