@@ -264,6 +264,8 @@ Namespace Brivitia.SiCAP.Win
 			' expiry blocks entry only through the deny button being visible.
 			If TieneDocumento And btnAccesoDenegado.Visible = False Then 'Si no tiene ningun documento vencido
 				btnAccesoPermitido.Visible = True
+			ElseIf btnAccesoDenegado.Visible Then
+				btnAccesoPermitido.Visible = False
 			End If
 			'Hago el control del VtoInduccSeguridad
 			If oTipoAcceso.ControlaVtoInduccSeg Then
@@ -271,7 +273,7 @@ Namespace Brivitia.SiCAP.Win
 				' one.
 				ColorFechaVtoInduccSeguridad(dtpFechaVtoInduccSeguridad.Value.Date)
 				'pregunto si la fecha a controlar es menor a la fecha del día entonces no puede ingresar
-				If dtpFechaVtoInduccSeguridad.Value.Date < Date.Now.Date Then
+				If Not String.IsNullOrEmpty(dr.Cells("FechaVtoInduccSeguridad").Value.ToString) AndAlso dtpFechaVtoInduccSeguridad.Value.Date < Date.Now.Date Then
 					btnAccesoPermitido.Visible = False
 					btnAccesoDenegado.Visible = True
 					msg = msg & vbNewLine & "Vencida Fecha Vto Inducción Seguridad: " & CDate(dr.Cells("FechaVtoInduccSeguridad").Value.ToString)
@@ -307,7 +309,7 @@ Namespace Brivitia.SiCAP.Win
 					dias = DateDiff(DateInterval.Day, Date.Now, Date.Parse(rowx.Cells("FechaHasta").Value.ToString))   'le resto a la fecha de caducidad del documento la fecha del sistema
 					If dias <= Publicos.SemaforoRojo Then
 						rowx.Cells("NombreTipoDocumentoControl").Appearance.BackColor = Color.Red         'La pinto de rojo. Ya esta vencida.
-					ElseIf dias > Publicos.SemaforoRojo And dias < Publicos.SemaforoAmarillo Then
+					ElseIf dias > Publicos.SemaforoRojo And dias <= Publicos.SemaforoAmarillo Then
 						rowx.Cells("NombreTipoDocumentoControl").Appearance.BackColor = Color.Yellow      'La pinto el amarillo,
 						rowx.Cells("NombreTipoDocumentoControl").Appearance.ForeColor = Color.Black
 					ElseIf dias > Publicos.SemaforoAmarillo Then
@@ -371,7 +373,7 @@ Namespace Brivitia.SiCAP.Win
 			dias = DateDiff(DateInterval.Day, Date.Today, FechaVtoInduccSeguridad)
 			If dias <= Publicos.SemaforoRojoVtoInduccSeguridad Then
 				lblFechaVtoInduccSeguridad.BackColor = Color.Red
-			ElseIf dias > Publicos.SemaforoRojoVtoInduccSeguridad And dias < Publicos.SemaforoAmarilloVtoInduccSeguridad Then
+			ElseIf dias > Publicos.SemaforoRojoVtoInduccSeguridad And dias <= Publicos.SemaforoAmarilloVtoInduccSeguridad Then
 				lblFechaVtoInduccSeguridad.BackColor = Color.Yellow
 				lblFechaVtoInduccSeguridad.ForeColor = Color.Black
 			ElseIf dias > Publicos.SemaforoAmarilloVtoInduccSeguridad Then

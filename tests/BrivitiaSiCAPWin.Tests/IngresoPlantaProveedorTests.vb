@@ -45,4 +45,34 @@ Public Class IngresoPlantaProveedorTests
         Assert.True(IsDBNull(fila("FechaEgreso")))
     End Sub
 
+    ''' <summary>
+    ''' With the health-and-safety filing required of providers and not filed by the person's provider, the entry is
+    ''' denied even though the contractor's access type asks for no documents.
+    ''' </summary>
+    <Fact>
+    Public Sub ElIngresoSeDeniegaSiAlProveedorLeFaltaUnRequisito()
+        SqlPrueba.Ejecutar("INSERT INTO Personas (TipoDocPersona, NroDocPersona, NombrePersona, Direccion, IdLocalidad, Telefono, Celular, CorreoElectronico, FechaNacimiento," &
+                              " FechaAlta, Observacion, Activo, IdTipoAcceso, IdAreaComun, FechaVtoInduccSeguridad, IdProveedor, TipoDocProveedor, NroDocProveedor)" &
+                              " VALUES ('DNI', 27000031, 'Raul Requisito', '', 1, '', '', '', '1980-01-01', '2024-01-01', '', 1, 'CONTRATISTA', 'PLANTA', @p0, 1, 'CUIT', 30111111118)",
+                              Date.Today.AddMonths(6))
+        SqlPrueba.Ejecutar("UPDATE Parametros SET ValorParametro = 'True' WHERE IdParametro = 'PROVEEDORREQUIEREFECHAHIGIENEYSEGURIDAD'")
+        Try
+            Using d As New Dialogos(DialogResult.No)
+                Dim f = PantallaMenu.Abrir(Of Form)("AdminIngresoEgreso")
+                Ctl(Of ComboBox)(f, "cmbTipoDocPersona").SelectedValue = "DNI"
+                Dim bsc = Ctl(Of Brivitia.Controles.Buscador)(f, "bscNroDocPersona")
+                bsc.Text = "27000031"
+                bsc.PresionarBoton()
+                Application.DoEvents()
+                Dim permitido = Ctl(Of Button)(f, "btnAccesoPermitido").Visible
+                Dim denegado = Ctl(Of Button)(f, "btnAccesoDenegado").Visible
+                f.Close()
+                Assert.True(denegado, String.Join(" | ", d.Mensajes))
+                Assert.False(permitido)
+            End Using
+        Finally
+            SqlPrueba.Ejecutar("UPDATE Parametros SET ValorParametro = 'False' WHERE IdParametro = 'PROVEEDORREQUIEREFECHAHIGIENEYSEGURIDAD'")
+        End Try
+    End Sub
+
 End Class
