@@ -177,10 +177,10 @@ Public Class AdministrarDocumentacion
     End Sub
 
     Private Sub tsbEliminarDocumentoEmpresa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim reglas As Brivitia.SiCAP.Reglas.VisitasTrabajos
+        Dim reglas As Brivitia.SiCAP.Reglas.DocumentosEmpresas
         Dim gen As New Brivitia.SiCAP.Entidades.DocumentoEmpresa
 
-        reglas = New Brivitia.SiCAP.Reglas.VisitasTrabajos
+        reglas = New Brivitia.SiCAP.Reglas.DocumentosEmpresas
         reglas.Borrar(_entidad)
 
         MessageBox.Show("Se Eliminó la Visita/Trabajo ", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
