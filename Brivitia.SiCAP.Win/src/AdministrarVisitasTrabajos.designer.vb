@@ -265,7 +265,7 @@ Partial Class AdministrarVisitasTrabajos
         Me.dtpEgreso.IsPK = False
         Me.dtpEgreso.IsRequired = False
         Me.dtpEgreso.Key = ""
-        Me.dtpEgreso.LabelAsoc = Me.lblDesde
+        Me.dtpEgreso.LabelAsoc = Me.lblHasta
         Me.dtpEgreso.Location = New System.Drawing.Point(282, 98)
         Me.dtpEgreso.Name = "dtpEgreso"
         Me.dtpEgreso.Size = New System.Drawing.Size(131, 20)
