@@ -606,7 +606,11 @@ Public Class AsignacionDeInfracciones
     End Sub
 
     Private Sub txtImporteUnitario_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtImporteUnitario.LostFocus
-        CalcularImporteTotal()
+        Try
+            CalcularImporteTotal()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     ''' <summary>
