@@ -479,8 +479,8 @@ Public Class AsociacionTarjetaTemporales
             ' when "Vencimiento" is selected.
             Dim aplicaPeriodoVencimiento As Boolean = Me.rbtRango.Checked
             Dim personaTipoDoc As String = Me.cmbTipoDocPersona.Text
-            ' Int64.Parse throws on empty or non-numeric text. The error is shown and swallowed
-            ' here, so btnConsultar_Click goes on and counts whatever rows the grid already holds.
+            ' Int64.Parse throws on empty or non-numeric text. The error is shown here and the
+            ' grid rows are cleared, so btnConsultar_Click finds no rows afterwards.
             Dim personaNumerodoc As Int64 = Int64.Parse(Me.bscNroDocPersona.Text.ToString)
             Dim dtp_desde As DateTime = Me.dtpDesde.Value
             Dim dtp_hasta As DateTime = Me.dtpHasta.Value
@@ -488,6 +488,9 @@ Public Class AsociacionTarjetaTemporales
             ' Rows are shown in the columns of the designer band, matched by column name.
             Me.ugDetalle.DataSource = _dt
         Catch ex As Exception
+            If TypeOf Me.ugDetalle.DataSource Is DataTable Then
+                DirectCast(Me.ugDetalle.DataSource, DataTable).Rows.Clear()
+            End If
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Finally
             ' The cursor is also reset here because the caller may still show a message box
