@@ -48,7 +48,10 @@ Public Class BotonOvoide
         ruta.AddEllipse(0, 0, Me.ClientSize.Width, Me.ClientSize.Height)
 
         'Creamos una región con la ruta creada 
+        Dim regionAnterior As Region = Me.Region
         Me.Region = New Region(ruta)
+        ruta.Dispose()
+        If regionAnterior IsNot Nothing Then regionAnterior.Dispose()
 
         ' Cambio el cursor
         Me.Cursor = Cursors.Hand
