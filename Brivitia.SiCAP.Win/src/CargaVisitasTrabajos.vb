@@ -50,12 +50,13 @@ Public Class CargaVisitasTrabajos
             ' A new entry starts on the active day.
             visitaTrabajo.FechaIngreso = UltraMonthViewSingle1.CalendarInfo.ActiveDay.Date
 
-            Dim admin As New AdministrarVisitasTrabajos(visitaTrabajo)
+            Using admin As New AdministrarVisitasTrabajos(visitaTrabajo)
             admin.StateForm = StateForm.Insertar
             ' The calendar reloads only when the detail form returns OK.
             If admin.ShowDialog = Windows.Forms.DialogResult.OK Then
                 CargaVisitas()
             End If
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Finally
@@ -110,11 +111,12 @@ Public Class CargaVisitasTrabajos
 
             Dim item As VisitaTrabajo = (New VisitasTrabajos).GetUno(id)
 
-            Dim adm As New AdministrarVisitasTrabajos(item)
+            Using adm As New AdministrarVisitasTrabajos(item)
 
             adm.StateForm = StateForm.Actualizar
 
             adm.ShowDialog()
+            End Using
 
             CargaVisitas()
 
