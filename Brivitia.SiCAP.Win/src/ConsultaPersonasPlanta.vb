@@ -138,8 +138,9 @@ Public Class ConsultaPersonasPlanta
 
     Private Sub tsbListadoDeControl_Click(sender As Object, e As EventArgs) Handles tsbListadoDeControl.Click
         Try
-            Dim itemMostrar As New Win.ListadoDeControl
-            itemMostrar.ShowDialog()
+            Using itemMostrar As New Win.ListadoDeControl
+                itemMostrar.ShowDialog()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
