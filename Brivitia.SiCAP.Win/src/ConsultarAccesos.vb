@@ -573,16 +573,20 @@ Public Class ConsultarAccesos
                 dtSalida.Rows.Add(drSalida)
             Next
 
-            ' This line is never reached when anything above throws. In that case the grid keeps
-            ' whatever it was showing before.
+            ' This line is never reached when anything above throws. In that case the Catch
+            ' below empties the grid.
             dgvDetalle.DataSource = dtSalida
 
             tssRegistros.Text = dgvDetalle.RowCount.ToString + " Registros"
 
         Catch ex As Exception
-            ' Errors are shown here and not rethrown, so the Catch in btnConsultar_Click never
-            ' sees a load failure.
-            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            ' Errors are rethrown, so the Catch in btnConsultar_Click shows them and resets the
+            ' record count. The grid is emptied first so rows from an earlier query are not left
+            ' shown.
+            If dgvDetalle.DataSource IsNot Nothing Then
+                CType(dgvDetalle.DataSource, DataTable).Rows.Clear()
+            End If
+            Throw
         Finally
             Cursor = Cursors.Default  'Restuaura el cursor del mouse
         End Try
