@@ -68,8 +68,8 @@ Public Class ControlAccesosABM
 
 
     Protected Overrides Function GetReglas() As SICAP.Reglas.Base
-        Me.tsbNuevo.Text = "Ingreso"
-        Me.tsbEditar.Text = "Salida"
+        Me.tsbNuevo.Text = "&Ingreso"
+        Me.tsbEditar.Text = "&Salida"
         Return New Accesos
     End Function
 
