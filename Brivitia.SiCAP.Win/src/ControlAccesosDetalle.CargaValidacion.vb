@@ -132,8 +132,10 @@ Partial Public Class ControlAccesosDetalle
             ' Cargo fields are required only while this group is enabled. Remito and kilos must
             ' parse to values above zero. An early exit here skips the headcount check.
             If grbSolicitaDatosCarga.Enabled Then
+                Dim nroRemito As Long
+                Dim kilos As Decimal
 
-                If Long.Parse(txtNroRemito.Text.Trim) <= 0 Then
+                If Not Long.TryParse(txtNroRemito.Text.Trim, nroRemito) OrElse nroRemito <= 0 Then
                     txtNroRemito.Focus()
                     msg = "Debe ingresar un Numero de Remito."
                     GoTo Resultado
@@ -141,7 +143,7 @@ Partial Public Class ControlAccesosDetalle
                     txtCarga.Focus()
                     msg = "Debe ingresar el detalle de la Carga."
                     GoTo Resultado
-                ElseIf Decimal.Parse(txtKilos.Text.Trim) <= 0 Then
+                ElseIf Not Decimal.TryParse(txtKilos.Text.Trim, kilos) OrElse kilos <= 0 Then
                     txtKilos.Focus()
                     msg = "Debe ingresar Kilos de la Carga."
                     GoTo Resultado
