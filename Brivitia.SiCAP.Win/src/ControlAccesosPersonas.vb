@@ -135,6 +135,7 @@ Public Class ControlAccesosPersonas
         If ugdDetalle.Rows.Count = 0 Then Return 'Si no hay filas en el Grid, sale del procedimiento.
 
         Dim registro As Infragistics.Win.UltraWinGrid.UltraGridRow = ugdDetalle.ActiveRow
+        If registro Is Nothing Then Return
 
         ' The record is fetched again by its number, so the detail form works on stored data
         ' rather than on the grid's row values.
