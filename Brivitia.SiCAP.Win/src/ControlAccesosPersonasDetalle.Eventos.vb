@@ -129,6 +129,8 @@ Partial Public Class ControlAccesosPersonasDetalle
     ''' </summary>
     Protected Overrides Function ValidarDetalle() As String
         Dim sMensaje As String = ""
+        Dim lNroRemito As Long
+        Dim dKilos As Decimal
 
         If cmbPorteria.SelectedIndex = -1 Then
             cmbPorteria.Focus()
@@ -149,13 +151,13 @@ Partial Public Class ControlAccesosPersonasDetalle
             bscNroDocAutorizante.Focus()
             Return "Debe ingresar un Autorizante."
         ElseIf grbSolicitaDatosCarga.Enabled Then
-            If Long.Parse(txtNroRemito.Text.Trim) <= 0 Then
+            If Not Long.TryParse(txtNroRemito.Text.Trim, lNroRemito) OrElse lNroRemito <= 0 Then
                 txtNroRemito.Focus()
                 Return "Debe ingresar un Numero de Remito."
             ElseIf txtCarga.Text.Trim = "" Then
                 txtCarga.Focus()
                 Return "Debe ingresar el detalle de la Carga."
-            ElseIf Decimal.Parse(txtKilos.Text.Trim) <= 0 Then
+            ElseIf Not Decimal.TryParse(txtKilos.Text.Trim, dKilos) OrElse dKilos <= 0 Then
                 txtKilos.Focus()
                 Return "Debe ingresar Kilos de la Carga."
             End If
@@ -381,8 +383,9 @@ Partial Public Class ControlAccesosPersonasDetalle
             Dim lNroDocumento As Long = -1
             Dim oPers As Personas = New Personas
             _publicos.PreparaGrillaPersonas2(bscNroDocAutorizante)
-            If Long.Parse(bscNroDocAutorizante.Text.ToString) > 0 Then
-                lNroDocumento = Long.Parse(bscNroDocAutorizante.Text.Trim)
+            Dim lParsed As Long
+            If Long.TryParse(bscNroDocAutorizante.Text.Trim, lParsed) AndAlso lParsed > 0 Then
+                lNroDocumento = lParsed
             End If
             bscNroDocAutorizante.Datos = oPers.GetFiltradoPorTipoYNroDocumento(cmbTipoDocAutorizante.SelectedValue.ToString, lNroDocumento, True)
 
@@ -406,8 +409,9 @@ Partial Public Class ControlAccesosPersonasDetalle
             Dim lNroDocumento As Long = -1
             Dim oPers As Personas = New Personas
             _publicos.PreparaGrillaPersonas2(bscNroDocEntrevistante)
-            If Long.Parse(bscNroDocEntrevistante.Text.ToString) > 0 Then
-                lNroDocumento = Long.Parse(bscNroDocEntrevistante.Text.Trim)
+            Dim lParsed As Long
+            If Long.TryParse(bscNroDocEntrevistante.Text.Trim, lParsed) AndAlso lParsed > 0 Then
+                lNroDocumento = lParsed
             End If
             bscNroDocEntrevistante.Datos = oPers.GetFiltradoPorTipoYNroDocumento(cmbTipoDocEntrevistante.SelectedValue.ToString, lNroDocumento, True)
 
