@@ -78,9 +78,9 @@ Partial Public Class ControlAccesosPersonasDetalle
                         ' a Double. A limit of 512000 shows as "512KB".
                         MessageBox.Show("El tamaño de la imagen no puede ser mayor a " & (Brivitia.Reglas.Publicos.TamañoMaximoImagenes / 1000).ToString() & "KB", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Else
-                        ' A Bitmap built from a path keeps that file open for as long as the image
-                        ' exists.
-                        Me.pcbFotoVisitante.Image = New Bitmap(Me.ofdArchivos.FileName)
+                        ' The image is built from the bytes already read, so the file is not kept
+                        ' open.
+                        Me.pcbFotoVisitante.Image = New Bitmap(New MemoryStream(imgFile))
                         'la tomo del control pictrure
                         Dim pers As New Brivitia.SiCAP.Entidades.Persona
                         Dim reg As New SiCAP.Reglas.Personas
@@ -164,12 +164,12 @@ Partial Public Class ControlAccesosPersonasDetalle
                     If imgFile.Length > Brivitia.Reglas.Publicos.TamañoMaximoImagenes Then
                         MessageBox.Show("El tamaño de la imagen no puede ser mayor a " & (Brivitia.Reglas.Publicos.TamañoMaximoImagenes / 1000).ToString() & "KB", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Else
-                        Me.pcbFotoPropietario.Image = New Bitmap(Me.ofdArchivos.FileName)
+                        Me.pcbFotoPropietario.Image = New Bitmap(New MemoryStream(imgFile))
                         'la tomo del control pictrure
                         Dim pers As New Brivitia.SiCAP.Entidades.Persona
                         Dim reg As New SiCAP.Reglas.Personas
                         'Grabo el path en la tabla
-                        pers = New SiCAP.Reglas.Personas().GetUno(Me.cmbTipoDocPersona.SelectedValue.ToString, Long.Parse(Me.bscCodigoPropietario.Text.ToString()))
+                        pers = New SiCAP.Reglas.Personas().GetUno(Me.cmbTipoDocPropietario.Text, Long.Parse(Me.bscCodigoPropietario.Text.ToString()))
                         pers.Foto = Me.pcbFotoPropietario.Image
                         reg.Actualizar(pers)
 
@@ -200,7 +200,7 @@ Partial Public Class ControlAccesosPersonasDetalle
             Dim pers As New Brivitia.SiCAP.Entidades.Persona
             Dim reg As New SiCAP.Reglas.Personas
             'Grabo el path en la tabla
-            pers = New SiCAP.Reglas.Personas().GetUno(Me.cmbTipoDocPersona.SelectedValue.ToString, Long.Parse(Me.bscCodigoPropietario.Text.ToString()))
+            pers = New SiCAP.Reglas.Personas().GetUno(Me.cmbTipoDocPropietario.Text, Long.Parse(Me.bscCodigoPropietario.Text.ToString()))
             pers.Foto = Nothing
             Me.pcbFotoPropietario.Image = Nothing
             reg.Actualizar(pers)
