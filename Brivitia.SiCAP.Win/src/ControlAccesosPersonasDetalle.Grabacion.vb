@@ -211,9 +211,11 @@ Partial Public Class ControlAccesosPersonasDetalle
             End If
         Catch ex As System.Data.SqlClient.SqlException
 
-            ' An English duplicate-key message shows nothing but still sets HayError. The Spanish
-            ' wording gets the "code already exists" message.
-            If Not ex.Message.Contains("Cannot insert duplicate key in object") Then
+            ' A duplicate-key message, in English or in Spanish wording, gets the "code already
+            ' exists" message.
+            If ex.Message.Contains("Cannot insert duplicate key in object") Then
+                MessageBox.Show("El código ingresado ya existe.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Else
 
 
                 If ex.Message.Contains("No puede insertar valores duplicados") Then
