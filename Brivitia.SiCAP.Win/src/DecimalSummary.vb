@@ -39,7 +39,9 @@ Public Class DecimalSummary
     Public Function EndCustomSummary(ByVal summarySettings As Infragistics.Win.UltraWinGrid.SummarySettings, ByVal rows As Infragistics.Win.UltraWinGrid.RowsCollection) As Object Implements Infragistics.Win.UltraWinGrid.ICustomSummaryCalculator.EndCustomSummary
         ' The whole part gives the hours and the fraction times 60 gives the minutes: 7.5 gives
         ' "07:30" and 125.25 gives "125:15".
-        Return String.Format("{0:00}:{1:00}", Math.Truncate(_totals), (_totals - Math.Truncate(_totals)) * 60)
+        Dim totalMinutes As Decimal = Math.Round(_totals * 60, MidpointRounding.AwayFromZero)
+        Dim hours As Decimal = Math.Truncate(totalMinutes / 60)
+        Return String.Format("{0:00}:{1:00}", hours, totalMinutes - hours * 60)
     End Function
 
 
