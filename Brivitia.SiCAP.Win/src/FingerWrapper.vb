@@ -188,6 +188,7 @@ Public Class FingerWrapper
             ret = GetDeviceData(h, bufferr(0), buffSize, tableName, strReq, "", strFileName)
         Else
             MessageBox.Show("Connect device failed!")
+            Return res
         End If
 
         If ret >= 0 Then
