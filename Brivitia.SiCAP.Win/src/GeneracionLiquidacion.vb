@@ -113,6 +113,7 @@ Public Class GeneracionLiquidacion
                 MessageBox.Show("ATENCION: NO hay registros que cumplan con la selección !!!", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             End If
         Catch ex As Exception
+            tsbGeneracion.Enabled = False
             Me.ShowError(ex)
         Finally
             Me.Cursor = Cursors.Default
@@ -385,6 +386,7 @@ Public Class GeneracionLiquidacion
                     TotInfracciones = 0
                     Dim objinmadic As Entidades.InmuebleAdicional
                     For Each regAd As DataRow In dtExpAdic.Rows
+                        If Not String.IsNullOrEmpty(regAd("CantidadCuotas").ToString) AndAlso Integer.Parse(regAd("CuotaActual").ToString) + 1 > Integer.Parse(regAd("CantidadCuotas").ToString) Then Continue For
                         ' ModificaImporte selects the lot-specific amount from
                         ' InmueblesAdicionales; otherwise the catalogue amount from Adicionales is
                         ' used.
@@ -468,7 +470,7 @@ Public Class GeneracionLiquidacion
                     ' balance of 10000 with an index of 3 gives 300, billed as extra 100 whose
                     ' name is read from Adicionales.
                     If SaldoSucursales > 0 Then
-                        InteresPunitorio = (SaldoSucursales * IndiceFijo) / 100
+                        InteresPunitorio = Decimal.Round((SaldoSucursales * IndiceFijo) / 100, 2)
 
                         objExpAdic = New Entidades.ExpensaAdicional
                         With objExpAdic

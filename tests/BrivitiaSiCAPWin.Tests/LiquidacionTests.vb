@@ -80,4 +80,39 @@ Public Class LiquidacionTests
         Assert.Equal(0, SqlPrueba.Consultar("SELECT * FROM Expensas WHERE IdExpensa = " & idExpensa).Rows.Count)
     End Sub
 
+    ''' <summary>
+    ''' A lot's installment extra whose last installment was already billed is left out of the expense, and so out of
+    ''' its first-due amount: the lot pays only its share.
+    ''' </summary>
+    <Fact>
+    Public Sub UnAdicionalConSusCuotasTerminadasNoSeSumaALaExpensa()
+        SqlPrueba.Ejecutar("INSERT INTO Clientes (IdCliente, CodigoCliente, NombreCliente, TipoDocCliente, NroDocCliente, IdCategoria, Activo, IdLocalidad) VALUES (93, 9393, 'Ruiz Cuotas', 'DNI', 17000093, 1, 1, 1)")
+        SqlPrueba.Ejecutar("INSERT INTO Inmuebles (IdInmueble, Direccion, Superficie, CoefParticipacion, IdTipoInmueble, IdSector, PagaExpensas, NumeroCatastro)" &
+                              " VALUES (93, 'Manzana 93', 300, 10, 'CASA', 'NORTE', 1, 'C-93')")
+        SqlPrueba.Ejecutar("INSERT INTO InmueblesPropietarios (IdInmueble, IdCliente, Expensas) VALUES (93, 93, 1)")
+        SqlPrueba.Ejecutar("INSERT INTO AdicionalesLiquidacion (IdAdicional, NombreAdicional, Monto, Activo, ImprimeVoucher, ModificaImporte, CantidadCuotas, CantidadMeses, CuotaActual)" &
+                              " VALUES (93, 'Obra en cuotas', 5000, 1, 0, 0, 3, NULL, 3)")
+        SqlPrueba.Ejecutar("INSERT INTO InmueblesAdicionales (IdInmueble, IdAdicional, Monto) VALUES (93, 93, 5000)")
+
+        Dim periodo As Integer
+        Using d As New Dialogos()
+            Dim f = PantallaMenu.Abrir(Of Form)("GeneracionLiquidacion")
+            Ctl(Of System.Windows.Forms.Button)(f, "btnConsultar").PerformClick()
+            Application.DoEvents()
+            periodo = Integer.Parse(Ctl(Of DateTimePicker)(f, "dtpPeriodo").Value.ToString("yyyyMM"))
+            Ctl(Of ToolStrip)(f, "tstBarra").Items("tsbGeneracion").PerformClick()
+            Application.DoEvents()
+            Assert.True(d.Mensajes.Contains("La Generación realizó con éxito!!"), String.Join(Environment.NewLine, d.Mensajes))
+            Dim expensa = SqlPrueba.Consultar("SELECT ExpensasInmueble, ImportePrimerVto FROM Expensas WHERE IdExpensa = " & CLng(periodo & "0093")).Rows(0)
+            Assert.Equal(CDec(expensa("ExpensasInmueble")), CDec(expensa("ImportePrimerVto")))
+
+            Ctl(Of RadioButton)(f, "rbLiquidado").Checked = True
+            Ctl(Of System.Windows.Forms.Button)(f, "btnConsultar").PerformClick()
+            Application.DoEvents()
+            Ctl(Of ToolStrip)(f, "tstBarra").Items("tsbEliminarLiquidacion").PerformClick()
+            Application.DoEvents()
+            f.Close()
+        End Using
+    End Sub
+
 End Class
