@@ -125,10 +125,12 @@ Public Class ImpresionCredencial
 
         Dim rpt As String = "Brivitia.SiCAP.Win.Credencial.rdlc"
         ' ShowDialog is modal, so this handler returns only when the preview closes.
-        With (New VisorReportes(rpt, parametroslst, True) With {.Text = "Imprimir Credencial", .AutoSize = True})
-            .rvReporte.SetDisplayMode(DisplayMode.PrintLayout)
-            .ShowDialog()
-        End With
+        Using visor As New VisorReportes(rpt, parametroslst, True) With {.Text = "Imprimir Credencial", .AutoSize = True}
+            With visor
+                .rvReporte.SetDisplayMode(DisplayMode.PrintLayout)
+                .ShowDialog()
+            End With
+        End Using
 
     End Sub
 
