@@ -99,6 +99,7 @@ Public Class ImpresionExpensas
 
     Private Sub dtpPeriodo_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpPeriodo.ValueChanged
         Me.txtLiquid.Text = Me.dtpPeriodo.Value.ToString("MM/yyyy")
+        Me.tsbImpresion.Enabled = False
     End Sub
 
     Private Sub txtNumeroInmueble_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtNumeroInmueble.KeyUp
@@ -334,6 +335,9 @@ Public Class ImpresionExpensas
             ' Errors are shown here and not rethrown, so btnConsultar still goes on to its
             ' row-count check.
             MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Me.tsbImpresion.Enabled = False
+            Me.ugDetalle.DataSource = Nothing
+            Me.ugDetalle1.DataSource = Nothing
         Finally
             Me.Cursor = Cursors.Default
         End Try
