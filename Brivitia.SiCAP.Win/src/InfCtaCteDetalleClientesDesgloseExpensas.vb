@@ -375,9 +375,10 @@ Partial Public Class InfCtaCteDetalleClientesDesgloseExpensas
 
             vReporte.WindowState = FormWindowState.Maximized
             vReporte.Show()
-            Me.Cursor = Cursors.Default
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Finally
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
 
