@@ -514,9 +514,12 @@ Namespace Brivitia.SiCAP.Win
                 tssRegistros.Text = ugDetalle.Rows.Count.ToString + " Registros"
 
             Catch ex As Exception
-                ' Errors are reported here and not rethrown. The caller then goes on with whatever
-                ' rows the grid already holds.
-                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                ' Errors are passed on to the caller, which reports them. The grid is emptied
+                ' first so rows from an earlier query are not left shown.
+                If ugDetalle.DataSource IsNot Nothing Then
+                    CType(ugDetalle.DataSource, DataTable).Rows.Clear()
+                End If
+                Throw
             Finally
                 ' The cursor is also reset in the caller's Finally, so both paths leave the
                 ' default cursor.
