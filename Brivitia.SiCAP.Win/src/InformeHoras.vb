@@ -109,10 +109,10 @@ Public Class InformeHoras
             Me.primeraCarga = False
             FormatearGrilla()
 
-            If Me.ugDetalle.Rows.Count = 1 Then
-                Me.tssRegistros.Text = Me.ugDetalle.Rows.Count.ToString() & " Registro"
+            If dtDetalle.Rows.Count = 1 Then
+                Me.tssRegistros.Text = dtDetalle.Rows.Count.ToString() & " Registro"
             Else
-                Me.tssRegistros.Text = Me.ugDetalle.Rows.Count.ToString() & " Registros"
+                Me.tssRegistros.Text = dtDetalle.Rows.Count.ToString() & " Registros"
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
