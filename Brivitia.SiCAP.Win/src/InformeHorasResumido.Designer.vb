@@ -221,7 +221,7 @@ Partial Class InformeHorasResumido
         Me.dtpHasta.IsPK = False
         Me.dtpHasta.IsRequired = False
         Me.dtpHasta.Key = ""
-        Me.dtpHasta.LabelAsoc = Me.lblDesde
+        Me.dtpHasta.LabelAsoc = Me.lblHasta
         Me.dtpHasta.Location = New System.Drawing.Point(307, 16)
         Me.dtpHasta.Name = "dtpHasta"
         Me.dtpHasta.Size = New System.Drawing.Size(125, 20)
