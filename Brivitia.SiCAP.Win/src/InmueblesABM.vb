@@ -47,6 +47,8 @@ Public Class InmueblesABM
 			' Failures building or showing the report are shown in a message instead of
 			' propagating.
 			MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+		Finally
+			Me.Cursor = Cursors.Default
 		End Try
 	End Sub
 
