@@ -29,10 +29,10 @@ Public Class InmueblesAdicionales
             Dim dtInmuebles As New DataTable
             Dim dtAdicionales As New DataTable
 
-            dtInmuebles = New SiCAP.Reglas.Inmuebles().GetInmueblesPropietarios(0, 0, "TODOS", "TODOS")
-            dgvInmuebles.DataSource = dtInmuebles
             dtAdicionales = New SiCAP.Reglas.Adicionales().GetAll()
             CargarAdicionales(dtAdicionales)
+            dtInmuebles = New SiCAP.Reglas.Inmuebles().GetInmueblesPropietarios(0, 0, "TODOS", "TODOS")
+            dgvInmuebles.DataSource = dtInmuebles
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -65,6 +65,8 @@ Public Class InmueblesAdicionales
             _automat = True
             For Each row As DataGridViewRow In dgvAdicionales.Rows
                 row.Cells("Selec").Value = False
+                row.Cells("Monto").Value = row.Cells("MontoOriginal").Value
+                row.Cells("Monto").Style.BackColor = row.Cells("IdAdicional").Style.BackColor
             Next
 
             chbTodos.Checked = False
@@ -94,9 +96,10 @@ Public Class InmueblesAdicionales
                     Next
                 Next
             End If
-            _automat = False
         Catch ex As Exception
             MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Finally
+            _automat = False
         End Try
     End Sub
     Private Sub tsbGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbGrabar.Click
