@@ -37,11 +37,17 @@ Public Class InmueblesPropietarios
         With dgvPropietariosInmuebles
             ' Prefixing "0" makes an empty box load lot 0 instead of failing; "15" becomes "015",
             ' which parses as 15.
-            _InmueblesPropietarios = mdcm.GetPropietariosPorInmueble(Integer.Parse("0" & txtNroLote.Text))
+            _InmueblesPropietarios = mdcm.GetPropietariosPorInmueble(ObtenerNroLote())
             .DataSource = _InmueblesPropietarios
         End With
         FormatearGrillaInmueblesPropietarios()
     End Sub
+
+    Private Function ObtenerNroLote() As Integer
+        Dim nroLote As Integer
+        Integer.TryParse("0" & txtNroLote.Text, nroLote)
+        Return nroLote
+    End Function
 
     Private Sub FormatearGrillaPropietarios()
         Dim excluidos As New Dictionary(Of String, String)
@@ -71,7 +77,7 @@ Public Class InmueblesPropietarios
                     Dim filaNueva As DataRow = _InmueblesPropietarios.NewRow
                     ' Values go in by column position, so the table's column order must be lot,
                     ' client id, code, name, expense flag.
-                    filaNueva(0) = txtNroLote.Text
+                    filaNueva(0) = ObtenerNroLote()
                     filaNueva(1) = row.Cells("IdCliente").Value
                     filaNueva(2) = row.Cells("CodigoCliente").Value
                     filaNueva(3) = row.Cells("NombreCliente").Value
@@ -115,7 +121,9 @@ Public Class InmueblesPropietarios
 
             Dim mdcm As New Brivitia.SiCAP.Reglas.InmueblesPropietarios
             Dim propie As Brivitia.SiCAP.Entidades.InmueblePropietario
-            For Each row As DataRow In _InmueblesPropietarios.Rows
+            Dim filas(_InmueblesPropietarios.Rows.Count - 1) As DataRow
+            _InmueblesPropietarios.Rows.CopyTo(filas, 0)
+            For Each row As DataRow In filas
                 If row.RowState = DataRowState.Added Then
                     propie = New Brivitia.SiCAP.Entidades.InmueblePropietario()
                     propie.IdInmueble = Integer.Parse(txtNroLote.Text)
@@ -123,6 +131,7 @@ Public Class InmueblesPropietarios
                     propie.Expensas = Boolean.Parse(row("Expensas").ToString)
 
                     mdcm.Insertar(propie)
+                    row.AcceptChanges()
                 End If
                 If row.RowState = DataRowState.Deleted Then
                     propie = New Brivitia.SiCAP.Entidades.InmueblePropietario()
@@ -131,6 +140,7 @@ Public Class InmueblesPropietarios
                     ' throws.
                     propie.idCliente = Long.Parse(row("idCliente", DataRowVersion.Original).ToString())
                     mdcm.Borrar(propie)
+                    row.AcceptChanges()
 
                 End If
                 If row.RowState = DataRowState.Modified Then
@@ -139,11 +149,12 @@ Public Class InmueblesPropietarios
                     propie.idCliente = Long.Parse(row("idCliente").ToString())
                     propie.Expensas = Boolean.Parse(row("Expensas").ToString)
                     mdcm.Actualizar(propie)
+                    row.AcceptChanges()
                 End If
 
             Next
-            ' Row states are cleared only after every row has been sent; if a call throws, the
-            ' changes stay pending.
+            ' Each row's state is cleared once it has been sent; if a call throws, the rows not
+            ' yet sent stay pending.
             _InmueblesPropietarios.AcceptChanges()
             MessageBox.Show("El Lote han sido modificado con exito!!", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
             CargarInmueblesPropietarios()
