@@ -711,7 +711,7 @@ Partial Class ListadoAccesosNoAutorizados
         Me.dtpEgreso.IsPK = False
         Me.dtpEgreso.IsRequired = False
         Me.dtpEgreso.Key = ""
-        Me.dtpEgreso.LabelAsoc = Me.lblDesde
+        Me.dtpEgreso.LabelAsoc = Me.lblHasta
         Me.dtpEgreso.Location = New System.Drawing.Point(397, 21)
         Me.dtpEgreso.Name = "dtpEgreso"
         Me.dtpEgreso.Size = New System.Drawing.Size(132, 20)
