@@ -471,9 +471,9 @@ Public Class ListadoAccesosNoAutorizados
             End If
 
         Catch ex As Exception
-            ' Errors are shown here and not rethrown. The caller then goes on to check the row
-            ' count of whatever the grid still holds.
-            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            ' Errors are rethrown so the caller shows them and does not check the row count of
+            ' whatever the grid still holds.
+            Throw
         End Try
 
     End Sub
@@ -548,14 +548,16 @@ Public Class ListadoAccesosNoAutorizados
                         imagenLogo = My.Resources.add_32
                         imagenLogo.Save(nombreLogo)
                     End If
+                    imagenLogo.Dispose()
                     pm.Add(New Microsoft.Reporting.WinForms.ReportParameter("Logo", nombreLogo))
 
                     ' The viewer is modal, so the cursor is reset only after it closes. Finally
                     ' also resets it if loading the report throws.
-                    Dim vistaPrevia As New VisorReportes("Brivitia.SiCAP.Win.LogIngreso.rdlc", pm, True)
-                    vistaPrevia.Text = Me.Text
-                    vistaPrevia.WindowState = FormWindowState.Maximized
-                    vistaPrevia.ShowDialog()
+                    Using vistaPrevia As New VisorReportes("Brivitia.SiCAP.Win.LogIngreso.rdlc", pm, True)
+                        vistaPrevia.Text = Me.Text
+                        vistaPrevia.WindowState = FormWindowState.Maximized
+                        vistaPrevia.ShowDialog()
+                    End Using
                     Me.Cursor = Cursors.Default
 
                 Catch ex As Exception
