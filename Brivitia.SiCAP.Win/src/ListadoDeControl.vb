@@ -72,8 +72,7 @@ Public Class ListadoDeControl
 
             ' Titulo is empty, so the header ends in two blank lines after the form caption.
             Dim Header As String = Publicos.NombreEmpresa & Environment.NewLine & Environment.NewLine & Me.Text & Environment.NewLine & Environment.NewLine & Titulo
-            ' The dialog is added to the form's components, so each print click adds one more that
-            ' lives until the form is disposed.
+            ' The dialog is added to the form's components and is disposed once the preview closes.
             Dim UltraPrintPreviewDialog1 As New Infragistics.Win.Printing.UltraPrintPreviewDialog(Me.components)
             UltraPrintPreviewDialog1.AutoSizeMode = AutoSizeMode.GrowAndShrink
             UltraPrintPreviewDialog1.Name = "UltraPrintPreviewDialog1"
@@ -99,9 +98,9 @@ Public Class ListadoDeControl
             Me.UltraGridPrintDocument1.Footer.TextLeft = "Sucursal: " & Brivitia.Entidades.Usuario.Actual.Sucursal.Nombre
             Me.UltraGridPrintDocument1.Footer.TextCenter = "Impreso: " & DateTime.Today.ToString("dd/MM/yyyy")
 
-            UltraPrintPreviewDialog1.MdiParent = Me.MdiParent
-            UltraPrintPreviewDialog1.ShowDialog()
+            UltraPrintPreviewDialog1.ShowDialog(Me.MdiParent)
             UltraPrintPreviewDialog1.Focus()
+            UltraPrintPreviewDialog1.Dispose()
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
