@@ -828,7 +828,7 @@ Partial Class ListadoDocumAVencer
         Me.dtpHasta.IsPK = False
         Me.dtpHasta.IsRequired = False
         Me.dtpHasta.Key = ""
-        Me.dtpHasta.LabelAsoc = Me.lblDesde
+        Me.dtpHasta.LabelAsoc = Me.lblHasta
         Me.dtpHasta.Location = New System.Drawing.Point(270, 24)
         Me.dtpHasta.Name = "dtpHasta"
         Me.dtpHasta.Size = New System.Drawing.Size(98, 20)
