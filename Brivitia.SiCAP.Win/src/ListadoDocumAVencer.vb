@@ -511,6 +511,7 @@ Public Class ListadoDocumAVencer
                     CType(ugDetalle.DataSource, DataSet).Tables("Cabecera").Rows.Clear()
                     CType(ugDetalle.DataSource, DataSet).Tables("detalle1").Rows.Clear()
                 End If
+                tssRegistros.Text = "0 Registros"
                 Exit Sub
             End If
 
