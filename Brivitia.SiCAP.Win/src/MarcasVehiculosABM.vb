@@ -53,6 +53,7 @@ Public Class MarcasVehiculosABM
             Me.Cursor = Cursors.Default
         Catch ex As Exception
             ' Errors are shown as a message and not rethrown.
+            Me.Cursor = Cursors.Default
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub
