@@ -54,6 +54,7 @@ Public Class ModelosVehiculosDetalle
             frm = New MarcasVehiculosDetalle(New MarcaVehiculo())
             frm.StateForm = StateForm.Insertar
             frm.ShowDialog()
+            frm.Dispose()
 
             ' The makes are reloaded after the dialog so one just added appears. The selection is
             ' cleared, so the user picks again.
