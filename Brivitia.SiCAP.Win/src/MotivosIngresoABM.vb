@@ -35,9 +35,10 @@ Public Class MotivosIngresoABM
             Dim frm As New VisorReportes("Brivitia.SiCAP.Win.MotivosIngreso.rdlc", "SistemaDataSet_MotivosIngreso", dtDatos, _ListParam, True)
             frm.Text = Me.Text
             frm.Show()
-            Cursor = Cursors.Default
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Finally
+            Cursor = Cursors.Default
         End Try
     End Sub
 
