@@ -64,6 +64,7 @@ Public Class NovedadesABM
 
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             ' Any failure building or showing the report is reported to the user instead of
             ' propagating.
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
