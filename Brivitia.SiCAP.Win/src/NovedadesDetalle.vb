@@ -62,6 +62,7 @@ Public Class NovedadesDetalle
             _estaCargando = False
         Catch ex As Exception
             MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+            Me.Close()
         End Try
     End Sub
 
