@@ -107,6 +107,7 @@ Public Class PersonasABM
             reporte.Show()
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
         End Try
     End Sub
@@ -122,8 +123,8 @@ Public Class PersonasABM
         MyBase.GetEntidad()
         Dim oEntidad As Brivitia.SiCAP.Entidades.Entidad = Nothing
         Dim oPersona As New Persona
-        ' Requires an active cell in the grid; the whole row is used, not just the cell.
-        Dim registro As UltraGridRow = Me.dgvDatos.ActiveCell.Row
+        ' Requires an active row in the grid; the whole row is used.
+        Dim registro As UltraGridRow = Me.dgvDatos.ActiveRow
 
         ' The key is composite and read by position: cell 0 holds the document type code and cell
         ' 1 the document number.
