@@ -18,6 +18,7 @@ Public Class PersonasDetalle
     Private _publicos As Publicos
     Private _publicosBrivitia As Brivitia.Win.Publicos
     Private _ActivoAnterior As Boolean
+    Private _ControlaVtoInduccSeg As Boolean = False
     ''' <summary>
     ''' Stays 0 until a provider row is chosen in either searcher. Aceptar writes the provider only
     ''' when this is nonzero.
@@ -124,9 +125,9 @@ Public Class PersonasDetalle
 
         Dim _persona As Persona = Me._entidad
 
-        ' The access type decides whether this picker is visible. When hidden, the entity gets
-        ' Nothing, so the 1900-01-01 value the picker holds is never saved.
-        If Me.dtpFechaVtoInduccSeguridad.Visible Then
+        ' The access type decides whether this date is kept. When it does not control it, the
+        ' entity gets Nothing, so the 1900-01-01 value the picker holds is never saved.
+        If _ControlaVtoInduccSeg Then
             _persona.FechaVtoInduccSeguridad = Me.dtpFechaVtoInduccSeguridad.Value
         Else
             _persona.FechaVtoInduccSeguridad = Nothing
@@ -177,8 +178,11 @@ Public Class PersonasDetalle
         Try
             If ofdArchivos.ShowDialog() = DialogResult.OK Then
                 If Not String.IsNullOrEmpty(ofdArchivos.FileName) Then
-                    Me.pcbFoto.Image = New Bitmap(ofdArchivos.FileName)
+                    Dim _anterior As Image = Me.pcbFoto.Image
+                    ' Read through a memory copy so the file is not locked and the image keeps its format.
+                    Me.pcbFoto.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(ofdArchivos.FileName)))
                     _entidad.Foto = Me.pcbFoto.Image
+                    If _anterior IsNot Nothing Then _anterior.Dispose()
                 End If
             End If
         Catch ex As Exception
@@ -245,9 +249,10 @@ Public Class PersonasDetalle
             Cursor = Cursors.WaitCursor
             ' A document number that is empty or not numeric throws here, and the handler shows
             ' the message.
-            Dim dlgImpresionCredencial As New ImpresionCredencial(Me.cmbTipoDoc.Text, Int64.Parse(Me.txtNroDoc.Text.ToString))
-            dlgImpresionCredencial.ConsultarAutomaticamente = True
-            dlgImpresionCredencial.ShowDialog()
+            Using dlgImpresionCredencial As New ImpresionCredencial(Me.cmbTipoDoc.Text, Int64.Parse(Me.txtNroDoc.Text.ToString))
+                dlgImpresionCredencial.ConsultarAutomaticamente = True
+                dlgImpresionCredencial.ShowDialog()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Finally
@@ -329,6 +334,7 @@ Public Class PersonasDetalle
                 Me.bscProveedor.Selecciono = False
             End If
 
+            _ControlaVtoInduccSeg = _tipoAcceso.ControlaVtoInduccSeg
             If _tipoAcceso.ControlaVtoInduccSeg Then
                 Me.dtpFechaVtoInduccSeguridad.Visible = True
                 Me.lblControlaVtoInduccSeg.Visible = True

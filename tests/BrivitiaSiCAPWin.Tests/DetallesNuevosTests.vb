@@ -186,4 +186,29 @@ Public Class DetallesNuevosTests
         Return f
     End Function
 
+    ''' <summary>
+    ''' A new person whose access type controls the safety induction, saved while the form shows its first tab: the
+    ''' induction expiry entered is saved.
+    ''' </summary>
+    <Fact>
+    Public Sub UnaPersonaNuevaQueControlaInduccionGrabaSuVencimiento()
+        Using d As New Dialogos(), f As New PersonasDetalle(New Persona)
+            f.StateForm = Brivitia.Win.StateForm.Insertar
+            f.Show()
+            Application.DoEvents()
+            Ctl(Of ComboBox)(f, "cmbTipoDoc").SelectedValue = "DNI"
+            Ctl(Of TextBox)(f, "txtNroDoc").Text = "27000027"
+            Ctl(Of TextBox)(f, "txtNombre").Text = "Ines Induccion"
+            Ctl(Of TextBox)(f, "txtDireccion").Text = "Calle 27"
+            Ctl(Of ComboBox)(f, "cmbLocalidad").SelectedValue = 1
+            Ctl(Of ComboBox)(f, "cmbTipoAcceso").SelectedValue = "EMPLEADO"
+            Ctl(Of ComboBox)(f, "cmbAreasComunes").SelectedValue = "PLANTA"
+            Ctl(Of DateTimePicker)(f, "dtpFechaVtoInduccSeguridad").Value = #5/1/2031#
+            Ctl(Of Button)(f, "btnAceptar").PerformClick()
+            Application.DoEvents()
+            Assert.True(d.Mensajes.Contains("Se ingreso el registro."), String.Join(" | ", d.Mensajes))
+        End Using
+        Assert.Equal(#5/1/2031#, New Brivitia.SiCAP.Reglas.Personas().GetUno("DNI", 27000027).FechaVtoInduccSeguridad.Date)
+    End Sub
+
 End Class
