@@ -69,7 +69,7 @@ Public Class ReservaPropietario
         Try
             If e.FilaDevuelta Is Nothing = False Then
                 bscDescripcion.Text = e.FilaDevuelta.Cells("NombreCliente").Value.ToString()
-                bscCodigo.Text = e.FilaDevuelta.Cells("CodigoCliente").Value.ToString()
+                bscCodigo.Text = e.FilaDevuelta.Cells("idCliente").Value.ToString()
                 ' Aceptar appends this right after the name. For example, Telefono 123 and Celular
                 ' 456 give "<name> / Tel: 123- Cel: 456".
                 tel = " / Tel: " + e.FilaDevuelta.Cells("Telefono").Value.ToString() + "- Cel: " + e.FilaDevuelta.Cells("Celular").Value.ToString()

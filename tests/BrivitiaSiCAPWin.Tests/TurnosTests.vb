@@ -46,4 +46,33 @@ Public Class TurnosTests
         Assert.Equal(0, SqlPrueba.Consultar("SELECT * FROM TurnoCancha WHERE idCancha = 40").Rows.Count)
     End Sub
 
+    ''' <summary>
+    ''' An owner chosen by client code (707) in the owner booking dialog books the slot under the owner's client id (7).
+    ''' </summary>
+    <Fact>
+    Public Sub UnPropietarioElegidoPorCodigoReservaConSuIdDeCliente()
+        SqlPrueba.Ejecutar("INSERT INTO TipoCancha (idTipoCancha, NombreTipoCancha) VALUES (41, 'Padel')")
+        SqlPrueba.Ejecutar("INSERT INTO Canchas (IdCancha, NombreCancha, Capacidad, habilitada, IdTipoCancha, horaUsoDesde, horausoHasta) VALUES (41, 'Cancha Norte', 4, 1, 41, '8:00', '10:00')")
+        SqlPrueba.Ejecutar("INSERT INTO tarifaCancha (idTarifa, horaDesde, horaHasta, idCancha, monto, MontoVisitante) VALUES (410, '8:00', '10:00', 41, 100, 150)")
+        Using d As New Dialogos()
+            Dim f = PantallaMenu.Abrir(Of Form)("ABMTurnos")
+            Ctl(Of ComboBox)(f, "cmbCancha").SelectedValue = 41
+            Ctl(Of MonthCalendar)(f, "dtpFEcha").SetDate(#3/11/2025#)
+            Application.DoEvents()
+            Slot(f, "8:30").Selected = True
+            Using New Dialogo(Of Brivitia.SiCAP.Win.ReservaPropietario)(Sub(r)
+                                                                          Dim b = Ctl(Of Brivitia.Controles.Buscador)(r, "bscCodigo")
+                                                                          b.Text = "707"
+                                                                          b.PresionarBoton()
+                                                                          Ctl(Of Button)(r, "btnAceptar").PerformClick()
+                                                                      End Sub)
+                Ctl(Of ToolStrip)(f, "tstBarra").Items("tsbReservaPropietario").PerformClick()
+            End Using
+            f.Close()
+            Dim t = SqlPrueba.Consultar("SELECT idCliente FROM TurnoCancha WHERE idCancha = 41")
+            Assert.True(1 = t.Rows.Count, String.Join(" | ", d.Mensajes))
+            Assert.Equal(7L, CLng(t.Rows(0)("idCliente")))
+        End Using
+    End Sub
+
 End Class
