@@ -141,9 +141,17 @@ Public Class ReservaVisitante
         End If
         ' With any other parent nothing is written back and the dialog stays open.
         If TypeOf (padre) Is Win.ABMTurnos Then
+            ' A number that is not numeric or does not fit in an Integer is reported and nothing is written back.
+            Dim nroDoc As Integer
+            Try
+                nroDoc = CInt(bscCodigo.Text)
+            Catch ex As Exception When TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
+                bscCodigo.Focus()
+                MessageBox.Show("El numero de documento no es valido.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
+            End Try
             CType(padre, Win.ABMTurnos)._NombreVisitante = bscDescripcion.Text + tel
-            ' CInt throws if the number does not fit in an Integer, and nothing here catches it.
-            CType(padre, Win.ABMTurnos)._NroDocVisitante = CInt(bscCodigo.Text)
+            CType(padre, Win.ABMTurnos)._NroDocVisitante = nroDoc
             CType(padre, Win.ABMTurnos)._TipoDocVisitante = tipodoc
             CType(padre, Win.ABMTurnos)._TipoReserva = chktipo.Checked
             Me.Close()
