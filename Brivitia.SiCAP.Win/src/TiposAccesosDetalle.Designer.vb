@@ -140,7 +140,7 @@ Partial Class TiposAccesosDetalle
         '
         Me.chbSolicitaDatosCarga.AutoSize = True
         Me.chbSolicitaDatosCarga.BindearPropiedadControl = "Checked"
-        Me.chbSolicitaDatosCarga.BindearPropiedadEntidad = "ControlaVtoInduccSeg"
+        Me.chbSolicitaDatosCarga.BindearPropiedadEntidad = "SolicitaDatosCarga"
         Me.chbSolicitaDatosCarga.ForeColorFocus = System.Drawing.Color.Red
         Me.chbSolicitaDatosCarga.ForeColorLostFocus = System.Drawing.SystemColors.ControlText
         Me.chbSolicitaDatosCarga.IsPK = False

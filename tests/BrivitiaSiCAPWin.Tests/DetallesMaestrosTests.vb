@@ -90,4 +90,25 @@ Public Class DetallesMaestrosTests
         SqlPrueba.Ejecutar("INSERT INTO InmueblesPropietarios (IdInmueble, IdCliente, Expensas) VALUES (75, 7, 1)")
     End Sub
 
+    ''' <summary>
+    ''' A new access type (as its menu entry opens it) with only "Solicita Datos Carga" ticked: that flag is saved and the
+    ''' induction flag stays off.
+    ''' </summary>
+    <Fact>
+    Public Sub UnTipoDeAccesoNuevoGrabaSolicitaDatosCarga()
+        Using d As New Dialogos()
+            Dim f = PantallaMenu.Abrir(Of Form)("TiposAccesosDetalle")
+            Ctl(Of TextBox)(f, "txtIdTipoAcceso").Text = "ZONACARGA"
+            Ctl(Of TextBox)(f, "txtNombreTipoAcceso").Text = "Zona de carga"
+            Ctl(Of CheckBox)(f, "chbSolicitaDatosCarga").Checked = True
+            Ctl(Of Button)(f, "btnAceptar").PerformClick()
+            Application.DoEvents()
+            If Not f.IsDisposed Then f.Close()
+            Dim t = SqlPrueba.Consultar("SELECT SolicitaDatosCarga, ControlaVtoInduccSeg FROM TiposAccesos WHERE IdTipoAcceso = 'ZONACARGA'")
+            Assert.True(1 = t.Rows.Count, String.Join(" | ", d.Mensajes))
+            Assert.True(CBool(t.Rows(0)(0)))
+            Assert.False(CBool(t.Rows(0)(1)))
+        End Using
+    End Sub
+
 End Class
