@@ -48,6 +48,7 @@ Public Class TiposDocumentosControlABM
 
         Catch ex As Exception
 
+            Me.Cursor = Cursors.Default
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
         End Try
