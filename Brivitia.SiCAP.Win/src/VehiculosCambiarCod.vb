@@ -116,7 +116,7 @@ Public Class VehiculosCambiarCod
 
             Dim mVehiculos As New Vehiculos
 
-            Dim dt As DataTable = mVehiculos.Get1(bscPatenteDestino.Text)
+            Dim dt As DataTable = mVehiculos.Get1(bscPatenteDestino.Text.Trim().ToUpper())
 
             ' Any existing row for the destination plate blocks the change, so records are never
             ' moved onto a vehicle that already exists.
