@@ -83,6 +83,7 @@ Public Class VehiculosDetalle
 
         If Me.StateForm = StateForm.Insertar Then
             CargarValoresIniciales()
+            If Not cmbTipoAcceso.SelectedValue Is Nothing Then _esPropietario = (cmbTipoAcceso.SelectedValue.ToString = "PROPIETARIO")
             Me.txtPatenteVehiculo.Focus()
         Else
             ' Read before the model combo is refilled at the end, so the saved model can be
@@ -157,6 +158,8 @@ Public Class VehiculosDetalle
             Dim frmMarcaVehiculo As New MarcasVehiculosDetalle(New MarcaVehiculo)
             frmMarcaVehiculo.StateForm = StateForm.Insertar
             frmMarcaVehiculo.ShowDialog()
+            frmMarcaVehiculo.Dispose()
+            _publicos.CargaComboMarcasVehiculos(Me.cmbMarcaVehiculo)
             ' Clears the brand selection after the brand dialog closes, so a brand is picked
             ' again.
             Me.cmbMarcaVehiculo.SelectedIndex = -1
@@ -182,6 +185,7 @@ Public Class VehiculosDetalle
             Dim frmModeloVehiculo As New ModelosVehiculosDetalle(New ModeloVehiculo)
             frmModeloVehiculo.StateForm = StateForm.Insertar
             frmModeloVehiculo.ShowDialog()
+            frmModeloVehiculo.Dispose()
             ' Models are listed per brand, so the list is reloaded only when a brand is selected.
             If Not Me.cmbMarcaVehiculo.SelectedValue Is Nothing Then
                 _publicos.CargaComboModelosVehiculos(cmbModeloVehiculo, Integer.Parse(cmbMarcaVehiculo.SelectedValue.ToString))
