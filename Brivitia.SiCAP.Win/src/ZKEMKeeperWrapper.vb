@@ -244,7 +244,7 @@ Public Class ZKEMKeeperWrapper
         End Try
     End Function
     Public Function BorrarUsuarios() As Boolean
-        DeleteDataTable(Tablas.UserInformation)
+        Return DeleteDataTable(Tablas.UserInformation)
     End Function
     Public Function EnviarUsuarios(ByVal personas As Persona(), ByVal avanceCallback As Action) As Boolean
         If Not EstaConectado Then Return False
@@ -274,6 +274,7 @@ Public Class ZKEMKeeperWrapper
 
             '***************************************************************************************************
             axCZKEM1.EnableDevice(iMachineNumber, True)
+            Return True
         Finally
             'finally, enabled the device before leaving the event.
             axCZKEM1.EnableDevice(iMachineNumber, True)
@@ -289,11 +290,12 @@ Public Class ZKEMKeeperWrapper
 
             ' A single user is refreshed on the terminal right away, but only when the write
             ' succeeds.
-            EnviarUsuarioInterno(persona, Sub()
-                                              axCZKEM1.RefreshData(iMachineNumber)
-                                          End Sub)
+            Dim resultado As Boolean = EnviarUsuarioInterno(persona, Sub()
+                                                                         axCZKEM1.RefreshData(iMachineNumber)
+                                                                     End Sub)
 
             axCZKEM1.EnableDevice(iMachineNumber, True)
+            Return resultado
         Finally
             'finally, enabled the device before leaving the event.
             axCZKEM1.EnableDevice(iMachineNumber, True)
@@ -324,6 +326,7 @@ Public Class ZKEMKeeperWrapper
                 Throw New ZKEMKeeperException(String.Format("Error enviando usuario {1} - {2}: {0}", iErrorCode, persona.IdePesona, persona.NombrePersona), iErrorCode)
             End If
         End If
+        Return resultadoOK
     End Function
 #End Region
 
@@ -336,6 +339,7 @@ Public Class ZKEMKeeperWrapper
             If axCZKEM1.SetUserTmpExStr(iMachineNumber, idPersona.ToString, position, 1, template) Then
                 'It is important to make sure what does the function SetUserTmp set to your machine, if it is not the same but different, it shows that you expect to write the finger template(fingerprint) as number but actually it is string, and vice versa.
                 axCZKEM1.RefreshData(iMachineNumber)
+                Return True
             Else
                 Dim iErrorCode As Integer = 0
                 axCZKEM1.GetLastError(iErrorCode)
@@ -363,6 +367,7 @@ Public Class ZKEMKeeperWrapper
         OnEnrolamientoFinalizado(New EnrolamientoFinalizadoEventArgs With {.EnrolamientoExitoso = (ActionResult = 0),
                                                                            .IdPersona = EnrollNumber,
                                                                            .PosicionDedo = FingerIndex})
+        axCZKEM1.RegEvent(iMachineNumber, 0)
     End Sub
 
     ''' <summary>
@@ -389,8 +394,8 @@ Public Class ZKEMKeeperWrapper
             axCZKEM1.SSR_DelUserTmp(iMachineNumber, idPersona.ToString, position)
         End If
 
-        ' Event registration is set only for the span of starting enrollment and is reset to 0 at
-        ' the end of this method.
+        ' Event registration is set when enrollment starts and is reset to 0 once the enrollment
+        ' outcome arrives, or right away if starting enrollment fails.
         axCZKEM1.RegEvent(iMachineNumber, &H8)
 
         Dim exito As Boolean
@@ -406,13 +411,12 @@ Public Class ZKEMKeeperWrapper
         Else
             Dim iErrorCode As Integer = 0
             axCZKEM1.GetLastError(iErrorCode)
+            axCZKEM1.RegEvent(iMachineNumber, 0)
 
             If iErrorCode <> 0 Then
                 Throw New ZKEMKeeperException(String.Format("Falló el Enrolamiento de la persona: {0}", iErrorCode), iErrorCode)
             End If
         End If
-
-        axCZKEM1.RegEvent(iMachineNumber, 0)
     End Sub
 
     ''' <summary>
