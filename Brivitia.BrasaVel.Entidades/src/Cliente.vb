@@ -50,6 +50,7 @@ Public Class Cliente
     Private _verEnConsultas As Boolean = False
     ' datos de sistemas
     Private _fechaSUS As Date
+    <DataMember(Name:="ClienteCtaCte")> _
     Private _clienteCtaCte As Cliente
     Private _dadoAltaPor As Brivitia.Entidades.Empleado
     Private _vendedor As Brivitia.Entidades.Empleado
@@ -523,7 +524,6 @@ Public Class Cliente
         End Set
     End Property
 
-    <DataMember()> _
     Public Property ClienteCtaCte() As Cliente
         Get
             ' A read fills this with a new empty Cliente, which has its own lazy ClienteCtaCte.
