@@ -26,6 +26,7 @@ Public Class Entidad
         End Get
         Set(ByVal value As String)
             _usuario = value
+            RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs("Usuario"))
         End Set
     End Property
 
@@ -36,6 +37,7 @@ Public Class Entidad
         End Get
         Set(ByVal value As String)
             _password = value
+            RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs("Password"))
         End Set
     End Property
 
@@ -49,6 +51,7 @@ Public Class Entidad
         End Get
         Set(ByVal value As Integer)
             _idSucursal = value
+            RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs("IdSucursal"))
         End Set
     End Property
 
