@@ -153,6 +153,9 @@ Public Class Ruta
     ''' Linear search by id. An empty list gives False.
     ''' </summary>
     Public Function ExisteListaDePrecios(ByVal IdListaPrecios As Integer) As Boolean
+        If ListasDePrecio Is Nothing Then
+            Return False
+        End If
         For Each item In ListasDePrecio
             If item.IdListaPrecios = IdListaPrecios Then
                 Return True
