@@ -34,7 +34,7 @@ Public Class BusquedasCacheadas
                     suc = New ProductosSucursales(da)
                 End If
 
-                productoSucursal = suc.GetUno(Usuario.Actual.Sucursal.IdSucursal, idProducto, idListaPrecios)
+                productoSucursal = suc.GetUno(idSucursal, idProducto, idListaPrecios)
 
             Catch ex As Exception
                 productoSucursal = Nothing
