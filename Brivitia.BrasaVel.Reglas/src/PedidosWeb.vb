@@ -10,10 +10,17 @@ Public Class PedidosWeb
         Dim webClient As New WebClient()
         AddHandler webClient.OpenReadCompleted, _
             Sub(sender, e)
-                If (callback Is Nothing) Then Return
+                webClient.Dispose()
+                If (callback Is Nothing) Then
+                    If (e.Error Is Nothing AndAlso Not e.Cancelled) Then e.Result.Dispose()
+                    Return
+                End If
                 Dim serializer As New DataContractJsonSerializer(GetType(List(Of PedidoWeb)))
                 ' e.Result throws when the download failed, so callback runs only on success.
-                Dim r As List(Of PedidoWeb) = TryCast(serializer.ReadObject(e.Result), List(Of PedidoWeb))
+                Dim r As List(Of PedidoWeb)
+                Using result As Stream = e.Result
+                    r = TryCast(serializer.ReadObject(result), List(Of PedidoWeb))
+                End Using
                 callback(r)
             End Sub
         webClient.OpenReadAsync(uri)
@@ -24,10 +31,12 @@ Public Class PedidosWeb
     ''' </summary>
     Public Function GetPedidos(uri As Uri) As List(Of PedidoWeb)
         ' Obtiene todas las respuestas que no estén asociadas a un pedido ERP
-        Dim webClient As New WebClient()
-        Dim responseStream As Stream = webClient.OpenRead(uri)
-        Dim serializer As New DataContractJsonSerializer(GetType(List(Of PedidoWeb)))
-        Return TryCast(serializer.ReadObject(responseStream), List(Of PedidoWeb))
+        Using webClient As New WebClient()
+            Using responseStream As Stream = webClient.OpenRead(uri)
+                Dim serializer As New DataContractJsonSerializer(GetType(List(Of PedidoWeb)))
+                Return TryCast(serializer.ReadObject(responseStream), List(Of PedidoWeb))
+            End Using
+        End Using
     End Function
 
     ''' <summary>
@@ -66,12 +75,16 @@ Public Class PedidosWeb
         ' with no callback the response is only disposed.
         request.BeginGetResponse(
             Sub(x)
-                Using response = DirectCast(request.EndGetResponse(x), HttpWebResponse)
-                    If (callback IsNot Nothing) Then
-                        Dim serializer As New DataContractJsonSerializer(GetType(PedidoWebEstadoResponse))
-                        callback(TryCast(serializer.ReadObject(response.GetResponseStream()), PedidoWebEstadoResponse))
-                    End If
-                End Using
+                Try
+                    Using response = DirectCast(request.EndGetResponse(x), HttpWebResponse)
+                        If (callback IsNot Nothing) Then
+                            Dim serializer As New DataContractJsonSerializer(GetType(PedidoWebEstadoResponse))
+                            callback(TryCast(serializer.ReadObject(response.GetResponseStream()), PedidoWebEstadoResponse))
+                        End If
+                    End Using
+                Catch ex As WebException
+                    ' El sitio respondió con error o la red falló; no se llama al callback.
+                End Try
             End Sub, Nothing)
 
     End Sub
