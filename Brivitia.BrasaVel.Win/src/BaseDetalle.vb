@@ -447,6 +447,7 @@ Public Class BaseDetalle
             ' the server reports in. Every branch sets HayError.
             If ex.Message.Contains("Cannot insert duplicate key in object") Then
                 'Codigo duplicado
+                MessageBox.Show("El código ingresado ya existe.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
             ElseIf ex.Message.Contains("No puede insertar valores duplicados") Then
                 MessageBox.Show("El código ingresado ya existe.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
             ElseIf ex.Message.Contains("Expire time") Then
