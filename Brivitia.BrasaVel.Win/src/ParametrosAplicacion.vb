@@ -143,7 +143,9 @@ Public Class ParametrosAplicacion
         End If
 
         ActualizarParametro(txtDestinoArchivosParaMoviles.Tag.ToString, txtDestinoArchivosParaMoviles.Text, Nothing, lblDestinoArchivosParaMoviles.Text)
-        ActualizarParametro(cboFormasPagoOrgEntregas.Tag.ToString, cboFormasPagoOrgEntregas.SelectedValue.ToString, Nothing, cboFormasPagoOrgEntregas.LabelAsoc.Text)
+        If cboFormasPagoOrgEntregas.SelectedValue IsNot Nothing Then
+            ActualizarParametro(cboFormasPagoOrgEntregas.Tag.ToString, cboFormasPagoOrgEntregas.SelectedValue.ToString, Nothing, cboFormasPagoOrgEntregas.LabelAsoc.Text)
+        End If
 
         ' Check boxes are stored as Boolean.ToString, so the value is "True" or "False".
         ActualizarParametro(Parametro.Parametros.ConsolidadoCargaOrdenIdProducto.ToString, chbConsolidadoCargaOrdenIdProducto.Checked.ToString, Nothing, chbConsolidadoCargaOrdenIdProducto.Text)
