@@ -28,8 +28,8 @@ Public Class Publicos
 
     Public Shared ReadOnly Property RutaArchivosPalm As String
         Get
-            ' Falls back to the enum name text "Desktop", not to the resolved desktop folder path.
-            Return New Brivitia.Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.RutaArchivosPalm.ToString(), Environment.SpecialFolder.Desktop.ToString())
+            ' Falls back to the resolved desktop folder path.
+            Return New Brivitia.Reglas.Parametros().GetValorPD(Entidades.Parametro.Parametros.RutaArchivosPalm.ToString(), Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
         End Get
     End Property
     Public Shared ReadOnly Property LogisticaFormatoExportacionDefault() As String
