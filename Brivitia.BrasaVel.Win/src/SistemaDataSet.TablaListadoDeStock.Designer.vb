@@ -493,7 +493,7 @@ Partial Public Class SistemaDataSet
             MyBase.Columns.Add(Me.columnNombreRubro)
             Me.columnNombreMarca = New Global.System.Data.DataColumn("NombreMarca", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnNombreMarca)
-            Me.columnStock.Caption = "PrecioFabrica"
+            Me.columnStock.Caption = "Stock"
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
