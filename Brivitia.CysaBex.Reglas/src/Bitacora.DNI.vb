@@ -129,6 +129,12 @@ Public Class BitacoraLecturasDNI
                 en.IdBitacoraLecturaDNI = idBitacoraLecturaDNI
             Case TipoSP.Actualizar
                 sqlEntidad.BitacoraLecturasDNI_U(en.IdBitacoraLecturaDNI, en.CodigoBarraEscaneado, en.LecturaExitosa, en.ClienteEncontrado, en.EncontradoUtilizando, en.IdCliente, en.CodigoCliente, en.TipoDocCliente, en.NroDocCliente, en.IdentificacionCred, en.FechaBitacora, en.NombreDispositivo)
+            Case TipoSP.Merge
+                If en.IdBitacoraLecturaDNI <> 0 AndAlso sqlEntidad.BitacoraLecturasDNI_G1(en.IdBitacoraLecturaDNI).Rows.Count > 0 Then
+                    EjecutaSP(en, TipoSP.Actualizar)
+                Else
+                    EjecutaSP(en, TipoSP.Grabar)
+                End If
             Case TipoSP.Borrar
                 sqlEntidad.BitacoraLecturasDNI_D(en.IdBitacoraLecturaDNI)
         End Select
