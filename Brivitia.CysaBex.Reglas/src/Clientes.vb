@@ -659,7 +659,7 @@ Public Class Clientes
 
     Friend Sub CargarUnoReducido(ByVal o As Entidades.ClienteReducido, ByVal dr As System.Data.DataRow)
         With o
-            .IdSucursal = Brivitia.Entidades.Usuario.Actual.Sucursal.IdSucursal
+            If .IdSucursal = 0 Then .IdSucursal = Brivitia.Entidades.Usuario.Actual.Sucursal.IdSucursal
             .IdCliente = Long.Parse(dr(Entidades.Cliente.Columnas.IdCliente.ToString()).ToString())
             .CodigoCliente = Long.Parse(dr(Entidades.Cliente.Columnas.CodigoCliente.ToString()).ToString())
             .NombreCliente = (dr(Entidades.Cliente.Columnas.NombreCliente.ToString())).ToString()
@@ -1416,6 +1416,7 @@ Public Class Clientes
             da.CommitTransaction()
         Catch ex As Exception
             da.RollbakTransaction()
+            Throw
         Finally
             da.CloseConection()
         End Try
@@ -1679,11 +1680,8 @@ Public Class Clientes
         If reservaBotado.FechaHoraLlegada.Subtract(reservaBotado.FechaHoraSalida).TotalMinutes < 60 Then
             respuesta.Errores.Add(New Entidades.ErrorRespuesta(61, "El Tiempo Menor del Viaje debe ser 60 Minutos."))
         End If
-        If String.IsNullOrEmpty(reservaBotado.DestinoLibre) Or reservaBotado.IdDestino = 0 Then
+        If String.IsNullOrEmpty(reservaBotado.DestinoLibre) AndAlso reservaBotado.IdDestino = 0 Then
             respuesta.Errores.Add(New Entidades.ErrorRespuesta(62, "Debe Informar un Destino."))
-        End If
-        If reservaBotado.IdEmbarcacion = 0 Then
-            respuesta.Errores.Add(New Entidades.ErrorRespuesta(63, "Debe Informar una Embarcación."))
         End If
         If reservaBotado.IdEmbarcacion = 0 Then
             respuesta.Errores.Add(New Entidades.ErrorRespuesta(63, "Debe Informar una Embarcación."))

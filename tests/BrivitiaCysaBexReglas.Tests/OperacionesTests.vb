@@ -49,6 +49,11 @@ Public Class OperacionesTests
             New ReservaBotadoParam With {.IdCliente = titular.IdCliente, .IdEmbarcacion = emb.IdEmbarcacion, .CantidadPasajeros = 2, .IdDestino = 1, .DestinoLibre = "Isla",
                                          .FechaHoraSalida = Today.AddHours(15), .FechaHoraLlegada = Today.AddHours(15).AddMinutes(30)})
         Assert.Contains(corta.Errores, Function(e) e.Codigo = 61)
+        ' A destination chosen from the list needs no free text.
+        Dim sinTexto As ReservaBotadoRespuesta = New Brivitia.CysaBex.Reglas.Clientes().GrabarReservaBotado(titular,
+            New ReservaBotadoParam With {.IdCliente = titular.IdCliente, .IdEmbarcacion = emb.IdEmbarcacion, .CantidadPasajeros = 2, .IdDestino = 1,
+                                         .FechaHoraSalida = Today.AddHours(17), .FechaHoraLlegada = Today.AddHours(19)})
+        Assert.DoesNotContain(sinTexto.Errores, Function(e) e.Codigo = 62)
         Assert.Equal(1, New Brivitia.CysaBex.Cliente.Reservas().GetPorEmbarcacion(emb.IdEmbarcacion).Rows.Count)
     End Sub
 
