@@ -254,9 +254,13 @@ Public Class Compras
             If IdRubroConcepto > 0 Then
                 .AppendLine(vbTab & "AND R.IdRubroConcepto = " & IdRubroConcepto.ToString)
             End If
-            ' This test always subtracts ProporcionalImp, whatever PasajeComprasIncluyeImpuestos
-            ' says. Rounding to 2 decimals treats a residue such as 0.004 as fully applied.
-            .AppendLine("  AND ROUND(CP.MontoSaldo - CP.ProporcionalImp, 2) <> 0")
+            ' This test subtracts ProporcionalImp only when the MontoSaldo column above does.
+            ' Rounding to 2 decimals treats a residue such as 0.004 as fully applied.
+            If Brivitia.Reglas.Publicos.PasajeComprasIncluyeImpuestos = True AndAlso HabilitaRedistribucion = False Then
+                .AppendLine("  AND ROUND(CP.MontoSaldo - CP.ProporcionalImp, 2) <> 0")
+            Else
+                .AppendLine("  AND ROUND(CP.MontoSaldo, 2) <> 0")
+            End If
             .AppendLine(vbTab & "ORDER BY CONVERT(varchar(11), C.Fecha, 120), ")
             .AppendLine("     CP.IdTipoComprobante, ")
             .AppendLine("     CP.Letra, ")
