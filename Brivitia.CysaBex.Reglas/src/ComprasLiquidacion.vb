@@ -253,7 +253,7 @@ Public Class ComprasLiquidacion
                               ImporteExpensaAdicionalAlturaTotal,
                               0, 0, Nothing, String.Empty, Importe, Nothing, tipoK, idCategoria, idCategoriaEmbarcacion, CodigoCliente, NombreCliente, CodigoEmbarcacion, NombreEmbarcacion, Nothing)
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
