@@ -761,7 +761,7 @@ Partial Public Class Embarcaciones
         Dim sql As New StringBuilder
         With sql
             .Append("SELECT MAX([" & campo.Replace("]", "]]") & "]) AS Maximo ")
-            .Append(" FROM Embarcaciones")
+            .Append(" FROM Embarcaciones WITH (UPDLOCK, HOLDLOCK)")
         End With
         Dim dt As DataTable = da.GetDataTable(sql.ToString())
         Dim Maximo As Long = 0
@@ -1411,6 +1411,7 @@ Partial Public Class Embarcaciones
 
                     Insertar([oR])
                 Else
+                    [oR].Usuario = usuario
                     Actualizar([oR])
                 End If
 
