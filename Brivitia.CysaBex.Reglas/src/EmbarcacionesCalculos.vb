@@ -172,10 +172,10 @@ Partial Public Class Embarcaciones
                     If matricula.Contains(matriculaDef) Then
                         emb.Matricula = matriculaDef
                     Else
-                        ' When several type names occur in the text, the one that sorts last
-                        ' wins. With types "A" and "AB", "AB-12" contains both and resolves to
-                        ' "AB".
-                        Dim tpMatPorMatricula = rTiposMatriculasListado.Where(Function(tp) matricula.Contains(tp.NombreTipoMatricula)).OrderByDescending(Function(tp) tp.NombreTipoMatricula).FirstOrDefault()
+                        ' When several type names occur in the text, the longest one wins,
+                        ' then the one that sorts last. With types "A" and "AB", "AB-12"
+                        ' contains both and resolves to "AB".
+                        Dim tpMatPorMatricula = rTiposMatriculasListado.Where(Function(tp) matricula.Contains(tp.NombreTipoMatricula)).OrderByDescending(Function(tp) tp.NombreTipoMatricula.Length).ThenByDescending(Function(tp) tp.NombreTipoMatricula).FirstOrDefault()
                         If tpMatPorMatricula Is Nothing Then
                             Throw New Exception($"No existe tipo de Matricula para la matricula {matricula}")
                         End If
@@ -221,6 +221,15 @@ Partial Public Class Embarcaciones
                 If String.IsNullOrWhiteSpace(nombreMarcaMotorCaracteristica) Then
                     embMot.MarcaMotor = mMotDef
                     embMot.IdMarcaMotor = mMotDef.IdMarcaMotor
+                    If mModMotDef Is Nothing Then
+                        mModMotDef = New ModeloMotor() With {
+                            .IdModeloMotor = rModeloMot.GetCodigoMaximo() + 1,
+                            .NombreModeloMotor = mMotDef.NombreMarcaMotor,
+                            .IdMarcaMotor = mMotDef.IdMarcaMotor
+                        }
+                        rModeloMot._Insertar(mModMotDef)
+                        rModeloMotListado.Add(mModMotDef)
+                    End If
                     embMot.IdModeloMotor = mModMotDef.IdModeloMotor
                 Else
                     Dim marcaM As MarcaMotor = rMarcasMotListado.FirstOrDefault(Function(m) m.NombreMarcaMotor = nombreMarcaMotorCaracteristica)
