@@ -61,7 +61,7 @@ Public Class EmbarcacionesClientes
     ''' entidad.Valor must not be Nothing, because ToString is called on it.
     ''' </summary>
     Public Overrides Function Buscar(ByVal entidad As Brivitia.Entidades.Buscar) As Data.DataTable
-        Return New Brivitia.CysaBex.SqlServer.Embarcaciones(Me.da).Buscar(entidad.Columna, entidad.Valor.ToString)
+        Return New Brivitia.CysaBex.SqlServer.EmbarcacionesClientes(Me.da).Buscar(entidad.Columna, entidad.Valor.ToString)
     End Function
 
     Public Overrides Function GetAll() As DataTable
