@@ -524,7 +524,7 @@ Public Class Reservas
 			' associated customer is used as both customer and helmsman.
 			Dim embarcacionCliente = clientesAsociados.FirstOrDefault(Function(x) x.ResponsableCargos)
 			If embarcacionCliente Is Nothing Then
-				embarcacionCliente = embarcacionEncontrada.Clientes(0)
+				embarcacionCliente = clientesAsociados.FirstOrDefault()
 			End If
 			If embarcacionCliente Is Nothing Then
 				Throw New Exception($"La embarcación {embarcacionEncontrada.NombreEmbarcacion} ({embarcacionEncontrada.CodigoEmbarcacion}) no tiene clientes asociados.")
