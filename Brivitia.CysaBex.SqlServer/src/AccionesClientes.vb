@@ -360,6 +360,7 @@ Public Class AccionesClientes
             .AppendLine(" INNER JOIN Acciones A ON A.IdAccion = AC.IdAccion")
             .AppendLine(" WHERE AC.Tipo = 'T'")
             .AppendFormat("   AND AC.IdCliente = {0}", idCliente).AppendLine()
+            If seUtilizaEnCargos.HasValue Then .AppendLine("   AND A.SeUtilizaEnCargos = " & If(seUtilizaEnCargos.Value, "1", "0"))
             cant = GetDataTable(.ToString).Rows.Count
         End With
 
