@@ -40,7 +40,7 @@ Public Class AdicionalesCamas
                                                          , AdicionalCama.Columnas.IdCama.ToString _
                                                          , AdicionalCama.Columnas.Monto.ToString _
                                                          , AdicionalCama.Columnas.Cantidad.ToString).AppendLine()
-            .AppendFormat(" VALUES ({0}, {1}, {2}, {3}) ", idAdicionalLiquidacion _
+            .AppendFormat(Globalization.CultureInfo.InvariantCulture, " VALUES ({0}, {1}, {2}, {3}) ", idAdicionalLiquidacion _
                                                          , idCama _
                                                          , monto _
                                                          , cantidad).AppendLine()
@@ -74,10 +74,10 @@ Public Class AdicionalesCamas
 
             .AppendLine("UPDATE AdicionalesCamas")
 
-            .AppendFormat("   SET {0} = {1}", AdicionalCama.Columnas.Monto.ToString _
+            .AppendFormat(Globalization.CultureInfo.InvariantCulture, "   SET {0} = {1}", AdicionalCama.Columnas.Monto.ToString _
                                             , monto).AppendLine()
             If cantidad.HasValue Then
-                .AppendFormat("     , {0} = {1}", AdicionalCama.Columnas.Cantidad.ToString _
+                .AppendFormat(Globalization.CultureInfo.InvariantCulture, "     , {0} = {1}", AdicionalCama.Columnas.Cantidad.ToString _
                                                 , cantidad.Value).AppendLine()
 
             End If
