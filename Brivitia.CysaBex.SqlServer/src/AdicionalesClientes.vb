@@ -40,7 +40,7 @@ Public Class AdicionalesClientes
                                                          , AdicionalCliente.Columnas.IdCliente.ToString _
                                                          , AdicionalCliente.Columnas.Monto.ToString _
                                                          , AdicionalCliente.Columnas.Cantidad.ToString).AppendLine()
-            .AppendFormat(" VALUES ({0}, {1}, {2}, {3}) ", idAdicionalLiquidacion _
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, " VALUES ({0}, {1}, {2}, {3}) ", idAdicionalLiquidacion _
                                                          , idCliente _
                                                          , monto _
                                                          , cantidad).AppendLine()
@@ -74,10 +74,10 @@ Public Class AdicionalesClientes
 
             .AppendLine("UPDATE AdicionalesClientes")
 
-            .AppendFormat("   SET {0} = {1}", AdicionalCliente.Columnas.Monto.ToString _
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "   SET {0} = {1}", AdicionalCliente.Columnas.Monto.ToString _
                                             , monto).AppendLine()
             If cantidad.HasValue Then
-                .AppendFormat("     , {0} = {1}", AdicionalCliente.Columnas.Cantidad.ToString _
+                .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "     , {0} = {1}", AdicionalCliente.Columnas.Cantidad.ToString _
                                                 , cantidad.Value).AppendLine()
 
             End If
