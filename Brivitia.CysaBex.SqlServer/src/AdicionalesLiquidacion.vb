@@ -1,3 +1,4 @@
+Imports System.Globalization
 Imports System.Text
 Imports Brivitia.CysaBex.Entidades
 
@@ -40,7 +41,7 @@ Public Class AdicionalesLiquidacion
             ' CuotaActual is not read from the entity here. A charge with CantidadCuotas starts at
             ' 0, and one without gets NULL. The column list above and this VALUES list must stay
             ' in the same order.
-            .AppendFormat(" ({0}, '{1}', {2}, {3}, {4}, {5}, {6}, {7}, {8}, {9}, {10})",
+            .AppendFormat(CultureInfo.InvariantCulture, " ({0}, '{1}', {2}, {3}, {4}, {5}, {6}, {7}, {8}, {9}, {10})",
                           en.IdAdicionalLiquidacion,
                           EscaparTexto(en.NombreAdicionalLiquidacion),
                           en.Monto,
@@ -62,7 +63,7 @@ Public Class AdicionalesLiquidacion
             .Length = 0
             .AppendLine("UPDATE AdicionalesLiquidacion SET ")
             .AppendFormat("   {0} = '{1}',", AdicionalLiquidacion.Columnas.NombreAdicionalLiquidacion.ToString(), EscaparTexto(en.NombreAdicionalLiquidacion)).AppendLine()
-            .AppendFormat("   {0} =  {1},", AdicionalLiquidacion.Columnas.Monto.ToString(), en.Monto).AppendLine()
+            .AppendFormat(CultureInfo.InvariantCulture, "   {0} =  {1},", AdicionalLiquidacion.Columnas.Monto.ToString(), en.Monto).AppendLine()
             .AppendFormat("   {0} =  {1},", AdicionalLiquidacion.Columnas.Activo.ToString(), GetStringFromBoolean(en.Activo)).AppendLine()
             .AppendFormat("   {0} =  {1},", AdicionalLiquidacion.Columnas.ImprimeVoucher.ToString(), GetStringFromBoolean(en.ImprimeVoucher)).AppendLine()
             .AppendFormat("   {0} =  {1},", AdicionalLiquidacion.Columnas.CantidadMeses.ToString(), GetStringFromNullable(Me, en.CantidadMeses)).AppendLine()
