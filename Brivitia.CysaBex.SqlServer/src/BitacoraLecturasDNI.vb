@@ -57,10 +57,10 @@ Public Class BitacoraLecturasDNI
             .AppendFormatLine("           ,'{0}'", If(nombreDispositivo, String.Empty).Replace("'", "''"))
             .AppendFormatLine("           )")
         End With
-        MyBase.Execute(stb.ToString)
+        stb.AppendLine("SELECT SCOPE_IDENTITY()")
         ' SCOPE_IDENTITY returns a numeric value or NULL, so it is checked before being parsed as
         ' Int64.
-        Dim valor As Object = MyBase.ExecuteScalar("SELECT SCOPE_IDENTITY()")
+        Dim valor As Object = MyBase.ExecuteScalar(stb.ToString)
         If IsNumeric(valor) Then
             Return Int64.Parse(valor.ToString)
         Else
