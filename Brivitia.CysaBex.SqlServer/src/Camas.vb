@@ -48,10 +48,10 @@ Public Class Camas
             .AppendLine("  ,'" & Replace(en.Fila, "'", "''") & "'")
             .AppendLine("  ,'" & Replace(en.Columna, "'", "''") & "'")
             .AppendLine("  ," & en.Posicion)
-            .AppendLine("  ," & en.m3.ToString)
+            .AppendLine("  ," & en.m3.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendLine("  ,'" & Replace(en.Estado, "'", "''") & "'")
             .AppendLine("  ,'" & en.CategoriaCama.IdCategoriaCama & "'")
-            .AppendLine("  ," & en.Coeficiente.ToString)
+            .AppendLine("  ," & en.Coeficiente.ToString(System.Globalization.CultureInfo.InvariantCulture))
             If en.FechaPosesion.HasValue Then
                 ' The yyyyMMdd form is read the same way by SQL Server under any language or
                 ' date-format setting.
@@ -98,10 +98,10 @@ Public Class Camas
             .AppendLine("      ," & Cama.Columnas.Fila.ToString & " = '" & Replace(en.Fila, "'", "''") & "'")
             .AppendLine("      ," & Cama.Columnas.Columna.ToString & " = '" & Replace(en.Columna, "'", "''") & "'")
             .AppendLine("      ," & Cama.Columnas.Posicion.ToString & " = " & en.Posicion.ToString)
-            .AppendLine("      ," & Cama.Columnas.M3.ToString & " = " & en.m3)
+            .AppendLine("      ," & Cama.Columnas.M3.ToString & " = " & en.m3.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendLine("      ," & Cama.Columnas.Estado.ToString & " = '" & Replace(en.Estado, "'", "''") & "'")
             .AppendLine("      ," & Cama.Columnas.IdCategoriaCama.ToString & " = '" & en.CategoriaCama.IdCategoriaCama & "'")
-            .AppendLine("      ," & Cama.Columnas.Coeficiente.ToString & " = " & en.Coeficiente.ToString)
+            .AppendLine("      ," & Cama.Columnas.Coeficiente.ToString & " = " & en.Coeficiente.ToString(System.Globalization.CultureInfo.InvariantCulture))
             If en.FechaPosesion.HasValue Then
                 ' Same date format as in Camas_I.
                 .AppendLine("   ," & Cama.Columnas.FechaPosesion.ToString & " = '" & CDate(en.FechaPosesion.Value).ToString("yyyyMMdd HH:mm:ss") & "'")
