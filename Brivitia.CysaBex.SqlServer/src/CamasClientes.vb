@@ -104,7 +104,7 @@ Public Class CamasClientes
 
         With stb
             SelectTexto(stb)
-            .AppendLine(" ORDER BY A.CodigoAccion, C.NombreCliente")
+            .AppendLine(" ORDER BY C.NroCama, CLI.NombreCliente")
 
             Return GetDataTable(.ToString)
         End With
@@ -130,7 +130,7 @@ Public Class CamasClientes
     End Function
 
     Public Function Buscar(columna As String, valor As String) As DataTable
-        columna = "AC." & CitarColumna(columna)
+        columna = "CAMCLI." & CitarColumna(columna)
         Dim stb As New System.Text.StringBuilder("")
 
         With stb
