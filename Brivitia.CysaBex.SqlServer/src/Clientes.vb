@@ -331,9 +331,9 @@ Public Class Clientes
             .AppendLine("           ," & en.Vendedor.IdEmpleado)
             .AppendLine("           ," & en.IdListaPrecios.ToString)
             .AppendLine("           ," & en.ZonaGeografica.IdZonaGeografica.ToString)
-            .AppendLine("           ," & en.LimiteDeCredito.ToString)
-            .AppendLine("           ," & en.DescuentoRecargoPorc.ToString)
-            .AppendLine("           ," & en.DescuentoRecargoPorc2.ToString)
+            .AppendLine("           ," & en.LimiteDeCredito.ToString(Globalization.CultureInfo.InvariantCulture))
+            .AppendLine("           ," & en.DescuentoRecargoPorc.ToString(Globalization.CultureInfo.InvariantCulture))
+            .AppendLine("           ," & en.DescuentoRecargoPorc2.ToString(Globalization.CultureInfo.InvariantCulture))
 
             If en.IdClienteCtaCte > 0 Then
                 .Append(", " & en.IdClienteCtaCte.ToString)
@@ -355,7 +355,7 @@ Public Class Clientes
             If Not en.FechaVtoCredencial.HasValue Then
                 .AppendFormat("           ,null")
             Else
-                .AppendFormat("           ,'{0}'", en.FechaVtoCredencial)
+                .AppendFormat("           ,'{0}'", en.FechaVtoCredencial.Value.ToString("yyyyMMdd"))
             End If
 
             .AppendFormat("           ,'{0}'", EscaparTexto(Convert.ToString(en.IdentificacionCred)))
@@ -471,7 +471,7 @@ Public Class Clientes
             Else
                 .AppendFormat("      ,idTipoTimonel = {0}", en.TipoTimonel.IdTipoTimonel)
                 .AppendFormat("     ,numeroCarnetTimonel = '{0}'", EscaparTexto(Convert.ToString(en.NumeroCarnetTimonel)))
-                .AppendFormat("      ,FechaVtoCarnet = '{0}'", en.FechaVtoCarnet.ToString("yyyyMMdd"))
+                .AppendFormat("      ,FechaVtoCarnet = {0}", If(en.FechaVtoCarnet = CDate(Nothing), "NULL", "'" & en.FechaVtoCarnet.ToString("yyyyMMdd") & "'"))
             End If
             If en.FechaEstatuto = CDate(Nothing) Then
                 .AppendFormat("      ,fechaEstatuto = NULL")
@@ -616,7 +616,7 @@ Public Class Clientes
             If Not en.FechaVtoCredencial.HasValue Then
                 .AppendFormat("      ,FechaVtoCredencial = NULL")
             Else
-                .AppendFormat("      ,FechaVtoCredencial = '{0}'", en.FechaVtoCredencial)
+                .AppendFormat("      ,FechaVtoCredencial = '{0}'", en.FechaVtoCredencial.Value.ToString("yyyyMMdd"))
             End If
 
             .AppendFormat(" WHERE IdCliente = {0}", en.IdCliente)
@@ -828,7 +828,7 @@ Public Class Clientes
 
             Dim fs As New System.IO.FileStream(nombreImagen, IO.FileMode.Open, IO.FileAccess.Read)
             Dim longitud As Integer = Integer.Parse(fs.Length.ToString)
-            Dim imgMenor(Integer.Parse(fs.Length.ToString)) As Byte
+            Dim imgMenor(longitud - 1) As Byte
             fs.Read(imgMenor, 0, longitud)
             fs.Close()
 
@@ -1583,7 +1583,7 @@ Public Class Clientes
         Dim sql As New StringBuilder
         With sql
             .AppendLine("UPDATE Clientes SET " & Cliente.Columnas.Estado.ToString & " = '" & Cliente.Estados.Asociado.ToString & "'")
-            .AppendLine(" WHERE EXISTS (SELECT 1 FROM EmbarcacionesClientes ec WHERE idCliente = ec.idCliente  )")
+            .AppendLine(" WHERE EXISTS (SELECT 1 FROM EmbarcacionesClientes ec WHERE Clientes.idCliente = ec.idCliente  )")
             .AppendLine("  AND Activo = 'True'")
         End With
         Me.Execute(sql.ToString)
@@ -1595,7 +1595,7 @@ Public Class Clientes
         Dim sql As New StringBuilder
         With sql
             .AppendLine("UPDATE Clientes SET " & Cliente.Columnas.Estado.ToString & " = '" & Cliente.Estados.SinEmbarcacion.ToString & "'")
-            .AppendLine(" WHERE NOT EXISTS (SELECT 1 FROM EmbarcacionesClientes ec WHERE idCliente = ec.idCliente)")
+            .AppendLine(" WHERE NOT EXISTS (SELECT 1 FROM EmbarcacionesClientes ec WHERE Clientes.idCliente = ec.idCliente)")
             .AppendLine("  AND Activo = 'True'")
         End With
         Me.Execute(sql.ToString)

@@ -14,6 +14,8 @@ Public Class ClientesEmbarcacionesTests
         cliente.Acciones.Add(New AccionCliente With {.IdAccion = Datos.NuevaAccion().IdAccion, .Tipo = AccionCliente.TipoCliente.T.ToString})
         cliente.Camas.Add(New CamaCliente With {.IdCama = cama.IdCama, .Tipo = CamaCliente.TipoCliente.TITULAR.ToString, .Cargos = True})
         Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(cliente)
+        Dim sinBarco As Cliente = Datos.NuevoCliente("Gomez Ana")
+        Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(sinBarco)
 
         Dim emb As Embarcacion = Datos.NuevaEmbarcacion("La Gaviota", cliente, cama)
         emb.Motores.Add(New EmbarcacionMotor With {.IdMarcaMotor = 1, .IdModeloMotor = 1, .PotenciaMotor = 90, .NumeroSerieMotor = "M-1", .Principal = True,
@@ -28,6 +30,10 @@ Public Class ClientesEmbarcacionesTests
         Assert.Equal("La Gaviota", barco.NombreEmbarcacion)
         Assert.Equal("M-1", barco.Motores.Single().NumeroSerieMotor)
         Assert.Equal(Cama.Estados.OCUPADO.ToString, BaseCysaBex.Consultar("SELECT Estado FROM Camas WHERE IdCama = " & cama.IdCama).Rows(0)(0).ToString)
+        ' Saving the boat marks its owner as associated and a client without boats as such.
+        Dim estado As Func(Of Cliente, String) = Function(c) BaseCysaBex.Consultar("SELECT Estado FROM Clientes WHERE IdCliente = " & c.IdCliente).Rows(0)(0).ToString
+        Assert.Equal(Cliente.Estados.Asociado.ToString, estado(cliente))
+        Assert.Equal(Cliente.Estados.SinEmbarcacion.ToString, estado(sinBarco))
     End Sub
 
 End Class
