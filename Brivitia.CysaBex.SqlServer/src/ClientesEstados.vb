@@ -36,7 +36,7 @@ Public Class ClientesEstados
         Try
             Me.Execute(stb.ToString)
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
