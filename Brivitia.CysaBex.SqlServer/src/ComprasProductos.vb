@@ -1,3 +1,4 @@
+Imports System.Globalization
 Imports System.Text
 Imports Brivitia.Datos
 
@@ -21,8 +22,8 @@ Public Class ComprasProductos
         With sql
             .AppendLine("UPDATE ComprasProductos ")
             .AppendLine("          SET PasajeMovimiento = " & GetStringFromBoolean(PasajeMovimiento))
-            .AppendLine("           , MontoAplicado = " & MontoAplicado)
-            .AppendLine("           ,MontoSaldo = " & MontoSaldo)
+            .AppendLine("           , MontoAplicado = " & MontoAplicado.ToString(CultureInfo.InvariantCulture))
+            .AppendLine("           ,MontoSaldo = " & MontoSaldo.ToString(CultureInfo.InvariantCulture))
             .AppendLine("WHERE ")
             .AppendLine(" IdSucursal = " & IdSucursal.ToString())
             ' Nothing becomes an empty string, and doubled single quotes keep the value inside
