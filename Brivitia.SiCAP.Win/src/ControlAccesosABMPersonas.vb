@@ -53,8 +53,8 @@ Public Class ControlAccesosABMPersonas
     End Function
 
     Protected Overrides Function GetReglas() As Brivitia.SiCAP.Reglas.Base
-        tsbNuevo.Text = "Ingreso"
-        tsbEditar.Text = "Salida"
+        tsbNuevo.Text = "&Ingreso"
+        tsbEditar.Text = "&Salida"
         Return New Accesos()
     End Function
 
