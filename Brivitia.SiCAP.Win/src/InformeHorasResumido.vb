@@ -110,10 +110,10 @@ Public Class InformeHorasResumido
             ' it.
             FormatearGrilla()
 
-            If ugDetalle.Rows.Count = 1 Then
-                tssRegistros.Text = ugDetalle.Rows.Count.ToString + " Registro"
+            If dtDetalle.Rows.Count = 1 Then
+                tssRegistros.Text = dtDetalle.Rows.Count.ToString + " Registro"
             Else
-                tssRegistros.Text = ugDetalle.Rows.Count.ToString + " Registros"
+                tssRegistros.Text = dtDetalle.Rows.Count.ToString + " Registros"
             End If
 
         Catch ex As Exception
