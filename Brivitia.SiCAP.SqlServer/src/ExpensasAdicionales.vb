@@ -21,7 +21,7 @@ Public Class ExpensasAdicionales
             .AppendLine(" ( " & IdExpensa & "")
             .AppendLine(" ," & IdAdicional.ToString)
             .AppendLine(" ,'" & Replace(NombreAdicional, "'", "''") & "'")
-            .AppendLine(" ," & ImporteAdicional & "")
+            .AppendLine(" ," & ImporteAdicional.ToString(System.Globalization.CultureInfo.InvariantCulture) & "")
             If CantidadCuotas > 0 Then
                 .AppendLine(" ," & CantidadCuotas.ToString)
                 .AppendLine(" ," & CuotaActual.ToString)
