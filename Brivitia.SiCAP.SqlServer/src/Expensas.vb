@@ -62,39 +62,39 @@ Public Class Expensas
             .AppendLine(" ( " & idExpensa & "")
             .AppendLine(" ," & periodoLiquidacion.ToString)
             .AppendLine(" ," & idInmueble.ToString)
-            .AppendLine(" ," & coefParticipacion.ToString)
-            .AppendLine(" ," & expensasInmueble.ToString)
+            .AppendLine(" ," & coefParticipacion.ToString(System.Globalization.CultureInfo.InvariantCulture))
+            .AppendLine(" ," & expensasInmueble.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendLine(" ," & idCliente.ToString)
             .AppendLine(" ,'" & Replace(nombrePropietario, "'", "''") & "'")
             .AppendLine(" ,'" & ObtenerFecha(primerVto, True, False) & "'")
-            .AppendLine(" ," & importePrimerVto.ToString)
+            .AppendLine(" ," & importePrimerVto.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendLine(" ,'" & ObtenerFecha(segundoVto, True, False) & "'")
-            .AppendLine(" ," & importeSegundoVto.ToString)
+            .AppendLine(" ," & importeSegundoVto.ToString(System.Globalization.CultureInfo.InvariantCulture))
             ' The amount follows its date: when the date is Nothing, both the date and the amount
             ' columns get NULL, whatever amount was passed.
             If tercerVto IsNot Nothing Then
                 .AppendLine(" ," & ObtenerFecha(tercerVto, True, False) & "")
-                .AppendLine(" ," & importeTercerVto.ToString)
+                .AppendLine(" ," & String.Format(System.Globalization.CultureInfo.InvariantCulture, "{0}", importeTercerVto))
             Else
                 .AppendLine(" ,NULL")
                 .AppendLine(" ,NULL")
             End If
             If cuartoVto IsNot Nothing Then
                 .AppendLine(" ," & ObtenerFecha(cuartoVto, True, False) & "")
-                .AppendLine(" ," & importeCuartoVto.ToString)
+                .AppendLine(" ," & String.Format(System.Globalization.CultureInfo.InvariantCulture, "{0}", importeCuartoVto))
             Else
                 .AppendLine(" ,NULL")
                 .AppendLine(" ,NULL")
             End If
             If quintoVto IsNot Nothing Then
                 .AppendLine(" ," & ObtenerFecha(quintoVto, True, False) & "")
-                .AppendLine(" ," & importeQuintoVto.ToString)
+                .AppendLine(" ," & String.Format(System.Globalization.CultureInfo.InvariantCulture, "{0}", importeQuintoVto))
             Else
                 .AppendLine(" ,NULL")
                 .AppendLine(" ,NULL")
             End If
-            .AppendLine(" ," & saldoAnterior.ToString)
-            .AppendLine(" ," & saldoConvenio.ToString)
+            .AppendLine(" ," & saldoAnterior.ToString(System.Globalization.CultureInfo.InvariantCulture))
+            .AppendLine(" ," & saldoConvenio.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendLine(")")
         End With
 

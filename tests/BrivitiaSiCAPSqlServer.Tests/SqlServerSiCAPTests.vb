@@ -142,6 +142,24 @@ Public Class SqlServerSiCAPTests
     End Function
 
     <Fact>
+    Public Sub Liquidacion_ImportesConCentavosBajoCulturaConComa()
+        EnCulturaConComa(Sub()
+                             Call New Liquidaciones(da).Liquidaciones_I(202405, 2345.67D, New Date(2024, 5, 31))
+                             Call New LiquidacionesDetalle(da).LiquidacionesDetalle_I(202405, 1, 2, 7, 1200.5D, "Limpieza", "Servicios", "Limpiezas SA", True)
+                             Call New Expensas(da).Expensas_I(30, 202405, 3, 0.125D, 293.21D, 1, "Gomez", New Date(2024, 6, 10), 293.21D, New Date(2024, 6, 20), 307.87D,
+                                                              New Date(2024, 6, 30), 322.53D, Nothing, Nothing, Nothing, Nothing, 10.5D, 0.75D)
+                             Call New ExpensasAdicionales(da).ExpensasAdicionales_I(30, 5, "Pileta", 90.25D, 0, 0)
+                         End Sub)
+
+        Assert.Equal(2345.67D, Valor("SELECT TotalLiquidacion FROM Liquidaciones WHERE PeriodoLiquidacion = 202405"))
+        Assert.Equal(1200.5D, Valor("SELECT ImporteConcepto FROM LiquidacionesDetalle WHERE PeriodoLiquidacion = 202405"))
+        Assert.Equal(0.125D, Valor("SELECT CoefParticipacion FROM Expensas WHERE IdExpensa = 30"))
+        Assert.Equal(322.53D, Valor("SELECT ImporteTercerVto FROM Expensas WHERE IdExpensa = 30"))
+        Assert.Equal(0.75D, Valor("SELECT SaldoConvenio FROM Expensas WHERE IdExpensa = 30"))
+        Assert.Equal(90.25D, Valor("SELECT ImporteAdicional FROM ExpensasAdicionales WHERE IdExpensa = 30"))
+    End Sub
+
+    <Fact>
     Public Sub Maestros_ImportesConCentavosBajoCulturaConComa()
         EnCulturaConComa(Sub()
                              Dim adicionales As New Adicionales(da)
