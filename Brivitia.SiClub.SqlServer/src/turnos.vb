@@ -44,9 +44,8 @@ Public Class Turnos
           stb.Length = 0
           With stb
             .AppendLine(" Insert into turnocancha ")
-            .AppendLine(" (idCancha, fechaturno, horario, TipoDocSocio, NroDocSocio, TipoDocVisitante, NroDocVisitante) ")
+            .AppendLine(" (idCancha, fechaturno, horario, TipoDocSocio, NroDocSocio, TipoDocVisitante, NroDocVisitante, TurnoFijo) ")
             .AppendLine(" VALUES (")
-            ' TurnoFijo is not copied, so the new rows take the column default.
             .AppendLine("   " & dr("idCancha").ToString)
             .AppendLine("   ,'" & Me.ObtenerFecha(fdestino) & "'")
             .AppendLine("   ,'" & dr("horario").ToString.Replace("'", "''") & "'")
@@ -54,6 +53,7 @@ Public Class Turnos
             .AppendLine("   ," & If(IsDBNull(dr("NroDocSocio")), "NULL", dr("NroDocSocio").ToString))
             .AppendLine("   ,'" & dr("TipoDocVisitante").ToString.Replace("'", "''") & "'")
             .AppendLine("   ," & If(IsDBNull(dr("NroDocVisitante")), "NULL", dr("NroDocVisitante").ToString))
+            .AppendLine("   ," & If(IsDBNull(dr("TurnoFijo")), "NULL", "'" & dr("TurnoFijo").ToString & "'"))
 
             .AppendLine(")")
           End With
