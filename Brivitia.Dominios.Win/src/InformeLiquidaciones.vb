@@ -7,6 +7,8 @@ Namespace Brivitia.Dominios.Win
 
 Public Class InformeLiquidaciones
 
+    Private _idLocalidadCargada As Integer = 0
+
 #Region "Eventos de Form"
 
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
@@ -118,9 +120,9 @@ Public Class InformeLiquidaciones
         Try
             Cursor = Cursors.WaitCursor
             Dim reglas As New Dominios.Reglas.Datos
-            ' The record is looked up by the row's plate together with the locality currently
-            ' selected in the combo, so a locality must be selected.
-            Dim id As Long = reglas.Existe(dgvDatos.SelectedRows(0).Cells("gPatenteVehiculo").Value.ToString, Integer.Parse(cmbLocalidades.SelectedValue.ToString))
+            ' The record is looked up by the row's plate together with the locality the grid was
+            ' loaded with.
+            Dim id As Long = reglas.Existe(dgvDatos.SelectedRows(0).Cells("gPatenteVehiculo").Value.ToString, _idLocalidadCargada)
             Dim ent As Dato = reglas.GetUno(id)
             ' cargamos los pagos
             Dim reglasPagos As New Pagos
@@ -219,6 +221,7 @@ Public Class InformeLiquidaciones
             Next
 
             dgvDatos.DataSource = dtDestino
+            _idLocalidadCargada = paramLocalidad
             ' The total adds every loaded row, e.g. 1000 + 234.5 shows " Total $ 1,234.50"
             ' (separators follow the current culture).
             tssTotal.Text = " Total $ " & Total.ToString("##,##0.00")
