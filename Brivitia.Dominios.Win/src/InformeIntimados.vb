@@ -8,6 +8,8 @@ Imports Brivitia.Dominios.Entidades
 Namespace Brivitia.Dominios.Win
 Public Class InformeIntimados
 
+    Private _idLocalidadCargada As Integer = 0
+
 #Region "Eventos"
 
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
@@ -175,7 +177,7 @@ Public Class InformeIntimados
             Me.Cursor = Cursors.WaitCursor
 
             Dim dato As New Dominios.Reglas.Datos
-            Dim idDato As Long = dato.Existe(Me.dgvDatos.SelectedRows(0).Cells.Item("gPatenteVehiculo").Value.ToString, Integer.Parse(Me.cmbLocalidades.SelectedValue.ToString))
+            Dim idDato As Long = dato.Existe(Me.dgvDatos.SelectedRows(0).Cells.Item("gPatenteVehiculo").Value.ToString, _idLocalidadCargada)
             Dim datoAsoc As Dato = dato.GetUno(idDato)
             datoAsoc.Pagos = (New Pagos).GetDeUnDato(idDato)
             datoAsoc.Gestiones = (New Gestiones).GetDeUnDato(idDato)
@@ -254,6 +256,7 @@ Public Class InformeIntimados
 
             dgvDatos.DataSource = objBusiness.GetIntimados(IdLocalidad, deuda, Me.optAlgunaVez.Checked _
                                                            , idTipoVehiculo, cmbFiltrosPeriodos.Text, periodo)
+            _idLocalidadCargada = IdLocalidad
 
             For Each C As DataGridViewRow In dgvDatos.Rows
 
