@@ -431,6 +431,7 @@ namespace Brivitia.Win
                 if (ex.Message.Contains("Cannot insert duplicate key in object"))
                 {
                     // Codigo duplicado
+                    MessageBox.Show("El código ingresado ya existe.", this.Text, MessageBoxButtons.OK, MessageBoxIcon.Information);
                 }
                 else if (ex.Message.Contains("No puede insertar valores duplicados"))
                 {
