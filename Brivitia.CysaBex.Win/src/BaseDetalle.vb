@@ -409,8 +409,7 @@ Public Class BaseDetalle
 
         Catch ex As SqlClient.SqlException
             ' Errors are told apart by their message text, so these branches depend on the
-            ' server's language. A message with the English duplicate-key text shows no box and
-            ' only sets HayError below.
+            ' server's language; the English and the Spanish duplicate-key texts get the same box.
             If Not ex.Message.Contains("Cannot insert duplicate key in object") Then
                 If ex.Message.Contains("No puede insertar valores duplicados") Then
                     MessageBox.Show("El código ingresado ya existe.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -421,6 +420,8 @@ Public Class BaseDetalle
                 Else
                     MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
+            Else
+                MessageBox.Show("El código ingresado ya existe.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
             ' Every SQL failure leaves HayError True, so the form neither clears nor closes.
             Me.HayError = True
