@@ -537,11 +537,12 @@ Partial Public Class ClientesDetalle
                 ' The limit is compared with the file size in bytes, before the image is decoded.
                 ' The message shows it in KB using floating division, so 102400 shows "100" and
                 ' 150000 shows "146.484375".
-                If IO.File.ReadAllBytes(Me.ofdArchivos.FileName).Length > Publicos.MaximoTamanioFoto Then
+                Dim imagen As Byte() = IO.File.ReadAllBytes(Me.ofdArchivos.FileName)
+                If imagen.Length > Publicos.MaximoTamanioFoto Then
                     MessageBox.Show("El tamaño de la imagen no puede ser mayor a " & (Publicos.MaximoTamanioFoto / 1024).ToString & "KB", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
-                    ' The file stays open for as long as this Bitmap lives.
-                    Me.pcbFoto.Image = New Bitmap(Me.ofdArchivos.FileName)
+                    ' The image is built from the bytes already read, so the file is not kept open.
+                    Me.pcbFoto.Image = New Bitmap(New IO.MemoryStream(imagen))
                     ' The stored photo is built from the image on screen, not from the bytes read
                     ' for the size check.
                     Me.Cliente.Foto = Brivitia.CysaBex.Entidades.Publicos.GetFotoFromImage(Me.pcbFoto.Image, IO.Path.GetExtension(Me.ofdArchivos.FileName))
