@@ -158,12 +158,13 @@ Public Class AcuerdosDePagosMultasDetalle
         End If
 
         ' The agreement is filled only after every check passes, so a rejected save leaves it
-        ' unchanged. Each save sets Estado to ACTIVA and stamps the current date and user.
-        CType(_entidad, Brivitia.Dominios.Entidades.AcuerdoMulta).FechaCreacion = Now
+        ' unchanged. A new agreement gets Estado ACTIVA and the current date; each save stamps
+        ' the user.
+        If Me.StateForm <> Brivitia.Win.StateForm.Actualizar Then CType(_entidad, Brivitia.Dominios.Entidades.AcuerdoMulta).FechaCreacion = Now
         CType(_entidad, Brivitia.Dominios.Entidades.AcuerdoMulta).IdUsuario = Brivitia.Entidades.Usuario.Actual.Nombre
         CType(_entidad, Brivitia.Dominios.Entidades.AcuerdoMulta).Multa = CType(_entidad, Brivitia.Dominios.Entidades.AcuerdoMulta).Multa
         CType(_entidad, Brivitia.Dominios.Entidades.AcuerdoMulta).PatenteVehiculo = txtActa.Text.ToString
-        CType(_entidad, Brivitia.Dominios.Entidades.AcuerdoMulta).Estado = "ACTIVA"
+        If Me.StateForm <> Brivitia.Win.StateForm.Actualizar Then CType(_entidad, Brivitia.Dominios.Entidades.AcuerdoMulta).Estado = "ACTIVA"
         CType(_entidad, Brivitia.Dominios.Entidades.AcuerdoMulta).CantidadCuotas = Short.Parse(txtNroCuotas.Text)
         CType(_entidad, Brivitia.Dominios.Entidades.AcuerdoMulta).CantidadPeriodos = Short.Parse(ugvPromesaDePago.Rows.Count.ToString)
         CType(_entidad, Brivitia.Dominios.Entidades.AcuerdoMulta).FormaVencimiento = IIf(rabFinDeMes.Checked, "M", "D").ToString
@@ -258,9 +259,9 @@ Public Class AcuerdosDePagosMultasDetalle
             End If
             recalcularImporteDeCuota()
         Else
-            ' The percentage text is appended after "1." to form the multiplier, so "20" gives
-            ' 1.20 times the average.
-            Dim importeMaximoTotalCuota As Decimal = Decimal.Parse(txtPromedio.Text) * Decimal.Parse("1." & txtPromesaPagoPorcCalculoPorMonto.Text)
+            ' The percentage is added to one as a fraction of 100, so "20" gives 1.20 times the
+            ' average.
+            Dim importeMaximoTotalCuota As Decimal = Decimal.Parse(txtPromedio.Text) * (1D + Decimal.Parse(txtPromesaPagoPorcCalculoPorMonto.Text) / 100D)
             Dim importeDeCuota As Decimal = 0
             Dim pila As New Stack(Of String)
             If Me.dgvPeriodosAdeudados.Rows.Count > 0 Then
