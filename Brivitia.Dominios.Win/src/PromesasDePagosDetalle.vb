@@ -361,10 +361,10 @@ Public Class PromesasDePagosDetalle
                 'Se asignan las cuotas al igual al Monto Seleccionado
                 'Segun el porcentaje de variacion establecida en la Configuracion <Porc. Monto Total>
             Else
-                ' The factor is built as text, "1." followed by the configured percentage. An
+                ' The factor is one plus the configured percentage as a fraction of 100. An
                 ' average of 1000.00 with "10" gives 1.10 and a limit of 1100.00; with "5" it
-                ' gives 1.5 and a limit of 1500.00.
-                Dim montoParaNuevasCuotas As Decimal = Decimal.Multiply(Decimal.Parse(Me.txtPromedio.Text), Decimal.Parse("1." & Me.txtPromesaPagoPorcCalculoPorMonto.Text))
+                ' gives 1.05 and a limit of 1050.00.
+                Dim montoParaNuevasCuotas As Decimal = Decimal.Multiply(Decimal.Parse(Me.txtPromedio.Text), 1D + Decimal.Parse(Me.txtPromesaPagoPorcCalculoPorMonto.Text) / 100D)
 
                 Dim importeCuota As Decimal = 0
                 Dim pago As Stack(Of Long) = New Stack(Of Long)
