@@ -11,7 +11,7 @@ Module ComunesExtensionMethods
     <Runtime.CompilerServices.Extension()>
     Public Function GetStringFromNullable(Of T As Structure)(value As Nullable(Of T)) As String
         If value.HasValue Then
-            Return value.Value.ToString()
+            Return String.Format(Globalization.CultureInfo.InvariantCulture, "{0}", value.Value)
         End If
         Return "NULL"
     End Function
