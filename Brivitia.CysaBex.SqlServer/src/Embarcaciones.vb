@@ -115,9 +115,9 @@ Public Class Embarcaciones
             .AppendLine("           ," & en.ModeloEmbarcacion.IdModeloEmbarcacion.ToString)
             .AppendLine("           ,'" & EscaparTexto(en.Color) & "'")
             .AppendLine("           ," & en.Anio.ToString)
-            .AppendLine("           ," & en.Eslora.ToString)
-            .AppendLine("           ," & en.Manga.ToString)
-            .AppendLine("           ," & en.Puntal.ToString)
+            .AppendLine("           ," & en.Eslora.ToString(Globalization.CultureInfo.InvariantCulture))
+            .AppendLine("           ," & en.Manga.ToString(Globalization.CultureInfo.InvariantCulture))
+            .AppendLine("           ," & en.Puntal.ToString(Globalization.CultureInfo.InvariantCulture))
             .AppendLine("           ,'" & EscaparTexto(en.NumeroSerieCasco) & "'")
             .AppendLine("           ,'" & EscaparTexto(en.Observacion) & "'")
             .AppendLine("           ,'" & en.FechaAlta.ToString("yyyyMMdd HH:mm:ss") & "'")
@@ -134,9 +134,9 @@ Public Class Embarcaciones
                 .AppendLine("           , NULL")
             End If
             .AppendLine("           ," & en.CategoriaEmbarcacion.IdCategoriaEmbarcacion.ToString)
-            .AppendLine("           ," & en.ImporteAdicionalEslora.ToString)
-            .AppendLine("           ," & en.ImporteAdicionalAlturaTotal.ToString)
-            .AppendLine("           ," & en.PorcDescAlquiler.ToString)
+            .AppendLine("           ," & en.ImporteAdicionalEslora.ToString(Globalization.CultureInfo.InvariantCulture))
+            .AppendLine("           ," & en.ImporteAdicionalAlturaTotal.ToString(Globalization.CultureInfo.InvariantCulture))
+            .AppendLine("           ," & en.PorcDescAlquiler.ToString(Globalization.CultureInfo.InvariantCulture))
             ' The Desde and Hasta pair is written only while the percentage is above zero. A zero
             ' or negative percentage stores both as NULL, whatever the entity holds. The expensas,
             ' rental amount and extra discount blocks follow the same rule.
@@ -160,8 +160,8 @@ Public Class Embarcaciones
             Else
                 .AppendLine("           , NULL")
             End If
-            .AppendLine("           ," & en.AlturaTotal.ToString)
-            .AppendLine("           ," & en.PorcDescExpensas.ToString)
+            .AppendLine("           ," & en.AlturaTotal.ToString(Globalization.CultureInfo.InvariantCulture))
+            .AppendLine("           ," & en.PorcDescExpensas.ToString(Globalization.CultureInfo.InvariantCulture))
             If en.PorcDescExpensas > 0 Then
                 .AppendLine("           ," & en.PeriodoDesdeDescExpensas.ToString)
                 .AppendLine("           ," & en.PeriodoHastaDescExpensas.ToString)
@@ -169,7 +169,7 @@ Public Class Embarcaciones
                 .AppendLine("           , NULL")
                 .AppendLine("           , NULL")
             End If
-            .AppendLine("           ," & en.ImporteAlquiler.ToString)
+            .AppendLine("           ," & en.ImporteAlquiler.ToString(Globalization.CultureInfo.InvariantCulture))
             If en.ImporteAlquiler > 0 Then
                 .AppendLine("           ," & en.PeriodoDesdeImpAlquiler.ToString)
                 .AppendLine("           ," & en.PeriodoHastaImpAlquiler.ToString)
@@ -177,7 +177,7 @@ Public Class Embarcaciones
                 .AppendLine("           , NULL")
                 .AppendLine("           , NULL")
             End If
-            .AppendLine("           ," & en.PorcDescExtra.ToString)
+            .AppendLine("           ," & en.PorcDescExtra.ToString(Globalization.CultureInfo.InvariantCulture))
             If en.PorcDescExtra > 0 Then
                 .AppendLine("           ," & en.PeriodoDesdeDescExtra.ToString)
                 .AppendLine("           ," & en.PeriodoHastaDescExtra.ToString)
@@ -204,8 +204,8 @@ Public Class Embarcaciones
             End If
             ' These amounts and the currency id are written as they are, with no NULL
             ' substitution; zero stays zero.
-            .AppendFormatLine("     ,{0}", en.ImporteAsegurado)
-            .AppendFormatLine("     ,{0}", en.ValorTotalEnDolares)
+            .AppendFormatLine("     ,{0}", en.ImporteAsegurado.ToString(Globalization.CultureInfo.InvariantCulture))
+            .AppendFormatLine("     ,{0}", en.ValorTotalEnDolares.ToString(Globalization.CultureInfo.InvariantCulture))
             .AppendFormatLine("     ,{0}", en.IdMonedaImporteAsegurado)
             .AppendFormatLine("     ,{0}", GetStringFromBoolean(en.PeriodoContrato))
             .AppendFormatLine("  ,{0} ", Comunes.ObtenerFecha(en.PeriodoContratoDesde, False, False))
@@ -216,22 +216,22 @@ Public Class Embarcaciones
             ' A quote of zero or less is stored as NULL, not 0, so reading back NULL means "not
             ' quoted".
             If en.CotizacionSeguroCasco > 0 Then
-                .AppendLine("           ," & en.CotizacionSeguroCasco.ToString)
+                .AppendLine("           ," & en.CotizacionSeguroCasco.ToString(Globalization.CultureInfo.InvariantCulture))
             Else
                 .AppendLine("           , NULL")
             End If
             If en.CotizacionSeguroMotor > 0 Then
-                .AppendLine("           ," & en.CotizacionSeguroMotor.ToString)
+                .AppendLine("           ," & en.CotizacionSeguroMotor.ToString(Globalization.CultureInfo.InvariantCulture))
             Else
                 .AppendLine("           , NULL")
             End If
             If en.CotizacionSeguroOtros > 0 Then
-                .AppendLine("           ," & en.CotizacionSeguroOtros.ToString)
+                .AppendLine("           ," & en.CotizacionSeguroOtros.ToString(Globalization.CultureInfo.InvariantCulture))
             Else
                 .AppendLine("           , NULL")
             End If
             If en.CotizacionSeguroTotal > 0 Then
-                .AppendLine("           ," & en.CotizacionSeguroTotal.ToString)
+                .AppendLine("           ," & en.CotizacionSeguroTotal.ToString(Globalization.CultureInfo.InvariantCulture))
             Else
                 .AppendLine("           , NULL")
             End If
@@ -262,11 +262,11 @@ Public Class Embarcaciones
             .AppendLine("     ,matricula = '" & EscaparTexto(en.Matricula) & "'")
             .AppendLine("     ,idMarcaEmbarcacion = " & en.MarcaEmbarcacion.IdMarcaEmbarcacion.ToString)
             .AppendLine("     ,idModeloEmbarcacion = " & en.ModeloEmbarcacion.IdModeloEmbarcacion.ToString)
-            .AppendLine("     ,eslora = " & en.Eslora.ToString)
-            .AppendLine("     ,manga = " & en.Manga.ToString)
-            .AppendLine("     ,puntal = " & en.Puntal.ToString)
-            .AppendLine("     ,ImporteAdicionalEslora = " & en.ImporteAdicionalEslora.ToString)
-            .AppendLine("     ,ImporteAdicionalAlturaTotal = " & en.ImporteAdicionalAlturaTotal.ToString)
+            .AppendLine("     ,eslora = " & en.Eslora.ToString(Globalization.CultureInfo.InvariantCulture))
+            .AppendLine("     ,manga = " & en.Manga.ToString(Globalization.CultureInfo.InvariantCulture))
+            .AppendLine("     ,puntal = " & en.Puntal.ToString(Globalization.CultureInfo.InvariantCulture))
+            .AppendLine("     ,ImporteAdicionalEslora = " & en.ImporteAdicionalEslora.ToString(Globalization.CultureInfo.InvariantCulture))
+            .AppendLine("     ,ImporteAdicionalAlturaTotal = " & en.ImporteAdicionalAlturaTotal.ToString(Globalization.CultureInfo.InvariantCulture))
             .AppendLine("     ,color = '" & EscaparTexto(en.Color) & "'")
             .AppendLine("     ,numeroSerieCasco = '" & EscaparTexto(en.NumeroSerieCasco) & "'")
             .AppendLine("     ,anio = " & en.Anio.ToString)
@@ -284,7 +284,7 @@ Public Class Embarcaciones
             .AppendLine("     ,IdCategoriaEmbarcacion = " & en.CategoriaEmbarcacion.IdCategoriaEmbarcacion.ToString)
             .AppendLine("     ,Estado = '" & EscaparTexto(en.Estado) & "'")
             .AppendLine("     ,Situacion = '" & EscaparTexto(en.Situacion) & "'")
-            .AppendLine("     ,PorcDescAlquiler = " & en.PorcDescAlquiler)
+            .AppendLine("     ,PorcDescAlquiler = " & en.PorcDescAlquiler.ToString(Globalization.CultureInfo.InvariantCulture))
             If en.PorcDescAlquiler > 0 Then
                 .AppendLine("     ,PeriodoDesdeDescAlquiler = " & en.PeriodoDesdeDescAlquiler)
                 .AppendLine("     ,PeriodoHastaDescAlquiler = " & en.PeriodoHastaDescAlquiler)
@@ -302,8 +302,8 @@ Public Class Embarcaciones
             Else
                 .AppendLine("     ,FechaRetiro = NULL")
             End If
-            .AppendLine("     ,AlturaTotal = " & en.AlturaTotal.ToString)
-            .AppendLine("     ,PorcDescExpensas = " & en.PorcDescExpensas)
+            .AppendLine("     ,AlturaTotal = " & en.AlturaTotal.ToString(Globalization.CultureInfo.InvariantCulture))
+            .AppendLine("     ,PorcDescExpensas = " & en.PorcDescExpensas.ToString(Globalization.CultureInfo.InvariantCulture))
             If en.PorcDescExpensas > 0 Then
                 .AppendLine("     ,PeriodoDesdeDescExpensas = " & en.PeriodoDesdeDescExpensas)
                 .AppendLine("     ,PeriodoHastaDescExpensas = " & en.PeriodoHastaDescExpensas)
@@ -311,7 +311,7 @@ Public Class Embarcaciones
                 .AppendLine("     ,PeriodoDesdeDescExpensas = NULL")
                 .AppendLine("     ,PeriodoHastaDescExpensas = NULL")
             End If
-            .AppendLine("     ,ImporteAlquiler = " & en.ImporteAlquiler)
+            .AppendLine("     ,ImporteAlquiler = " & en.ImporteAlquiler.ToString(Globalization.CultureInfo.InvariantCulture))
             If en.ImporteAlquiler > 0 Then
                 .AppendLine("     ,PeriodoDesdeImpAlquiler = " & en.PeriodoDesdeImpAlquiler)
                 .AppendLine("     ,PeriodoHastaImpAlquiler = " & en.PeriodoHastaImpAlquiler)
@@ -319,7 +319,7 @@ Public Class Embarcaciones
                 .AppendLine("     ,PeriodoDesdeImpAlquiler = NULL")
                 .AppendLine("     ,PeriodoHastaImpAlquiler = NULL")
             End If
-            .AppendLine("     ,PorcDescExtra = " & en.PorcDescExtra)
+            .AppendLine("     ,PorcDescExtra = " & en.PorcDescExtra.ToString(Globalization.CultureInfo.InvariantCulture))
             If en.PorcDescExtra > 0 Then
                 .AppendLine("     ,PeriodoDesdeDescExtra = " & en.PeriodoDesdeDescExtra)
                 .AppendLine("     ,PeriodoHastaDescExtra = " & en.PeriodoHastaDescExtra)
@@ -344,8 +344,8 @@ Public Class Embarcaciones
             Else
                 .AppendLine("     ,FechaVtoPoliza = NULL")
             End If
-            .AppendFormatLine("     ,ImporteAsegurado = {0}", en.ImporteAsegurado)
-            .AppendFormatLine("     ,ValorTotalEnDolares = {0}", en.ValorTotalEnDolares)
+            .AppendFormatLine("     ,ImporteAsegurado = {0}", en.ImporteAsegurado.ToString(Globalization.CultureInfo.InvariantCulture))
+            .AppendFormatLine("     ,ValorTotalEnDolares = {0}", en.ValorTotalEnDolares.ToString(Globalization.CultureInfo.InvariantCulture))
             .AppendFormatLine("     ,IdMonedaImporteAsegurado = {0}", en.IdMonedaImporteAsegurado)
             .AppendFormatLine("  ,PeriodoContrato = {0}", GetStringFromBoolean(en.PeriodoContrato))
             .AppendFormatLine("  ,PeriodoContratoDesde = {0}", Comunes.ObtenerFecha(en.PeriodoContratoDesde, False, False))
@@ -354,22 +354,22 @@ Public Class Embarcaciones
             .AppendFormatLine("  ,ObservacionesTurno = '{0}'", EscaparTexto(en.ObservacionesTurno))
             .AppendFormatLine("  ,BloqueaTurno = {0}", GetStringFromBoolean(en.BloqueaTurno))
             If en.CotizacionSeguroCasco > 0 Then
-                .AppendLine("     ,CotizacionSeguroCasco = " & en.CotizacionSeguroCasco)
+                .AppendLine("     ,CotizacionSeguroCasco = " & en.CotizacionSeguroCasco.ToString(Globalization.CultureInfo.InvariantCulture))
             Else
                 .AppendLine("     ,CotizacionSeguroCasco = NULL")
             End If
             If en.CotizacionSeguroMotor > 0 Then
-                .AppendLine("     ,CotizacionSeguroMotor = " & en.CotizacionSeguroMotor)
+                .AppendLine("     ,CotizacionSeguroMotor = " & en.CotizacionSeguroMotor.ToString(Globalization.CultureInfo.InvariantCulture))
             Else
                 .AppendLine("     ,CotizacionSeguroMotor = NULL")
             End If
             If en.CotizacionSeguroOtros > 0 Then
-                .AppendLine("     ,CotizacionSeguroOtros = " & en.CotizacionSeguroOtros)
+                .AppendLine("     ,CotizacionSeguroOtros = " & en.CotizacionSeguroOtros.ToString(Globalization.CultureInfo.InvariantCulture))
             Else
                 .AppendLine("     ,CotizacionSeguroOtros = NULL")
             End If
             If en.CotizacionSeguroTotal > 0 Then
-                .AppendLine("     ,CotizacionSeguroTotal = " & en.CotizacionSeguroTotal)
+                .AppendLine("     ,CotizacionSeguroTotal = " & en.CotizacionSeguroTotal.ToString(Globalization.CultureInfo.InvariantCulture))
             Else
                 .AppendLine("     ,CotizacionSeguroTotal = NULL")
             End If
