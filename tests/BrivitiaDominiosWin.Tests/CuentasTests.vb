@@ -86,6 +86,34 @@ Public Class CuentasTests
     End Sub
 
     <Fact>
+    Public Sub UnArchivoTxtLeidoDeNuevoTrasUnErrorTraeSoloSusFilas()
+        Dim campo = Function(v As Object, ancho As Integer, numero As Boolean) If(numero, v.ToString().PadLeft(ancho, "0"c), v.ToString().PadRight(ancho))
+        Dim linea As String = campo(8203, 10, True) & campo("LEDESMA INES", 40, False) & campo("DNI", 3, False) & campo(27333444, 11, True) &
+                              campo("ALEM", 30, False) & campo(15, 6, True) & campo("", 6, False) & campo(2000, 4, True) & campo("ROSARIO", 25, False)
+        Dim archivo As String = Path.Combine(Path.GetTempPath(), "dominios_titulares_error.txt")
+        File.WriteAllLines(archivo, {"TITULARES", "CUENTA NOMBRE ...", linea, "CUENTA MAL" & linea.Substring(10)})
+        BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8203")
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("ImportarArchivos")
+            Ctl(Of ComboBox)(f, "cmbTipoCuenta").SelectedValue = 1
+            Ctl(Of ComboBox)(f, "cmbLocalidades").SelectedValue = 1
+            Ctl(Of ComboBox)(f, "cmbArchivos").SelectedIndex = 0
+            Using ElegirArchivo(archivo)
+                Presionar(f, "tsbLeerArchivo")
+            End Using
+            Assert.Single(dialogos.Mensajes)
+            ' The bad line is put right and the same file is read again.
+            File.WriteAllLines(archivo, {"TITULARES", "CUENTA NOMBRE ...", linea})
+            Using ElegirArchivo(archivo)
+                Presionar(f, "tsbLeerArchivo")
+            End Using
+            Assert.Equal(1, Ctl(Of UltraGrid)(f, "ugDetalle").Rows.Count)
+            Presionar(f, "tsbGrabarArchivo")
+            Assert.Contains("Se grabaron exitosamente los registros.", dialogos.Mensajes)
+        End Using
+        Assert.Equal(1, BaseDominiosWin.Consultar("SELECT Nombre FROM Cuentas WHERE Cuenta = 8203").Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub UnAcuerdoSeArmaConLosPeriodosElegidosYLuegoSeQuiebraConSuMotivo()
         BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8301; DELETE FROM Deudas WHERE Cuenta = 8301; DELETE FROM Acuerdos WHERE Cuenta = 8301; DELETE FROM AcuerdosDetalle WHERE Cuenta = 8301; " &
             "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno, Calle) VALUES (8301, 1, 1, 'VEGA LIA', 20555666, 12, 2000, 0, 1, 10, 'JUNIN'); " &
@@ -130,6 +158,32 @@ Public Class CuentasTests
             Assert.Empty(dialogos.Mensajes)
         End Using
         Assert.Equal(New Date(Now.Year, Now.Month, 1).AddMonths(1).AddDays(-1), propuesto)
+    End Sub
+
+    <Fact>
+    Public Sub UnAcuerdoPorMontoAgrupaLosPeriodosHastaElPromedioMasSuPorcentaje()
+        ' Six periods of 10 in two installments: an average of 30 and, with 5 %, a limit of 31.50 per installment.
+        Dim hasta As String = "'" & Date.Today.AddDays(365).ToString("yyyyMMdd") & "'"
+        BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8303; DELETE FROM Deudas WHERE Cuenta = 8303; DELETE FROM Acuerdos WHERE Cuenta = 8303; DELETE FROM AcuerdosDetalle WHERE Cuenta = 8303; " &
+            "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno, Calle) VALUES (8303, 1, 1, 'LOPEZ ANA', 20555668, 16, 2000, 0, 1, 0, 'JUNIN'); " &
+            "INSERT INTO Deudas (Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe1, Actualizacion1, DarDeBaja) VALUES " &
+            String.Join(", ", Enumerable.Range(1, 6).Select(Function(m) "(8303, 1, 1, '2023/00" & m & "', 10, " & hasta & ", 0)")))
+        Using dialogos As New Dialogos(), abm = Mostrar(New Brivitia.Dominios.Win.AcuerdosABM(New Brivitia.Dominios.Entidades.Acuerdo With {.Cuenta = New Brivitia.Dominios.Reglas.Cuentas().GetUno(8303, 1, 1)}))
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.AcuerdosDetalle)(
+                Sub(det)
+                    Ctl(Of Brivitia.Controles.TextBox)(det, "txtNroCuotas").Text = "2"
+                    Ctl(Of CheckBox)(det, "chbTodos").Checked = True
+                    Ctl(Of RadioButton)(det, "rabMonto").Checked = True
+                    Ctl(Of Brivitia.Controles.TextBox)(det, "txtPromesaPagoPorcCalculoPorMonto").Text = "5"
+                    Ctl(Of RadioButton)(det, "rabOnline").Checked = True
+                    Ctl(Of Button)(det, "btnInsertar").PerformClick()
+                    Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                End Sub)
+            Presionar(abm, "tsbNuevo")
+            Assert.Contains("Se ingreso el registro.", dialogos.Mensajes)
+        End Using
+        Dim cuotas = BaseDominiosWin.Consultar("SELECT NumeroCuota FROM AcuerdosDetalle WHERE Cuenta = 8303 ORDER BY Periodo")
+        Assert.Equal({1, 1, 1, 2, 2, 2}, cuotas.Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))).ToArray())
     End Sub
 
     <Fact>
@@ -195,6 +249,64 @@ Public Class CuentasTests
         End Using
         Assert.Matches("^[0-9]+$", codigo)
         Assert.Equal(Date.Today, CDate(BaseDominiosWin.Consultar("SELECT FechaCarta1 FROM Deudas WHERE Cuenta = 8801").Rows(0)(0)).Date)
+    End Sub
+
+    <Fact>
+    Public Sub LaDeudaDeUnaCuentaTomaElSextoImporteCuandoElQuintoVencimientoYaPaso()
+        ' Five update dates past and the sixth ahead: each of the two periods owes its Importe6.
+        Dim dia = Function(d As Integer) "'" & Date.Today.AddDays(d).ToString("yyyyMMdd") & "'"
+        Dim importes = "100, " & dia(-50) & ", 110, " & dia(-40) & ", 120, " & dia(-30) & ", 130, " & dia(-20) & ", 140, " & dia(-10) & ", 150, " & dia(20) & ", 0)"
+        BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8802; DELETE FROM Deudas WHERE Cuenta = 8802; " &
+            "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, Titular2, Calle2, NroDoc, Nro, Nro2, CP, CP2, Vigente, NumeroAcuerdoExterno, Localidad2, Seccion, Fila, Numero, TipoSepultura) " &
+            "VALUES (8802, 1, 1, 'MEDINA ROSA', 'MEDINA ROSA', 'TUCUMAN', 20888998, 1, 31, 2000, 2000, 1, 0, 'ROSARIO', 'A', '3', '13', 'NICHO'); " &
+            "INSERT INTO Deudas (Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe1, Actualizacion1, Importe2, Actualizacion2, Importe3, Actualizacion3, Importe4, Actualizacion4, Importe5, Actualizacion5, Importe6, Actualizacion6, DarDeBaja) " &
+            "VALUES (8802, 1, 1, '2023/011', " & importes & ", (8802, 1, 1, '2023/012', " & importes)
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("CartasCuentas")
+            Ctl(Of ComboBox)(f, "cmbTipoCuenta").SelectedValue = 1
+            Ctl(Of ComboBox)(f, "cmbLocalidades").SelectedValue = 1
+            Ctl(Of ComboBox)(f, "cmbTipoCarta").SelectedValue = 50
+            Ctl(Of CheckBox)(f, "chbRebeldia").Checked = True
+            Ctl(Of TextBox)(f, "txtCuenta").Text = "8802"
+            Ctl(Of Button)(f, "btnConsultar").PerformClick()
+            Assert.Empty(dialogos.Mensajes)
+            Assert.Equal(300D, CDec(Ctl(Of UltraGrid)(f, "ugDetalle").Rows(0).Cells("Deuda").Value))
+        End Using
+        ' The account's file shows the same total.
+        Using dialogos As New Dialogos(), ficha = Mostrar(New Brivitia.Dominios.Win.GestionCuentasDetalle(New Brivitia.Dominios.Reglas.Cuentas().GetUno(8802, 1, 1)) With {.StateForm = Brivitia.Win.StateForm.Update})
+            Assert.Empty(dialogos.Mensajes)
+            Assert.Equal(300D, Decimal.Parse(Ctl(Of Brivitia.Controles.TextBox)(ficha, "txtTotalDeuda").Text))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LasCartasDeCementerioSeEmitenConLaConfiguracionRegionalDeLosUsuarios()
+        BaseDominiosWin.Consultar(("DELETE FROM Cuentas WHERE Cuenta = 8803; DELETE FROM Deudas WHERE Cuenta = 8803; " &
+            "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, Titular2, Calle2, NroDoc, Nro, Nro2, CP, CP2, Vigente, NumeroAcuerdoExterno, Localidad2, Seccion, Fila, Numero, TipoSepultura) " &
+            "VALUES (8803, 1, 1, 'SILVA NOE', 'SILVA NOE', 'TUCUMAN', 20888997, 1, 32, 2000, 2000, 1, 0, 'ROSARIO', 'A', '3', '14', 'NICHO'); " &
+            "INSERT INTO Deudas (Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe1, Actualizacion1, DarDeBaja) VALUES (8803, 1, 1, '2023/012', 750.50, @hasta, 0)").Replace("@hasta", "'" & Date.Today.AddDays(30).ToString("yyyyMMdd") & "'"))
+        Dim codigo As String = Nothing
+        ' The users' locale, Spanish (Argentina), writes amounts with a decimal comma.
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-AR")
+        Try
+            Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("CartasCuentas")
+                Ctl(Of ComboBox)(f, "cmbTipoCuenta").SelectedValue = 1
+                Ctl(Of ComboBox)(f, "cmbLocalidades").SelectedValue = 1
+                Ctl(Of ComboBox)(f, "cmbTipoCarta").SelectedValue = 50
+                Ctl(Of CheckBox)(f, "chbRebeldia").Checked = True
+                Ctl(Of TextBox)(f, "txtCuenta").Text = "8803"
+                Ctl(Of Button)(f, "btnConsultar").PerformClick()
+                Ctl(Of UltraGrid)(f, "ugDetalle").Rows(0).Cells("Check").Value = True
+                Dialogos.AlAbrir(Of Brivitia.Dominios.Win.CartasFechas)(Sub(c) Ctl(Of Button)(c, "btnAceptar").PerformClick())
+                Dialogos.AlAbrir(Of Brivitia.Win.VisorReportes)(Sub(v) codigo = CType(v.rvReporte.LocalReport.DataSources(0).Value, DataTable).Rows(0)("CodigoBarra").ToString())
+                Presionar(f, "tsbEmitirCartas")
+                Assert.Empty(dialogos.Mensajes)
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+        End Try
+        ' Julian day and amount in cents (6 + 2 digits) twice, then the check digit: 54 digits.
+        Assert.Matches("^00004811000000002000880380001([0-9]{4}00075050){2}[0-9]$", codigo)
     End Sub
 
     <Fact>
@@ -398,6 +510,44 @@ Public Class CuentasTests
         Assert.True(CBool(deuda("DarDeBaja")))
         Assert.Equal(300D, CDec(deuda("ImporteCobrado")))
         Assert.Equal(New Date(2024, 3, 15), CDate(deuda("FechaPago")).Date)
+    End Sub
+
+    <Fact>
+    Public Sub LaNotificacionDeUnaCuentaSeEmiteConElImporteDeLaCuartaActualizacion()
+        BaseDominiosWin.Consultar(("DELETE FROM Cuentas WHERE Cuenta = 8402; DELETE FROM Deudas WHERE Cuenta = 8402; " &
+            "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, Titular2, Calle2, NroDoc, Nro, Nro2, CP, CP2, Vigente, NumeroAcuerdoExterno, Localidad2) VALUES (8402, 2, 1, 'PAZ ELSA', 'PAZ ELSA', 'SALTA', 20666778, 1, 16, 2000, 2000, 1, 0, 'ROSARIO'); " &
+            "INSERT INTO Deudas (Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe1, Actualizacion1, Importe2, Actualizacion2, Importe3, Actualizacion3, Importe4, Actualizacion4, DarDeBaja) " &
+            "VALUES (8402, 2, 1, '2023/012', 500, @antes, 510, @antes, 520, @antes, 530, @hasta, 0)").Replace("@antes", "'" & Date.Today.AddDays(-30).ToString("yyyyMMdd") & "'").Replace("@hasta", "'" & Date.Today.AddDays(30).ToString("yyyyMMdd") & "'"))
+        Dim cuenta = New Brivitia.Dominios.Reglas.Cuentas().GetUno(8402, 2, 1)
+        cuenta.Deudas = New Brivitia.Dominios.Reglas.Deudas().GetDeUnDato(8402, 2, 1)
+        Dim importe As Decimal = 0
+        Using dialogos As New Dialogos(), f = Mostrar(New Brivitia.Dominios.Win.NotificacionesCuentas(cuenta))
+            Ctl(Of ComboBox)(f, "cmbTipoCarta").SelectedValue = 50
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.CartasFechas)(Sub(c) Ctl(Of Button)(c, "btnAceptar").PerformClick())
+            Dialogos.AlAbrir(Of Brivitia.Win.VisorReportes)(Sub(v) importe = CDec(CType(v.rvReporte.LocalReport.DataSources(0).Value, DataTable).Rows(0)("ImporteTotal")))
+            Presionar(f, "tsbEmitirCarta")
+            Assert.Empty(dialogos.Mensajes)
+        End Using
+        Assert.Equal(530D, importe)
+        Assert.Equal(Date.Today, CDate(BaseDominiosWin.Consultar("SELECT FechaCarta1 FROM Deudas WHERE Cuenta = 8402").Rows(0)(0)).Date)
+    End Sub
+
+    <Fact>
+    Public Sub UnAcuerdoNoSeQuiebraSiSuMotivoSeCierraSinAceptar()
+        BaseDominiosWin.Consultar("DELETE FROM Cuentas WHERE Cuenta = 8303; DELETE FROM Acuerdos WHERE Cuenta = 8303; DELETE FROM AcuerdosDetalle WHERE Cuenta = 8303; " &
+            "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno, Calle) VALUES (8303, 1, 1, 'ROCA TEO', 20555668, 16, 2000, 0, 1, 0, 'JUNIN'); " &
+            "INSERT INTO Acuerdos (IdPromesaDePago, Cuenta, IdTipoImpuesto, IdMunicipio, FechaCreacion, IdUsuario, Estado, CantidadCuotas, CantidadPeriodos, FormaVencimiento, ImporteTotal, TipoPromesa, PrimerVencimiento) " &
+            "VALUES (8303, 8303, 1, 1, '20240105', 'admin', 'ACTIVA', 1, 1, 'MENSUAL', 100, 'O', '20240210'); " &
+            "INSERT INTO AcuerdosDetalle (IdPromesaDePago, Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe, NumeroCuota, FechaCuota, IdUsuario, NumeroAcuerdoExterno) VALUES (8303, 8303, 1, 1, '2023/010', 100, 1, '20240210', 'admin', 1)")
+        Dim cuenta = New Brivitia.Dominios.Reglas.Cuentas().GetUno(8303, 1, 1)
+        Using dialogos As New Dialogos(), abm = Mostrar(New Brivitia.Dominios.Win.AcuerdosABM(New Brivitia.Dominios.Entidades.Acuerdo With {.Cuenta = cuenta}))
+            Dim grilla = Ctl(Of Infragistics.Win.UltraWinGrid.UltraGrid)(abm, "dgvDatos")
+            grilla.ActiveRow = grilla.Rows(0)
+            ' The reason is picked and the window closed with its close box, not with Aceptar.
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.MotivoQuiebre)(Sub(m) Ctl(Of Brivitia.Controles.ComboBox)(m, "cmbMotivoQuiebre").SelectedValue = 1)
+            Presionar(abm, "Quebrar")
+        End Using
+        Assert.Equal("ACTIVA", BaseDominiosWin.Consultar("SELECT Estado FROM Acuerdos WHERE Cuenta = 8303").Rows(0)(0))
     End Sub
 
 End Class

@@ -29,6 +29,28 @@ Public Class MultasTests
     End Sub
 
     <Fact>
+    Public Sub LosPagosLeidosSeGrabanComoPagosAunqueLuegoSeElijaElInforme()
+        Multa(404, 7404)
+        BaseDominiosWin.Consultar("DELETE FROM AcuerdosMultas WHERE IdMulta = 404; DELETE FROM AcuerdosMultasDetalle WHERE IdMulta = 404; " &
+                                  "INSERT INTO AcuerdosMultas (IdPromesaDePago, IdMulta, FechaCreacion, IdUsuario, Estado, CantidadCuotas, CantidadPeriodos, FormaVencimiento, ImporteTotal, TipoPromesa, PrimerVencimiento) VALUES (4, 404, '20240201', 'admin', 'ACTIVA', 1, 1, 'MENSUAL', 2500, 'P', '20240301'); " &
+                                  "INSERT INTO AcuerdosMultasDetalle (IdPromesaDePago, IdMulta, Periodo, Importe, NumeroCuota, FechaCuota) VALUES (4, 404, '1', 2500, 1, '20240301')")
+        Dim archivo As String = Path.Combine(Path.GetTempPath(), "PAGOS20240305.txt")
+        ' Type, origin, acta, installment, amount in cents and payment date.
+        File.WriteAllLines(archivo, {"PAGOS", "----------", "P01" & "00007404" & "01" & "0000000250000" & "20240305"})
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("RecepcionPagoMultas")
+            Ctl(Of ComboBox)(f, "cmbArchivos").SelectedIndex = 0
+            Using ElegirArchivo(archivo)
+                Presionar(f, "tsbLeerArchivo")
+            End Using
+            Assert.Equal(1, Ctl(Of UltraGrid)(f, "ugDetalle").Rows.Count)
+            Ctl(Of ComboBox)(f, "cmbArchivos").SelectedIndex = 1
+            Presionar(f, "tsbGrabarArchivo")
+            Assert.Contains("Se grabaron exitosamente los registros.", dialogos.Mensajes)
+        End Using
+        Assert.Equal(#3/5/2024#, CDate(BaseDominiosWin.Consultar("SELECT FechaPago FROM AcuerdosMultasDetalle WHERE IdMulta = 404 AND NumeroCuota = 1").Rows(0)(0)))
+    End Sub
+
+    <Fact>
     Public Sub UnaMultaSeAbreDesdeLaBusquedaYMuestraSusAcuerdos()
         Multa(402, 7402)
         BaseDominiosWin.Consultar("DELETE FROM AcuerdosMultas WHERE IdMulta = 402; INSERT INTO AcuerdosMultas (IdPromesaDePago, IdMulta, FechaCreacion, IdUsuario, Estado, CantidadCuotas, CantidadPeriodos, FormaVencimiento, ImporteTotal, TipoPromesa, PrimerVencimiento) VALUES (1, 402, '20240201', 'admin', 'ACTIVA', 2, 1, 'MENSUAL', 4000, 'O', '20240301')")
@@ -87,6 +109,33 @@ Public Class MultasTests
     End Sub
 
     <Fact>
+    Public Sub LaCarta1DeUnaMultaSeEmiteConLaConfiguracionRegionalDeLosUsuarios()
+        BaseDominiosWin.Consultar("DELETE FROM Multas WHERE IdMulta = 406; INSERT INTO Multas (IdMulta, IdOrigen, NumeroActa, Dominio, Infractor, ImporteMulta, Pago, EsConstancia, FechaEmision, FechaHasta, Rebeldia, Localidad, Calle) " &
+                                  "VALUES (406, '01', 7406, 'AB406', 'INFRACTOR 406', 4000, 0, 0, '20240110', '20240415', 13, 'Rosario', 'ALEM')")
+        Dim codigo As String = Nothing
+        ' The users' locale, Spanish (Argentina), writes amounts with a decimal comma.
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-AR")
+        Try
+            Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("CartasMultas")
+                Ctl(Of ComboBox)(f, "cmbTipoCarta").SelectedValue = 21
+                Ctl(Of CheckBox)(f, "chbNroActa").Checked = True
+                Ctl(Of TextBox)(f, "txtNroActa").Text = "7406"
+                Ctl(Of Button)(f, "btnConsultar").PerformClick()
+                Ctl(Of UltraGrid)(f, "ugDetalle").Rows(0).Cells("Check").Value = True
+                Dialogos.AlAbrir(Of Brivitia.Dominios.Win.CartasFechas)(Sub(c) Ctl(Of Button)(c, "btnAceptar").PerformClick())
+                Dialogos.AlAbrir(Of Brivitia.Win.VisorReportes)(Sub(v) codigo = CType(v.rvReporte.LocalReport.DataSources(0).Value, DataTable).Rows(0)("CodigoBarra").ToString())
+                Presionar(f, "tsbEmitirCartas")
+                Assert.Empty(dialogos.Mensajes)
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+        End Try
+        ' Julian day and amount in cents (6 + 2 digits) twice, then the check digit: 54 digits.
+        Assert.Matches("^00004811000000011000001390001([0-9]{4}00400000){2}[0-9]$", codigo)
+    End Sub
+
+    <Fact>
     Public Sub LasCuotasDeLosAcuerdosDeMultasSeExportanAlArchivoSIAP()
         Multa(404, 7404)
         BaseDominiosWin.Consultar("UPDATE Multas SET Rebeldia = 321 WHERE IdMulta = 404; DELETE FROM AcuerdosMultas WHERE IdMulta = 404; DELETE FROM AcuerdosMultasDetalle WHERE IdMulta = 404; " &
@@ -104,6 +153,21 @@ Public Class MultasTests
         End Using
         ' Rebeldía 6, instalment 1, due date 8, amount in cents 8.
         Assert.Equal({"00032112024031000125050"}, File.ReadAllLines(destino))
+    End Sub
+
+    <Fact>
+    Public Sub UnAcuerdoNuevoDeUnaMultaSeArmaAunqueListeUnoQuebrado()
+        Multa(407, 7407)
+        BaseDominiosWin.Consultar("UPDATE Multas SET Contado = 4000, Cuotas2 = 4200, Cuotas3 = 4300, Cuotas4 = 4400, Cuotas5 = 4500, Cuotas6 = 4600, FechaHasta = '20240415' WHERE IdMulta = 407; " &
+                                  "DELETE FROM AcuerdosMultas WHERE IdMulta = 407; DELETE FROM AcuerdosMultasDetalle WHERE IdMulta = 407; " &
+                                  "INSERT INTO AcuerdosMultas (IdPromesaDePago, IdMulta, FechaCreacion, IdUsuario, Estado, CantidadCuotas, CantidadPeriodos, FormaVencimiento, ImporteTotal, TipoPromesa, PrimerVencimiento) VALUES (1, 407, '20240201', 'admin', 'QUEBRADA', 2, 1, 'MENSUAL', 4000, 'O', '20240301')")
+        ' The fine's file opens its agreements this way (Acuerdos); the broken one is listed, no row is chosen.
+        Using dialogos As New Dialogos(), abm = Mostrar(New Brivitia.Dominios.Win.AcuerdosDePagosMultasABM(New Brivitia.Dominios.Entidades.AcuerdoMulta With {.Multa = New Brivitia.Dominios.Reglas.Multas().GetUno(407)}))
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.AcuerdosDePagosMultasDetalle)(Sub(det) ArmarPlan(det, 2))
+            Presionar(abm, "tsbNuevo")
+            Assert.Contains("Se ingreso el registro.", dialogos.Mensajes)
+        End Using
+        Assert.Equal({"ACTIVA", "QUEBRADA"}, BaseDominiosWin.Consultar("SELECT Estado FROM AcuerdosMultas WHERE IdMulta = 407 ORDER BY Estado").Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString()).ToArray())
     End Sub
 
     <Fact>

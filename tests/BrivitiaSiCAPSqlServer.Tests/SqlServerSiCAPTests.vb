@@ -119,6 +119,145 @@ Public Class SqlServerSiCAPTests
         da.CloseConection()
     End Sub
 
+    ''' <summary>Runs escribir under Spanish (Argentina), whose decimal separator is a comma, as the programs run.</summary>
+    Private Sub EnCulturaConComa(ByVal escribir As Action)
+        Dim cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-AR")
+        da.OpenConection()
+        Try
+            escribir()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+            da.CloseConection()
+        End Try
+    End Sub
+
+    Private Function Valor(ByVal sql As String) As Decimal
+        da.OpenConection()
+        Try
+            Return CDec(da.GetDataTable(sql).Rows(0)(0))
+        Finally
+            da.CloseConection()
+        End Try
+    End Function
+
+    <Fact>
+    Public Sub Liquidacion_ImportesConCentavosBajoCulturaConComa()
+        EnCulturaConComa(Sub()
+                             Call New Liquidaciones(da).Liquidaciones_I(202405, 2345.67D, New Date(2024, 5, 31))
+                             Call New LiquidacionesDetalle(da).LiquidacionesDetalle_I(202405, 1, 2, 7, 1200.5D, "Limpieza", "Servicios", "Limpiezas SA", True)
+                             Call New Expensas(da).Expensas_I(30, 202405, 3, 0.125D, 293.21D, 1, "Gomez", New Date(2024, 6, 10), 293.21D, New Date(2024, 6, 20), 307.87D,
+                                                              New Date(2024, 6, 30), 322.53D, Nothing, Nothing, Nothing, Nothing, 10.5D, 0.75D)
+                             Call New ExpensasAdicionales(da).ExpensasAdicionales_I(30, 5, "Pileta", 90.25D, 0, 0)
+                         End Sub)
+
+        Assert.Equal(2345.67D, Valor("SELECT TotalLiquidacion FROM Liquidaciones WHERE PeriodoLiquidacion = 202405"))
+        Assert.Equal(1200.5D, Valor("SELECT ImporteConcepto FROM LiquidacionesDetalle WHERE PeriodoLiquidacion = 202405"))
+        Assert.Equal(0.125D, Valor("SELECT CoefParticipacion FROM Expensas WHERE IdExpensa = 30"))
+        Assert.Equal(322.53D, Valor("SELECT ImporteTercerVto FROM Expensas WHERE IdExpensa = 30"))
+        Assert.Equal(0.75D, Valor("SELECT SaldoConvenio FROM Expensas WHERE IdExpensa = 30"))
+        Assert.Equal(90.25D, Valor("SELECT ImporteAdicional FROM ExpensasAdicionales WHERE IdExpensa = 30"))
+    End Sub
+
+    <Fact>
+    Public Sub Maestros_ImportesConCentavosBajoCulturaConComa()
+        EnCulturaConComa(Sub()
+                             Dim adicionales As New Adicionales(da)
+                             adicionales.Adicionales_I(40, "Vigilancia", 150.5D, True, False, 0, False, 0)
+                             adicionales.Adicionales_U(40, "Vigilancia", 175.25D, True, False, 0, False, 0, 0)
+                             Dim inmuebles As New Inmuebles(da)
+                             inmuebles.Inmuebles_I(40, "Lote 40", 600.5D, 0.0125D, "LOTE", "NORTE", True, "")
+                             inmuebles.Inmuebles_U(40, "Lote 40", 650.75D, 0.0135D, "LOTE", "NORTE", True, "")
+                             inmuebles.CoefParticipacion_U(40, 0.0145D)
+                             Dim inmueblesAdicionales As New InmueblesAdicionales(da)
+                             inmueblesAdicionales.InmueblesAdicionales_I(40, 40, 10.5D)
+                             inmueblesAdicionales.InmueblesAdicionales_U(40, 40, 11.5D)
+                             inmueblesAdicionales.InmueblesAdicionales_UPorAdicional(40, 12.5D)
+                             Dim tarifas As New Tarifas(da)
+                             tarifas.Tarifa_I(40, "08:00", "09:00", 1, 1500.5D, 2000.5D)
+                             tarifas.Tarifa_U(40, "08:00", "09:00", 1, 1600.25D, 2100.25D)
+                             Dim infracciones As New Infracciones(da)
+                             infracciones.Infracciones_I(40, "Ruidos molestos", 1, 2500.5D, True)
+                             infracciones.Infracciones_U(40, "Ruidos molestos", 1, 2600.75D, True)
+                             Dim servicios As New ServiciosEmbarcaciones(da)
+                             servicios.ServiciosEmbarcaciones_I(40, "Botada", 1, 300.5D, True)
+                             servicios.ServiciosEmbarcaciones_U(40, "Botada", 1, 310.25D, True)
+                             Call New MovimientosInfracciones(da).MovimientosInfracciones_I(40, New Date(2024, 5, 2), 1, 3901.13D, Nothing, 0, "", "", "")
+                             Call New MovimientosInfraccionesDetalles(da).MovimientosInfraccionDetalle_I(40, 40, 1.5D, 2600.75D, 3901.13D)
+                             Call New IngresosEgresos(da).IngresosEgresos_I(40, New Date(2024, 5, 2, 9, 0, 0), "DNI", 20555666, False, "AB123CD", "", 0, Nothing, False, "", "", True, "",
+                                                                            "admin", "PRINCIPAL", "PLANTA", 1, "", "CONTRATISTA", "Arena", 0, "", 0, "", 0, 1250.5D, 0)
+                         End Sub)
+
+        Assert.Equal(175.25D, Valor("SELECT Monto FROM AdicionalesLiquidacion WHERE IdAdicional = 40"))
+        Assert.Equal(650.75D, Valor("SELECT Superficie FROM Inmuebles WHERE IdInmueble = 40"))
+        Assert.Equal(0.0145D, Valor("SELECT CoefParticipacion FROM Inmuebles WHERE IdInmueble = 40"))
+        Assert.Equal(12.5D, Valor("SELECT Monto FROM InmueblesAdicionales WHERE IdInmueble = 40"))
+        Assert.Equal(2100.25D, Valor("SELECT MontoVisitante FROM tarifaCancha WHERE idTarifa = 40"))
+        Assert.Equal(2600.75D, Valor("SELECT Precio FROM Infracciones WHERE IdInfraccion = 40"))
+        Assert.Equal(310.25D, Valor("SELECT Precio FROM ServiciosEmbarcaciones WHERE IdServicioEmbarcacion = 40"))
+        Assert.Equal(3901.13D, Valor("SELECT ImporteTotal FROM MovimientosInfracciones WHERE IdMovimientoInfraccion = 40"))
+        Assert.Equal(1.5D, Valor("SELECT Cantidad FROM MovimientosInfraccionesDetalles WHERE IdMovimientoInfraccion = 40"))
+        Assert.Equal(1250.5D, Valor("SELECT Kilos FROM IngresosEgresos WHERE NumeroIngresoEgreso = 40"))
+    End Sub
+
+    <Fact>
+    Public Sub IngresosEgresos_PorteriaDeSalidaYUltimoMinutoDelDia()
+        Insertar("INSERT INTO Porterias (IdPorteria, NombrePorteria) VALUES (@p0, @p1)", "NORTE", "Norte")
+        Dim sql As New IngresosEgresos(da)
+        Dim dia As New Date(2024, 4, 8)
+        da.OpenConection()
+        sql.IngresosEgresos_I(41, dia.AddHours(23).AddMinutes(59).AddSeconds(30), "DNI", 20444555, True, "", "", 0, dia.AddDays(1).AddHours(1), True, "", "", True, "",
+                              "admin", "PRINCIPAL", "PLANTA", 1, "NORTE", "CONTRATISTA", "", 0, "", 0, "", 0, 0D, 0)
+
+        Dim fila As DataRow = sql.GetIngresosEgresos(dia, dia, "DNI", 20444555, "", 0, False, False, "", "", True).Rows.Cast(Of DataRow)().Single()
+        Assert.Equal("Principal", fila("NombrePorteriaIngreso"))
+        Assert.Equal("Norte", fila("NombrePorteriaEgreso"))
+        da.CloseConection()
+    End Sub
+
+    <Fact>
+    Public Sub Turnos_DuplicarSemanaConservaElSocio()
+        Dim sql As New Turnos(da)
+        Dim lunes As New Date(2024, 7, 1)
+        da.OpenConection()
+        sql.GrabarTurno(9, lunes, "10:00", False, 44, "", "")
+        sql.duplicarSemana(lunes, lunes, 9)
+
+        Dim copia As DataRow = sql.RecuperarTurnos(lunes.AddDays(7), 9).Rows.Cast(Of DataRow)().Single()
+        Assert.Equal(44L, CLng(copia("idCliente")))
+        Assert.False(CBool(copia("TurnoFijo")))
+        da.CloseConection()
+    End Sub
+
+    <Fact>
+    Public Sub Buscar_PorNombresDeTablasUnidas()
+        Insertar("INSERT INTO Clientes (IdCliente, NombreCliente) VALUES (@p0, @p1)", 45, "Suarez Marta")
+        da.OpenConection()
+        Call New Personas(da).Personas_I("DNI", 30222333, "Lopez Ana", "", 1, "", "", "", New Date(1985, 2, 1), New Date(2024, 1, 2), "", True, "EMPLEADO", "", 0, "PLANTA", Nothing, 0)
+        Call New MarcasVehiculos(da).MarcasVehiculos_I(45, "Fiat")
+        Call New ModelosVehiculos(da).ModelosVehiculos_I(45, "Cronos", 45)
+        Call New Vehiculos(da).Vehiculos_I("AA045BB", 45, 45, "Gris", New Date(2025, 1, 1), "EMPLEADO", 0, "", 0, False, Nothing, Nothing, True, "DNI", 30222333)
+        Call New InmueblesPropietarios(da).InmueblesPropietarios_I(45, 45, True)
+
+        Assert.Contains(New Personas(da).Buscar("NombreAreaComun", "Plant").Rows.Cast(Of DataRow)(), Function(r) CLng(r("NroDocPersona")) = 30222333)
+        Assert.Equal("AA045BB", New Vehiculos(da).Buscar("NombrePersona", "Lopez A").Rows(0)("PatenteVehiculo"))
+        Assert.Equal(45, CInt(New InmueblesPropietarios(da).Buscar("NombreCliente", "Suarez").Rows(0)("IdInmueble")))
+        da.CloseConection()
+    End Sub
+
+    <Fact>
+    Public Sub DocumentosEmpresas_RangoIncluyeElQueVenceElPrimerDia()
+        Insertar("INSERT INTO Proveedores (IdProveedor, NombreProveedor) VALUES (@p0, @p1)", 8, "Fumigaciones SRL")
+        Dim desde As New Date(2024, 9, 2, 9, 30, 0)
+        da.OpenConection()
+        Call New TiposDocumentosControl(da).TiposDocumentosControl_I(4, "ART", "E")
+        Dim documentos As New DocumentosEmpresas(da)
+        documentos.DocumentosEmpresas_I(2, "4", 8, desde.AddDays(-40), desde.AddDays(-30), desde.Date.AddHours(18), "Seguro vencido el 2/9", "admin")
+
+        Assert.Equal(1, documentos.DocumentosEmpresas_GDocumentosEmpresas(8, desde, desde.AddDays(10), "", 0, True).Rows.Count)
+        da.CloseConection()
+    End Sub
+
     <Fact>
     Public Sub Transaccion_RevertidaNoDejaFilas()
         Dim sql As New MotivosIngreso(da)
