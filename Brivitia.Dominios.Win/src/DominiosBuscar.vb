@@ -186,7 +186,7 @@ Public Class DominiosBuscar
     ''' KeyPreview is on, so these keys work from any control. Enter searches with the same checks
     ''' as the button.
     ''' </summary>
-    Private Sub DominiosBuscar_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub DominiosBuscar_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F5 Then
             Me.tsbRefrescar_Click(tsbRefrescar, New EventArgs())
         End If

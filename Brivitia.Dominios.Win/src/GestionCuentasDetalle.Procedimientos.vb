@@ -219,33 +219,19 @@ Partial Public Class GestionCuentasDetalle
             ElseIf Date.Today() <= Date.Parse(dt.Rows(0).Item("Actualizacion4").ToString) Then
                 total += Decimal.Parse(r.Item("Importe4").ToString)
             ElseIf Not String.IsNullOrEmpty(dt.Rows(0).Item("Actualizacion5").ToString) AndAlso Date.Today <= Date.Parse(dt.Rows(0).Item("Actualizacion5").ToString) Then
-                If Date.Today <= Date.Parse(dt.Rows(0).Item("Actualizacion5").ToString) Then
-                    total += Decimal.Parse(r.Item("Importe5").ToString)
-                End If
+                total += Decimal.Parse(r.Item("Importe5").ToString)
             ElseIf Not String.IsNullOrEmpty(dt.Rows(0).Item("Actualizacion6").ToString) AndAlso Date.Today <= Date.Parse(dt.Rows(0).Item("Actualizacion6").ToString) Then
-                If Date.Today <= Date.Parse(dt.Rows(0).Item("Actualizacion6").ToString) Then
-                    total += Decimal.Parse(r.Item("Importe6").ToString)
-                End If
+                total += Decimal.Parse(r.Item("Importe6").ToString)
             ElseIf Not String.IsNullOrEmpty(dt.Rows(0).Item("Actualizacion7").ToString) AndAlso Date.Today <= Date.Parse(dt.Rows(0).Item("Actualizacion7").ToString) Then
-                If Date.Today <= Date.Parse(dt.Rows(0).Item("Actualizacion7").ToString) Then
-                    total += Decimal.Parse(r.Item("Importe7").ToString)
-                End If
+                total += Decimal.Parse(r.Item("Importe7").ToString)
             ElseIf Not String.IsNullOrEmpty(dt.Rows(0).Item("Actualizacion8").ToString) AndAlso Date.Today <= Date.Parse(dt.Rows(0).Item("Actualizacion8").ToString) Then
-                If Date.Today <= Date.Parse(dt.Rows(0).Item("Actualizacion8").ToString) Then
-                    total += Decimal.Parse(r.Item("Importe8").ToString)
-                End If
+                total += Decimal.Parse(r.Item("Importe8").ToString)
             ElseIf Not String.IsNullOrEmpty(dt.Rows(0).Item("Actualizacion9").ToString) AndAlso Date.Today <= Date.Parse(dt.Rows(0).Item("Actualizacion9").ToString) Then
-                If Date.Today <= Date.Parse(dt.Rows(0).Item("Actualizacion9").ToString) Then
-                    total += Decimal.Parse(r.Item("Importe9").ToString)
-                End If
+                total += Decimal.Parse(r.Item("Importe9").ToString)
             ElseIf Not String.IsNullOrEmpty(dt.Rows(0).Item("Actualizacion10").ToString) AndAlso Date.Today <= Date.Parse(dt.Rows(0).Item("Actualizacion10").ToString) Then
-                If Date.Today <= Date.Parse(dt.Rows(0).Item("Actualizacion10").ToString) Then
-                    total += Decimal.Parse(r.Item("Importe10").ToString)
-                End If
+                total += Decimal.Parse(r.Item("Importe10").ToString)
             ElseIf Not String.IsNullOrEmpty(dt.Rows(0).Item("Actualizacion11").ToString) AndAlso Date.Today <= Date.Parse(dt.Rows(0).Item("Actualizacion11").ToString) Then
-                If Date.Today <= Date.Parse(dt.Rows(0).Item("Actualizacion11").ToString) Then
-                    total += Decimal.Parse(r.Item("Importe11").ToString)
-                End If
+                total += Decimal.Parse(r.Item("Importe11").ToString)
             Else
                 If Not String.IsNullOrEmpty(r.Item("Importe12").ToString) Then
                     total += Decimal.Parse(r.Item("Importe12").ToString)

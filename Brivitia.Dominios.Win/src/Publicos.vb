@@ -410,7 +410,7 @@ Public Class Publicos
 
         'This is an invisible browser that allows copying from the 
         'textbox directly to the rich text box
-        Using oBrowse As New System.Windows.Forms.WebBrowser
+        Dim oBrowse As New System.Windows.Forms.WebBrowser
 
 
         'Copy what you want to copy to the browser using a string
@@ -431,7 +431,7 @@ Public Class Publicos
 
         'paste it on the rich text box
         BoxPaste.Paste()
-        End Using
+        oBrowse.Dispose()
 
     End Sub
 

@@ -204,35 +204,35 @@ Partial Public Class AdminIngresoEgreso
         Me.Cursor = Cursors.WaitCursor
         Try
 
-        Dim parameters As New List(Of ReportParameter)
-        parameters.Add(New ReportParameter("NombreEmpresa", Publicos.NombreEmpresa))
-        parameters.Add(New ReportParameter("NombreSucursal", Brivitia.Entidades.Usuario.Actual.Sucursal.Nombre))
-        parameters.Add(New ReportParameter("DiaIngreso", dtpFechaHoraIngreso.Value.ToString("dd/MM/yyyy")))
-        parameters.Add(New ReportParameter("Persona", cmbTipoDocPersona.Text & " " & bscNroDocPersona.Text & " - " & bscPersonaNombre.Text))
-        parameters.Add(New ReportParameter("LogIngreso", rtbDatos.Text.ToString))
-        parameters.Add(New ReportParameter("Usuario", Brivitia.Entidades.Usuario.Actual.Nombre.ToString))
-        parameters.Add(New ReportParameter("Proveedor", bscProveedor.Text))
-        ' The report reads the logo from a file, so the image is saved to this path before every
-        ' print and overwrites the previous file. If no image parameter is stored, the embedded
-        ' add_32 resource is used instead.
-        Dim pathLogo As String = Publicos.NombreLogo
-        Dim im As Image = New ParametrosImagenes().GetValor(ParametroImagen.Parametros.Grande)
-        If Not im Is Nothing Then
-            im.Save(pathLogo)
-        Else
-            im = My.Resources.add_32
-            im.Save(pathLogo)
-        End If
-        parameters.Add(New ReportParameter("Logo", pathLogo))
-        ' The viewer is disposed when its modal dialog closes.
-        Using b As New VisorReportes("Brivitia.SiCAP.Win.LogIngreso.rdlc", parameters, True)
-            b.Text = Me.Text
-            b.WindowState = FormWindowState.Maximized
-            b.ShowDialog()
-        End Using
+            Dim parameters As New List(Of ReportParameter)
+            parameters.Add(New ReportParameter("NombreEmpresa", Publicos.NombreEmpresa))
+            parameters.Add(New ReportParameter("NombreSucursal", Brivitia.Entidades.Usuario.Actual.Sucursal.Nombre))
+            parameters.Add(New ReportParameter("DiaIngreso", dtpFechaHoraIngreso.Value.ToString("dd/MM/yyyy")))
+            parameters.Add(New ReportParameter("Persona", cmbTipoDocPersona.Text & " " & bscNroDocPersona.Text & " - " & bscPersonaNombre.Text))
+            parameters.Add(New ReportParameter("LogIngreso", rtbDatos.Text.ToString))
+            parameters.Add(New ReportParameter("Usuario", Brivitia.Entidades.Usuario.Actual.Nombre.ToString))
+            parameters.Add(New ReportParameter("Proveedor", bscProveedor.Text))
+            ' The report reads the logo from a file, so the image is saved to this path before every
+            ' print and overwrites the previous file. If no image parameter is stored, the embedded
+            ' add_32 resource is used instead.
+            Dim pathLogo As String = Publicos.NombreLogo
+            Dim im As Image = New ParametrosImagenes().GetValor(ParametroImagen.Parametros.Grande)
+            If Not im Is Nothing Then
+                im.Save(pathLogo)
+            Else
+                im = My.Resources.add_32
+                im.Save(pathLogo)
+            End If
+            parameters.Add(New ReportParameter("Logo", pathLogo))
+            ' The viewer is disposed when its modal dialog closes.
+            Using b As New VisorReportes("Brivitia.SiCAP.Win.LogIngreso.rdlc", parameters, True)
+                b.Text = Me.Text
+                b.WindowState = FormWindowState.Maximized
+                b.ShowDialog()
+            End Using
 
         Finally
-        Me.Cursor = Cursors.Default
+            Me.Cursor = Cursors.Default
         End Try
 
     End Sub
@@ -242,57 +242,57 @@ Partial Public Class AdminIngresoEgreso
         Try
 
 
-        Dim _ie As IngresoEgreso
+            Dim _ie As IngresoEgreso
 
-        ' The pass is built from the stored record, reloaded by its number, so it shows the saved
-        ' values rather than the form fields.
-        _ie = New IngresosEgresos().GetUno(IngEgr)
-
-
-        Dim parameters As New List(Of ReportParameter)
-
-        parameters.Add(New ReportParameter("NombreEmpresa", Publicos.NombreEmpresa))
-
-        parameters.Add(New ReportParameter("NombreSucursal", Brivitia.Entidades.Usuario.Actual.Sucursal.Nombre))
-        ' This date uses the default ToString format, while the rejection ticket prints
-        ' dd/MM/yyyy.
-        parameters.Add(New ReportParameter("DiaIngreso", _ie.FechaIngreso.ToString))
-        parameters.Add(New ReportParameter("Persona", _ie.NombrePersona.ToString))
-        parameters.Add(New ReportParameter("DNI", _ie.TipoDocPersona.ToString & " " & _ie.NroDocPersona.ToString))
-        parameters.Add(New ReportParameter("Usuario", Brivitia.Entidades.Usuario.Actual.Nombre.ToString))
-
-        ' Missing provider and responsible names are sent as empty strings, so the parameters are
-        ' always present.
-        If Not _ie.NombreProveedor Is Nothing Then
-
-            parameters.Add(New ReportParameter("Proveedor", _ie.NombreProveedor.ToString))
-
-        Else
-
-            parameters.Add(New ReportParameter("Proveedor", ""))
-
-        End If
+            ' The pass is built from the stored record, reloaded by its number, so it shows the saved
+            ' values rather than the form fields.
+            _ie = New IngresosEgresos().GetUno(IngEgr)
 
 
-        If Not _ie.PersonaResponsable.NombrePersona Is Nothing Then
+            Dim parameters As New List(Of ReportParameter)
 
-            parameters.Add(New ReportParameter("Responsable", _ie.PersonaResponsable.NombrePersona.ToString))
+            parameters.Add(New ReportParameter("NombreEmpresa", Publicos.NombreEmpresa))
 
-        Else
+            parameters.Add(New ReportParameter("NombreSucursal", Brivitia.Entidades.Usuario.Actual.Sucursal.Nombre))
+            ' This date uses the default ToString format, while the rejection ticket prints
+            ' dd/MM/yyyy.
+            parameters.Add(New ReportParameter("DiaIngreso", _ie.FechaIngreso.ToString))
+            parameters.Add(New ReportParameter("Persona", _ie.NombrePersona.ToString))
+            parameters.Add(New ReportParameter("DNI", _ie.TipoDocPersona.ToString & " " & _ie.NroDocPersona.ToString))
+            parameters.Add(New ReportParameter("Usuario", Brivitia.Entidades.Usuario.Actual.Nombre.ToString))
 
-            parameters.Add(New ReportParameter("Responsable", ""))
+            ' Missing provider and responsible names are sent as empty strings, so the parameters are
+            ' always present.
+            If Not _ie.NombreProveedor Is Nothing Then
 
-        End If
+                parameters.Add(New ReportParameter("Proveedor", _ie.NombreProveedor.ToString))
 
-        parameters.Add(New ReportParameter("Observaciones", _ie.Comentarios.ToString))
-        parameters.Add(New ReportParameter("Sector", New Reglas.AreasComunes().GetUno(_ie.IdAreaComun).NombreAreaComun))
-        Using b As New VisorReportes("Brivitia.SiCAP.Win.PaseDeVisita.rdlc", parameters, True)
-            b.Text = Me.Text
-            b.WindowState = FormWindowState.Maximized
-            b.ShowDialog()
-        End Using
+            Else
+
+                parameters.Add(New ReportParameter("Proveedor", ""))
+
+            End If
+
+
+            If Not _ie.PersonaResponsable.NombrePersona Is Nothing Then
+
+                parameters.Add(New ReportParameter("Responsable", _ie.PersonaResponsable.NombrePersona.ToString))
+
+            Else
+
+                parameters.Add(New ReportParameter("Responsable", ""))
+
+            End If
+
+            parameters.Add(New ReportParameter("Observaciones", _ie.Comentarios.ToString))
+            parameters.Add(New ReportParameter("Sector", New Reglas.AreasComunes().GetUno(_ie.IdAreaComun).NombreAreaComun))
+            Using b As New VisorReportes("Brivitia.SiCAP.Win.PaseDeVisita.rdlc", parameters, True)
+                b.Text = Me.Text
+                b.WindowState = FormWindowState.Maximized
+                b.ShowDialog()
+            End Using
         Finally
-        Me.Cursor = Cursors.Default
+            Me.Cursor = Cursors.Default
         End Try
     End Sub
 

@@ -51,11 +51,11 @@ Public Class CargaVisitasTrabajos
             visitaTrabajo.FechaIngreso = UltraMonthViewSingle1.CalendarInfo.ActiveDay.Date
 
             Using admin As New AdministrarVisitasTrabajos(visitaTrabajo)
-            admin.StateForm = StateForm.Insertar
-            ' The calendar reloads only when the detail form returns OK.
-            If admin.ShowDialog = Windows.Forms.DialogResult.OK Then
-                CargaVisitas()
-            End If
+                admin.StateForm = StateForm.Insertar
+                ' The calendar reloads only when the detail form returns OK.
+                If admin.ShowDialog = Windows.Forms.DialogResult.OK Then
+                    CargaVisitas()
+                End If
             End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -113,9 +113,9 @@ Public Class CargaVisitasTrabajos
 
             Using adm As New AdministrarVisitasTrabajos(item)
 
-            adm.StateForm = StateForm.Actualizar
+                adm.StateForm = StateForm.Actualizar
 
-            adm.ShowDialog()
+                adm.ShowDialog()
             End Using
 
             CargaVisitas()
