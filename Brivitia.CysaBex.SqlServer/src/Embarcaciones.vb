@@ -1604,6 +1604,8 @@ Public Class Embarcaciones
             .AppendLine("  INNER JOIN CategoriasEmbarcaciones CE ON CE.IdCategoriaEmbarcacion = E.IdCategoriaEmbarcacion")
             .AppendLine("  LEFT JOIN EmbarcacionesMotores EM ON E.IdEmbarcacion = EM.IdEmbarcacion")
             .AppendLine("  LEFT JOIN TiposMotores TM ON EM.IdTipoMotor = TM.IdTipoMotor")
+            .AppendLine("  LEFT OUTER JOIN Camas Ca ON E.IdCama = Ca.IdCama")
+            .AppendLine("  LEFT OUTER JOIN Naves N ON Ca.IdNave = N.IdNave")
             .AppendLine("  LEFT JOIN MarcasMotores MM ON MM.IdMarcaMotor = EM.IdMarcaMotor")
             .AppendLine("  LEFT JOIN MarcasEmbarcaciones ME ON ME.IdMarcaEmbarcacion = E.IdMarcaEmbarcacion")
             .AppendLine("  LEFT JOIN ModelosEmbarcaciones MOE ON MOE.IdMarcaEmbarcacion = E.IdMarcaEmbarcacion AND MOE.IdModeloEmbarcacion = E.IdModeloEmbarcacion")
@@ -2346,9 +2348,9 @@ Public Class Embarcaciones
 
             If vencidos.HasValue Then
                 If vencidos.Value Then
-                    .AppendFormat("  AND (E.FechaVtoMatricTramite < '{0}' OR C.FechaVtoCarnet < '{0}' OR E.FechaVtoElemSeguridad < '{0}' OR E.FechaVtoPoliza< '{0}')", fechaVto).AppendLine()
+                    .AppendFormat("  AND (E.FechaVtoMatricTramite < '{0}' OR C.FechaVtoCarnet < '{0}' OR E.FechaVtoElemSeguridad < '{0}' OR E.FechaVtoPoliza< '{0}')", fechaVto.ToString("yyyyMMdd HH:mm:ss")).AppendLine()
                 Else
-                    .AppendFormat("  AND ((E.FechaVtoMatricTramite >= '{0}' OR E.FechaVtoMatricTramite IS NULL) AND C.FechaVtoCarnet >= '{0}' AND E.FechaVtoElemSeguridad >= '{0}' AND E.FechaVtoPoliza >= '{0}')", fechaVto).AppendLine()
+                    .AppendFormat("  AND ((E.FechaVtoMatricTramite >= '{0}' OR E.FechaVtoMatricTramite IS NULL) AND C.FechaVtoCarnet >= '{0}' AND E.FechaVtoElemSeguridad >= '{0}' AND E.FechaVtoPoliza >= '{0}')", fechaVto.ToString("yyyyMMdd HH:mm:ss")).AppendLine()
                 End If
             End If
             If recibeNotificaciones <> "TODOS" Then
