@@ -46,7 +46,7 @@ Public Class LiquidacionesDetalles
             .AppendLine("INSERT INTO LiquidacionesDetalle ")
             ' The order of the column list must match the order of the VALUES list below.
             .AppendFormat("({0}, {1}, {2}, {3}, {4}, {5}, {6}, {7}, {8}, {9})", Brivitia.CysaBex.Entidades.LiquidacionDetalle.Columnas.PeriodoLiquidacion.ToString(), Brivitia.CysaBex.Entidades.LiquidacionDetalle.Columnas.IdRubroConcepto.ToString(), Brivitia.CysaBex.Entidades.LiquidacionDetalle.Columnas.IdConcepto.ToString(), Brivitia.CysaBex.Entidades.LiquidacionDetalle.Columnas.IdProveedor.ToString(), Brivitia.CysaBex.Entidades.LiquidacionDetalle.Columnas.ImporteConcepto.ToString(), Brivitia.CysaBex.Entidades.LiquidacionDetalle.Columnas.NombreConcepto.ToString(), Brivitia.CysaBex.Entidades.LiquidacionDetalle.Columnas.NombreRubroConcepto.ToString(), Brivitia.CysaBex.Entidades.LiquidacionDetalle.Columnas.NombreProveedor.ToString(), Brivitia.CysaBex.Entidades.LiquidacionDetalle.Columnas.ImprimeProveedor.ToString(), Brivitia.CysaBex.Entidades.LiquidacionDetalle.Columnas.ImporteDistribuido.ToString()).AppendLine()
-            .AppendFormat(" VALUES ({0}, {1}, {2}, {3}, {4}, '{5}', '{6}', '{7}', {8}, {9})", PeriodoLiquidacion, IdRubroConcepto, IdConcepto, IdProveedor, ImporteConcepto, EscaparComillas(NombreConcepto), EscaparComillas(NombreRubroConcepto), EscaparComillas(NombreProveedor), GetStringFromBoolean(ImprimeProveedor), ImporteDistribuido).AppendLine()
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, " VALUES ({0}, {1}, {2}, {3}, {4}, '{5}', '{6}', '{7}', {8}, {9})", PeriodoLiquidacion, IdRubroConcepto, IdConcepto, IdProveedor, ImporteConcepto, EscaparComillas(NombreConcepto), EscaparComillas(NombreRubroConcepto), EscaparComillas(NombreProveedor), GetStringFromBoolean(ImprimeProveedor), ImporteDistribuido).AppendLine()
         End With
         Execute(sql.ToString())
     End Sub
@@ -61,12 +61,12 @@ Public Class LiquidacionesDetalles
             .AppendLine("UPDATE LiquidacionesDetalle ")
             ' Changes only the amounts, names and print flag. The key columns in the WHERE clause
             ' stay as they are, and if no row has that key the statement affects zero rows.
-            .AppendFormat("   SET {0} =  {1}, ", Brivitia.CysaBex.Entidades.LiquidacionDetalle.Columnas.ImporteConcepto.ToString(), ImporteConcepto).AppendLine()
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "   SET {0} =  {1}, ", Brivitia.CysaBex.Entidades.LiquidacionDetalle.Columnas.ImporteConcepto.ToString(), ImporteConcepto).AppendLine()
             .AppendFormat("       {0} = '{1}',", Brivitia.CysaBex.Entidades.LiquidacionDetalle.Columnas.NombreConcepto.ToString(), EscaparComillas(NombreConcepto)).AppendLine()
             .AppendFormat("       {0} = '{1}',", Brivitia.CysaBex.Entidades.LiquidacionDetalle.Columnas.NombreRubroConcepto.ToString(), EscaparComillas(NombreRubroConcepto)).AppendLine()
             .AppendFormat("       {0} = '{1}',", Brivitia.CysaBex.Entidades.LiquidacionDetalle.Columnas.NombreProveedor.ToString(), EscaparComillas(NombreProveedor)).AppendLine()
             .AppendFormat("       {0} =  {1}, ", Brivitia.CysaBex.Entidades.LiquidacionDetalle.Columnas.ImprimeProveedor.ToString(), GetStringFromBoolean(ImprimeProveedor)).AppendLine()
-            .AppendFormat("       {0} =  {1}  ", Brivitia.CysaBex.Entidades.LiquidacionDetalle.Columnas.ImporteDistribuido.ToString(), ImporteDistribuido).AppendLine()
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "       {0} =  {1}  ", Brivitia.CysaBex.Entidades.LiquidacionDetalle.Columnas.ImporteDistribuido.ToString(), ImporteDistribuido).AppendLine()
             .AppendFormat(" WHERE {0} =  {1}", Brivitia.CysaBex.Entidades.LiquidacionDetalle.Columnas.PeriodoLiquidacion.ToString(), PeriodoLiquidacion).AppendLine()
             .AppendFormat("   AND {0} =  {1}", Brivitia.CysaBex.Entidades.LiquidacionDetalle.Columnas.IdRubroConcepto.ToString(), IdRubroConcepto).AppendLine()
             .AppendFormat("   AND {0} =  {1}", Brivitia.CysaBex.Entidades.LiquidacionDetalle.Columnas.IdConcepto.ToString(), IdConcepto).AppendLine()
