@@ -230,19 +230,13 @@ Public Class LiquidacionesTablas
             .AppendLine("	INNER JOIN ModelosEmbarcaciones MoE ON E.IdModeloEmbarcacion = MoE.IdModeloEmbarcacion")
             .AppendLine("	LEFT OUTER JOIN Camas Ca ON E.IdCama = Ca.IdCama")
             .AppendLine("	LEFT OUTER JOIN Naves N ON Ca.IdNave = N.IdNave")
-            .AppendLine(" 	LEFT OUTER JOIN LiquidacionesEmbarcacionesClientes EC ON EC.IdEmbarcacion = E.IdEmbarcacion AND EC.ResponsableCargos = 'True'")
-            .AppendLine("  LEFT OUTER JOIN LiquidacionesClientes C ON C.IdCliente = EC.IdCliente")
+            .AppendLine(" 	LEFT OUTER JOIN LiquidacionesEmbarcacionesClientes EC ON EC.IdEmbarcacion = E.IdEmbarcacion AND EC.PeriodoLiquidacion = E.PeriodoLiquidacion AND EC.TipoLiquidacion = E.TipoLiquidacion AND EC.ResponsableCargos = 'True'")
+            .AppendLine("  LEFT OUTER JOIN LiquidacionesClientes C ON C.IdCliente = EC.IdCliente AND C.PeriodoLiquidacion = EC.PeriodoLiquidacion AND C.TipoLiquidacion = EC.TipoLiquidacion")
             .AppendLine("  LEFT OUTER JOIN Categorias CAT ON CAT.IdCategoria = C.IdCategoria")
             .AppendLine(" WHERE E.PeriodoLiquidacion >= " & PeriodoDesde.ToString)
             .AppendLine("   AND E.PeriodoLiquidacion <= " & PeriodoHasta.ToString)
-            .AppendLine("   AND C.PeriodoLiquidacion >= " & PeriodoDesde.ToString)
-            .AppendLine("   AND C.PeriodoLiquidacion <= " & PeriodoHasta.ToString)
-            .AppendLine("   AND EC.PeriodoLiquidacion >= " & PeriodoDesde.ToString)
-            .AppendLine("   AND EC.PeriodoLiquidacion <= " & PeriodoHasta.ToString)
             If Not String.IsNullOrWhiteSpace(tipoLiquidacion) Then
                 .AppendFormat("   AND E.TipoLiquidacion IN ({0})", tipoLiquidacion)
-                .AppendFormat("   AND C.TipoLiquidacion IN ({0})", tipoLiquidacion)
-                .AppendFormat("   AND EC.TipoLiquidacion IN ({0})", tipoLiquidacion)
             End If
         End With
         Return GetDataTable(sql.ToString)
@@ -262,18 +256,12 @@ Public Class LiquidacionesTablas
             .AppendLine("      ,C.CodigoCliente")
             .AppendLine("      ,C.NombreCliente")
             .AppendLine("  FROM LiquidacionesEmbarcacionesClientes EC")
-            .AppendLine("  LEFT JOIN LiquidacionesEmbarcaciones E ON E.IdEmbarcacion = EC.IdEmbarcacion")
-            .AppendLine("  LEFT JOIN LiquidacionesClientes C ON C.IdCliente = EC.IdCliente")
+            .AppendLine("  LEFT JOIN LiquidacionesEmbarcaciones E ON E.IdEmbarcacion = EC.IdEmbarcacion AND E.PeriodoLiquidacion = EC.PeriodoLiquidacion AND E.TipoLiquidacion = EC.TipoLiquidacion")
+            .AppendLine("  LEFT JOIN LiquidacionesClientes C ON C.IdCliente = EC.IdCliente AND C.PeriodoLiquidacion = EC.PeriodoLiquidacion AND C.TipoLiquidacion = EC.TipoLiquidacion")
             .AppendLine(" WHERE EC.PeriodoLiquidacion >= " & PeriodoDesde.ToString)
             .AppendLine("   AND EC.PeriodoLiquidacion <= " & PeriodoHasta.ToString)
-            .AppendLine("   AND E.PeriodoLiquidacion >= " & PeriodoDesde.ToString)
-            .AppendLine("   AND E.PeriodoLiquidacion <= " & PeriodoHasta.ToString)
-            .AppendLine("   AND C.PeriodoLiquidacion >= " & PeriodoDesde.ToString)
-            .AppendLine("   AND C.PeriodoLiquidacion <= " & PeriodoHasta.ToString)
             If Not String.IsNullOrWhiteSpace(tipoLiquidacion) Then
                 .AppendFormat("   AND EC.TipoLiquidacion IN ({0})", tipoLiquidacion)
-                .AppendFormat("   AND E.TipoLiquidacion IN ({0})", tipoLiquidacion)
-                .AppendFormat("   AND C.TipoLiquidacion IN ({0})", tipoLiquidacion)
             End If
         End With
         Return GetDataTable(sql.ToString)
@@ -329,7 +317,7 @@ Public Class LiquidacionesTablas
             .AppendLine("      ,CA.Pies")
             .AppendLine("      ,A.SeUtilizaEnCargos")
             .AppendLine("  FROM LiquidacionesAcciones A")
-            .AppendLine(" INNER JOIN LiquidacionesCategoriasAcciones CA ON CA.IdCategoriaAccion = A.IdCategoriaAccion")
+            .AppendLine(" INNER JOIN LiquidacionesCategoriasAcciones CA ON CA.IdCategoriaAccion = A.IdCategoriaAccion AND CA.PeriodoLiquidacion = A.PeriodoLiquidacion AND CA.TipoLiquidacion = A.TipoLiquidacion")
             .AppendLine(" WHERE A.PeriodoLiquidacion >= " & PeriodoDesde.ToString)
             .AppendLine("   AND A.PeriodoLiquidacion <= " & PeriodoHasta.ToString)
             If Not String.IsNullOrWhiteSpace(tipoLiquidacion) Then
