@@ -80,7 +80,7 @@ Public Class Reservas
             txt.AppendFormat("           ,null")
             txt.AppendFormat("           ,null")
             txt.AppendFormat("           ,{0}", res.IdNave)
-            txt.AppendFormat("           ,'{0}'", Usuario.Actual.Nombre)  'UsuarioAlta
+            txt.AppendFormat("           ,'{0}'", If(Usuario.Actual.Nombre, "").Replace("'", "''"))  'UsuarioAlta
             txt.AppendFormat("           ,NULL")  'UsuarioBotado
             txt.AppendFormat("           ,NULL")  'UsuarioIzado
             txt.AppendFormat("           ,NULL")  'DeviceIdBotado
@@ -91,7 +91,7 @@ Public Class Reservas
             txt.AppendFormat("           ,NULL")  'VersionNameIzado
             ' A missing value in these nullable figures is written as NULL.
             If res.SaldoCtaCte.HasValue Then
-                txt.AppendFormat(", {0}", res.SaldoCtaCte)
+                txt.AppendFormat(System.Globalization.CultureInfo.InvariantCulture, ", {0}", res.SaldoCtaCte)
             Else
                 txt.AppendFormat("           ,NULL")
             End If
@@ -135,7 +135,7 @@ Public Class Reservas
             .AppendFormat("      ,IdTimonel = {0}", res.Timonel.IdCliente)
             .AppendFormat("      ,IdNave = {0}", res.IdNave)
             If res.SaldoCtaCte.HasValue Then
-                txt.AppendFormat(", SaldoCtaCte = {0}", res.SaldoCtaCte)
+                txt.AppendFormat(System.Globalization.CultureInfo.InvariantCulture, ", SaldoCtaCte = {0}", res.SaldoCtaCte)
             Else
                 txt.AppendFormat("           ,SaldoCtaCte = NULL")
             End If
@@ -657,7 +657,7 @@ Public Class Reservas
                 ' Launch and haul-out times come from this machine's clock, not from the database
                 ' server.
                 .AppendLine(" , " & Reserva.Columnas.FechaHoraBotada.ToString() & " = '" & Now.ToString("yyyyMMdd HH:mm:ss") & "'")
-                .AppendLine(" , " & Reserva.Columnas.UsuarioBotado.ToString() & " = '" & Usuario.Actual.Nombre & "'")
+                .AppendLine(" , " & Reserva.Columnas.UsuarioBotado.ToString() & " = '" & If(Usuario.Actual.Nombre, "").Replace("'", "''") & "'")
                 If String.IsNullOrWhiteSpace(deviceId) Then
                     Throw New ArgumentNullException("deviceId", String.Format("La identificación de dispositivo no puede ser nula para realizar un BOTADO."))
                 End If
@@ -672,7 +672,7 @@ Public Class Reservas
                 .AppendFormatLine(" , {0} = '{1}'", Reserva.Columnas.VersionNameBotado.ToString, versionName.Replace("'", "''"))
             ElseIf estado = "FINALIZADA" Then
                 .AppendLine(" , " & Reserva.Columnas.FechaHoraIzada.ToString() & " = '" & Now.ToString("yyyyMMdd HH:mm:ss") & "'")
-                .AppendLine(" , " & Reserva.Columnas.UsuarioIzado.ToString() & " = '" & Usuario.Actual.Nombre & "'")
+                .AppendLine(" , " & Reserva.Columnas.UsuarioIzado.ToString() & " = '" & If(Usuario.Actual.Nombre, "").Replace("'", "''") & "'")
                 If String.IsNullOrWhiteSpace(deviceId) Then
                     Throw New ArgumentNullException("deviceId", String.Format("La identificación de dispositivo no puede ser nula para realizar un IZADO."))
                 End If
@@ -1067,7 +1067,7 @@ Public Class Reservas
             ' boats with no reservation in the range still appear with a total of 0. These rows
             ' are not filtered by destination.
             If sinBotados Then
-                .AppendLine(" UNION")
+                .AppendLine(" UNION ALL")
                 .AppendLine("SELECT E.CodigoEmbarcacion")
                 .AppendLine("      ,E.NombreEmbarcacion")
                 .AppendLine("      ,E.Matricula")
