@@ -32,7 +32,7 @@ Public Class ServiciosEmbarcaciones
             .AppendLine(idServicioEmbarcacion.ToString & ", ")
             .AppendLine("'" & Replace(nombreServicioEmbarcacion, "'", "''") & "', ")
             .AppendLine(idRubroServicioEmbarcacion.ToString & ", ")
-            .AppendLine(precio.ToString & ", ")
+            .AppendLine(precio.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", ")
             ' The flag is sent as the quoted text True or False, which SQL Server accepts for
             ' a bit column.
             .AppendLine("'" & activo.ToString & "' ")
@@ -61,7 +61,7 @@ Public Class ServiciosEmbarcaciones
             .AppendLine("UPDATE ServiciosEmbarcaciones ")
             .AppendLine("   SET NombreServicioEmbarcacion = '" & Replace(nombreServicioEmbarcacion, "'", "''") & "'")
             .AppendLine("      ,IdRubroServicioEmbarcacion = " & idRubroServicioEmbarcacion.ToString)
-            .AppendLine("      ,Precio = " & precio.ToString)
+            .AppendLine("      ,Precio = " & precio.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendLine("      ,Activo = '" & activo.ToString & "' ")
             .AppendLine(" WHERE IdServicioEmbarcacion = " & idServicioEmbarcacion.ToString)
         End With
