@@ -79,11 +79,11 @@ Public Class TiposCombustibles
     End Function
 
     Public Function Buscar(columna As String, valor As String) As DataTable
-        columna = "TipoCombustible." & columna
+        columna = "TipoCombustible.[" & Replace(columna, "]", "]]") & "]"
         Dim Query As New StringBuilder
         With Query
             Me.SelectTexto(Query)
-            .AppendFormatLine(Comunes.FormatoBuscar, columna, valor)
+            .AppendFormatLine(Comunes.FormatoBuscar, columna, Replace(valor, "'", "''"))
         End With
         Return GetDataTable(Query.ToString)
     End Function
