@@ -86,7 +86,7 @@ Public Class TiposVencimientosEmbarcaciones
         Dim Query As New StringBuilder
         With Query
             Me.SelectTexto(Query)
-            .AppendFormatLine(Comunes.FormatoBuscar, columna, valor)
+            .AppendFormatLine(Comunes.FormatoBuscar, columna, Replace(valor, "'", "''"))
         End With
         Return GetDataTable(Query.ToString)
     End Function
