@@ -96,7 +96,7 @@ Public Class TiposVencimientosEmbarcacionesDias
         Dim Query As New StringBuilder
         With Query
             Me.SelectTexto(Query)
-            .AppendFormatLine(Comunes.FormatoBuscar, columna, valor)
+            .AppendFormatLine(Comunes.FormatoBuscar, columna, valor.Replace("'", "''"))
         End With
         Return GetDataTable(Query.ToString)
     End Function
