@@ -186,7 +186,7 @@ Public Class AccionesDetalle
                     Exit Sub
                 End If
 
-                Dim dialogo As New ClienteAccionDLG
+                Using dialogo As New ClienteAccionDLG
 
                 Dim registro As DataRow
                 Dim unRegistro As UltraGridRow
@@ -252,6 +252,7 @@ Public Class AccionesDetalle
                     registro.Item("NombreTipo") = AccionCliente.getTipoResponsabilidad(dialogo.AccionCliente.Tipo)
                     DirectCast(Me.dgvClientes.DataSource, DataTable).Rows.Add(registro)
                 End If
+                End Using
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
