@@ -80,14 +80,48 @@ Public Class AdicionalesCamas
     End Sub
 
     ''' <summary>
-    ''' Writes the Selec flag directly on every catalogue row. The total is not recalculated here.
+    ''' Writes the Selec flag directly on every catalogue row and, for the active bed, adds or
+    ''' removes its assignment rows as CellChange does. The total is not recalculated here.
     ''' </summary>
     Private Sub chbTodos_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chbTodos.CheckedChanged
         Me.Cursor = Cursors.WaitCursor
+        Dim drCama As DataRow = Nothing
+        If Not _automat AndAlso Me.dgvCamas.ActiveRow IsNot Nothing AndAlso TypeOf Me.dgvCamas.ActiveRow.ListObject Is DataRowView Then
+            drCama = CType(Me.dgvCamas.ActiveRow.ListObject, DataRowView).Row
+            Me._dtAdicionalesCamas.AcceptChanges()
+        End If
         For Each dr As DataRow In _dtAdicionales.Rows
             dr(_selecColumn) = chbTodos.Checked
+            If drCama IsNot Nothing Then SincronizarAdicionalCama(dr, drCama, chbTodos.Checked)
         Next
         Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub SincronizarAdicionalCama(ByVal drAdicional As DataRow, ByVal drCama As DataRow, ByVal selec As Boolean)
+        Dim drAdic() As DataRow = _dtAdicionalesCamas.Select(String.Format("{0} = {1} AND {2} = {3}", Entidades.AdicionalCama.Columnas.idAdicionalLiquidacion.ToString, drAdicional(Entidades.AdicionalLiquidacion.Columnas.IdAdicional.ToString), Entidades.AdicionalCama.Columnas.IdCama.ToString, drCama(Entidades.Cama.Columnas.IdCama.ToString)))
+        If Not selec Then
+            For Each dr As DataRow In drAdic
+                dr.Delete()
+            Next
+            Return
+        End If
+        Dim drAdicionalCama As DataRow
+        If drAdic.Length > 0 Then
+            drAdicionalCama = drAdic(0)
+        Else
+            drAdicionalCama = _dtAdicionalesCamas.NewRow
+            _dtAdicionalesCamas.Rows.Add(drAdicionalCama)
+        End If
+        For Each dc As DataColumn In _dtAdicionales.Columns
+            If _dtAdicionalesCamas.Columns.Contains(dc.ColumnName) Then drAdicionalCama(dc.ColumnName) = drAdicional(dc)
+        Next
+        For Each dc As DataColumn In drCama.Table.Columns
+            If _dtAdicionalesCamas.Columns.Contains(dc.ColumnName) Then drAdicionalCama(dc.ColumnName) = drCama(dc)
+        Next
+        drAdicionalCama(CysaBex.Entidades.AdicionalCama.Columnas.IdAdicionalLiquidacion.ToString) = drAdicional(CysaBex.Entidades.AdicionalLiquidacion.Columnas.IdAdicional.ToString)
+        drAdicionalCama(CysaBex.Entidades.AdicionalCama.Columnas.monto.ToString) = CType(drAdicional(CysaBex.Entidades.AdicionalLiquidacion.Columnas.monto.ToString), Decimal)
+        drAdicionalCama(CysaBex.Entidades.AdicionalCama.Columnas.cantidad.ToString) = CType(drAdicional(_cantidadColumn), Decimal)
+        drAdicionalCama(_importeColumn) = Decimal.Multiply(CType(drAdicional(CysaBex.Entidades.AdicionalLiquidacion.Columnas.monto.ToString), Decimal), CType(drAdicional(_cantidadColumn), Decimal))
     End Sub
 
     Private Sub dgvCamas_AfterRowActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvCamas.AfterRowActivate
@@ -133,10 +167,11 @@ Public Class AdicionalesCamas
             End If
 
             Me.CalculaTotal()
-            ' This is reached only when no exception is thrown.
-            _automat = False
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Finally
+            ' Cleared on every exit, also when an exception is thrown.
+            _automat = False
         End Try
 
 
