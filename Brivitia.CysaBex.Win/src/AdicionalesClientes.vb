@@ -95,6 +95,11 @@ Public Class AdicionalesClientes
         For Each row As DataRow In Me._dtAdicionales.Rows
             row(_selecColumn) = Me.chbTodos.Checked
         Next
+        If Me.dgvClientes.ActiveRow IsNot Nothing AndAlso TypeOf Me.dgvClientes.ActiveRow.ListObject Is DataRowView Then
+            For Each gridRow As Infragistics.Win.UltraWinGrid.UltraGridRow In Me.dgvAdicionales.Rows
+                AfterCellActivate(gridRow.Cells(_selecColumn))
+            Next
+        End If
         CalculaTotal()
         Me.Cursor = Cursors.Default
     End Sub
@@ -147,9 +152,10 @@ Public Class AdicionalesClientes
                 Me.dgvAdicionales.DisplayLayout.Bands(0).Columns(_selecColumn).CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
             End If
             CalculaTotal()
-            _automat = False
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Finally
+            _automat = False
         End Try
     End Sub
 
@@ -651,7 +657,7 @@ Public Class AdicionalesClientes
         band.Columns("importeTotal").Format = "N2"
         band.Columns("importeTotal").MaskInput = "{double:-6.2}"
         band.Columns("importeTotal").CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
-        band.Columns("importeTotal").CellActivation = Infragistics.Win.UltraWinGrid.Activation.AllowEdit
+        band.Columns("importeTotal").CellActivation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
         band.Columns("importeTotal").PromptChar = " "c
 
         band = Nothing
