@@ -106,6 +106,7 @@ Public Class ArchivoDebitoPresentacionCredicocopDatos
 
     Public Function GetLinea() As String
         With Me._stb
+            .Length = 0
             .Append(Me.CodigoBanco)
             .Append(Me.CodigoRegistro)
             ' Written as 8 digits, year then month then day. The same date is written again at the
