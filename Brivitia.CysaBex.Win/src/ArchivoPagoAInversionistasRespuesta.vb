@@ -185,6 +185,7 @@ Public Class ArchivoPagoAInversionistasRespuesta
         ArchivoPagoAInversionistasRespuesta.SucursalPago = Items(6)
         ArchivoPagoAInversionistasRespuesta.CodOpgCliente = Items(7)
         ArchivoPagoAInversionistasRespuesta.CtaDebito = Long.Parse(Items(8))
+        UInt64.TryParse(Items(9), ArchivoPagoAInversionistasRespuesta.CtaPago)
         ArchivoPagoAInversionistasRespuesta.ModalidadPago = Items(10)
         ArchivoPagoAInversionistasRespuesta.FechaPago = Date.Parse(Items(11))
         ' An empty optional field leaves the default value, DateTime.MinValue or 0.
@@ -195,7 +196,7 @@ Public Class ArchivoPagoAInversionistasRespuesta
             ArchivoPagoAInversionistasRespuesta.NroCheque = Integer.Parse(Items(13))
         End If
         ' The "$" sign is stripped because Decimal.Parse would reject it.
-        ArchivoPagoAInversionistasRespuesta.ImportePago = Decimal.Parse(Items(14).Replace("$", "").Replace("""", ""))
+        ArchivoPagoAInversionistasRespuesta.ImportePago = Decimal.Parse(Items(14).Replace("$", "").Replace("""", ""), System.Globalization.CultureInfo.InvariantCulture)
         ArchivoPagoAInversionistasRespuesta.Firmantes = Items(15)
         If Items(16) <> "" Then
             ArchivoPagoAInversionistasRespuesta.NroRecibo = Long.Parse(Items(16))
