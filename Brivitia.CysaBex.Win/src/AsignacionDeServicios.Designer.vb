@@ -164,7 +164,7 @@ Partial Class AsignacionDeServicios
         Me.bscNombreServicio.IsPK = False
         Me.bscNombreServicio.IsRequired = False
         Me.bscNombreServicio.Key = ""
-        Me.bscNombreServicio.LabelAsoc = Me.lblCodProducto
+        Me.bscNombreServicio.LabelAsoc = Me.lblProducto
         Me.bscNombreServicio.Location = New System.Drawing.Point(182, 29)
         Me.bscNombreServicio.MaxLengh = "32767"
         Me.bscNombreServicio.Name = "bscNombreServicio"
