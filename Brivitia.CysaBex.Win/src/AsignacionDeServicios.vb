@@ -73,7 +73,7 @@ Public Class AsignacionDeServicios
     ''' </summary>
     Private Sub HabilitarColumnasASumar()
         If Me.ugDetalle.DisplayLayout.Bands(0).Summaries.Count = 0 Then
-            Me.ugDetalle.DisplayLayout.Override.SummaryDisplayArea = Infragistics.Win.UltraWinGrid.SummaryDisplayAreas.InGroupByRows
+            Me.ugDetalle.DisplayLayout.Override.SummaryDisplayArea = Infragistics.Win.UltraWinGrid.SummaryDisplayAreas.InGroupByRows Or Infragistics.Win.UltraWinGrid.SummaryDisplayAreas.Bottom
             Dim ImporteTotal As Infragistics.Win.UltraWinGrid.UltraGridColumn = ugDetalle.DisplayLayout.Bands(0).Columns("ImporteTotal")
             Dim NuevoSumario As Infragistics.Win.UltraWinGrid.SummarySettings = ugDetalle.DisplayLayout.Bands(0).Summaries.Add("ImporteTotal", Infragistics.Win.UltraWinGrid.SummaryType.Sum, ImporteTotal)
             NuevoSumario.DisplayFormat = "{0:N2}"
@@ -409,9 +409,9 @@ Public Class AsignacionDeServicios
 
     Private Sub bscCodigoServicio_BuscadorClick() Handles bscCodigoServicio.BuscadorClick
         Try
-            ' A service can only be looked up once the code or name vessel searcher has returned a
-            ' row.
-            If bscCodigoEmbarcacion.FilaDevuelta Is Nothing And bscNombreEmbarcacion.FilaDevuelta Is Nothing Then
+            ' A service can only be looked up once the code, name or registration vessel searcher
+            ' has returned a row.
+            If bscCodigoEmbarcacion.FilaDevuelta Is Nothing And bscNombreEmbarcacion.FilaDevuelta Is Nothing And bscMatriculaEmbarcacion.FilaDevuelta Is Nothing Then
                 MessageBox.Show("ATENCION: Debe seleccionar una embarcacion antes de cargar un servicio.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 bscCodigoServicio.Text = ""
                 bscCodigoServicio.Focus()
@@ -446,10 +446,10 @@ Public Class AsignacionDeServicios
     Private Sub bscNombreServicio_BuscadorClick() Handles bscNombreServicio.BuscadorClick
         Try
 
-            If bscCodigoEmbarcacion.FilaDevuelta Is Nothing And bscNombreEmbarcacion.FilaDevuelta Is Nothing Then
+            If bscCodigoEmbarcacion.FilaDevuelta Is Nothing And bscNombreEmbarcacion.FilaDevuelta Is Nothing And bscMatriculaEmbarcacion.FilaDevuelta Is Nothing Then
                 MessageBox.Show("ATENCION: Debe seleccionar una embarcacion antes de cargar un servicio.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                bscCodigoServicio.Text = ""
-                bscCodigoServicio.Focus()
+                bscNombreServicio.Text = ""
+                bscNombreServicio.Focus()
                 Exit Sub
             End If
 
@@ -505,7 +505,8 @@ Public Class AsignacionDeServicios
         Try
             If txtCantidad.Text.Trim.Length = 0 Then
                 txtCantidad.Text = "1.00"
-            ElseIf txtPrecio.Text = "-" Then
+            End If
+            If txtPrecio.Text = "-" Then
                 txtPrecio.Text = "0.00"
             End If
             CalcularImporteTotal()
@@ -520,7 +521,11 @@ Public Class AsignacionDeServicios
     End Sub
 
     Private Sub txtPrecio_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPrecio.LostFocus
-        CalcularImporteTotal()
+        Try
+            CalcularImporteTotal()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     ''' <summary>
