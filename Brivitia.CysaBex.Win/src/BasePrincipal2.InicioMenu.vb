@@ -203,7 +203,7 @@ Partial Public Class BasePrincipal2
             If Not tl.SharedPropsInternal.Visible Then
                 For Each rt As RibbonTab In utmMenu.Ribbon.Tabs
                     For Each rg As RibbonGroup In rt.Groups
-                        For Each t As ToolBase In rg.Tools
+                        For Each t As ToolBase In CType(rg.Tools, IEnumerable).Cast(Of ToolBase)().ToList()
                             If t.Key = tl.Key Then rg.Tools.Remove(t)
                         Next
                     Next
@@ -213,13 +213,13 @@ Partial Public Class BasePrincipal2
 
         ' Borro grupos sin herramientas
         For Each rt As RibbonTab In utmMenu.Ribbon.Tabs
-            For Each rg As RibbonGroup In rt.Groups
+            For Each rg As RibbonGroup In CType(rt.Groups, IEnumerable).Cast(Of RibbonGroup)().ToList()
                 If rg.Tools.Count = 0 Then rt.Groups.Remove(rg)
             Next
         Next
 
         ' Borro pestañas sin grupos
-        For Each rt As RibbonTab In utmMenu.Ribbon.Tabs
+        For Each rt As RibbonTab In CType(utmMenu.Ribbon.Tabs, IEnumerable).Cast(Of RibbonTab)().ToList()
             If rt.Groups.Count = 0 Then utmMenu.Ribbon.Tabs.Remove(rt)
         Next
 
@@ -290,10 +290,10 @@ Partial Public Class BasePrincipal2
             rGroup = ri
         Next
         If rGroup IsNot Nothing Then
-            rigroup.Visible = Boolean.Parse(dr(usrVisible).ToString)
+            rGroup.Visible = Boolean.Parse(dr(usrVisible).ToString)
         End If
 
-        Return rigroup
+        Return rGroup
     End Function
 
     ''' <summary>
