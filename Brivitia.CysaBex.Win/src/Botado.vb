@@ -101,8 +101,6 @@ Public Class Botado
 #Region "Metodos"
     Private Sub Refrescar()
         If Me.ugBotado.DataSource IsNot Nothing Then DirectCast(Me.ugBotado.DataSource, DataTable).Rows.Clear()
-        ' Setting the date fires ValueChanged, which reloads the grid if a shed is still selected.
-        Me.dtpFecha.Value = DateTime.Now
         If Me.cmbNaves.Items.Count = 1 Then
             Me.cmbNaves.SelectedIndex = 0
             Me.dtpFecha.Focus()
@@ -112,6 +110,8 @@ Public Class Botado
             Me.cmbNaves.SelectedIndex = -1
             Me.cmbNaves.Focus()
         End If
+        ' Setting the date fires ValueChanged, which reloads the grid if a shed is still selected.
+        Me.dtpFecha.Value = DateTime.Now
     End Sub
 
     Private Sub CargarDatosGrillas()
