@@ -87,9 +87,8 @@ Public Class ClientesCamasDLG
 
             'completo la grilla
             Dim codModalidad As Long = 0
-            ' Only whether the box is empty picks the value passed, 2 when empty and 3 otherwise;
-            ' the typed code itself is not sent. TryParse of "2" or "3" always succeeds.
-            Long.TryParse(IIf(Me.bscCodigoCliente.Text = "", 2, 3).ToString(), codModalidad)
+            ' The typed code is passed; an empty or non-numeric box leaves 0.
+            Long.TryParse(Me.bscCodigoCliente.Text.Trim(), codModalidad)
             Me.bscCodigoCliente.Datos = clientes.GetFiltradoPorCodigo(codModalidad, True)
 
         Catch ex As Exception
