@@ -85,7 +85,7 @@ Partial Class ClientesDLG
         '
         Me.chbActivo.AutoSize = True
         Me.chbActivo.BindearPropiedadControl = "Checked"
-        Me.chbActivo.BindearPropiedadEntidad = "ResponsableCargos"
+        Me.chbActivo.BindearPropiedadEntidad = "Activo"
         Me.chbActivo.ForeColorFocus = System.Drawing.Color.Red
         Me.chbActivo.ForeColorLostFocus = System.Drawing.SystemColors.ControlText
         Me.chbActivo.IsPK = False
