@@ -149,6 +149,7 @@ Public Class ClientesDLG
 
                     Dim esResponsableCargos As Boolean = chbResponsableCargos.Checked
 
+                    _embarcacionCliente.IdCliente = cli.IdCliente
                     _embarcacionCliente.Tipo = cmbTipo.SelectedValue.ToString
                     _embarcacionCliente.Cliente = cli
                     _embarcacionCliente.ResponsableCargos = chbResponsableCargos.Checked
@@ -193,10 +194,9 @@ Public Class ClientesDLG
 
     Private Sub CargarCliente(ByVal dr As DataGridViewRow)
 
-        ' Long.Parse throws if the cell is empty. The id is copied into cli, which
+        ' Long.Parse throws if the cell is empty. The id is stored in cli, which
         ' btnAceptar_Click checks.
-        _embarcacionCliente.IdCliente = Long.Parse(dr.Cells(Entidades.Cliente.Columnas.IdCliente.ToString).Value.ToString)
-        cli.IdCliente = _embarcacionCliente.IdCliente
+        cli.IdCliente = Long.Parse(dr.Cells(Entidades.Cliente.Columnas.IdCliente.ToString).Value.ToString)
         cli.CodigoCliente = Long.Parse(dr.Cells(Entidades.Cliente.Columnas.CodigoCliente.ToString).Value.ToString)
         cli.NombreCliente = dr.Cells(Entidades.Cliente.Columnas.NombreCliente.ToString).Value.ToString
         cli.ApellidoMaterno = dr.Cells(Entidades.Cliente.Columnas.ApellidoMaterno.ToString).Value.ToString
@@ -221,7 +221,7 @@ Public Class ClientesDLG
         cmbTipoDocumento.Text = dr.Cells(Entidades.Cliente.Columnas.TipoDocCliente.ToString).Value.ToString
         bscNroDoc.Text = dr.Cells(Entidades.Cliente.Columnas.NroDocCliente.ToString).Value.ToString
 
-        Me.CargarFotoCliente(_embarcacionCliente.IdCliente)
+        Me.CargarFotoCliente(cli.IdCliente)
 
         ' Clearing the type forces the user to pick it again for each newly loaded client. The
         ' handler skips a null SelectedValue, so the charge checkbox keeps its old state until a
