@@ -187,8 +187,8 @@ Partial Class ClientesDetalle
         'chbFechaVtoCredencial
         '
         Me.chbFechaVtoCredencial.AutoSize = True
-        Me.chbFechaVtoCredencial.BindearPropiedadControl = "Checked"
-        Me.chbFechaVtoCredencial.BindearPropiedadEntidad = "RecibeNotificaciones"
+        Me.chbFechaVtoCredencial.BindearPropiedadControl = ""
+        Me.chbFechaVtoCredencial.BindearPropiedadEntidad = ""
         Me.chbFechaVtoCredencial.ForeColorFocus = System.Drawing.Color.Red
         Me.chbFechaVtoCredencial.ForeColorLostFocus = System.Drawing.SystemColors.ControlText
         Me.chbFechaVtoCredencial.ImeMode = System.Windows.Forms.ImeMode.NoControl
