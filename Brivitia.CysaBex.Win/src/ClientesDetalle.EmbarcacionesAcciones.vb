@@ -308,7 +308,7 @@ Partial Public Class ClientesDetalle
             If dgvAcciones.Rows.Count = 0 Then
                 Return
             End If
-            Dim AccionDLG As New AccionesDLG
+            Using AccionDLG As New AccionesDLG
             Dim row As DataRow
             Dim AccionClienteGrilla As New AccionCliente
             Dim accionClienteAnterior As New AccionCliente
@@ -375,6 +375,7 @@ Partial Public Class ClientesDetalle
                 row(CategoriaAccion.Columnas.NombreCategoriaAccion.ToString()) = AccionClienteGrilla.NombreCategoriaAccion
                 CType(dgvAcciones.DataSource, DataTable).Rows.Add(row)
             End If
+            End Using
 
             CalcularAccionesAdquiridas()
 
