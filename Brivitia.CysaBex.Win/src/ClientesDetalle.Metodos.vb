@@ -277,7 +277,7 @@ Partial Public Class ClientesDetalle
 
     Private Sub EliminarLineaActividad()
         ' This needs a selected row. Otherwise SelectedRows(0) throws.
-        _actividades.Rows(dgvDetalle.SelectedRows(0).Index).Delete()
+        DirectCast(dgvDetalle.SelectedRows(0).DataBoundItem, DataRowView).Delete()
         dgvDetalle.DataSource = _actividades
 
         ' After a delete, the last remaining row is selected and scrolled into view.
