@@ -31,9 +31,9 @@ Public Class CondicionesGananciasABM
         MyBase.GetEntidad()
         Dim obj As New Entidades.CondicionGanancia
         Dim row As Infragistics.Win.UltraWinGrid.UltraGridRow
-        row = Me.dgvDatos.ActiveCell.Row
-        ' The active cell's row gives the code. With no active cell, .Row throws. Short.Parse
-        ' throws if the value is outside -32768 to 32767.
+        row = Me.dgvDatos.ActiveRow
+        ' The active row gives the code, whether it was reached through a cell or the row
+        ' selector. Short.Parse throws if the value is outside -32768 to 32767.
         obj.IdCondicionGanancias = Short.Parse(row.Cells(Entidades.CondicionGanancia.Columnas.IdCondicionGanancias.ToString).Value.ToString)
         ' Only the code of the object built above is kept. The record that GetUno returns takes
         ' its place, so the form starts from stored data, not grid text.
