@@ -30,8 +30,8 @@ Public Class CondicionesIngresosBrutosABM
         MyBase.GetEntidad()
         Dim obj As New Entidades.CondicionIngBrutos
         Dim row As Infragistics.Win.UltraWinGrid.UltraGridRow
-        row = Me.dgvDatos.ActiveCell.Row
-        ' The code comes from the active cell's row. This throws if no cell is active, or if the
+        row = Me.dgvDatos.ActiveRow
+        ' The code comes from the active row. This throws if no row is active, or if the
         ' value does not fit in a Short.
         obj.IdCondicionIngresosBrutos = Short.Parse(row.Cells(Entidades.CondicionIngBrutos.Columnas.IdCondicionIngresosBrutos.ToString).Value.ToString)
         ' Only the parsed code is kept. The form edits what GetUno returns, not the grid values.
