@@ -140,13 +140,14 @@ Public Class ConfirmarTurnoMovil
     End Sub
 
     Private Sub ConfirmaTurno()
-        ' Nothing here means validation or the lookup failed, so nothing is confirmed and the
-        ' screen is only reset.
+        ' Nothing here means validation or the lookup failed, or the booking was already confirmed,
+        ' so nothing is confirmed and the screen is only reset.
         If txtCodigoQR.Tag IsNot Nothing Then
 
             Dim turno As TurnoCalendario = CType(txtCodigoQR.Tag, TurnoCalendario)
             Dim regla As New Brivitia.CysaBex.Reglas.ConfirmarTurnoMovil
             regla.ConfirmarTurno(turno)
+            txtCodigoQR.Tag = Nothing
 
             Dim embarcacion As Brivitia.CysaBex.Entidades.Embarcacion = New Brivitia.CysaBex.Reglas.Embarcaciones().GetUno(turno.IdEmbarcacion, False)
 
