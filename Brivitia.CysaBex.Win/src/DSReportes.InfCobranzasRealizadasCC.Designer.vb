@@ -298,7 +298,7 @@ Partial Public Class DSReportes
             Me.columnNumeroComprobante2.AllowDBNull = false
             Me.columnNumeroComprobante2.Caption = "NumeroComprobante"
             Me.columnCuotaNumero2.AllowDBNull = false
-            Me.columnCuotaNumero2.Caption = "CentroEmisor"
+            Me.columnCuotaNumero2.Caption = "CuotaNumero"
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
