@@ -367,7 +367,7 @@ Partial Class EmbarcacionDLG
         '
         Me.chbActivo.AutoSize = True
         Me.chbActivo.BindearPropiedadControl = "Checked"
-        Me.chbActivo.BindearPropiedadEntidad = "ResponsableCargos"
+        Me.chbActivo.BindearPropiedadEntidad = "Activo"
         Me.chbActivo.ForeColorFocus = System.Drawing.Color.Red
         Me.chbActivo.ForeColorLostFocus = System.Drawing.SystemColors.ControlText
         Me.chbActivo.IsPK = False
