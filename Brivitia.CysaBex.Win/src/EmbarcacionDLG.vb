@@ -45,15 +45,16 @@ Public Class EmbarcacionDLG
 
                 ' In Actualizar the caller must assign EmbarcacionCliente before showing the
                 ' dialog. Any other state starts from a new EmbarcacionCliente.
-                If Me.StateForm = StateForm.Actualizar Then
-                    Me.RefrescarPantalla()
-                Else
+                If Me.StateForm <> StateForm.Actualizar Then
                     Me._embarcacionCliente = New Entidades.EmbarcacionCliente
                 End If
                 ' Or evaluates both operands, so both categories are always read. This runs after
                 ' the branch above because it reads EmbarcacionCliente, which the caller supplies
-                ' for Actualizar.
+                ' for Actualizar, and before the refresh, whose type selection reads the flag.
                 Me._SolicitaResponsableCargos = Me.Categoria.PagaExpensas Or Me.EmbarcacionCliente.Cliente.Categoria.PagaAlquiler
+                If Me.StateForm = StateForm.Actualizar Then
+                    Me.RefrescarPantalla()
+                End If
 
             End Sub)
     End Sub
