@@ -203,6 +203,18 @@ Public Class EmbarcacionesClientes
                 Exit Sub
             End If
 
+            If _embarcacionCliente.IdEmbarcacion = 0 Then
+                MessageBox.Show("Debe seleccionar una Embarcación.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                bscCodigoEmbarcacion.Focus()
+                Exit Sub
+            End If
+
+            If _embarcacionCliente.IdCliente = 0 Then
+                MessageBox.Show("Debe seleccionar un Cliente.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                bscCodigoCliente.Focus()
+                Exit Sub
+            End If
+
             Dim ecl As New Brivitia.CysaBex.Reglas.EmbarcacionesClientes
 
             ' The duplicate check only looks at the rows now in the grid, which RecuperarClientes
@@ -247,6 +259,8 @@ Public Class EmbarcacionesClientes
                 Exit Sub
             End If
 
+            Dim idClienteSeleccionado As Long = _embarcacionCliente.IdCliente
+
             For Each row As Infragistics.Win.UltraWinGrid.UltraGridRow In dgvAsociadas.Selected.Rows
                 ' The shared entity is reused as the key for each deletion. After the loop,
                 ' IdEmbarcacion still holds the boat of the rows just removed, and the reload
@@ -256,6 +270,8 @@ Public Class EmbarcacionesClientes
 
                 reg.Borrar(_embarcacionCliente)
             Next
+
+            _embarcacionCliente.IdCliente = idClienteSeleccionado
 
             RecuperarClientes(_embarcacionCliente.IdEmbarcacion)
         Catch ex As Exception
