@@ -215,6 +215,7 @@ Partial Public Class EmbarcacionesDetalle
                     recepcion.cmbClientes.SelectedValue = clienteTitular.IdCliente
                 End If
                 recepcion.ShowDialog()
+                recepcion.Dispose()
             End If
         End If
     End Sub
@@ -333,7 +334,9 @@ Partial Public Class EmbarcacionesDetalle
                                _numeracion = ulvFotos.Items.Count + 1
 
                                Dim nuevaFoto As New Entidades.EmbarcacionFoto
-                               nuevaFoto.Foto = Brivitia.CysaBex.Entidades.Publicos.GetFotoFromImage(New Bitmap(arc), IO.Path.GetExtension(arc))
+                               Using bmp As New Bitmap(arc)
+                                   nuevaFoto.Foto = Brivitia.CysaBex.Entidades.Publicos.GetFotoFromImage(bmp, IO.Path.GetExtension(arc))
+                               End Using
                                nuevaFoto.IdFoto = _numeracion
                                EntidadEmbarcacion.Fotos.Add(nuevaFoto)
                                LlenarFotos()
@@ -470,9 +473,10 @@ Partial Public Class EmbarcacionesDetalle
                                If frmDetalle.ShowDialog = DialogResult.OK Then
                                    ' Removing and re-adding the edited motor moves it to the end
                                    ' of the list.
+                                   dgvMotores.DataSource = Nothing
                                    EntidadEmbarcacion.Motores.Remove(EmbarcacionMotor)
-                                   dgvMotores.Rows.Refresh(RefreshRow.ReloadData)
                                    EntidadEmbarcacion.Motores.Add(EmbarcacionMotor)
+                                   dgvMotores.DataSource = EntidadEmbarcacion.Motores
                                End If
                            End Using
                        End If
