@@ -52,7 +52,7 @@ Partial Public Class EmbarcacionesDetalle
 
     Private Sub txtMatricula_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtMatricula.TextChanged
         'Verificar que si el usuario borra el dato del tipo de matricula pero no el numero, el primero se borre tambien
-        If txtMatricula.Text.Trim.Length = 1 And txtMatricula.Text.Trim = "" Then
+        If txtMatricula.Text.Trim.Length > 0 AndAlso getFromTxtMatricula("tipo").Trim = "" Then
             txtMatricula.Text = ""
             Exit Sub
         End If
