@@ -88,9 +88,13 @@ Public Class EmbarcacionesEstadosGrafico
 
     Private Sub cmbSituaciones_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
     Handles cmbSituaciones.SelectedIndexChanged
-        If Not _cargandoPantalla Then
-            CargarDatosGrafico()
-        End If
+        Try
+            If Not _cargandoPantalla Then
+                CargarDatosGrafico()
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+        End Try
     End Sub
 
 #End Region
