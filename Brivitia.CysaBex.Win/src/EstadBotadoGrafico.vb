@@ -41,6 +41,7 @@ Public Class EstadBotadoGrafico
             Me.chbNave.Checked = False
             Me.cmbNaves.Enabled = False
             Me.cmbNaves.SelectedValue = -1
+            Me.chkMesCompleto.Checked = False
             ' These hours also limit which hour columns are kept. With 07:00 to 21:59:59, the
             ' columns "7:00" through "21:00" stay and the rest are dropped.
             Me.dtpDesde.Value = Date.Today.Date.AddHours(7)
@@ -118,7 +119,11 @@ Public Class EstadBotadoGrafico
     End Sub
 
     Private Sub btnConsultar_Click(sender As Object, e As EventArgs) Handles btnConsultar.Click
-        CargarDatosGrafico()
+        Try
+            CargarDatosGrafico()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End Try
     End Sub
 
     Private Sub CargarDatosGrafico()
@@ -177,10 +182,11 @@ Public Class EstadBotadoGrafico
         If Me.SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' The bitmap takes the chart's current on-screen size, so resizing the form changes
             ' the size of the image.
-            Dim imagenGenerada As Bitmap = New Bitmap(ucGrafico.Width, ucGrafico.Height)
-            ucGrafico.DrawToBitmap(imagenGenerada, ucGrafico.ClientRectangle)
+            Using imagenGenerada As Bitmap = New Bitmap(ucGrafico.Width, ucGrafico.Height)
+                ucGrafico.DrawToBitmap(imagenGenerada, ucGrafico.ClientRectangle)
 
-            imagenGenerada.Save(Me.SaveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Jpeg)
+                imagenGenerada.Save(Me.SaveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Jpeg)
+            End Using
         End If
     End Sub
 
