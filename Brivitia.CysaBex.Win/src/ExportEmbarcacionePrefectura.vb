@@ -85,6 +85,7 @@ Public Class ExportEmbarcacionePrefectura
             ' is made.
             Me.bscCodigoCliente.Text = String.Empty
             Me.bscNombreCliente.Text = String.Empty
+            Me.bscCodigoCliente.Tag = Nothing
         End If
     End Sub
 
@@ -103,6 +104,7 @@ Public Class ExportEmbarcacionePrefectura
         Else
             Me.bscCodigoEmbarcacion.Text = String.Empty
             Me.bscNombreEmbarcacion.Text = String.Empty
+            Me.bscCodigoEmbarcacion.Tag = Nothing
         End If
 
     End Sub
@@ -219,8 +221,11 @@ Public Class ExportEmbarcacionePrefectura
             ugDetalle.DataSource = dtDetalle
             ' Hidden columns are reapplied after every bind.
             FormatearGrilla()
+            AgregarNovedadesSeleccionadas()
             tssRegistros.Text = ugDetalle.Rows.Count.ToString() + " Registros"
         Catch ex As Exception
+            If ugDetalle.DataSource IsNot Nothing Then DirectCast(ugDetalle.DataSource, DataTable).Rows.Clear()
+            tssRegistros.Text = "0 Registros"
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Finally
             Me.Cursor = Cursors.Default
@@ -395,8 +400,9 @@ Public Class ExportEmbarcacionePrefectura
 
     Private Sub tsbPreferencias_Click(sender As Object, e As EventArgs) Handles tsbPreferencias.Click
         Try
-            Dim frm As New Preferencias(Me.ugDetalle, True)
-            frm.ShowDialog()
+            Using frm As New Preferencias(Me.ugDetalle, True)
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
