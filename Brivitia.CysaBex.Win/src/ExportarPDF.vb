@@ -113,7 +113,7 @@ Public Class ExportarPDF
         _dsBase.Value = dataSource
 
         _reporte.DataSources.Add(_dsBase)
-        _reporte.ReportEmbeddedResource = reporteNombre
+        If reporteEmbebido Then _reporte.ReportEmbeddedResource = reporteNombre
         AddHandler _reporte.SubreportProcessing, AddressOf MySubReportProcessing
         _reporte.SetParameters(parametros)
 
@@ -194,7 +194,7 @@ Public Class ExportarPDF
         _ds8 = New ReportDataSource()
         _ds8.Name = subReporteDT8.TableName
         _ds8.Value = subReporteDT8
-        _reporte.ReportEmbeddedResource = reporteNombre
+        If reporteEmbebido Then _reporte.ReportEmbeddedResource = reporteNombre
         _reporte.EnableExternalImages = True
 
         ' Subreport data is provided on demand by MySubReportProcessing2, which is driven by the
@@ -357,7 +357,7 @@ Public Class ExportarPDF
         oVentas.ImporteTotal = oVentas.ImporteTotal * coeficienteValores
 
         ' In the folded case TotalImpuestos is already 0, so the printed VAT is 0 as well.
-        TotalIVA = oVentas.TotalImpuestos * coeficienteValores
+        TotalIVA = If(oVentas.TotalImpuestos = 0, 0D, TotalIVA) * coeficienteValores
         TotalImpuestosTodosOtros = TotalImpuestosTodosOtros * coeficienteValores
 
         Dim CategoriaIVA As String = String.Empty
@@ -578,7 +578,7 @@ Public Class ExportarPDF
             totalGeneralConceptos += Decimal.Parse(dr.Item("ImporteALiquidar").ToString)
         Next
 
-        Dim dtConceptos11 As DataTable = dtConceptos.Copy
+        Dim dtConceptos11 As DataTable = dtConceptos1.Copy
         dtConceptos11.TableName = "SistemaDataSet_Conceptos"
         ds.Tables.Add(dtConceptos11)
 
@@ -641,14 +641,15 @@ Public Class ExportarPDF
             End If
         End If
 
-        ' q is reset so the concept detail starts again from the first concept on every export.
+        ' q and the row counters are reset so every export starts again from the first concept and row.
         limiteActual = 0
         q = 0
+        i = 0 : j = 0 : k = 0 : l = 0
         ' The order of the arguments decides the fields: the tables become _ds, _ds2 … _ds8 in
         ' this order. The subreport handlers rely on that. _ds is served together with _ds3,
         ' _ds2/_ds4/_ds5/_ds6 are filtered per IdExpensa, and _ds8 feeds the concept detail.
         Run(NombreReporte, dtCargos, dtConceptos11, dt3, dtConceptos51, _
-            dtVouchers, dt3Cobrador, dt3TalonEmpresa, dtInfr, dt4, reportParameters, True, archivoDestino)
+            dtVouchers, dt3Cobrador, dt3TalonEmpresa, dtInfr, dt4, reportParameters, ReporteEmbebido, archivoDestino)
 
     End Sub
 
@@ -765,6 +766,7 @@ Public Class ExportarPDF
         ' detail subreport.
         If e.DataSourceNames(0) = _ds.Name Then
             Dim oReporte As LocalReport = sender
+            RemoveHandler oReporte.SubreportProcessing, AddressOf SubSubReporte
             AddHandler oReporte.SubreportProcessing, AddressOf SubSubReporte
 
             e.DataSources.Add(_ds)
@@ -935,18 +937,22 @@ Public Class ExportarPDF
             End If
         End If
 
-        Run(NombreReporte, dt1, reportParameters, True, archivoDestino)
+        Run(NombreReporte, dt1, reportParameters, ReporteEmbebido, archivoDestino)
     End Sub
 
     ''' <summary>
-    ''' q walks the rows of _ds (all concepts) in order, one step per detail subreport. The n-th
-    ''' detail subreport therefore gets the detail of the n-th concept.
+    ''' q walks the rows of _ds (the first-column concepts) and then those of _ds3 (the second
+    ''' column) in order, one step per detail subreport. The n-th detail subreport therefore gets
+    ''' the detail of the n-th concept.
     ''' </summary>
     Public Sub SubSubReporte(ByVal sender As Object, ByVal e As SubreportProcessingEventArgs)
         If e.DataSourceNames(0) = _ds8.Name Then
             Dim reporteSubSub As LocalReport = sender
             Dim dtTemp As DataTable = _ds8.Value
-            Dim dt As DataTable = _ds.Value
+            Dim dt As DataTable = CType(_ds.Value, DataTable).Copy()
+            For Each fila As DataRow In CType(_ds3.Value, DataTable).Rows
+                dt.ImportRow(fila)
+            Next
             Dim dt3 As DataTable
             Dim newDSSubSub As New ReportDataSource
 
