@@ -158,9 +158,9 @@ Partial Public Class GeneracionLiquidacion
 
             Dim Facturado As Boolean?
             ' A FechaFacturado after 1900-01-01 counts as invoiced. When TipoLiquidacion is
-            ' Nothing, comparing it to 0 yields Nothing, so Facturado is left without a value.
+            ' Nothing (combined settlement), Facturado is True.
             If (DateTime.Compare(dr.FechaFacturado, DateTime.Parse("1900-01-01")) > 0) Then
-                Facturado = (TipoLiquidacion = 0)
+                Facturado = (Not TipoLiquidacion.HasValue OrElse TipoLiquidacion.Value = 0)
             Else
                 Facturado = False
             End If
