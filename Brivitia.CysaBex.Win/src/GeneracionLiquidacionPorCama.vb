@@ -93,6 +93,8 @@ Partial Public Class GeneracionLiquidacionPorCama
     Private Sub rbSinLiquidar_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbSinLiquidar.CheckedChanged
         Me.TryCatched( _
                     Sub()
+                        tsbGeneracion.Enabled = False
+                        tsbEliminarLiquidacion.Enabled = False
                         FechaLiquidacion()
                     End Sub)
     End Sub
@@ -161,6 +163,7 @@ Partial Public Class GeneracionLiquidacionPorCama
             Me.ugDetalleProveedores.DataSource = Me._conceptos.Tables("LiquidacionDetalle")
             ugDetalleCamas.DataSource = _conceptos.Tables("CargosClientesCamas")
         Else
+            Me.tsbGeneracion.Enabled = False
             Dim peridoUltimaLiq As Integer
             Dim tipoLiq As Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion? = Nothing
             If Publicos.LiquidaAlquilerExpensasSeparado = True Then tipoLiq = Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion.Alquiler
@@ -275,7 +278,7 @@ Partial Public Class GeneracionLiquidacionPorCama
             ' The month is taken back by one because the next line moves it forward by one again.
             fechaAux = dtpPeriodo.Value.PrimerDiaMes.AddMonths(-1)
         End If
-        If rbLiquidado.Checked Then fechaAux = fechaAux.AddMonths(-1)
+        If rbLiquidado.Checked AndAlso periodo > 1 Then fechaAux = fechaAux.AddMonths(-1)
         dtpPeriodo.Value = fechaAux.AddMonths(1)
         ' The picker can be edited only while nothing has been settled. After that the period
         ' always follows the last settlement.
