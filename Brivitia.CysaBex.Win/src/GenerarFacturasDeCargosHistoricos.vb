@@ -213,8 +213,8 @@ Public Class GenerarFacturasDeCargosHistoricos
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            ' GenerarFacturas shows its own errors and does not rethrow them, so this caller's
-            ' catch sees only exceptions raised outside that call.
+            ' GenerarFacturas rethrows its errors, so this caller's catch shows them and the
+            ' success message below is skipped.
             Me.GenerarFacturas()
 
             Me.Cursor = Cursors.Default
@@ -542,6 +542,9 @@ Public Class GenerarFacturasDeCargosHistoricos
         If Publicos.CargosCalcularPor = "CAMA" Then
             If Brivitia.Win.Publicos.PasajeComprasIncluyeImpuestos Then
                 Dim lineas As DataTable = _lista.TotalesIVAs(_idPeriodo)
+                Me.txtTotalGastosIVA210.Text = "0.00"
+                Me.txtTotalGastosIVA270.Text = "0.00"
+                Me.txtTotalGastosIVA105.Text = "0.00"
                 For Each fila As DataRow In lineas.Rows
                     ' Rates are matched exactly, and a row with a non-numeric or unlisted rate is
                     ' skipped. If several rows share a rate, the last one wins.
@@ -560,6 +563,13 @@ Public Class GenerarFacturasDeCargosHistoricos
                 txtTotalGastosIVA105_LostFocus(Me, Nothing)
             Else
                 Dim lineas As DataTable = _lista.TotalesNetos(_idPeriodo)
+                Me.txtTotalGastosNeto210.Text = "0.00"
+                Me.txtTotalGastosIVA210.Text = "0.00"
+                Me.txtTotalGastosNeto270.Text = "0.00"
+                Me.txtTotalGastosIVA270.Text = "0.00"
+                Me.txtTotalGastosNeto105.Text = "0.00"
+                Me.txtTotalGastosIVA105.Text = "0.00"
+                Me.txtTotalGastosNoGravados.Text = "0.00"
                 For Each fila As DataRow In lineas.Rows
                     If IsNumeric(fila("IVA")) AndAlso CDec(fila("IVA")) = 21D Then
                         Me.txtTotalGastosNeto210.Text = CDec(fila("ImporteNeto")).ToString("N2")
@@ -719,7 +729,7 @@ Public Class GenerarFacturasDeCargosHistoricos
                                                           Brivitia.Entidades.Entidad.MetodoGrabacion.Manual, IdFuncion)
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Throw
         Finally
             Me.Cursor = Cursors.Default
         End Try
