@@ -185,7 +185,7 @@ Partial Class GenerarGananciasAInversionistas
         UltraGridColumn6.Width = 40
         Appearance2.TextHAlignAsString = "Center"
         UltraGridColumn7.CellAppearance = Appearance2
-        UltraGridColumn7.Formula = "dd/MM/yyyy"
+        UltraGridColumn7.Format = "dd/MM/yyyy"
         UltraGridColumn7.Header.Caption = "F.Mandato"
         UltraGridColumn7.Header.VisiblePosition = 4
         UltraGridColumn7.Width = 80
