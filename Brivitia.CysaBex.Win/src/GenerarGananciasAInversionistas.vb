@@ -288,8 +288,11 @@ Public Class GenerarGananciasAInversionistas
         Dim bxlExpensas As Boolean = (liquidacion.ProcesoExpensas = True AndAlso liquidacion.FechaFacturadoExpensas = Nothing)
         bxlProcesosPrevios = bxlExpensas
 
-        ' Returns without binding either grid and without changing the toolbar buttons.
+        ' Returns without binding either grid, clearing the detail grid and disabling generate and delete.
         If bxlAlquileres OrElse bxlProcesosPrevios Then
+            tsbGenerarGanancias.Enabled = False
+            tsbEliminarGanancias.Enabled = False
+            ugDetalle.DataSource = Nothing
             MessageBox.Show("No se pueden Generar las Ganancias sin haber generado las Facturas de Cargos.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Return
         End If
@@ -361,7 +364,8 @@ Public Class GenerarGananciasAInversionistas
             ' amounts match what is on screen, including edited values.
             Call New Cliente.Liquidaciones().GrabarGananciasAInversionistas(intPeriodoLiquidacion, Me.ugDetalle.DataSource, _dtPagoPorAccion, Brivitia.Entidades.Entidad.MetodoGrabacion.Automatica, IdFuncion)
         Catch ex As Exception
-            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            ' Rethrows so the caller shows the error instead of the success message.
+            Throw
         Finally
             Cursor = Cursors.Default
         End Try
@@ -420,6 +424,7 @@ Public Class GenerarGananciasAInversionistas
             ' cont counts rows from 1. An error stops the loop at that row, rows before it stay
             ' changed, and the table is still returned.
             MessageBox.Show("Imposible Procesar un Cliente: " + cliente + ", Linea " + cont.ToString + " - Mensaje: " + ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Me.tsbGenerarGanancias.Enabled = False
         End Try
 
         ' Returns the same table that was passed in, modified in place.
