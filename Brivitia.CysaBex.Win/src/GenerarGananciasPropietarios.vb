@@ -472,7 +472,7 @@ Public Class GenerarGananciasPropietarios
             liquidaciones.GrabarGananciasAPropietarios(periodo, param2, Brivitia.Entidades.Entidad.MetodoGrabacion.Automatica, IdFuncion)
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Throw
         Finally
             Me.Cursor = Cursors.Default
         End Try
