@@ -209,10 +209,10 @@ Public Class GenerarPagosAInversionistas
     Private Sub tsbGenerar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbGenerar.Click
         Try
             'Fechas de Acreditación debe ser por Lo menos +2 dias Habiles
-            If dtpFechaAcreditacionMacro.Value.Subtract(Date.Now).Days < 2 Then
+            If DiasHabiles(Date.Now, dtpFechaAcreditacionMacro.Value) < 2 Then
                 MessageBox.Show("ATENCION: Va a Generar los Pagos a Clientes de Banco Macro con Fecha menor a 2 Dias Habiles!", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End If
-            If dtpFechaAcreditacionOtros.Value.Subtract(Date.Now).Days < 3 Then
+            If DiasHabiles(Date.Now, dtpFechaAcreditacionOtros.Value) < 3 Then
                 MessageBox.Show("ATENCION: Va a Generar los Pagos a Clientes de Banco Distinto a Macro con Fecha menor a 3 Dias Habiles!", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End If
 
@@ -385,6 +385,16 @@ Public Class GenerarPagosAInversionistas
 
     End Sub
 
+    Private Function DiasHabiles(ByVal desde As Date, ByVal hasta As Date) As Integer
+        Dim dias As Integer = 0
+        Dim d As Date = desde.Date
+        While d < hasta.Date
+            d = d.AddDays(1)
+            If d.DayOfWeek <> DayOfWeek.Saturday AndAlso d.DayOfWeek <> DayOfWeek.Sunday Then dias += 1
+        End While
+        Return dias
+    End Function
+
     Private Sub CargarColumnasASumar()
 
         Brivitia.Win.Ayudante.Grilla.AgregarTotalesSuma(ugdOrdenesPago, New String() {"ImporteTotal", "Saldo", "SaldoCtaCte", "ImporteAPagar"})
@@ -423,8 +433,9 @@ Public Class GenerarPagosAInversionistas
             ' Period as a yyyyMM integer, e.g. July 2010 gives 201007.
             ultimoPeriodo = Integer.Parse(dtPeriodoAnterior.ToString("yyyyMM"))
             ' The checkbox picks whether data comes from the stored snapshot for the period.
-            _detalle = regClientes.GetClientesInversionistas(ultimoPeriodo, chbTomaFoto.Checked)
+            Dim detalle As DataTable = regClientes.GetClientesInversionistas(ultimoPeriodo, chbTomaFoto.Checked)
             _OrdenesPago = ctacte.GetComprobantesInversionistasPorPeriodo(New Sucursal() {Usuario.Actual.Sucursal}, ultimoPeriodo, chbTomaFoto.Checked)
+            _detalle = detalle
 
             ' Selec is added after the fetch and moved to the first position. Every row starts
             ' unticked rather than DBNull, so the checkbox column always holds a Boolean.
