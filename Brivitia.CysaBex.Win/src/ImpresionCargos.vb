@@ -217,6 +217,8 @@ Public Class ImpresionCargos
                 End If
             End If
         Catch ex As Exception
+            tsbImpresion.Enabled = False
+            chkExpandAll.Enabled = False
             MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Finally
             Cursor = Cursors.Default
@@ -290,7 +292,7 @@ Public Class ImpresionCargos
             AjustarColumnasGrilla()
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Throw
         Finally
             Cursor = Cursors.Default
         End Try
@@ -379,6 +381,7 @@ Public Class ImpresionCargos
     End Sub
 
     Private Sub dtpPeriodo_ValueChanged(sender As Object, e As EventArgs) Handles dtpPeriodo.ValueChanged
+        tsbImpresion.Enabled = False
         Try
             ' While the box is hidden, no snapshot lookup is done and the box stays unchecked.
             ' Otherwise each month change overwrites the user's choice: FOTOCIERRE is looked up
