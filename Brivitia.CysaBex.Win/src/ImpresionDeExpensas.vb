@@ -129,6 +129,7 @@ Public Class ImpresionDeExpensas
     Private Sub dtpPeriodo_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpPeriodo.ValueChanged
         Try
             Me.txtLiquid.Text = dtpPeriodo.Value.ToString("MM/yyyy")
+            Me.tsbImpresion.Enabled = False
 
             ' The period key is the four-digit year followed by the two-digit month, so later
             ' periods compare higher as integers.
@@ -468,6 +469,13 @@ Public Class ImpresionDeExpensas
             Me.ugDetalle1.DisplayLayout.Bands(0).Summaries("ImporteALiquidar").GroupBySummaryValueAppearance.TextHAlign = Infragistics.Win.HAlign.Right
 
         Catch ex As Exception
+            Me.tsbImpresion.Enabled = False
+            If Me.ugDetalle.Rows.Count > 0 Then
+                CType(Me.ugDetalle.DataSource, DataTable).Rows.Clear()
+            End If
+            If Me.ugDetalle1.Rows.Count > 0 Then
+                CType(Me.ugDetalle1.DataSource, DataTable).Rows.Clear()
+            End If
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Finally
             Cursor = Cursors.Default
