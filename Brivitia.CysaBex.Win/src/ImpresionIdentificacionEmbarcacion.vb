@@ -218,6 +218,10 @@ Public Class ImpresionIdentificacionEmbarcacion
         ' Obtener directamente la cadena Base64 y el mime type desde las extensiones
         Dim qrBase64 As String = imgQR.ConvertImageToBase64(ImageFormat.Png)
         Dim qrMimeType As String = ImageFormat.Png.MimeType()
+        imgQR.Dispose()
+        qrCodeGenerado.Dispose()
+        qrDataQR.Dispose()
+        qrGenerator.Dispose()
 
         ' Report parameters are text, so the image is passed as Base64 together with its MIME
         ' type. Both names must match parameters declared in the report.
@@ -235,6 +239,7 @@ Public Class ImpresionIdentificacionEmbarcacion
         frmVisorReportes.rvReporte.SetDisplayMode(DisplayMode.PrintLayout)
 
         frmVisorReportes.ShowDialog()
+        frmVisorReportes.Dispose()
     End Sub
 #End Region
 #End Region
