@@ -65,11 +65,13 @@ Public Class ImpresionServicio
       oVisor.Text = TituloVentana
       oVisor.StartPosition = FormStartPosition.CenterScreen
       oVisor.ShowDialog()
+      oVisor.Dispose()
     Else
       Dim c As New Imprimir
       c.Run(NombreReporte, NombreDataSource, oDatosRetorno, parametros, SobreSala, "", 1)
     End If
 
+    Return True
   End Function
 
 End Class
