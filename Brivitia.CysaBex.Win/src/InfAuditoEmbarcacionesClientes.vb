@@ -158,8 +158,9 @@ Public Class InfAuditoEmbarcacionesClientes : Inherits BaseForm
 
     Private Sub tsbPreferencias_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbPreferencias.Click
         Try
-            Dim preferencias As New Preferencias(ugDetalle, True)
-            preferencias.ShowDialog()
+            Using preferencias As New Preferencias(ugDetalle, True)
+                preferencias.ShowDialog()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
         End Try
@@ -343,6 +344,9 @@ Public Class InfAuditoEmbarcacionesClientes : Inherits BaseForm
             FormatearGrilla()
             AnalizaCambiosGrilla()
 
+            'Rows count
+            tssRegistros.Text = ugDetalle.Rows.Count.ToString & " Registros"
+
             If ugDetalle.Rows.Count > 0 Then
                 btnConsultar.Focus()
             Else
@@ -509,8 +513,8 @@ Public Class InfAuditoEmbarcacionesClientes : Inherits BaseForm
     End Sub
     ''' <summary>
     ''' An empty searcher sends 0 for that filter. The client filter sends the IdCliente kept in
-    ''' Tag, while the vessel filter sends the number parsed from the code text. Errors are shown
-    ''' here and not passed on, so the caller goes on to format the grid.
+    ''' Tag, while the vessel filter sends the number parsed from the code text. On an error the
+    ''' old rows are cleared and the error is passed on to the caller, which shows it.
     ''' </summary>
     Private Sub CargaGrillaDetalle()
         Try
@@ -530,7 +534,10 @@ Public Class InfAuditoEmbarcacionesClientes : Inherits BaseForm
             ugDetalle.DataSource = dt
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+            If Not ugDetalle.DataSource Is Nothing Then
+                DirectCast(ugDetalle.DataSource, DataTable).Rows.Clear()
+            End If
+            Throw
         Finally
             Me.Cursor = Cursors.Default
         End Try
