@@ -131,8 +131,9 @@ Public Class InfAuditoriaClientes
 
     Private Sub tsbPreferencias_Click(sender As Object, e As EventArgs) Handles tsbPreferencias.Click
         Try
-            Dim preferencia As New Preferencias(ugDetalle, True)
-            preferencia.ShowDialog()
+            Using preferencia As New Preferencias(ugDetalle, True)
+                preferencia.ShowDialog()
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -264,6 +265,7 @@ Public Class InfAuditoriaClientes
             FormatearGrilla()
             AnalizaCambiosGrilla()
 
+            tssRegistros.Text = ugDetalle.Rows.Count.ToString & " Registros"
             If ugDetalle.Rows.Count > 0 Then
                 btnConsultar.Focus()
             Else
@@ -409,7 +411,8 @@ Public Class InfAuditoriaClientes
             ugDetalle.DataSource = oDt
 
         Catch ex As System.Exception
-            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            ugDetalle.DataSource = Nothing
+            Throw
 
         Finally
             Me.Cursor = Cursors.Default
