@@ -150,8 +150,9 @@ Public Class InfAuditoriaEmbarcaciones
 
     Private Sub tsbPreferencias_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbPreferencias.Click
         Try
-            Dim preferencias As Preferencias = New Preferencias(Me.ugDetalle, True)
-            preferencias.ShowDialog()
+            Using preferencias As New Preferencias(Me.ugDetalle, True)
+                preferencias.ShowDialog()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
@@ -285,6 +286,7 @@ Public Class InfAuditoriaEmbarcaciones
                 FormatearGrilla()
                 AnalizaCambiosGrilla()
 
+                tssRegistros.Text = Me.ugDetalle.Rows.Count.ToString & " Registros"
                 If Me.ugDetalle.Rows.Count > 0 Then
                     btnConsultar.Focus()
                 Else
@@ -415,8 +417,8 @@ Public Class InfAuditoriaEmbarcaciones
     End Sub
 
     ''' <summary>
-    ''' Errors are shown here and not rethrown, so the caller carries on and formats and analyses
-    ''' whatever the grid is bound to.
+    ''' On error the previous rows are cleared and the error is rethrown, so the caller reports it
+    ''' and skips formatting and analysis.
     ''' </summary>
     Private Sub CargaGrillaDetalle()
         Try
@@ -425,7 +427,7 @@ Public Class InfAuditoriaEmbarcaciones
 
             Dim idCliente As Long = 0
             ' If no boat code is entered, 0 is passed. Non-numeric text makes Parse throw, and the
-            ' catch below reports it.
+            ' caller reports it.
             If bscCodigoEmbarcacion.Text.Length > 0 Then
                 idCliente = Int64.Parse(bscCodigoEmbarcacion.Text.ToString)
             End If
@@ -435,7 +437,10 @@ Public Class InfAuditoriaEmbarcaciones
             ugDetalle.DataSource = dtTabla
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            If ugDetalle.DataSource IsNot Nothing Then
+                CType(ugDetalle.DataSource, DataTable).Rows.Clear()
+            End If
+            Throw
         Finally
             Cursor = Cursors.Default
         End Try
