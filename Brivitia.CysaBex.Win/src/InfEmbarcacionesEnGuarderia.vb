@@ -117,6 +117,7 @@ Public Class InfEmbarcacionesEnGuarderia
 
     Private Sub chbCliente_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chbCliente.CheckedChanged
         Me.TryCatched(Sub()
+                          Me.bscCodigoCliente.Tag = Nothing
                           Me.chbCliente.FiltroCheckedChanged(Me.bscCodigoCliente, Me.bscNombreCliente)
                       End Sub)
     End Sub
@@ -147,6 +148,7 @@ Public Class InfEmbarcacionesEnGuarderia
 
     Private Sub chbEmbarcacion_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chbEmbarcacion.CheckedChanged
         Me.TryCatched(Sub()
+                          Me.bscCodigoEmbarcacion.Tag = Nothing
                           Me.chbEmbarcacion.FiltroCheckedChanged(Me.bscCodigoEmbarcacion, Me.bscNombreEmbarcacion)
                       End Sub)
     End Sub
@@ -181,13 +183,13 @@ Public Class InfEmbarcacionesEnGuarderia
         ' Exit Sub inside this Try still runs Finally, so the cursor is reset on every path.
         Try
             Me.Cursor = Cursors.WaitCursor
-            ' Only the code text is checked here, but the query reads the Id from Tag, which only
-            ' CargarCliente sets.
-            If Me.chbCliente.Checked And Me.bscCodigoCliente.Text.Length = 0 Then
+            ' Both the code text and the Id in Tag are checked here, since the query reads the Id
+            ' from Tag, which only CargarCliente sets.
+            If Me.chbCliente.Checked And (Me.bscCodigoCliente.Text.Length = 0 OrElse Me.bscCodigoCliente.Tag Is Nothing) Then
                 ShowMessage("ATENCION: NO seleccionó un Cliente aunque activó ese Filtro")
                 Me.bscCodigoCliente.Focus()
                 Exit Sub
-            ElseIf Me.chbEmbarcacion.Checked And Me.bscCodigoEmbarcacion.Text.Length = 0 Then
+            ElseIf Me.chbEmbarcacion.Checked And (Me.bscCodigoEmbarcacion.Text.Length = 0 OrElse Me.bscCodigoEmbarcacion.Tag Is Nothing) Then
                 ShowMessage("ATENCION: NO seleccionó una Embarcación aunque activó ese Filtro")
                 Me.bscCodigoEmbarcacion.Focus()
                 Exit Sub
@@ -320,7 +322,8 @@ Public Class InfEmbarcacionesEnGuarderia
             Me.chkExpandAll.Checked = False
             Me.chkExpandAll.Checked = True
         Catch ex As Exception
-            ShowError(ex)
+            If TypeOf (Me.ugDetalle.DataSource) Is DataSet Then DirectCast(Me.ugDetalle.DataSource, DataSet).Clear()
+            Throw
         Finally
             ' The cursor is also reset here because this method can be reached outside
             ' btnConsultar_Click.
@@ -405,8 +408,9 @@ Public Class InfEmbarcacionesEnGuarderia
     Private Sub tsbPreferencias_Click(sender As System.Object, e As System.EventArgs) Handles tsbPreferencias.Click
         Try
             ' The grid is passed to the dialog, which works on it directly.
-            Dim frm As New Preferencias(Me.ugDetalle, True)
-            frm.ShowDialog()
+            Using frm As New Preferencias(Me.ugDetalle, True)
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
