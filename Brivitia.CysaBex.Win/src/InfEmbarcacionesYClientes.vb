@@ -114,7 +114,7 @@ Public Class InfEmbarcacionesYClientes
 
     ''' <summary>
     ''' Unchecking also clears Tag, which holds the Id that CargaGrillaDetalle parses. Validation
-    ''' checks only the code text, not Tag.
+    ''' checks both the code text and Tag.
     ''' </summary>
     Private Sub chbCliente_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chbCliente.CheckedChanged
         bscCodigoCliente.Enabled = chbCliente.Checked
@@ -262,7 +262,7 @@ Public Class InfEmbarcacionesYClientes
         Try
             'validaciones
             If chbCliente.Checked And
-               bscCodigoCliente.Text.Length = 0 Then
+               (bscCodigoCliente.Text.Length = 0 OrElse bscCodigoCliente.Tag Is Nothing) Then
                 MessageBox.Show("ATENCION: NO seleccionó un Cliente aunque activó ese Filtro",
                                 Me.Text,
                                 MessageBoxButtons.OK,
@@ -284,7 +284,7 @@ Public Class InfEmbarcacionesYClientes
             End If
 
             If chbEmbarcacion.Checked And
-               bscCodigoEmbarcacion.Text.Length = 0 Then
+               (bscCodigoEmbarcacion.Text.Length = 0 OrElse bscCodigoEmbarcacion.Tag Is Nothing) Then
                 MessageBox.Show("ATENCION: NO seleccionó una Embarcación aunque activó ese Filtro",
                                 Me.Text,
                                 MessageBoxButtons.OK,
@@ -316,8 +316,8 @@ Public Class InfEmbarcacionesYClientes
                 Exit Sub
             End If
 
-            ' CargaGrillaDetalle catches and reports its own errors, so a failed query does not
-            ' reach the Catch below.
+            ' CargaGrillaDetalle clears the grid on error and passes the error on, so a failed
+            ' query is reported by the Catch below.
             Me.Cursor = Cursors.WaitCursor
 
             'genero informe
@@ -396,8 +396,9 @@ Public Class InfEmbarcacionesYClientes
 
     Private Sub tsbPreferencias_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbPreferencias.Click
         Try
-            Dim _preferencias As New Preferencias(ugDetalle, True)
-            _preferencias.ShowDialog()
+            Using _preferencias As New Preferencias(ugDetalle, True)
+                _preferencias.ShowDialog()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message,
                             Me.Text,
@@ -480,7 +481,7 @@ Public Class InfEmbarcacionesYClientes
 
             If chbCategoriaCliente.Checked Then
                 ' SelectedValue must be numeric text; otherwise Integer.Parse throws, and the
-                ' error is reported by the Catch below.
+                ' error is passed on by the Catch below.
                 categoriaCliente = Integer.Parse(cmbCategoriasClientes.SelectedValue.ToString)
             End If
 
@@ -507,10 +508,10 @@ Public Class InfEmbarcacionesYClientes
             ugDetalle.DataSource = dt
             tssRegistros.Text = ugDetalle.Rows.Count.ToString & " Registros"
         Catch ex As Exception
-            MessageBox.Show(ex.Message,
-                            Me.Text,
-                            MessageBoxButtons.OK,
-                            MessageBoxIcon.Information)
+            If ugDetalle.DataSource IsNot Nothing Then
+                CType(ugDetalle.DataSource, DataTable).Rows.Clear()
+            End If
+            Throw
         Finally
             ' The cursor is reset here as well, so an error during the query never leaves the wait
             ' cursor on.
