@@ -469,7 +469,7 @@ Public Class InfReservas
             tipo_fecha = IIf(Me.rdbFechaSalida.Checked = True, "SALIDA", "LLEGADA").ToString
 
             ' btnConsultar_Click only checks that the code is not empty. Non-numeric text throws
-            ' here and is shown by the Catch below. Unchecked filters leave their variable at 0.
+            ' here and is shown by btnConsultar_Click. Unchecked filters leave their variable at 0.
             If Me.chbCliente.Checked Then cod_cli = Long.Parse(Me.bscCodigoCliente.Text)
             If Me.chbEmbarcacion.Checked Then cod_emb = Long.Parse(Me.bscCodigoEmbarcacion.Text)
             If Me.chbDestino.Checked Then cod_des = Short.Parse(Me.cmbDestinos.SelectedValue.ToString)
@@ -484,8 +484,8 @@ Public Class InfReservas
                 est_vig = Me.cmbEstados.SelectedValue.ToString
             End If
 
-            ' Errors are shown inside this method and not rethrown, so btnConsultar_Click still
-            ' goes on to check the row count.
+            ' Errors clear the grid rows and are rethrown, so btnConsultar_Click shows them
+            ' instead of checking the row count.
             Me.ugDetalle.DataSource = obj.GetPorRangoFechas(Me.dtpDesde.Value, Me.dtpHasta.Value, tipo_fecha, cod_nav, cod_cli, cod_emb, cod_des, est_vig)
             Me.tssRegistros.Text = Me.ugDetalle.Rows.Count.ToString + " Registros"
             ' _tit was captured once at load, before any data source was set. It is reapplied
@@ -493,7 +493,8 @@ Public Class InfReservas
             AjustarColumnasGrilla(Me.ugDetalle, _tit)
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            If TypeOf Me.ugDetalle.DataSource Is DataTable Then CType(Me.ugDetalle.DataSource, DataTable).Rows.Clear()
+            Throw
         Finally
             Me.Cursor = Cursors.Default
         End Try
