@@ -14,6 +14,7 @@ Public Class InfTurnosCalendarios
     Protected WithEvents bscCodigoEmbarcacion As Controles.Buscador2
     Protected WithEvents chbEmbarcacion As Controles.CheckBox
     Private _publicosCysaBex As Publicos
+    Private _filtroEmbarcacionImpresion As String = String.Empty
 
 #End Region
 
@@ -145,6 +146,7 @@ Public Class InfTurnosCalendarios
         ' Unticking here fires CheckedChanged, which clears and disables both lookups after every
         ' refresh.
         Me.chbEmbarcacion.Checked = False
+        _filtroEmbarcacionImpresion = String.Empty
     End Sub
 
     Protected Overrides Function GetRegla() As Brivitia.Reglas.TurnosCalendarios
@@ -160,11 +162,12 @@ Public Class InfTurnosCalendarios
         ' box is ticked.
         MyBase.CargarFiltrosParaConsulta(filtros)
 
-        If Me.chbEmbarcacion.Checked Then
-            ' Tag holds the IdEmbarcacion value that CargarEmbarcacion stored. The tick box is the
-            ' only check, so a vessel must have been picked from a lookup before querying with the
-            ' box ticked.
+        _filtroEmbarcacionImpresion = String.Empty
+        If Me.chbEmbarcacion.Checked AndAlso Me.bscCodigoEmbarcacion.Tag IsNot Nothing Then
+            ' Tag holds the IdEmbarcacion value that CargarEmbarcacion stored. Without a vessel
+            ' picked from a lookup, no vessel filter is added.
             filtros.IdEmbarcacion = Long.Parse(Me.bscCodigoEmbarcacion.Tag.ToString)
+            _filtroEmbarcacionImpresion = String.Format(" - Embarcación: {0} - {1}", Me.bscCodigoEmbarcacion.Text.Trim, Me.bscNombreEmbarcacion.Text.Trim)
         End If
 
     End Sub
@@ -174,10 +177,10 @@ Public Class InfTurnosCalendarios
 
         filtros = MyBase.CargarFiltrosImpresion()
 
-        If Me.chbEmbarcacion.Checked Then
+        If Not String.IsNullOrEmpty(_filtroEmbarcacionImpresion) Then
             ' Appends to the base summary. For example, code "015" and name "Norte" add " -
             ' Embarcación: 015 - Norte".
-            filtros += String.Format(" - Embarcación: {0} - {1}", Me.bscCodigoEmbarcacion.Text.Trim, Me.bscNombreEmbarcacion.Text.Trim)
+            filtros += _filtroEmbarcacionImpresion
         End If
 
         Return filtros
@@ -194,7 +197,8 @@ Public Class InfTurnosCalendarios
         If chbEmbarcacion.Checked Then
             Me.bscCodigoEmbarcacion.Focus()
         Else
-            ' Tag is left as is. That is harmless because it is read only while the box is ticked.
+            ' Tag is cleared with the texts, so a new pick is needed after ticking again.
+            Me.bscCodigoEmbarcacion.Tag = Nothing
             Me.bscCodigoEmbarcacion.Text = String.Empty
             Me.bscNombreEmbarcacion.Text = String.Empty
         End If
