@@ -361,14 +361,14 @@ Public Class InfVencimientoDocumentacion
                 CambiarColorCelda(rowGrilla.Cells("FechaVtoMatricTramite"), alerta_tramiteMET)
                 ' The policy date has no alert window. Its alert date is the reference value
                 ' itself, so the cell is either red or uncoloured.
-                CambiarColorCelda(rowGrilla.Cells("FechaVtoPoliza"), dtpVto.Value)
+                CambiarColorCelda(rowGrilla.Cells("FechaVtoPoliza"), dtpVto.Value.Date)
             Next
             ' This runs after binding so the configured visibility overrides the Hidden flags set
             ' in the designer.
             FormatearGrilla()
             tssRegistros.Text = Me.ugDetalle.Rows.Count.ToString + " Registros"
         Catch ex As Exception
-            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Throw
         Finally
             Me.Cursor = Cursors.Default
         End Try
