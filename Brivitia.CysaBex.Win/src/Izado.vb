@@ -131,9 +131,6 @@ Public Class Izado
             CType(Me.ugIzado.DataSource, DataTable).Rows.Clear()
         End If
 
-        ' If a nave is selected, this fires ValueChanged and reloads the grid for today.
-        Me.dtpFecha.Value = DateTime.Now
-
         If Me.cmbNaves.Items.Count = 1 Then
             Me.cmbNaves.SelectedIndex = 0
             Me.dtpFecha.Focus()
@@ -142,6 +139,9 @@ Public Class Izado
             Me.cmbNaves.SelectedIndex = -1
             Me.cmbNaves.Focus()
         End If
+
+        ' If a nave is selected, this fires ValueChanged and reloads the grid for today.
+        Me.dtpFecha.Value = DateTime.Now
 
     End Sub
 
