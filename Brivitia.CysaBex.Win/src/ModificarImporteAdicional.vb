@@ -258,9 +258,13 @@ Public Class ModificarImporteAdicional
         If CType(e.Row.Cells("Check").Value, Boolean) Then
             If CType(e.Row.Cells(Brivitia.CysaBex.Entidades.AdicionalLiquidacion.Columnas.ModificaImporte.ToString).Value, Boolean) Then
                 e.Row.Cells(Brivitia.CysaBex.Entidades.AdicionalCama.Columnas.Monto.ToString).Activation = Infragistics.Win.UltraWinGrid.Activation.AllowEdit
+            Else
+                e.Row.Cells(Brivitia.CysaBex.Entidades.AdicionalCama.Columnas.Monto.ToString).Activation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
             End If
             If CType(e.Row.Cells(Brivitia.CysaBex.Entidades.AdicionalLiquidacion.Columnas.ModificaCantidad.ToString).Value, Boolean) Then
                 e.Row.Cells(Brivitia.CysaBex.Entidades.AdicionalCama.Columnas.Cantidad.ToString).Activation = Infragistics.Win.UltraWinGrid.Activation.AllowEdit
+            Else
+                e.Row.Cells(Brivitia.CysaBex.Entidades.AdicionalCama.Columnas.Cantidad.ToString).Activation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
             End If
         Else
             e.Row.Cells(Brivitia.CysaBex.Entidades.AdicionalCama.Columnas.Monto.ToString).Activation = Infragistics.Win.UltraWinGrid.Activation.NoEdit
