@@ -295,7 +295,7 @@ Partial Class MotoresDLG
         'cmbTipoCombustible
         '
         Me.cmbTipoCombustible.BindearPropiedadControl = "SelectedValue"
-        Me.cmbTipoCombustible.BindearPropiedadEntidad = "TipoMotor.IdTipoMotor"
+        Me.cmbTipoCombustible.BindearPropiedadEntidad = "IdTipoCombustible"
         Me.cmbTipoCombustible.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbTipoCombustible.ForeColorFocus = System.Drawing.Color.Red
         Me.cmbTipoCombustible.ForeColorLostFocus = System.Drawing.SystemColors.WindowText
