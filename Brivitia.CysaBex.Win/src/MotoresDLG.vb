@@ -64,9 +64,10 @@ Public Class MotoresDLG
 
     Private Sub lnkMarcaMotor_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkMarcaMotor.LinkClicked
         Try
-            Dim det As New Brivitia.Win.MarcasMotoresDetalle(New Brivitia.Entidades.MarcaMotor())
-            det.StateForm = Brivitia.Win.StateForm.Agregar
-            det.ShowDialog()
+            Using det As New Brivitia.Win.MarcasMotoresDetalle(New Brivitia.Entidades.MarcaMotor())
+                det.StateForm = Brivitia.Win.StateForm.Agregar
+                det.ShowDialog()
+            End Using
 
             _publicos.CargaComboMarcasMotores(Me.cmbMarcasMotores)
             Me.cmbMarcasMotores.SelectedIndex = -1
