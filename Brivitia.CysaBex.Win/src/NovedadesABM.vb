@@ -52,6 +52,7 @@ Public Class NovedadesABM
 
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             ' Errors are shown to the user and not rethrown.
             MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
@@ -60,9 +61,9 @@ Public Class NovedadesABM
     Protected Overrides Function GetEntidad() As Brivitia.CysaBex.Entidades.Entidad
         Dim l As New Brivitia.CysaBex.Entidades.Novedad
         Dim Cont As New Brivitia.CysaBex.Cliente.Novedades
-        ' An active cell is required. Only its row's Id is read, and the record is reloaded
+        ' An active row is required. Only its Id is read, and the record is reloaded
         ' through GetUna, so the detail form gets the stored record rather than the grid values.
-        Dim row As UltraGridRow = dgvDatos.ActiveCell.Row
+        Dim row As UltraGridRow = dgvDatos.ActiveRow
         l = Cont.GetUna(Integer.Parse(row.Cells(Brivitia.CysaBex.Entidades.Novedad.Columnas.IdNovedad.ToString()).Value.ToString))
         row = Nothing
         Return l
