@@ -56,6 +56,7 @@ Public Class NovedadesDetalle
             Me.cboUsuario.Focus()
             Return "Debe indicar un Usuario para el Estado seleccionado."
         ElseIf (Not CType(Me.cboEstado.SelectedItem, Brivitia.CysaBex.Entidades.NovedadEstado).SolicitaUsuario) And (Me.cboUsuario.SelectedIndex >= 0) Then
+            CType(_entidad, Brivitia.CysaBex.Entidades.Novedad).UsuarioAsignado = String.Empty
             Me.cboUsuario.SelectedIndex = -1
             Me.cboUsuario.Focus()
             Return "NO Ddbe indicar un Usuario para el Estado seleccionado."
