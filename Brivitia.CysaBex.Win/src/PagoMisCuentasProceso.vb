@@ -15,6 +15,7 @@ Public Class PagoMisCuentasProceso
                 ' Only rows whose Selec column is True become records; if none are selected,
                 ' zero records are added before the file is written.
                 For Each dr As DataRow In dt.Select("Selec = True")
+                    i += 1
                     dato = New ArchivoFacturaPMCDatos
                     With dato
                         .NroReferencia = dr("ReferenciaPMC").ToString
@@ -50,7 +51,7 @@ Public Class PagoMisCuentasProceso
                 MessageBox.Show(sbErrores.ToString, "Debitos Directos", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Catch ex As Exception
-            Throw New Exception(ex.Message & " Linea " & i.ToString)
+            Throw New Exception(ex.Message & " Linea " & i.ToString, ex)
         End Try
     End Sub
 
