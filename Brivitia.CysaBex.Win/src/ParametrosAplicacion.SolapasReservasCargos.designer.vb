@@ -644,7 +644,7 @@ Partial Public Class ParametrosAplicacion
         Me.txtDiasExencionExpensas.IsPK = False
         Me.txtDiasExencionExpensas.IsRequired = False
         Me.txtDiasExencionExpensas.Key = ""
-        Me.txtDiasExencionExpensas.LabelAsoc = Me.lblDiaDeCorteExpensas
+        Me.txtDiasExencionExpensas.LabelAsoc = Me.lblDiasExencionExpensas
         Me.txtDiasExencionExpensas.Location = New System.Drawing.Point(332, 42)
         Me.txtDiasExencionExpensas.MaxLength = 6
         Me.txtDiasExencionExpensas.Name = "txtDiasExencionExpensas"
