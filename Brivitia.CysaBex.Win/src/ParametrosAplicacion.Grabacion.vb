@@ -347,12 +347,12 @@ Partial Public Class ParametrosAplicacion
         ActualizarParametro(Entidades.Parametro.Parametros.DIASALERTAVENCIMIENTOELEMENTOSSEGURIDAD.ToString, _
                             txtDiasAlertaVencimientoElementosSeguridad.Text, _
                             Nothing, _
-                            grpDiasAlertaVto.Text & " " & txtDiasAlertaVencimientoElementosSeguridad.Text)
+                            grpDiasAlertaVto.Text & " " & lblDiasAlertaVencimientoElementosSeguridad.Text)
 
         ActualizarParametro(Entidades.Parametro.Parametros.DIASALERTAVENCIMIENTOMATRICULATRAMITE.ToString, _
                             txtDiasAlertaVencimientoMatriculaTramite.Text, _
                             Nothing, _
-                            grpDiasAlertaVto.Text & " " & txtDiasAlertaVencimientoMatriculaTramite.Text)
+                            grpDiasAlertaVto.Text & " " & lblDiasAlertaVencimientoMatriculaTramite.Text)
 
 
         ActualizarParametro(Entidades.Parametro.Parametros.CARGOSCNPTEIMPORTEEXPENSAS.ToString, _
