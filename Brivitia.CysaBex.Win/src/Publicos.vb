@@ -1229,7 +1229,7 @@ Public Class Publicos
     ''' </summary>
     Public Shared Function GetMACPCLocal() As String
         ' Runs GetMac.exe by file name only, with no path, and reads its output as a list.
-        Dim p As New Process
+        Using p As New Process
         p.StartInfo.UseShellExecute = False
         ' StandardOutput can be read only when output is redirected, and redirection requires
         ' UseShellExecute to be False.
@@ -1246,6 +1246,7 @@ Public Class Publicos
         ' address must be exactly that wide. A missing second line throws
         ' NullReferenceException, and a shorter line throws ArgumentOutOfRangeException.
         Return Resultado.Substring(23)
+        End Using
     End Function
 
     ''' <summary>
@@ -1907,14 +1908,14 @@ Public Class Publicos
             End If
         Next
         Dim rta2Str As String
-        ' Even positions weigh 3. Example: par = 40 and rem2 = 57 give 177.
-        total2 = par * 3 + rem2
+        ' Odd positions weigh 3. Example: rem2 = 40 and par = 57 give 177.
+        total2 = rem2 * 3 + par
         ' Only the last decimal digit of the sum is used, so 177 gives 7.
         rta2Str = total2.ToString.Substring(total2.ToString.Length - 1, 1)
         rta = Integer.Parse(rta2Str)
-        ' A last digit below 5 is kept as is; 5 or more becomes 10 minus it. So 7 gives 3, and
-        ' the appended digit is always between 0 and 5.
-        If rta < 5 Then
+        ' A last digit of 0 is kept as is; any other becomes 10 minus it. So 7 gives 3, and
+        ' the appended digit is always between 0 and 9.
+        If rta = 0 Then
             total = rta
         Else
             total = 10 - rta
