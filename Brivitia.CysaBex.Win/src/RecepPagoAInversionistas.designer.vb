@@ -224,7 +224,9 @@ Partial Class RecepPagoAInversionistas
         '
         'ugDetalle
         '
-        Me.ugDetalle.Anchor = System.Windows.Forms.AnchorStyles.Right
+        Me.ugDetalle.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Appearance1.BackColor = System.Drawing.SystemColors.Window
         Appearance1.BorderColor = System.Drawing.SystemColors.InactiveCaption
         Me.ugDetalle.DisplayLayout.Appearance = Appearance1
