@@ -448,7 +448,7 @@ Public Class RecepPagoAInversionistas
                         _drNormal("CodigoCliente") = 0
                         _drNormal("NombreCliente") = "*** Cliente Inexistente ***"
                     End If
-                    _drNormal("ImportePago") = Decimal.Parse(_drArchivo("Importe").ToString().Replace(",", "."))
+                    _drNormal("ImportePago") = Decimal.Parse(_drArchivo("Importe").ToString().Replace(",", "."), CultureInfo.InvariantCulture)
                     ' The alert is "S" when Saldo > -ImportePago. Saldo -500 with payment 800
                     ' gives -500 > -800, so it alerts. Saldo -1000 with payment 800 does not.
                     _drNormal("Alerta") = IIf(Decimal.Parse(_drNormal("Saldo").ToString()) > Decimal.Parse(_drNormal("ImportePago").ToString()) * -1, "S", "")
@@ -513,6 +513,7 @@ Public Class RecepPagoAInversionistas
         Dim dr As DataRow
         Dim words() As String
         Dim sr As StreamReader = File.OpenText(archivo)
+        Try
         Dim line As String
         Dim _Line As String
         Dim strTexto As String
@@ -554,6 +555,7 @@ Public Class RecepPagoAInversionistas
                         AgregoPunto = True
                     ElseIf caracter = Chr(34) And _esSeparadorComa Then
                         strTexto += nuevoTexto
+                        nuevoTexto = ""
                     Else
                         nuevoTexto += caracter.ToString
                     End If
@@ -592,7 +594,9 @@ Public Class RecepPagoAInversionistas
             Next
             dt.Rows.Add(dr)
         Loop
-        sr.Close()
+        Finally
+            sr.Close()
+        End Try
 
         Return dt
     End Function
