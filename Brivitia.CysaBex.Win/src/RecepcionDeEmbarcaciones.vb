@@ -62,9 +62,9 @@ Public Class RecepcionDeEmbarcaciones
         Finally
             Me.Cursor = Cursors.Default
 
-            ' Restores the button that GrabarRecepcion disables, including when it throws or exits
-            ' early at the client check.
-            tsbGrabar.Enabled = True
+            ' Restores the button that GrabarRecepcion disables when it throws or exits early at
+            ' the client check, while a boat is still loaded (search boxes disabled).
+            tsbGrabar.Enabled = Not bscCodigoEmbarcacion.Enabled
         End Try
     End Sub
 
@@ -244,7 +244,9 @@ Public Class RecepcionDeEmbarcaciones
                     _numeracion = ulvFotos.Items.Count + 1
 
                     Dim objFoto As New EmbarcacionFoto
-                    objFoto.Foto = Entidades.Publicos.GetFotoFromImage(New Bitmap(archivo), System.IO.Path.GetExtension(archivo))
+                    Using bmp As New Bitmap(archivo)
+                        objFoto.Foto = Entidades.Publicos.GetFotoFromImage(bmp, System.IO.Path.GetExtension(archivo))
+                    End Using
                     objFoto.IdFoto = _numeracion
 
                     ' Requires a boat loaded through CargarFotoEmbarcacion; before that
