@@ -352,7 +352,7 @@ Partial Class ReservasDeBotado
         'txtIdReserva
         '
         Me.txtIdReserva.BindearPropiedadControl = "Text"
-        Me.txtIdReserva.BindearPropiedadEntidad = "Estado"
+        Me.txtIdReserva.BindearPropiedadEntidad = "IdReserva"
         Me.txtIdReserva.ForeColorFocus = System.Drawing.Color.Red
         Me.txtIdReserva.ForeColorLostFocus = System.Drawing.SystemColors.WindowText
         Me.txtIdReserva.Formato = ""
@@ -417,7 +417,7 @@ Partial Class ReservasDeBotado
         Me.bscNombreTimonel.IsPK = False
         Me.bscNombreTimonel.IsRequired = False
         Me.bscNombreTimonel.Key = ""
-        Me.bscNombreTimonel.LabelAsoc = Me.lblNombreCliente
+        Me.bscNombreTimonel.LabelAsoc = Me.Label1
         Me.bscNombreTimonel.Location = New System.Drawing.Point(219, 26)
         Me.bscNombreTimonel.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.bscNombreTimonel.MaxLengh = "32767"
@@ -447,7 +447,7 @@ Partial Class ReservasDeBotado
         Me.bscCodigoTimonel.IsPK = False
         Me.bscCodigoTimonel.IsRequired = False
         Me.bscCodigoTimonel.Key = ""
-        Me.bscCodigoTimonel.LabelAsoc = Me.lblCodigoCliente
+        Me.bscCodigoTimonel.LabelAsoc = Me.Label2
         Me.bscCodigoTimonel.Location = New System.Drawing.Point(59, 26)
         Me.bscCodigoTimonel.MaxLengh = "32767"
         Me.bscCodigoTimonel.Name = "bscCodigoTimonel"
@@ -464,7 +464,7 @@ Partial Class ReservasDeBotado
         '
         Me.chbFechaVencimientoTimonel.AutoSize = True
         Me.chbFechaVencimientoTimonel.BindearPropiedadControl = "Checked"
-        Me.chbFechaVencimientoTimonel.BindearPropiedadEntidad = "EsEfectiva"
+        Me.chbFechaVencimientoTimonel.BindearPropiedadEntidad = Nothing
         Me.chbFechaVencimientoTimonel.ForeColorFocus = System.Drawing.Color.Red
         Me.chbFechaVencimientoTimonel.ForeColorLostFocus = System.Drawing.SystemColors.ControlText
         Me.chbFechaVencimientoTimonel.IsPK = False
@@ -509,7 +509,7 @@ Partial Class ReservasDeBotado
         'txtNroCarnet
         '
         Me.txtNroCarnet.BindearPropiedadControl = "Text"
-        Me.txtNroCarnet.BindearPropiedadEntidad = "Estado"
+        Me.txtNroCarnet.BindearPropiedadEntidad = Nothing
         Me.txtNroCarnet.ForeColorFocus = System.Drawing.Color.Red
         Me.txtNroCarnet.ForeColorLostFocus = System.Drawing.SystemColors.WindowText
         Me.txtNroCarnet.Formato = ""
@@ -530,7 +530,7 @@ Partial Class ReservasDeBotado
         'txtTipoTimonel
         '
         Me.txtTipoTimonel.BindearPropiedadControl = "Text"
-        Me.txtTipoTimonel.BindearPropiedadEntidad = "Estado"
+        Me.txtTipoTimonel.BindearPropiedadEntidad = Nothing
         Me.txtTipoTimonel.ForeColorFocus = System.Drawing.Color.Red
         Me.txtTipoTimonel.ForeColorLostFocus = System.Drawing.SystemColors.WindowText
         Me.txtTipoTimonel.Formato = ""
