@@ -107,7 +107,9 @@ Public Class ReservasDeBotado
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             Cursor = Cursors.Default
-            tsbGrabar.Enabled = True
+            If StateForm = StateForm.Insertar Then
+                tsbGrabar.Enabled = True
+            End If
         End Try
     End Sub
 
@@ -499,9 +501,9 @@ Public Class ReservasDeBotado
                     imp.ImprimeBotado(reservaBotado)
                 End If
             Else
-                ' The id is read from the selected grid row, so that row must still be the one
-                ' that was double-clicked.
-                reservaBotado.IdReserva = Long.Parse(dgvReservas.Selected.Rows(0).Cells(Reserva.Columnas.IdReserva.ToString).Value.ToString)
+                ' The id is read from txtIdReserva, which holds the reservation that was
+                ' double-clicked.
+                reservaBotado.IdReserva = Long.Parse(txtIdReserva.Text)
 
                 daoReservas.Actualizar(reservaBotado)
             End If
