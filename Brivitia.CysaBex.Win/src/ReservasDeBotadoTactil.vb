@@ -245,6 +245,7 @@ Public Class ReservasDeBotadoTactil
                         If _codigoBarraValido Then
                             _dt = _reglas.GetFiltradoPorTipoYNroDocumento(Me.cmbTipoDocCliente.Text, _codigoBarraDocumento.NumeroDocumento, _soloActivos)
                             If _dt.Rows.Count > 0 Then
+                                Dim _credencialCoincide As Boolean = True
                                 ' The client has no credential stored yet, so this scan binds one.
                                 ' It stores the text before the first double quote, or the second
                                 ' segment when the text starts with a quote. Later scans then
@@ -264,15 +265,18 @@ Public Class ReservasDeBotadoTactil
                                     ' An empty table rather than Nothing, so the Finally block
                                     ' logs 0 and the search shows no rows.
                                     bscNroDocCliente.Datos = New DataTable
+                                    _credencialCoincide = False
                                 End If
 
-                                _bitacora.ClienteEncontrado = True
-                                _bitacora.EncontradoUtilizando = _loBuscado
-                                _bitacora.IdCliente = Long.Parse(_dt.Rows(0)(Brivitia.CysaBex.Entidades.Cliente.Columnas.IdCliente.ToString()).ToString())
-                                _bitacora.CodigoCliente = Long.Parse(_dt.Rows(0)(Brivitia.CysaBex.Entidades.Cliente.Columnas.CodigoCliente.ToString()).ToString())
-                                _bitacora.TipoDocCliente = _dt.Rows(0)(Brivitia.CysaBex.Entidades.Cliente.Columnas.TipoDocCliente.ToString()).ToString()
-                                _bitacora.NroDocCliente = Long.Parse(_dt.Rows(0)(Brivitia.CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString()).ToString())
-                                _bitacora.IdentificacionCred = _dt.Rows(0)(Brivitia.CysaBex.Entidades.Cliente.Columnas.IdentificacionCred.ToString()).ToString()
+                                If _credencialCoincide Then
+                                    _bitacora.ClienteEncontrado = True
+                                    _bitacora.EncontradoUtilizando = _loBuscado
+                                    _bitacora.IdCliente = Long.Parse(_dt.Rows(0)(Brivitia.CysaBex.Entidades.Cliente.Columnas.IdCliente.ToString()).ToString())
+                                    _bitacora.CodigoCliente = Long.Parse(_dt.Rows(0)(Brivitia.CysaBex.Entidades.Cliente.Columnas.CodigoCliente.ToString()).ToString())
+                                    _bitacora.TipoDocCliente = _dt.Rows(0)(Brivitia.CysaBex.Entidades.Cliente.Columnas.TipoDocCliente.ToString()).ToString()
+                                    _bitacora.NroDocCliente = Long.Parse(_dt.Rows(0)(Brivitia.CysaBex.Entidades.Cliente.Columnas.NroDocCliente.ToString()).ToString())
+                                    _bitacora.IdentificacionCred = _dt.Rows(0)(Brivitia.CysaBex.Entidades.Cliente.Columnas.IdentificacionCred.ToString()).ToString()
+                                End If
                             Else
                                 bscNroDocCliente.Datos = New DataTable
                             End If
