@@ -548,7 +548,7 @@ Partial Class RetiroDeEmbarcaciones
         'txtCama
         '
         Me.txtCama.BindearPropiedadControl = "Text"
-        Me.txtCama.BindearPropiedadEntidad = "Estado"
+        Me.txtCama.BindearPropiedadEntidad = "Cama.CodigoCama"
         Me.txtCama.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.txtCama.ForeColorFocus = System.Drawing.Color.Red
         Me.txtCama.ForeColorLostFocus = System.Drawing.SystemColors.WindowText
