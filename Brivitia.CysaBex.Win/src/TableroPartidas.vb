@@ -67,7 +67,9 @@ Public Class TableroPartidas
             ' Only set after all three grids load, so it shows the last successful refresh.
             tssInfo.Text = "Actualiza al " & Date.Now.ToString("dd/MM/yyyy HH:mm:ss")
         Catch ex As Exception
+            Timer1.Stop()
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Timer1.Start()
         End Try
     End Sub
 
