@@ -132,7 +132,7 @@ Public Class TraductorInfragistics
         Infragistics.Shared.Resources.Customizer.SetCustomizedString("Error_ExplicitThis", "{0} - This explicito no soportado")
         Infragistics.Shared.Resources.Customizer.SetCustomizedString("Error_ExternalRange", "El rango contiene Referencias Externas")
         Infragistics.Shared.Resources.Customizer.SetCustomizedString("Error_FormulaNotSupported", "{0} - Intentó acceder a una fórmula en una referencia que no soporta fórmulas")
-        Infragistics.Shared.Resources.Customizer.SetCustomizedString("Error_InvalidOperand", "Operando no Invalido")
+        Infragistics.Shared.Resources.Customizer.SetCustomizedString("Error_InvalidOperand", "Operando Inválido")
         Infragistics.Shared.Resources.Customizer.SetCustomizedString("Error_InvalidReference", "Referencia invalida o no disponible")
         Infragistics.Shared.Resources.Customizer.SetCustomizedString("Error_MethodNotSupported", "{0} no supporta {1}.")
         Infragistics.Shared.Resources.Customizer.SetCustomizedString("Error_NoCurrentRangeElement", "Sin Elemento de Rango actual")
@@ -391,7 +391,7 @@ Public Class TraductorInfragistics
         Infragistics.Win.UltraWinGrid.Resources.Customizer.SetCustomizedString("MultiCellOperation_Error_CrossParentSelection", "La operación no puede realizarse seleccionando padres cruzados.")
         Infragistics.Win.UltraWinGrid.Resources.Customizer.SetCustomizedString("MultiCellOperation_Error_MsgBox_ContinueQuestion", "¿Continuar con las celdas restantes?")
         Infragistics.Win.UltraWinGrid.Resources.Customizer.SetCustomizedString("MultiCellOperation_Error_MsgBox_FurtherInformation", "Más información: {0}")
-        Infragistics.Win.UltraWinGrid.Resources.Customizer.SetCustomizedString("MultiCellOperation_Error_NoCellsSelected", "No se seleccionaron fechas.")
+        Infragistics.Win.UltraWinGrid.Resources.Customizer.SetCustomizedString("MultiCellOperation_Error_NoCellsSelected", "No se seleccionaron celdas.")
         Infragistics.Win.UltraWinGrid.Resources.Customizer.SetCustomizedString("MultiCellOperation_Error_NonRectangularSelection", "Selección inválida. La selección debe ser rectangular.")
         ' These are the Outlook-style group-by labels for dates relative to today. Each key is one
         ' bucket, so two buckets given the same text become indistinguishable in the group
