@@ -34,10 +34,10 @@ Public Class TurnosABM
     Private Sub grdTurnos_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grdTurnos.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Right Then
             Me.menucontextual.Show(grdTurnos, e.X, e.Y)
-            If grdTurnos.Selected.Rows.Count > 0 Then
-                ' The menu items follow the first selected row, not the active row. With no
-                ' selection, the menu falls through to offering a booking.
-                If Not grdTurnos.Selected.Rows(0).Cells(Turno.Columnas.IdEmbarcacion.ToString).Value.ToString = "0" Then
+            If grdTurnos.ActiveRow IsNot Nothing Then
+                ' The menu items follow the active row, which booking and removal act on. With no
+                ' active row, the menu falls through to offering a booking.
+                If Not grdTurnos.ActiveRow.Cells(Turno.Columnas.IdEmbarcacion.ToString).Value.ToString = "0" Then
                     Me.menucontextual.Items.Item("tsmReservarTurno").Visible = False
                     Me.menucontextual.Items.Item("tsmQuitarTurno").Visible = True
                     tsbQuitarTurno.Enabled = True
