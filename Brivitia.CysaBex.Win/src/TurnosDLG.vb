@@ -256,6 +256,7 @@ Public Class TurnosDLG
                 Me.dgvEmbarcaciones.ActiveCell = Me.dgvEmbarcaciones.Rows(0).Cells(0)
             End If
         Catch ex As Exception
+            Me.dgvEmbarcaciones.DataSource = Nothing
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub
