@@ -98,6 +98,7 @@ Partial Public Class ucNovedadesClienteEmbarcaciones
             Catch ex As Exception
                 bscCodigoEmbarcacion.Text = String.Empty
                 bscNombreEmbarcacion.Text = String.Empty
+                bscCodigoEmbarcacion.Tag = Nothing
             End Try
         End Set
 
