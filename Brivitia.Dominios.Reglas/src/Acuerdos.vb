@@ -116,6 +116,7 @@ Public Class Acuerdos
                     Dim nroAcuerdoExternoMaximo As Integer
                     Dim nroAcuerdoExterno As Integer
                     nroAcuerdoExternoMaximo = daoCtas.GetNumeroAcuerdoExternoMaximo(objAcuerd.Cuenta.Cuenta, objAcuerd.Cuenta.IdTipoImpuesto, objAcuerd.Cuenta.IdMunicipio)
+                    Dim nroAcuerdoExternoUltimo As Integer = nroAcuerdoExternoMaximo
 
                     oDaoAcuerdos.Acuerdos_I(codigo, objAcuerd.FechaCreacion, objAcuerd.IdUsuario, objAcuerd.Cuenta.Cuenta, objAcuerd.Cuenta.IdTipoImpuesto,
                                             objAcuerd.Cuenta.IdMunicipio, objAcuerd.PatenteVehiculo, objAcuerd.Estado,
@@ -127,15 +128,15 @@ Public Class Acuerdos
                         ' number. With a stored maximum of 40 and instalments 1 to 3, the rows get
                         ' 41, 42 and 43.
                         nroAcuerdoExterno = nroAcuerdoExternoMaximo + det.NumeroCuota
+                        If nroAcuerdoExterno > nroAcuerdoExternoUltimo Then nroAcuerdoExternoUltimo = nroAcuerdoExterno
                         'PK Acuerdo, Cuenta, IdTipoImpuesto, IdMunicipio, Periodo
                         oDaoAcuerdosDetalles.AcuerdosDetalles_I(codigo, objAcuerd.Cuenta.Cuenta, objAcuerd.Cuenta.IdTipoImpuesto,
                              objAcuerd.Cuenta.IdMunicipio, det.Periodo, det.importe, det.NumeroCuota, det.FechaCuota, det.FechaPago, det.IdUsuario, nroAcuerdoExterno)
                     Next
 
-                    ' This stores the number from the last instalment iterated. It is the highest
-                    ' only when Detalle ends with the highest NumeroCuota. With an empty Detalle
-                    ' it stores 0.
-                    daoCtas.ActualizarNumeroAcuerdoExterno(objAcuerd.Cuenta.Cuenta, objAcuerd.Cuenta.IdTipoImpuesto, objAcuerd.Cuenta.IdMunicipio, nroAcuerdoExterno)
+                    ' This stores the highest number used by any instalment. With an empty
+                    ' Detalle it keeps the previous maximum.
+                    daoCtas.ActualizarNumeroAcuerdoExterno(objAcuerd.Cuenta.Cuenta, objAcuerd.Cuenta.IdTipoImpuesto, objAcuerd.Cuenta.IdMunicipio, nroAcuerdoExternoUltimo)
 
                     If objAcuerd.TipoPromesa = "O" Then ''''''''''Si es Débito Automático no generamos alertas
                         For Each c As DetalleHelperAcuerdo.ClassCrearAlerta In detHelper.CrearAlertas.Values
