@@ -344,8 +344,8 @@ Public Class CartasMultas
                 For Each drAlertasAB As DataRow In dtAlertasAB.Rows
                     ' These are exact whole-string matches, unlike the prefix match in
                     ' EnvioCartas. For example, numeroCarta 10 and proximaCarta 11 match
-                    ' "ENVIAR CARTA 11" or "LLAMADA POSTERIOR CARTA 10".
-                    If drAlertasAB("MotivoAlerta").ToString = "ENVIAR CARTA " & proximaCarta.ToString Or drAlertasAB("MotivoAlerta").ToString = "LLAMADA POSTERIOR CARTA " & numeroCarta.ToString Then
+                    ' "ENVIAR SENTENCIA REBELDIA 11" or "LLAMADA POSTERIOR REBELDIA 1".
+                    If drAlertasAB("MotivoAlerta").ToString = "ENVIAR SENTENCIA REBELDIA " & proximaCarta.ToString Or drAlertasAB("MotivoAlerta").ToString = "LLAMADA POSTERIOR REBELDIA 1" Then
                         If Boolean.Parse(drAlertasAB("Desactivar").ToString) = False Then
                             sqlAlertas.AlertasMultas_UDesactivar(Long.Parse(drAlertasAB("IdAlerta").ToString))
                         End If
