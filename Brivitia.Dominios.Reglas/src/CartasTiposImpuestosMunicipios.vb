@@ -269,7 +269,9 @@ Public Class CartasTiposImpuestosMunicipios
                     motivo = "ENVIO CARTA LIQUIDACION "
                     motivoLlamadasPago = "LLAMADA POSTERIOR ENVIO LIQUIDACION "
             End Select
+            Dim motivoEnvio As String = motivo
             For Each idDato As Long In colDatos
+                motivo = motivoEnvio
                 idGestion = domGestiones.GetProximoId
                 If numeroCarta <> 5 Then
                     dt = domDatos.Datos_GPagos(idDato)
@@ -722,13 +724,13 @@ Public Class CartasTiposImpuestosMunicipios
                 ' used only for the log text and the alert match.
                 dompago.Deudas_UCancelaFechaCarta(Long.Parse(dr("Cuenta").ToString), CType(dr("IdTipoImpuesto").ToString, Integer), CType(dr("IdMunicipio").ToString, Integer), numeroCarta)
             Next
-            ' 100, 200 and 300 map to 1, 2 and 3. Any other accepted number leaves carta at 0,
+            ' 100 and 50 map to 1, 200 and 51 to 2, and 300 to 3. Any other accepted number leaves carta at 0,
             ' so the log reads "CANCELO CARTA 0" and the call alert searched for is "LLAMADA
             ' POSTERIOR CARTA 0".
             Dim carta As Integer = 0
-            If numeroCarta = 100 Then
+            If numeroCarta = 100 Or numeroCarta = 50 Then
                 carta = 1
-            ElseIf numeroCarta = 200 Then
+            ElseIf numeroCarta = 200 Or numeroCarta = 51 Then
                 carta = 2
             ElseIf numeroCarta = 300 Then
                 carta = 3
