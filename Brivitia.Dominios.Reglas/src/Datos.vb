@@ -171,15 +171,13 @@ Public Class Datos
                 dtPagos = _pagos.Pagos_GDesdeDato(DirectCast(o, Dato).IdDato)
 
                 ' This runs once per payment row. A row whose localities differ from the Dato
-                ' triggers Pagos_ULocalidades with the same three arguments, so with three
-                ' mismatching rows the call is made three times. With no payments it does nothing.
+                ' gets the Dato's localities through Pagos_ULocalidades. With no payments it does nothing.
                 For Each rowCom As DataRow In dtPagos.Rows 'Comprobantes
                     ' Both sides of And are always evaluated. An empty or DBNull IdLocalidad or
-                    ' IdLocalidad2 becomes "" and makes Int32.Parse throw, which rolls back the
-                    ' whole update.
-                    If DirectCast(o, Dato).Localidad.IdLocalidad = Int32.Parse(rowCom("IdLocalidad").ToString) And DirectCast(o, Dato).Localidad2.IdLocalidad = Int32.Parse(rowCom("IdLocalidad2").ToString) Then
+                    ' IdLocalidad2 becomes "", which does not match, so the localities are filled in.
+                    If DirectCast(o, Dato).Localidad.IdLocalidad.ToString = rowCom("IdLocalidad").ToString And DirectCast(o, Dato).Localidad2.IdLocalidad.ToString = rowCom("IdLocalidad2").ToString Then
                     Else
-                        _pagos.Pagos_ULocalidades(DirectCast(o, Dato).IdDato, DirectCast(o, Dato).Localidad.IdLocalidad, DirectCast(o, Dato).Localidad2.IdLocalidad)
+                        _pagos.Pagos_ULocalidades(Long.Parse(rowCom("IdPago").ToString), DirectCast(o, Dato).Localidad.IdLocalidad, DirectCast(o, Dato).Localidad2.IdLocalidad)
                     End If
                 Next
                 'AUTOMATICAMENTE COMPLETA LA LOCALIDAD DEL TENEDOR EN LOS COMPROBANTES O PAGOS
