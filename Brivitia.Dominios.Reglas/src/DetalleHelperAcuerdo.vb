@@ -111,13 +111,13 @@ Public Class DetalleHelperAcuerdo
     End Sub
 
     ''' <summary>
-    ''' Lines are paired by position, not by key. The new list needs at least as many lines as the
-    ''' old one, or nueva(cc) throws. New lines past the old count are not compared here.
+    ''' Lines are paired by position, not by key. Old lines past the new count are marked as
+    ''' changed. New lines past the old count are not compared here.
     ''' </summary>
     Private Sub EvaluarCambiosPorLinea(ByVal orig As List(Of Dominios.Entidades.AcuerdoDetalle), ByVal nueva As List(Of Dominios.Entidades.AcuerdoDetalle))
         Dim cc As Integer = 0
         For Each det In orig
-            If nueva(cc).FechaCuota = det.FechaCuota And _
+            If cc < nueva.Count AndAlso (nueva(cc).FechaCuota = det.FechaCuota And _
                     nueva(cc).FechaPago = det.FechaPago And _
                     nueva(cc).IdSucursal = det.IdSucursal And _
                     nueva(cc).IdUsuario = det.IdUsuario And _
@@ -125,7 +125,7 @@ Public Class DetalleHelperAcuerdo
                     nueva(cc).NumeroCuota = det.NumeroCuota And _
                     nueva(cc).Password = det.Password And _
                     nueva(cc).Periodo = det.Periodo And _
-                    nueva(cc).Usuario = det.Usuario Then
+                    nueva(cc).Usuario = det.Usuario) Then
                 'Sin cambios
             Else
                 If Not Linea.hasChange(det.Periodo) Then Linea.setChange(det.Periodo)
@@ -167,11 +167,13 @@ Public Class DetalleHelperAcuerdo
                     ' The "/" adds one character, so an appended message is at most 149. With
                     ' 7-character periods, 18 periods give 143 characters. The 19th gives
                     ' 143+7=150, which is over 148, so "/#" is added instead (145).
-                    If Len(_dicMensaje(p.NumeroCuota)) + Len(p.Periodo.ToString) <= _maxLen - 2 Then
+                    If Not _dicMensaje(p.NumeroCuota).EndsWith("/#") AndAlso Len(_dicMensaje(p.NumeroCuota)) + Len(p.Periodo.ToString) <= _maxLen - 2 Then
                         'agrego el periodo al mensaje
                         _dicMensaje(p.NumeroCuota) = _dicMensaje(p.NumeroCuota) & "/" & p.Periodo.ToString
                     Else
-                        If Len(_dicMensaje(p.NumeroCuota)) <= _maxLen - 3 Then
+                        If _dicMensaje(p.NumeroCuota).EndsWith("/#") Then
+                            ' The marker is already there.
+                        ElseIf Len(_dicMensaje(p.NumeroCuota)) <= _maxLen - 3 Then
                             _dicMensaje(p.NumeroCuota) = _dicMensaje(p.NumeroCuota) & "/#"
                         Else
                             ' Cuts to 147 characters and adds "/.", giving 149.
