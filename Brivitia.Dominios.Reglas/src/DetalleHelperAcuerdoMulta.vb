@@ -151,9 +151,9 @@ Public Class DetalleHelperAcuerdoMulta
         Dim nro As Integer = 0
 
         For Each detalle In orig
-            ' Lines are paired by position. If nueva has fewer lines than orig, indexing throws.
+            ' Lines are paired by position. Lines of orig with no counterpart in nueva count as changed.
             ' Extra lines at the end of nueva are never compared.
-            If ((nueva(nro).FechaCuota = detalle.FechaCuota) _
+            If nro < nueva.Count AndAlso ((nueva(nro).FechaCuota = detalle.FechaCuota) _
                     And (nueva(nro).FechaPago = detalle.FechaPago) _
                     And (nueva(nro).IdSucursal = detalle.IdSucursal) _
                     And (nueva(nro).IdUsuario = detalle.IdUsuario) _
@@ -202,8 +202,8 @@ Public Class DetalleHelperAcuerdoMulta
 
     Private Sub LeerNuevasAlertas(ByVal en As List(Of AcuerdoMultaDetalle), ByVal tipo As TipoSP)
         ' This caps the joined period text at 149 characters. Example: text of 145 characters plus
-        ' a 6-character period gives 151 > 148, so "/#" is added (147). The next line adds "/#"
-        ' again (149). After that the text is cut to 147 and "/." is appended (149).
+        ' a 6-character period gives 151 > 148, so "/#" is added (147). Later lines add nothing
+        ' more once "/#" is there.
         Dim largoPeriodos = 150
 
         Dim _dicFecVen As Dictionary(Of Int16, DateTime) = New Dictionary(Of Int16, DateTime)()
@@ -224,6 +224,8 @@ Public Class DetalleHelperAcuerdoMulta
                     ' the period text.
                     _dicFecVen.Item(detalle.NumeroCuota) = detalle.FechaCuota
 
+                ElseIf _dicPerc.Item(detalle.NumeroCuota).EndsWith("/#") Then
+                    ' The marker is already there.
                 ElseIf (Len(_dicPerc.Item(detalle.NumeroCuota)) + Len(detalle.Periodo.ToString()) <= largoPeriodos - 2) Then
                     _dicPerc.Item(detalle.NumeroCuota) += "/" & detalle.Periodo.ToString()
 
