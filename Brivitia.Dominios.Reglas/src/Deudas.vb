@@ -495,6 +495,7 @@ Public Class Deudas
                     If ex = True Then
                         Deuda = appendDeuda.GetUno(Long.Parse(drDatos("Cuenta").ToString()), Int32.Parse(drDatos("IdTipoImpuesto").ToString()), Int32.Parse(drDatos("IdMunicipio").ToString()), drDatos("Periodo").ToString())
                     Else
+                        Deuda = New Deuda()
                         Deuda.Cuenta = Long.Parse(drDatos("Cuenta").ToString())
                         Deuda.IdTipoImpuesto = Integer.Parse(drDatos("IdTipoImpuesto").ToString())
                         Deuda.IdMunicipio = Integer.Parse(drDatos("IdMunicipio").ToString())
@@ -574,6 +575,7 @@ Public Class Deudas
                     If ex = True Then
                         Deuda = appendDeuda.GetUno(Long.Parse(drDatos("Cuenta").ToString()), Int32.Parse(drDatos("IdTipoImpuesto").ToString()), Int32.Parse(drDatos("IdMunicipio").ToString()), drDatos("Periodo").ToString())
                     Else
+                        Deuda = New Deuda()
                         Deuda.Cuenta = Long.Parse(drDatos("Cuenta").ToString())
                         Deuda.IdTipoImpuesto = Integer.Parse(drDatos("IdTipoImpuesto").ToString())
                         Deuda.IdMunicipio = Integer.Parse(drDatos("IdMunicipio").ToString())
