@@ -529,7 +529,9 @@ Public Class DeudasGenericas
             BarraProg.Value = 0
 
             'Primero borramos las deudas del titular
-            Oficial.EliminarDeudas(Integer.Parse(datos.Rows(0)("IdTipoImpuesto").ToString), Integer.Parse(datos.Rows(0)("IdMunicipio").ToString))
+            If datos.Rows.Count > 0 Then
+                Oficial.EliminarDeudas(Integer.Parse(datos.Rows(0)("IdTipoImpuesto").ToString), Integer.Parse(datos.Rows(0)("IdMunicipio").ToString))
+            End If
 
             For Each MyRow As DataRow In dtImportar.Rows
                 i += 1
