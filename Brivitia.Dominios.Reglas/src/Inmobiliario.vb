@@ -480,8 +480,9 @@ Public Class Inmobiliario
 
     Sub EliminarPorFechaUltimaModificacion(ByVal IdTipoImpuesto As Integer, ByVal IdMunicipio As Integer)
         Try
-            Dim Dao As New Brivitia.Dominios.SqlServer.Inmobiliario(da)
-            Dao.ActualizarFechaUltimaModificacion(IdTipoImpuesto, IdMunicipio)
+            For Each o As Brivitia.Dominios.Entidades.Inmobiliario In GetPartidasParaBorrar(IdTipoImpuesto, IdMunicipio)
+                Me.Borra(o)
+            Next
         Catch ex As Exception
             Throw ex
         End Try
