@@ -173,9 +173,9 @@ Public Class Municipios
             If Not String.IsNullOrEmpty(dr("Logo").ToString) Then
                 Dim file() As Byte = Nothing
                 file = dr("Logo")
-                Using m As New MemoryStream(file)
-                    .Logo = New Bitmap(m)
-                End Using
+                ' The stream stays open for the Bitmap's lifetime, as GDI+ reads from it later.
+                Dim m As New MemoryStream(file)
+                .Logo = New Bitmap(m)
             End If
 
         End With
