@@ -69,7 +69,7 @@ Public Class PromesasDePagos
     sql.Length = 0
     With sql
       .Append("SELECT MAX([" & Campo.Replace("]", "]]") & "]) AS Maximo")
-      .Append(" FROM PromesasDePagos")
+      .Append(" FROM PromesasDePagos WITH (UPDLOCK, HOLDLOCK)")
     End With
     Dim data As DataTable = da.GetDataTable(sql.ToString)
 
