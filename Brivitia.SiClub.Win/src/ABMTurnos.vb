@@ -266,7 +266,13 @@ Public Class ABMTurnos
           GrabarTurno(rowActivo.Cells("idCancha").Value, rowActivo.Cells("fecha").Value, rowActivo.Cells("horarioGrabar").Value.ToString, rowActivo.Cells("turnofijo").Value, rowActivo.Cells("tipodocSocio").Value.ToString, rowActivo.Cells("nrodocSocio").Value.ToString, rowActivo.Cells("tipodocVisitante").Value.ToString, rowActivo.Cells("nrodocVisitante").Value.ToString)
 
         Next
-
+        TipoDocSocio = ""
+        NroDocSocio = 0
+        NombreSocio = ""
+        TipoDocVisitante = ""
+        NroDocVisitante = 0
+        NombreVisitante = ""
+        TipoReserva = False
 
         ' The cell edits above are discarded here, and the grid is rebuilt from what was stored.
         inicializarGrilla()
@@ -299,7 +305,13 @@ Public Class ABMTurnos
           GrabarTurno(rowActivo.Cells("idCancha").Value, rowActivo.Cells("fecha").Value, rowActivo.Cells("horarioGrabar").Value.ToString, rowActivo.Cells("turnofijo").Value, rowActivo.Cells("tipodocSocio").Value.ToString, rowActivo.Cells("nrodocSocio").Value.ToString, rowActivo.Cells("tipodocVisitante").Value.ToString, rowActivo.Cells("nrodocVisitante").Value.ToString)
 
         Next
-
+        TipoDocSocio = ""
+        NroDocSocio = 0
+        NombreSocio = ""
+        TipoDocVisitante = ""
+        NroDocVisitante = 0
+        NombreVisitante = ""
+        TipoReserva = False
 
         inicializarGrilla()
         cargarTurnosDados()
@@ -646,9 +658,9 @@ Public Class ABMTurnos
         dr = dtgrilla.NewRow
 
         dr("idCancha") = cmbCancha.SelectedValue
-        ' Rows take the end of the calendar selection, while cargarTurnosDados reads bookings for
-        ' its start. The two agree only when a single day is selected.
-        dr("fecha") = dtpFEcha.SelectionRange.End
+        ' Rows take the start of the calendar selection, the same day cargarTurnosDados reads
+        ' bookings for.
+        dr("fecha") = dtpFEcha.SelectionRange.Start
         dr("cancha") = String.Empty
         If j = 0 Then
           dr("horario2") = "'30"
