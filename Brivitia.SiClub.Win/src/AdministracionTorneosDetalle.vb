@@ -103,6 +103,7 @@ Public Class AdministracionTorneosDetalle
                 ' The entity is left with no Socio and none of the fields below are filled, so the
                 ' previous member's data stays on screen.
                 CType(_entidad, Entidades.TorneoSocio).Socio = Nothing
+                lnkActualizarInfo.Visible = False
                 MessageBox.Show("El socio no esta en condiciones de jugar este torneo. Antes debe regularizar su situación ya que adeuda " & dtCtas.Rows.Count.ToString & " Cuotas.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 bscNroDoc.Focus()
                 Exit Sub
