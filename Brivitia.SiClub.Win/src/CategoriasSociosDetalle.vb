@@ -92,8 +92,10 @@ Public Class CategoriasSociosDetalle
 
   Protected Overrides Function ValidarDetalle() As String
 
+    Dim idActual As Integer
     If Me.chbCategoria.Checked AndAlso Me.cboCategoria.SelectedIndex >= 0 AndAlso _
-      Integer.Parse(Me.txtIdCategoriaSocio.Text) = Integer.Parse(Me.cboCategoria.SelectedValue.ToString) Then
+      Integer.TryParse(Me.txtIdCategoriaSocio.Text, idActual) AndAlso _
+      idActual = Integer.Parse(Me.cboCategoria.SelectedValue.ToString) Then
       Me.cboCategoria.Focus()
       Return ("La Categoria de Mayor Edad no puede coincidir con la actual.")
     Else
