@@ -202,7 +202,7 @@ Public Class DatosRendicionBSF
             End Select
             .CodigoCajero = Integer.Parse(linea.Substring(111, 4))
             .CodigoSeguridad = Short.Parse(linea.Substring(120, 3))
-            .FechaPago = New Date(Integer.Parse(linea.Substring(224, 2)), Integer.Parse(linea.Substring(226, 2)), Integer.Parse(linea.Substring(228, 2)))
+            .FechaPago = New Date(System.Globalization.CultureInfo.InvariantCulture.Calendar.ToFourDigitYear(Integer.Parse(linea.Substring(224, 2))), Integer.Parse(linea.Substring(226, 2)), Integer.Parse(linea.Substring(228, 2)))
         End With
         Return resp
 
