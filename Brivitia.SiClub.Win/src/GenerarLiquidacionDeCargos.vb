@@ -63,7 +63,7 @@ Public Class GenerarLiquidacionDeCargos
         Try
             ' These enabled states are provisional. CargaGrillaDetalle sets the final state of the
             ' generate and delete buttons from the settlement status.
-            tsbGeneracion.Enabled = True
+            tsbGeneracion.Enabled = False
             chkExpandAll.Enabled = True
             chkExpandAll.Checked = False
 
@@ -337,7 +337,7 @@ Public Class GenerarLiquidacionDeCargos
             ' Generating is allowed only when there is no settlement at all, or when the last one
             ' has already been invoiced. A FechaFacturado later than 1900-01-01 counts as
             ' invoiced. An uninvoiced last settlement therefore blocks generating the next period.
-            If intIdLiq = 0 OrElse olis.GetUno(intIdLiq, Usuario.Actual.Sucursal.IdSucursal).FechaFacturado > Date.Parse("1900-01-01") Then
+            If intIdLiq <= 1 OrElse olis.GetUno(intIdLiq, Usuario.Actual.Sucursal.IdSucursal).FechaFacturado > Date.Parse("1900-01-01") Then
                 Me.tsbGeneracion.Enabled = True
             Else
                 Me.tsbGeneracion.Enabled = False
@@ -476,7 +476,7 @@ Public Class GenerarLiquidacionDeCargos
         End With
 
         Me.ugCargosDetalle.DisplayLayout.AutoFitStyle = Infragistics.Win.UltraWinGrid.AutoFitStyle.ResizeAllColumns
-        Me.ugCargosDetalle.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.False
+        Me.ugCargosDetalle.DisplayLayout.Override.AllowRowFiltering = Infragistics.Win.DefaultableBoolean.True
         Me.ugCargosDetalle.DisplayLayout.Override.FilterUIType = FilterUIType.FilterRow
         Me.ugCargosDetalle.DisplayLayout.Override.FilterOperatorDefaultValue = FilterOperatorDefaultValue.Contains
         Me.ugCargosDetalle.DisplayLayout.Override.FilterOperatorLocation = FilterOperatorLocation.AboveOperand
