@@ -87,6 +87,8 @@ Public Class InfAuditoriaSocios
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Finally
+            Me.Cursor = Cursors.Default
         End Try
 
     End Sub
@@ -230,7 +232,7 @@ Public Class InfAuditoriaSocios
         dtpDesde.Value = Date.Now
         dtpHasta.Value = Date.Now
 
-        If Me.dgvDetalle.DataSource IsNot Nothing Then
+        If TypeOf Me.dgvDetalle.DataSource Is DataTable Then
             ' Rows are cleared but DataSource stays the same object, so the next query simply
             ' replaces it.
             CType(Me.dgvDetalle.DataSource, DataTable).Rows.Clear()
@@ -255,7 +257,7 @@ Public Class InfAuditoriaSocios
             ' Otherwise an empty type and number 0 are passed.
             If cmbTipoDoc.SelectedIndex >= 0 And bscNroDoc.Text.Length > 0 Then
                 TipoDoc = cmbTipoDoc.Text
-                ' Text that is not numeric throws here; the handler below shows it as a message.
+                ' Text that is not numeric throws here; the caller shows it as a message.
                 NroDoc = Int64.Parse(bscNroDoc.Text)
             End If
 
@@ -320,7 +322,7 @@ Public Class InfAuditoriaSocios
             Me.tssRegistros.Text = dgvDetalle.RowCount.ToString("#,##0") & " Registros"
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Throw
         Finally
             Me.Cursor = Cursors.Default
         End Try
