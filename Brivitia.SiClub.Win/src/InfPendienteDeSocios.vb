@@ -104,6 +104,7 @@ Public Class InfPendienteDeSocios
 
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub
@@ -131,7 +132,7 @@ Public Class InfPendienteDeSocios
 
             Me.Cursor = Cursors.WaitCursor
             CargaGrillaDetalle()
-            If dgvDetalle.Rows.Count > 0 Then
+            If _registros IsNot Nothing AndAlso _registros.Rows.Count > 0 Then
                 btnConsultar.Focus()
             Else
                 Me.Cursor = Cursors.Default
@@ -458,9 +459,10 @@ Public Class InfPendienteDeSocios
 
             tssInfo.Text = "Recorriendo registros..."
 
-            ' This goes through the raw query rows in _registros, not the grid, so the blank and
-            ' total rows are never exported.
-            For Each dr As DataRow In _registros.Rows
+            ' This goes through the grid's table, one row per member with the member's total in
+            ' Saldo. The blank and total rows have no document number and are skipped.
+            For Each dr As DataRow In CType(dgvDetalle.DataSource, DataTable).Rows
+                If dr.IsNull("NroDocSocio") Then Continue For
                 radBancoSantaFeLinea = New BancoSantaFeLinea()
                 radBancoSantaFeLinea.IdentificacionUsuario = Long.Parse(dr("NroDocSocio").ToString)
                 radBancoSantaFeLinea.ImportePrimerVencimiento = Decimal.Parse(dr("Saldo").ToString)
