@@ -540,11 +540,13 @@ Public Class InfResumenRecibosEmitSocios
             dgvDetalle.DataSource = SectorTable
 
             txtSaldo.Text = ValorParcial.ToString("#,##0.00")
-            tssRegistros.Text = dgvDetalle.RowCount.ToString("#,##0.00") & " Registros"
+            tssRegistros.Text = dgvDetalle.RowCount.ToString("#,##0") & " Registros"
         Catch ex As Exception
-            ' Errors are reported here and not rethrown. The caller then goes on to its row-count
-            ' check with whatever the grid held before.
-            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            ' The grid and total box are cleared and the error is passed on to the caller, which
+            ' reports it.
+            dgvDetalle.DataSource = Nothing
+            txtSaldo.Text = String.Empty
+            Throw
         Finally
             Cursor = Cursors.Default
         End Try
