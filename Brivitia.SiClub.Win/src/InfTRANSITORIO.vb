@@ -91,6 +91,8 @@ Public Class InfTRANSITORIO
             Cursor = Cursors.Default
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Finally
+            Cursor = Cursors.Default
         End Try
     End Sub
 
@@ -121,8 +123,8 @@ Public Class InfTRANSITORIO
                                 MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Catch ex As Exception
-            ' Errors while loading are caught inside CargaGrillaDetalle, so this handler runs only
-            ' for errors raised in this method itself.
+            ' After a failure, here or in CargaGrillaDetalle, the counter is reset so it does not
+            ' show a stale count.
             tssRegistros.Text = "0 Registros"
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Finally
@@ -234,7 +236,7 @@ Public Class InfTRANSITORIO
             ' typed. Otherwise the initial values are passed.
             If cmbTipoDoc.SelectedIndex >= 0 And bscNroDoc.Text.Length > 0 Then
                 _TipoDoc = cmbTipoDoc.Text
-                ' This throws on text that is not an integer. The catch reports the error and the
+                ' This throws on text that is not an integer. The caller reports the error and the
                 ' grid is left unchanged.
                 _NroDoc = Int64.Parse(bscNroDoc.Text)
             End If
@@ -260,8 +262,8 @@ Public Class InfTRANSITORIO
             Dim _dtrow As DataSetSocios.InfAuditoriaSociosRow
             ' Each value is read through ToString and parsed again, so a null in FechaAuditoria,
             ' NroDocSocio, IdLocalidad, FechaNacimiento, FechaAlta or IdCategoria1 turns into an
-            ' empty string and makes Parse throw. The catch below then shows the message and
-            ' leaves the grid as it was.
+            ' empty string and makes Parse throw. The caller then shows the message and the
+            ' grid stays as it was.
             For Each dr As DataRow In dt.Rows
                 _dtrow = _dtdata.NewInfAuditoriaSociosRow
 
@@ -295,7 +297,7 @@ Public Class InfTRANSITORIO
             ' culture's separator.
             tssRegistros.Text = dgvDetalle.RowCount.ToString("#,##0") + " Registros"
         Catch ex As Exception
-            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Throw
         Finally
             Cursor = Cursors.Default
         End Try
