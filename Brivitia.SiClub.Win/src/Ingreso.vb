@@ -128,7 +128,7 @@ Public Class Ingreso
             tipoDoc = cmbTipoDoc.Text
             ' The leading "0" makes an empty box parse as 0 instead of throwing, and "123" becomes
             ' "0123", which is 123.
-            nroDoc = Int64.Parse("0" & txtNroDoc.Text)
+            nroDoc = Int64.Parse("0" & txtNroDoc.Text.Trim)
             idLocalidadSocio = "SOLOSALDO"
             deuda = "SOLOVENCIDOS"
             categoria = "TODOS"
@@ -191,7 +191,7 @@ Public Class Ingreso
                 End If
 
                 ' The total sums Pendiente from every row, receipts included. An empty value makes
-                ' Decimal.Parse throw, which ends in the message below.
+                ' Decimal.Parse throw, which goes on to the red error path in btnBuscar_Click.
                 Total += Decimal.Parse(drCCS("Pendiente").ToString)
 
                 dtDetalle.Rows.Add(drDetalle)
@@ -201,7 +201,7 @@ Public Class Ingreso
             txtSaldo.Text = Total.ToString("#,##0.00")
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Throw
 
         Finally
             Cursor = Cursors.Default
