@@ -300,9 +300,8 @@ Public Class Publicos
 
         ' A null byte array returns Nothing, so a record without a photo leaves the picture empty.
         If Not foto Is Nothing Then
-            Using mstream As New MemoryStream(foto)
-                Return image.FromStream(mstream)
-            End Using
+            Dim mstream As New MemoryStream(foto)
+            Return image.FromStream(mstream)
         Else
             Return Nothing
         End If
