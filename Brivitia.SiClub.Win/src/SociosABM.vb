@@ -64,9 +64,12 @@ Public Class SociosABM
     ''' This builds the entity for the row that holds the active cell.
     ''' </summary>
     Protected Overrides Function GetEntidad() As Brivitia.Entidades.Entidad
-        MyBase.GetEntidad()
+        Dim entidadBase As Brivitia.Entidades.Entidad = MyBase.GetEntidad()
         Dim entidad As New Socio
-        Dim activeRow As Infragistics.Win.UltraWinGrid.UltraGridRow = Me.dgvDatos.ActiveCell.Row
+        Dim activeRow As Infragistics.Win.UltraWinGrid.UltraGridRow = If(Me.dgvDatos.ActiveCell IsNot Nothing, Me.dgvDatos.ActiveCell.Row, Me.dgvDatos.ActiveRow)
+        If activeRow Is Nothing OrElse Not activeRow.IsDataRow Then
+            Return entidadBase
+        End If
 
         ' The member is reloaded from the rules by the hidden IdCliente cell instead of being
         ' built from the grid row, so the detail form gets the stored record.
