@@ -4,6 +4,7 @@ Imports Brivitia.Entidades
 Imports Brivitia.SiClub.Entidades
 Imports Brivitia.SiClub.Reglas
 Imports System.Data.OleDb
+Imports System.Collections.Generic
 Public Class SociosActualizarInfoFederacion
 
     Private _cnExcel As OleDbConnection
@@ -26,7 +27,9 @@ Public Class SociosActualizarInfoFederacion
             ofdImportar.RestoreDirectory = True
             If ofdImportar.ShowDialog = Windows.Forms.DialogResult.OK Then
 
-                If ofdImportar.OpenFile IsNot Nothing Then
+                Dim fsImportar As IO.Stream = ofdImportar.OpenFile
+                If fsImportar IsNot Nothing Then
+                    fsImportar.Close()
 
                     Me.Cursor = Cursors.WaitCursor
 
@@ -53,6 +56,9 @@ Public Class SociosActualizarInfoFederacion
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Finally
+            If _cnExcel IsNot Nothing Then
+                _cnExcel.Dispose()
+            End If
             Me.Cursor = Cursors.Default
         End Try
 
@@ -96,17 +102,12 @@ Public Class SociosActualizarInfoFederacion
             tspBarra.Visible = True
             ' Maximum counts every grid row, including rows skipped for a blank MATRICULA.
             tspBarra.Maximum = ugvGolfistas.Rows.Count
-            If ugvGolfistas.Rows.Count > 0 Then
-                ' Stored golfers are deleted only when the grid has rows, so an empty grid leaves
-                ' the table untouched. A parse failure further on stops the loop, leaving the
-                ' deleted table holding only the rows inserted before it.
-                rglGolfistas.BorrarTodos()
-            End If
             tspBarra.Value = 0
 
             Dim golfista As Golfista
+            Dim golfistasImportados As New List(Of Golfista)
 
-            For Each row As Infragistics.Win.UltraWinGrid.UltraGridRow In ugvGolfistas.Rows
+            For Each row As Infragistics.Win.UltraWinGrid.UltraGridRow In ugvGolfistas.Rows.GetAllNonGroupByRows()
 
                 ' Blank Excel cells arrive as DBNull, whose ToString is empty, so rows without
                 ' MATRICULA are skipped. The other numeric and date columns must parse or the loop
@@ -125,7 +126,7 @@ Public Class SociosActualizarInfoFederacion
                     golfista.Sexo = row.Cells("SEXO").Value.ToString
                     golfista.IdCategoria = Integer.Parse(row.Cells("CATEGORIA").Value.ToString)
 
-                    rglGolfistas.Insertar(golfista)
+                    golfistasImportados.Add(golfista)
 
                 End If
 
@@ -142,6 +143,17 @@ Public Class SociosActualizarInfoFederacion
                 ' thread.
                 Application.DoEvents()
 
+            Next
+
+            If ugvGolfistas.Rows.Count > 0 Then
+                ' Stored golfers are deleted only when the grid has rows, so an empty grid leaves
+                ' the table untouched. Every row is parsed before the delete, so a parse failure
+                ' leaves the table as it was.
+                rglGolfistas.BorrarTodos()
+            End If
+
+            For Each golfistaImportado As Golfista In golfistasImportados
+                rglGolfistas.Insertar(golfistaImportado)
             Next
 
             MessageBox.Show("Información actualizada en Tablas del Sistema.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
