@@ -5,6 +5,9 @@ Imports System.Drawing.Color
 Imports Brivitia.SiClub.Entidades
 Public Class SociosArmadoRecibos
 
+    Private periodoConsultado As String = ""
+    Private diasConsultados As String = ""
+
     Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
         MyBase.OnLoad(e)
         CargarValoresIniciales()
@@ -30,9 +33,9 @@ Public Class SociosArmadoRecibos
 
     Private Sub tsbGenerar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbGenerar.Click
 
-        ' Generation needs a loaded grid. Refreshing or a finished generation clears its rows, so
-        ' Consultar must be run again.
-        If dgvDetalle.RowCount = 0 Then
+        ' Generation needs a grid loaded for the period and due day shown. Refreshing or a finished
+        ' generation clears its rows, so Consultar must be run again.
+        If dgvDetalle.RowCount = 0 OrElse txtPeriodo.Text <> periodoConsultado OrElse txtDiasVencimento.Text <> diasConsultados Then
             MessageBox.Show("Antes de generar debe dar click al boton 'Consultar'", Me.Text, MessageBoxButtons.OK)
             Exit Sub
         End If
@@ -132,6 +135,8 @@ Public Class SociosArmadoRecibos
             txtProximoPeriodo.Text = fechaReferencia.AddMonths(1).ToString("yyyyMM")
 
             tssRegistros.Text = dgvDetalle.RowCount.ToString & " Registros"
+            periodoConsultado = txtPeriodo.Text
+            diasConsultados = txtDiasVencimento.Text
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
