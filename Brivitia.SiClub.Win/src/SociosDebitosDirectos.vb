@@ -109,7 +109,7 @@ Public Class SociosDebitosDirectos
         ' Clone copies the schema only. Because Selec is not part of _detalle, each ItemArray
         ' lines up with _dt's columns.
         _dt = _detalle.Clone()
-        For Each row As Infragistics.Win.UltraWinGrid.UltraGridRow In ugdDebitosDirectos.Rows
+        For Each row As Infragistics.Win.UltraWinGrid.UltraGridRow In ugdDebitosDirectos.Rows.GetAllNonGroupByRows()
             Dim selec As String = row.Cells("Selec").Value.ToString
             ' Only ticked rows go into _dt. Unticked rows and an empty grid give zero rows.
             If selec = "True" Then
@@ -187,7 +187,7 @@ Public Class SociosDebitosDirectos
 
     Private Sub chbTodos_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chbTodos.CheckedChanged
         Me.Cursor = Cursors.WaitCursor
-        For Each row As Infragistics.Win.UltraWinGrid.UltraGridRow In ugdDebitosDirectos.Rows
+        For Each row As Infragistics.Win.UltraWinGrid.UltraGridRow In ugdDebitosDirectos.Rows.GetAllNonGroupByRows()
             row.Cells("Selec").Value = chbTodos.Checked
         Next
         Me.Cursor = Cursors.Default
@@ -230,7 +230,7 @@ Public Class SociosDebitosDirectos
             ' on.
             ugdDebitosDirectos.DataSource = _detalle
 
-            For Each row As Infragistics.Win.UltraWinGrid.UltraGridRow In ugdDebitosDirectos.Rows
+            For Each row As Infragistics.Win.UltraWinGrid.UltraGridRow In ugdDebitosDirectos.Rows.GetAllNonGroupByRows()
                 ' Selec is an unbound grid column that exists only in the grid. Every row starts
                 ' ticked after each query.
                 row.Cells("Selec").Value = True
