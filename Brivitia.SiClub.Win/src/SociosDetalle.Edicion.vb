@@ -81,7 +81,11 @@ Partial Public Class SociosDetalle
         ' The flag makes cboActividad_SelectedIndexChanged skip reloading categories while the
         ' base save runs and combos may change.
         _estaGrabando = True
-        MyBase.Aceptar()
+        Try
+            MyBase.Aceptar()
+        Finally
+            _estaGrabando = False
+        End Try
         ' The form stays open on error so the user can correct the data and retry.
         If Not HayError Then
             Me.Close()
@@ -116,9 +120,9 @@ Partial Public Class SociosDetalle
 #End Region
 
 
-        ' The document text must hold digits here, because empty text makes Parse throw. The next
-        ' branch prefixes "0", which turns empty text into 0.
-        If Int64.Parse(txtNroDocCliente.Text) = 0 Then
+        ' The "0" prefix turns empty document text into 0, so it gets the zero message. The next
+        ' branch prefixes "0" as well.
+        If Int64.Parse("0" & txtNroDocCliente.Text) = 0 Then
             txtNroDocCliente.Focus()
             Return "El número de documento no puede ser cero."
         ElseIf Int64.Parse("0" & txtNroDocCliente.Text) <> 0 And cmbTipoDoc.SelectedIndex <> -1 AndAlso Int64.Parse(txtNroDocCliente.Text.ToString) < 1000000 Then
@@ -164,7 +168,7 @@ Partial Public Class SociosDetalle
 
 #End Region
 
-        If Not String.IsNullOrEmpty(txtCBU.Text) Then
+        If Not String.IsNullOrEmpty(txtCBU.Text) OrElse chbDebitoDirecto.Checked Then
             ' The 22-digit length applies only with direct debit on; otherwise any CBU text
             ' passes. For example, 21 characters gives "...es de 21'."
             If txtCBU.Text.Trim.Length <> 22 AndAlso chbDebitoDirecto.Checked Then
@@ -294,7 +298,11 @@ Partial Public Class SociosDetalle
     Private Sub btnBuscarImagen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarImagen.Click
         Me.TryCatched(Sub()
                           If ofdArchivos.ShowDialog() = Windows.Forms.DialogResult.OK AndAlso Not String.IsNullOrEmpty(ofdArchivos.FileName) Then
-                              pcbFoto.Image = New System.Drawing.Bitmap(ofdArchivos.FileName)
+                              Dim imagenAnterior = pcbFoto.Image
+                              Using archivo As New System.Drawing.Bitmap(ofdArchivos.FileName)
+                                  pcbFoto.Image = New System.Drawing.Bitmap(archivo)
+                              End Using
+                              If imagenAnterior IsNot Nothing Then imagenAnterior.Dispose()
                               ' The photo goes to the entity right away, not in Aceptar, so
                               ' choosing or clearing it changes the entity before saving.
                               CType(_entidad, Brivitia.SiClub.Entidades.Socio).Foto = pcbFoto.Image
@@ -431,7 +439,7 @@ Partial Public Class SociosDetalle
         'que se muestran son las mismas que las de la grilla
         ' Se eliminar la linea seleccionada.
         '--------------------------------------------------
-        _actividades.Rows(dgvDetalle.SelectedRows(0).Index).Delete()
+        CType(dgvDetalle.SelectedRows(0).DataBoundItem, DataRowView).Row.Delete()
         dgvDetalle.DataSource = _actividades
         '--------------------------------------------------
         'Si eliminó la última linea habrá que 
@@ -452,7 +460,7 @@ Partial Public Class SociosDetalle
         'que se muestran son las mismas que las de la grilla
         ' Se eliminar la linea seleccionada.
         '--------------------------------------------------
-        _grupoFamiliar.Rows(dgvGrupoFamiliar.SelectedRows(0).Index).Delete()
+        CType(dgvGrupoFamiliar.SelectedRows(0).DataBoundItem, DataRowView).Row.Delete()
         dgvGrupoFamiliar.DataSource = _grupoFamiliar
         '--------------------------------------------------
         'Si eliminó la última linea habrá que 
@@ -525,6 +533,7 @@ Partial Public Class SociosDetalle
 
             bscCodigoTitular.Text = String.Empty
             bscNombreTitular.Text = String.Empty
+            bscCodigoTitular.Tag = Nothing
 
         End If
 
