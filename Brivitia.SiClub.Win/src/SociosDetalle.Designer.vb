@@ -1464,8 +1464,8 @@ Partial Class SociosDetalle
         'bscCodigoGrupoFamiliar
         '
         Me.bscCodigoGrupoFamiliar.ActivarFiltroEnGrilla = True
-        Me.bscCodigoGrupoFamiliar.BindearPropiedadControl = "Text"
-        Me.bscCodigoGrupoFamiliar.BindearPropiedadEntidad = "Localidad.IdLocalidad"
+        Me.bscCodigoGrupoFamiliar.BindearPropiedadControl = Nothing
+        Me.bscCodigoGrupoFamiliar.BindearPropiedadEntidad = Nothing
         Me.bscCodigoGrupoFamiliar.ConfigBuscador = Nothing
         Me.bscCodigoGrupoFamiliar.Datos = Nothing
         Me.bscCodigoGrupoFamiliar.FilaDevuelta = Nothing
@@ -1589,8 +1589,8 @@ Partial Class SociosDetalle
         'bscCodigoTitular
         '
         Me.bscCodigoTitular.ActivarFiltroEnGrilla = True
-        Me.bscCodigoTitular.BindearPropiedadControl = "Text"
-        Me.bscCodigoTitular.BindearPropiedadEntidad = "Localidad.IdLocalidad"
+        Me.bscCodigoTitular.BindearPropiedadControl = Nothing
+        Me.bscCodigoTitular.BindearPropiedadEntidad = Nothing
         Me.bscCodigoTitular.ConfigBuscador = Nothing
         Me.bscCodigoTitular.Datos = Nothing
         Me.bscCodigoTitular.FilaDevuelta = Nothing
