@@ -329,9 +329,9 @@ Public Class SociosEmisionRecibos
                             .NombreSocio2 = dr("NombreCliente").ToString
                             .NroDocSocio2 = dr("CodigoCliente").ToString
                             .Mes2 = MonthName(Int32.Parse(Microsoft.VisualBasic.Right(dr("PeriodoLiquidacion").ToString, 2)), False) & " " & Microsoft.VisualBasic.Left(dr("PeriodoLiquidacion").ToString, 4)
-                            ' Periodo2 keeps only the first four characters, the year: "201706"
-                            ' gives "2017". The first slot's Periodo gives "2017/06".
-                            .Periodo2 = Mid(dr("PeriodoLiquidacion").ToString, 1, 4)
+                            ' Periodo2 is built like the first slot's Periodo: "201706" gives
+                            ' "2017/06".
+                            .Periodo2 = Microsoft.VisualBasic.Left(dr("PeriodoLiquidacion").ToString, 4) & "/" & Microsoft.VisualBasic.Right(dr("PeriodoLiquidacion").ToString, 2)
                             .CodigoBarra2 = bsfl.GetLineaParaImprimir()
                             .Observacion2 = sActividades
                         ' The third slot fills only amount, category, name, code, month and
@@ -358,6 +358,9 @@ Public Class SociosEmisionRecibos
                 Me._TabImpreRecibos1.Rows.Add(FilaRecibo1)
 
             Next
+            If cant > 0 Then
+                Me._TabImpreRecibos.Rows.Add(FilaRecibo)
+            End If
             ' The grid is bound to the per-member table, so the record count and the ImporteCuota
             ' summary count members, not grouped rows.
             Me.ugDetalle.DataSource = Me._TabImpreRecibos1
