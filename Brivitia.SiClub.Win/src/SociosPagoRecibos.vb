@@ -210,7 +210,8 @@ Public Class SociosPagoRecibos
     ''' </summary>
     Private Sub txtImporteAPagar_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtImporteAPagar.LostFocus
         'proceso la grilla de comprobantes... 
-        If Decimal.Parse(Me.txtImporteAPagar.Text) <= 0 Or Me.bscNroDoc.Text = "" Then
+        Dim ImporteIngresado As Decimal
+        If Not Decimal.TryParse(Me.txtImporteAPagar.Text, ImporteIngresado) OrElse ImporteIngresado <= 0 Or Me.bscNroDoc.Text = "" Then
             Exit Sub
         End If
         ' The current period text is read as four digits of year followed by two of month.
@@ -258,7 +259,7 @@ Public Class SociosPagoRecibos
             Dim ImporteCuota As Decimal = Decimal.Parse(Me.lblImporteCuota.Text)
             Dim CantCuotas As Decimal
             Do
-                If SoloPaga <= ImporteCuota Then
+                If SoloPaga <= ImporteCuota Or ImporteCuota <= 0 Then
                     CantCuotas = SoloPaga
                     SoloPaga = 0
                 Else
@@ -303,7 +304,8 @@ Public Class SociosPagoRecibos
     ''' and period identify the fee paid, or RECIBO for advances.
     ''' </summary>
     Private Sub btnPagar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPagar.Click
-        If Decimal.Parse(Me.txtImporteAPagar.Text) = 0 Then
+        Dim ImporteIngresado As Decimal
+        If Not Decimal.TryParse(Me.txtImporteAPagar.Text, ImporteIngresado) OrElse ImporteIngresado = 0 Then
             MessageBox.Show("Ingrese el importe a pagar.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Me.txtImporteAPagar.Focus()
             Exit Sub
