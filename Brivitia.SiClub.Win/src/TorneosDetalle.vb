@@ -331,9 +331,9 @@ Public Class TorneosDetalle
 
             ' Every rate already picked is dropped, including amounts typed by hand. Each rate is
             ' added again at its suggested amount.
-            Me._tarifas.Clear()
             Dim tarifas As List(Of Brivitia.SiClub.Entidades.TarifaGolf) = New Brivitia.SiClub.Reglas.TarifasGolf().GetTodos()
             Dim tarif As Brivitia.SiClub.Entidades.TorneoTarifaGolf
+            Dim nuevas As New List(Of Brivitia.SiClub.Entidades.TorneoTarifaGolf)
 
             If String.IsNullOrEmpty(Me.txtMontoTarifa.Text) Then Me.txtMontoTarifa.Text = "0"
 
@@ -342,8 +342,11 @@ Public Class TorneosDetalle
                 tarif.TarifaGolf = t
                 tarif.IdTorneo = Integer.Parse(Me.txtId.Text)
                 tarif.Monto = t.MontoSugerido
-                Me._tarifas.Add(tarif)
+                nuevas.Add(tarif)
             Next
+
+            Me._tarifas.Clear()
+            Me._tarifas.AddRange(nuevas)
 
             Me.RefresarDatosTarifas()
         Catch ex As Exception
