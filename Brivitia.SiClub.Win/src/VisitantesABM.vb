@@ -51,6 +51,7 @@ Public Class VisitantesABM
             Cursor = Cursors.Default
 
         Catch ex As Exception
+            Cursor = Cursors.Default
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
 
