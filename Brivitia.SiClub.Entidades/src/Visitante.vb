@@ -154,7 +154,7 @@ Public Class Visitante
 
     Public ReadOnly Property TipoDocumento() As String
         Get
-            Return _tipoDocVisitante.TipoDocumento
+            Return TipoDocVisitante.TipoDocumento
         End Get
     End Property
 
