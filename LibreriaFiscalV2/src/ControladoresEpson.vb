@@ -447,6 +447,14 @@ Public Class ControladorFiscalEpsonPrev
         Dim p As PaqueteFiscal = Me.CrearPaquete(ComandosFiscales.IMPRIMIR_ITEM_FISCAL)
 
         Dim i As Integer
+        With LastPluSold
+            .Clear()
+            .Add(LastPLU.Descriptor, Descripcion)
+            .Add(LastPLU.Cantidad, Cantidad)
+            .Add(LastPLU.Monto, Monto)
+            .Add(LastPLU.IVA, IVA)
+            .Add(LastPLU.ImpuestosInternos, ImpuestosInternos)
+        End With
 
         Select Case Me.DocumentoFiscal
 
