@@ -201,7 +201,7 @@ Public Class ControladorFiscalHasar
 
     Public Overrides Function ObtenerNumeroEmbarque(ByVal Linea As Integer) As PaqueteFiscal
 
-        Dim p As PaqueteFiscal = Me.CrearPaquete(ComandosFiscales.ESTABLECER_NUMERO_EMBARQUE)
+        Dim p As PaqueteFiscal = Me.CrearPaquete(ComandosFiscales.OBTENER_NUMERO_EMBARQUE)
         Return MyBase.Enviar(p.AgregarCampo(Linea.ToString))
 
     End Function
