@@ -137,7 +137,10 @@ Public Class FiscalLogger
     Public Function read() As String
         Dim Result As String = ""
         Try
-            If Enabled Then Result = reader.Read()
+            If Enabled Then
+                Dim Code As Integer = reader.Read()
+                If Code >= 0 Then Result = ChrW(Code)
+            End If
         Catch ex As Exception
             Throw New ExcepcionFiscal(ExcepcionFiscal.ExcepcionesFiscales.A_TRATAR_EN_APLICATIVO_CLIENTE, ex)
         End Try
@@ -170,8 +173,8 @@ Public Class FiscalLogger
         Try
             ' Both streams are closed first so the copy reads a file that is fully flushed and not
             ' held open by this class.
-            If m_writer IsNot Nothing Then m_writer.Close()
-            If m_reader IsNot Nothing Then m_reader.Close()
+            If m_writer IsNot Nothing Then m_writer.Close() : m_writer = Nothing
+            If m_reader IsNot Nothing Then m_reader.Close() : m_reader = Nothing
             ' File.Copy does not overwrite; an existing destination raises an error, which is
             ' wrapped as ExcepcionFiscal.
             System.IO.File.Copy(file, ArchivoDestino)
