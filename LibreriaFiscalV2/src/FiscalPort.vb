@@ -57,7 +57,7 @@ Friend Class FiscalPort
     Public ReadOnly Property LastIndexOf(ByVal text As String) As Integer
         Get
             If CharsToRead > 0 Then Return m_buffer.LastIndexOf(text)
-            Return Nothing
+            Return -1
         End Get
     End Property
 
