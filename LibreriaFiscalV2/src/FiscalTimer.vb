@@ -10,6 +10,8 @@ Public Class FiscalTimer
 #Region " Propiedades "
 
     Private m_isExausted As Boolean = False
+    Private ReadOnly m_lock As New Object()
+    Private m_resetAt As DateTime = DateTime.MinValue
 
     Public ReadOnly Property IsExausted() As Boolean
         Get
@@ -38,18 +40,24 @@ Public Class FiscalTimer
     ''' over.
     ''' </summary>
     Public Overloads Sub Reset()
-        [Stop]()
-        m_isExausted = False
-        Start()
+        SyncLock m_lock
+            [Stop]()
+            m_isExausted = False
+            m_resetAt = DateTime.Now
+            Start()
+        End SyncLock
     End Sub
 
     Public Overloads Sub Reset(ByVal Interval As Double)
-        [Stop]()
-        ' The interval is changed while stopped, so the next countdown uses the new length from
-        ' the start.
-        MyBase.Interval = Interval
-        m_isExausted = False
-        Start()
+        SyncLock m_lock
+            [Stop]()
+            ' The interval is changed while stopped, so the next countdown uses the new length from
+            ' the start.
+            MyBase.Interval = Interval
+            m_isExausted = False
+            m_resetAt = DateTime.Now
+            Start()
+        End SyncLock
     End Sub
 
 #End Region '  Métodos
@@ -57,8 +65,12 @@ Public Class FiscalTimer
 #Region " Manejadores de Eventos "
 
     Private Sub FiscalTimer_Elapsed(ByVal sender As Object, ByVal e As System.Timers.ElapsedEventArgs) Handles Me.Elapsed
-        m_isExausted = True
-        [Stop]()
+        SyncLock m_lock
+            ' An Elapsed signalled before the last Reset belongs to the previous countdown.
+            If e.SignalTime <= m_resetAt Then Return
+            m_isExausted = True
+            [Stop]()
+        End SyncLock
     End Sub
 
 #End Region '   Manejadores de Eventos
