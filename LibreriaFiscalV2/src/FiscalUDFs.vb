@@ -326,7 +326,7 @@ Friend Class FiscalUDFs
 
         m_answer = Answer.Substring(Answer.IndexOf(Chr(STX)))
 
-        _packet = Answer.Substring(0, Answer.IndexOf(Chr(ETX)) + 1) ' Estaba mal! + 4 en lugar de + 1
+        _packet = m_answer.Substring(0, m_answer.IndexOf(Chr(ETX)) + 1) ' Estaba mal! + 4 en lugar de + 1
         _crc = Right(Answer, Request.LenCRC)
 
 
