@@ -42,7 +42,7 @@ Public Class Acuerdos
             .AppendFormat("   ,{0}", cantidadCuotas.ToString())
             .AppendFormat("   ,{0}", cantidadPeriodos.ToString())
             .AppendFormat("   ,'{0}'", Replace(formaVencimiento, "'", "''"))
-            .AppendFormat("   ,{0}", importetotal.ToString())
+            .AppendFormat("   ,{0}", importetotal.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendFormat("   ,'{0}'", Replace(tipoPromesa.ToString(), "'", "''"))
             .AppendFormat("   ,'{0}'", Me.getSQLFecha(primerVencimiento, True))
             .AppendFormat(")")
@@ -189,7 +189,7 @@ Public Class Acuerdos
                 .AppendLine(" WHERE P.FechaCreacion >= '" & fechaDesde.ToString("yyyyMMdd HH:mm:ss") & "' AND P.FechaCreacion <= '" & fechaHasta.ToString("yyyyMMdd HH:mm:ss") & "'")
             End If
 
-            If Not String.IsNullOrEmpty(idUsuario) Then .AppendFormat("   AND P.idUsuario LIKE '%" & Replace(idUsuario, "'", "''") & "%'")
+            If Not String.IsNullOrEmpty(idUsuario) Then .Append("   AND P.idUsuario LIKE '%" & Replace(idUsuario, "'", "''") & "%'")
 
             If idDato > 0 Then
                 .AppendLine("   AND T.IdDato = " & idDato.ToString)
@@ -239,9 +239,9 @@ Public Class Acuerdos
                 .AppendLine(" WHERE D.FechaCuota>= '" & fechaDesde.ToString("yyyyMMdd HH:mm:ss") & "' AND D.FechaCuota <= '" & fechaHasta.ToString("yyyyMMdd HH:mm:ss") & "'")
             End If
 
-            If Not String.IsNullOrEmpty(idUsuario) Then .AppendFormat("   AND D.idUsuario = '" & Replace(idUsuario, "'", "''") & "'")
+            If Not String.IsNullOrEmpty(idUsuario) Then .Append("   AND D.idUsuario = '" & Replace(idUsuario, "'", "''") & "'")
             If NroCuota > 0 Then .AppendFormat("   AND D.NumeroCuota = " & NroCuota.ToString)
-            If Not String.IsNullOrEmpty(Periodo) Then .AppendFormat("   AND D.Periodo = '" & Replace(Periodo, "'", "''") & "'")
+            If Not String.IsNullOrEmpty(Periodo) Then .Append("   AND D.Periodo = '" & Replace(Periodo, "'", "''") & "'")
             If Not String.IsNullOrEmpty(estadoCuota) Then .AppendFormat("   AND " & estadoCuota)
 
             If Not String.IsNullOrEmpty(tipoPromesa) Then
@@ -291,9 +291,9 @@ Public Class Acuerdos
                 .AppendLine(" WHERE D.FechaCuota>= '" & fechaDesde.ToString("yyyyMMdd HH:mm:ss") & "' AND D.FechaCuota <= '" & fechaHasta.ToString("yyyyMMdd HH:mm:ss") & "'")
             End If
 
-            If Not String.IsNullOrEmpty(idUsuario) Then .AppendFormat("   AND D.idUsuario = '" & Replace(idUsuario, "'", "''") & "'")
+            If Not String.IsNullOrEmpty(idUsuario) Then .Append("   AND D.idUsuario = '" & Replace(idUsuario, "'", "''") & "'")
             If NroCuota > 0 Then .AppendFormat("   AND D.NumeroCuota = " & NroCuota.ToString)
-            If Not String.IsNullOrEmpty(Periodo) Then .AppendFormat("   AND D.Periodo = '" & Replace(Periodo, "'", "''") & "'")
+            If Not String.IsNullOrEmpty(Periodo) Then .Append("   AND D.Periodo = '" & Replace(Periodo, "'", "''") & "'")
             If Not String.IsNullOrEmpty(estadoCuota) Then .AppendFormat("   AND " & estadoCuota)
 
             If Not String.IsNullOrEmpty(estadoDePromesa) Then
@@ -341,9 +341,9 @@ Public Class Acuerdos
                 .AppendLine(" AND  D.FechaCuota>= '" & fechaDesde.ToString("yyyyMMdd HH:mm:ss") & "' AND D.FechaCuota <= '" & fechaHasta.ToString("yyyyMMdd HH:mm:ss") & "'")
             End If
 
-            If Not String.IsNullOrEmpty(idUsuario) Then .AppendFormat("   AND D.idUsuario LIKE '%" & Replace(idUsuario, "'", "''") & "%'")
-            If Not String.IsNullOrEmpty(NroCuota) Then .AppendFormat("   AND D.NumeroCuota LIKE '%" & Replace(NroCuota, "'", "''") & "%'")
-            If Not String.IsNullOrEmpty(Periodo) Then .AppendFormat("   AND D.Periodo LIKE '%" & Replace(Periodo, "'", "''") & "%'")
+            If Not String.IsNullOrEmpty(idUsuario) Then .Append("   AND D.idUsuario LIKE '%" & Replace(idUsuario, "'", "''") & "%'")
+            If Not String.IsNullOrEmpty(NroCuota) Then .Append("   AND D.NumeroCuota LIKE '%" & Replace(NroCuota, "'", "''") & "%'")
+            If Not String.IsNullOrEmpty(Periodo) Then .Append("   AND D.Periodo LIKE '%" & Replace(Periodo, "'", "''") & "%'")
             If Not String.IsNullOrEmpty(estadoCuota) Then .AppendFormat("   AND " & estadoCuota)
 
             .AppendLine("           )")
@@ -443,7 +443,7 @@ Public Class Acuerdos
 
         Dim retVal As String
 
-        If Not String.IsNullOrEmpty(dt.Rows(0)("TipoPromesa").ToString) Then
+        If dt.Rows.Count > 0 AndAlso Not String.IsNullOrEmpty(dt.Rows(0)("TipoPromesa").ToString) Then
             retVal = dt.Rows(0)("TipoPromesa").ToString
         Else
             retVal = ""
