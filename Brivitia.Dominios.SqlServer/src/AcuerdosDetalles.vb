@@ -74,7 +74,7 @@ Public Class AcuerdosDetalles
             .AppendFormat("   ,{0}", IdTipoImpuesto.ToString)
             .AppendFormat("   ,{0}", IdMunicipio.ToString)
             .AppendFormat("   ,'{0}'", EscaparTexto(Periodo))
-            .AppendFormat("   ,{0}", Importe)
+            .AppendFormat("   ,{0}", Importe.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendFormat("   ,{0}", NroDeCuota)
             .AppendFormat("   ,'{0}'", getSQLFecha(FechaVencimiento, True))
             ' A Date compared with Nothing is true only for the default value, 01/01/0001
@@ -549,6 +549,7 @@ Public Class AcuerdosDetalles
             .AppendLine("INNER JOIN Acuerdos A ON A.IdMunicipio = AD.IdMunicipio ")
             .AppendLine(" AND A.IdtipoImpuesto = AD.IdtipoImpuesto ")
             .AppendLine(" AND A.Cuenta = AD.Cuenta")
+            .AppendLine(" AND A.IdPromesaDePago = AD.IdPromesaDePago")
             .AppendLine(" WHERE AD.IdPromesaDePago = " & idPromesaDePago.ToString)
             .AppendLine(" AND AD.Cuenta = " & cuenta.ToString)
             .AppendLine(" AND AD.IdTipoImpuesto = " & IdTipoImpuesto.ToString)
