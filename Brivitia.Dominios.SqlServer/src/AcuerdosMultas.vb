@@ -39,7 +39,7 @@ Public Class AcuerdosMultas
             .AppendFormat("   ,{0}", cantidadCuotas.ToString())
             .AppendFormat("   ,{0}", cantidadPeriodos.ToString())
             .AppendFormat("   ,'{0}'", EscaparTexto(formaVencimiento))
-            .AppendFormat("   ,{0}", importetotal.ToString())
+            .AppendFormat("   ,{0}", importetotal.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendFormat("   ,'{0}'", EscaparTexto(tipoPromesa.ToString()))
             .AppendFormat("   ,'{0}'", getSQLFecha(primerVencimiento, True))
             .AppendFormat(")", "")
@@ -62,7 +62,7 @@ Public Class AcuerdosMultas
             .AppendFormat("   ,cantidadCuotas = {0}", cantidadCuotas.ToString())
             .AppendFormat("   ,cantidadPeriodos = {0}", cantidadPeriodos.ToString())
             .AppendFormat("   ,formaVencimiento = '{0}'", EscaparTexto(formaVencimiento))
-            .AppendFormat("   ,importeTotal = {0}", importetotal.ToString())
+            .AppendFormat("   ,importeTotal = {0}", importetotal.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendFormat("   ,tipoPromesa = '{0}'", EscaparTexto(tipoPromesa.ToString()))
             .AppendFormat("   ,primerVencimiento = '{0}'", getSQLFecha(primerVencimiento, True))
             .AppendLine(" WHERE idPromesaDePago = " & idPromesaDePago)
@@ -167,7 +167,7 @@ Public Class AcuerdosMultas
             Else
                 .AppendLine(" WHERE P.FechaCreacion >= '" & fechaDesde.ToString("yyyyMMdd HH:mm:ss") & "' AND P.FechaCreacion <= '" & fechaHasta.ToString("yyyyMMdd HH:mm:ss") & "'")
             End If
-            If Not String.IsNullOrEmpty(idUsuario) Then .AppendFormat("   AND P.idUsuario LIKE '%" & EscaparTexto(idUsuario) & "%'", "")
+            If Not String.IsNullOrEmpty(idUsuario) Then .Append("   AND P.idUsuario LIKE '%" & EscaparTexto(idUsuario) & "%'")
             If Not (idMulta <= 0) Then .AppendLine("   AND T.IdDato = " & idMulta.ToString)
             If Not String.IsNullOrEmpty(estadoPromesa) Then .AppendFormat("   AND " & estadoPromesa, "")
             .AppendFormat(" ORDER BY P.IdPromesaDePago", "")
@@ -200,9 +200,9 @@ Public Class AcuerdosMultas
             Else
                 .AppendLine(" WHERE D.FechaCuota>= '" & fechaDesde.ToString("yyyyMMdd HH:mm:ss") & "' AND D.FechaCuota <= '" & fechaHasta.ToString("yyyyMMdd HH:mm:ss") & "'")
             End If
-            If Not String.IsNullOrEmpty(idUsuario) Then .AppendFormat("   AND D.idUsuario = '" & EscaparTexto(idUsuario) & "'")
-            If Not (NroCuota <= 0) Then .AppendFormat("   AND D.NumeroCuota = " & NroCuota.ToString)
-            If Not String.IsNullOrEmpty(Periodo) Then .AppendFormat("   AND D.Periodo = '" & EscaparTexto(Periodo) & "'")
+            If Not String.IsNullOrEmpty(idUsuario) Then .Append("   AND D.idUsuario = '" & EscaparTexto(idUsuario) & "'")
+            If Not (NroCuota <= 0) Then .Append("   AND D.NumeroCuota = " & NroCuota.ToString)
+            If Not String.IsNullOrEmpty(Periodo) Then .Append("   AND D.Periodo = '" & EscaparTexto(Periodo) & "'")
             If Not String.IsNullOrEmpty(estadoCuota) Then .AppendFormat("   AND " & estadoCuota)
             If Not String.IsNullOrEmpty(tipoPromesa) Then .AppendFormat("   AND P.TipoPromesa = '{0}' ", EscaparTexto(tipoPromesa))
             If Not (idLocalidad < 0) Then .AppendFormat("    AND K.idLocalidad = {0} ", idLocalidad)
@@ -235,9 +235,9 @@ Public Class AcuerdosMultas
             Else
                 .AppendLine(" WHERE D.FechaCuota>= '" & fechaDesde.ToString("yyyyMMdd HH:mm:ss") & "' AND D.FechaCuota <= '" & fechaHasta.ToString("yyyyMMdd HH:mm:ss") & "'")
             End If
-            If Not String.IsNullOrEmpty(idUsuario) Then .AppendFormat("   AND D.idUsuario = '" & EscaparTexto(idUsuario) & "'")
+            If Not String.IsNullOrEmpty(idUsuario) Then .Append("   AND D.idUsuario = '" & EscaparTexto(idUsuario) & "'")
             If Not (NroCuota <= 0) Then .AppendFormat("   AND D.NumeroCuota = " & NroCuota.ToString)
-            If Not String.IsNullOrEmpty(Periodo) Then .AppendFormat("   AND D.Periodo = '" & EscaparTexto(Periodo) & "'")
+            If Not String.IsNullOrEmpty(Periodo) Then .Append("   AND D.Periodo = '" & EscaparTexto(Periodo) & "'")
             If Not String.IsNullOrEmpty(estadoCuota) Then .AppendFormat("   AND " & estadoCuota)
             If Not String.IsNullOrEmpty(estadoDePromesa) Then .AppendFormat("   AND P.Estado = '{0}' ", EscaparTexto(estadoDePromesa))
             If Not String.IsNullOrEmpty(tipoPromesa) Then .AppendFormat("   AND P.TipoPromesa = '{0}' ", EscaparTexto(tipoPromesa))
@@ -266,9 +266,9 @@ Public Class AcuerdosMultas
             Else
                 .AppendLine(" AND  D.FechaCuota>= '" & fechaDesde.ToString("yyyyMMdd HH:mm:ss") & "' AND D.FechaCuota <= '" & fechaHasta.ToString("yyyyMMdd HH:mm:ss") & "'")
             End If
-            If Not String.IsNullOrEmpty(idUsuario) Then .AppendFormat("   AND D.idUsuario LIKE '%" & EscaparTexto(idUsuario) & "%'", "")
-            If Not String.IsNullOrEmpty(NroCuota) Then .AppendFormat("   AND D.NumeroCuota LIKE '%" & EscaparTexto(NroCuota) & "%'", "")
-            If Not String.IsNullOrEmpty(Periodo) Then .AppendFormat("   AND D.Periodo LIKE '%" & EscaparTexto(Periodo) & "%'", "")
+            If Not String.IsNullOrEmpty(idUsuario) Then .Append("   AND D.idUsuario LIKE '%" & EscaparTexto(idUsuario) & "%'")
+            If Not String.IsNullOrEmpty(NroCuota) Then .Append("   AND D.NumeroCuota LIKE '%" & EscaparTexto(NroCuota) & "%'")
+            If Not String.IsNullOrEmpty(Periodo) Then .Append("   AND D.Periodo LIKE '%" & EscaparTexto(Periodo) & "%'")
             If Not String.IsNullOrEmpty(estadoCuota) Then .AppendFormat("   AND " & estadoCuota, "")
             .AppendLine("           )")
             .AppendLine("          FOR XML PATH ('')")
@@ -324,7 +324,7 @@ Public Class AcuerdosMultas
     Public Function GetPromesaActiva(ByVal IdMulta As Int32) As Long
         Dim SQL As New System.Text.StringBuilder("")
         With SQL
-            .AppendFormat("SELECT MAX(idPromesaDePago) maximo FROM AcuerdosMultas WHERE IdMulta = {0}", IdMulta.ToString)
+            .AppendFormat("SELECT MAX(idPromesaDePago) maximo FROM AcuerdosMultas WHERE IdMulta = {0} AND Estado = 'ACTIVA'", IdMulta.ToString)
             Dim dt As DataTable = GetDataTable(SQL.ToString)
             If Not String.IsNullOrEmpty(dt.Rows(0)("maximo").ToString) Then
                 Return Int64.Parse(dt.Rows(0)("maximo").ToString)
