@@ -42,12 +42,13 @@ Public Class Alertas
     End Sub
 
     Public Sub Alertas_U(ByVal idAlerta As Int64, ByVal fechaAlerta As DateTime, ByVal motivoAlerta As String, ByVal desactivar As Boolean, ByVal idDato As Int64, ByVal prioridadAlta As Boolean, ByVal idTipoNotificacion As Integer)
+        Dim anchoMotivoAlerta As Integer = Me.GetAnchoCampo("Alertas", "MotivoAlerta")
         Dim sql As New System.Text.StringBuilder("")
         With sql
             .Append("UPDATE Alertas")
             .Append("   SET ")
             .AppendFormat("      FechaAlerta = '{0}'", Me.ObtenerFecha(fechaAlerta, True))
-            .AppendFormat("      ,MotivoAlerta = '{0}'", EscaparComillas(motivoAlerta))
+            .AppendFormat("      ,MotivoAlerta = '{0}'", EscaparComillas(Strings.Left(motivoAlerta, anchoMotivoAlerta)))
             .AppendFormat("      ,Desactivar = {0}", Me.GetStringFromBoolean(desactivar))
             .AppendFormat("      ,IdDato = {0}", idDato)
             .AppendFormat("      ,PrioridadAlta = {0}", Me.GetStringFromBoolean(prioridadAlta))
@@ -131,7 +132,7 @@ Public Class Alertas
                 .Append("  (")
                 .Append("  (A.IdTipoNotificacion = 11 OR A.IdTipoNotificacion = 10) AND (CONVERT(varchar(11), A.FechaAlerta , 120) <=  CONVERT(varchar(11), GETDATE(), 120))")
                 .Append("  OR ")
-                .Append("  (A.IdTipoNotificacion <> 11 AND A.IdTipoNotificacion <> 10)")
+                .Append("  (A.IdTipoNotificacion <> 11 AND A.IdTipoNotificacion <> 10) OR A.IdTipoNotificacion IS NULL")
                 .Append("  )")
             End If
             .Append("  ORDER BY A.FechaAlerta")
@@ -270,6 +271,7 @@ Public Class Alertas
     End Sub
 
     Public Sub BorrarAlertas(ByVal alertas As List(Of Int64))
+        If alertas.Count = 0 Then Return
         Dim Sql As New System.Text.StringBuilder("")
         Dim Str As String
         With Sql
