@@ -54,7 +54,7 @@ Public Class AlertasCuentas
             .Append("UPDATE AlertasCuentas")
             .Append("   SET ")
             .AppendFormat("      FechaAlerta = '{0}'", ObtenerFecha(fechaAlerta, True))
-            .AppendFormat("      ,MotivoAlerta = '{0}'", Replace(motivoAlerta, "'", "''"))
+            .AppendFormat("      ,MotivoAlerta = '{0}'", Replace(Left(motivoAlerta, GetAnchoCampo("AlertasCuentas", "MotivoAlerta")), "'", "''"))
             .AppendFormat("      ,Desactivar = {0}", GetStringFromBoolean(desactivar))
             .AppendFormat("      ,Cuenta = {0}", Cuenta)
             .AppendFormat("      ,IdTipoImpuesto = {0}", IdTipoImpuesto)
@@ -146,7 +146,7 @@ Public Class AlertasCuentas
                 .Append("  (")
                 .Append("  (A.IdTipoNotificacion = 11 OR A.IdTipoNotificacion = 10) AND (CONVERT(varchar(11), A.FechaAlerta , 120) <=  CONVERT(varchar(11), GETDATE(), 120))")
                 .Append("  OR ")
-                .Append("  (A.IdTipoNotificacion <> 11 AND A.IdTipoNotificacion <> 10)")
+                .Append("  (A.IdTipoNotificacion <> 11 AND A.IdTipoNotificacion <> 10) OR A.IdTipoNotificacion IS NULL")
                 .Append("  )")
             End If
             .Append("  ORDER BY A.FechaAlerta")
@@ -293,6 +293,7 @@ Public Class AlertasCuentas
     Public Sub BorrarAlertas(alertas As List(Of Long))
         Dim sql As New StringBuilder("")
         Dim sqlStr As String
+        If alertas.Count = 0 Then Return
 
         With sql
             .Append(" DELETE FROM  ")
