@@ -48,12 +48,14 @@ Public Class AlertasMultas
 
     Public Sub AlertasMultas_U(idAlerta As Int64, fechaAlerta As DateTime, motivoAlerta As String, desactivar As Boolean, idMulta As Integer, prioridadAlta As Boolean, idTipoNotificacion As Integer)
 
+        Dim anchoCampoMotivoAlerta As Integer = GetAnchoCampo("AlertasMultas", "MotivoAlerta")
+
         Dim update As New StringBuilder("")
         With update
             .Append("UPDATE AlertasMultas")
             .Append("   SET ")
             .AppendFormat("      FechaAlerta = '{0}'", ObtenerFecha(fechaAlerta, True))
-            .AppendFormat("      ,MotivoAlerta = '{0}'", Replace(motivoAlerta, "'", "''"))
+            .AppendFormat("      ,MotivoAlerta = '{0}'", Replace(Left(motivoAlerta, anchoCampoMotivoAlerta), "'", "''"))
             .AppendFormat("      ,Desactivar = {0}", GetStringFromBoolean(desactivar))
             .AppendFormat("      ,IdMulta = {0}", idMulta)
             .AppendFormat("      ,PrioridadAlta = {0}", GetStringFromBoolean(prioridadAlta))
@@ -136,7 +138,7 @@ Public Class AlertasMultas
                 .Append("  (")
                 .Append("  (A.IdTipoNotificacion = 11 OR A.IdTipoNotificacion = 10) AND (CONVERT(varchar(11), A.FechaAlerta , 120) <=  CONVERT(varchar(11), GETDATE(), 120))")
                 .Append("  OR ")
-                .Append("  (A.IdTipoNotificacion <> 11 AND A.IdTipoNotificacion <> 10)")
+                .Append("  (A.IdTipoNotificacion <> 11 AND A.IdTipoNotificacion <> 10) OR A.IdTipoNotificacion IS NULL")
                 .Append("  )")
             End If
             .Append("  ORDER BY A.FechaAlerta")
@@ -260,6 +262,7 @@ Public Class AlertasMultas
     End Sub
 
     Public Sub BorrarAlertas(alertas As List(Of Long))
+        If alertas.Count = 0 Then Return
         Dim sql As New StringBuilder("")
         Dim sqlStr As String
         With sql
