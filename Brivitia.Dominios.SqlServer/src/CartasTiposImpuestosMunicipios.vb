@@ -187,9 +187,9 @@ Public Class CartasTiposImpuestosMunicipios
         Me.Execute(sql.ToString)
     End Sub
 
-    'Reemplaza ' por "
+    'Duplica ' para la consulta SQL
     Private Function saveRTF(ByVal texto As String) As String
-        saveRTF = texto.Replace("'", """")
+        saveRTF = EscaparComillas(texto)
     End Function
 
     Public Sub CartasTiposImpuestosMunicipios_D(ByVal idCarta As Integer, ByVal IdMunicipio As Integer, ByVal IdTipoImpuesto As Integer)
