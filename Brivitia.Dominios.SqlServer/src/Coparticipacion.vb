@@ -1,4 +1,5 @@
 Imports System.Text
+Imports System.Globalization
 
 ''' <summary>
 ''' Builds and runs SQL text for billing rows keyed by municipality and yyyyMM period, plus searches
@@ -41,14 +42,14 @@ Inherits Comunes
             .AppendFormat("    {0}  ", IdMunicipio)
             ' Single quotes are doubled so the value stays inside the SQL string literal.
             .AppendFormat("   ,'{0}'", Replace(Periodo, "'", "''"))
-            .AppendFormat("   ,{0}", MontoFacturacion)
-            .AppendFormat("   ,{0}", PromedioFacturacion)
-            .AppendFormat("   ,{0}", BaseFacturacion)
-            .AppendFormat("   ,{0}", PorcentajeFacturacion)
-            .AppendFormat("   ,{0}", NetoFacturacion)
+            .AppendFormat(CultureInfo.InvariantCulture, "   ,{0}", MontoFacturacion)
+            .AppendFormat(CultureInfo.InvariantCulture, "   ,{0}", PromedioFacturacion)
+            .AppendFormat(CultureInfo.InvariantCulture, "   ,{0}", BaseFacturacion)
+            .AppendFormat(CultureInfo.InvariantCulture, "   ,{0}", PorcentajeFacturacion)
+            .AppendFormat(CultureInfo.InvariantCulture, "   ,{0}", NetoFacturacion)
             .AppendFormat("   ,{0}", IVA)
-            .AppendFormat("   ,{0}", ImporteIVA)
-            .AppendFormat("   ,{0}", ImporteTotal)
+            .AppendFormat(CultureInfo.InvariantCulture, "   ,{0}", ImporteIVA)
+            .AppendFormat(CultureInfo.InvariantCulture, "   ,{0}", ImporteTotal)
             ' Date is a value type, so Nothing here means the default 0001-01-01; passing that
             ' date stores NULL, which the reports read as not invoiced.
             If FechaFactura <> Nothing Then
@@ -84,21 +85,21 @@ Inherits Comunes
             .AppendLine("Coparticipacion ")
             .AppendLine("SET  ")
             .AppendLine("Factura = '" & Replace(Factura, "'", "''") & "',")
-            .AppendLine("MontoFacturacion = " & MontoFacturacion & ",")
-            .AppendLine("PromedioFacturacion = " & PromedioFacturacion & ",")
-            .AppendLine("BaseFacturacion = " & BaseFacturacion & ",")
-            .AppendLine("PorcentajeFacturacion = " & PorcentajeFacturacion & ",")
-            .AppendLine("NetoFacturacion = " & NetoFacturacion & ",")
+            .AppendLine("MontoFacturacion = " & MontoFacturacion.ToString(CultureInfo.InvariantCulture) & ",")
+            .AppendLine("PromedioFacturacion = " & PromedioFacturacion.ToString(CultureInfo.InvariantCulture) & ",")
+            .AppendLine("BaseFacturacion = " & BaseFacturacion.ToString(CultureInfo.InvariantCulture) & ",")
+            .AppendLine("PorcentajeFacturacion = " & PorcentajeFacturacion.ToString(CultureInfo.InvariantCulture) & ",")
+            .AppendLine("NetoFacturacion = " & NetoFacturacion.ToString(CultureInfo.InvariantCulture) & ",")
             .AppendLine("IVA = " & IVA & ",")
-            .AppendLine("ImporteIVA = " & ImporteIVA & ",")
-            .AppendLine("ImporteTotal = " & ImporteTotal & ",")
+            .AppendLine("ImporteIVA = " & ImporteIVA.ToString(CultureInfo.InvariantCulture) & ",")
+            .AppendLine("ImporteTotal = " & ImporteTotal.ToString(CultureInfo.InvariantCulture) & ",")
             If FechaFactura <> Nothing Then
                 .AppendLine("FechaFactura = '" & ObtenerFecha(FechaFactura, True) & "',")
             Else
                 .AppendLine("FechaFactura = Null ,")
             End If
             .AppendLine("Usuario = '" & Replace(Usuario, "'", "''") & "',")
-            .AppendLine("TotalAbonado = " & TotalAbonado & "")
+            .AppendLine("TotalAbonado = " & TotalAbonado.ToString(CultureInfo.InvariantCulture) & "")
 
             .AppendLine(" WHERE ")
             ' The update is keyed on municipality and period; if no row matches, nothing is
@@ -129,7 +130,7 @@ Inherits Comunes
         End With
 
         Execute(SQL)
-        Sincroniza_I(SQL, "Plantillas")
+        Sincroniza_I(SQL, "Coparticipacion")
     End Sub
 
 
@@ -331,7 +332,7 @@ Inherits Comunes
         If idLocalidad > 0 Then
             sql.AppendLine("     AND C.IdMunicipio = " & idLocalidad.ToString())
         End If
-        If Usuario IsNot String.Empty Then
+        If Not String.IsNullOrEmpty(Usuario) Then
             sql.AppendLine("    AND C.Usuario = '" & Replace(Usuario, "'", "''") & "'")
         End If
         ' One row per municipality with at least one billing row in range.
