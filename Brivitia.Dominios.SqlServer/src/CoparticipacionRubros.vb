@@ -1,4 +1,5 @@
 Imports System.Text
+Imports System.Globalization
 Public Class CoparticipacionRubros
     Inherits Comunes
     Public Sub New(ByVal da As Brivitia.Datos.DataAccess)
@@ -39,7 +40,7 @@ Public Class CoparticipacionRubros
             If Coparticipacion = 0 Then
                 .AppendLine("   ,Null")
             Else
-                .AppendFormat("   ,{0}", Coparticipacion)
+                .AppendFormat("   ,{0}", Coparticipacion.ToString(CultureInfo.InvariantCulture))
             End If
             .AppendFormat(")")
         End With
@@ -84,7 +85,7 @@ Public Class CoparticipacionRubros
             .AppendLine("WHERE C.Periodo >= '" & Texto(PeriodoDesde) & "' AND C.Periodo <= '" & Texto(PeriodoHasta) & "'")
             ' Nothing for a Date is its default value, so passing it skips the invoice-date
             ' filter.
-            If FechaFactura <> Nothing Then .AppendLine(" AND C.Fechafactura = '" & FechaFactura & "'")
+            If FechaFactura <> Nothing Then .AppendLine(" AND C.Fechafactura = '" & FechaFactura.ToString("yyyyMMdd HH:mm:ss", CultureInfo.InvariantCulture) & "'")
             If Not String.IsNullOrEmpty(Factura) Then .AppendLine(" AND C.Factura LIKE '%" & Texto(Factura) & "%'")
             If IdMunicipio <> 0 Then .AppendLine(" AND C.IdMunicipio = " & IdMunicipio)
             If Facturado <> "TODOS" Then .AppendLine("      AND C.Fechafactura  " & IIf(Facturado = "SI", "is not NULL", "is NULL").ToString)
@@ -109,7 +110,7 @@ Public Class CoparticipacionRubros
             If idLocalidad > 0 Then
                 .AppendLine("     AND M.IdMunicipio = " + idLocalidad.ToString())
             End If
-            If Usuario IsNot String.Empty Then
+            If Not String.IsNullOrEmpty(Usuario) Then
                 .AppendLine("    AND C.Usuario = '" + Texto(Usuario) + "'")
             End If
             .AppendLine(" GROUP BY CR.IdMunicipio, M.IdLocalidad")
