@@ -700,7 +700,7 @@ Public Class Cuentas
             ' 23:59:59.
             .AppendLine("  WHERE GC.FechaRealizado >= '" & Realizado.ToString("yyyyMMdd") & "  00:00:00'")
             .AppendLine("    AND GC.FechaRealizado <= '" & FechaHasta.ToString("yyyyMMdd") & "  23:59:59'")
-            If Usuario IsNot String.Empty Then
+            If Not String.IsNullOrEmpty(Usuario) Then
                 .AppendLine("    AND GC.Usuario = '" & Escapar(Usuario) & "'")
             End If
             ' Zero or a negative value lists every notification type.
