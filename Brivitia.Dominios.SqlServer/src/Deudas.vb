@@ -65,73 +65,73 @@ Public Class Deudas
                 ' same way whatever the session's language or DATEFORMAT setting is.
                 .AppendFormat("           ,'{0}'", Actualizacion1.ToString("yyyyMMdd HH:mm:ss"))
             End If
-            .AppendFormat("           ,{0}", Importe1)
+            .AppendFormat("           ,{0}", Importe1.ToString(System.Globalization.CultureInfo.InvariantCulture))
             If (Actualizacion2 = Nothing) Then
                 .AppendFormat("           ,null")
             Else
                 .AppendFormat("           ,'{0}'", Actualizacion2.ToString("yyyyMMdd HH:mm:ss"))
             End If
-            .AppendFormat("           ,{0}", Importe2)
+            .AppendFormat("           ,{0}", Importe2.ToString(System.Globalization.CultureInfo.InvariantCulture))
             If (Actualizacion3 = Nothing) Then
                 .AppendFormat("           ,null")
             Else
                 .AppendFormat("           ,'{0}'", Actualizacion3.ToString("yyyyMMdd HH:mm:ss"))
             End If
-            .AppendFormat("           ,{0}", Importe3)
+            .AppendFormat("           ,{0}", Importe3.ToString(System.Globalization.CultureInfo.InvariantCulture))
             If (Actualizacion4 = Nothing) Then
                 .AppendFormat("           ,null")
             Else
                 .AppendFormat("           ,'{0}'", Actualizacion4.ToString("yyyyMMdd HH:mm:ss"))
             End If
-            .AppendFormat("           ,{0}", Importe4)
+            .AppendFormat("           ,{0}", Importe4.ToString(System.Globalization.CultureInfo.InvariantCulture))
             If (Actualizacion5 = Nothing) Then
                 .AppendFormat("           ,null")
             Else
                 .AppendFormat("           ,'{0}'", Actualizacion5.ToString("yyyyMMdd HH:mm:ss"))
             End If
-            .AppendFormat("           ,{0}", Importe5)
+            .AppendFormat("           ,{0}", Importe5.ToString(System.Globalization.CultureInfo.InvariantCulture))
             If (Actualizacion6 = Nothing) Then
                 .AppendFormat("           ,null")
             Else
                 .AppendFormat("           ,'{0}'", Actualizacion6.ToString("yyyyMMdd HH:mm:ss"))
             End If
-            .AppendFormat("           ,{0}", Importe6)
+            .AppendFormat("           ,{0}", Importe6.ToString(System.Globalization.CultureInfo.InvariantCulture))
             If (Actualizacion7 = Nothing) Then
                 .AppendFormat("           ,null")
             Else
                 .AppendFormat("           ,'{0}'", Actualizacion7.ToString("yyyyMMdd HH:mm:ss"))
             End If
-            .AppendFormat("           ,{0}", Importe7)
+            .AppendFormat("           ,{0}", Importe7.ToString(System.Globalization.CultureInfo.InvariantCulture))
             If (Actualizacion8 = Nothing) Then
                 .AppendFormat("           ,null")
             Else
                 .AppendFormat("           ,'{0}'", Actualizacion8.ToString("yyyyMMdd HH:mm:ss"))
             End If
-            .AppendFormat("           ,{0}", Importe8)
+            .AppendFormat("           ,{0}", Importe8.ToString(System.Globalization.CultureInfo.InvariantCulture))
             If (Actualizacion9 = Nothing) Then
                 .AppendFormat("           ,null")
             Else
                 .AppendFormat("           ,'{0}'", Actualizacion9.ToString("yyyyMMdd HH:mm:ss"))
             End If
-            .AppendFormat("           ,{0}", Importe9)
+            .AppendFormat("           ,{0}", Importe9.ToString(System.Globalization.CultureInfo.InvariantCulture))
             If (Actualizacion10 = Nothing) Then
                 .AppendFormat("           ,null")
             Else
                 .AppendFormat("           ,'{0}'", Actualizacion10.ToString("yyyyMMdd HH:mm:ss"))
             End If
-            .AppendFormat("           ,{0}", Importe10)
+            .AppendFormat("           ,{0}", Importe10.ToString(System.Globalization.CultureInfo.InvariantCulture))
             If (Actualizacion11 = Nothing) Then
                 .AppendFormat("           ,null")
             Else
                 .AppendFormat("           ,'{0}'", Actualizacion11.ToString("yyyyMMdd HH:mm:ss"))
             End If
-            .AppendFormat("           ,{0}", Importe11)
+            .AppendFormat("           ,{0}", Importe11.ToString(System.Globalization.CultureInfo.InvariantCulture))
             If (Actualizacion12 = Nothing) Then
                 .AppendFormat("           ,null")
             Else
                 .AppendFormat("           ,'{0}'", Actualizacion12.ToString("yyyyMMdd HH:mm:ss"))
             End If
-            .AppendFormat("           ,{0}", Importe12)
+            .AppendFormat("           ,{0}", Importe12.ToString(System.Globalization.CultureInfo.InvariantCulture))
             If (FechaUltimaModificacion = Nothing) Then
                 .AppendFormat("           ,null")
             Else
@@ -156,29 +156,29 @@ Public Class Deudas
         With stb
             .Append("UPDATE Deudas SET ")
             .AppendFormat("      Actualizacion1 = '{0}'", Actualizacion1.ToString("yyyyMMdd HH:mm:ss"))
-            .AppendFormat("      ,Importe1 = {0}", Importe1)
+            .AppendFormat("      ,Importe1 = {0}", Importe1.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendFormat("      ,Actualizacion2 = '{0}'", Actualizacion2.ToString("yyyyMMdd HH:mm:ss"))
-            .AppendFormat("      ,Importe2 = {0}", Importe2)
+            .AppendFormat("      ,Importe2 = {0}", Importe2.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendFormat("      ,Actualizacion3 = '{0}'", Actualizacion3.ToString("yyyyMMdd HH:mm:ss"))
-            .AppendFormat("      ,Importe3 = {0}", Importe3)
+            .AppendFormat("      ,Importe3 = {0}", Importe3.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendFormat("      ,Actualizacion4 = '{0}'", Actualizacion4.ToString("yyyyMMdd HH:mm:ss"))
-            .AppendFormat("      ,Importe4 = {0}", Importe4)
+            .AppendFormat("      ,Importe4 = {0}", Importe4.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendFormat("      ,Actualizacion5 = '{0}'", Actualizacion5.ToString("yyyyMMdd HH:mm:ss"))
-            .AppendFormat("      ,Importe5 = {0}", Importe5)
+            .AppendFormat("      ,Importe5 = {0}", Importe5.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendFormat("      ,Actualizacion6 = '{0}'", Actualizacion6.ToString("yyyyMMdd HH:mm:ss"))
-            .AppendFormat("      ,Importe6 = {0}", Importe6)
+            .AppendFormat("      ,Importe6 = {0}", Importe6.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendFormat("      ,Actualizacion7 = '{0}'", Actualizacion7.ToString("yyyyMMdd HH:mm:ss"))
-            .AppendFormat("      ,Importe7 = {0}", Importe7)
+            .AppendFormat("      ,Importe7 = {0}", Importe7.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendFormat("      ,Actualizacion8 = '{0}'", Actualizacion8.ToString("yyyyMMdd HH:mm:ss"))
-            .AppendFormat("      ,Importe8 = {0}", Importe8)
+            .AppendFormat("      ,Importe8 = {0}", Importe8.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendFormat("      ,Actualizacion9 = '{0}'", Actualizacion9.ToString("yyyyMMdd HH:mm:ss"))
-            .AppendFormat("      ,Importe9 = {0}", Importe9)
+            .AppendFormat("      ,Importe9 = {0}", Importe9.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendFormat("      ,Actualizacion10 = '{0}'", Actualizacion10.ToString("yyyyMMdd HH:mm:ss"))
-            .AppendFormat("      ,Importe10 = {0}", Importe10)
+            .AppendFormat("      ,Importe10 = {0}", Importe10.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendFormat("      ,Actualizacion11 = '{0}'", Actualizacion11.ToString("yyyyMMdd HH:mm:ss"))
-            .AppendFormat("      ,Importe11 = {0}", Importe11)
+            .AppendFormat("      ,Importe11 = {0}", Importe11.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendFormat("      ,Actualizacion12 = '{0}'", Actualizacion12.ToString("yyyyMMdd HH:mm:ss"))
-            .AppendFormat("      ,Importe12 = {0}", Importe12)
+            .AppendFormat("      ,Importe12 = {0}", Importe12.ToString(System.Globalization.CultureInfo.InvariantCulture))
 
             ' When Importa is True, only the twelve update dates and amounts are written. Payment,
             ' collection, status and letter columns keep their stored values.
@@ -193,8 +193,8 @@ Public Class Deudas
                 Else
                     .AppendFormat("      ,FechaPago = '{0}'", ObtenerFecha(FechaPago, True))
                 End If
-                .AppendFormat("      ,ImporteAproximado = {0}", ImporteAproximado)
-                .AppendFormat("      ,ImporteCobrado = {0}", ImporteCobrado)
+                .AppendFormat("      ,ImporteAproximado = {0}", ImporteAproximado.ToString(System.Globalization.CultureInfo.InvariantCulture))
+                .AppendFormat("      ,ImporteCobrado = {0}", ImporteCobrado.ToString(System.Globalization.CultureInfo.InvariantCulture))
                 .AppendFormat("      ,DarDeBaja = {0}", GetStringFromBoolean(DarDeBaja))
                 If (FechaActualizadoAl = Nothing) Then
                     .Append("      ,FechaActualizadoAl = null")
@@ -248,9 +248,10 @@ Public Class Deudas
 	
 	    With stb
 		    .Append("DELETE FROM Deudas WHERE ")
-		    .AppendFormat("      Deuda = {0}", Deuda)
+		    .AppendFormat("      Cuenta = {0}", Deuda)
             .AppendFormat("      AND IdTipoImpuesto = {0}", IdTipoImpuesto)
             .AppendFormat("      AND IdMunicipio = {0}", IdMunicipio)
+            .AppendFormat("      AND Periodo = '{0}'", Replace(Periodo, "'", "''"))
 
 	    End With
 	    Execute(stb.ToString())
@@ -299,7 +300,7 @@ Public Class Deudas
             .AppendLine("           ,FechaPago")
             .AppendLine("           ,ImporteAproximado")
             .AppendLine("           ,ImporteCobrado")
-            .AppendLine("           ,CASE WHEN DarDeBaja is null THEN 'False' END AS DarDeBaja")
+            .AppendLine("           ,CASE WHEN DarDeBaja is null THEN 'False' ELSE DarDeBaja END AS DarDeBaja")
             .AppendLine("           ,FechaActualizadoAl")
             .AppendLine("      ,FechaUltimaModificacion")
             .AppendLine("      ,FechaCarta1")
@@ -394,7 +395,7 @@ Public Class Deudas
             End If
 
             If Pagos <> "TODOS" Then
-                .AppendLine("      AND ImporteCobrado  " & IIf(Pagos = "SI", "<> 0", " = 0 or ImporteCobrado is null").ToString())
+                .AppendLine("      AND (ImporteCobrado  " & IIf(Pagos = "SI", "<> 0", " = 0 or ImporteCobrado is null").ToString() & ")")
             End If
 
         End With
@@ -419,7 +420,7 @@ Public Class Deudas
             End If
 
             If Pagos <> "TODOS" Then
-                .AppendLine("      AND D.ImporteCobrado  " & IIf(Pagos = "SI", "<> 0", " = 0 or D.ImporteCobrado is null").ToString())
+                .AppendLine("      AND (D.ImporteCobrado  " & IIf(Pagos = "SI", "<> 0", " = 0 or D.ImporteCobrado is null").ToString() & ")")
             End If
 
         End With
@@ -633,7 +634,7 @@ Public Class Deudas
             .Append("UPDATE Deudas SET ")
             .Append(" DarDeBaja = 'True'")
             .Append(" ,FechaPago = '" & ObtenerFecha(FechaPago, True) & "'")
-            .Append(" ,ImporteCobrado = " & Importe)
+            .Append(" ,ImporteCobrado = " & Importe.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendFormat(" WHERE Cuenta = {0}", cuenta)
             .AppendFormat("      AND IdTipoImpuesto = {0}", IdTipoImpuesto)
             .AppendFormat("      AND IdMunicipio = {0}", IdMunicipio)
@@ -662,9 +663,9 @@ Public Class Deudas
             .AppendFormat(" WHERE Cuenta = {0}", cuenta)
             .AppendFormat("      AND IdTipoImpuesto = {0}", IdTipoImpuesto)
             .AppendFormat("      AND IdMunicipio = {0}", IdMunicipio)
-            .AppendLine(" and (P.DarDeBaja is null or P.DarDeBaja = 0)")
+            .AppendLine(" and (DarDeBaja is null or DarDeBaja = 0)")
 
-            .AppendLine("  ORDER BY P.FechaPago ASC")
+            .AppendLine("  ORDER BY FechaPago ASC")
         End With
         Return GetDataTable(stb.ToString())
     End Function
@@ -704,14 +705,14 @@ Public Class Deudas
         With stb
             .Length = 0
             .AppendLine("UPDATE Deudas")
-            .AppendFormat(" SET  FechaCobro = '{0}' ", DateTime.Now)
+            .AppendFormat(" SET  FechaCobro = '{0}' ", DateTime.Now.ToString("yyyyMMdd HH:mm:ss"))
             .AppendFormat(" ,ImporteCobrado = Importe1 ")
             .AppendFormat(" ,DarDeBaja = 'True' ")
             ' Rows still NULL here are those that have had no date written since
             ' ActualizarFechaUltimaModificacion cleared the column. They are marked collected for
             ' Importe1, and the same statement stamps the current time, so running it twice
             ' changes nothing the second time.
-            .AppendFormat(" ,FechaUltimaModificacion = '{0}' ", DateTime.Now)
+            .AppendFormat(" ,FechaUltimaModificacion = '{0}' ", DateTime.Now.ToString("yyyyMMdd HH:mm:ss"))
             .AppendFormat("      WHERE IdTipoImpuesto = {0}", IdTipoImpuesto)
             .AppendFormat("      AND IdMunicipio = {0}", IdMunicipio)
             .AppendLine(" AND FechaUltimaModificacion IS NULL")
