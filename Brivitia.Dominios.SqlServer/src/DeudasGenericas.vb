@@ -46,8 +46,8 @@ Public Class DeudasGenericas
             .AppendFormat("           ,{0}", IdMunicipio)
             .AppendFormat("           ,{0}", IdDeuda)
             .AppendFormat("           ,'{0}'", EscaparTexto(Periodo))
-            .AppendFormat("           ,{0}", Importe)
-            .AppendFormat("           ,{0}", ImporteActual)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "           ,{0}", Importe)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "           ,{0}", ImporteActual)
             ' The FechaUltimaModificacion argument is not used; the column gets this machine's
             ' current time. The unseparated yyyyMMdd form is read by SQL Server the same way
             ' under any language or DATEFORMAT setting.
@@ -72,8 +72,8 @@ Public Class DeudasGenericas
         Dim stb As New StringBuilder("")
         With stb
             .Append("UPDATE DeudasGenericas SET ")
-            .AppendFormat("      Importe = {0}", Importe)
-            .AppendFormat("      ,ImporteActual = {0}", ImporteActual)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "      Importe = {0}", Importe)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "      ,ImporteActual = {0}", ImporteActual)
             .AppendFormat("      ,Observaciones = '{0}'", EscaparTexto(Observaciones.ToString))
 
             If Not Importa Then
@@ -90,8 +90,8 @@ Public Class DeudasGenericas
                     .AppendFormat("      ,FechaPago = '{0}'", ObtenerFecha(FechaPago, True))
                 End If
 
-                .AppendFormat("      ,ImporteAproximado = {0}", ImporteAproximado)
-                .AppendFormat("      ,ImporteCobrado = {0}", ImporteCobrado)
+                .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "      ,ImporteAproximado = {0}", ImporteAproximado)
+                .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "      ,ImporteCobrado = {0}", ImporteCobrado)
                 .AppendFormat("      ,DarDeBaja = {0}", GetStringFromBoolean(DarDeBaja))
 
                 If FechaActualizadoAl = #12:00:00 AM# Then
@@ -184,7 +184,7 @@ Public Class DeudasGenericas
             .AppendLine("           ,FechaPago")
             .AppendLine("           ,ImporteAproximado")
             .AppendLine("           ,ImporteCobrado")
-            .AppendLine("           ,CASE WHEN DarDeBaja is null THEN 'False' END AS DarDeBaja")
+            .AppendLine("           ,CASE WHEN DarDeBaja is null THEN 'False' ELSE DarDeBaja END AS DarDeBaja")
             .AppendLine("           ,FechaActualizadoAl")
             .AppendLine("      ,FechaUltimaModificacion")
             .AppendLine("      ,FechaCarta1")
@@ -272,7 +272,7 @@ Public Class DeudasGenericas
             End If
 
             If Pagos <> "TODOS" Then
-                .AppendLine("      AND ImporteCobrado  " & IIf(Pagos = "SI", "<> 0", " = 0 or ImporteCobrado is null").ToString)
+                .AppendLine("      AND (ImporteCobrado  " & IIf(Pagos = "SI", "<> 0", " = 0 or ImporteCobrado is null").ToString & ")")
             End If
         End With
 
@@ -424,7 +424,7 @@ Public Class DeudasGenericas
         End With
         Dt = GetDataTable(stb.ToString)
         If Dt.Rows.Count = 0 Then Return 0
-        If Dt.Rows.Count = 1 Then Return Long.Parse(Dt.Rows(0)("IdPago").ToString)
+        If Dt.Rows.Count = 1 Then Return Long.Parse(Dt.Rows(0)("Cuenta").ToString)
         Throw New Exception("Existen " & Dt.Rows.Count.ToString & " registros para la Cuenta " & cuenta.ToString & "en el Periodo '" & Periodo & "'")
     End Function
 
@@ -444,7 +444,7 @@ Public Class DeudasGenericas
             .AppendFormat("      AND IdTipoImpuesto = {0}", IdTipoImpuesto)
             .AppendFormat("      AND IdMunicipio = {0}", IdMunicipio)
             .AppendLine("   AND Periodo = '" & EscaparTexto(Periodo) & "'")
-            .AppendFormat("   AND Importe = {0}", Importe)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "   AND Importe = {0}", Importe)
         End With
         Dt = GetDataTable(stb.ToString)
         If Dt.Rows.Count = 0 Then Return False
@@ -458,7 +458,7 @@ Public Class DeudasGenericas
             .Append("UPDATE DeudasGenericas SET ")
             .Append(" DarDeBaja = 'True'")
             .Append(" ,FechaPago = '" & ObtenerFecha(FechaPago, True) & "'")
-            .Append(" ,ImporteCobrado = " & Importe)
+            .Append(" ,ImporteCobrado = " & Importe.ToString(System.Globalization.CultureInfo.InvariantCulture))
 
 
             .AppendFormat(" WHERE Cuenta = {0}", cuenta)
@@ -485,8 +485,8 @@ Public Class DeudasGenericas
             .AppendFormat(" WHERE Cuenta = {0}", cuenta)
             .AppendFormat("      AND IdTipoImpuesto = {0}", IdTipoImpuesto)
             .AppendFormat("      AND IdMunicipio = {0}", IdMunicipio)
-            .AppendLine(" and (P.DarDeBaja is null or P.DarDeBaja = 0)")
-            .AppendLine("  ORDER BY P.FechaPago ASC")
+            .AppendLine(" and (DarDeBaja is null or DarDeBaja = 0)")
+            .AppendLine("  ORDER BY FechaPago ASC")
         End With
         Return GetDataTable(stb.ToString)
     End Function
