@@ -36,7 +36,7 @@ Public Class AcuerdosMultasDetalles
             .AppendFormat("    {0}  ", idPromesaDePago.ToString())
             .AppendFormat("   ,{0}", IdMulta.ToString())
             .AppendFormat("   ,'{0}'", Replace(Periodo, "'", "''"))
-            .AppendFormat("   ,{0}", Importe)
+            .AppendFormat("   ,{0}", Importe.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendFormat("   ,{0}", NroDeCuota)
             .AppendFormat("   ,'{0}'", getSQLFecha(FechaVencimiento, True))
             If FechaPagoCuota = Nothing Then
