@@ -66,7 +66,7 @@ Public Class AlertasInmobiliario
             .Append("UPDATE AlertasInmobiliario")
             .Append("   SET ")
             .AppendFormat("      FechaAlerta = '{0}'", ObtenerFecha(fechaAlerta, True))
-            .AppendFormat("      ,MotivoAlerta = '{0}'", Replace(motivoAlerta, "'", "''"))
+            .AppendFormat("      ,MotivoAlerta = '{0}'", Replace(Left(motivoAlerta, GetAnchoCampo("AlertasInmobiliario", "MotivoAlerta")), "'", "''"))
             .AppendFormat("      ,Desactivar = {0}", GetStringFromBoolean(desactivar))
             .AppendFormat("      ,Partida = {0}", Partida)
             .AppendFormat("      ,IdTipoImpuesto = {0}", IdTipoImpuesto)
@@ -190,14 +190,14 @@ Public Class AlertasInmobiliario
             .Append("      T.IdTipoNotificacion = A.IdTipoNotificacion ")
 
 
-            .Append("  WHERE A.Partida = " & Partida)
+            .Append("  WHERE A.Partida = " & Partida & " AND A.IdTipoImpuesto = " & IdTipoImpuesto & " AND A.IdMunicipio = " & IdMunicipio)
 
             If ocultarFuturasPromesasDePago Then
                 .Append("  AND ")
                 .Append("  (")
                 .Append("  (A.IdTipoNotificacion = 11 OR A.IdTipoNotificacion = 10) AND (CONVERT(varchar(11), A.FechaAlerta , 120) <=  CONVERT(varchar(11), GETDATE(), 120))")
                 .Append("  OR ")
-                .Append("  (A.IdTipoNotificacion <> 11 AND A.IdTipoNotificacion <> 10)")
+                .Append("  (A.IdTipoNotificacion <> 11 AND A.IdTipoNotificacion <> 10) OR A.IdTipoNotificacion IS NULL")
                 .Append("  )")
             End If
 
@@ -368,6 +368,8 @@ Public Class AlertasInmobiliario
     End Sub
 
     Public Sub BorrarAlertas(ByVal alertas As List(Of Long))
+
+        If alertas.Count = 0 Then Return
 
         Dim stb As New StringBuilder("")
         With stb
