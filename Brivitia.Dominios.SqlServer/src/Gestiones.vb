@@ -89,7 +89,7 @@ Public Class Gestiones
             If ImporteReclamado = 0 Then
                 .Append("           ,null	")
             Else
-                .AppendFormat("           ,{0}", ImporteReclamado)
+                .AppendFormat("           ,{0}", ImporteReclamado.ToString(System.Globalization.CultureInfo.InvariantCulture))
             End If
 
             ' Closes the VALUES list. The column list and the values must stay in the same
@@ -120,7 +120,7 @@ Public Class Gestiones
             .AppendFormat("      IdDato = {0}", idDato)
             .AppendFormat("      ,FechaRealizado = '{0}'", ObtenerFecha(fechaRealizado, True))
             If Not String.IsNullOrEmpty(usuario) Then .AppendFormat("      ,Usuario = '{0}'", Replace(usuario, "'", "''"))
-            .AppendFormat("      ,DescripcionGestion = '{0}'", Replace(descripcionGestion, "'", "''"))
+            .AppendFormat("      ,DescripcionGestion = '{0}'", Replace(Left(descripcionGestion, GetAnchoCampo("Gestiones", "DescripcionGestion")), "'", "''"))
             ' FechaUltimaModificacion is always stamped with the current time here.
             .AppendFormat("      ,FechaUltimaModificacion = '{0}'", ObtenerFecha(Date.Now, True))
             ' Unlike Gestiones_I, an IdTipoNotificacion of 0 is written here as 0, not as
