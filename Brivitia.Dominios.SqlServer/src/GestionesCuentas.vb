@@ -102,12 +102,11 @@ Public Class GestionesCuentas : Inherits Comunes
             .AppendFormat("      ,IdMunicipio = {0}", IdMunicipio)
             .AppendFormat("      ,FechaRealizado = '{0}'", ObtenerFecha(fechaRealizado, True))
             .AppendFormat("      ,Usuario = '{0}'", Replace(usuario, "'", "''"))
-            .AppendFormat("      ,DescripcionGestion = '{0}'", Replace(descripcionGestion, "'", "''"))
+            .AppendFormat("      ,DescripcionGestion = '{0}'", Replace(Left(descripcionGestion, GetAnchoCampo("GestionesCuentas", "DescripcionGestion")), "'", "''"))
             ' The modification date is always the moment of the update, whatever
             ' fechaUltimaModificacion holds.
             .AppendFormat("      ,FechaUltimaModificacion = '{0}'", ObtenerFecha(Date.Now, True))
-            ' A type of 0 is written here as 0, not NULL, and the description is not cut to
-            ' the column width.
+            ' A type of 0 is written here as 0, not NULL.
             .AppendFormat("      ,IdTipoNotificacion = {0}", idTipoNotificacion)
             .AppendFormat(" WHERE IdGestion = {0}", idGestion)
         End With
