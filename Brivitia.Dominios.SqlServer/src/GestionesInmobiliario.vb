@@ -109,12 +109,11 @@ Public Class GestionesInmobiliario : Inherits Comunes
             .AppendFormat("      ,IdMunicipio = {0}", IdMunicipio)
             .AppendFormat("      ,FechaRealizado = '{0}'", ObtenerFecha(fechaRealizado, True))
             .AppendFormat("      ,Usuario = '{0}'", Replace(usuario, "'", "''"))
-            .AppendFormat("      ,DescripcionGestion = '{0}'", Replace(descripcionGestion, "'", "''"))
+            .AppendFormat("      ,DescripcionGestion = '{0}'", Replace(Left(descripcionGestion, GetAnchoCampo("GestionesInmobiliario", "DescripcionGestion")), "'", "''"))
             ' The modification date is always the moment of the update, whatever
             ' fechaUltimaModificacion holds.
             .AppendFormat("      ,FechaUltimaModificacion = '{0}'", ObtenerFecha(Date.Now, True))
-            ' Unlike the insert, a type of 0 is written as 0, and the description is not cut
-            ' to the column width.
+            ' Unlike the insert, a type of 0 is written as 0.
             .AppendFormat("      ,IdTipoNotificacion = {0}", idTipoNotificacion)
             .AppendFormat(" WHERE IdGestion = {0}", idGestion)
         End With
@@ -234,6 +233,8 @@ Public Class GestionesInmobiliario : Inherits Comunes
             .Append("  LEFT JOIN TiposNotificaciones T ON ")
             .Append("      T.IdTipoNotificacion = G.IdTipoNotificacion ")
             .Append("  WHERE G.Partida = " & Partida)
+            .Append("  AND G.IdTipoImpuesto = " & IdTipoImpuesto)
+            .Append("  AND G.IdMunicipio = " & IdMunicipio)
             .Append("  ORDER BY G.FechaRealizado")
         End With
 
@@ -263,6 +264,8 @@ Public Class GestionesInmobiliario : Inherits Comunes
         With stb
             SelectTexto(stb)
             .AppendFormat(" WHERE G.Partida = {0}", Partida)
+            .AppendFormat(" AND G.IdTipoImpuesto = {0}", IdTipoImpuesto)
+            .AppendFormat(" AND G.IdMunicipio = {0}", IdMunicipio)
             .AppendLine(" ORDER BY G.FechaRealizado")
         End With
 
@@ -280,6 +283,8 @@ Public Class GestionesInmobiliario : Inherits Comunes
         With stb
             SelectTexto(stb)
             .AppendFormat(" WHERE G.Partida = {0}", Partida)
+            .AppendFormat(" AND G.IdTipoImpuesto = {0}", IdTipoImpuesto)
+            .AppendFormat(" AND G.IdMunicipio = {0}", IdMunicipio)
             ' Substring match. An empty descripcion gives LIKE '%%', which matches every
             ' non-NULL description.
             .AppendFormat(" AND G.DescripcionGestion Like '%{0}%'", Replace(descripcion, "'", "''"))
