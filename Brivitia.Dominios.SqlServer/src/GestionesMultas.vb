@@ -77,6 +77,7 @@ Public Class GestionesMultas : Inherits Comunes
                                        ByVal fechaUltimaModificacion As DateTime, _
                                        ByVal idTipoNotificacion As Integer)
 
+        Dim largoMaximo As Integer = GetAnchoCampo("GestionesMultas", "DescripcionGestion")
         Dim stb As New StringBuilder("")
 
         With stb
@@ -85,12 +86,11 @@ Public Class GestionesMultas : Inherits Comunes
             .AppendFormat("      IdMulta = {0}", idMulta)
             .AppendFormat("      ,FechaRealizado = '{0}'", ObtenerFecha(fechaRealizado, True))
             .AppendFormat("      ,Usuario = '{0}'", Replace(usuario, "'", "''"))
-            .AppendFormat("      ,DescripcionGestion = '{0}'", Replace(descripcionGestion, "'", "''"))
+            .AppendFormat("      ,DescripcionGestion = '{0}'", Replace(Left(descripcionGestion, largoMaximo), "'", "''"))
             ' The modification date is always the moment of the update, whatever
             ' fechaUltimaModificacion holds.
             .AppendFormat("      ,FechaUltimaModificacion = '{0}'", ObtenerFecha(Date.Now, True))
-            ' A type of 0 is written here as 0, not NULL, and the description is not cut to
-            ' the column width.
+            ' A type of 0 is written here as 0, not NULL.
             .AppendFormat("      ,IdTipoNotificacion = {0}", idTipoNotificacion)
             .AppendFormat(" WHERE IdGestion = {0}", idGestion)
         End With
