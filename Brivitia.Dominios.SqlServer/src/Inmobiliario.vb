@@ -68,7 +68,7 @@ Public Class Inmobiliario
             .AppendFormat("           {0}", Partida)
             .AppendFormat("           ,{0}", IdTipoImpuesto)
             .AppendFormat("           ,{0}", IdMunicipio)
-            .AppendFormat("           ,{0}", Deuda)
+            .AppendFormat("           ,{0}", Deuda.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendFormat("           ,'{0}'", EscaparTexto(Contribuyente))
 
             If String.IsNullOrEmpty(DomicilioPostal) = True Then
@@ -241,7 +241,7 @@ Public Class Inmobiliario
 
             .AppendFormat("      ,CodigoPostal = '{0}'", EscaparTexto(CodigoPostal))
 
-            .AppendFormat("      ,Deuda = {0}", Deuda)
+            .AppendFormat("      ,Deuda = {0}", Deuda.ToString(System.Globalization.CultureInfo.InvariantCulture))
 
             If FechaUltimaModificacion <> Nothing Then
                 .AppendFormat("      ,FechaUltimaModificacion = '{0}'", FechaUltimaModificacion.ToString("yyyyMMdd HH:mm:ss"))
@@ -458,6 +458,12 @@ Public Class Inmobiliario
             SelectTexto(stb)
             .AppendLine("   WHERE IdTipoImpuesto = " & IdTipoImpuesto)
             .AppendLine("   AND IdMunicipio = " & IdMunicipalidad)
+            If Cta <> 0 Then
+                .AppendFormat("  AND Partida = {0}", Cta)
+            End If
+            If String.IsNullOrEmpty(Titular) = False Then
+                .AppendFormat("  AND Contribuyente LIKE '%{0}%'", EscaparTexto(Titular))
+            End If
         End With
 
         Return Me.GetDataTable(stb.ToString)
