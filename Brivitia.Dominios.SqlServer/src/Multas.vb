@@ -93,9 +93,8 @@ Public Class Multas
             .AppendLine("       ,Cuotas6")
             .AppendLine("       ,EsConstancia")
             .Append(")     VALUES(")
-            ' Numbers are written with AppendFormat and the current culture. The thread culture
-            ' must use a period as the decimal separator. For example, 1500.5 written as "1500,5"
-            ' would become two values and break the column count.
+            ' Amounts are written with the invariant culture, whatever the thread culture. For
+            ' example, 1500.5 written as "1500,5" would become two values and break the column count.
             .AppendFormat("           {0}", IdMulta)
             If String.IsNullOrEmpty(IdOrigen) Then
                 .AppendFormat("           ,null")
@@ -241,7 +240,7 @@ Public Class Multas
                 .AppendFormat("           ,'{0}'", Escapar(Localidad))
             End If
             .AppendFormat("           ,{0}", Rebeldia)
-            .AppendFormat("           ,{0}", ImporteMulta)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "           ,{0}", ImporteMulta)
             If FechaHasta = Nothing Then
                 .AppendFormat("           ,null")
             Else
@@ -285,12 +284,12 @@ Public Class Multas
             Else
                 .AppendFormat("           ,'{0}'", FechaRecepcion.ToString("yyyyMMdd HH:mm:ss"))
             End If
-            .AppendFormat("           ,{0}", Contado)
-            .AppendFormat("           ,{0}", Cuotas2)
-            .AppendFormat("           ,{0}", Cuotas3)
-            .AppendFormat("           ,{0}", Cuotas4)
-            .AppendFormat("           ,{0}", Cuotas5)
-            .AppendFormat("           ,{0}", Cuotas6)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "           ,{0}", Contado)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "           ,{0}", Cuotas2)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "           ,{0}", Cuotas3)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "           ,{0}", Cuotas4)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "           ,{0}", Cuotas5)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "           ,{0}", Cuotas6)
             .AppendFormat("           ,'{0}'", EsConstancia)
             .Append(")")
         End With
@@ -465,7 +464,7 @@ Public Class Multas
                 .AppendFormat("      ,Localidad = '{0}'", Escapar(Localidad))
             End If
             .AppendFormat("      ,Rebeldia = {0}", Rebeldia)
-            .AppendFormat("      ,ImporteMulta = {0}", ImporteMulta)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "      ,ImporteMulta = {0}", ImporteMulta)
             If FechaHasta = Nothing Then
                 .AppendFormat("      ,FechaHasta = null")
             Else
@@ -476,12 +475,12 @@ Public Class Multas
             Else
                 .AppendFormat("      ,Observaciones = '{0}'", Escapar(Observaciones))
             End If
-            .AppendFormat("      ,Contado = {0}", Contado)
-            .AppendFormat("      ,Cuotas2 = {0}", Cuotas2)
-            .AppendFormat("      ,Cuotas3 = {0}", Cuotas3)
-            .AppendFormat("      ,Cuotas4 = {0}", Cuotas4)
-            .AppendFormat("      ,Cuotas5 = {0}", Cuotas5)
-            .AppendFormat("      ,Cuotas6 = {0}", Cuotas6)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "      ,Contado = {0}", Contado)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "      ,Cuotas2 = {0}", Cuotas2)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "      ,Cuotas3 = {0}", Cuotas3)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "      ,Cuotas4 = {0}", Cuotas4)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "      ,Cuotas5 = {0}", Cuotas5)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "      ,Cuotas6 = {0}", Cuotas6)
             ' When Importa is True, TipoTelefono, TipoTelefono2, Telefono, Telefono2 and
             ' CorreoElectronico are left out of the SET list, so their stored values stay as they
             ' are.
@@ -882,7 +881,7 @@ Public Class Multas
                         Realizado.ToString("yyyyMMdd") & "  00:00:00'")
             .AppendLine("    AND GC.FechaRealizado <= '" & _
                         FechaHasta.ToString("yyyyMMdd") & "  23:59:59'")
-            If Usuario IsNot String.Empty Then
+            If String.IsNullOrEmpty(Usuario) = False Then
                 .AppendLine("    AND GC.Usuario = '" & Escapar(Usuario) & "'")
             End If
             ' An idTipoDeNotificacion of 0 or less applies no type filter.
