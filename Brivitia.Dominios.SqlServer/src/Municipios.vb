@@ -120,14 +120,14 @@ Public Class Municipios
             If PorcentajeFacturacion = Nothing Then
                 .Append("           ,null")
             Else
-                .AppendFormat("           ,{0}", PorcentajeFacturacion)
+                .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "           ,{0}", PorcentajeFacturacion)
             End If
 
             'PROMEDIOFACTURACION
             If PromedioFacturacion = Nothing Then
                 .Append("           ,null")
             Else
-                .AppendFormat("           ,{0}", PromedioFacturacion)
+                .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "           ,{0}", PromedioFacturacion)
             End If
 
             ' Closes the VALUES list. The column list and the values must stay in the same
@@ -222,14 +222,14 @@ Public Class Municipios
             If PorcentajeFacturacion = Nothing Then
                 .Append("      ,PorcentajeFacturacion = null")
             Else
-                .AppendFormat("      ,PorcentajeFacturacion = {0}", PorcentajeFacturacion)
+                .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "      ,PorcentajeFacturacion = {0}", PorcentajeFacturacion)
             End If
 
             'PROMEDIOFACTURACION
             If PromedioFacturacion = Nothing Then
                 .Append("      ,PromedioFacturacion = null")
             Else
-                .AppendFormat("      ,PromedioFacturacion = {0}", PromedioFacturacion)
+                .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "      ,PromedioFacturacion = {0}", PromedioFacturacion)
             End If
 
             .AppendFormat(" WHERE IdMunicipio = {0}", idMunicipio)
