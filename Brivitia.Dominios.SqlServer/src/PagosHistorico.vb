@@ -62,8 +62,8 @@ Public Class PagosHistorico
             Else
                 .AppendFormat("           ,'{0}'", ObtenerFecha(FechaPago, True))
             End If
-            .AppendFormat("           ,{0}", ImporteAproximado)
-            .AppendFormat("           ,{0}", ImporteCobrado)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "           ,{0}", ImporteAproximado)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "           ,{0}", ImporteCobrado)
             .AppendFormat("           ,{0}", GetStringFromBoolean(DarDeBaja))
             If FechaActualizadoAl = Nothing Then
                 .AppendFormat("           ,null")
@@ -139,8 +139,8 @@ Public Class PagosHistorico
             Else
                 .AppendFormat("      ,FechaPago = '{0}'", ObtenerFecha(FechaPago, True))
             End If
-            .AppendFormat("      ,ImporteAproximado = {0}", ImporteAproximado)
-            .AppendFormat("      ,ImporteCobrado = {0}", ImporteCobrado)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "      ,ImporteAproximado = {0}", ImporteAproximado)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "      ,ImporteCobrado = {0}", ImporteCobrado)
             .AppendFormat("      ,DarDeBaja = {0}", GetStringFromBoolean(DarDeBaja))
             If FechaActualizadoAl = Nothing Then
                 .Append("      ,FechaActualizadoAl = null")
@@ -492,9 +492,11 @@ Public Class PagosHistorico
             .Append("select max(IdPago) as Maximo")
             .Append(" from PagosHistorico")
         End With
-        ' With no rows MAX returns NULL, which reaches Long.Parse as an empty string, so an
-        ' empty table throws a FormatException rather than returning 0.
-        Return Long.Parse(GetDataTable(cadena.ToString).Rows(0).Item("Maximo").ToString)
+        ' With no rows MAX returns NULL, which reads as an empty string, so an empty table
+        ' returns 0.
+        Dim maximo As String = GetDataTable(cadena.ToString).Rows(0).Item("Maximo").ToString
+        If maximo = "" Then Return 0
+        Return Long.Parse(maximo)
     End Function
 
     Public Sub PagosHistorico_ULocalidades(ByVal IdPago As Long, ByVal IdLocalidad As Integer, ByVal IdLocalidad2 As Integer)
