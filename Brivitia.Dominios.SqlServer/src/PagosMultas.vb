@@ -61,10 +61,10 @@ Public Class PagosMultas
             Else
                 .AppendFormat("           ,'{0}'", ObtenerFecha(FechaPago, True))
             End If
-            ' The Decimal is formatted with the current culture. The statement relies on a period
+            ' The Decimal is formatted with the invariant culture. The statement relies on a period
             ' as decimal separator, because a comma would split the value into two columns.
-            .AppendFormat("           ,{0}", ImporteAproximado)
-            .AppendFormat("           ,{0}", ImporteCobrado)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "           ,{0}", ImporteAproximado)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "           ,{0}", ImporteCobrado)
             .AppendFormat("           ,{0}", GetStringFromBoolean(DarDeBaja))
             If (FechaActualizadoAl = Nothing) Then
                 .AppendFormat("           ,null")
@@ -131,8 +131,8 @@ Public Class PagosMultas
             Else
                 .AppendFormat("      ,FechaPago = '{0}'", ObtenerFecha(FechaPago, True))
             End If
-            .AppendFormat("      ,ImporteAproximado = {0}", ImporteAproximado)
-            .AppendFormat("      ,ImporteCobrado = {0}", ImporteCobrado)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "      ,ImporteAproximado = {0}", ImporteAproximado)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "      ,ImporteCobrado = {0}", ImporteCobrado)
             .AppendFormat("      ,DarDeBaja = {0}", GetStringFromBoolean(DarDeBaja))
             If (FechaActualizadoAl = Nothing) Then
                 .Append("      ,FechaActualizadoAl = null")
@@ -542,8 +542,7 @@ Public Class PagosMultas
     End Sub
 
     ''' <summary>
-    ''' On an empty table MAX returns NULL, the cell converts to empty text, and Long.Parse throws a
-    ''' FormatException, so callers must expect the exception when there are no rows.
+    ''' On an empty table MAX returns NULL, the cell converts to empty text, and the result is 0.
     ''' </summary>
     Public Function Pagos_GMaximo() As Long
         Dim stb As New System.Text.StringBuilder("")
@@ -553,7 +552,9 @@ Public Class PagosMultas
             .Append(" from Pagos")
         End With
 
-        Return Long.Parse(Me.GetDataTable(stb.ToString).Rows(0).Item("Maximo").ToString)
+        Dim maximo As String = Me.GetDataTable(stb.ToString).Rows(0).Item("Maximo").ToString
+        If maximo = "" Then Return 0
+        Return Long.Parse(maximo)
     End Function
     Public Sub Pagos_ULocalidades(ByVal IdPago As Long, ByVal IdLocalidad As Integer, ByVal IdLocalidad2 As Integer)
         Dim stb As New System.Text.StringBuilder("")
