@@ -29,7 +29,7 @@ Public Class PromesasDePagosDetalles
             .AppendLine(" ) VALUES (")
             .AppendFormat("    {0}  ", idPromesaDePago.ToString())
             .AppendFormat("   ,'{0}'", Replace(Periodo, "'", "''"))
-            .AppendFormat("   ,{0}", Importe)
+            .AppendFormat("   ,{0}", Importe.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendFormat("   ,{0}", NroDeCuota)
             .AppendFormat("   ,'{0}'", getSQLFecha(FechaVencimiento, True))
             ' Date.MinValue means "not paid yet". It is stored as NULL, and a NULL FechaPago
