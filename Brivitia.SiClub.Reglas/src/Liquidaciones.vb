@@ -401,7 +401,7 @@ Public Class Liquidaciones
                                     If Not String.IsNullOrWhiteSpace(rCategoriaActividad(LiquidacionDetalleCliente.Columnas.Observacion.ToString()).ToString()) AndAlso Not ProductoObservacion Is Nothing Then
                                         miProducto = New VentaProducto
                                         miProducto.Orden = listaProductos.Count + 1
-                                        miProducto.Producto = ProductoObservacion
+                                        miProducto.Producto = miReglaProductos.GetTodosObservacion()(0)
                                         miProducto.Producto.NombreProducto = rCategoriaActividad(LiquidacionDetalleCliente.Columnas.Observacion.ToString()).ToString()
                                         ' An observation line carries its text as the product
                                         ' name, with quantity 1 and price 1.
@@ -460,17 +460,23 @@ Public Class Liquidaciones
 
         ' Reached only when every charge succeeded, since any failure rethrows first. Stamps
         ' the current time as the billing date, with the totals passed in.
-        da.OpenConection()
-        da.BeginTransaction()
-        Call New Brivitia.SiClub.SqlServer.Liquidaciones(da).Liquidaciones_U_DatosFacturacion(Periodo, IdSucursal, _
-                                                               DateTime.Now(), _
-                                                               TotalGastosNoGravado, _
-                                                               TotalGastosIVA105, TotalGastosNeto105, _
-                                                               TotalGastosIVA210, TotalGastosNeto210, _
-                                                               TotalGastosIVA270, TotalGastosNeto270, _
-                                                               Nothing)
-        da.CommitTransaction()
-        da.CloseConection()
+        Try
+            da.OpenConection()
+            da.BeginTransaction()
+            Call New Brivitia.SiClub.SqlServer.Liquidaciones(da).Liquidaciones_U_DatosFacturacion(Periodo, IdSucursal, _
+                                                                   DateTime.Now(), _
+                                                                   TotalGastosNoGravado, _
+                                                                   TotalGastosIVA105, TotalGastosNeto105, _
+                                                                   TotalGastosIVA210, TotalGastosNeto210, _
+                                                                   TotalGastosIVA270, TotalGastosNeto270, _
+                                                                   Nothing)
+            da.CommitTransaction()
+        Catch
+            da.RollbakTransaction()
+            Throw
+        Finally
+            da.CloseConection()
+        End Try
 
     End Sub
 
@@ -758,10 +764,10 @@ Public Class Liquidaciones
         Dim drClienteDetalle As DataRow
         drClienteDetalle = BuscaCargosClientesAdicionales(dtClienteDetalle, drLiquidacionCargo, drCargoCliente)
         drClienteDetalle(LiquidacionDetalleCliente.Columnas.CantidadPersonas.ToString()) = CDec(drClienteDetalle(LiquidacionDetalleCliente.Columnas.CantidadPersonas.ToString())) + cantidad
-        ' Precio adds monto and importe adds monto × cantidad. With cantidad 1, two 500 rows
-        ' for the same category and activity give CantidadPersonas 2, Precio 1000 and importe
-        ' 1000.
-        drClienteDetalle(LiquidacionDetalleCliente.Columnas.Precio.ToString()) = CDec(drClienteDetalle(LiquidacionDetalleCliente.Columnas.Precio.ToString())) + monto
+        ' Precio is the running importe over CantidadPersonas and importe adds monto × cantidad.
+        ' With cantidad 1, two 500 rows for the same category and activity give
+        ' CantidadPersonas 2, Precio 500 and importe 1000.
+        drClienteDetalle(LiquidacionDetalleCliente.Columnas.Precio.ToString()) = (CDec(drClienteDetalle("importe")) + (monto * cantidad)) / CDec(drClienteDetalle(LiquidacionDetalleCliente.Columnas.CantidadPersonas.ToString()))
         drClienteDetalle("importe") = CDec(drClienteDetalle("importe")) + (monto * cantidad)
         ' A charge whose running importe nets to exactly 0 is dropped. Its detail row stays in
         ' the detail table.
@@ -854,9 +860,12 @@ Public Class Liquidaciones
         If rExpensasCliente Is Nothing OrElse rExpensasCliente.Length = 0 Then
             rExpensas = dtCliente.NewRow
             dtCliente.Rows.Add(rExpensas)
-            ' The new id is the table's row count right after the add: 1, 2, 3... in creation
-            ' order. It is only a key inside the data set.
-            rExpensas(LiquidacionCargo.Columnas.IdLiquidacionCargo.ToString()) = dtCliente.Rows.Count
+            ' The new id counts 1, 2, 3... in creation order, kept in the table's extended
+            ' properties so a removed row's id is not given again. It is only a key inside the
+            ' data set.
+            Dim siguienteId As Integer = CInt(dtCliente.ExtendedProperties("UltimoIdLiquidacionCargo")) + 1
+            dtCliente.ExtendedProperties("UltimoIdLiquidacionCargo") = siguienteId
+            rExpensas(LiquidacionCargo.Columnas.IdLiquidacionCargo.ToString()) = siguienteId
             rExpensas(Socio.Columnas.IdCliente.ToString()) = drExpensas(Socio.Columnas.IdCliente.ToString())
             rExpensas(Socio.Columnas.IdFacturarA.ToString()) = drExpensas(Socio.Columnas.IdFacturarA.ToString())
             rExpensas(Socio.Columnas.Titular.ToString()) = drExpensas(Socio.Columnas.Titular.ToString())
