@@ -229,9 +229,13 @@ Public Class BaseDetalle
                         For Each ctp As Control In tp.Controls
                             If TypeOf ctp Is GroupBox Then
                                 For Each gc As Control In ctp.Controls
-                                    ' Inside a tab page, this overload reaches only one GroupBox
-                                    ' level, one fewer than the other overload.
-                                    BindeaControl(gc, dataSource)
+                                    If TypeOf gc Is GroupBox Then
+                                        For Each gp As Control In gc.Controls
+                                            BindeaControl(gp, dataSource)
+                                        Next
+                                    Else
+                                        BindeaControl(gc, dataSource)
+                                    End If
                                 Next
                             Else
                                 BindeaControl(ctp, dataSource)
