@@ -105,9 +105,9 @@ Partial Public Class ClientesDetalle
                     retorno = "Debe ingresar un Numero de Documento."
                     Return retorno
                 End If
-                ' A CUIT of 0 means none was given, so its check digits are validated only when it
-                ' is positive.
-                If Int64.Parse(Me.txtCuitTPFisica.Text) > 0 AndAlso Not Brivitia.CysaBex.Reglas.Publicos.EsCuitValido(Me.txtCuitTPFisica.Text.Trim()) Then
+                ' A CUIT with no digit other than 0 (an empty box or 0) means none was given, so its
+                ' check digits are validated only when it has one.
+                If System.Text.RegularExpressions.Regex.IsMatch(Me.txtCuitTPFisica.Text, "[1-9]") AndAlso Not Brivitia.CysaBex.Reglas.Publicos.EsCuitValido(Me.txtCuitTPFisica.Text.Trim()) Then
                     Me.tbcDetalle.SelectedTab = Me.tbpTPFisica
                     Me.txtCuitTPFisica.Focus()
                     retorno = "El CUIT es invalido."
@@ -122,7 +122,7 @@ Partial Public Class ClientesDetalle
                     Return retorno
                 End If
                 If Me.cmbTipoSociedad.SelectedIndex = -1 Then
-                    Me.tbcDetalle.SelectedTab = Me.tbpTPFisica
+                    Me.tbcDetalle.SelectedTab = Me.tbpTPJuridica
                     Me.cmbTipoSociedad.Focus()
                     retorno = "Debe ingresar el Tipo de Sociedad."
                     Return retorno
@@ -302,14 +302,15 @@ Partial Public Class ClientesDetalle
 
                     End If
 
-                    ' Non-numeric text is replaced by "1" in the box itself before the comparison.
+                    ' Text that is not a whole number a Short can hold is replaced by "1" in the box
+                    ' itself before the comparison.
                     ' This keeps a user from granting a level above their own.
                     If Me.txtNivelAutorizacion.Visible Then
-                        If Not IsNumeric(Me.txtNivelAutorizacion.Text) Then
+                        Dim nivel As Short
+                        If Not Short.TryParse(Me.txtNivelAutorizacion.Text, nivel) Then
                             Me.txtNivelAutorizacion.Text = "1"
                         End If
-                        ' IsNumeric also accepts text that Short cannot hold, such as "40000" or
-                        ' "1.5", and Short.Parse throws on that text.
+                        ' The text now always holds a valid Short, so Short.Parse succeeds.
                         If Short.Parse(Me.txtNivelAutorizacion.Text) > Brivitia.Entidades.Usuario.Actual.NivelAutorizacion Then
                             Me.tbcDetalle.SelectedTab = Me.tbpDatos
                             Me.txtNivelAutorizacion.Focus()
@@ -542,7 +543,9 @@ Partial Public Class ClientesDetalle
                     MessageBox.Show("El tamaño de la imagen no puede ser mayor a " & (Publicos.MaximoTamanioFoto / 1024).ToString & "KB", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
                     ' The image is built from the bytes already read, so the file is not kept open.
+                    Dim anterior As Image = Me.pcbFoto.Image
                     Me.pcbFoto.Image = New Bitmap(New IO.MemoryStream(imagen))
+                    If anterior IsNot Nothing Then anterior.Dispose()
                     ' The stored photo is built from the image on screen, not from the bytes read
                     ' for the size check.
                     Me.Cliente.Foto = Brivitia.CysaBex.Entidades.Publicos.GetFotoFromImage(Me.pcbFoto.Image, IO.Path.GetExtension(Me.ofdArchivos.FileName))
