@@ -42,8 +42,8 @@ Public Class EmbarcacionesABM
         MyBase.GetEntidad()
         Dim oEmbarcacion As New Embarcacion
 
-        ' Needs an active cell in the grid, and takes the boat key from that cell's row.
-        With Me.dgvDatos.ActiveCell.Row
+        ' Needs an active row in the grid, and takes the boat key from that row.
+        With Me.dgvDatos.ActiveRow
             ' The key is read from the hidden IdEmbarcacion column, so that column must stay in
             ' the data source even though the grid hides it. Long.Parse throws if the value is
             ' empty or not a whole number.
