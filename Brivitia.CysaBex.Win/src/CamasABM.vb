@@ -37,8 +37,8 @@ Public Class CamasABM
     Protected Overrides Function GetEntidad() As Entidades.Entidad
         MyBase.GetEntidad()
         Dim Dato As New Brivitia.CysaBex.Entidades.Cama
-        With Me.dgvDatos.ActiveCell.Row
-            ' Needs an active cell; with none, ActiveCell is Nothing and this throws. The IdCama
+        With Me.dgvDatos.ActiveRow
+            ' Needs an active row; with none, ActiveRow is Nothing and this throws. The IdCama
             ' cell text must convert with CInt, so an empty value fails here.
             Dato.IdCama = CInt(.Cells(CysaBex.Entidades.Cama.Columnas.IdCama.ToString).Value.ToString)
             ' Only the id comes from the grid; the full entity is reloaded through the Camas
