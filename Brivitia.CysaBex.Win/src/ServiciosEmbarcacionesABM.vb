@@ -45,13 +45,13 @@ Public Class ServiciosEmbarcacionesABM
 #Region "Métodos Protegidos Sobrecargados"
 
     ''' <summary>
-    ''' Needs an active cell in the grid. The row's key is read and the entity is reloaded
+    ''' Needs an active row in the grid. The row's key is read and the entity is reloaded
     ''' through GetUno instead of being built from the grid values.
     ''' </summary>
     Protected Overrides Function GetEntidad() As Brivitia.CysaBex.Entidades.Entidad
         MyBase.GetEntidad()
         Dim o As Brivitia.CysaBex.Entidades.ServicioEmbarcacion = New Brivitia.CysaBex.Entidades.ServicioEmbarcacion
-        Dim row As UltraGridRow = Me.dgvDatos.ActiveCell.Row
+        Dim row As UltraGridRow = Me.dgvDatos.ActiveRow
         ' The grid column IdServicioEmbarcacion holds the key that GetUno expects. An
         ' empty cell fails the Int32 conversion.
         o.IdServicioEmbarcacion = CType(row.Cells(Entidades.ServicioEmbarcacion.Columnas.IdServicioEmbarcacion.ToString).Value, Int32)
