@@ -12,7 +12,7 @@ Public Class NovedadesEstadosABM
    End Sub
 
    ''' <summary>
-   ''' Only Actualizar edits the row under the active cell. Every other state opens the form on a
+   ''' Only Actualizar edits the active row. Every other state opens the form on a
    ''' new, empty NovedadEstado.
    ''' </summary>
    Protected Overrides Function GetDetalle(ByVal estado As StateForm) As BaseDetalle
@@ -28,9 +28,9 @@ Public Class NovedadesEstadosABM
 
    Protected Overrides Function GetEntidad() As Brivitia.CysaBex.Entidades.Entidad
       Dim miNovedadEstado As New NovedadEstado
-      ' The grid must have an active cell. The state is fetched again by its code through GetUno,
+      ' The grid must have an active row. The state is fetched again by its code through GetUno,
       ' so the form edits the stored record rather than the grid row's values.
-      With Me.dgvDatos.ActiveCell.Row
+      With Me.dgvDatos.ActiveRow
          Return (New NovedadesEstados()).GetUno(.Cells(NovedadEstado.Columnas.IdEstadoNovedad.ToString).Value.ToString())
       End With
    End Function
