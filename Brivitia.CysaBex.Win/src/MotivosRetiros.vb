@@ -139,8 +139,8 @@ Public Class MotivosRetirosABM
         Dim entidad As Entidades.MotivoRetiro
         entidad = New Entidades.MotivoRetiro()
         Dim fila As Infragistics.Win.UltraWinGrid.UltraGridRow
-        ' Requires an active cell in the grid; only the code is read from its row.
-        fila = dgvDatos.ActiveCell.Row
+        ' Requires an active row in the grid; only the code is read from it.
+        fila = dgvDatos.ActiveRow
         entidad.IdMotivoRetiro = Int32.Parse(fila.Cells(Entidades.MotivoRetiro.Columnas.IdMotivoRetiro.ToString).Value.ToString)
         ' The entity is reloaded by code, so the dialog edits the stored record rather than the
         ' grid's copy.
