@@ -69,9 +69,9 @@ Public Class ClientesABM
     Protected Overrides Function GetEntidad() As Entidades.Entidad
         MyBase.GetEntidad()
         Dim ent As New Entidades.Cliente()
-        Dim row As UltraGridRow = Me.dgvDatos.ActiveCell.Row
+        Dim row As UltraGridRow = Me.dgvDatos.ActiveRow
 
-        ' Requires an active cell in the grid. The key is read from the cell's text and parsed, so
+        ' Requires an active row in the grid. The key is read from the cell's text and parsed, so
         ' the IdCliente column must be in the data source even though it is hidden.
         ent.IdCliente = Int64.Parse(row.Cells(Entidades.Cliente.Columnas.IdCliente.ToString()).Value.ToString())
         ' The entity is reloaded by id instead of built from the row. The edit form therefore
