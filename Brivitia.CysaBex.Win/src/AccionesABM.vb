@@ -26,7 +26,7 @@ Public Class AccionesABM
     End Function
 
     ''' <summary>
-    ''' Needs an active cell in dgvDatos; with none, ActiveCell.Row fails. Only the key is read from
+    ''' Needs an active row in dgvDatos; with none, ActiveRow is Nothing. Only the key is read from
     ''' the grid, and the full Accion is then loaded through GetUno.
     ''' </summary>
     Protected Overrides Function GetEntidad() As Entidades.Entidad
@@ -34,7 +34,7 @@ Public Class AccionesABM
 
         Dim miEntidad As Entidades.Accion = New Entidades.Accion()
 
-        With Me.dgvDatos.ActiveCell.Row
+        With Me.dgvDatos.ActiveRow
 
             'Leer la PK de la fila activa
             miEntidad.IdAccion = Integer.Parse(.Cells(Entidades.Accion.Columnas.IdAccion.ToString).Value.ToString())
