@@ -30,4 +30,21 @@ Public Class AdicionalesCamasTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TodosLosAdicionalesTildadosDeUnaVezSeGrabanParaLaCama()
+        Dim adicional = CargosTests.NuevoAdicional("Luz", 35D)
+        Dim cama = BaseProcesos.NuevaEmbarcacion("Adicionales Todos").Cama
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("AdicionalesCamas")
+            Dim camas = Ctl(Of UltraGrid)(pantalla, "dgvCamas")
+            camas.ActiveRow = camas.Rows.Cast(Of UltraGridRow)().First(Function(r) CLng(r.Cells("IdCama").Value) = cama.IdCama)
+            Ctl(Of CheckBox)(pantalla, "chbTodos").Checked = True
+            Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbGrabar").PerformClick()
+            Application.DoEvents()
+
+            Dim guardado = New Brivitia.CysaBex.Reglas.AdicionalesCamas().Get(cama.IdCama, adicional.IdAdicionalLiquidacion, False)
+            Assert.Equal(35D, CDec(Assert.Single(guardado.Rows.Cast(Of DataRow)())("Monto")))
+        End Using
+    End Sub
+
 End Class
