@@ -91,4 +91,21 @@ Public Class CargosTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TodosLosAdicionalesTildadosDeUnaVezSeGrabanParaElCliente()
+        Dim adicional = NuevoAdicional("Vigilancia", 40D)
+        Dim cliente = BaseProcesos.NuevaEmbarcacion("Adicionales Cliente Todos").Clientes.Single().Cliente
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("AdicionalesClientes")
+            Dim clientes = Ctl(Of UltraGrid)(pantalla, "dgvClientes")
+            clientes.ActiveRow = clientes.Rows.Cast(Of UltraGridRow)().Single(Function(r) CLng(r.Cells("IdCliente").Value) = cliente.IdCliente)
+            Ctl(Of CheckBox)(pantalla, "chbTodos").Checked = True
+            Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbGrabar").PerformClick()
+            Application.DoEvents()
+
+            Dim guardado = New Brivitia.CysaBex.Reglas.AdicionalesClientes().Get(cliente.IdCliente, adicional.IdAdicionalLiquidacion, False)
+            Assert.Equal(40D, CDec(Assert.Single(guardado.Rows.Cast(Of DataRow)())("Monto")))
+        End Using
+    End Sub
+
 End Class
