@@ -39,6 +39,21 @@ Public Class CatalogosTests
     End Sub
 
     <Fact>
+    Public Sub UnaCondicionDeGananciasElegidaPorSuFilaSinCeldaActivaSeEdita()
+        Consultar("DELETE FROM CondicionesGanancias WHERE IdCondicionGanancias = 31; INSERT INTO CondicionesGanancias (IdCondicionGanancias, NombreCondicionGanancias, NombreCondicionGananciasAbrev, Activo) VALUES (31, 'Monotributo', 'MT', 1)")
+        Using mensajes As New Mensajes(), abm = Abrir(Of CondicionesGananciasABM)("CondicionesGananciasABM")
+            Dim grilla = Ctl(Of UltraGrid)(abm, "dgvDatos")
+            grilla.ActiveRow = grilla.Rows.Cast(Of UltraGridRow)().Single(Function(r) r.Cells("IdCondicionGanancias").Value.ToString() = "31")
+            AlAbrir(Of CondicionesGananciasDetalle)(Sub(det)
+                                                        Ctl(Of Control)(det, "txtNombreCondicionGanancias").Text = "Monotributista"
+                                                        Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                                                    End Sub)
+            Ctl(Of ToolStrip)(abm, "tstBarra").Items("tsbEditar").PerformClick()
+        End Using
+        Assert.Equal("Monotributista", Consultar("SELECT NombreCondicionGanancias FROM CondicionesGanancias WHERE IdCondicionGanancias = 31").Rows(0)(0).ToString())
+    End Sub
+
+    <Fact>
     Public Sub UnaCondicionDeIngresosBrutosNuevaApareceEnLaLista()
         Using mensajes As New Mensajes(), abm = Abrir(Of CondicionesIngresosBrutosABM)("CondicionesIngresosBrutosABM")
             Nuevo(Of CondicionesIngresosBrutosDetalle)(abm, New Dictionary(Of String, String) From {{"txtIdCondicionIngresosBrutos", "9"}, {"txtNombreCondicionIngresosBrutos", "Convenio Multilateral"}, {"txtNombreCondicionIngresosBrutosAbrev", "CM"}})
