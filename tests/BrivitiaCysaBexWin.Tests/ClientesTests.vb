@@ -109,6 +109,12 @@ Public Class ClientesTests
     End Sub
 
     <Fact>
+    Public Sub UnaPersonaFisicaConElCuitVacioSeGraba()
+        ClienteConAccion(793, "Socio Sin Cuit", 693)
+        Assert.Contains("Se actualizo el registro.", EditarCliente("Socio Sin Cuit", Sub(det) Ctl(Of Control)(det, "txtCuitTPFisica").Text = ""))
+    End Sub
+
+    <Fact>
     Public Sub ElCodigoDelConyugeBuscaYCargaAlConyuge()
         ClienteConAccion(735, "Conyuge Prueba", 635)
         Dim nombre As String = Nothing, idConyuge As Object = Nothing
