@@ -40,6 +40,27 @@ Public Class OperacionesTests
     End Sub
 
     <Fact>
+    Public Sub TrasQuitarOtroClienteDeLaListaSeAsociaElClienteElegido()
+        ClienteConAccion(731, "Socio Quitado", 615)
+        ClienteConAccion(732, "Socio Elegido", 616)
+        EmbarcacionEnGuarderia(941, "Gaviota Gris")
+        Consultar("DELETE FROM EmbarcacionesClientes WHERE IdEmbarcacion = 941; INSERT INTO EmbarcacionesClientes (IdEmbarcacion, IdCliente, Tipo, ResponsableCargos, Activo) VALUES (941, 731, 'T', 1, 1)")
+        Using mensajes As New Mensajes(), asociar = Abrir(Of EmbarcacionesClientes)("EmbarcacionesClientes")
+            Dim embarcacion = Ctl(Of Brivitia.Controles.Buscador)(asociar, "bscCodigoEmbarcacion")
+            embarcacion.Text = "941"
+            embarcacion.PresionarBoton()
+            Dim cliente = Ctl(Of Brivitia.Controles.Buscador)(asociar, "bscCodigoCliente")
+            cliente.Text = "732"
+            cliente.PresionarBoton()
+            Ctl(Of UltraGrid)(asociar, "dgvAsociadas").Rows(0).Selected = True
+            Ctl(Of Button)(asociar, "btnQuitar").PerformClick()
+            Ctl(Of ComboBox)(asociar, "cmbTipo").SelectedIndex = 0
+            Ctl(Of Button)(asociar, "btnAsociar").PerformClick()
+        End Using
+        Assert.Equal({732L}, Consultar("SELECT IdCliente FROM EmbarcacionesClientes WHERE IdEmbarcacion = 941").Rows.Cast(Of DataRow)().Select(Function(r) CLng(r(0))).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub UnServicioAsignadoAUnaEmbarcacionSeGrabaYMuestraSuComprobante()
         EmbarcacionEnGuarderia(950, "Pelicano")
         Consultar("DELETE FROM ServiciosEmbarcaciones WHERE IdServicioEmbarcacion = 60; INSERT INTO ServiciosEmbarcaciones (IdServicioEmbarcacion, NombreServicioEmbarcacion, IdRubroServicioEmbarcacion, Precio, Activo) VALUES (60, 'Lavado', 61, 500, 1)")
