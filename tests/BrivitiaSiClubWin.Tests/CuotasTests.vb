@@ -182,8 +182,8 @@ Public Class CuotasTests
                 Ctl(Of ToolStrip)(f, "tstBarra").Items("tsbGenerarArchivo").PerformClick()
             End Using
             Dim vence = New Date(CType(f.Controls.Find("dtpHasta", True)(0), DateTimePicker).Value.Year, CType(f.Controls.Find("dtpHasta", True)(0), DateTimePicker).Value.Month, Brivitia.SiClub.Win.Publicos.SociosVencimientoCuota)
-            Dim linea = New BancoSantaFeLinea With {.IdentificacionUsuario = 77000000 + id, .FechaPrimerVencimiento = vence, .ImportePrimerVencimiento = 800D}.GetLinea()
-            Assert.Equal({linea, linea}, File.ReadAllLines(archivo))
+            Dim linea = New BancoSantaFeLinea With {.IdentificacionUsuario = 77000000 + id, .FechaPrimerVencimiento = vence, .ImportePrimerVencimiento = 1600D}.GetLinea()
+            Assert.Equal({linea}, File.ReadAllLines(archivo))
         End Using
         File.Delete(archivo)
     End Sub
