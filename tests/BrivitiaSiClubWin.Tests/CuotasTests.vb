@@ -327,4 +327,23 @@ Public Class CuotasTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub SinFiltroDeSocioElUltimoReciboDeLaTandaSeImprime()
+        Dim cat = Categoria("Tanda C", 960D)
+        Dim id = Socio("Tanda Ines", cat)
+        Ejecutar("INSERT INTO LiquidacionesCargos (PeriodoLiquidacion, IdLiquidacionCargo, IdSucursal, IdCliente, Categoria, ImporteTotal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante) " &
+                 "VALUES (202107, @p0, 1, @p0, 'Tanda C', 960, 'CUOTA', 'X', 1, @p0)", id)
+        Ejecutar("INSERT INTO CuentasCorrientes (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, IdCliente, IdCategoria, Fecha, ImporteTotal, Saldo) " &
+                 "VALUES (1, 'CUOTA', 'X', 1, @p0, @p0, @p1, @p2, 960, 960)", id, cat, #7/1/2021#)
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("SociosEmisionRecibos")
+            CType(f.Controls.Find("dtpPeriodoDesde", True)(0), DateTimePicker).Value = #7/1/2021#
+            CType(f.Controls.Find("dtpPeriodoHasta", True)(0), DateTimePicker).Value = #7/1/2021#
+            Ctl(Of Button)(f, "btnConsultar").PerformClick()
+            Ctl(Of CheckBox)(f, "chbImprimirConBordes").Checked = False
+            Ctl(Of ToolStrip)(f, "tstBarra").Items("tsbImprimir").PerformClick()
+            Dim nombre As String = Nothing
+            Assert.Equal("Tanda Ines", Assert.Single(Reporte(nombre).Rows.Cast(Of DataRow))("NombreSocio").ToString())
+        End Using
+    End Sub
+
 End Class
