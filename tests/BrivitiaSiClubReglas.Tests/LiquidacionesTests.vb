@@ -39,4 +39,18 @@ Public Class LiquidacionesTests
         Assert.Empty(BaseSiClub.Consultar("SELECT * FROM Liquidaciones WHERE PeriodoLiquidacion = 202507").Rows)
     End Sub
 
+    <Fact>
+    Public Sub LaMismaActividadDosVecesSeFacturaAlPrecioDeUnaPorPersona()
+        BaseSiClub.Ejecutar("INSERT INTO ActividadesSocios (IdActividad, NombreActividad) VALUES (31, 'Golf')")
+        BaseSiClub.Ejecutar("INSERT INTO CategoriasActividades (IdCategoriaActividad, NombreCategoriaActividad, IdActividad, ImporteCategoriaActividad) VALUES (31, 'Libre', 31, 300)")
+        Dim socio As Socio = NuevoSocio("Vera Ines", NuevaCategoria(700D))
+        socio.Actividades = Actividades(31, 31)
+        socio.Actividades.Rows.Add(31, 31)
+        Call New Socios().Insertar(socio)
+
+        Dim ds As DataSet = New Liquidaciones().GetMovimientosLiquidacionPorCliente(1, 202508)
+        Dim golf As DataRow = ds.Tables(Liquidaciones.NombreDataTableCargosClientesDetalle).Select("IdCliente = " & socio.IdCliente & " AND IdActividad = 31").Single()
+        Assert.Equal({2D, 300D, 600D}, {CDec(golf("CantidadPersonas")), CDec(golf("Precio")), CDec(golf("importe"))})
+    End Sub
+
 End Class
