@@ -244,4 +244,20 @@ Public Class GrupoBGolfTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub UnaFilaConHandicapNoNumericoDejaLosGolfistasComoEstaban()
+        Federacion()
+        Dim planilla As New DataTable()
+        For Each c In {"MATRICULA", "APELLIDO_NOMBRES", "CLUB", "HCP", "FECHA_NACIMIENTO", "SEXO", "CATEGORIA"}
+            planilla.Columns.Add(c)
+        Next
+        planilla.Rows.Add("4455", "GOLFISTA, BETO", "10", "5", "10/05/1980", "M", "1")
+        planilla.Rows.Add("9001", "ARCE, ANA", "12", "NC", "02/03/1990", "F", "2")
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("SociosActualizarInfoFederacion")
+            Ctl(Of UltraGrid)(f, "ugvGolfistas").DataSource = planilla
+            Ctl(Of ToolStrip)(f, "tstBarra").Items("tsbActualizarTablas").PerformClick()
+        End Using
+        Assert.Equal({7788, 7789}, BaseSiClubWin.Consultar("SELECT Matricula FROM Golfistas ORDER BY Matricula").Rows.Cast(Of DataRow)().Select(Function(r) CInt(r(0))).ToArray())
+    End Sub
+
 End Class
