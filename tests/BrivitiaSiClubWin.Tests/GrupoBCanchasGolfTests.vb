@@ -231,6 +231,27 @@ Public Class GrupoBCanchasGolfTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ConDosDiasMarcadosElTurnoSeGrabaEnElDiaQueMuestraLaGrilla()
+        Canchas()
+        Using dialogos As New Dialogos(), f = Turnos()
+            Ctl(Of MonthCalendar)(f, "dtpFEcha").SelectionRange = New SelectionRange(#3/10/2025#, #3/11/2025#)
+            Clic(f, "9:30")
+            Using New Dialogo(Of ReservaVisitante)(Sub(r)
+                                                     Dim b = Ctl(Of Brivitia.Controles.Buscador)(r, "bscCodigo")
+                                                     b.Text = "81020202"
+                                                     b.PresionarBoton()
+                                                     Ctl(Of Button)(r, "btnAceptar").PerformClick()
+                                                 End Sub)
+                Ctl(Of ToolStrip)(f, "tstBarra").Items("tsbReservaVisitante").PerformClick()
+            End Using
+            Dim t = BaseSiClubWin.Consultar("SELECT fechaturno FROM turnocancha WHERE idCancha = 50")
+            Assert.True(1 = t.Rows.Count, String.Join(" | ", dialogos.Mensajes))
+            Assert.Equal(#3/10/2025#, CDate(t.Rows(0)(0)).Date)
+            Assert.StartsWith("Visita, Pedro", Slot(f, "9:30").Cells("Cancha").Value.ToString())
+        End Using
+    End Sub
+
 
     <Fact>
     Public Sub LaSemanaMuestraLosTurnosYElDobleClicLlevaAlDiaYHorario()
