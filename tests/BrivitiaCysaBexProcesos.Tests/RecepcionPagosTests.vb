@@ -46,4 +46,20 @@ Public Class RecepcionPagosTests
         Assert.Equal(-200D, New Brivitia.Reglas.CuentasCorrientes().GetSaldoCliente(1, c.IdCliente, Nothing, False, "", Nothing, Nothing, "", 0, 0))
     End Sub
 
+    <Fact>
+    Public Sub EnElFormatoManualElImporteEntreComillasSeLeeUnaVez()
+        Dim csv = Path.Combine(Path.GetTempPath(), "cysabex_respuesta_manual.csv")
+        File.WriteAllLines(csv, {"Nro de envío,Estado,Id,Cod. OPG cliente,Fecha de envío,Fecha Pago,Beneficiario,Forma de Pago,Importe",
+                                 "16,PAGADA,1,Cargo 1,05/01/2035,06/01/2035,Manual,Transferencia,""1.800,50"""}, Encoding.UTF8)
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("RecepPagoAInversionistas")
+            Ctl(Of ComboBox)(pantalla, "cmbFormatoArchivo").SelectedItem = "MANUAL"
+            Using InversionistasTests.GuardarEn(csv)
+                Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbLeerArchivo").PerformClick()
+            End Using
+            Dim fila = Assert.Single(Ctl(Of UltraGrid)(pantalla, "ugDetalle").Rows.Cast(Of UltraGridRow)())
+            Assert.Equal(1800.5D, CDec(fila.Cells("ImportePago").Value))
+        End Using
+    End Sub
+
 End Class
