@@ -103,4 +103,11 @@ Public Class ExportarPDFTests
         EsPdfDe(archivo, "Brivitia.CysaBex.Win.Cargos.rdlc")
     End Sub
 
+    <Fact>
+    Public Sub ElCodigoDeBarrasDeUnComprobanteElectronicoTerminaEnSuDigitoVerificador()
+        ' Odd positions weigh 3 and the digit completes the next multiple of ten: 3 x 61 + 39 = 222 gives 8.
+        Assert.Equal("305000109120100037123456789012331122035" & "8",
+                     New Brivitia.CysaBex.Win.Publicos().GetCodigoBarrasFE(30500010912D, 1, 3, "71234567890123", New Date(2035, 12, 31)))
+    End Sub
+
 End Class
