@@ -115,6 +115,24 @@ Public Class CatalogosTests
     End Sub
 
     <Fact>
+    Public Sub UnaNovedadDeUnEstadoSinUsuarioSeGrabaSinElUsuarioElegido()
+        Consultar("DELETE FROM NovedadesEstados WHERE IdEstadoNovedad = 'AP'; INSERT INTO NovedadesEstados (IdEstadoNovedad, NombreEstadoNovedad, Posicion, SolicitaUsuario) VALUES ('AP', 'Aprobada', 1, 0)")
+        Using mensajes As New Mensajes(), abm = Abrir(Of NovedadesABM)("NovedadesABM")
+            AlAbrir(Of NovedadesDetalle)(Sub(det)
+                                             Ctl(Of Control)(det, "txtObservacion").Text = "Reja floja"
+                                             Ctl(Of ComboBox)(det, "cboEstado").SelectedValue = "AP"
+                                             Ctl(Of ComboBox)(det, "cboUsuario").SelectedIndex = 0
+                                             ' The first accept refuses the user and clears it; the second saves.
+                                             Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                                             Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                                         End Sub)
+            Ctl(Of ToolStrip)(abm, "tstBarra").Items("tsbNuevo").PerformClick()
+            Assert.Contains("Se ingreso el registro.", mensajes.Textos)
+        End Using
+        Assert.Equal("", Consultar("SELECT UsuarioAsignado FROM Novedades WHERE Observacion = 'Reja floja'").Rows(0)(0).ToString())
+    End Sub
+
+    <Fact>
     Public Sub UnServicioNuevoSeGrabaConElRubroEnviado()
         Using mensajes As New Mensajes(), abm = Abrir(Of ServiciosEmbarcacionesABM)("ServiciosEmbarcacionesABM")
             AlAbrir(Of ServiciosEmbarcacionesDetalle)(Sub(det)
