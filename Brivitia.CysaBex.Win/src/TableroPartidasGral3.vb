@@ -174,11 +174,13 @@ Public Class TableroPartidasGral3
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        ' An error is shown and the timer keeps running, so the next tick tries again.
+        ' An error is shown with the timer paused, so boxes do not stack; the next tick tries again.
         Try
             ActualizarNaves()
         Catch ex As Exception
+            Timer1.Stop()
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Timer1.Start()
         End Try
     End Sub
 
