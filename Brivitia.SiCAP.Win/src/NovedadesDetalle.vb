@@ -79,6 +79,7 @@ Public Class NovedadesDetalle
             cboUsuario.Focus()
             Return "Debe indicar un Usuario para el Estado seleccionado."
         ElseIf Not DirectCast(cboEstado.SelectedItem, NovedadEstado).SolicitaUsuario And cboUsuario.SelectedIndex >= 0 Then
+            DirectCast(_entidad, Novedad).UsuarioAsignado = String.Empty
             cboUsuario.SelectedIndex = -1
             cboUsuario.Focus()
             Return "NO Ddbe indicar un Usuario para el Estado seleccionado."
