@@ -103,4 +103,21 @@ Public Class OperacionesTests
         Assert.Equal(3000D, leido.ImporteTotal)
     End Sub
 
+    <Fact>
+    Public Sub UnPrecioConCentavosSeGrabaYSeCambiaConLaCulturaDelPais()
+        Dim cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-AR")
+        Try
+            Dim servicio As New ServicioEmbarcacion With {.IdServicioEmbarcacion = 2, .NombreServicioEmbarcacion = "Pulido", .IdRubroServicioEmbarcacion = 1, .Precio = 1500.5D, .Activo = True}
+            Dim reglas As New Brivitia.CysaBex.Reglas.ServiciosEmbarcaciones()
+            reglas.Insertar(servicio)
+            Assert.Equal(1500.5D, reglas.GetUno(2).Precio)
+            servicio.Precio = 1750.25D
+            reglas.Actualizar(servicio)
+            Assert.Equal(1750.25D, reglas.GetUno(2).Precio)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+        End Try
+    End Sub
+
 End Class
