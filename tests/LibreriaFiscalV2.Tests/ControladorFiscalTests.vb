@@ -63,6 +63,18 @@ Public Class ControladorFiscalTests
         End Using
     End Sub
 
+    ''' <summary>The 2002 sends its own items; a last-item discount takes the VAT rate of the item just sent.</summary>
+    <Fact>
+    Public Sub DescuentoAlUltimoItemEnUnaEpson2002()
+        Using impresora As New ImpresoraSimulada(ControladorFiscal.ModelosFiscales.EPSON_2002, "epson")
+            Dim controlador As ControladorFiscal = impresora.Controlador
+            controlador.AbrirComprobanteFiscal(ControladorFiscal.DocumentosFiscales.TICKET_C)
+            controlador.ImprimirItem("Producto", 1, 100, 21, 0)
+            controlador.DescuentoUltimoItem("Promo", -10)
+            Assert.Equal("90.00", controlador.Subtotal().ParseString(4))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub RelojYEncabezadoSeLeenComoSeEscribieron()
         Dim fecha As New Date(2026, 3, 25, 9, 30, 15)
