@@ -83,6 +83,8 @@ Public Class ControladorFiscalTests
             Assert.InRange(impresora.Controlador.FechaYHora, fecha, fecha.AddSeconds(5))
             impresora.Controlador(3) = "CAFE DEL CENTRO"
             Assert.Equal("CAFE DEL CENTRO", impresora.Controlador(3))
+            impresora.Controlador.EstablecerNumeroEmbarque("0001-00001234")
+            Assert.Equal("0001-00001234", impresora.Controlador.ObtenerNumeroEmbarque(1).ParseString(3))
         End Using
         ' Epson answers the line number before the text.
         Using impresora As New ImpresoraSimulada(ControladorFiscal.ModelosFiscales.EPSON_220, "epson")
