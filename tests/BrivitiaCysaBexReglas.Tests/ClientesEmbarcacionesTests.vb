@@ -36,4 +36,23 @@ Public Class ClientesEmbarcacionesTests
         Assert.Equal(Cliente.Estados.SinEmbarcacion.ToString, estado(sinBarco))
     End Sub
 
+    <Fact>
+    Public Sub ElAvisoDeVencidosTomaLaFechaDeCorteEnLaCulturaDelPais()
+        Dim cliente As Cliente = Datos.NuevoCliente("Timonel Vencido")
+        cliente.Acciones.Add(New AccionCliente With {.IdAccion = Datos.NuevaAccion().IdAccion, .Tipo = AccionCliente.TipoCliente.T.ToString})
+        Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(cliente)
+        Dim emb As Embarcacion = Datos.NuevaEmbarcacion("Carnet Vencido", cliente, Datos.NuevaCama("V"))
+        Call New Brivitia.CysaBex.Cliente.Embarcaciones().Insertar(emb)
+        BaseCysaBex.Ejecutar("UPDATE Clientes SET NumeroCarnetTimonel = 'T-1', FechaVtoCarnet = @p0 WHERE IdCliente = @p1", New Date(2026, 1, 20), cliente.IdCliente)
+        Dim cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-AR")
+        Try
+            Dim corte As New Date(2026, 1, 25)
+            Dim vencidos As DataTable = New Brivitia.CysaBex.Cliente.Embarcaciones().GetInformeEnvioMasivoDeVencimientos(0, emb.IdEmbarcacion, corte, corte, corte, corte, corte, "CorreoElectronico", True, "TODOS")
+            Assert.Equal("Timonel Vencido", Assert.Single(vencidos.Rows.Cast(Of DataRow)())("NombreCliente").ToString())
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+        End Try
+    End Sub
+
 End Class
