@@ -58,6 +58,26 @@ Public Class OperacionesTests
     End Sub
 
     <Fact>
+    Public Sub UnUsuarioConApostrofoGrabaUnaReserva()
+        Dim emb As Embarcacion = ClienteConEmbarcacion("Reserva Dos")
+        Dim titular As Cliente = emb.Clientes(0).Cliente
+        Dim anterior As String = Brivitia.Entidades.Usuario.Actual.Nombre
+        Brivitia.Entidades.Usuario.Actual.Nombre = "D'Angelo"
+        Try
+            Dim res As New Reserva With {.CantidadPasajeros = 2, .FechaHoraSalida = Today.AddHours(9), .FechaHoraLlegada = Today.AddHours(12), .DestinoLibre = "Rio",
+                                         .Estado = Reserva.Estados.Alta, .Activo = True, .Usuario = "D'Angelo"}
+            res.Embarcacion = emb
+            res.Cliente = titular
+            res.Timonel = titular
+            res.DestinoENT.IdDestino = 1
+            Call New Brivitia.CysaBex.Cliente.Reservas().Insertar(res)
+            Assert.Equal("D'Angelo", BaseCysaBex.Consultar("SELECT UsuarioAlta FROM Reservas WHERE IdReserva = " & res.IdReserva).Rows(0)(0).ToString())
+        Finally
+            Brivitia.Entidades.Usuario.Actual.Nombre = anterior
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub UnaEmbarcacionSeRecibeYSeRetiraYElRetiroSeRechazaSiElClienteDebe()
         Dim emb As Embarcacion = ClienteConEmbarcacion("Retiro Uno")
         Dim reglas As New Brivitia.CysaBex.Cliente.Embarcaciones()
