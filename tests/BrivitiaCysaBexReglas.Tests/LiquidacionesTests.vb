@@ -101,6 +101,24 @@ Public Class LiquidacionesTests
     End Sub
 
     <Fact>
+    Public Sub LasEmbarcacionesDeDosFotosDeExpensasSeLeenUnaVezPorPeriodoConSuResponsable()
+        ' A boat of the shipped category, which the settlements themselves leave out.
+        Dim cliente As Cliente = Datos.NuevoCliente("Foto Uno")
+        cliente.Acciones.Add(New AccionCliente With {.IdAccion = Datos.NuevaAccion().IdAccion, .Tipo = AccionCliente.TipoCliente.T.ToString})
+        Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(cliente)
+        Dim emb As Embarcacion = Datos.NuevaEmbarcacion("Barco Foto", cliente, Datos.NuevaCama("F"))
+        Call New Brivitia.CysaBex.Cliente.Embarcaciones().Insertar(emb)
+        Dim liquidaciones As New Brivitia.CysaBex.Cliente.Liquidaciones()
+        liquidaciones.GetNuevaLiquidacion(209901, Liquidacion.TipoLiquidacion.Expensas, 0D, True)
+        liquidaciones.GetNuevaLiquidacion(209902, Liquidacion.TipoLiquidacion.Expensas, 0D, True)
+
+        Dim filas = New Brivitia.CysaBex.Reglas.Embarcaciones().GetLiquidacionesEmbarcaciones("Embarcaciones", 209901, 209902, Nothing).Rows.Cast(Of DataRow)().
+            Where(Function(r) CLng(r("IdEmbarcacion")) = emb.IdEmbarcacion).ToList()
+        Assert.Equal({209901, 209902}, filas.Select(Function(r) CInt(r("PeriodoLiquidacion"))).OrderBy(Function(p) p))
+        Assert.All(filas, Sub(r) Assert.Equal("Foto Uno", r("NombreCliente").ToString()))
+    End Sub
+
+    <Fact>
     Public Sub LasFacturasDeCargosSeGeneranParaLaUltimaLiquidacionYSeEliminan()
         Const periodo As Integer = 203101
         Dim emb As Embarcacion = EmbarcacionConCargos("Factura Cargos", periodo)
