@@ -530,7 +530,7 @@ Public Class EmbarcacionesClientes
                 .AppendLine("    AND AEC.IdCliente = " & idCliente.ToString)
             End If
             If idEmbarcacion > 0 Then
-                .AppendLine("    AND AEC.IdEmbarcacion = " & idEmbarcacion.ToString)
+                .AppendLine("    AND EMB.CodigoEmbarcacion = " & idEmbarcacion.ToString)
             End If
             .AppendLine("     ORDER BY AEC.IdCliente, AEC.IdEmbarcacion, AEC.FechaAuditoria")
         End With
