@@ -57,4 +57,21 @@ Public Class AcuerdosTests
         Assert.Equal(0, BaseDominios.Consultar("SELECT * FROM AlertasCuentas WHERE Cuenta = 7102 AND MotivoAlerta LIKE 'PROMESA%'").Rows.Count)
     End Sub
 
+    <Fact>
+    Public Sub UnAcuerdoConCentavosSeGrabaConLaConfiguracionRegionalDeLosUsuarios()
+        Dim acuerdo As Acuerdo = NuevoAcuerdo(7154)
+        acuerdo.importeTotal = 600.5D
+        acuerdo.Detalle(0).importe = 200.5D
+        ' The users' locale, Spanish (Argentina), writes amounts with a decimal comma.
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-AR")
+        Try
+            Call New Acuerdos().Insertar(acuerdo)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+        End Try
+        Assert.Equal(600.5D, CDec(BaseDominios.Consultar("SELECT ImporteTotal FROM Acuerdos WHERE Cuenta = 7154").Rows(0)(0)))
+        Assert.Equal(200.5D, CDec(BaseDominios.Consultar("SELECT Importe FROM AcuerdosDetalle WHERE Cuenta = 7154 AND Periodo = '2023/011'").Rows(0)(0)))
+    End Sub
+
 End Class
