@@ -74,4 +74,15 @@ Public Class AcuerdosTests
         Assert.Equal(200.5D, CDec(BaseDominios.Consultar("SELECT Importe FROM AcuerdosDetalle WHERE Cuenta = 7154 AND Periodo = '2023/011'").Rows(0)(0)))
     End Sub
 
+    <Fact>
+    Public Sub UnAcuerdoConUnaLineaMenosSeActualizaConSuNuevoVencimiento()
+        Call New Acuerdos().Insertar(NuevoAcuerdo(7155))
+        Dim guardado As Acuerdo = New Acuerdos().GetUno(1, 7155, 1, 1)
+        guardado.Detalle.RemoveAt(guardado.Detalle.Count - 1)
+        Dim primera As AcuerdoDetalle = guardado.Detalle(0)
+        primera.FechaCuota = primera.FechaCuota.AddDays(1)
+        Call New Acuerdos().Actualizar(guardado)
+        Assert.Equal(primera.FechaCuota.Date, CDate(BaseDominios.Consultar("SELECT FechaCuota FROM AcuerdosDetalle WHERE Cuenta = 7155 AND Periodo = '" & primera.Periodo & "'").Rows(0)(0)).Date)
+    End Sub
+
 End Class
