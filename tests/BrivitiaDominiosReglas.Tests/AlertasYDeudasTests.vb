@@ -63,6 +63,18 @@ Public Class AlertasYDeudasTests
     End Sub
 
     <Fact>
+    Public Sub UnVehiculoConUnPagoSinLocalidadSeActualizaYElPagoTomaSusLocalidades()
+        BaseDominios.Ejecutar("INSERT INTO Datos (IdDato, Titular, Domicilio, IdLocalidad, IdLocalidad2, PatenteVehiculo, MarcaVehiculo, AnioVehiculo, IdTipoVehiculo, IdEstadoRegistro, TotalDeuda) VALUES (553, 'LOPEZ RITA', 'SALTA 2', 1, 1, 'AC553CD', 'FORD', 2017, 1, 1, 800)")
+        BaseDominios.Ejecutar("INSERT INTO Pagos (IdPago, IdDato, Periodo, ImporteAproximado, ImporteCobrado, DarDeBaja) VALUES (9553, 553, '2024/01', 800, 0, 0)")
+        Dim dato As Dato = New Datos().GetUno(553)
+        dato.Titular = "LOPEZ RITA INES"
+        Call New Datos().Actualizar(dato)
+        Assert.Equal("LOPEZ RITA INES", BaseDominios.Consultar("SELECT Titular FROM Datos WHERE IdDato = 553").Rows(0)(0))
+        Dim pago As DataRow = BaseDominios.Consultar("SELECT IdLocalidad, IdLocalidad2 FROM Pagos WHERE IdPago = 9553").Rows(0)
+        Assert.Equal({"1", "1"}, pago.ItemArray.Select(Function(v) v.ToString()).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub UnaDeudaOUnaAlertaQueNoEstanDanSuError()
         Assert.Equal("No existe la Deuda.", Assert.ThrowsAny(Of Exception)(Function() New DeudasGenericas().GetUno(7399, 4, 1, 1)).Message)
         Assert.Equal("No existe el Alerta.", Assert.ThrowsAny(Of Exception)(Function() New AlertasCuentas().GetUno(987654)).Message)
