@@ -29,4 +29,13 @@ Public Class CartasTests
         Assert.Equal(Date.Today.AddDays(30), CDate(nuevas.Rows(1)("FechaAlerta")).Date)
     End Sub
 
+    <Fact>
+    Public Sub CancelarLaCarta50DeUnaCuentaRegistraLaCarta1YApagaSuLlamada()
+        BaseDominios.Ejecutar("INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno) VALUES (7356, 2, 1, 'ROJAS LIA', 20111356, 1, 2000, 0, 1, 0)")
+        Call New AlertasCuentas().Crear(Date.Today, "LLAMADA POSTERIOR CARTA 1", False, 7356, 2, 1, False, 2)
+        Call New Cartas().CancelarCartaCuenta(7356, 2, 1, 50, "admin", 0)
+        Assert.Equal("CANCELO CARTA 1", BaseDominios.Consultar("SELECT DescripcionGestion FROM GestionesCuentas WHERE Cuenta = 7356").Rows(0)(0))
+        Assert.True(CBool(BaseDominios.Consultar("SELECT Desactivar FROM AlertasCuentas WHERE Cuenta = 7356").Rows(0)(0)))
+    End Sub
+
 End Class
