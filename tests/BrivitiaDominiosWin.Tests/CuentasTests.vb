@@ -86,6 +86,22 @@ Public Class CuentasTests
     End Sub
 
     <Fact>
+    Public Sub UnPeriodoNuevoImportadoTrasUnoQueYaEstabaNoTomaSusImportes()
+        BaseDominiosWin.Consultar("DELETE FROM Deudas WHERE Cuenta = 8257; " &
+            "INSERT INTO Deudas (Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe1, Actualizacion1, Importe2, Actualizacion2, DarDeBaja) VALUES (8257, 3, 1, '2023/010', 100, '20231010', 110, '20231110', 0)")
+        ' The periods' grid as the import screen saves it: the stored period first, then a new one.
+        Dim periodos As New DataTable()
+        For Each columna In {"Importa", "Cuenta", "IdTipoImpuesto", "IdMunicipio", "Periodo", "Importe"}
+            periodos.Columns.Add(columna)
+        Next
+        periodos.Rows.Add(True, 8257, 3, 1, "2023/010", 120)
+        periodos.Rows.Add(True, 8257, 3, 1, "2023/011", 130)
+        Call New Brivitia.Dominios.Reglas.Deudas().GrabarPeriodosTasa(1, periodos, "admin", New ProgressBar())
+        Dim nuevo = BaseDominiosWin.Consultar("SELECT Importe1, Importe2 FROM Deudas WHERE Cuenta = 8257 AND Periodo = '2023/011'").Rows(0)
+        Assert.Equal({"130.00", "0.00"}, nuevo.ItemArray.Select(Function(v) Convert.ToString(v, Globalization.CultureInfo.InvariantCulture)).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub UnArchivoTxtLeidoDeNuevoTrasUnErrorTraeSoloSusFilas()
         Dim campo = Function(v As Object, ancho As Integer, numero As Boolean) If(numero, v.ToString().PadLeft(ancho, "0"c), v.ToString().PadRight(ancho))
         Dim linea As String = campo(8203, 10, True) & campo("LEDESMA INES", 40, False) & campo("DNI", 3, False) & campo(27333444, 11, True) &
