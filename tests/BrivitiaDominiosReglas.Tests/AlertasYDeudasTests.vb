@@ -75,6 +75,25 @@ Public Class AlertasYDeudasTests
     End Sub
 
     <Fact>
+    Public Sub UnPagoConCentavosDeUnVehiculoSeCobraConLaConfiguracionRegionalDeLosUsuarios()
+        BaseDominios.Ejecutar("INSERT INTO Datos (IdDato, Titular, Domicilio, IdLocalidad, IdLocalidad2, PatenteVehiculo, MarcaVehiculo, AnioVehiculo, IdTipoVehiculo, IdEstadoRegistro, TotalDeuda) VALUES (554, 'SOSA IVAN', 'SALTA 4', 1, 1, 'AC554CD', 'FORD', 2017, 1, 1, 800.5)")
+        BaseDominios.Ejecutar("INSERT INTO Pagos (IdPago, IdDato, Periodo, ImporteAproximado, ImporteCobrado, DarDeBaja, IdLocalidad) VALUES (9554, 554, '2024/01', 800.5, 0, 0, 1)")
+        Dim pago As Pago = New Pagos().GetUno(9554)
+        pago.ImporteCobrado = 400.5D
+        pago.FechaCobro = #3/15/2024#
+        ' The users' locale, Spanish (Argentina), writes amounts with a decimal comma.
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-AR")
+        Try
+            Call New Pagos().Actualizar(pago)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+        End Try
+        Assert.Equal(400.5D, CDec(BaseDominios.Consultar("SELECT ImporteCobrado FROM Pagos WHERE IdPago = 9554").Rows(0)(0)))
+        Assert.Equal(400D, CDec(BaseDominios.Consultar("SELECT TotalDeuda FROM Datos WHERE IdDato = 554").Rows(0)(0)))
+    End Sub
+
+    <Fact>
     Public Sub UnaDeudaOUnaAlertaQueNoEstanDanSuError()
         Assert.Equal("No existe la Deuda.", Assert.ThrowsAny(Of Exception)(Function() New DeudasGenericas().GetUno(7399, 4, 1, 1)).Message)
         Assert.Equal("No existe el Alerta.", Assert.ThrowsAny(Of Exception)(Function() New AlertasCuentas().GetUno(987654)).Message)
