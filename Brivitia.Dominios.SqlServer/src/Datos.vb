@@ -740,7 +740,7 @@ Public Class Datos
             .AppendLine(" LEFT JOIN Pagos p ON p.IdDato = d.IdDato")
             .AppendLine("  WHERE g.FechaRealizado >= '" + Realizado.ToString("yyyyMMdd") + "  00:00:00'")
             .AppendLine("    AND g.FechaRealizado <= '" + FechaHasta.ToString("yyyyMMdd") + "  23:59:59'")
-            If Usuario IsNot String.Empty Then .AppendLine("    AND g.Usuario = '" + Escapar(Usuario) + "'")
+            If Not String.IsNullOrEmpty(Usuario) Then .AppendLine("    AND g.Usuario = '" + Escapar(Usuario) + "'")
             If idTipoDeNotificacion > 0 Then .AppendLine("    AND T.IdTipoNotificacion = " & idTipoDeNotificacion)
             .AppendLine("     AND d.idTipoVehiculo = " + idTipoVehiculo.ToString())
             If idLocalidad > 0 Then .AppendLine("     AND d.idLocalidad = " + idLocalidad.ToString())
@@ -801,7 +801,7 @@ Public Class Datos
             .AppendLine("    AND G.FechaRealizado <= '" + FechaHasta.ToString("yyyyMMdd") + "  23:59:59'")
             .AppendLine(" AND M.HabilitadoParaFacturacion = 'True'")
             If idLocalidad > 0 Then .AppendLine("     AND M.idMunicipio = " + idLocalidad.ToString())
-            If Usuario IsNot String.Empty Then .AppendLine("    AND G.Usuario = '" + Escapar(Usuario) + "'")
+            If Not String.IsNullOrEmpty(Usuario) Then .AppendLine("    AND G.Usuario = '" + Escapar(Usuario) + "'")
             .AppendLine("     GROUP BY D.IdLocalidad, L.NombreLocalidad")
 
         End With
@@ -835,7 +835,7 @@ Public Class Datos
             .AppendLine(" AND M.HabilitadoParaFacturacion = 'True'")
             .AppendLine("    AND P.Periodo LIKE '%" + Escapar(AnioActual) + "%'")
             If idLocalidad > 0 Then .AppendLine("     AND M.idMunicipio = " + idLocalidad.ToString())
-            If Usuario IsNot String.Empty Then .AppendLine("    AND G.Usuario = '" + Escapar(Usuario) + "'")
+            If Not String.IsNullOrEmpty(Usuario) Then .AppendLine("    AND G.Usuario = '" + Escapar(Usuario) + "'")
             .AppendLine("     GROUP BY D.IdLocalidad, L.NombreLocalidad")
 
         End With
@@ -888,7 +888,7 @@ Public Class Datos
         With SQL
             .Length = 0
             .AppendLine("UPDATE Datos ")
-            .AppendFormat(" SET Datos.TotalDeuda = Datos.TotalDeuda + {0}", importe)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, " SET Datos.TotalDeuda = Datos.TotalDeuda + {0}", importe)
             .AppendLine(" WHERE ")
             .AppendFormat("     Datos.idDato = {0} ", idDato)
         End With
