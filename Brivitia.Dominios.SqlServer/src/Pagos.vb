@@ -59,8 +59,8 @@ Public Class Pagos
             Else
                 .AppendFormat("           ,'{0}'", ObtenerFecha(FechaPago, True))
             End If
-            .AppendFormat("           ,{0}", ImporteAproximado)
-            .AppendFormat("           ,{0}", ImporteCobrado)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "           ,{0}", ImporteAproximado)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "           ,{0}", ImporteCobrado)
             .AppendFormat("           ,{0}", GetStringFromBoolean(DarDeBaja))
             If FechaActualizadoAl = #12:00:00 AM# Then
                 .AppendFormat("           ,null")
@@ -133,8 +133,8 @@ Public Class Pagos
             Else
                 .AppendFormat("      ,FechaPago = '{0}'", ObtenerFecha(FechaPago, True))
             End If
-            .AppendFormat("      ,ImporteAproximado = {0}", ImporteAproximado)
-            .AppendFormat("      ,ImporteCobrado = {0}", ImporteCobrado)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "      ,ImporteAproximado = {0}", ImporteAproximado)
+            .AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "      ,ImporteCobrado = {0}", ImporteCobrado)
             .AppendFormat("      ,DarDeBaja = {0}", GetStringFromBoolean(DarDeBaja))
             If FechaActualizadoAl = #12:00:00 AM# Then
                 .Append("      ,FechaActualizadoAl = null")
