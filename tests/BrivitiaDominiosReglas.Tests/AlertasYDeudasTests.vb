@@ -50,6 +50,12 @@ Public Class AlertasYDeudasTests
     End Sub
 
     <Fact>
+    Public Sub UnaDeudaGenericaDadaDeBajaSeLeeDadaDeBaja()
+        BaseDominios.Ejecutar("INSERT INTO DeudasGenericas (IdDeuda, Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe, ImporteActual, DarDeBaja) VALUES (1, 7306, 4, 1, '2023/009', 400, 420, 1)")
+        Assert.True(New DeudasGenericas().GetUno(7306, 4, 1, 1).DarDeBaja)
+    End Sub
+
+    <Fact>
     Public Sub UnTitularQueYaEstaSeActualizaAlImportarloDeNuevo()
         BaseDominios.Ejecutar("INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno, Calle) VALUES (7304, 1, 1, 'NOMBRE VIEJO', 20111000, 1, 2000, 0, 1, 0, 'CALLE VIEJA')")
         Dim cuenta As Cuenta = New Cuentas().GetUno(7304, 1, 1)
