@@ -56,6 +56,32 @@ Public Class AlertasYDeudasTests
     End Sub
 
     <Fact>
+    Public Sub UnPeriodoConCentavosSeDaDeBajaConLaConfiguracionRegionalDeLosUsuariosYSeLeeDadoDeBaja()
+        BaseDominios.Ejecutar("INSERT INTO Deudas (Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe1, Actualizacion1, DarDeBaja) VALUES (7307, 1, 1, '2023/010', 350.50, '20231010', 0)")
+        ' The users' locale, Spanish (Argentina), writes amounts with a decimal comma.
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-AR")
+        Try
+            Dim deuda As Deuda = New Deudas().GetUno(7307, 1, 1, "2023/010")
+            deuda.DarDeBaja = True
+            deuda.ImporteCobrado = deuda.Importe1
+            Call New Deudas().Actualizar(deuda)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+        End Try
+        Dim leida As Deuda = New Deudas().GetUno(7307, 1, 1, "2023/010")
+        Assert.True(leida.DarDeBaja)
+        Assert.Equal(350.5D, leida.ImporteCobrado)
+    End Sub
+
+    <Fact>
+    Public Sub LasDeudasImpagasDeUnMunicipioNoTraenLasDeOtro()
+        BaseDominios.Ejecutar("INSERT INTO Deudas (Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe1, DarDeBaja) VALUES (7308, 1, 2, '2023/010', 100, 0)")
+        Dim impagas As DataTable = New Deudas().ConsultarDeudas(1, 1, "NO", Date.MinValue, Date.MinValue)
+        Assert.DoesNotContain(impagas.Rows.Cast(Of DataRow)(), Function(r) CLng(r("Cuenta")) = 7308)
+    End Sub
+
+    <Fact>
     Public Sub UnTitularQueYaEstaSeActualizaAlImportarloDeNuevo()
         BaseDominios.Ejecutar("INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno, Calle) VALUES (7304, 1, 1, 'NOMBRE VIEJO', 20111000, 1, 2000, 0, 1, 0, 'CALLE VIEJA')")
         Dim cuenta As Cuenta = New Cuentas().GetUno(7304, 1, 1)
