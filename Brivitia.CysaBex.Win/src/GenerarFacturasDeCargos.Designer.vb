@@ -770,7 +770,7 @@ Partial Class GenerarFacturasDeCargos
         Me.txtTotalGastosNeto105.IsPK = False
         Me.txtTotalGastosNeto105.IsRequired = False
         Me.txtTotalGastosNeto105.Key = ""
-        Me.txtTotalGastosNeto105.LabelAsoc = Me.lblTotalGastosIVA270
+        Me.txtTotalGastosNeto105.LabelAsoc = Me.lblTotalGastosIVA105
         Me.txtTotalGastosNeto105.Location = New System.Drawing.Point(451, 31)
         Me.txtTotalGastosNeto105.MaxLength = 12
         Me.txtTotalGastosNeto105.Name = "txtTotalGastosNeto105"
