@@ -511,7 +511,10 @@ Public Class GenerarFacturasDeCargos
                 Dim dt = Ent.TotalesIVAs(periodo)
 
                 ' Only the 21, 27 and 10.5 rates fill a box. Rows with other rates or a
-                ' non-numeric IVA are ignored, and the box keeps its previous text.
+                ' non-numeric IVA are ignored, and a rate with no row is left at 0.
+                Me.txtTotalGastosIVA210.Text = "0.00"
+                Me.txtTotalGastosIVA270.Text = "0.00"
+                Me.txtTotalGastosIVA105.Text = "0.00"
                 For Each drIva As DataRow In dt.Rows
                     If IsNumeric(drIva("IVA")) AndAlso CDec(drIva("IVA")) = 21 Then
                         Me.txtTotalGastosIVA210.Text = CDec(drIva("ImporteIva")).ToString("N2")
