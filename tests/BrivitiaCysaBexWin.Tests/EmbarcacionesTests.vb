@@ -235,6 +235,32 @@ Public Class EmbarcacionesTests
     End Sub
 
     <Fact>
+    Public Sub LasMarcasDeLaConsultaAnteriorNoSeExportanParaPrefectura()
+        ClienteConAccion(722, "Titular Marcado", 622)
+        EmbarcacionEnGuarderia(9202, "Cormoran")
+        Consultar("DELETE FROM EmbarcacionesClientes WHERE IdEmbarcacion = 9202; INSERT INTO EmbarcacionesClientes (IdEmbarcacion, IdCliente, Tipo) VALUES (9202, 722, 'T')")
+        Consultar("DELETE FROM EmbarcacionesMotores WHERE IdEmbarcacion = 9202; INSERT INTO EmbarcacionesMotores (IdEmbarcacion, IdMotor, IdMarcaMotor, NumeroSerieMotor, Principal) VALUES (9202, 1, 1, 'M-78', 1)")
+        Dim archivo As String = Path.Combine(Path.GetTempPath(), "cysabexwin_prefectura_nueva.xls")
+        File.Delete(archivo)
+        Using mensajes As New Mensajes(), f = Abrir(Of Form)("ExportEmbarcacionePrefectura")
+            Ctl(Of Button)(f, "btnConsultar").PerformClick()
+            Ctl(Of ComboBox)(f, "cmbTodos").SelectedValue = Brivitia.CysaBex.Reglas.Publicos.TodosEnum.MararTodos
+            Ctl(Of Button)(f, "btnTodos").PerformClick()
+            ' A new query, in which nothing is ticked.
+            Ctl(Of Button)(f, "btnConsultar").PerformClick()
+            Ctl(Of Control)(f, "txtArchivoDestinoComprobantes").Text = archivo
+            Ctl(Of ToolStrip)(f, "tstBarra").Items("tsdGenerarArchivo").PerformClick()
+        End Using
+        Using entrada = File.OpenRead(archivo)
+            Dim hoja = New NPOI.HSSF.UserModel.HSSFWorkbook(entrada).GetSheetAt(0)
+            Dim celdas = Enumerable.Range(0, hoja.LastRowNum + 1).Select(Function(i) hoja.GetRow(i)).Where(Function(r) r IsNot Nothing).
+                SelectMany(Function(r) r.Cells.Select(Function(c) c.ToString()))
+            Assert.DoesNotContain("Cormoran", celdas)
+        End Using
+        Consultar("DELETE FROM Embarcaciones WHERE IdEmbarcacion = 9202")
+    End Sub
+
+    <Fact>
     Public Sub LaRecepcionBuscaPorParteDelCodigoYSeEligeLaEmbarcacionDeLaLista()
         EmbarcacionEnGuarderia(9601, "Ganso")
         EmbarcacionEnGuarderia(9602, "Pato")
