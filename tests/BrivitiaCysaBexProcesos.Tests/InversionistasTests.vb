@@ -264,6 +264,30 @@ Public Class InversionistasTests
         Assert.Equal(anterior, liquidaciones.GetUltimoPeriodoLiquidacion(Nothing))
     End Sub
 
+    <Fact>
+    Public Sub LaLiquidacionPorCamaVistaNoSeEliminaTrasVolverASinLiquidarSinConsultar()
+        BaseProcesos.NuevaEmbarcacion("Por cama " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        Dim liquidaciones As New Brivitia.CysaBex.Cliente.Liquidaciones()
+        Dim periodo As Integer
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("GeneracionLiquidacionPorCama")
+            periodo = Integer.Parse(Ctl(Of DateTimePicker)(pantalla, "dtpPeriodo").Value.ToString("yyyyMM"))
+            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbGeneracion").PerformClick()
+            Ctl(Of RadioButton)(pantalla, "rbLiquidado").Checked = True
+            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            ' Back to the unsettled view without consulting it: the picker now holds the following month. Mono's PerformClick
+            ' does not look at Enabled, so the press is made only as a user can make it.
+            Ctl(Of RadioButton)(pantalla, "rbSinLiquidar").Checked = True
+            Dim eliminar = Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbEliminarLiquidacion")
+            If eliminar.Enabled Then eliminar.PerformClick()
+            Application.DoEvents()
+            Assert.DoesNotContain(mensajes.Textos, Function(t) t.Contains("eliminación se realizó"))
+        End Using
+        Assert.Equal(periodo, liquidaciones.GetUltimoPeriodoLiquidacion(Nothing))
+        Call New Brivitia.CysaBex.Reglas.ComprasLiquidacion().EliminarLiquidacion(periodo, Nothing)
+    End Sub
+
     ''' <summary>The period's invoices of charges, then its earnings generated from their screen as its menu row opens it; the messages shown.</summary>
     Private Shared Function GenerarGanancias(ByVal periodo As Integer) As List(Of String)
         Dim liquidaciones As New Brivitia.CysaBex.Cliente.Liquidaciones()
