@@ -45,4 +45,33 @@ Public Class LiquidacionTests
         Assert.Equal(anterior, liquidaciones.GetUltimoPeriodoLiquidacion(Nothing))
     End Sub
 
+    <Fact>
+    Public Sub UnaLiquidacionYaFacturadaNoSeEliminaDesdeLaPantalla()
+        Dim liquidaciones As New Brivitia.CysaBex.Cliente.Liquidaciones()
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("GeneracionLiquidacion")
+            Dim periodo = Integer.Parse(Ctl(Of DateTimePicker)(pantalla, "dtpPeriodo").Value.ToString("yyyyMM"))
+            Ctl(Of TextBox)(pantalla, "txtTotalGastosOperativos").Text = "1000"
+            Ctl(Of TextBox)(pantalla, "txtPagoAdicionalPorAccion").Text = "10"
+            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbGenerarLiquidacion").PerformClick()
+            Application.DoEvents()
+            Assert.Equal(periodo, liquidaciones.GetUltimoPeriodoLiquidacion(Nothing))
+            liquidaciones.GrabarFacturasDeCargos(periodo, 0D, 0D, 0D, 0D, 0D, 0D, 0D, liquidaciones.GetLiquidacionParaFacturar(periodo),
+                                                 Brivitia.Entidades.Entidad.MetodoGrabacion.Facturar, "GenerarFacturasDeCargos")
+            Try
+                Ctl(Of RadioButton)(pantalla, "rbLiquidado").Checked = True
+                Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+                ' Mono's PerformClick does not look at Enabled, so the press is made only as a user can make it.
+                Dim eliminar = Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbEliminarLiquidacion")
+                If eliminar.Enabled Then eliminar.PerformClick()
+                Application.DoEvents()
+                Assert.Equal(periodo, liquidaciones.GetUltimoPeriodoLiquidacion(Nothing))
+            Finally
+                liquidaciones.EliminarFacturasDeCargos(periodo, Brivitia.Entidades.Entidad.MetodoGrabacion.Manual, "GenerarFacturasDeCargos")
+                liquidaciones.EliminarLiquidacionYCargos(periodo, Nothing)
+            End Try
+        End Using
+    End Sub
+
 End Class
