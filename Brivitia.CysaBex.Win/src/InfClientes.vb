@@ -879,9 +879,10 @@ Public Class InfClientes
 
         Try
 
-            Dim p As New Preferencias(ugDetalle, True)
+            Using p As New Preferencias(ugDetalle, True)
 
-            p.ShowDialog()
+                p.ShowDialog()
+            End Using
 
         Catch ex As Exception
 
