@@ -382,8 +382,9 @@ Public Class InfAcciones
     Private Sub tsbPreferencias_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbPreferencias.Click
         Try
             ' The preferences form receives this grid.
-            Dim frmPreferencias As New Preferencias(ugDetalle, True)
-            frmPreferencias.ShowDialog()
+            Using frmPreferencias As New Preferencias(ugDetalle, True)
+                frmPreferencias.ShowDialog()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
