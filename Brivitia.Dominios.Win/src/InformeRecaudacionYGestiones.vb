@@ -213,8 +213,9 @@ Public Class InformeRecaudacionYGestiones
     ''' </summary>
     Private Sub tsbPreferencias_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbPreferencias.Click
         Try
-            Dim frm As New Preferencias(ugDatos, True)
-            frm.ShowDialog()
+            Using frm As New Preferencias(ugDatos, True)
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
         End Try
