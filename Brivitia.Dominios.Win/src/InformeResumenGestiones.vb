@@ -197,8 +197,9 @@ Public Class InformeResumenGestiones
 
     Private Sub tsbPreferencias_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbPreferencias.Click
         Try        
-            Dim frm As New Preferencias(Me.ugDatos, True)
-            frm.ShowDialog()
+            Using frm As New Preferencias(Me.ugDatos, True)
+                frm.ShowDialog()
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.Message(), Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
