@@ -375,8 +375,9 @@ Namespace Brivitia.SiCAP.Win
 
         Private Sub tsbPreferencias_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbPreferencias.Click
             Try
-                Dim frm As New Preferencias(Me.ugDetalle, True)
-                frm.ShowDialog()
+                Using frm As New Preferencias(Me.ugDetalle, True)
+                    frm.ShowDialog()
+                End Using
 
             Catch ex As Exception
                 MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
