@@ -154,6 +154,7 @@ Public Class ImpresionCredencial
 
 
         f.ShowDialog()
+        f.Dispose()
 
         ' The back reuses the front's parameter list and adds the reverse artwork. Because the
         ' front viewer is modal, the back opens only after the front window is closed.
@@ -166,6 +167,7 @@ Public Class ImpresionCredencial
 
 
         f2.ShowDialog()
+        f2.Dispose()
     End Sub
 
     Private Sub tsbRefrescar_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsbRefrescar.Click
