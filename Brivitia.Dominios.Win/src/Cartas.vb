@@ -289,6 +289,7 @@ Public Class Cartas
                 Dim visor As VisorReportes = New VisorReportes("Brivitia.Dominios.Win.Cartas.rdlc", "DominiosDS_Cartas", ds)
                 visor.Text = Me.cmbTipoCarta.Text
                 visor.ShowDialog()
+                visor.Dispose()
 
                 ' Searching again rebinds the grid and clears every check after the mailing.
                 Buscar()
