@@ -113,7 +113,11 @@ Public Class CamasEstadosGrafico
     End Sub
 
     Private Sub cmbEstados_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbEstados.SelectedIndexChanged
-        If Not _cargandoPantalla Then CargarDatosGrafico()
+        Try
+            If Not _cargandoPantalla Then CargarDatosGrafico()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End Try
     End Sub
 
 #End Region
