@@ -58,6 +58,26 @@ Public Class OperacionesTests
     End Sub
 
     <Fact>
+    Public Sub UnUsuarioConApostrofoGrabaUnaReserva()
+        Dim emb As Embarcacion = ClienteConEmbarcacion("Reserva Dos")
+        Dim titular As Cliente = emb.Clientes(0).Cliente
+        Dim anterior As String = Brivitia.Entidades.Usuario.Actual.Nombre
+        Brivitia.Entidades.Usuario.Actual.Nombre = "D'Angelo"
+        Try
+            Dim res As New Reserva With {.CantidadPasajeros = 2, .FechaHoraSalida = Today.AddHours(9), .FechaHoraLlegada = Today.AddHours(12), .DestinoLibre = "Rio",
+                                         .Estado = Reserva.Estados.Alta, .Activo = True, .Usuario = "D'Angelo"}
+            res.Embarcacion = emb
+            res.Cliente = titular
+            res.Timonel = titular
+            res.DestinoENT.IdDestino = 1
+            Call New Brivitia.CysaBex.Cliente.Reservas().Insertar(res)
+            Assert.Equal("D'Angelo", BaseCysaBex.Consultar("SELECT UsuarioAlta FROM Reservas WHERE IdReserva = " & res.IdReserva).Rows(0)(0).ToString())
+        Finally
+            Brivitia.Entidades.Usuario.Actual.Nombre = anterior
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub UnaEmbarcacionSeRecibeYSeRetiraYElRetiroSeRechazaSiElClienteDebe()
         Dim emb As Embarcacion = ClienteConEmbarcacion("Retiro Uno")
         Dim reglas As New Brivitia.CysaBex.Cliente.Embarcaciones()
@@ -101,6 +121,23 @@ Public Class OperacionesTests
         Assert.Equal(emb.IdEmbarcacion, leido.Embarcacion.IdEmbarcacion)
         Assert.Equal("Lavado", leido.MovimientosServiciosDetalles.Single().ServicioEmbarcacion.NombreServicioEmbarcacion)
         Assert.Equal(3000D, leido.ImporteTotal)
+    End Sub
+
+    <Fact>
+    Public Sub UnPrecioConCentavosSeGrabaYSeCambiaConLaCulturaDelPais()
+        Dim cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-AR")
+        Try
+            Dim servicio As New ServicioEmbarcacion With {.IdServicioEmbarcacion = 2, .NombreServicioEmbarcacion = "Pulido", .IdRubroServicioEmbarcacion = 1, .Precio = 1500.5D, .Activo = True}
+            Dim reglas As New Brivitia.CysaBex.Reglas.ServiciosEmbarcaciones()
+            reglas.Insertar(servicio)
+            Assert.Equal(1500.5D, reglas.GetUno(2).Precio)
+            servicio.Precio = 1750.25D
+            reglas.Actualizar(servicio)
+            Assert.Equal(1750.25D, reglas.GetUno(2).Precio)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+        End Try
     End Sub
 
 End Class

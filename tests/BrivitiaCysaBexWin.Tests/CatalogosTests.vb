@@ -39,6 +39,21 @@ Public Class CatalogosTests
     End Sub
 
     <Fact>
+    Public Sub UnaCondicionDeGananciasElegidaPorSuFilaSinCeldaActivaSeEdita()
+        Consultar("DELETE FROM CondicionesGanancias WHERE IdCondicionGanancias = 31; INSERT INTO CondicionesGanancias (IdCondicionGanancias, NombreCondicionGanancias, NombreCondicionGananciasAbrev, Activo) VALUES (31, 'Monotributo', 'MT', 1)")
+        Using mensajes As New Mensajes(), abm = Abrir(Of CondicionesGananciasABM)("CondicionesGananciasABM")
+            Dim grilla = Ctl(Of UltraGrid)(abm, "dgvDatos")
+            grilla.ActiveRow = grilla.Rows.Cast(Of UltraGridRow)().Single(Function(r) r.Cells("IdCondicionGanancias").Value.ToString() = "31")
+            AlAbrir(Of CondicionesGananciasDetalle)(Sub(det)
+                                                        Ctl(Of Control)(det, "txtNombreCondicionGanancias").Text = "Monotributista"
+                                                        Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                                                    End Sub)
+            Ctl(Of ToolStrip)(abm, "tstBarra").Items("tsbEditar").PerformClick()
+        End Using
+        Assert.Equal("Monotributista", Consultar("SELECT NombreCondicionGanancias FROM CondicionesGanancias WHERE IdCondicionGanancias = 31").Rows(0)(0).ToString())
+    End Sub
+
+    <Fact>
     Public Sub UnaCondicionDeIngresosBrutosNuevaApareceEnLaLista()
         Using mensajes As New Mensajes(), abm = Abrir(Of CondicionesIngresosBrutosABM)("CondicionesIngresosBrutosABM")
             Nuevo(Of CondicionesIngresosBrutosDetalle)(abm, New Dictionary(Of String, String) From {{"txtIdCondicionIngresosBrutos", "9"}, {"txtNombreCondicionIngresosBrutos", "Convenio Multilateral"}, {"txtNombreCondicionIngresosBrutosAbrev", "CM"}})
@@ -97,6 +112,24 @@ Public Class CatalogosTests
             Assert.Contains("Se ingreso el registro.", mensajes.Textos)
         End Using
         Assert.Equal("AP", Consultar("SELECT IdEstadoNovedad FROM Novedades WHERE Observacion = 'Portón roto'").Rows(0)(0).ToString())
+    End Sub
+
+    <Fact>
+    Public Sub UnaNovedadDeUnEstadoSinUsuarioSeGrabaSinElUsuarioElegido()
+        Consultar("DELETE FROM NovedadesEstados WHERE IdEstadoNovedad = 'AP'; INSERT INTO NovedadesEstados (IdEstadoNovedad, NombreEstadoNovedad, Posicion, SolicitaUsuario) VALUES ('AP', 'Aprobada', 1, 0)")
+        Using mensajes As New Mensajes(), abm = Abrir(Of NovedadesABM)("NovedadesABM")
+            AlAbrir(Of NovedadesDetalle)(Sub(det)
+                                             Ctl(Of Control)(det, "txtObservacion").Text = "Reja floja"
+                                             Ctl(Of ComboBox)(det, "cboEstado").SelectedValue = "AP"
+                                             Ctl(Of ComboBox)(det, "cboUsuario").SelectedIndex = 0
+                                             ' The first accept refuses the user and clears it; the second saves.
+                                             Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                                             Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                                         End Sub)
+            Ctl(Of ToolStrip)(abm, "tstBarra").Items("tsbNuevo").PerformClick()
+            Assert.Contains("Se ingreso el registro.", mensajes.Textos)
+        End Using
+        Assert.Equal("", Consultar("SELECT UsuarioAsignado FROM Novedades WHERE Observacion = 'Reja floja'").Rows(0)(0).ToString())
     End Sub
 
     <Fact>

@@ -57,4 +57,32 @@ Public Class AcuerdosTests
         Assert.Equal(0, BaseDominios.Consultar("SELECT * FROM AlertasCuentas WHERE Cuenta = 7102 AND MotivoAlerta LIKE 'PROMESA%'").Rows.Count)
     End Sub
 
+    <Fact>
+    Public Sub UnAcuerdoConCentavosSeGrabaConLaConfiguracionRegionalDeLosUsuarios()
+        Dim acuerdo As Acuerdo = NuevoAcuerdo(7154)
+        acuerdo.importeTotal = 600.5D
+        acuerdo.Detalle(0).importe = 200.5D
+        ' The users' locale, Spanish (Argentina), writes amounts with a decimal comma.
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-AR")
+        Try
+            Call New Acuerdos().Insertar(acuerdo)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+        End Try
+        Assert.Equal(600.5D, CDec(BaseDominios.Consultar("SELECT ImporteTotal FROM Acuerdos WHERE Cuenta = 7154").Rows(0)(0)))
+        Assert.Equal(200.5D, CDec(BaseDominios.Consultar("SELECT Importe FROM AcuerdosDetalle WHERE Cuenta = 7154 AND Periodo = '2023/011'").Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub UnAcuerdoConUnaLineaMenosSeActualizaConSuNuevoVencimiento()
+        Call New Acuerdos().Insertar(NuevoAcuerdo(7155))
+        Dim guardado As Acuerdo = New Acuerdos().GetUno(1, 7155, 1, 1)
+        guardado.Detalle.RemoveAt(guardado.Detalle.Count - 1)
+        Dim primera As AcuerdoDetalle = guardado.Detalle(0)
+        primera.FechaCuota = primera.FechaCuota.AddDays(1)
+        Call New Acuerdos().Actualizar(guardado)
+        Assert.Equal(primera.FechaCuota.Date, CDate(BaseDominios.Consultar("SELECT FechaCuota FROM AcuerdosDetalle WHERE Cuenta = 7155 AND Periodo = '" & primera.Periodo & "'").Rows(0)(0)).Date)
+    End Sub
+
 End Class

@@ -50,6 +50,38 @@ Public Class AlertasYDeudasTests
     End Sub
 
     <Fact>
+    Public Sub UnaDeudaGenericaDadaDeBajaSeLeeDadaDeBaja()
+        BaseDominios.Ejecutar("INSERT INTO DeudasGenericas (IdDeuda, Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe, ImporteActual, DarDeBaja) VALUES (1, 7306, 4, 1, '2023/009', 400, 420, 1)")
+        Assert.True(New DeudasGenericas().GetUno(7306, 4, 1, 1).DarDeBaja)
+    End Sub
+
+    <Fact>
+    Public Sub UnPeriodoConCentavosSeDaDeBajaConLaConfiguracionRegionalDeLosUsuariosYSeLeeDadoDeBaja()
+        BaseDominios.Ejecutar("INSERT INTO Deudas (Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe1, Actualizacion1, DarDeBaja) VALUES (7307, 1, 1, '2023/010', 350.50, '20231010', 0)")
+        ' The users' locale, Spanish (Argentina), writes amounts with a decimal comma.
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-AR")
+        Try
+            Dim deuda As Deuda = New Deudas().GetUno(7307, 1, 1, "2023/010")
+            deuda.DarDeBaja = True
+            deuda.ImporteCobrado = deuda.Importe1
+            Call New Deudas().Actualizar(deuda)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+        End Try
+        Dim leida As Deuda = New Deudas().GetUno(7307, 1, 1, "2023/010")
+        Assert.True(leida.DarDeBaja)
+        Assert.Equal(350.5D, leida.ImporteCobrado)
+    End Sub
+
+    <Fact>
+    Public Sub LasDeudasImpagasDeUnMunicipioNoTraenLasDeOtro()
+        BaseDominios.Ejecutar("INSERT INTO Deudas (Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, Importe1, DarDeBaja) VALUES (7308, 1, 2, '2023/010', 100, 0)")
+        Dim impagas As DataTable = New Deudas().ConsultarDeudas(1, 1, "NO", Date.MinValue, Date.MinValue)
+        Assert.DoesNotContain(impagas.Rows.Cast(Of DataRow)(), Function(r) CLng(r("Cuenta")) = 7308)
+    End Sub
+
+    <Fact>
     Public Sub UnTitularQueYaEstaSeActualizaAlImportarloDeNuevo()
         BaseDominios.Ejecutar("INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno, Calle) VALUES (7304, 1, 1, 'NOMBRE VIEJO', 20111000, 1, 2000, 0, 1, 0, 'CALLE VIEJA')")
         Dim cuenta As Cuenta = New Cuentas().GetUno(7304, 1, 1)
@@ -60,6 +92,37 @@ Public Class AlertasYDeudasTests
         Dim fila As DataRow = BaseDominios.Consultar("SELECT Nombre, Calle FROM Cuentas WHERE Cuenta = 7304").Rows(0)
         Assert.Equal("NOMBRE NUEVO", fila("Nombre"))
         Assert.Equal("CALLE NUEVA", fila("Calle"))
+    End Sub
+
+    <Fact>
+    Public Sub UnVehiculoConUnPagoSinLocalidadSeActualizaYElPagoTomaSusLocalidades()
+        BaseDominios.Ejecutar("INSERT INTO Datos (IdDato, Titular, Domicilio, IdLocalidad, IdLocalidad2, PatenteVehiculo, MarcaVehiculo, AnioVehiculo, IdTipoVehiculo, IdEstadoRegistro, TotalDeuda) VALUES (553, 'LOPEZ RITA', 'SALTA 2', 1, 1, 'AC553CD', 'FORD', 2017, 1, 1, 800)")
+        BaseDominios.Ejecutar("INSERT INTO Pagos (IdPago, IdDato, Periodo, ImporteAproximado, ImporteCobrado, DarDeBaja) VALUES (9553, 553, '2024/01', 800, 0, 0)")
+        Dim dato As Dato = New Datos().GetUno(553)
+        dato.Titular = "LOPEZ RITA INES"
+        Call New Datos().Actualizar(dato)
+        Assert.Equal("LOPEZ RITA INES", BaseDominios.Consultar("SELECT Titular FROM Datos WHERE IdDato = 553").Rows(0)(0))
+        Dim pago As DataRow = BaseDominios.Consultar("SELECT IdLocalidad, IdLocalidad2 FROM Pagos WHERE IdPago = 9553").Rows(0)
+        Assert.Equal({"1", "1"}, pago.ItemArray.Select(Function(v) v.ToString()).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub UnPagoConCentavosDeUnVehiculoSeCobraConLaConfiguracionRegionalDeLosUsuarios()
+        BaseDominios.Ejecutar("INSERT INTO Datos (IdDato, Titular, Domicilio, IdLocalidad, IdLocalidad2, PatenteVehiculo, MarcaVehiculo, AnioVehiculo, IdTipoVehiculo, IdEstadoRegistro, TotalDeuda) VALUES (554, 'SOSA IVAN', 'SALTA 4', 1, 1, 'AC554CD', 'FORD', 2017, 1, 1, 800.5)")
+        BaseDominios.Ejecutar("INSERT INTO Pagos (IdPago, IdDato, Periodo, ImporteAproximado, ImporteCobrado, DarDeBaja, IdLocalidad) VALUES (9554, 554, '2024/01', 800.5, 0, 0, 1)")
+        Dim pago As Pago = New Pagos().GetUno(9554)
+        pago.ImporteCobrado = 400.5D
+        pago.FechaCobro = #3/15/2024#
+        ' The users' locale, Spanish (Argentina), writes amounts with a decimal comma.
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-AR")
+        Try
+            Call New Pagos().Actualizar(pago)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+        End Try
+        Assert.Equal(400.5D, CDec(BaseDominios.Consultar("SELECT ImporteCobrado FROM Pagos WHERE IdPago = 9554").Rows(0)(0)))
+        Assert.Equal(400D, CDec(BaseDominios.Consultar("SELECT TotalDeuda FROM Datos WHERE IdDato = 554").Rows(0)(0)))
     End Sub
 
     <Fact>
