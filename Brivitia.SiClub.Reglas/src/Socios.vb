@@ -344,7 +344,9 @@ Public Class Socios
                 If Not String.IsNullOrEmpty(dr(Entidades.Socio.Columnas.Foto.ToString).ToString()) Then
                     Dim imgData As Byte() = CType(dr(Entidades.Socio.Columnas.Foto.ToString), Byte())
                     Using origMemStream As New System.IO.MemoryStream(imgData)
-                        .Foto = New Bitmap(origMemStream)
+                        Using origBmp As New Bitmap(origMemStream)
+                            .Foto = New Bitmap(origBmp)
+                        End Using
                     End Using
                     imgData = Nothing
                 End If
@@ -384,10 +386,11 @@ Public Class Socios
 
     End Function
     Function GetTodos(Optional soloActivos As Boolean = False) As List(Of SiClub.Entidades.Socio)
-        ' With soloActivos, only rows with no FechaBaja are kept. CopyToDataTable throws when no
-        ' row passes the filter, so an empty result raises an exception instead of returning an
-        ' empty list.
-        Return CargaLista(Of SiClub.Entidades.Socio)(GetAll.Select.Where(Function(dr) If(soloActivos And dr.Field(Of Nullable(Of DateTime))(Entidades.Socio.Columnas.FechaBaja.ToString).HasValue, False, True)).ToArray.CopyToDataTable,
+        ' With soloActivos, only rows with no FechaBaja are kept. When no row passes the filter,
+        ' an empty table with the same columns is used, so the result is an empty list.
+        Dim todos As DataTable = GetAll
+        Dim filas As DataRow() = todos.Select.Where(Function(dr) If(soloActivos And dr.Field(Of Nullable(Of DateTime))(Entidades.Socio.Columnas.FechaBaja.ToString).HasValue, False, True)).ToArray
+        Return CargaLista(Of SiClub.Entidades.Socio)(If(filas.Length > 0, filas.CopyToDataTable, todos.Clone),
                                                      Sub(o, dr)
                                                          CargarUno(o, dr)
                                                      End Sub, Function() New Entidades.Socio)
@@ -427,7 +430,7 @@ Public Class Socios
 
     Public Function GetFiltradoPorTipoYNroDocumento(tipoDocumento As String, nroDocumento As Long, Optional BusquedaParcial As Boolean = True) As DataTable
         'Permite buscar clientes genéricos que no necesariamente pertenecen a la tabla de socios.
-        Return New SiClub.SqlServer.Socios(da).GetPorNroDoc(tipoDocumento, nroDocumento, True)
+        Return New SiClub.SqlServer.Socios(da).GetPorNroDoc(tipoDocumento, nroDocumento, BusquedaParcial)
     End Function
     Public Function GetPorNombre(ByVal nombreSocio As String) As DataTable
         Return GetPorNombre(nombreSocio, False, False)
@@ -530,6 +533,7 @@ Public Class Socios
                         ' fields not assigned below keep their stored values.
                         socio = _Socios.GetUnoPorCodigo(Long.Parse(dr("CodigoCliente").ToString))
                     Else
+                        socio = New SiClub.Entidades.Socio
                         ' IdCliente stays 0 until Inserta assigns the next free Id.
                         socio.IdCliente = 0
                         socio.CodigoCliente = Long.Parse(dr("CodigoCliente").ToString.Trim)
@@ -597,7 +601,7 @@ Public Class Socios
                         socio.Activo = True
                         socio.NroOperacion = 0
                         socio.NombreTrabajo = ""
-                        socio.DireccionTrabajo = ""
+                        socio.DireccionTrabajo = dr("DireccionCobro").ToString
                         socio.IdLocalidadTrabajo = 0
                         socio.TelefonoTrabajo = ""
                         socio.CorreoTrabajo = ""
