@@ -146,8 +146,8 @@ Public Class Torneos
 
                 'Tarifas
                 Dim dttarifas = oSPTorneosTarifas.GetTarifasPorTorneo(o.IdTorneo)
-                ' The same two passes apply to fees. A fee id already stored keeps its stored
-                ' Monto, because only missing ids are inserted.
+                ' The same two passes apply to fees, except that a fee id already stored is
+                ' deleted and inserted again, so its Monto follows the entity.
                 For Each dr As Data.DataRow In dttarifas.Rows
                     existe = False
                     For Each t In o.TarifasGolf
@@ -163,9 +163,10 @@ Public Class Torneos
                 Next
 
                 For Each t In o.TarifasGolf
-                    If Not oSPTorneosTarifas.Existe(o.IdTorneo, t.IdTarifaGolf) Then
-                        oSPTorneosTarifas.TorneosTarifasGolf_I(o.IdTorneo, t.IdTarifaGolf, t.Monto)
+                    If oSPTorneosTarifas.Existe(o.IdTorneo, t.IdTarifaGolf) Then
+                        oSPTorneosTarifas.TorneosTarifasGolf_D(o.IdTorneo, t.IdTarifaGolf)
                     End If
+                    oSPTorneosTarifas.TorneosTarifasGolf_I(o.IdTorneo, t.IdTarifaGolf, t.Monto)
                 Next
 
             Case TipoSP.Delete
