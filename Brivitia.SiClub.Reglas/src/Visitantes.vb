@@ -104,6 +104,7 @@ Public Class Visitantes
             .TipoDocVisitante = (New Brivitia.Reglas.TiposDocumento(da)).GetUno(dr(Visitante.Columnas.TipoDocVisitante.ToString).ToString)
             .NroDocVisitante = Int64.Parse(dr(Visitante.Columnas.NroDocVisitante.ToString).ToString)
             .NombreVisitante = dr(Visitante.Columnas.NombreVisitante.ToString).ToString
+            .Direccion = dr(Visitante.Columnas.Direccion.ToString).ToString
 
             If Not String.IsNullOrEmpty(dr(Visitante.Columnas.IdLocalidad.ToString).ToString) Then
                 .Localidad = (New Brivitia.Reglas.Localidades(da)).GetUna(Integer.Parse(dr(Visitante.Columnas.IdLocalidad.ToString).ToString))
@@ -212,9 +213,12 @@ Public Class Visitantes
             SelectFiltrado(stb)
             With stb
                 If nroDocumento > 0 Then
-                    ' The retry rebuilds the whole query, so the type is still matched exactly and
+                    ' The retry rebuilds the whole query, so a given type is still matched exactly and
                     ' only the number becomes partial.
-                    .Append(" WHERE v.TipoDocVisitante ='" & Replace(tipoDocumento, "'", "''") & "' ")
+                    .Append(" WHERE 1 = 1")
+                    If Not String.IsNullOrEmpty(tipoDocumento) Then
+                        .Append(" AND v.TipoDocVisitante ='" & Replace(tipoDocumento, "'", "''") & "' ")
+                    End If
                     .Append("   AND v.NroDocVisitante LIKE '%" & nroDocumento & "%' ")
                 End If
                 .Append(" ORDER BY v.NombreVisitante ")
