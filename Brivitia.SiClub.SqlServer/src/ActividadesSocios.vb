@@ -151,9 +151,9 @@ Public Class ActividadesSocios
 
         With sql
             .AppendLine("SELECT IdActividad,")
-            .AppendLine("       NombreCategoria")
-            .AppendLine("  FROM Categorias")
-            .AppendFormatLine(" WHERE NombreCategoria = '{0}'", EscaparTexto(nombre))
+            .AppendLine("       NombreActividad")
+            .AppendLine("  FROM ActividadesSocios")
+            .AppendFormatLine(" WHERE NombreActividad = '{0}'", EscaparTexto(nombre))
         End With
 
         Return Me.GetDataTable(sql)
@@ -166,7 +166,7 @@ Public Class ActividadesSocios
     ''' come from in that query.
     ''' </summary>
     Public Overloads Function Buscar(ByVal columna As String, ByVal valor As String) As DataTable
-        Return Buscar(columna, valor, AddressOf SelectTexto, "C.",
+        Return Buscar(columna, valor, AddressOf SelectTexto, "AC.",
                       New Dictionary(Of String, String) From {
                           {"NombreCuenta", "CC.NombreCuenta"},
                           {"NombreCuentaSecundaria", "CC2.NombreCuenta"}
