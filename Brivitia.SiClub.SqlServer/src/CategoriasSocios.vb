@@ -1,4 +1,5 @@
 Imports System.Text
+Imports System.Globalization
 Imports Brivitia.Datos
 Public Class CategoriasSocios
     Inherits Brivitia.SqlServer.Comunes
@@ -54,7 +55,7 @@ Public Class CategoriasSocios
             .AppendLine(" ) VALUES (")
             .AppendLine(idCategoriaSocio & ", ")
             .AppendLine("'" & EscaparTexto(nombreCategoriaSocio) & "', ")
-            .AppendLine(ImporteCuota.ToString & ", ")
+            .AppendLine(ImporteCuota.ToString(CultureInfo.InvariantCulture) & ", ")
             .AppendLine("'" & EscaparTexto(DetalleExtra) & "', ")
             ' The four accounting columns always get the literal 'x'. The four extra categories
             ' always get NULL, and both accumulators always start at 0.
@@ -88,7 +89,7 @@ Public Class CategoriasSocios
             .Length = 0
             .AppendLine("UPDATE CategoriasSocios SET ")
             .AppendLine("   NombreCategoriaSocio = '" & EscaparTexto(nombreCategoriaSocio) & "'")
-            .AppendLine("  ,ImporteCuota = " & ImporteCuota.ToString)
+            .AppendLine("  ,ImporteCuota = " & ImporteCuota.ToString(CultureInfo.InvariantCulture))
             .AppendLine("  ,DetalleExtra = '" & EscaparTexto(DetalleExtra) & "'")
             If IdCategoriaMayorEdad > 0 Then
                 .AppendLine("  ,IdCategoriaMayorEdad = " & IdCategoriaMayorEdad.ToString)
