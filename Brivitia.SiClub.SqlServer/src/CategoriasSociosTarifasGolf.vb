@@ -101,14 +101,14 @@ Public Class CategoriasSociosTarifasGolf
 
         With strSQL
             SelectTexto(strSQL)
-            .AppendFormat(" WHERE id = {0}", id)
+            .Append(" WHERE id = @id")
         End With
 
-        Return Me.GetDataTable(strSQL.ToString)
+        Return Brivitia.SqlServer.SqlParametrizado.ConsultarConParametros(_da, strSQL.ToString, "@id", id)
     End Function
 
     Public Function Buscar(ByVal columna As String, ByVal valor As String) As DataTable
-        columna = CitarColumna("R", columna)
+        columna = CitarColumna("CategoriasSociosTarifasGolf", columna)
 
         Dim strSQL As New StringBuilder("")
 
