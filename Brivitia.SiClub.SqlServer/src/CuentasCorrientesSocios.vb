@@ -1,5 +1,6 @@
 Imports Brivitia.Datos
 Imports System.Text
+Imports System.Globalization
 Imports Brivitia.Entidades
 
 ''' <summary>
@@ -108,8 +109,8 @@ Public Class CuentasCorrientesSocios
             .AppendFormat("           ,{0}", numeroComprobante)
             .AppendFormat("           ,'{0}'", ObtenerFecha(fecha, True, False))
             .AppendFormat("           ,'{0}'", ObtenerFecha(fechaVencimiento, True, False))
-            .AppendFormat("           ,{0}", importeTotal)
-            .AppendFormat("           ,{0}", Saldo)
+            .AppendFormat(CultureInfo.InvariantCulture, "           ,{0}", importeTotal)
+            .AppendFormat(CultureInfo.InvariantCulture, "           ,{0}", Saldo)
             .AppendFormat("           ,{0}", idFormasPago)
             .AppendFormat("           ,{0}", idCategoria)
             .AppendFormat("           ,'{0}'", EscaparTexto(observacion))
@@ -118,7 +119,7 @@ Public Class CuentasCorrientesSocios
             .AppendFormat("           ,{0}", Periodo2)
             ' ImportePesos receives importeTotal. The dollar, euro, cheque, ticket and
             ' bank-transfer amounts are always 0 on insert.
-            .AppendFormat("           ,{0}", importeTotal)
+            .AppendFormat(CultureInfo.InvariantCulture, "           ,{0}", importeTotal)
             .AppendLine(",0,0,0,0,0)")
         End With
 
@@ -126,7 +127,7 @@ Public Class CuentasCorrientesSocios
 
             Me.Execute(sql.ToString())
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
@@ -151,7 +152,7 @@ Public Class CuentasCorrientesSocios
             ' and the tab-prefixed pieces do.
             .Append("UPDATE CtasCtesSocios")
             .Append("   SET")
-            .AppendFormat("			Saldo = {0}", saldoNuevo)
+            .AppendFormat(CultureInfo.InvariantCulture, "			Saldo = {0}", saldoNuevo)
             .AppendFormat("			,idTipoComprobante2 = '{0}'", EscaparTexto(idTipoComprobante2))
             .AppendFormat("			,NumeroComprobante2 = {0}", numeroComprobante2)
             .AppendFormat("			,Periodo2 = {0}", Periodo2)
@@ -213,12 +214,13 @@ Public Class CuentasCorrientesSocios
 
         With sql
             .Length = 0
-            .AppendLine("DELETE CtasCtesSociosPagos")
+            .AppendLine("DELETE CtasCtesSocios")
             .AppendFormat(" WHERE ")
             .AppendFormat("	 TipoDocSocio = '{0}'", EscaparTexto(tipoDocSocio))
             .AppendFormat("	and NroDocSocio = {0}", nroDocSocio)
             .AppendFormat("	and idTipoComprobante = '{0}'", EscaparTexto(idTipoComprobante))
             .AppendFormat("	and NumeroComprobante = {0}", numeroComprobante)
+            .AppendFormat("	and Periodo = {0}", Periodo)
         End With
         Me.Execute(sql.ToString)
 
