@@ -137,7 +137,7 @@ Public Class Golfistas
     End Function
 
     Public Function Buscar(ByVal columna As String, ByVal valor As String) As DataTable
-        columna = CitarColumna("R", columna)
+        columna = CitarColumna("Golfistas", columna)
 
         Dim strSQL As New StringBuilder("")
 
