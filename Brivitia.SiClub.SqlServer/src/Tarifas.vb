@@ -39,8 +39,8 @@ Public Class Tarifas
             .AppendLine("   ,'" & EscaparTexto(horaDesde) & "'")
             .AppendLine("   ,'" & EscaparTexto(HoraHasta) & "'")
             .AppendLine("   ," & idCancha.ToString)
-            .AppendLine("   ," & monto.ToString)
-            .AppendLine("   ," & MontoVisitante.ToString)
+            .AppendLine("   ," & monto.ToString(System.Globalization.CultureInfo.InvariantCulture))
+            .AppendLine("   ," & MontoVisitante.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendLine(")")
         End With
 
@@ -59,8 +59,8 @@ Public Class Tarifas
             .AppendLine("   horaDesde = '" & EscaparTexto(horaDesde) & "'")
             .AppendLine("   ,horaHasta = '" & EscaparTexto(HoraHasta) & "'")
             .AppendLine("   ,idCancha = " & idCancha.ToString)
-            .AppendLine("   ,monto = " & monto.ToString)
-            .AppendLine("  ,MontoVisitante =  " & MontoVisitante.ToString)
+            .AppendLine("   ,monto = " & monto.ToString(System.Globalization.CultureInfo.InvariantCulture))
+            .AppendLine("  ,MontoVisitante =  " & MontoVisitante.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendLine(" WHERE idtarifa = " & idTarifa.ToString)
         End With
 
