@@ -34,7 +34,7 @@ Public Class TarifasGolf
             .Append("     VALUES (")
             .AppendFormat("           {0}", IdTarifaGolf)
             .AppendFormat("           ,'{0}'", EscaparTexto(NombreTarifaGolf))
-            .AppendFormat("           ,{0}", MontoSugerido)
+            .AppendFormat("           ,{0}", MontoSugerido.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendFormat("           ,{0}", AñosDesde)
             .AppendFormat("           ,{0})", AñosHasta)
         End With
@@ -52,7 +52,7 @@ Public Class TarifasGolf
             .Append("UPDATE TarifasGolf")
             .AppendFormat("   SET ")
             .AppendFormat("      NombreTarifaGolf = '{0}'", EscaparTexto(NombreTarifaGolf))
-            .AppendFormat("      ,MontoSugerido = {0}", MontoSugerido)
+            .AppendFormat("      ,MontoSugerido = {0}", MontoSugerido.ToString(System.Globalization.CultureInfo.InvariantCulture))
             .AppendFormat("      ,AñosDesde = {0}", AñosDesde)
             .AppendFormat("      ,AñosHasta = {0}", AñosHasta)
             .AppendFormat(" WHERE IdTarifaGolf = {0}", IdTarifaGolf)
@@ -141,7 +141,6 @@ Public Class TarifasGolf
         With strSQL
             SelectTexto(strSQL)
 
-            .AppendFormat(" LEFT JOIN CategoriasSociosTarifasGolf CSTG ON CSTG.IdTarifaGolf = TG.IdTarifaGolf ")
             .AppendFormat(" WHERE TG.ParaVisitante = 1")
             .AppendFormat(" AND TG.AñosDesde <= {0} AND TG.AñosHasta >= {0} ", edad)
         End With
@@ -151,7 +150,7 @@ Public Class TarifasGolf
 
 
     Public Function Buscar(ByVal columna As String, ByVal valor As String) As DataTable
-        columna = CitarColumna("R", columna)
+        columna = CitarColumna("TG", columna)
 
         Dim strSQL As New StringBuilder("")
 
