@@ -39,7 +39,7 @@ Public Class TorneosSocios
 			' The registration keeps the date only, without a time part.
 			.AppendFormat("           ,'{0}'", fechaInscripcion.ToString("yyyyMMdd"))
 			.AppendFormat("           ,{0}", GetStringFromBoolean(pago))
-			.AppendFormat("           ,{0}", montoAbonado)
+			.AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "           ,{0}", montoAbonado)
             .AppendFormat("           ,{0}", handicap)
             .AppendFormat("           ,{0}", idCategoriaTorneo)
             .AppendFormat("           ,{0})", idTarifaGolf)
@@ -63,7 +63,7 @@ Public Class TorneosSocios
 			.Append("   SET ")
 			.AppendFormat("      FechaInscripcion = '{0}'", fechaInscripcion.ToString("yyyyMMdd"))
 			.AppendFormat("      ,Pago = {0}", GetStringFromBoolean(pago))
-			.AppendFormat("      ,MontoAbonado = {0}", montoAbonado)
+			.AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "      ,MontoAbonado = {0}", montoAbonado)
             .AppendFormat("      ,Handicap = {0}", handicap)
             .AppendFormat("      ,IdCategoriaTorneo = {0}", idCategoriaTorneo)
             .AppendFormat("      ,IdTarifaGolf = {0}", idTarifaGolf)
