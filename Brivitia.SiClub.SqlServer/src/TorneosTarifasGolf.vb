@@ -20,7 +20,7 @@ Public Class TorneosTarifasGolf
 			.Append("     VALUES")
 			.AppendFormat("           ({0}", IdTorneo)
 			.AppendFormat("           ,{0}", IdTarifaGolf)
-			.AppendFormat("           ,{0})", Monto)
+			.AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "           ,{0})", Monto)
 		End With
 		' Sincroniza_I gets the same SQL text and table name, and only after Execute returns. If
 		' Execute throws, it is never reached.
@@ -37,7 +37,7 @@ Public Class TorneosTarifasGolf
 		With stb
 			.Append("UPDATE TorneosTarifasGolf")
 			.Append("   SET ")
-			.AppendFormat("      Monto = {0}", Monto)
+			.AppendFormat(System.Globalization.CultureInfo.InvariantCulture, "      Monto = {0}", Monto)
 			.AppendFormat(" WHERE IdTorneo = {0}", IdTorneo)
 			.AppendFormat("  AND    IdTarifaGolf = {0}", IdTarifaGolf)
 		End With
