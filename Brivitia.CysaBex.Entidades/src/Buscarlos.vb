@@ -18,9 +18,11 @@ Public Class Buscarlos
             Return _columna
         End Get
         Set(value As String())
-            ' First assignment stores a copy; later ones merge by Union and drop duplicates, e.g.
-            ' {"a","b"} then {"b","c"} gives {"a","b","c"}.
-            If IsNothing(_columna) Then
+            ' Assigning Nothing clears it. First assignment stores a copy; later ones merge by Union
+            ' and drop duplicates, e.g. {"a","b"} then {"b","c"} gives {"a","b","c"}.
+            If IsNothing(value) Then
+                _columna = Nothing
+            ElseIf IsNothing(_columna) Then
                 _columna = value.Clone
             Else
                 _columna = _columna.Union(value).ToArray
@@ -34,8 +36,11 @@ Public Class Buscarlos
             Return _valor
         End Get
         Set(value As String())
-            ' Same merge rule as Columna: reassigning can add values but never remove any.
-            If IsNothing(_valor) Then
+            ' Same rule as Columna: Nothing clears it; otherwise reassigning can add values but
+            ' never remove any.
+            If IsNothing(value) Then
+                _valor = Nothing
+            ElseIf IsNothing(_valor) Then
                 _valor = value.Clone
             Else
                 _valor = _valor.Union(value).ToArray
