@@ -205,10 +205,13 @@ Public Class Cargo
     ''' ImporteExpensas, ImporteServicios and the other amounts play no part in it.
     ''' </summary>
     <DataMember()> _
-    Public ReadOnly Property ImporteVarios() As Decimal
+    Public Property ImporteVarios() As Decimal
         Get
             Return _importeTotal - _importeAlquiler
         End Get
+        Private Set(ByVal value As Decimal)
+            ' Always computed from ImporteTotal and ImporteAlquiler; the incoming value is ignored.
+        End Set
     End Property
     <DataMember()> _
     Public Property ImporteAlquiler() As Decimal
