@@ -648,7 +648,7 @@ Public Class Cliente
                         ' GetBuffer returns the whole internal array, which can be longer than the
                         ' data written. Cutting it to output.Length keeps unused trailing bytes
                         ' out of the file.
-                        IO.File.WriteAllText(nombreArchivo, System.Text.Encoding.UTF8.GetString(output.GetBuffer(), 0, Convert.ToInt32(output.Length)))
+                        IO.File.WriteAllText(nombreArchivo, XmlSinClaves(output))
                         msgError.AppendFormat("Se guardó el archivo {0} para poder revisar.", nombreArchivo)
                     Catch exInterna As Exception
                     End Try
@@ -666,6 +666,20 @@ Public Class Cliente
             Throw New Exception(String.Format("Error Copiando Cliente {0} - {1} de CysaBex a SIGA: {2}", Me.CodigoCliente, Me.NombreCliente, ex.Message), ex)
         End Try
 
+    End Function
+
+    ''' <summary>
+    ''' Returns the serialized client with the ClaveWeb, SiMovilClave and Password elements emptied.
+    ''' </summary>
+    Private Shared Function XmlSinClaves(output As IO.MemoryStream) As String
+        Dim doc As New Xml.XmlDocument()
+        doc.Load(New IO.MemoryStream(output.GetBuffer(), 0, Convert.ToInt32(output.Length)))
+        For Each nombre As String In {"ClaveWeb", "SiMovilClave", "Password"}
+            For Each nodo As Xml.XmlNode In doc.GetElementsByTagName(nombre)
+                nodo.InnerText = ""
+            Next
+        Next
+        Return doc.OuterXml
     End Function
 
     ''' <summary>
