@@ -14,17 +14,20 @@ Class ADBCommand
 
     ''' <summary>
     ''' Only whether Start throws matters, for example when adb cannot be found; the started
-    ''' process is never read or waited on.
+    ''' process's output is read and discarded.
     ''' </summary>
     Friend Shared Function Disponible() As Boolean
         Try
-            Dim p As New Process()
-            Dim psi As New ProcessStartInfo("adb")
-            psi.UseShellExecute = False
-            psi.RedirectStandardOutput = True
-            psi.CreateNoWindow = False
-            p.StartInfo = psi
-            p.Start()
+            Using p As New Process()
+                Dim psi As New ProcessStartInfo("adb")
+                psi.UseShellExecute = False
+                psi.RedirectStandardOutput = True
+                psi.CreateNoWindow = False
+                p.StartInfo = psi
+                p.Start()
+                p.StandardOutput.ReadToEnd()
+                p.WaitForExit()
+            End Using
             Return True
         Catch ex As Exception
             Return False
@@ -36,19 +39,21 @@ Class ADBCommand
     ''' writes to standard error is not returned.
     ''' </summary>
     Private Function comando(ByVal arg As String) As String
-        Dim p As New Process()
-        Dim psi As New ProcessStartInfo("adb", arg)
-        psi.UseShellExecute = False
-        psi.RedirectStandardOutput = True
-        psi.CreateNoWindow = False
-        p.StartInfo = psi
-        p.Start()
+        Using p As New Process()
+            Dim psi As New ProcessStartInfo("adb", arg)
+            psi.UseShellExecute = False
+            psi.RedirectStandardOutput = True
+            psi.CreateNoWindow = False
+            p.StartInfo = psi
+            p.Start()
 
-        Dim output As String
-        Using sOut As StreamReader = p.StandardOutput
-            output = sOut.ReadToEnd()
+            Dim output As String
+            Using sOut As StreamReader = p.StandardOutput
+                output = sOut.ReadToEnd()
+            End Using
+            p.WaitForExit()
+            Return output
         End Using
-        Return output
     End Function
 
     ''' <summary>
@@ -68,8 +73,10 @@ Class ADBCommand
             Dim ext As String = comando("shell echo $EXTERNAL_STORAGE")
             ' Keeps the text before the first CRLF minus one more character: for output
             ' "/sdcard" + CR + CRLF, CRLF starts at 8, so Substring(0, 7) gives "/sdcard".
-            If ext.Length > 0 And ext.IndexOf(vbCrLf) < ext.Length Then
+            If ext.Length > 0 And ext.IndexOf(vbCrLf) > 0 Then
                 external = ext.Substring(0, ext.IndexOf(vbCrLf) - 1)
+            ElseIf ext.Trim().Length > 0 Then
+                external = ext.Trim()
             End If
         End If
         Return external
@@ -78,8 +85,10 @@ Class ADBCommand
     Public Function Push(ByVal file As String, ByVal destino As String) As String Implements ICommand.Push
         If external = "" Then
             Dim ext As String = comando("shell echo $EXTERNAL_STORAGE")
-            If ext.Length > 0 And ext.IndexOf(vbCrLf) < ext.Length Then
+            If ext.Length > 0 And ext.IndexOf(vbCrLf) > 0 Then
                 external = ext.Substring(0, ext.IndexOf(vbCrLf) - 1)
+            ElseIf ext.Trim().Length > 0 Then
+                external = ext.Trim()
             End If
         End If
         comando("push """ & file & """ " & external & "/sinergia/" & destino)
@@ -101,7 +110,7 @@ Class ADBCommand
     Function adb_pull_backup(ByVal path As String) As String
         Dim pull As String = "pull backup_ventas.txt """ & path & "\backup\backup_ventas.txt"""
         Dim salida As String = comando(pull)
-        Return nombre_archivo()
+        Return "backup_ventas.txt"
     End Function
 
     ''' <summary>
