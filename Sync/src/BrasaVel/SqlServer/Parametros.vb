@@ -31,8 +31,9 @@ Namespace BrasaVel.SqlServer
          With sb
             .AppendFormat("MERGE INTO Parametros AS P").AppendLine()
             ' Quotes are doubled so values stay inside their SQL literals, and Nothing becomes an
-            ' empty string. Category and description are written only on insert.
-            .AppendFormat("     USING (SELECT '{0}' AS IdParametro, '{1}' AS ValorParametro, NULL AS CategoriaParametro, 'Versión actual del Sync' AS DescripcionParametro) AS PT", If(idParametro, "").Replace("'", "''"), If(ValorParametro, "").Replace("'", "''")).AppendLine()
+            ' empty string. Category and description are written only on insert; the version's
+            ' description goes to VERSIONSYNC alone.
+            .AppendFormat("     USING (SELECT '{0}' AS IdParametro, '{1}' AS ValorParametro, NULL AS CategoriaParametro, {2} AS DescripcionParametro) AS PT", If(idParametro, "").Replace("'", "''"), If(ValorParametro, "").Replace("'", "''"), If(idParametro = "VERSIONSYNC", "'Versión actual del Sync'", "NULL")).AppendLine()
             .AppendFormat("        ON P.IdParametro = PT.IdParametro").AppendLine()
             .AppendFormat(" WHEN MATCHED THEN").AppendLine()
             .AppendFormat("            UPDATE").AppendLine()
