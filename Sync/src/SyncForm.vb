@@ -270,7 +270,7 @@ Public Class SyncForm
                         strArchivo = New String() {}
                     End If
 
-                    _fileCliente = dlgAbrirArchivoDispositivo.FileName
+                    _fileCliente = If(response, dlgAbrirArchivoDispositivo.FileName, String.Empty)
                 End If
             End Using
 
@@ -328,7 +328,7 @@ Public Class SyncForm
                         strArchivo = New String() {}
                     End If
 
-                    _fileHistorico = dlgAbrirArchivoDispositivo.FileName
+                    _fileHistorico = If(response, dlgAbrirArchivoDispositivo.FileName, String.Empty)
                 End If
             End Using
 
@@ -385,7 +385,7 @@ Public Class SyncForm
                         strArchivo = New String() {}
                     End If
 
-                    _fileProducto = dlgAbrirArchivoDispositivo.FileName
+                    _fileProducto = If(response, dlgAbrirArchivoDispositivo.FileName, String.Empty)
 
                 End If
             End Using
@@ -438,7 +438,7 @@ Public Class SyncForm
                         strArchivo = New String() {}
                     End If
 
-                    _fileRuta = dlgAbrirArchivoDispositivo.FileName
+                    _fileRuta = If(response, dlgAbrirArchivoDispositivo.FileName, String.Empty)
 
                 End If
             End Using
@@ -496,7 +496,7 @@ Public Class SyncForm
                         strArchivo = New String() {}
                     End If
 
-                    _fileRubro = dlgAbrirArchivoDispositivo.FileName
+                    _fileRubro = If(response, dlgAbrirArchivoDispositivo.FileName, String.Empty)
                 End If
             End Using
         Catch ex As Exception
@@ -551,7 +551,7 @@ Public Class SyncForm
                         strArchivo = New String() {}
                     End If
 
-                    _fileConfiguracion = dlgAbrirArchivoDispositivo.FileName
+                    _fileConfiguracion = If(response, dlgAbrirArchivoDispositivo.FileName, String.Empty)
                 End If
             End Using
         Catch ex As Exception
@@ -593,7 +593,7 @@ Public Class SyncForm
             ' Continues only when the first returned name exists locally under the backup folder.
             ' Otherwise the user is told to create the backup on the device.
             If lResultado.Length > 0 AndAlso File.Exists(Path.Combine(rutaActual, backupFolderName, lResultado(0))) Then
-                If lResultado.Length = 0 Then
+                If lResultado.Length = 1 Then
                     Try
                         Using dlgGuardarArchivoBasePC As New SaveFileDialog()
                             dlgGuardarArchivoBasePC.Filter = "Text |*.txt"
@@ -694,6 +694,7 @@ Public Class SyncForm
             End If
 
         Catch ex As Exception
+            btnSincronizar.Text = "Sincronizar"
             ShowError(ex)
         Finally
             MostrarProgreso(String.Empty)
@@ -735,29 +736,31 @@ Public Class SyncForm
                     ' their own names.
                     If lResultado.Length = 1 Then
                         ' busco el archivo
-                        Dim dlgGuardarArchivoBasePC As New SaveFileDialog()
-                        dlgGuardarArchivoBasePC.Filter = "Text |*.txt"
-                        dlgGuardarArchivoBasePC.Title = "Guardar ventas"
-                        dlgGuardarArchivoBasePC.DefaultExt = ".txt"
-                        dlgGuardarArchivoBasePC.FileName = lResultado(0)
+                        Using dlgGuardarArchivoBasePC As New SaveFileDialog()
+                            dlgGuardarArchivoBasePC.Filter = "Text |*.txt"
+                            dlgGuardarArchivoBasePC.Title = "Guardar ventas"
+                            dlgGuardarArchivoBasePC.DefaultExt = ".txt"
+                            dlgGuardarArchivoBasePC.FileName = lResultado(0)
 
-                        Dim dlgResult As DialogResult = dlgGuardarArchivoBasePC.ShowDialog()
-                        If dlgResult = Windows.Forms.DialogResult.OK Then
-                            If dlgGuardarArchivoBasePC.FileName <> String.Empty Then
-                                File.Copy(Path.Combine(rutaActual, backupFolderName, lResultado(0)), dlgGuardarArchivoBasePC.FileName)
+                            Dim dlgResult As DialogResult = dlgGuardarArchivoBasePC.ShowDialog()
+                            If dlgResult = Windows.Forms.DialogResult.OK Then
+                                If dlgGuardarArchivoBasePC.FileName <> String.Empty Then
+                                    File.Copy(Path.Combine(rutaActual, backupFolderName, lResultado(0)), dlgGuardarArchivoBasePC.FileName)
+                                End If
                             End If
-                        End If
+                        End Using
 
                     Else
-                        Dim dlgGuardarRuta As New FolderBrowserDialog()
-                        Dim dlgResult As DialogResult = dlgGuardarRuta.ShowDialog()
-                        If dlgResult = Windows.Forms.DialogResult.OK Then
-                            If dlgGuardarRuta.SelectedPath <> String.Empty Then
-                                For Each archivo In lResultado
-                                    File.Copy(Path.Combine(rutaActual, backupFolderName, archivo), Path.Combine(dlgGuardarRuta.SelectedPath, archivo))
-                                Next
+                        Using dlgGuardarRuta As New FolderBrowserDialog()
+                            Dim dlgResult As DialogResult = dlgGuardarRuta.ShowDialog()
+                            If dlgResult = Windows.Forms.DialogResult.OK Then
+                                If dlgGuardarRuta.SelectedPath <> String.Empty Then
+                                    For Each archivo In lResultado
+                                        File.Copy(Path.Combine(rutaActual, backupFolderName, archivo), Path.Combine(dlgGuardarRuta.SelectedPath, archivo))
+                                    Next
+                                End If
                             End If
-                        End If
+                        End Using
                     End If
                     ' Deletes the device files even if the user cancelled. A failed copy jumps to
                     ' the Catch and skips this.
