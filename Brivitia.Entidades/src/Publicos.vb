@@ -23,11 +23,12 @@ Public Class Publicos
     Public Shared Property NombreEmpresa As String
 
     ''' <summary>
-    ''' Carpeta de trabajo local del sistema, terminada en separador.
+    ''' Carpeta de trabajo local del sistema, terminada en separador; se crea si falta, pues quienes
+    ''' la usan (el logo de los informes, entre otros) guardan en ella sin crearla.
     ''' </summary>
     Public Shared ReadOnly Property CarpetaBrivitia As String
         Get
-            Return Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Brivitia") & Path.DirectorySeparatorChar
+            Return Directory.CreateDirectory(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Brivitia")).FullName & Path.DirectorySeparatorChar
         End Get
     End Property
 
