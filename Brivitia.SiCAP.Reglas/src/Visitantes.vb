@@ -258,11 +258,12 @@ Public Class Visitantes : Inherits Base
             SelectFiltrado(stb)
             With stb
                 If (nroDocumento > 0) Then
-                    ' If() turns a null tipoDocumento into an empty string. In this fallback
-                    ' the type is always compared, so a null or empty type matches only
-                    ' visitors stored with an empty type. When nroDocumento is 0 or less, this
-                    ' fallback has no WHERE clause.
-                    .Append(" WHERE v.TipoDocVisitante ='" + If(tipoDocumento, String.Empty).Replace("'", "''") + "' ")
+                    ' As in the exact search, a null or empty type skips the type filter. When
+                    ' nroDocumento is 0 or less, this fallback has no WHERE clause.
+                    .Append(" WHERE 1 = 1")
+                    If Not String.IsNullOrEmpty(tipoDocumento) Then
+                        .Append(" AND v.TipoDocVisitante ='" + tipoDocumento.Replace("'", "''") + "' ")
+                    End If
                     ' For example, nroDocumento 123 matches 123, 41235 and 912300 of the same
                     ' document type.
                     .Append("   AND v.NroDocVisitante LIKE '%" & nroDocumento & "%' ")
