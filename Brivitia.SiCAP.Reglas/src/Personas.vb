@@ -481,14 +481,15 @@ Public Class Personas
         If dt.Rows.Count = 0 And BusquedaParcial = True Then
             ' When the exact search finds nothing and BusquedaParcial is True, this second query
             ' matches the number anywhere in NroDocPersona, not only at its start: 123 matches
-            ' 123, 41230 and 9123. The type filter is always added here, so an empty tipoDocumento
-            ' only matches rows whose type is an empty string. A negative number is searched as
-            ' text, so -1 becomes LIKE '%-1%'.
+            ' 123, 41230 and 9123. As in the first query, an empty tipoDocumento leaves the type
+            ' unfiltered. A negative number is searched as text, so -1 becomes LIKE '%-1%'.
             stb.Length = 0
             SelectFiltrado(stb)
             With stb
                 .AppendLine(" WHERE P.Activo = 'True' ")
-                .AppendLine("   AND P.TipoDocPersona ='" + tipoDocumento + "' ")
+                If Not String.IsNullOrEmpty(tipoDocumento) Then
+                    .AppendLine("   AND P.TipoDocPersona ='" + tipoDocumento + "' ")
+                End If
                 .AppendLine("   AND P.NroDocPersona LIKE '%" + nroDocumento.ToString() + "%' ")
                 .AppendLine(" ORDER BY P.NombrePersona ")
             End With
@@ -656,7 +657,9 @@ Public Class Personas
             With stb
                 .AppendLine(" WHERE P.Activo = 'True' ")
                 .AppendLine(" AND TA.EsEmpleado = 'True'")
-                .AppendLine("   AND P.TipoDocPersona ='" + tipoDocumento + "' ")
+                If Not String.IsNullOrEmpty(tipoDocumento) Then
+                    .AppendLine("   AND P.TipoDocPersona ='" + tipoDocumento + "' ")
+                End If
                 .AppendLine("   AND P.NroDocPersona LIKE '%" + nroDocumento.ToString() + "%' ")
                 .AppendLine(" ORDER BY P.NombrePersona ")
             End With
