@@ -39,4 +39,26 @@ Public Class TorneosTests
         Assert.Equal(2500D, CDec(New TorneosSocios().GetMontoPorCategoria(torneo.IdTorneo).Rows(0)("Monto")))
     End Sub
 
+    <Fact>
+    Public Sub UnTorneoEditadoGuardaElNuevoMontoDeSuTarifa()
+        BaseSiClub.Ejecutar("INSERT INTO TiposTorneos (IdTipoTorneo, NombreTipoTorneo, HandicapAl85) VALUES (7, 'Fourball', 0)")
+        BaseSiClub.Ejecutar("INSERT INTO CategoriasTorneos (IdCategoriaTorneo, NombreCategoriaTorneo) VALUES (7, 'Juveniles')")
+        Call New TarifasGolf().Insertar(New TarifaGolf With {.IdTarifaGolf = 7, .NombreTarifaGolf = "Menores", .MontoSugerido = 1000D, .AñosDesde = 12, .AñosHasta = 17})
+        Dim torneos As New Torneos()
+        Dim torneo As New Torneo With {.IdTorneo = torneos.GetProximoId(), .NombreTorneo = "Copa Invierno", .Estado = True, .FechaInicio = #7/5/2025#, .FechaFin = #7/5/2025#, .MaximoJugadores = 40}
+        torneo.TipoTorneo = New TiposTorneos().GetUno(7)
+        torneo.CategoriasTorneos = New List(Of CategoriaTorneo) From {New CategoriaTorneo With {.IdCategoriaTorneo = 7}}
+        torneo.FechasJuego = New List(Of Date) From {#7/5/2025#}
+        torneo.TarifasGolf = New List(Of TorneoTarifaGolf) From {New TorneoTarifaGolf With {.TarifaGolf = New TarifasGolf().GetUno(7), .Monto = 1000D}}
+        torneos.Insertar(torneo)
+
+        ' As the tournament screen does: the fee is taken out of the list and added again with the new amount.
+        Dim leido As Torneo = torneos.GetUno(torneo.IdTorneo)
+        leido.TarifasGolf.Clear()
+        leido.TarifasGolf.Add(New TorneoTarifaGolf With {.TarifaGolf = New TarifasGolf().GetUno(7), .IdTorneo = torneo.IdTorneo, .Monto = 1200D})
+        torneos.Actualizar(leido)
+
+        Assert.Equal(1200D, torneos.GetUno(torneo.IdTorneo).TarifasGolf.Single().Monto)
+    End Sub
+
 End Class
