@@ -45,4 +45,15 @@ Public Class PersonasTests
         Assert.Empty(reglas.GetTodos("DNI", p.NroDocPersona, True))
     End Sub
 
+    <Fact>
+    Public Sub PersonaSeEncuentraPorParteDelNumeroSinTipoDeDocumento()
+        Dim p = NuevaPersona("Luis Parcial")
+        Dim reglas As New Personas()
+        reglas.Insertar(p)
+
+        ' As the person searcher of the access screens asks when no document type is picked: an empty type and part of the number.
+        Dim halladas = reglas.GetFiltradoPorTipoYNroDocumento("", p.NroDocPersona - 20000000, True)
+        Assert.Contains(halladas.Rows.Cast(Of DataRow), Function(r) CLng(r("NroDocPersona")) = p.NroDocPersona)
+    End Sub
+
 End Class
