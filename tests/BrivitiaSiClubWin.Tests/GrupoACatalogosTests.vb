@@ -80,6 +80,20 @@ Public Class GrupoACatalogosTests
     End Sub
 
     <Fact>
+    Public Sub LaBusquedaDeActividadesDejaSoloLasQueCoinciden()
+        BaseSiClubWin.Consultar("DELETE FROM ActividadesSocios WHERE IdActividad IN (62, 63); " &
+                                "INSERT INTO ActividadesSocios (IdActividad, NombreActividad) VALUES (62, 'Esgrima'), (63, 'Remo')")
+        Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of ActividadesSociosABM)("ActividadesSociosABM")
+            Dim barra = Ctl(Of ToolStrip)(abm, "tstBarra")
+            CType(barra.Items("tstColumnas"), ToolStripComboBox).Text = "NombreActividad"
+            CType(barra.Items("tstBuscar"), ToolStripTextBox).Text = "Esgr"
+            barra.Items("tsbFiltrar").PerformClick()
+            Dim grilla = Ctl(Of UltraGrid)(abm, "dgvDatos")
+            Assert.Equal({"Esgrima"}, grilla.Rows.Cast(Of UltraGridRow)().Select(Function(r) r.Cells("NombreActividad").Value.ToString()).ToArray())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UnVisitanteNuevoApareceEnLaLista()
         GrupoASociosTests.Datos()
         Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of VisitantesABM)("VisitantesABM")
