@@ -75,4 +75,18 @@ Public Class CuentasCorrientesSociosTests
         Assert.Empty(reglas.GetComprobantesConSaldo("DNI", socio.NroDocCliente, "RECIBO", 202506).Rows)
     End Sub
 
+    <Fact>
+    Public Sub UnMovimientoConCentavosSeGrabaConLaComaDecimalDeLaCultura()
+        Dim socio As Socio = NuevoSocio("Paz Ines", NuevaCategoria(1000D))
+        Dim cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-AR")
+        Try
+            Call New CuentasCorrientesSocios().Insertar(Movimiento(socio, 202507, 1234.5D, 1234.5D, "", 0, ""))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+        End Try
+        Dim fila As DataRow = BaseSiClub.Consultar("SELECT ImporteTotal, Saldo FROM CtasCtesSocios WHERE NroDocSocio = " & socio.NroDocCliente).Rows.Cast(Of DataRow).Single()
+        Assert.Equal({1234.5D, 1234.5D}, {CDec(fila("ImporteTotal")), CDec(fila("Saldo"))})
+    End Sub
+
 End Class
