@@ -177,19 +177,19 @@ Public Class SyncFormTests
     End Sub
 
     <Fact>
-    Public Sub VentasAnterioresCopiaElBackupDelDispositivoALaCarpetaElegida()
+    Public Sub VentasAnterioresGuardaElBackupDelDispositivoEnElArchivoElegido()
         Using p As New PantallaSync()
             p.Pulsar("btnConnect")
             p.Pulsar("btnBackup")
             Assert.StartsWith("No se encontró archivo Backup", Assert.Single(p.Mensajes))
 
             File.WriteAllText(Path.Combine(p.Sinergia, "android_backup_ventas.txt"), "venta 1")
-            Dim carpeta As String = Directory.CreateDirectory(Path.Combine(p.Carpeta, "elegida")).FullName
-            p.Respuestas.Enqueue(carpeta)
+            Dim destino As String = Path.Combine(p.Carpeta, "backup_elegido.txt")
+            p.Respuestas.Enqueue(destino)
             p.Pulsar("btnBackup")
 
             Assert.Single(p.Mensajes)
-            Assert.Equal("venta 1", File.ReadAllText(Path.Combine(carpeta, "android_backup_ventas.txt")))
+            Assert.Equal("venta 1", File.ReadAllText(destino))
             Assert.Equal("Backup Guardado", p.Ctl(Of Button)("btnExtraer").Text)
             Assert.Empty(p.EnDispositivo())
         End Using
