@@ -160,6 +160,19 @@ Public Class SyncFormTests
     End Sub
 
     <Fact>
+    Public Sub UnArchivoRechazadoNoSeEnviaAlSincronizar()
+        Using p As New PantallaSync()
+            p.Respuestas.Enqueue(p.Archivo("btnCliente.csv", "simovil.clientes", Fila(8), Fila(9)))
+            p.Pulsar("btnCliente")
+            p.Pulsar("btnConnect")
+            p.Pulsar("btnSincronizar")
+
+            Assert.StartsWith("Error al cargar archivo de clientes.", Assert.Single(p.Mensajes))
+            Assert.DoesNotContain("clientes.csv", p.EnDispositivo())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ExtraerVentasPideLaExportacionYLaGuardaEnElArchivoElegido()
         Using p As New PantallaSync()
             p.Pulsar("btnConnect")
