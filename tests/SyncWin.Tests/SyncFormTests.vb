@@ -173,6 +173,22 @@ Public Class SyncFormTests
     End Sub
 
     <Fact>
+    Public Sub TrasUnaSincronizacionFallidaSePuedeSincronizarDeNuevo()
+        Using p As New PantallaSync()
+            p.Pulsar("btnConnect")
+            ' The other method (MTP) finds no handheld folder here, so its sync fails; then ADB again.
+            Dim metodo = p.Ctl(Of ComboBox)("cmbMetodoConexion")
+            metodo.SelectedValue = Sync.CommandTypes.MTP
+            p.Pulsar("btnSincronizar")
+            metodo.SelectedValue = Sync.CommandTypes.ADB
+            p.Pulsar("btnSincronizar")
+
+            Assert.Single(p.Mensajes)
+            Assert.Contains("sinc.txt", p.EnDispositivo())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ExtraerVentasPideLaExportacionYLaGuardaEnElArchivoElegido()
         Using p As New PantallaSync()
             p.Pulsar("btnConnect")
