@@ -108,7 +108,8 @@ CREATE TABLE Visitantes (TipoDocVisitante varchar(10) NOT NULL, NroDocVisitante 
 -- Golf: tournaments, their categories, fees and players, and the federation's golfers.
 CREATE TABLE TiposTorneos (IdTipoTorneo int NOT NULL PRIMARY KEY, NombreTipoTorneo varchar(100) NOT NULL, HandicapAl85 bit NULL);
 CREATE TABLE CategoriasTorneos (IdCategoriaTorneo int NOT NULL PRIMARY KEY, NombreCategoriaTorneo varchar(100) NOT NULL, NoSePuedeEliminar bit NULL);
-CREATE TABLE TarifasGolf (IdTarifaGolf int NOT NULL PRIMARY KEY, NombreTarifaGolf varchar(100) NOT NULL, MontoSugerido decimal(18,2) NULL, AñosDesde int NULL, AñosHasta int NULL);
+CREATE TABLE TarifasGolf (IdTarifaGolf int NOT NULL PRIMARY KEY, NombreTarifaGolf varchar(100) NOT NULL, MontoSugerido decimal(18,2) NULL, AñosDesde int NULL, AñosHasta int NULL,
+  ParaVisitante bit NOT NULL DEFAULT 0);
 CREATE TABLE CategoriasSociosTarifasGolf (IdCategoriaSocio int NOT NULL, IdTarifaGolf int NOT NULL);
 CREATE TABLE Torneos (IdTorneo int NOT NULL PRIMARY KEY, NombreTorneo varchar(100) NOT NULL, IdTipoTorneo int NOT NULL, Estado bit NOT NULL, FechaInicio datetime NULL,
   FechaFin datetime NULL, MaximoJugadores int NULL);
