@@ -348,4 +348,25 @@ Public Class GrupoBCanchasGolfTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub UnVisitanteSeInscribeEnElTorneoConLaTarifaDeVisitantes()
+        ' Tournament 60 also offers fee 61 for visitors (ParaVisitante), and member 8203 of the same category is a visitor.
+        Torneo()
+        BaseSiClubWin.Consultar("DELETE FROM TarifasGolf WHERE IdTarifaGolf = 61; DELETE FROM Clientes WHERE IdCliente = 8203; " &
+            "INSERT INTO TarifasGolf (IdTarifaGolf, NombreTarifaGolf, MontoSugerido, AñosDesde, AñosHasta, ParaVisitante) VALUES (61, 'Visitantes', 800, 0, 120, 1); " &
+            "INSERT INTO TorneosTarifasGolf (IdTorneo, IdTarifaGolf, Monto) VALUES (60, 61, 800); " &
+            "INSERT INTO Clientes (IdCliente, CodigoCliente, NombreCliente, TipoDocCliente, NroDocCliente, IdCategoria, Activo, EsVisitante, FechaNacimiento, Handicap, Matricula, FechaAlta, Direccion, DireccionTrabajo, Telefono, Celular, CorreoElectronico, Cuit, Observacion, NombreTrabajo, TelefonoTrabajo, CorreoTrabajo, Sexo, IdLocalidad, DebitoDirecto, IdCuentaBancariaClase, IdSucursal) VALUES (8203, 8203, 'Visitante Torneo, Ana', 'DNI', 82030303, 190, 1, 1, '1990-03-01', 18, 4457, '2020-01-01', '', '', '', '', '', '', '', '', '', '', 'F', 1, 0, 1, 1)")
+        Dim ofrecidas As New List(Of Integer)
+        Using dialogos As New Dialogos(), f = Inscribir("Visitante Torneo", dialogos,
+                                                         Sub(det) ofrecidas.AddRange(Ctl(Of ComboBox)(det, "cmbTarifa").Items.Cast(Of Brivitia.SiClub.Entidades.TarifaGolf)().Select(Function(x) x.IdTarifaGolf)))
+            ' Only the visitors' fee is offered, not the fee of the member's category.
+            Assert.True(ofrecidas.SequenceEqual({61}), String.Join(",", ofrecidas) & " | " & String.Join(" | ", dialogos.Mensajes))
+            Dim t = BaseSiClubWin.Consultar("SELECT * FROM TorneosSocios WHERE IdTorneo = 60")
+            Assert.True(1 = t.Rows.Count, String.Join(" | ", dialogos.Mensajes))
+            Assert.Equal(82030303L, CLng(t.Rows(0)("NroDocSocio")))
+            Assert.Equal(61, CInt(t.Rows(0)("IdTarifaGolf")))
+            Assert.Equal(800D, CDec(t.Rows(0)("MontoAbonado")))
+        End Using
+    End Sub
+
 End Class
