@@ -160,6 +160,35 @@ Public Class SyncFormTests
     End Sub
 
     <Fact>
+    Public Sub UnArchivoRechazadoNoSeEnviaAlSincronizar()
+        Using p As New PantallaSync()
+            p.Respuestas.Enqueue(p.Archivo("btnCliente.csv", "simovil.clientes", Fila(8), Fila(9)))
+            p.Pulsar("btnCliente")
+            p.Pulsar("btnConnect")
+            p.Pulsar("btnSincronizar")
+
+            Assert.StartsWith("Error al cargar archivo de clientes.", Assert.Single(p.Mensajes))
+            Assert.DoesNotContain("clientes.csv", p.EnDispositivo())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TrasUnaSincronizacionFallidaSePuedeSincronizarDeNuevo()
+        Using p As New PantallaSync()
+            p.Pulsar("btnConnect")
+            ' The other method (MTP) finds no handheld folder here, so its sync fails; then ADB again.
+            Dim metodo = p.Ctl(Of ComboBox)("cmbMetodoConexion")
+            metodo.SelectedValue = Sync.CommandTypes.MTP
+            p.Pulsar("btnSincronizar")
+            metodo.SelectedValue = Sync.CommandTypes.ADB
+            p.Pulsar("btnSincronizar")
+
+            Assert.Single(p.Mensajes)
+            Assert.Contains("sinc.txt", p.EnDispositivo())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ExtraerVentasPideLaExportacionYLaGuardaEnElArchivoElegido()
         Using p As New PantallaSync()
             p.Pulsar("btnConnect")
@@ -177,19 +206,19 @@ Public Class SyncFormTests
     End Sub
 
     <Fact>
-    Public Sub VentasAnterioresCopiaElBackupDelDispositivoALaCarpetaElegida()
+    Public Sub VentasAnterioresGuardaElBackupDelDispositivoEnElArchivoElegido()
         Using p As New PantallaSync()
             p.Pulsar("btnConnect")
             p.Pulsar("btnBackup")
             Assert.StartsWith("No se encontró archivo Backup", Assert.Single(p.Mensajes))
 
             File.WriteAllText(Path.Combine(p.Sinergia, "android_backup_ventas.txt"), "venta 1")
-            Dim carpeta As String = Directory.CreateDirectory(Path.Combine(p.Carpeta, "elegida")).FullName
-            p.Respuestas.Enqueue(carpeta)
+            Dim destino As String = Path.Combine(p.Carpeta, "backup_elegido.txt")
+            p.Respuestas.Enqueue(destino)
             p.Pulsar("btnBackup")
 
             Assert.Single(p.Mensajes)
-            Assert.Equal("venta 1", File.ReadAllText(Path.Combine(carpeta, "android_backup_ventas.txt")))
+            Assert.Equal("venta 1", File.ReadAllText(destino))
             Assert.Equal("Backup Guardado", p.Ctl(Of Button)("btnExtraer").Text)
             Assert.Empty(p.EnDispositivo())
         End Using
