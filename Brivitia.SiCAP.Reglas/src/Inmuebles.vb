@@ -85,7 +85,6 @@ Public Class Inmuebles
             End Select
             'para recalcular los coef. de participacion
             'invocamos a GetSupInmuebles para obtener las superficies de los que pagan expensas
-            'segun el paso 3 del documento AnalisisUC_Cluster_DC v1.1
             Dim dtS As DataTable
             ' Decimal keeps the percentages exact to many places, so the shares add up to 100
             ' except for the last digits.
