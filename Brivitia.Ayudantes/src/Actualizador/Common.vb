@@ -102,7 +102,7 @@ Public Class Common
         End If
 
         Dim p As New Process
-        Dim myStartInfo As New ProcessStartInfo(pathUpdater, appName + " " + moduleName + " " + appType + " " + Chr(34) + modulePath + Chr(34) + " " + url)
+        Dim myStartInfo As New ProcessStartInfo(pathUpdater, appName + " " + moduleName + " " + appType + " " + ControlChars.Quote + modulePath + ControlChars.Quote + " " + url)
         myStartInfo.UseShellExecute = False
         myStartInfo.RedirectStandardOutput = True
         p.StartInfo = myStartInfo
