@@ -177,12 +177,12 @@ Public Module ImageExtensions
     <Extension()>
     Public Function MimeType(ByVal format As ImageFormat) As String
         If format Is Nothing Then Return String.Empty
-        Dim codigoEncoder As ImageCodecInfo
+        Dim decodificador As ImageCodecInfo
 
         ' First throws if no installed decoder matches the format's Guid.
-        codigoEncoder = ImageCodecInfo.GetImageDecoders().First(Function(c As ImageCodecInfo) c.FormatID = format.Guid)
+        decodificador = ImageCodecInfo.GetImageDecoders().First(Function(c As ImageCodecInfo) c.FormatID = format.Guid)
 
-        Return codigoEncoder.MimeType
+        Return decodificador.MimeType
     End Function
 
 #End Region
