@@ -377,7 +377,7 @@ namespace Brivitia.Win
                 string mensaje = ValidarControles().Trim();
                 if (ValidarDetalle() != "")
                 {
-                    mensaje = mensaje == "" ? ValidarDetalle() : mensaje + Convert.ToChar(13) + ValidarDetalle();
+                    mensaje = mensaje == "" ? ValidarDetalle() : mensaje + Microsoft.VisualBasic.ControlChars.Cr + ValidarDetalle();
                 }
 
                 if (mensaje == "")
@@ -483,7 +483,7 @@ namespace Brivitia.Win
 
         protected void PresionarTab(KeyPressEventArgs e)
         {
-            if (e.KeyChar == Convert.ToChar(13))
+            if (e.KeyChar == (char)Keys.Enter)
             {
                 this.ProcessTabKey(true);
             }
