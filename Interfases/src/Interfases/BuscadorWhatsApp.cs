@@ -113,8 +113,8 @@ namespace Interfases
         /// <param name="e">Argumentos de los eventos del control</param>
         private void uteCodigoDestinatario_KeyPress(object sender, KeyPressEventArgs e)
         {
-            // (char)13 is Enter. It runs the same search as the editor button.
-            if (e.KeyChar == (char)13)
+            // Enter runs the same search as the editor button.
+            if (e.KeyChar == (char)Keys.Enter)
             {
                 GetBuscadorCodigoDestinatario();
             }
@@ -127,7 +127,7 @@ namespace Interfases
         /// <param name="e">Argumentos de los eventos del control</param>
         private void uteNombreDestinatario_KeyPress(object sender, KeyPressEventArgs e)
         {
-            if (e.KeyChar == (char)13)
+            if (e.KeyChar == (char)Keys.Enter)
             {
                 GetBuscadorNombreDestinatario();
             }
@@ -313,7 +313,7 @@ namespace Interfases
         {
             // Enter on the grid confirms the active row exactly like a double click. Both handlers
             // must stay in step.
-            if (e.KeyChar == (char)13)
+            if (e.KeyChar == (char)Keys.Enter)
             {
                 switch (_tipoContacto)
                 {
