@@ -52,16 +52,16 @@ namespace Brivitia.Win
         {
             dtpDesdePlanMaestro.Enabled = chbFechaPlanMaestro.Checked;
             dtpHastaPlanMaestro.Enabled = chbFechaPlanMaestro.Checked;
-            dtpDesdePlanMaestro.Value = Convert.ToDateTime(DateTime.Today);
-            dtpHastaPlanMaestro.Value = Convert.ToDateTime(DateTime.Today).UltimoSegundoDelDia();
+            dtpDesdePlanMaestro.Value = DateTime.Today;
+            dtpHastaPlanMaestro.Value = DateTime.Today.UltimoSegundoDelDia();
         }
 
         private void chbFechaEntrega_CheckedChanged(object sender, EventArgs e)
         {
             dtpDesdeFechaEntrega.Enabled = chbFechaEntrega.Checked;
             dtpHastaFechaEntrega.Enabled = chbFechaEntrega.Checked;
-            dtpDesdeFechaEntrega.Value = Convert.ToDateTime(DateTime.Today);
-            dtpHastaFechaEntrega.Value = Convert.ToDateTime(DateTime.Today).UltimoSegundoDelDia();
+            dtpDesdeFechaEntrega.Value = DateTime.Today;
+            dtpHastaFechaEntrega.Value = DateTime.Today.UltimoSegundoDelDia();
         }
     }
 }
