@@ -495,7 +495,7 @@ namespace Brivitia.Win
                         return false;
                     }
 
-					cuitElegidoPorCliente =  txtCUIT.Text.ToString();
+					cuitElegidoPorCliente =  txtCUIT.Text;
 				}
 			}
 			else
@@ -526,7 +526,7 @@ namespace Brivitia.Win
 					
 			bool mostrarControl = false;
 
-			mostrarControl =  !categoriaFiscalElegidaPorCliente.IvaDiscriminado && !categoriaFiscalElegidaPorCliente.SolicitaCUIT && categoriaFiscalElegidaPorCliente.LetraFiscal != "E" && decimal.Parse(txtTotalGeneral.Text.ToString()) >= Brivitia.Reglas.Publicos.Facturacion.FacturacionControlaTopeCF && _clienteE.NroDocCliente == 0
+			mostrarControl =  !categoriaFiscalElegidaPorCliente.IvaDiscriminado && !categoriaFiscalElegidaPorCliente.SolicitaCUIT && categoriaFiscalElegidaPorCliente.LetraFiscal != "E" && decimal.Parse(txtTotalGeneral.Text) >= Brivitia.Reglas.Publicos.Facturacion.FacturacionControlaTopeCF && _clienteE.NroDocCliente == 0
 				&& ((TipoComprobante)cmbTiposComprobantes.SelectedItem).ControlaTopeConsumidorFinal && (Brivitia.Reglas.Publicos.Facturacion.FacturacionControlaDNIClienteConsumidorFinal
 				|| (!Brivitia.Reglas.Publicos.Facturacion.FacturacionControlaDNIClienteConsumidorFinal && (((TipoComprobante)cmbTiposComprobantes.SelectedItem).GrabaLibro | ((TipoComprobante)cmbTiposComprobantes.SelectedItem).EsPreElectronico)));
 
