@@ -420,13 +420,13 @@ namespace Correos
                                 switch (bandeja)
                                 {
                                     case "INBOX":
-                                        RecuperaDatosContacto(ref tipoContacto, ref idCliente, ref idProveedor, ExtraerCorreos(entiMessage.Remitente.ToString()));
+                                        RecuperaDatosContacto(ref tipoContacto, ref idCliente, ref idProveedor, ExtraerCorreos(entiMessage.Remitente));
                                         entiMessage.TipoContacto = tipoContacto;
                                         entiMessage.IdCliente = idCliente;
                                         entiMessage.IdProveedor = idProveedor;
                                         break;
                                     case "SENTS":
-                                        RecuperaDatosContacto(ref tipoContacto, ref idCliente, ref idProveedor, ExtraerCorreos(entiMessage.Destinatarios.ToString()));
+                                        RecuperaDatosContacto(ref tipoContacto, ref idCliente, ref idProveedor, ExtraerCorreos(entiMessage.Destinatarios));
                                         entiMessage.TipoContacto = tipoContacto;
                                         entiMessage.IdCliente = idCliente;
                                         entiMessage.IdProveedor = idProveedor;
@@ -665,13 +665,13 @@ namespace Correos
                     switch (entiMessage.IdBandeja)
                     {
                         case "INBOX":
-                            RecuperaDatosContacto(ref _TipoContacto, ref _IdCliente, ref _IdProveedor, ExtraerCorreos(entiMessage.Remitente.ToString()));
+                            RecuperaDatosContacto(ref _TipoContacto, ref _IdCliente, ref _IdProveedor, ExtraerCorreos(entiMessage.Remitente));
                             entiMessage.TipoContacto = _TipoContacto;
                             entiMessage.IdCliente = _IdCliente;
                             entiMessage.IdProveedor = _IdProveedor;
                             break;
                         case "SENTS":
-                            RecuperaDatosContacto(ref _TipoContacto, ref _IdCliente, ref _IdProveedor, ExtraerCorreos(entiMessage.Destinatarios.ToString()));
+                            RecuperaDatosContacto(ref _TipoContacto, ref _IdCliente, ref _IdProveedor, ExtraerCorreos(entiMessage.Destinatarios));
                             entiMessage.TipoContacto = _TipoContacto;
                             entiMessage.IdCliente = _IdCliente;
                             entiMessage.IdProveedor = _IdProveedor;
