@@ -305,7 +305,7 @@ namespace Correos
             return RetMensaje;
         }
 
-        private bool CargaMensajeEnviado(IMailFolder sentFolder, long _idCliente, string _tipoContacto)
+        private bool CargaMensajeEnviado(IMailFolder sentFolder, long _idContacto, string _tipoContacto)
         {
             MimeMessage message = new MimeMessage();
 
@@ -337,12 +337,12 @@ namespace Correos
                 switch (_tipoContacto)
                 {
                     case "CLI":
-                        entMen.IdCliente = _idCliente;
+                        entMen.IdCliente = _idContacto;
                         entMen.IdProveedor = 0;
                         break;
                     case "PRV":
                         entMen.IdCliente = 0;
-                        entMen.IdProveedor = _idCliente;
+                        entMen.IdProveedor = _idContacto;
                         break;
                     default:
                         entMen.IdCliente = 0;
