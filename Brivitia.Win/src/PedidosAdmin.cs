@@ -25,10 +25,10 @@ namespace Brivitia.Win
 			{
 				// The layout file name comes from the form name plus the voucher type, so each
 				// voucher type keeps its own saved grid layout.
-				string text = ugDetalle.FindForm().Name + _tipoTipoComprobante + "Grid.xml";
-				if (File.Exists(text))
+				string archivo = ugDetalle.FindForm().Name + _tipoTipoComprobante + "Grid.xml";
+				if (File.Exists(archivo))
 				{
-					ugDetalle.DisplayLayout.LoadFromXml(text);
+					ugDetalle.DisplayLayout.LoadFromXml(archivo);
 				}
 			}
 			catch (Exception ex)
