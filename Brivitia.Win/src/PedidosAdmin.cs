@@ -34,8 +34,7 @@ namespace Brivitia.Win
 			catch (Exception ex)
 			{
 				ProjectData.SetProjectError(ex);
-				Exception ex2 = ex;
-				MessageBox.Show(ex2.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk);
+				MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk);
 				ProjectData.ClearProjectError();
 			}
 		}
