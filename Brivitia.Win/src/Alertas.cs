@@ -15,10 +15,10 @@ namespace Brivitia.Win
         async public System.Threading.Tasks.Task CargarAlertas()
         {
             List<Alerta> Alertas = new List<Alerta>();
-            Alerta a = new Alerta();
-            a.Key = Alerta.Tipos.SinAlerta;
-            a.Titulo = "      Cargando...";
-            Alertas.Add(a);
+            Alerta provisoria = new Alerta();
+            provisoria.Key = Alerta.Tipos.SinAlerta;
+            provisoria.Titulo = "      Cargando...";
+            Alertas.Add(provisoria);
             // The placeholder is shown before the fetch begins.
             ParalelMethod(Alertas);
             try
@@ -39,7 +39,7 @@ namespace Brivitia.Win
 
                 // If the fetch throws, the assignment never happens, so Alertas still holds only
                 // the placeholder, and retitling it shows the error in place of "Cargando...".
-                a.Titulo = "   ERROR Cargando Alertas...";
+                provisoria.Titulo = "   ERROR Cargando Alertas...";
                 ParalelMethod(Alertas);
             }
         }
