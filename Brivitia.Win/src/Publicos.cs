@@ -296,7 +296,6 @@ namespace Brivitia.Win
         }
 
         /// <summary>
-        /// The client search list: the internal id stays hidden.
         /// The client search list: the internal id and the photo stay hidden.
         /// </summary>
         public void PreparaGrillaClientes(Buscador buscador)
