@@ -247,7 +247,7 @@ namespace Brivitia.Win
             var config = new Configurar();
             foreach (Control c in Controles(this.Controls))
             {
-                config.SetearControl(c, (State.StateFormType)(int)this.StateForm);
+                config.SetearControl(c, (State.StateFormType)this.StateForm);
             }
         }
 
