@@ -344,18 +344,18 @@ Public Class ImpresionExpensas
     End Sub
 
     Private Sub FechaLiquidacion()
-        Dim res1 As Integer = New Brivitia.SiCAP.Reglas.Liquidaciones().GetUltimaLiquidacion()
-        Dim res2 As Date
+        Dim ultimaLiquidacion As Integer = New Brivitia.SiCAP.Reglas.Liquidaciones().GetUltimaLiquidacion()
+        Dim periodo As Date
         ' GetUltimaLiquidacion returns a period as a yyyyMM integer. The first four digits become
         ' the year and the next two the month, with the day fixed at 01. A value of 1 or less
         ' falls back to the month before today.
-        If res1 > 1 Then
-            res2 = Date.Parse(res1.ToString.Substring(0, 4) & "-" & res1.ToString.Substring(4, 2) & "-01")
+        If ultimaLiquidacion > 1 Then
+            periodo = Date.Parse(ultimaLiquidacion.ToString.Substring(0, 4) & "-" & ultimaLiquidacion.ToString.Substring(4, 2) & "-01")
         Else
-            res2 = System.DateTime.Now.AddMonths(-1)
+            periodo = System.DateTime.Now.AddMonths(-1)
         End If
 
-        Me.dtpPeriodo.Value = res2
+        Me.dtpPeriodo.Value = periodo
     End Sub
 
 #End Region
