@@ -74,8 +74,8 @@ Public Class Visitantes : Inherits Base
                     ' A NroDocPersona of 0 means no person exists for this document. In that
                     ' case one is inserted with access type "VISITA". Otherwise the existing
                     ' record is overwritten with the visitor's data and "VISITA".
-                    Dim _obj1 As Brivitia.SiCAP.Entidades.Persona = oPersona._GetUno(_obj.TipoDocVisitante.TipoDocumento, _obj.NroDocVisitante)
-                    If _obj1.NroDocPersona = 0 Then
+                    Dim _persona As Brivitia.SiCAP.Entidades.Persona = oPersona._GetUno(_obj.TipoDocVisitante.TipoDocumento, _obj.NroDocVisitante)
+                    If _persona.NroDocPersona = 0 Then
                         oDatosPersona.Personas_I(_obj.TipoDocVisitante.TipoDocumento, _obj.NroDocVisitante, _obj.NombreVisitante, _obj.Direccion, _obj.Localidad.IdLocalidad, _obj.Telefono, _obj.Celular, _obj.CorreoElectronico, _obj.FechaNacimiento, _obj.FechaAlta, _obj.Observacion, _obj.Activo, "VISITA", "", 0, AreaComun, Date.Today, 0)
                     Else
                         'Actualizo el registro de persona
@@ -117,11 +117,11 @@ Public Class Visitantes : Inherits Base
 
                     'Si existe en la tabla de Personas y IdTipoAcceso es "VISITA" la borra...
                     Dim oPersona As New Personas()
-                    Dim _obj1 As Brivitia.SiCAP.Entidades.Persona = oPersona._GetUno(_obj.TipoDocVisitante.TipoDocumento, _obj.NroDocVisitante)
+                    Dim _persona As Brivitia.SiCAP.Entidades.Persona = oPersona._GetUno(_obj.TipoDocVisitante.TipoDocumento, _obj.NroDocVisitante)
                     ' The person row is removed only when it exists and its access type is
                     ' "VISITA". A person registered under any other access type keeps its
                     ' record after the visitor is deleted.
-                    If _obj1.NroDocPersona <> 0 And _obj1.IdTipoAcceso = "VISITA" Then
+                    If _persona.NroDocPersona <> 0 And _persona.IdTipoAcceso = "VISITA" Then
                         oDatosPersona.Personas_D(_obj.TipoDocVisitante.TipoDocumento, _obj.NroDocVisitante)
                     End If
 
