@@ -9,8 +9,8 @@ Namespace Brivitia.SiCAP.Win
 Public Class CargaVisitasTrabajos
     Inherits System.Windows.Forms.Form
 
-    Dim _fecha1 As Date
-    Dim _fecha2 As Date
+    Dim _fechaDesde As Date
+    Dim _fechaHasta As Date
     Dim _visitas As DataTable
 
 
@@ -160,14 +160,14 @@ Public Class CargaVisitasTrabajos
         _visitas = reglas.GetPorRangoFechas(dtpDesde.Value)
 
         ' Set the dates to select alternate ranges for.
-        _fecha1 = Me.UltraCalendarInfo1.ActiveDay.Date
-        _fecha2 = Me.UltraCalendarInfo1.ActiveDay.Date.AddDays(1)
+        _fechaDesde = Me.UltraCalendarInfo1.ActiveDay.Date
+        _fechaHasta = Me.UltraCalendarInfo1.ActiveDay.Date.AddDays(1)
 
         ' A range picked in the day view wins over the active day. The end is one day past the
         ' last day, so a single day 5 gives 5 to 6.
         If Me.UltraCalendarInfo1.AlternateSelectedDateRanges.Count > 0 Then
-            _fecha1 = Me.UltraCalendarInfo1.AlternateSelectedDateRanges(0).FirstDay.Date
-            _fecha2 = Me.UltraCalendarInfo1.AlternateSelectedDateRanges(0).LastDay.Date.AddDays(1)
+            _fechaDesde = Me.UltraCalendarInfo1.AlternateSelectedDateRanges(0).FirstDay.Date
+            _fechaHasta = Me.UltraCalendarInfo1.AlternateSelectedDateRanges(0).LastDay.Date.AddDays(1)
         End If
 
         ' Clearing first keeps each reload from adding every row a second time.
@@ -200,13 +200,13 @@ Public Class CargaVisitasTrabajos
     End Sub
 
     Private Function GetAppointment(ByVal fechaDesde As DateTime, ByVal fechaHasta As DateTime, ByVal subject As String, ByVal description As String) As Appointment
-        Dim app2 As New Appointment(fechaDesde, fechaHasta)
-        app2.Subject = subject
-        app2.AllDayEvent = False
-        app2.Visible = True
-        app2.Locked = False
-        app2.Description = description
-        Return app2
+        Dim app As New Appointment(fechaDesde, fechaHasta)
+        app.Subject = subject
+        app.AllDayEvent = False
+        app.Visible = True
+        app.Locked = False
+        app.Description = description
+        Return app
     End Function
 
 
