@@ -175,7 +175,7 @@ Public Class ListadoDeControl
     End Sub
 
     Private Sub CargaGrillaEnPlanta()
-        Dim persona As New Reglas.IngresosEgresos()
+        Dim reglasIngresoEgreso As New Reglas.IngresosEgresos()
         Dim aComun As New Reglas.AreasComunes()
         ' Every common area's id goes into the list, so the query covers the whole premises rather
         ' than one area.
@@ -184,7 +184,7 @@ Public Class ListadoDeControl
         For Each Fila As DataRow In dt.Rows
             listaEnPlanta.Add(Fila(AreaComun.Columnas.IdAreaComun.ToString).ToString)
         Next
-        ugDetalle.DataSource = persona.GetTodosEnElInterior(listaEnPlanta, True)
+        ugDetalle.DataSource = reglasIngresoEgreso.GetTodosEnElInterior(listaEnPlanta, True)
         ' The first row is made active only when there are rows, because Rows(0) on an empty grid
         ' would fail.
         If ugDetalle.Rows.Count <> 0 Then ugDetalle.ActiveRow = ugDetalle.Rows(0)
