@@ -157,7 +157,7 @@ Partial Public Class ControlAccesosPersonasDetalle
                 If s = "" Then
                     s = ValidarDetalle()
                 Else
-                    s = s & Convert.ToChar(13) & ValidarDetalle()
+                    s = s & ControlChars.Cr & ValidarDetalle()
                 End If
             End If
 

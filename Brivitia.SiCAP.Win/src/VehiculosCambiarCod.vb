@@ -33,7 +33,7 @@ Public Class VehiculosCambiarCod
 
             If Valida() Then
 
-                If MessageBox.Show("Usted va a transferir todas las operaciones cambiando el Código del Vehiculo '" + bscPatenteOrigen.Text + "'" + " desde " + Convert.ToChar(13) + Convert.ToChar(13) + bscPatenteOrigen.Text + "   a   " + bscPatenteDestino.Text + Convert.ToChar(13) + Convert.ToChar(13) + "¿ Está seguro ?", Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+                If MessageBox.Show("Usted va a transferir todas las operaciones cambiando el Código del Vehiculo '" + bscPatenteOrigen.Text + "'" + " desde " + ControlChars.Cr + ControlChars.Cr + bscPatenteOrigen.Text + "   a   " + bscPatenteDestino.Text + ControlChars.Cr + ControlChars.Cr + "¿ Está seguro ?", Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
 
                     Me.Cursor = Cursors.WaitCursor
 

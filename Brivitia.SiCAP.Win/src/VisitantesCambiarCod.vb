@@ -35,9 +35,9 @@ Public Class VisitantesCambiarCod
         Try
             If Valida() Then
                 Dim Texto As String = "Usted va a transferir todas las operaciones cambiando el Código del Visitante '" & bscVisitanteNombre.Text & "'"
-                Texto &= " desde " & Convert.ToChar(13) & Convert.ToChar(13) & cmbTipoDocVisitante.Text & " - " & bscNroDocVisitante.Text
+                Texto &= " desde " & ControlChars.Cr & ControlChars.Cr & cmbTipoDocVisitante.Text & " - " & bscNroDocVisitante.Text
                 Texto &= "   a   "
-                Texto &= cmbTipoDocVisitaDestino.Text & " - " & bscNroDocVisitaDestino.Text & Convert.ToChar(13) & Convert.ToChar(13)
+                Texto &= cmbTipoDocVisitaDestino.Text & " - " & bscNroDocVisitaDestino.Text & ControlChars.Cr & ControlChars.Cr
                 Texto &= "¿ Está seguro ?"
 
                 If MessageBox.Show(Texto, Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
