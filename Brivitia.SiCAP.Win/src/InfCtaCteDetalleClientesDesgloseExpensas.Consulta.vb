@@ -356,10 +356,10 @@ Partial Public Class InfCtaCteDetalleClientesDesgloseExpensas
             End If
             If chbFecha.Checked Then
                 FechaDesde = dtpDesde.Value
-                FechaHasta = CDate(dtpHasta.Value)
+                FechaHasta = dtpHasta.Value
             End If
             If Me.cmbTiposComprobantes.Enabled Then
-                IdTipoComprobante = CStr(Me.cmbTiposComprobantes.SelectedValue.ToString)
+                IdTipoComprobante = Me.cmbTiposComprobantes.SelectedValue.ToString
             End If
             If Me.cmbCategoria.Enabled Then
                 idCategoria = Integer.Parse(Me.cmbCategoria.SelectedValue.ToString)
@@ -408,14 +408,14 @@ Partial Public Class InfCtaCteDetalleClientesDesgloseExpensas
                 For Each items As DataRow In dt.Rows
                     dr = NewDT.NewRow()
                     dr("Ver") = "..."
-                    dr("TipoDocVendedor") = CStr(items("TipoDocVendedor").ToString)
-                    dr("NroDocVendedor") = CStr(items("NroDocVendedor").ToString)
-                    dr("NombreVendedor") = CStr(items("NombreVendedor").ToString)
+                    dr("TipoDocVendedor") = items("TipoDocVendedor").ToString
+                    dr("NroDocVendedor") = items("NroDocVendedor").ToString
+                    dr("NombreVendedor") = items("NombreVendedor").ToString
                     dr("IdCliente") = Long.Parse(items("IdCliente").ToString)
                     dr("CodigoCliente") = Long.Parse(items("CodigoCliente").ToString)
-                    dr("NombreCliente") = CStr(items("NombreCliente").ToString)
+                    dr("NombreCliente") = items("NombreCliente").ToString
                     dr("IdInmueble") = Integer.Parse(items("IdInmueble").ToString)
-                    dr("Direccion") = CStr(items("Direccion").ToString)
+                    dr("Direccion") = items("Direccion").ToString
                     ' Superficie, CoefParticipacion and TotalLiquidacion may come back empty, so
                     ' they default to 0 here. The other numeric columns are parsed without this
                     ' guard: an empty value there throws, and the catch below shows the message.
@@ -435,12 +435,12 @@ Partial Public Class InfCtaCteDetalleClientesDesgloseExpensas
                         dr("TotalLiquidacion") = 0
                     End If
                     If Not String.IsNullOrEmpty(items("PeriodoLiquidacion").ToString) Then
-                        dr("PeriodoLiquidacion") = CStr(items("PeriodoLiquidacion").ToString)
+                        dr("PeriodoLiquidacion") = items("PeriodoLiquidacion").ToString
                     Else
                         dr("PeriodoLiquidacion") = ""
                     End If
-                    dr("IdTipoComprobante") = CStr(items("IdTipoComprobante").ToString)
-                    dr("Letra") = CStr(items("Letra").ToString)
+                    dr("IdTipoComprobante") = items("IdTipoComprobante").ToString
+                    dr("Letra") = items("Letra").ToString
                     dr("CentroEmisor") = Integer.Parse(items("CentroEmisor").ToString)
                     dr("NumeroComprobante") = Long.Parse(items("NumeroComprobante").ToString)
                     dr("CuotaNumero") = Integer.Parse(items("CuotaNumero").ToString)
@@ -482,8 +482,8 @@ Partial Public Class InfCtaCteDetalleClientesDesgloseExpensas
                     ' Total is the row's unpaid SaldoCuota, so the Total footer always equals the
                     ' SaldoCuota footer.
                     dr("Total") = Decimal.Parse(items("SaldoCuota").ToString)
-                    dr("Observacion") = CStr(items("Observacion").ToString)
-                    dr("NombreCategoria") = CStr(items("NombreCategoria").ToString)
+                    dr("Observacion") = items("Observacion").ToString
+                    dr("NombreCategoria") = items("NombreCategoria").ToString
 
                     ' --- Va al final del Ciclo
                     sCodigoUltimoCliente = Long.Parse(items("IdCliente").ToString)
