@@ -156,7 +156,7 @@ Public Class ConsultarAccesos
 
                 ' Hasta is taken from the updated Desde, so the month is always the one Desde was
                 ' in.
-                Dim datetres As Date = CDate(dtpDesde.Value)
+                Dim datetres As Date = dtpDesde.Value
                 datetres = datetres.AddMonths(1)
                 datedos = datetres.AddSeconds(-1)
                 dtpHasta.Value = datedos
