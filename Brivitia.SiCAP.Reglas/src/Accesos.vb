@@ -236,8 +236,7 @@ Public Class Accesos
 
     Public Function GetEgresosPorDiaYArea(ByVal dia As DateTime, ByVal areasComunes As List(Of String)) As DataTable
 
-        Dim dt = EjecutaConConexion(Function() (New SqlServer.Accesos(da)).GetEgresosPorDiaYArea(dia, GetAreasParaIN(areasComunes)))
-        Return dt
+        Return EjecutaConConexion(Function() (New SqlServer.Accesos(da)).GetEgresosPorDiaYArea(dia, GetAreasParaIN(areasComunes)))
     End Function
 
     ''' <summary>

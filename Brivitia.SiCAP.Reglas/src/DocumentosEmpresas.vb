@@ -244,8 +244,7 @@ Public Class DocumentosEmpresas
     ''' </summary>
     Public Function GetPorRangoFechas(ByVal FechaIngresoDesde As Date) As DataTable
         Dim dao As New SqlServer.DocumentosEmpresas(Me.da)
-        Dim dt As DataTable = dao.DocumentosEmpresas_GPorRangoFechas(FechaIngresoDesde)
-        Return dt
+        Return dao.DocumentosEmpresas_GPorRangoFechas(FechaIngresoDesde)
     End Function
 
     Public Function GetDocumentosEmpresas(ByVal idProveedor As Long,

@@ -321,8 +321,7 @@ Public Class IngresosEgresos
     Public Function GetIngresoPorPersonaEnPlanta(TipoDocPersona As String, NroDocPersona As Long) As DataTable
         ' Unlike the methods that open a connection and start a transaction, this one calls the
         ' query directly on the current DataAccess.
-        Dim dt As DataTable = New SqlServer.IngresosEgresos(da).GetIngresosPorPersonaEnPlanta(TipoDocPersona, NroDocPersona)
-        Return dt
+        Return New SqlServer.IngresosEgresos(da).GetIngresosPorPersonaEnPlanta(TipoDocPersona, NroDocPersona)
     End Function
 
     Public Function GetUltimoIngresoPorPersona(TipoDocPersona As String, NroDocPersona As Long) As Entidades.IngresoEgreso
@@ -452,8 +451,7 @@ Public Class IngresosEgresos
         Try
             da.OpenConection
             ' Opens the connection without a transaction. Finally still closes it.
-            Dim dt As DataTable = New SqlServer.IngresosEgresos(da).GetPersonasPorAcceso(numeroAcceso)
-            Return dt
+            Return New SqlServer.IngresosEgresos(da).GetPersonasPorAcceso(numeroAcceso)
         Catch ex As Exception
             Throw
         Finally

@@ -130,14 +130,12 @@ Public Class MotivosIngreso
 
     Public Function Get1(ByVal IdMotivoIngreso As Integer) As DataTable
         Dim dao As New SqlServer.MotivosIngreso(da)
-        Dim dt As DataTable = dao.MotivosIngreso_G1(IdMotivoIngreso)
-        Return dt
+        Return dao.MotivosIngreso_G1(IdMotivoIngreso)
     End Function
 
     Public Function GetPorNombre(ByVal nombreMotivoIngreso As String) As DataTable
         Dim dao As New SqlServer.MotivosIngreso(da)
-        Dim dt As DataTable = dao.GetPorNombre(nombreMotivoIngreso)
-        Return dt
+        Return dao.GetPorNombre(nombreMotivoIngreso)
     End Function
 
     ''' <summary>

@@ -235,8 +235,7 @@ Public Class VisitasTrabajos
     ''' </summary>
     Public Function GetPorRangoFechas(ByVal FechaIngresoDesde As Date) As DataTable
         Dim dao As New SqlServer.VisitasTrabajos(Me.da)
-        Dim dt As DataTable = dao.VisitasTrabajos_GPorRangoFechas(FechaIngresoDesde)
-        Return dt
+        Return dao.VisitasTrabajos_GPorRangoFechas(FechaIngresoDesde)
     End Function
 
     Public Function GetVisitasTrabajos(ByVal FechaIngresoDesde As Date,
@@ -245,8 +244,7 @@ Public Class VisitasTrabajos
 
 
         Dim dao As New SqlServer.VisitasTrabajos(Me.da)
-        Dim dt As DataTable = dao.VisitasTrabajos_GVisitasTrabajos(FechaIngresoDesde, FechaIngresoHasta, Motivo)
-        Return dt
+        Return dao.VisitasTrabajos_GVisitasTrabajos(FechaIngresoDesde, FechaIngresoHasta, Motivo)
 
 
     End Function
