@@ -96,8 +96,7 @@ Public Class ControlAccesosABM
         ' Needs an active row whose NumeroAcceso is numeric; Long.Parse throws otherwise.
         Dim id As Long = Long.Parse(dgvDatos.ActiveRow.Cells("NumeroAcceso").Value.ToString)
         ' GetReglas runs again here, so each fetch uses a new Accesos instance.
-        Dim usu As Entidades.Entidad = DirectCast(Me.GetReglas(), Accesos).GetUno(id)
-        Return usu
+        Return DirectCast(Me.GetReglas(), Accesos).GetUno(id)
     End Function
 
     Protected Overrides Sub FormatearGrilla()
@@ -145,14 +144,12 @@ Public Class ControlAccesosABM
 
     Protected Overrides Function GetAll(ByVal rg As Reglas.Base) As DataTable
         ' A months box that is not a number is sent as 0.
-        Dim dt As DataTable = DirectCast(rg, Reglas.Accesos).GetAll2(Me.tsTxtFecha.Text.ValorNumericoPorDefecto(0))
-        Return dt
+        Return DirectCast(rg, Reglas.Accesos).GetAll2(Me.tsTxtFecha.Text.ValorNumericoPorDefecto(0))
     End Function
 
     Protected Overrides Function Buscar(ByVal rg As Reglas.Base, ByVal bus As Entidades.Buscar) As DataTable
         ' Searches use the same months value as the full list, so both honour the box.
-        Dim dt As DataTable = DirectCast(rg, Reglas.Accesos).Buscar2(bus, Me.tsTxtFecha.Text.ValorNumericoPorDefecto(0))
-        Return dt
+        Return DirectCast(rg, Reglas.Accesos).Buscar2(bus, Me.tsTxtFecha.Text.ValorNumericoPorDefecto(0))
     End Function
 
 #Region "Configuracion Menu"
