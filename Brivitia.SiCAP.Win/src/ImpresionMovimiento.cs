@@ -23,8 +23,7 @@ namespace Brivitia.SiCAP.Win
 
 		public bool ImprimirComprobante(bool Visualizar)
 		{
-			var _with1 = _oMovimiento;
-			int _CoeficienteValores = _with1.TipoComprobante.CoeficienteValores;
+			int _CoeficienteValores = _oMovimiento.TipoComprobante.CoeficienteValores;
 
 			SistemaDataSet.MovimientosConceptosRow row = default(SistemaDataSet.MovimientosConceptosRow);
 			SistemaDataSet.MovimientosConceptosDataTable dsMovimientos = default(SistemaDataSet.MovimientosConceptosDataTable);
@@ -33,14 +32,14 @@ namespace Brivitia.SiCAP.Win
 
 			dsMovimientos = new SistemaDataSet.MovimientosConceptosDataTable();
 			MovimientoConcepto oMovimientoConcepto = default(MovimientoConcepto);
-			foreach (var oMovimientoConcepto_loopVariable in _with1.MovimientosConceptos) {
+			foreach (var oMovimientoConcepto_loopVariable in _oMovimiento.MovimientosConceptos) {
 				oMovimientoConcepto = oMovimientoConcepto_loopVariable;
 				row = dsMovimientos.NewMovimientosConceptosRow();
-				row.TipoDocProveedor = _with1.Proveedor.TipoDocProveedor;
-				row.NroDocProveedor = _with1.Proveedor.NroDocProveedor;
-				row.IdTipoComprobante = _with1.TipoComprobante.IdTipoComprobante;
-				row.NumeroComprobante = _with1.NumeroComprobante;
-				row.Letra = _with1.Letra;
+				row.TipoDocProveedor = _oMovimiento.Proveedor.TipoDocProveedor;
+				row.NroDocProveedor = _oMovimiento.Proveedor.NroDocProveedor;
+				row.IdTipoComprobante = _oMovimiento.TipoComprobante.IdTipoComprobante;
+				row.NumeroComprobante = _oMovimiento.NumeroComprobante;
+				row.Letra = _oMovimiento.Letra;
 				row.IdSucursal = oMovimientoConcepto.IdSucursal;
 				row.Orden = oMovimientoConcepto.Orden;
 				row.IdConcepto = oMovimientoConcepto.IdConcepto;
@@ -72,23 +71,23 @@ namespace Brivitia.SiCAP.Win
 				dsMovimientos.AddMovimientosConceptosRow(row);
 			}
 
-			_with1.BrutoNoGravado = _with1.BrutoNoGravado * _CoeficienteValores;
-			_with1.Bruto105 = _with1.Bruto105 * _CoeficienteValores;
-			_with1.Bruto210 = _with1.Bruto210 * _CoeficienteValores;
-			_with1.Bruto270 = _with1.Bruto270 * _CoeficienteValores;
-			_with1.DescuentoRecargo = _with1.DescuentoRecargo * _CoeficienteValores;
-			_with1.NetoNoGravado = _with1.NetoNoGravado * _CoeficienteValores;
-			_with1.Neto105 = _with1.Neto105 * _CoeficienteValores;
-			_with1.Neto210 = _with1.Neto210 * _CoeficienteValores;
-			_with1.Neto270 = _with1.Neto270 * _CoeficienteValores;
-			_with1.IVA105 = _with1.IVA105 * _CoeficienteValores;
-			_with1.IVA210 = _with1.IVA210 * _CoeficienteValores;
-			_with1.IVA270 = _with1.IVA270 * _CoeficienteValores;
-			_with1.PercepcionIVA = _with1.PercepcionIVA * _CoeficienteValores;
-			_with1.PercepcionIB = _with1.PercepcionIB * _CoeficienteValores;
-			_with1.PercepcionGanancias = _with1.PercepcionGanancias * _CoeficienteValores;
-			_with1.PercepcionVarias = _with1.PercepcionVarias * _CoeficienteValores;
-			_with1.ImporteTotal = _with1.ImporteTotal * _CoeficienteValores;
+			_oMovimiento.BrutoNoGravado = _oMovimiento.BrutoNoGravado * _CoeficienteValores;
+			_oMovimiento.Bruto105 = _oMovimiento.Bruto105 * _CoeficienteValores;
+			_oMovimiento.Bruto210 = _oMovimiento.Bruto210 * _CoeficienteValores;
+			_oMovimiento.Bruto270 = _oMovimiento.Bruto270 * _CoeficienteValores;
+			_oMovimiento.DescuentoRecargo = _oMovimiento.DescuentoRecargo * _CoeficienteValores;
+			_oMovimiento.NetoNoGravado = _oMovimiento.NetoNoGravado * _CoeficienteValores;
+			_oMovimiento.Neto105 = _oMovimiento.Neto105 * _CoeficienteValores;
+			_oMovimiento.Neto210 = _oMovimiento.Neto210 * _CoeficienteValores;
+			_oMovimiento.Neto270 = _oMovimiento.Neto270 * _CoeficienteValores;
+			_oMovimiento.IVA105 = _oMovimiento.IVA105 * _CoeficienteValores;
+			_oMovimiento.IVA210 = _oMovimiento.IVA210 * _CoeficienteValores;
+			_oMovimiento.IVA270 = _oMovimiento.IVA270 * _CoeficienteValores;
+			_oMovimiento.PercepcionIVA = _oMovimiento.PercepcionIVA * _CoeficienteValores;
+			_oMovimiento.PercepcionIB = _oMovimiento.PercepcionIB * _CoeficienteValores;
+			_oMovimiento.PercepcionGanancias = _oMovimiento.PercepcionGanancias * _CoeficienteValores;
+			_oMovimiento.PercepcionVarias = _oMovimiento.PercepcionVarias * _CoeficienteValores;
+			_oMovimiento.ImporteTotal = _oMovimiento.ImporteTotal * _CoeficienteValores;
 
 
 			List<Rpt.ReportParameter> rptPrm = new List<Rpt.ReportParameter>();
