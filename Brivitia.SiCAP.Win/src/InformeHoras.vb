@@ -70,7 +70,7 @@ Public Class InformeHoras
                 tipoDocPersona = cmbTipoDocPersona.Text
                 nroDocPersona = Int64.Parse(bscNroDocPersona.Text)
             End If
-            ' This relies on chbVendedor_CheckedChanged having selected the first item when the
+            ' This relies on chbTipoAcceso_CheckedChanged having selected the first item when the
             ' box was checked. SelectedValue is Nothing while no item is selected.
             If chbTipoAcceso.Checked Then
                 codigoAcceso = cmbTipoAcceso.SelectedValue.ToString
@@ -276,7 +276,7 @@ Public Class InformeHoras
 
 #End Region
 
-    Private Sub UltraGrid1_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles ugDetalle.InitializeLayout
+    Private Sub ugDetalle_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles ugDetalle.InitializeLayout
         ' InitializeLayout runs on every rebind. The guard keeps each new query from stacking
         ' another summary on the band.
         If e.Layout.Bands(0).Summaries.Count = 0 Then
@@ -301,7 +301,7 @@ Public Class InformeHoras
         End If
     End Sub
 
-    Private Sub UltraGrid1_InitializeGroupByRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeGroupByRowEventArgs) Handles ugDetalle.InitializeGroupByRow
+    Private Sub ugDetalle_InitializeGroupByRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeGroupByRowEventArgs) Handles ugDetalle.InitializeGroupByRow
 
     End Sub
 
@@ -549,7 +549,7 @@ Public Class InformeHoras
         End Try
     End Sub
 
-    Private Sub chbVendedor_CheckedChanged(sender As Object, e As System.EventArgs) Handles chbTipoAcceso.CheckedChanged
+    Private Sub chbTipoAcceso_CheckedChanged(sender As Object, e As System.EventArgs) Handles chbTipoAcceso.CheckedChanged
         Try
             Me.cmbTipoAcceso.Enabled = Me.chbTipoAcceso.Checked
             'Limpia los controles del Buscador

@@ -308,7 +308,7 @@ Public Class InformeHorasResumido
 
     End Sub
 
-    Private Sub UltraGrid1_InitializeLayout(ByVal sender As System.Object, _
+    Private Sub ugDetalle_InitializeLayout(ByVal sender As System.Object, _
                                             ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles ugDetalle.InitializeLayout
 
         ' Summaries for columns
@@ -336,7 +336,7 @@ Public Class InformeHorasResumido
 
     End Sub
 
-    Private Sub UltraGrid1_InitializeGroupByRow(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeGroupByRowEventArgs) Handles ugDetalle.InitializeGroupByRow
+    Private Sub ugDetalle_InitializeGroupByRow(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeGroupByRowEventArgs) Handles ugDetalle.InitializeGroupByRow
 
 
     End Sub
@@ -655,7 +655,7 @@ Public Class InformeHorasResumido
 
     End Sub
 
-    Private Sub chbVendedor_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chbTipoAcceso.CheckedChanged
+    Private Sub chbTipoAcceso_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chbTipoAcceso.CheckedChanged
         Try
             cmbTipoAcceso.Enabled = chbTipoAcceso.Checked
             If chbTipoAcceso.Checked = False Then
