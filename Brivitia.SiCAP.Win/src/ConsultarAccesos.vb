@@ -286,7 +286,7 @@ Public Class ConsultarAccesos
 #End Region
 
 #Region "Tipo Acceso"
-    Private Sub chbVendedor_CheckedChanged(sender As Object, e As EventArgs) Handles chbTipoAcceso.CheckedChanged
+    Private Sub chbTipoAcceso_CheckedChanged(sender As Object, e As EventArgs) Handles chbTipoAcceso.CheckedChanged
         cmbTipoAcceso.Enabled = chbTipoAcceso.Checked
 
         If Not chbTipoAcceso.Checked Then

@@ -180,7 +180,7 @@ Namespace Brivitia.SiCAP.Win
             cmbPorteria.Focus()
         End Sub
 
-        Private Sub chbVendedor_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbTipoAcceso.CheckedChanged
+        Private Sub chbTipoAcceso_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chbTipoAcceso.CheckedChanged
             Try
                 cmbTipoAcceso.Enabled = chbTipoAcceso.Checked
                 If Not chbTipoAcceso.Checked Then
