@@ -201,7 +201,7 @@ Public Class InformesInfracciones
         dtpPeriodo.Enabled = True
     End Sub
 
-    Private Sub chbEmbarcacion_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chbPropietario.CheckedChanged
+    Private Sub chbPropietario_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chbPropietario.CheckedChanged
         bscCodigoPropietario.Enabled = chbPropietario.Checked
         bscNombrePropietario.Enabled = chbPropietario.Checked
         If chbPropietario.Checked Then
