@@ -340,7 +340,7 @@ Public Class ABMTurnos
     ''' Cancels every selected slot that has a booking and skips free slots in the selection. The
     ''' cell changes only last until the grid is rebuilt from stored data below.
     ''' </summary>
-    Private Sub QuitarReservaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmQuitarReserva.Click
+    Private Sub tsmQuitarReserva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmQuitarReserva.Click
         If grdTurnos.Selected.Rows.Count = 0 Then
             MessageBox.Show("Seleccione un horario", "Reservas", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
