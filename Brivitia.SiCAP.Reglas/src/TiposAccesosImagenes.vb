@@ -90,12 +90,12 @@ Public Class TiposAccesosImagenes
                     'Insertar la imagen del Tipo de Acceso
                     s.TipoAccesosImagenes_I(ti)
                     'grabar foto
-                    s.GrabarFoto(GetFotoFromBites(CType(ti.Foto, Byte())), ti.IdTipoAccesoImagen)
+                    s.GrabarFoto(GetFotoFromBites(ti.Foto), ti.IdTipoAccesoImagen)
                 Case SiCAP.Reglas.Base.TipoSP._U
                     'Actualizar la imagen del Tipo de Acceso
                     s.TipoAccesosImagenes_U(ti)
                     'grabar foto
-                    s.GrabarFoto(GetFotoFromBites(CType(ti.Foto, Byte())), ti.IdTipoAccesoImagen)
+                    s.GrabarFoto(GetFotoFromBites(ti.Foto), ti.IdTipoAccesoImagen)
                 Case SiCAP.Reglas.Base.TipoSP._D
                     'eliminar la imagen del Tipo de Acceso
                     s.TipoAccesosImagenes_D(ti.IdTipoAccesoImagen)
