@@ -117,7 +117,7 @@ Public Class InmueblesPropietarios
             End If
 
             Dim r As New Brivitia.SiCAP.Reglas.Inmuebles
-            Dim potra = r.GetUno(Integer.Parse(txtNroLote.Text))
+            Dim inmueble = r.GetUno(Integer.Parse(txtNroLote.Text))
 
             Dim mdcm As New Brivitia.SiCAP.Reglas.InmueblesPropietarios
             Dim propie As Brivitia.SiCAP.Entidades.InmueblePropietario
