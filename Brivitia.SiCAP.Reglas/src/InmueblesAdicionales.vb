@@ -106,10 +106,10 @@ Public Class InmueblesAdicionales
     ''' exception.
     ''' </summary>
     Public Function GetUno(ByVal idInmueble As Integer, ByVal idAdicional As Integer) As InmuebleAdicional
-        Dim oDr As DataTable = New SqlServer.InmueblesAdicionales(da).InmueblesAdicionales_G1(idInmueble, idAdicional)
+        Dim dt As DataTable = New SqlServer.InmueblesAdicionales(da).InmueblesAdicionales_G1(idInmueble, idAdicional)
         Dim o As New InmuebleAdicional
-        If oDr.Rows.Count > 0 Then
-            CargarUno(o, oDr.Rows(0))
+        If dt.Rows.Count > 0 Then
+            CargarUno(o, dt.Rows(0))
         End If
         Return o
     End Function

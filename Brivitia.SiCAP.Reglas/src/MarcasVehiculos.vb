@@ -96,10 +96,10 @@ Public Class MarcasVehiculos
     ''' </summary>
     Public Function GetUna(ByVal IdMarcaVehiculo As Int32) As MarcaVehiculo
         Dim da As New Brivitia.SiCAP.SqlServer.MarcasVehiculos(Me.da)
-        Dim odr As DataTable = da.MarcasVehiculos_G1(IdMarcaVehiculo)
+        Dim dt As DataTable = da.MarcasVehiculos_G1(IdMarcaVehiculo)
         Dim o As New MarcaVehiculo
-        If odr.Rows.Count > 0 Then
-            CargarUna(o, odr.Rows(0))
+        If dt.Rows.Count > 0 Then
+            CargarUna(o, dt.Rows(0))
         Else
             Throw New Exception("No existe la Marca de Vehiculo.")
         End If
@@ -122,13 +122,13 @@ Public Class MarcasVehiculos
     ''' </summary>
     Public Function GetIdMaximo() As Int32
         Dim da As New Brivitia.SiCAP.SqlServer.MarcasVehiculos(Me.da)
-        Dim odr As DataTable = da.MarcasVehiculos_GetIdMaximo()
+        Dim dt As DataTable = da.MarcasVehiculos_GetIdMaximo()
         Dim id As Integer = 0
-        If odr.Rows.Count > 0 Then
+        If dt.Rows.Count > 0 Then
             ' A NULL maximum arrives as DBNull, whose text is empty, so it is skipped rather than
             ' parsed.
-            If Not String.IsNullOrEmpty(odr.Rows(0)("maximo").ToString) Then
-                id = Int32.Parse(odr.Rows(0)("maximo").ToString)
+            If Not String.IsNullOrEmpty(dt.Rows(0)("maximo").ToString) Then
+                id = Int32.Parse(dt.Rows(0)("maximo").ToString)
             End If
         End If
         Return id

@@ -103,10 +103,10 @@ Public Class NovedadesEstados
     ''' </summary>
     Public Function GetUno(ByVal IdEstadoNovedad As String) As NovedadEstado
         Dim da As SqlServer.NovedadesEstados = New SqlServer.NovedadesEstados(Me.da)
-        Dim oDr As DataTable = da.NovedadesEstados_G1(IdEstadoNovedad)
+        Dim dt As DataTable = da.NovedadesEstados_G1(IdEstadoNovedad)
         Dim o As New NovedadEstado
-        If oDr.Rows.Count > 0 Then
-            CargarUno(o, oDr.Rows(0))
+        If dt.Rows.Count > 0 Then
+            CargarUno(o, dt.Rows(0))
         Else
             Throw New Exception("No existe el Estado de Novedad.")
         End If
