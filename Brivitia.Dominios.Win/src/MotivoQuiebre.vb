@@ -13,12 +13,12 @@ Public Class MotivoQuiebre
         pub.CargarComboMotivosQuiebres(cmbMotivoQuiebre)
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnAceptar.Click
+    Private Sub btnAceptar_Click(sender As Object, e As EventArgs) Handles btnAceptar.Click
         _Cancelar = False
         Me.Close()
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles btnCancelar.Click
+    Private Sub btnCancelar_Click(sender As Object, e As EventArgs) Handles btnCancelar.Click
         _Cancelar = True
         Me.Close()
     End Sub
