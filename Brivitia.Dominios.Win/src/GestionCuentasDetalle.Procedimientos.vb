@@ -105,13 +105,13 @@ Partial Public Class GestionCuentasDetalle
         tt2.Show(Me.txtTelefono2Tenedor.Text, Me)
     End Sub
 
-    Private Sub txtObservacionTelefonoTenedor_TextChanged(sender As Object, e As EventArgs) Handles txtObservacion1.TextChanged
+    Private Sub txtObservacion1_TextChanged(sender As Object, e As EventArgs) Handles txtObservacion1.TextChanged
         tObs.RemoveAll()
         tObs.SetToolTip(Me.txtObservacion1, Me.txtObservacion1.Text)
         tObs.Show(Me.txtObservacion1.Text, Me)
     End Sub
 
-    Private Sub txtObservacionTelefonoTenedor2_TextChanged(sender As Object, e As EventArgs) Handles txtObservacion2.TextChanged
+    Private Sub txtObservacion2_TextChanged(sender As Object, e As EventArgs) Handles txtObservacion2.TextChanged
         tObs2.RemoveAll()
         tObs2.SetToolTip(Me.txtObservacion2, Me.txtObservacion2.Text)
         tObs2.Show(Me.txtObservacion2.Text, Me)
