@@ -62,12 +62,12 @@ Public Class AcuerdosDePagosMultasABM : Inherits BaseABM2
                     Me._entidad.Usuario = Usuario.Actual.Nombre
                     r.Borrar(Me._entidad, idmotivoQ)
                     'si el motivo quiebre genera alerta:
-                    Dim aa As Dominios.Entidades.MotivoQuiebre = New Dominios.Reglas.MotivosQuiebres().GetUno(idmotivoQ)
+                    Dim datosMotivo As Dominios.Entidades.MotivoQuiebre = New Dominios.Reglas.MotivosQuiebres().GetUno(idmotivoQ)
                     ' An alert is created only when the reason has DiasAlerta above zero; with 5
                     ' it is due five days from now, at the current time of day.
-                    If aa.DiasAlerta > 0 Then
+                    If datosMotivo.DiasAlerta > 0 Then
                         'enviamos 9 => 9- Acuerdos de multas
-                        Call New Dominios.Reglas.AlertasMultas().Crear(Now.AddDays(aa.DiasAlerta), aa.NombreMotivoQuiebre, False, DirectCast(Me._entidad, Dominios.Entidades.AcuerdoMulta).Multa.IdMulta, False, 9)
+                        Call New Dominios.Reglas.AlertasMultas().Crear(Now.AddDays(datosMotivo.DiasAlerta), datosMotivo.NombreMotivoQuiebre, False, DirectCast(Me._entidad, Dominios.Entidades.AcuerdoMulta).Multa.IdMulta, False, 9)
                     End If
                     Me.RefreshGrid()
                 End If
