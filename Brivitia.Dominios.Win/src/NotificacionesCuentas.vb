@@ -186,7 +186,7 @@ Public Class NotificacionesCuentas
 
     ''' <summary>
     ''' Check digit for the 53-character payment string. Each character is multiplied by the weight
-    ''' at the same position in cc. The sum is halved and truncated, and its last digit is returned,
+    ''' at the same position in multiplicadores. The sum is halved and truncated, and its last digit is returned,
     ''' so the result is always 0 to 9. Any length other than 53 raises, and any non-digit character
     ''' makes Decimal.Parse raise FormatException.
     ''' </summary>
@@ -198,21 +198,21 @@ Public Class NotificacionesCuentas
         Dim DV As Long = 0
 
 
-        Dim cc As String = "13579357935793579357935793579357935793579357935793579"
-        Dim bb As Decimal
+        Dim multiplicadores As String = "13579357935793579357935793579357935793579357935793579"
+        Dim resultado As Decimal
         ' The loop starts at index 1, so the first character of numero never enters the sum. The
         ' weights actually used begin 3, 5, 7, 9 and then repeat 3, 5, 7, 9.
         For i As Integer = 1 To numero.Length - 1
-            bb += Decimal.Parse(numero.Chars(i)) * Decimal.Parse(cc.Chars(i))
+            resultado += Decimal.Parse(numero.Chars(i)) * Decimal.Parse(multiplicadores.Chars(i))
         Next
 
         ' Worked example: digits 2 and 1 at positions 1 and 2, all others zero, give 2*3 + 1*5 =
         ' 11. Halving gives 5.5, truncating gives 5, and the check digit is 5.
-        bb = bb / 2
+        resultado = resultado / 2
         Dim res As Long
         Dim resto As Long
 
-        res = Long.Parse(Math.Truncate(bb).ToString)
+        res = Long.Parse(Math.Truncate(resultado).ToString)
 
         ' DivRem returns the quotient, which is discarded. The remainder, the last digit of res,
         ' is written into DV.
