@@ -116,10 +116,10 @@ Public Class MotivosQuiebres
 
 #Region "Custom"
     Public Function GetTodos() As List(Of Dominios.Entidades.MotivoQuiebre)
-        Dim ds As DataTable = Me.GetAll()
+        Dim dt As DataTable = Me.GetAll()
         Dim o As Dominios.Entidades.MotivoQuiebre
         Dim lista As New List(Of Dominios.Entidades.MotivoQuiebre)
-        For Each dr As DataRow In ds.Rows
+        For Each dr As DataRow In dt.Rows
             o = New Dominios.Entidades.MotivoQuiebre
             CargarUno(o, dr)
             lista.Add(o)
@@ -127,12 +127,12 @@ Public Class MotivosQuiebres
         Return lista
     End Function
     Public Function GetUno(ByVal idMotivoQuiebre As Integer) As Dominios.Entidades.MotivoQuiebre
-        Dim ds As DataTable = (New Dominios.SqlServer.MotivosQuiebres(da)).MotivosQuiebres_G1(idMotivoQuiebre)
+        Dim dt As DataTable = (New Dominios.SqlServer.MotivosQuiebres(da)).MotivosQuiebres_G1(idMotivoQuiebre)
         Dim o As New Dominios.Entidades.MotivoQuiebre
 
         ' Throws a plain Exception when no row matches the id, instead of returning Nothing.
-        If (ds.Rows.Count > 0) Then
-            CargarUno(o, ds.Rows(0))
+        If (dt.Rows.Count > 0) Then
+            CargarUno(o, dt.Rows(0))
         Else
             Throw New Exception("No existe el Tipo de Notificación.")
         End If
@@ -140,16 +140,16 @@ Public Class MotivosQuiebres
         Return o
     End Function
     Public Function getDictionary() As Dictionary(Of Integer, String)
-        Dim ds As DataTable = Me.GetAll()
+        Dim dt As DataTable = Me.GetAll()
 
 
         ' Returns Nothing, not an empty dictionary, when there are no rows, so callers must check
         ' for Nothing.
         Dim lista As Dictionary(Of Integer, String) = Nothing
         Dim o As Dominios.Entidades.MotivoQuiebre
-        If (ds.Rows.Count > 0) Then
+        If (dt.Rows.Count > 0) Then
             lista = New Dictionary(Of Integer, String)
-            For Each dr As DataRow In ds.Rows
+            For Each dr As DataRow In dt.Rows
                 o = New Dominios.Entidades.MotivoQuiebre
                 CargarUno(o, dr)
                 ' Dictionary.Add throws an ArgumentException if two rows share the same
