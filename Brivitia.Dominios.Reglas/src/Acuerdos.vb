@@ -57,7 +57,7 @@ Public Class Acuerdos
 
     Public Function GetCodigoMaximo(ByVal cuenta As Long, ByVal IdTipoImpuesto As Integer, ByVal IdMunicipio As Integer) As Long
         Dim strSQL As New StringBuilder("")
-        Dim da As System.Data.DataTable
+        Dim dt As System.Data.DataTable
 
         With strSQL
             .Length = 0
@@ -66,14 +66,14 @@ Public Class Acuerdos
             .AppendFormat(" WHERE Cuenta = {0} AND IdTipoImpuesto = {1} AND IdMunicipio = {2} ", cuenta, IdTipoImpuesto, IdMunicipio)
         End With
 
-        da = MyBase.da.GetDataTable(strSQL.ToString)
+        dt = MyBase.da.GetDataTable(strSQL.ToString)
 
         Dim res As Long = 0
 
         ' The result is 0 both when the table returns no row and when MAX yields NULL because the
         ' account has no promise.
-        If da.Rows.Count > 0 AndAlso Not String.IsNullOrEmpty(da.Rows(0)("Maximo").ToString) Then
-            res = Long.Parse(da.Rows(0)("Maximo").ToString)
+        If dt.Rows.Count > 0 AndAlso Not String.IsNullOrEmpty(dt.Rows(0)("Maximo").ToString) Then
+            res = Long.Parse(dt.Rows(0)("Maximo").ToString)
         End If
 
         Return res
@@ -273,14 +273,13 @@ Public Class Acuerdos
 
     Public Function GetUno(ByVal idAcuerdo As Long, ByVal Cuenta As Long, ByVal IdTipoImpuesto As Integer, ByVal IdMunicipio As Integer) As Brivitia.Dominios.Entidades.Acuerdo
         Dim oDao As New Dominios.SqlServer.Acuerdos(Me.da)
-        Dim dr As DataTable
-        dr = oDao.Acuerdos_G1(idAcuerdo, Cuenta, IdTipoImpuesto, IdMunicipio, "")
+        Dim dt As DataTable
+        dt = oDao.Acuerdos_G1(idAcuerdo, Cuenta, IdTipoImpuesto, IdMunicipio, "")
         Dim obj As New Entidades.Acuerdo
         ' When no row matches, an empty Acuerdo is returned rather than Nothing, and its Detalle
         ' is left unset.
-        If dr.Rows.Count > 0 Then
-            Dim dt As System.Data.DataRow = dr.Rows(0)
-            CargarUno(obj, dr.Rows(0))
+        If dt.Rows.Count > 0 Then
+            CargarUno(obj, dt.Rows(0))
 
             Dim oDaoDetalles As Dominios.SqlServer.AcuerdosDetalles
             Dim dtDetalles As DataTable
