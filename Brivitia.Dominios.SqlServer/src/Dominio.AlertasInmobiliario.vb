@@ -327,13 +327,13 @@ Public Class AlertasInmobiliario
         stb.Length = 0
         stb.Append("SELECT MAX(IdAlerta) AS maximo FROM AlertasInmobiliario")
 
-        Dim ds As DataTable = Me.GetDataTable(stb.ToString)
+        Dim dt As DataTable = Me.GetDataTable(stb.ToString)
 
         Dim r As Integer = 0
 
-        If ds.Rows.Count > 0 Then
-            If Not String.IsNullOrEmpty(ds.Rows(0)("maximo").ToString) Then
-                r = Integer.Parse(ds.Rows(0)("maximo").ToString) + 1
+        If dt.Rows.Count > 0 Then
+            If Not String.IsNullOrEmpty(dt.Rows(0)("maximo").ToString) Then
+                r = Integer.Parse(dt.Rows(0)("maximo").ToString) + 1
             Else
                 r = 1
             End If
