@@ -154,9 +154,9 @@ Public Class AcuerdosMultasDetalles
             .AppendLine(" AND IdMulta = " + IdMulta.ToString())
         End With
 
-        Dim dr As DataTable = Me.GetDataTable(stb.ToString)
+        Dim dt As DataTable = Me.GetDataTable(stb.ToString)
 
-        Return Integer.Parse(dr.Rows(0)("Pendientes").ToString)
+        Return Integer.Parse(dt.Rows(0)("Pendientes").ToString)
     End Function
 
     Public Function cantidadCuotasPendientesPorCuota(ByVal IdMulta As Integer, ByVal periodo As String) As Integer
