@@ -102,7 +102,7 @@ Imports Brivitia.Dominios.Win
 
         Me.Cursor = Cursors.WaitCursor
 
-        Dim ds As DataTable = dgvDatos.DataSource
+        Dim dt As DataTable = dgvDatos.DataSource
       Dim par As New List(Of Microsoft.Reporting.WinForms.ReportParameter)
     par.Add(New Microsoft.Reporting.WinForms.ReportParameter("NombreEmpresa", Brivitia.Win.Publicos.NombreEmpresa))
     par.Add(New Microsoft.Reporting.WinForms.ReportParameter("Fecha", Date.Now.ToString))
@@ -112,7 +112,7 @@ Imports Brivitia.Dominios.Win
     TextoParaFiltros = mFiltrosCargados
     par.Add(New Microsoft.Reporting.WinForms.ReportParameter("Filtros", TextoParaFiltros))
 
-    Dim visor As New VisorReportes("Brivitia.Dominios.Win.InformePorTipoVehiculos.rdlc", "DominiosDS_TipoDeVehiculos", ds, par)
+    Dim visor As New VisorReportes("Brivitia.Dominios.Win.InformePorTipoVehiculos.rdlc", "DominiosDS_TipoDeVehiculos", dt, par)
     visor.Text = Me.Text
     visor.WindowState = FormWindowState.Maximized
     visor.Show()
