@@ -50,9 +50,7 @@ Public Class Acuerdos
     Public Overrides Function Buscar(ByVal entidad As Brivitia.Entidades.Buscar) As System.Data.DataTable
         Dim oAcuerdos As New Dominios.SqlServer.Acuerdos(Me.da)
         Dim dtAcuerdos As New DataSet
-        Dim resultado As System.Data.DataTable
-        resultado = oAcuerdos.Buscar(entidad.Columna, entidad.Valor.ToString)
-        Return resultado
+        Return oAcuerdos.Buscar(entidad.Columna, entidad.Valor.ToString)
     End Function
 
     Public Function GetCodigoMaximo(ByVal cuenta As Long, ByVal IdTipoImpuesto As Integer, ByVal IdMunicipio As Integer) As Long

@@ -822,9 +822,7 @@ Public Class Deudas
     End Function
 
     Public Function GetPeriodosDeDeuda(ByVal Localidad As Int32) As DataTable
-        Dim dt As DataTable
-        dt = (New Dominios.SqlServer.Pagos(da)).Pagos_GPeriodosDeDeuda(Localidad)
-        Return dt
+        Return (New Dominios.SqlServer.Pagos(da)).Pagos_GPeriodosDeDeuda(Localidad)
     End Function
 
     ''' <summary>

@@ -88,16 +88,12 @@ Public Class GestionesCuentas
 
     Public Overrides Function [GetAll]() As System.Data.DataTable
         Dim da As New Dominios.SqlServer.GestionesCuentas(Me.da)
-        Dim dt As DataTable
-        dt = da.GestionesCuentas_GA
-        Return dt
+        Return da.GestionesCuentas_GA
     End Function
 
     Public Overloads Function [GetAll](Cuenta As Int64, IdTipoImpuesto As Int32, IdMunicipio As Int32) As System.Data.DataTable
         Dim da As New Dominios.SqlServer.GestionesCuentas(Me.da)
-        Dim dt As DataTable
-        dt = da.GestionesCuentas_GA(Cuenta, IdTipoImpuesto, IdMunicipio)
-        Return dt
+        Return da.GestionesCuentas_GA(Cuenta, IdTipoImpuesto, IdMunicipio)
     End Function
 
     Private Sub EjecutaSP(ByVal entidad As Brivitia.Entidades.Entidad, ByVal tipo As Base.TipoSP)

@@ -87,16 +87,12 @@ Public Class GestionesInmobiliario
 
     Public Overrides Function [GetAll]() As System.Data.DataTable
         Dim da As New Dominios.SqlServer.GestionesInmobiliario(Me.da)
-        Dim dt As DataTable
-        dt = da.GestionesInmobiliario_GA
-        Return dt
+        Return da.GestionesInmobiliario_GA
     End Function
 
     Public Overloads Function [GetAll](Partida As Long, IdTipoImpuesto As Int32, IdMunicipio As Int32) As System.Data.DataTable
         Dim da As New Dominios.SqlServer.GestionesInmobiliario(Me.da)
-        Dim dt As DataTable
-        dt = da.GestionesInmobiliario_GA(Partida, IdTipoImpuesto, IdMunicipio)
-        Return dt
+        Return da.GestionesInmobiliario_GA(Partida, IdTipoImpuesto, IdMunicipio)
     End Function
 
     Private Sub EjecutaSP(ByVal entidad As Brivitia.Entidades.Entidad, ByVal tipo As Base.TipoSP)

@@ -87,16 +87,12 @@ Public Class GestionesMultas
 
     Public Overrides Function [GetAll]() As System.Data.DataTable
         Dim da As New Dominios.SqlServer.GestionesMultas(Me.da)
-        Dim dt As DataTable
-        dt = da.GestionesMultas_GA
-        Return dt
+        Return da.GestionesMultas_GA
     End Function
 
     Public Overloads Function [GetAll](idMulta As Integer) As System.Data.DataTable
         Dim da As New Dominios.SqlServer.GestionesMultas(Me.da)
-        Dim dt As DataTable
-        dt = da.GestionesMultas_GA(idMulta)
-        Return dt
+        Return da.GestionesMultas_GA(idMulta)
     End Function
 
     Private Sub EjecutaSP(ByVal entidad As Brivitia.Entidades.Entidad, ByVal tipo As Base.TipoSP)

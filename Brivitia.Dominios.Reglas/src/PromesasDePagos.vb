@@ -44,8 +44,7 @@ Public Class PromesasDePagos
     Try
       da.OpenConection()
       Dim PromesasDePagos As New SqlServer.PromesasDePagos(da)
-      Dim TablaPromesasDePagos As DataTable = PromesasDePagos.PromesasDePagos_GA()
-      Return TablaPromesasDePagos
+      Return PromesasDePagos.PromesasDePagos_GA()
     Catch ex As Exception
       Throw
     Finally
@@ -390,8 +389,7 @@ Public Class PromesasDePagos
         estadoPromesa = " P.Estado = '" & estadoPromesa.Replace("'", "''") & "'"
       End If
       Dim PromesasDePagos As New SqlServer.PromesasDePagos(da)
-      Dim TablaPromesas As DataTable = PromesasDePagos.GetInforme(fechaDesde, fechaHasta, tipoFecha, idLocalidad, idDato, nombreTenedor, estadoPromesa, idUsuario)
-      Return TablaPromesas
+      Return PromesasDePagos.GetInforme(fechaDesde, fechaHasta, tipoFecha, idLocalidad, idDato, nombreTenedor, estadoPromesa, idUsuario)
     Catch ex As Exception
       Throw
     Finally
@@ -421,8 +419,7 @@ Public Class PromesasDePagos
       End If
 
       Dim PromesasDePagos As New SqlServer.PromesasDePagos(da)
-      Dim TablaPromesas As DataTable = PromesasDePagos.GetInformeDetallePorCuota(fechaDesde, fechaHasta, tipoFecha, idUsuario, NroCuota, Periodo, estadoCuota, idLocalidad, tipoPromesa, EstadoDePromesa)
-      Return TablaPromesas
+      Return PromesasDePagos.GetInformeDetallePorCuota(fechaDesde, fechaHasta, tipoFecha, idUsuario, NroCuota, Periodo, estadoCuota, idLocalidad, tipoPromesa, EstadoDePromesa)
     Catch ex As Exception
       Throw
     Finally
@@ -447,8 +444,7 @@ Public Class PromesasDePagos
       End If
 
       Dim PromesasDePagos As New SqlServer.PromesasDePagos(da)
-      Dim TablaPromesas As DataTable = PromesasDePagos.GetInformePeriodo(fechaDesde, fechaHasta, tipoFecha, idUsuario, NroCuota, Periodo, estadoCuota, idLocalidad, tipoPromesa)
-      Return TablaPromesas
+      Return PromesasDePagos.GetInformePeriodo(fechaDesde, fechaHasta, tipoFecha, idUsuario, NroCuota, Periodo, estadoCuota, idLocalidad, tipoPromesa)
     Catch ex As Exception
       Throw
     Finally
@@ -459,8 +455,7 @@ Public Class PromesasDePagos
     Try
       da.OpenConection()
       Dim PromesasDePagos As New SqlServer.PromesasDePagos(da)
-      Dim idPromesaActiva As Long = PromesasDePagos.GetPromesaActiva(idDato)
-      Return idPromesaActiva
+      Return PromesasDePagos.GetPromesaActiva(idDato)
     Catch ex As Exception
       Throw
     Finally
@@ -472,8 +467,7 @@ Public Class PromesasDePagos
     Try
       da.OpenConection()
       Dim PromesasDePagos As New SqlServer.PromesasDePagos(da)
-      Dim tipoPromesaActiva As String = PromesasDePagos.GetTipoPromesaActiva(idDato)
-      Return tipoPromesaActiva
+      Return PromesasDePagos.GetTipoPromesaActiva(idDato)
     Catch ex As Exception
       Throw
     Finally
@@ -484,8 +478,7 @@ Public Class PromesasDePagos
     Try
       da.OpenConection()
       Dim PromesasDePagos As New SqlServer.PromesasDePagos(da)
-      Dim Vencimiento As DateTime = PromesasDePagos.GetVencimiento(idDato, periodo)
-      Return Vencimiento
+      Return PromesasDePagos.GetVencimiento(idDato, periodo)
     Catch ex As Exception
       Throw
     Finally
