@@ -168,16 +168,16 @@ Public Class Datos
                 ' The payments are read and updated through Me.da, inside the transaction that
                 ' Actualizar opened. If this sync step fails, the Dato update is rolled back as
                 ' well.
-                dtPagos = _pagos.Pagos_GDesdeDato(DirectCast(o, Dato).IdDato)
+                dtPagos = _pagos.Pagos_GDesdeDato(o.IdDato)
 
                 ' This runs once per payment row. A row whose localities differ from the Dato
                 ' gets the Dato's localities through Pagos_ULocalidades. With no payments it does nothing.
                 For Each rowCom As DataRow In dtPagos.Rows 'Comprobantes
                     ' Both sides of And are always evaluated. An empty or DBNull IdLocalidad or
                     ' IdLocalidad2 becomes "", which does not match, so the localities are filled in.
-                    If DirectCast(o, Dato).Localidad.IdLocalidad.ToString = rowCom("IdLocalidad").ToString And DirectCast(o, Dato).Localidad2.IdLocalidad.ToString = rowCom("IdLocalidad2").ToString Then
+                    If o.Localidad.IdLocalidad.ToString = rowCom("IdLocalidad").ToString And o.Localidad2.IdLocalidad.ToString = rowCom("IdLocalidad2").ToString Then
                     Else
-                        _pagos.Pagos_ULocalidades(Long.Parse(rowCom("IdPago").ToString), DirectCast(o, Dato).Localidad.IdLocalidad, DirectCast(o, Dato).Localidad2.IdLocalidad)
+                        _pagos.Pagos_ULocalidades(Long.Parse(rowCom("IdPago").ToString), o.Localidad.IdLocalidad, o.Localidad2.IdLocalidad)
                     End If
                 Next
                 'AUTOMATICAMENTE COMPLETA LA LOCALIDAD DEL TENEDOR EN LOS COMPROBANTES O PAGOS
@@ -194,7 +194,7 @@ Public Class Datos
     ''' </summary>
     Private Sub CargarUno(ByVal o As Dominios.Entidades.Dato, ByVal dr As DataRow)
 
-        With DirectCast(o, Dominios.Entidades.Dato)
+        With o
 
             ' DATO_ID is parsed without an empty check, so the column must be present and numeric
             ' in every row.
