@@ -117,7 +117,7 @@ Public Class PromesasDePagos
                                             , o.TipoPromesa _
                                             , o.PrimerVencimiento)
 
-          For Each detalle As PromesaDePagoDetalle In DirectCast(o, PromesaDePago).Detalle
+          For Each detalle As PromesaDePagoDetalle In o.Detalle
             PromesasDePagosDetalles.PromesasDePagosDetalles_I(Maximo _
                                                               , detalle.Periodo _
                                                               , detalle.importe _
@@ -195,7 +195,7 @@ Public Class PromesasDePagos
 
 
           'Si ya existe la alerta no la crea, de lo contrario la crea
-          For Each detalle In DirectCast(o, PromesaDePago).Detalle
+          For Each detalle In o.Detalle
             PromesasDePagosDetalles.PromesasDePagosDetalles_I(o.IdPromesaDePago _
                                                               , detalle.Periodo _
                                                               , detalle.importe _
@@ -241,7 +241,7 @@ Public Class PromesasDePagos
           ' A break does not delete the promise. It is passed to PromesasDePagos_Q together with
           ' the user.
           PromesasDePagos.PromesasDePagos_Q(o.IdPromesaDePago _
-                                            , CType(o, Brivitia.Entidades.Entidad).Usuario)
+                                            , o.Usuario)
           'Borrar las alertas fijas al dato y las proximas.
           Alertas.BorrarAlertasProximas(o.IdDato, Nothing)
           ' Only -1 schedules the call-back alert. For example, a break on the 5th with the
