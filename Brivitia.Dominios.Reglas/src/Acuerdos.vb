@@ -177,7 +177,7 @@ Public Class Acuerdos
                 Case Reglas.Base.TipoSP.Borrar
 
                     'PROMESACAIDA-1
-                    oDaoAcuerdos.Acuerdos_Q(objAcuerd.IdPromesaDePago, objAcuerd.Cuenta.Cuenta, objAcuerd.Cuenta.IdTipoImpuesto, objAcuerd.Cuenta.IdMunicipio, CType(objAcuerd, Brivitia.Entidades.Entidad).Usuario)
+                    oDaoAcuerdos.Acuerdos_Q(objAcuerd.IdPromesaDePago, objAcuerd.Cuenta.Cuenta, objAcuerd.Cuenta.IdTipoImpuesto, objAcuerd.Cuenta.IdMunicipio, objAcuerd.Usuario)
                     ' Upcoming alerts are removed before the recall alert is inserted, so the new
                     ' alert is not among those deleted.
                     daoAlertas.BorrarAlertasProximas(objAcuerd.Cuenta.Cuenta, objAcuerd.Cuenta.IdTipoImpuesto, objAcuerd.Cuenta.IdMunicipio, DateTime.MinValue)
