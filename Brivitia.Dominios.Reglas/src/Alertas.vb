@@ -138,7 +138,7 @@ Public Class Alertas
 
     Private Sub EjecutaSP(ByVal entidad As Brivitia.Entidades.Entidad, tipo As TipoSP)
         ' Throws InvalidCastException unless entidad is an Alerta.
-        Dim o As Dominios.Entidades.Alerta = DirectCast(entidad, Object)
+        Dim o As Dominios.Entidades.Alerta = DirectCast(entidad, Dominios.Entidades.Alerta)
 
         Dim sqlSP As New Dominios.SqlServer.Alertas(da)
 
