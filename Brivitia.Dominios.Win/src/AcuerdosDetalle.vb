@@ -479,7 +479,7 @@ Public Class AcuerdosDetalle
         Dim CuentaCheck As Integer = 0
         For Each item As DataGridViewRow In Me.dgvPeriodosAdeudados.Rows
             ' An unset checkbox counts as unchecked, so right after load every period is pending.
-            If Not CType(item.Cells("CheckBox").Value, Object) Is Nothing Then
+            If Not item.Cells("CheckBox").Value Is Nothing Then
                 If Boolean.Parse(item.Cells("CheckBox").Value.ToString) Then
                     Total += Double.Parse(item.Cells("Importe1").Value.ToString)
                     CuentaCheck += 1
