@@ -175,7 +175,7 @@ Public Class AcuerdosABM
 
             ' The account is loaded first because its three keys are needed to fetch the full
             ' promise below.
-            entidadAcuerdo.Cuenta = New Dominios.Reglas.Cuentas().GetUno(Long.Parse(rowActual.Cells("Cuenta").Value.ToString().ToString()), Integer.Parse(rowActual.Cells("IdTipoImpuesto").Value.ToString().ToString()), Integer.Parse(rowActual.Cells("IdMunicipio").Value.ToString().ToString()))
+            entidadAcuerdo.Cuenta = New Dominios.Reglas.Cuentas().GetUno(Long.Parse(rowActual.Cells("Cuenta").Value.ToString()), Integer.Parse(rowActual.Cells("IdTipoImpuesto").Value.ToString()), Integer.Parse(rowActual.Cells("IdMunicipio").Value.ToString()))
 
             entidadAcuerdo = New Dominios.Reglas.Acuerdos().GetUno(entidadAcuerdo.IdPromesaDePago, entidadAcuerdo.Cuenta.Cuenta, entidadAcuerdo.Cuenta.IdTipoImpuesto, entidadAcuerdo.Cuenta.IdMunicipio)
 
