@@ -216,7 +216,7 @@ Public Class SeguimientoDeRecupero
             If (chkMesCompleto.Checked = True) Then
                 ' The pickers show only MM/yyyy, but the hidden day still counts. Within the same
                 ' month, Desde is rejected if its day is later than Hasta's.
-                If CDate(dtpDesde.Value.Date) > CDate(dtpHasta.Value.Date) Then
+                If dtpDesde.Value.Date > dtpHasta.Value.Date Then
                     MessageBox.Show("ATENCION: El periodo Desde es INVALIDO.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                     dtpDesde.Focus()
                     Exit Sub
