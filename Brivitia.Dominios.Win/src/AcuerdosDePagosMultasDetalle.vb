@@ -163,7 +163,7 @@ Public Class AcuerdosDePagosMultasDetalle
         If Me.StateForm <> Brivitia.Win.StateForm.Actualizar Then CType(_entidad, Brivitia.Dominios.Entidades.AcuerdoMulta).FechaCreacion = Now
         CType(_entidad, Brivitia.Dominios.Entidades.AcuerdoMulta).IdUsuario = Brivitia.Entidades.Usuario.Actual.Nombre
         CType(_entidad, Brivitia.Dominios.Entidades.AcuerdoMulta).Multa = CType(_entidad, Brivitia.Dominios.Entidades.AcuerdoMulta).Multa
-        CType(_entidad, Brivitia.Dominios.Entidades.AcuerdoMulta).PatenteVehiculo = txtActa.Text.ToString
+        CType(_entidad, Brivitia.Dominios.Entidades.AcuerdoMulta).PatenteVehiculo = txtActa.Text
         If Me.StateForm <> Brivitia.Win.StateForm.Actualizar Then CType(_entidad, Brivitia.Dominios.Entidades.AcuerdoMulta).Estado = "ACTIVA"
         CType(_entidad, Brivitia.Dominios.Entidades.AcuerdoMulta).CantidadCuotas = Short.Parse(txtNroCuotas.Text)
         CType(_entidad, Brivitia.Dominios.Entidades.AcuerdoMulta).CantidadPeriodos = Short.Parse(ugvPromesaDePago.Rows.Count.ToString)
@@ -185,7 +185,7 @@ Public Class AcuerdosDePagosMultasDetalle
 
         ' Accepted counts are 0, meaning cash, and 2 to 6, the options that have a Contado or
         ' CuotasN column in the owed grid. A non-numeric value throws in Integer.Parse.
-        If Integer.Parse(txtNroCuotas.Text.ToString) = 1 Or Integer.Parse(txtNroCuotas.Text.ToString) > 6 Then
+        If Integer.Parse(txtNroCuotas.Text) = 1 Or Integer.Parse(txtNroCuotas.Text) > 6 Then
             MessageBox.Show("Número de cuota incorrecto", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
@@ -197,7 +197,7 @@ Public Class AcuerdosDePagosMultasDetalle
             Dim coeficiente As Double = CalcularCoeficienteDeCuotas()
             Dim drDetalleCuotaCorriente As DataRow
             Dim nro As Integer = 0
-            Dim totalCuota As Integer = Integer.Parse(txtNroCuotas.Text.ToString)
+            Dim totalCuota As Integer = Integer.Parse(txtNroCuotas.Text)
             If Me.dgvPeriodosAdeudados.Rows.Count > 0 Then
                 For Each rowPeriodo As DataGridViewRow In Me.dgvPeriodosAdeudados.Rows
                     ' A count of 0 adds one cash row numbered 0, using only the first owed row,

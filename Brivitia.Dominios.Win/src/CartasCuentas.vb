@@ -538,7 +538,7 @@ Public Class CartasCuentas
             If tipoImpuesto.CartaGenerica Then
                 Me.cmbTipoCarta.DataSource = _reglasCartasTiposImpuestsMunicipio.GetxTipo(municipio.IdMunicipio, tipoImpuesto.IdTipoImpuesto, Carta.Columnas.Nombre.ToString)
             Else
-                Me.cmbTipoCarta.DataSource = _reglas.GetxTipo(Me.cmbTipoCuenta.Text.ToString(), Carta.Columnas.Nombre.ToString)
+                Me.cmbTipoCarta.DataSource = _reglas.GetxTipo(Me.cmbTipoCuenta.Text, Carta.Columnas.Nombre.ToString)
             End If
 
         End If

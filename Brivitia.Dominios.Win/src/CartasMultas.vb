@@ -263,7 +263,7 @@ Public Class CartasMultas
         If Me.txtNroActa.Enabled AndAlso Not (Me.txtNroActa.Text = "") Then
             ' A non-numeric value makes Integer.Parse throw. The exception is shown by
             ' btnBuscar_Click.
-            NroActa = Integer.Parse(Me.txtNroActa.Text.ToString())
+            NroActa = Integer.Parse(Me.txtNroActa.Text)
         End If
 
         If Me.txtRebeldia.Enabled AndAlso Not (Me.txtRebeldia.Text = "") Then

@@ -414,7 +414,7 @@ Public Class ConsultarPadronMultas
             If ((txtNroActa.Enabled = True) AndAlso (txtNroActa.Text <> "")) Then
                 ' Integer.Parse throws on non-numeric text or on values outside the Integer range.
                 ' The Catch below shows that message and no query runs.
-                NroActa = Integer.Parse(txtNroActa.Text.ToString)
+                NroActa = Integer.Parse(txtNroActa.Text)
             End If
 
             If ((txtRebeldia.Enabled = True) AndAlso (txtRebeldia.Text <> "")) Then

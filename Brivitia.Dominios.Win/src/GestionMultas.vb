@@ -354,7 +354,7 @@ Public Class GestionMultas
         ' Integer.Parse throws on non-numeric text such as "12A". Buscar runs only inside
         ' btnConsultar_Click's Try, so the error appears there as a message box.
         If txtNroActa.Enabled = True AndAlso txtNroActa.Text <> "" Then
-            nroActa = Integer.Parse(txtNroActa.Text.ToString())
+            nroActa = Integer.Parse(txtNroActa.Text)
         End If
 
         If txtRebeldia.Enabled = True AndAlso txtRebeldia.Text <> "" Then

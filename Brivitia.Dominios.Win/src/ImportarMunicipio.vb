@@ -616,7 +616,7 @@ Public Class ImportarMunicipio
     Private Sub CalcularRangoDeAnios()
         Dim cantidad As Integer = 0
 
-        cantidad = Integer.Parse(txtCantAños.Text.ToString)
+        cantidad = Integer.Parse(txtCantAños.Text)
 
         dtpFechaDesde.Value = dtpFechaHasta.Value.AddYears(0 - cantidad + 1)
 

@@ -277,7 +277,7 @@ Public Class InformeRecaudacionYGestiones
                 Next
             Next
 
-            listParams.Add(New Microsoft.Reporting.WinForms.ReportParameter("Municipalidad", Me.cmbLocalidades.Text.ToString()))
+            listParams.Add(New Microsoft.Reporting.WinForms.ReportParameter("Municipalidad", Me.cmbLocalidades.Text))
 
             ' Only the first row of the gestiones table feeds these parameters, and the
             ' recaudación values below also come from row 0. An empty table makes Rows(0) throw,

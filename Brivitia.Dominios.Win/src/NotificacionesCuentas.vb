@@ -785,7 +785,7 @@ Public Class NotificacionesCuentas
                 ' The nominal installment is 0 when no installment is selected, otherwise the
                 ' number shown in cmbCuotas.
                 If cmbCuotas.SelectedIndex <> -1 Then
-                    cuotaNominal = CInt(cmbCuotas.Text.ToString())
+                    cuotaNominal = CInt(cmbCuotas.Text)
                 End If
 
                 Dim rCartas As New Reglas.Cartas()
@@ -1012,7 +1012,7 @@ Public Class NotificacionesCuentas
                     End If
 
                     Dim rCartas As New Reglas.Cartas()
-                    rCartas.EnvioCartasCuentas(_cuentas, _dato.IdTipoImpuesto, _dato.IdMunicipio, idCarta, Brivitia.Entidades.Usuario.Actual.Nombre, diasParaSiguienteCarta, _carta.dtpFechaLiquidacion.Value, _carta.dtpFechaAlertaProxCarta.Value, _carta.dtpFechaAlertaLlamado.Value, cmbCuotas.Text.ToString(), esPromesadePago)
+                    rCartas.EnvioCartasCuentas(_cuentas, _dato.IdTipoImpuesto, _dato.IdMunicipio, idCarta, Brivitia.Entidades.Usuario.Actual.Nombre, diasParaSiguienteCarta, _carta.dtpFechaLiquidacion.Value, _carta.dtpFechaAlertaProxCarta.Value, _carta.dtpFechaAlertaLlamado.Value, cmbCuotas.Text, esPromesadePago)
                 Else
                     Dim rgestion As New Reglas.GestionesCuentas()
                     Dim gestion As New Entidades.GestionCuenta()

@@ -283,7 +283,7 @@ Public Class PromesasDePagosDetalle
         DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).FechaCreacion = Now
         DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).IdUsuario = Brivitia.Entidades.Usuario.Actual.Nombre
         DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).IdDato = DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).Dato.IdDato
-        DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).PatenteVehiculo = Me.txtPatente.Text.ToString
+        DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).PatenteVehiculo = Me.txtPatente.Text
         DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).Estado = "ACTIVA"
 
         DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).CantidadCuotas = Int16.Parse(Me.txtNroCuotas.Text)
