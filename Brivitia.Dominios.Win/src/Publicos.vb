@@ -480,9 +480,9 @@ Public Class Publicos
         ' number when stored.
         intSize = Box.SelectionFont.Size
 
-        strHTML += ("<span style=" & Chr(34) & "font-family: " & strFont & _
+        strHTML += ("<span style=" & ControlChars.Quote & "font-family: " & strFont & _
                     "; font-size: " & intSize & "pt; color: " & strColor & _
-                    Chr(34) & ">")
+                    ControlChars.Quote & ">")
 
         If bolBold Then
             strHTML += ("<b>")
@@ -503,7 +503,7 @@ Public Class Publicos
             Box.Select(CurrPos - 1, 1)
 
             ' Check for VbCrLf
-            If Box.Text.Substring(CurrPos - 1, 1) = Convert.ToChar(10) Then
+            If Box.Text.Substring(CurrPos - 1, 1) = ControlChars.Lf Then
                 ' The <br> goes before the line-feed character, and that character is still
                 ' appended below.
                 strHTML += ("<br>")
@@ -514,10 +514,10 @@ Public Class Publicos
             If System.Drawing.ColorTranslator.ToHtml(Box.SelectionColor) <> strColor Or _
                     Box.SelectionFont.FontFamily.Name <> strFont Or Not Box.SelectionFont.Size = intSize Then
                 ' Change styles
-                strHTML += ("</span>" & "<span style=" & Chr(34) & _
+                strHTML += ("</span>" & "<span style=" & ControlChars.Quote & _
                             "font-family: " & Box.SelectionFont.FontFamily.Name & _
                             "; font-size: " & Box.SelectionFont.Size & "pt; color: " & _
-                            System.Drawing.ColorTranslator.ToHtml(Box.SelectionColor) & Chr(34) & ">")
+                            System.Drawing.ColorTranslator.ToHtml(Box.SelectionColor) & ControlChars.Quote & ">")
             End If
 
             ' Check if bold has changed
