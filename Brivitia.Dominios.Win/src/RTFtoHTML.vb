@@ -171,7 +171,7 @@ Namespace Brivitia.Dominios.Win
             _rtfConvert = _rtfConvert & "</div>"
 
             'line feeds become BR tags
-            _rtfConvert = _rtfConvert.Replace(Convert.ToChar(10), "<br />")
+            _rtfConvert = _rtfConvert.Replace(ControlChars.Lf, "<br />")
 
             Return _rtfConvert
         End Function
