@@ -382,7 +382,7 @@ Public Class AcuerdosDePagosMultasDetalle
         CalcularTotalesPlanDePagos()
         Me.Cursor = Cursors.Default
     End Sub
-    Private Sub dgvPlanPagos_CellContentClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles dgvPeriodosAdeudados.CellContentClick
+    Private Sub dgvPeriodosAdeudados_CellContentClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles dgvPeriodosAdeudados.CellContentClick
         ' Commits the pending cell edit so the totals read the new value.
         dgvPeriodosAdeudados.EndEdit()
         If dgvPeriodosAdeudados.CurrentCell IsNot Nothing AndAlso dgvPeriodosAdeudados.CurrentCell.ColumnIndex <> -1 Then

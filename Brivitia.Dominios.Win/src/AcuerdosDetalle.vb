@@ -426,7 +426,7 @@ Public Class AcuerdosDetalle
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub dgvPlanPagos_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvPeriodosAdeudados.CellContentClick
+    Private Sub dgvPeriodosAdeudados_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvPeriodosAdeudados.CellContentClick
         ' Commits the checkbox edit first; otherwise the totals would read the clicked cell's
         ' previous value.
         dgvPeriodosAdeudados.EndEdit()

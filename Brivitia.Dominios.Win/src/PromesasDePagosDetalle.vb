@@ -714,7 +714,7 @@ Public Class PromesasDePagosDetalle
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub dgvPlanPagos_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvPeriodosAdeudados.CellContentClick
+    Private Sub dgvPeriodosAdeudados_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvPeriodosAdeudados.CellContentClick
         ' A check cell stays in edit mode after a click. Committing first makes the new value
         ' visible to the totals.
         dgvPeriodosAdeudados.EndEdit()
