@@ -245,7 +245,7 @@ Public Class ImportarMunicipio
 
 #Region "Mios"
 
-    Private Sub dtpFecha_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpFechaHasta.ValueChanged
+    Private Sub dtpFechaHasta_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpFechaHasta.ValueChanged
         Try
 
             If Not _estacargando Then
