@@ -54,7 +54,7 @@ Public Class CartasCuentas
         _estaCargando = False
     End Sub
 
-    Private Sub btnBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConsultar.Click
+    Private Sub btnConsultar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConsultar.Click
         Try
 
             If Me.cmbTipoCarta.SelectedIndex = -1 Then

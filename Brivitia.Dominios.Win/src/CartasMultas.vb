@@ -37,7 +37,7 @@ Public Class CartasMultas
         CargarColumnasASumar()
     End Sub
 
-    Private Sub btnBuscar_Click(sender As Object, e As EventArgs) Handles btnConsultar.Click
+    Private Sub btnConsultar_Click(sender As Object, e As EventArgs) Handles btnConsultar.Click
         Try
 
             If (Me.cmbTipoCarta.SelectedIndex = -1) Then
@@ -262,7 +262,7 @@ Public Class CartasMultas
 
         If Me.txtNroActa.Enabled AndAlso Not (Me.txtNroActa.Text = "") Then
             ' A non-numeric value makes Integer.Parse throw. The exception is shown by
-            ' btnBuscar_Click.
+            ' btnConsultar_Click.
             NroActa = Integer.Parse(Me.txtNroActa.Text)
         End If
 
