@@ -759,18 +759,18 @@ Public Class NotificacionesCuentas
             ' pairs, so the even length is required.
             r.CodigoBarra = String.Concat(NumAInformar, dv)
 
-            Dim _code39 As New BarcodeLib.Barcode()
+            Dim codigoBarras As New BarcodeLib.Barcode()
 
-            _code39.Alignment = BarcodeLib.AlignmentPositions.CENTER
+            codigoBarras.Alignment = BarcodeLib.AlignmentPositions.CENTER
 
             Dim t As BarcodeLib.TYPE = BarcodeLib.TYPE.Interleaved2of5
 
             ' IncludeLabel False keeps the digits out of the image, and the report receives only
             ' the bars as PNG bytes (1000 x 130) in r.CB.
-            _code39.IncludeLabel = False
+            codigoBarras.IncludeLabel = False
 
-            _code39.Encode(t, r.CodigoBarra, Color.Black, Color.White, 1000, 130)
-            Dim b As Byte() = _code39.GetImageData(BarcodeLib.SaveTypes.PNG)
+            codigoBarras.Encode(t, r.CodigoBarra, Color.Black, Color.White, 1000, 130)
+            Dim b As Byte() = codigoBarras.GetImageData(BarcodeLib.SaveTypes.PNG)
 
             r.CB = b
             ds.AddCuentasRow(r)
@@ -986,16 +986,16 @@ Public Class NotificacionesCuentas
 
             r.CodigoBarra = String.Concat(NumAInformar, dv)
 
-            Dim _code39 As New BarcodeLib.Barcode()
+            Dim codigoBarras As New BarcodeLib.Barcode()
 
-            _code39.Alignment = BarcodeLib.AlignmentPositions.CENTER
+            codigoBarras.Alignment = BarcodeLib.AlignmentPositions.CENTER
 
             Dim t As BarcodeLib.TYPE = BarcodeLib.TYPE.Interleaved2of5
 
-            _code39.IncludeLabel = False
+            codigoBarras.IncludeLabel = False
 
-            _code39.Encode(t, r.CodigoBarra, Color.Black, Color.White, 1000, 130)
-            Dim b As Byte() = _code39.GetImageData(BarcodeLib.SaveTypes.PNG)
+            codigoBarras.Encode(t, r.CodigoBarra, Color.Black, Color.White, 1000, 130)
+            Dim b As Byte() = codigoBarras.GetImageData(BarcodeLib.SaveTypes.PNG)
 
             r.CB = b
             ds.AddCuentasRow(r)
