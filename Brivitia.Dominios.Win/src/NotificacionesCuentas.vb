@@ -599,7 +599,7 @@ Public Class NotificacionesCuentas
             ' Cuenta is numeric, so its text is never empty when Remove drops the last character.
             c = String.Format("{0}/{1}", _dato.Cuenta.ToString().Remove(_dato.Cuenta.ToString().Length - 1), Microsoft.VisualBasic.Right(_dato.Cuenta.ToString, 1))
 
-            r.Cuenta = c.ToString()
+            r.Cuenta = c
             r.Nombre = _dato.Titular2
             r.Calle = _dato.Calle2
             r.Nro = _dato.Nro2.ToString
@@ -849,7 +849,7 @@ Public Class NotificacionesCuentas
 
             c = String.Format("{0}/{1}", _dato.Cuenta.ToString().Remove(_dato.Cuenta.ToString().Length - 1), Microsoft.VisualBasic.Right(_dato.Cuenta.ToString, 1))
 
-            r.Cuenta = c.ToString()
+            r.Cuenta = c
             r.Nombre = _dato.Titular2
             r.Calle = _dato.Calle2
             r.Nro = _dato.Nro2.ToString
