@@ -593,13 +593,13 @@ Public Class NotificacionesCuentas
 
             r = ds.NewCuentasRow()
             r = ds.NewCuentasRow()
-            Dim c As String = ""
+            Dim cuentaConDigito As String = ""
 
             ' Shows the account with its last digit after a slash, so 123456 becomes "12345/6".
             ' Cuenta is numeric, so its text is never empty when Remove drops the last character.
-            c = String.Format("{0}/{1}", _dato.Cuenta.ToString().Remove(_dato.Cuenta.ToString().Length - 1), Microsoft.VisualBasic.Right(_dato.Cuenta.ToString, 1))
+            cuentaConDigito = String.Format("{0}/{1}", _dato.Cuenta.ToString().Remove(_dato.Cuenta.ToString().Length - 1), Microsoft.VisualBasic.Right(_dato.Cuenta.ToString, 1))
 
-            r.Cuenta = c
+            r.Cuenta = cuentaConDigito
             r.Nombre = _dato.Titular2
             r.Calle = _dato.Calle2
             r.Nro = _dato.Nro2.ToString
@@ -845,11 +845,11 @@ Public Class NotificacionesCuentas
 
             r = ds.NewCuentasRow()
             r = ds.NewCuentasRow()
-            Dim c As String = ""
+            Dim cuentaConDigito As String = ""
 
-            c = String.Format("{0}/{1}", _dato.Cuenta.ToString().Remove(_dato.Cuenta.ToString().Length - 1), Microsoft.VisualBasic.Right(_dato.Cuenta.ToString, 1))
+            cuentaConDigito = String.Format("{0}/{1}", _dato.Cuenta.ToString().Remove(_dato.Cuenta.ToString().Length - 1), Microsoft.VisualBasic.Right(_dato.Cuenta.ToString, 1))
 
-            r.Cuenta = c
+            r.Cuenta = cuentaConDigito
             r.Nombre = _dato.Titular2
             r.Calle = _dato.Calle2
             r.Nro = _dato.Nro2.ToString
