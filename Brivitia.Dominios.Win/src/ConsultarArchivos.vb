@@ -464,7 +464,7 @@ Public Class ConsultarArchivos
         Try
             Dim cuentas As New Reglas.Cuentas
             Dim deudas As New Reglas.Deudas
-            Dim deudasT1 As New Reglas.DeudasGenericas
+            Dim deudasGenericas As New Reglas.DeudasGenericas
             Dim inmobiliario As New Reglas.Inmobiliario
             Dim dtgrilla As New DataTable
             ' When the date checkbox is off, both dates stay Nothing, which for DateTime is
@@ -509,7 +509,7 @@ Public Class ConsultarArchivos
                         dtgrilla = deudas.ConsultarDeudas(Integer.Parse(Me.cmbTipoCuenta.SelectedValue.ToString), Integer.Parse(Me.cmbLocalidades.SelectedValue.ToString), Me.cmbPago.Text, fechaD, fechaH)
                     Else
                         If tipoImpuesto.EsGenerico Then
-                            dtgrilla = deudasT1.ConsultarDeudasGenericas(Integer.Parse(Me.cmbTipoCuenta.SelectedValue.ToString), Integer.Parse(Me.cmbLocalidades.SelectedValue.ToString), Me.cmbPago.Text, fechaD, fechaH)
+                            dtgrilla = deudasGenericas.ConsultarDeudasGenericas(Integer.Parse(Me.cmbTipoCuenta.SelectedValue.ToString), Integer.Parse(Me.cmbLocalidades.SelectedValue.ToString), Me.cmbPago.Text, fechaD, fechaH)
                         End If
                     End If
 
