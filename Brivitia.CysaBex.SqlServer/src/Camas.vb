@@ -55,7 +55,7 @@ Public Class Camas
             If en.FechaPosesion.HasValue Then
                 ' The yyyyMMdd form is read the same way by SQL Server under any language or
                 ' date-format setting.
-                .AppendLine("  ,'" & CDate(en.FechaPosesion.Value).ToString("yyyyMMdd HH:mm:ss") & "'")
+                .AppendLine("  ,'" & en.FechaPosesion.Value.ToString("yyyyMMdd HH:mm:ss") & "'")
             Else
                 .AppendLine("  ,NULL")
             End If
@@ -104,7 +104,7 @@ Public Class Camas
             .AppendLine("      ," & Cama.Columnas.Coeficiente.ToString & " = " & en.Coeficiente.ToString(System.Globalization.CultureInfo.InvariantCulture))
             If en.FechaPosesion.HasValue Then
                 ' Same date format as in Camas_I.
-                .AppendLine("   ," & Cama.Columnas.FechaPosesion.ToString & " = '" & CDate(en.FechaPosesion.Value).ToString("yyyyMMdd HH:mm:ss") & "'")
+                .AppendLine("   ," & Cama.Columnas.FechaPosesion.ToString & " = '" & en.FechaPosesion.Value.ToString("yyyyMMdd HH:mm:ss") & "'")
             Else
                 .AppendLine("   ," & Cama.Columnas.FechaPosesion.ToString & " = NULL")
             End If
