@@ -317,13 +317,13 @@ Public Class Clientes
             End If
 
             If Not String.IsNullOrEmpty(en.NroCertExension) Then
-                .Append(", '" & EscaparTexto(en.NroCertExension.ToString) & "'")
+                .Append(", '" & EscaparTexto(en.NroCertExension) & "'")
             Else
                 .AppendLine(",NULL")
             End If
 
             If Not String.IsNullOrEmpty(en.NroCertPropio) Then
-                .Append(", '" & EscaparTexto(en.NroCertPropio.ToString) & "'")
+                .Append(", '" & EscaparTexto(en.NroCertPropio) & "'")
             Else
                 .AppendLine(",NULL")
             End If
