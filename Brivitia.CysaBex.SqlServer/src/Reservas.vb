@@ -818,7 +818,7 @@ Public Class Reservas
                                            IdEmbarcacion As Long, IdDestino As Short, IdReserva As Long, IdEstado As String) As DataTable
         ' Returns one row per history entry, not per reservation.
         Dim txt As New System.Text.StringBuilder
-        Dim txt2 As String = String.Empty
+        Dim txtOrderBy As String = String.Empty
         With txt
             .Length = 0
             .AppendLine("SELECT R." & Reserva.Columnas.IdReserva.ToString)
@@ -850,23 +850,23 @@ Public Class Reservas
                 Reserva.Columnas.IdDestino.ToString & " = R." & Reserva.Columnas.IdDestino.ToString)
             .AppendLine("  LEFT JOIN Clientes CO ON CO." & Entidades.Cliente.Columnas.IdCliente.ToString & " = RE." & ReservaEstado.Columnas.IdClienteOperacion.ToString)
             ' "SALIDA" and "LLEGADA" filter on the reservation's dates; any other value filters on
-            ' the time of the history entry. The ORDER BY is held in txt2 so it can follow the
+            ' the time of the history entry. The ORDER BY is held in txtOrderBy so it can follow the
             ' optional filters.
             Select Case TipoFecha
                 Case Is = "SALIDA"
                     .AppendLine(" WHERE R." & Reserva.Columnas.FechaHoraSalida.ToString & " >= '" & Desde.ToString("yyyyMMdd HH:mm:ss") & "'")
                     .AppendLine("   AND R." & Reserva.Columnas.FechaHoraSalida.ToString & " <= '" & Hasta.ToString("yyyyMMdd HH:mm:ss") & "'")
-                    txt2 = "   ORDER BY R." & Reserva.Columnas.FechaHoraSalida.ToString
+                    txtOrderBy = "   ORDER BY R." & Reserva.Columnas.FechaHoraSalida.ToString
                 Case Is = "LLEGADA"
                     .AppendLine(" WHERE R." & Reserva.Columnas.FechaHoraLlegada.ToString & " >= '" & Desde.ToString("yyyyMMdd HH:mm:ss") & "'")
                     .AppendLine("   AND R." & Reserva.Columnas.FechaHoraLlegada.ToString & " <= '" & Hasta.ToString("yyyyMMdd HH:mm:ss") & "'")
-                    txt2 = "   ORDER BY R." & Reserva.Columnas.FechaHoraLlegada.ToString
+                    txtOrderBy = "   ORDER BY R." & Reserva.Columnas.FechaHoraLlegada.ToString
                 Case Else
                     ' In this branch, history rows whose reservation is missing are kept with NULL
                     ' reservation columns, unless another filter on R applies.
                     .AppendLine(" WHERE RE." & ReservaEstado.Columnas.FechaHora.ToString & " >= '" & Desde.ToString("yyyyMMdd HH:mm:ss") & "'")
                     .AppendLine("   AND RE." & ReservaEstado.Columnas.FechaHora.ToString & " <= '" & Hasta.ToString("yyyyMMdd HH:mm:ss") & "'")
-                    txt2 = "   ORDER BY RE." & ReservaEstado.Columnas.FechaHora.ToString
+                    txtOrderBy = "   ORDER BY RE." & ReservaEstado.Columnas.FechaHora.ToString
             End Select
             If IdReserva > 0 Then
                 .AppendLine("  AND R." & Reserva.Columnas.IdReserva.ToString & " = " & IdReserva.ToString)
@@ -885,7 +885,7 @@ Public Class Reservas
             If Not String.IsNullOrEmpty(IdEstado) Then
                 .AppendLine("   AND R." & Reserva.Columnas.Estado.ToString & " = '" & IdEstado.Replace("'", "''") & "'")
             End If
-            .AppendLine(txt2)
+            .AppendLine(txtOrderBy)
         End With
 
         Return GetDataTable(txt.ToString)
