@@ -1207,8 +1207,8 @@ Public Class Clientes
             en = New Brivitia.CysaBex.Entidades.Cliente()
             raBancos = New Brivitia.Reglas.Bancos(da)
             dtBanco = New DataTable()
-            raTipoSociedades = New Brivitia.Reglas.TiposSociedades(da) 'Arreglo 32
-            dtTipoSociedades = New DataTable 'Arreglo 32
+            raTipoSociedades = New Brivitia.Reglas.TiposSociedades(da)
+            dtTipoSociedades = New DataTable
             raEstadoCivil = New EstadosCiviles(da)
             dtEstadoCivil = New DataTable
             raNacionalidad = New Nacionalidades(da)
@@ -1218,13 +1218,13 @@ Public Class Clientes
             raTipoClaseCtaBancaria = New Brivitia.Reglas.CuentasBancariasClase(da)
             dtTipoClaseCtaBancaria = New DataTable
             objEmp = New Brivitia.Reglas.Empleados(da)
-            dtEmp = New DataTable 'Arreglo 32
-            raTarjeta = New Brivitia.Reglas.Tarjetas 'Arreglo 32
-            dtTarjeta = New DataTable 'Arreglo 32
+            dtEmp = New DataTable
+            raTarjeta = New Brivitia.Reglas.Tarjetas
+            dtTarjeta = New DataTable
             raCondIngresosBrutos = New CondicionesIngresosBrutos(da)
             dtCondIngBrutos = New DataTable
             raCondGanancias = New CondicionesGanancias(da)
-            dtCondGanancias = New DataTable 'Arreglo 32
+            dtCondGanancias = New DataTable
             Dim saq As New Brivitia.SqlServer.Auditorias(da)
             intAnchoNombre = New Publicos().GetAnchoCampo("Clientes", "NombreCliente")
             intAnchoTelefono = New Publicos().GetAnchoCampo("Clientes", "Telefono")
@@ -1355,21 +1355,21 @@ Public Class Clientes
                         en.Usuario = usuario
                         en.IdSucursal = IdSucursal
                         en.Activo = True
-                        en.LimiteDeCredito = 0 'Arreglo 32
-                        en.NombreDeFantasia = "" 'Arreglo 32
-                        en.DescuentoRecargoPorc = 0 'Arreglo 32
-                        en.ZonaGeografica.IdZonaGeografica = "1" 'Arreglo 32
-                        en.IdListaPrecios = 0 'Arreglo 32
-                        en.SaldoAcciones = 0 'Arreglo 32
-                        en.AccionesAdquiridas = 0 'Arreglo 32
-                        en.ClaveWeb = "123" 'Arreglo 32
-                        en.Estado = "ACTIVO" 'Arreglo 32
-                        en.CamasAsignadas = 0 'Arreglo 32
-                        en.InscriptoIBStaFe = False 'Arreglo 32
-                        en.LocalIB = False 'Arreglo 32
-                        en.ConvMultilateralIB = False 'Arreglo 32
-                        en.NivelAutorizacion = 0 'Arreglo 32
-                        en.EsClienteGenerico = False 'Arreglo 32
+                        en.LimiteDeCredito = 0
+                        en.NombreDeFantasia = ""
+                        en.DescuentoRecargoPorc = 0
+                        en.ZonaGeografica.IdZonaGeografica = "1"
+                        en.IdListaPrecios = 0
+                        en.SaldoAcciones = 0
+                        en.AccionesAdquiridas = 0
+                        en.ClaveWeb = "123"
+                        en.Estado = "ACTIVO"
+                        en.CamasAsignadas = 0
+                        en.InscriptoIBStaFe = False
+                        en.LocalIB = False
+                        en.ConvMultilateralIB = False
+                        en.NivelAutorizacion = 0
+                        en.EsClienteGenerico = False
                         raClientes.Inserta(en)
                     Else
                         raClientes.Actualiza(en)
