@@ -1780,7 +1780,7 @@ Public Class Clientes
         If errores.Count = 0 Then
             Try
                 da.OpenConection()
-                Dim dt = New Brivitia.CysaBex.SqlServer.Clientes(da)
+                Dim sql = New Brivitia.CysaBex.SqlServer.Clientes(da)
             Catch ex As Exception
                 Dim mensaje As New StringBuilder()
                 mensaje.Append("Error en la actualización del Cliente.").AppendLine()
@@ -1802,7 +1802,7 @@ Public Class Clientes
         If errores.Count = 0 Then
             Try
                 da.OpenConection()
-                Dim dt = New Brivitia.CysaBex.SqlServer.Clientes(da)
+                Dim sql = New Brivitia.CysaBex.SqlServer.Clientes(da)
             Catch ex As Exception
                 Dim mensaje As New StringBuilder()
                 mensaje.Append("Error en la baja del Cliente.").AppendLine()
@@ -1824,7 +1824,7 @@ Public Class Clientes
         If respuesta.Errores.Count = 0 Then
             Try
                 da.OpenConection()
-                Dim dt = New Brivitia.CysaBex.SqlServer.Clientes(da)
+                Dim sql = New Brivitia.CysaBex.SqlServer.Clientes(da)
             Catch ex As Exception
                 Dim mensaje As New StringBuilder()
                 mensaje.Append("Error en la consulta de la deuda.").AppendLine()
