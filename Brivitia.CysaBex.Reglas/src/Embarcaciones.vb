@@ -1153,15 +1153,11 @@ Partial Public Class Embarcaciones
 
     Public Function GetRecepcionesYRetiros(ByVal Desde As Date, ByVal Hasta As Date,
                                   ByVal idCliente As Long, ByVal idEmbarcacion As Long, ByVal idTipoRetiro As String, ByVal idMotivoRetiro As Integer) As DataTable
-        Dim dt As DataTable
-
         Try
             da.OpenConection()
 
             Dim rE As New SqlServer.Embarcaciones(da)
-            dt = rE.GetRecepcionesYRetiros(Desde, Hasta, idCliente, idEmbarcacion, idTipoRetiro, idMotivoRetiro)
-
-            Return dt
+            Return rE.GetRecepcionesYRetiros(Desde, Hasta, idCliente, idEmbarcacion, idTipoRetiro, idMotivoRetiro)
         Catch ex As Exception
             Throw ex
         Finally
@@ -1171,15 +1167,11 @@ Partial Public Class Embarcaciones
 
     Public Function GetInformeVencimientos(ByVal idCliente As Long, ByVal idEmbarcacion As Long,
                                   ByVal vencidos As Boolean?, fechaVencimiento As Date) As DataTable
-        Dim dt As DataTable
-
         Try
             da.OpenConection()
 
             Dim rE As New SqlServer.Embarcaciones(da)
-            dt = rE.GetInformeVencimientos(idCliente, idEmbarcacion, vencidos, fechaVencimiento)
-
-            Return dt
+            Return rE.GetInformeVencimientos(idCliente, idEmbarcacion, vencidos, fechaVencimiento)
         Catch ex As Exception
             Throw ex
         Finally
@@ -1188,16 +1180,12 @@ Partial Public Class Embarcaciones
     End Function
     Public Function GetInformeEmbarcacionesYClientes(ByVal IdCliente As Long, ByVal IdEmbarcacion As Long, ByVal ClienteActivo As String,
         ByVal IdCategoriaCliente As Integer, ByVal IdCategoriaEmbarcacion As Integer, ByVal EmbarcacionActivo As String, ByVal Situacion As String, ByVal ResponsableDeCargos As String) As DataTable
-        Dim dt As DataTable
-
         Try
             da.OpenConection()
 
             Dim rE As New SqlServer.Embarcaciones(da)
-            dt = rE.GetInformeEmbarcacionesYClientes(IdCliente, IdEmbarcacion, ClienteActivo,
+            Return rE.GetInformeEmbarcacionesYClientes(IdCliente, IdEmbarcacion, ClienteActivo,
             IdCategoriaCliente, IdCategoriaEmbarcacion, EmbarcacionActivo, Situacion, ResponsableDeCargos)
-
-            Return dt
         Catch ex As Exception
             Throw ex
         Finally
