@@ -367,9 +367,9 @@ Public Class BaseDetalle
                 If _mensaje = "" Then
                     _mensaje = ValidarDetalle()
                 Else
-                    ' Message parts are separated by a carriage return, Chr(13), so each group
+                    ' Message parts are separated by a carriage return, so each group
                     ' starts on its own line.
-                    _mensaje &= Convert.ToChar(13) & ValidarDetalle()
+                    _mensaje &= ControlChars.Cr & ValidarDetalle()
                 End If
             End If
 
@@ -445,7 +445,7 @@ Public Class BaseDetalle
     End Sub
 
     Protected Sub PresionarTab(ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             Me.ProcessTabKey(True)
         End If
     End Sub
