@@ -258,20 +258,20 @@ Partial Public Class GeneracionLiquidacion
     End Sub
 
     Private Sub txtTotalAlquilerAnteriorCalculos_KeyUp(sender As Object, e As KeyEventArgs) Handles txtTotalAlquilerAnteriorCalculos.KeyUp
-        ' Key code 13 is Enter. It moves focus to the next control the same way Tab does.
-        If e.KeyCode = 13 Then
+        ' Enter moves focus to the next control the same way Tab does.
+        If e.KeyCode = Keys.Enter Then
             Me.ProcessTabKey(True)
         End If
     End Sub
 
     Private Sub txtTotalGastosOperativos_KeyUp(sender As Object, e As KeyEventArgs) Handles txtTotalGastosOperativos.KeyUp
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             Me.ProcessTabKey(True)
         End If
     End Sub
 
     Private Sub txtPagoAdicionalPorAccion_KeyUp(sender As Object, e As KeyEventArgs) Handles txtPagoAdicionalPorAccion.KeyUp, txtPagoAdicionalPorAccionOtras.KeyUp
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             Me.ProcessTabKey(True)
         End If
     End Sub
