@@ -525,7 +525,7 @@ Public Class RecepPagoAInversionistas
         Dim _esSeparadorComa As Boolean
         words = sr.ReadLine().Split(separador)
         For contadorNormal = 0 To words.Length - 1
-            dt.Columns.Add(New DataColumn(words(contadorNormal).Trim(Chr(34))))
+            dt.Columns.Add(New DataColumn(words(contadorNormal).Trim(ControlChars.Quote)))
         Next
         Do While sr.Peek <> -1
             strTexto = String.Empty
@@ -551,9 +551,9 @@ Public Class RecepPagoAInversionistas
                         _esSeparadorComa = True
                     ElseIf caracter = "." And AgregoPunto = True Then
                         nuevoTexto = If(nuevoTexto, "")
-                    ElseIf caracter = Chr(34) And _esSeparadorComa = False Then
+                    ElseIf caracter = ControlChars.Quote And _esSeparadorComa = False Then
                         AgregoPunto = True
-                    ElseIf caracter = Chr(34) And _esSeparadorComa Then
+                    ElseIf caracter = ControlChars.Quote And _esSeparadorComa Then
                         strTexto += nuevoTexto
                         nuevoTexto = ""
                     Else
@@ -574,8 +574,8 @@ Public Class RecepPagoAInversionistas
                         AgregoPunto = False
                     ElseIf caracter = "." And AgregoPunto Then
                         nuevoTexto = If(nuevoTexto, "")
-                    ElseIf caracter = Chr(34) And AgregoPunto = False Then
-                    ElseIf caracter = Chr(34) And AgregoPunto Then
+                    ElseIf caracter = ControlChars.Quote And AgregoPunto = False Then
+                    ElseIf caracter = ControlChars.Quote And AgregoPunto Then
                         AgregoPunto = False
                     ElseIf caracter = "$" Then
                         AgregoPunto = True
