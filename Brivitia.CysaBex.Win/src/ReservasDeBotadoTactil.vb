@@ -254,9 +254,9 @@ Public Class ReservasDeBotadoTactil
                                     bscNroDocCliente.Datos = _dt
 
                                     Dim _identificador As String
-                                    _identificador = bscNroDocCliente.Text.Trim.Split(Chr(34))(0).Trim
+                                    _identificador = bscNroDocCliente.Text.Trim.Split(ControlChars.Quote)(0).Trim
                                     If String.IsNullOrWhiteSpace(_identificador) Then
-                                        _identificador = bscNroDocCliente.Text.Trim.Split(Chr(34))(1).Trim
+                                        _identificador = bscNroDocCliente.Text.Trim.Split(ControlChars.Quote)(1).Trim
                                     End If
                                     _reglas.ActualizarIdentificacionCred(Long.Parse(_dt.Rows(0)("IdCliente").ToString()), _identificador)
                                 ElseIf (Long.Parse(_dt.Rows(0)("IdentificacionCred").ToString()) = _codigoBarraDocumento.NumeroTramite) Or (Long.Parse(_dt.Rows(0)("IdentificacionCred").ToString()) = _codigoBarraDocumento.NumeroDocumento) Then
@@ -285,9 +285,9 @@ Public Class ReservasDeBotadoTactil
                             ' the first double quote, or the second segment when the text starts
                             ' with one.
                             Dim _identificador As String
-                            _identificador = bscNroDocCliente.Text.Trim.Split(Chr(34))(0).Trim
+                            _identificador = bscNroDocCliente.Text.Trim.Split(ControlChars.Quote)(0).Trim
                             If String.IsNullOrWhiteSpace(_identificador) Then
-                                _identificador = bscNroDocCliente.Text.Trim.Split(Chr(34))(1).Trim
+                                _identificador = bscNroDocCliente.Text.Trim.Split(ControlChars.Quote)(1).Trim
                             End If
                             _dt = _reglas.GetFiltradoPorIdentificacionCred(_identificador)
                             If _dt.Rows.Count > 0 Then
