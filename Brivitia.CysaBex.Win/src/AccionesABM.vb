@@ -42,7 +42,7 @@ Public Class AccionesABM
         End With
 
         'cargar la entidad completa desde las reglas
-        miEntidad = CType(New Cliente.Acciones().GetUno(miEntidad.IdAccion), Entidades.Accion)
+        miEntidad = New Cliente.Acciones().GetUno(miEntidad.IdAccion)
 
         Return miEntidad
     End Function

@@ -55,7 +55,7 @@ Public Class ServiciosEmbarcacionesABM
         ' The grid column IdServicioEmbarcacion holds the key that GetUno expects. An
         ' empty cell fails the Int32 conversion.
         o.IdServicioEmbarcacion = CType(row.Cells(Entidades.ServicioEmbarcacion.Columnas.IdServicioEmbarcacion.ToString).Value, Int32)
-        o = CType(New Brivitia.CysaBex.Cliente.ServiciosEmbarcaciones().GetUno(o.IdServicioEmbarcacion), Brivitia.CysaBex.Entidades.ServicioEmbarcacion)
+        o = New Brivitia.CysaBex.Cliente.ServiciosEmbarcaciones().GetUno(o.IdServicioEmbarcacion)
         row = Nothing
         Return o
     End Function
