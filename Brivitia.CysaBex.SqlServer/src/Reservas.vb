@@ -497,14 +497,14 @@ Public Class Reservas
             .AppendFormat("   ORDER BY R.{0}", Reserva.Columnas.FechaHoraSalida.ToString).AppendLine()
         End With
         Dim dt As DataTable = Me.GetDataTable(txt.ToString)
-        Dim dtOriginal As DataTable
+        Dim dtCopia As DataTable
         Dim row As DataRow
         ' The result is copied into a table with fixed column types. NULL nave, nave code, motor
         ' brand and hours become 0 or an empty string, so callers need no DBNull checks.
         ' IdReserva, IdEmbarcacion and FechaHoraSalida must be non-NULL, because parsing an empty
         ' string throws.
-        dtOriginal = New DataTable
-        With dtOriginal
+        dtCopia = New DataTable
+        With dtCopia
             .Columns.Add(Reserva.Columnas.IdReserva.ToString, GetType(Long))
             .Columns.Add(Reserva.Columnas.IdEmbarcacion.ToString, GetType(Long))
             .Columns.Add(Embarcacion.Columnas.CodigoEmbarcacion.ToString, GetType(Long))
@@ -517,7 +517,7 @@ Public Class Reservas
             .Columns.Add(MarcaMotor.Columnas.NombreMarcaMotor.ToString, GetType(String))
             .Columns.Add(EmbarcacionMotor.Columnas.HorasActual.ToString, GetType(Integer))
             For Each drr As DataRow In dt.Rows
-                row = dtOriginal.NewRow
+                row = dtCopia.NewRow
                 row(Reserva.Columnas.IdReserva.ToString) = Long.Parse(drr(Reserva.Columnas.IdReserva.ToString).ToString)
                 row(Reserva.Columnas.IdEmbarcacion.ToString) = Long.Parse(drr(Reserva.Columnas.IdEmbarcacion.ToString).ToString)
                 ' CodigoEmbarcacion is copied as is and may stay DBNull.
@@ -548,7 +548,7 @@ Public Class Reservas
                 .Rows.Add(row)
             Next
         End With
-        Return dtOriginal
+        Return dtCopia
     End Function
 
     ''' <summary>
@@ -596,11 +596,11 @@ Public Class Reservas
             .AppendFormat("   ORDER BY R.{0}", Reserva.Columnas.FechaHoraLlegada.ToString).AppendLine()
         End With
         Dim dt As DataTable = Me.GetDataTable(txt.ToString)
-        Dim dtOriginal As DataTable
+        Dim dtCopia As DataTable
         Dim row As DataRow
         ' Same copy as GetParaBotar, with FechaHoraLlegada in place of the departure.
-        dtOriginal = New DataTable
-        With dtOriginal
+        dtCopia = New DataTable
+        With dtCopia
             .Columns.Add(Reserva.Columnas.IdReserva.ToString, GetType(Long))
             .Columns.Add(Reserva.Columnas.IdEmbarcacion.ToString, GetType(Long))
             .Columns.Add(Embarcacion.Columnas.CodigoEmbarcacion.ToString, GetType(Long))
@@ -613,7 +613,7 @@ Public Class Reservas
             .Columns.Add(MarcaMotor.Columnas.NombreMarcaMotor.ToString, GetType(String))
             .Columns.Add(EmbarcacionMotor.Columnas.HorasActual.ToString, GetType(Integer))
             For Each drr As DataRow In dt.Rows
-                row = dtOriginal.NewRow
+                row = dtCopia.NewRow
                 row(Reserva.Columnas.IdReserva.ToString) = Long.Parse(drr(Reserva.Columnas.IdReserva.ToString).ToString)
                 row(Reserva.Columnas.IdEmbarcacion.ToString) = Long.Parse(drr(Reserva.Columnas.IdEmbarcacion.ToString).ToString)
                 row(Embarcacion.Columnas.CodigoEmbarcacion.ToString) = drr(Embarcacion.Columnas.CodigoEmbarcacion.ToString)
@@ -641,7 +641,7 @@ Public Class Reservas
                 .Rows.Add(row)
             Next
         End With
-        Return dtOriginal
+        Return dtCopia
     End Function
 
     Public Sub ActualizarEstado(ByVal idReserva As Long, ByVal estado As String, ByVal idNave As Integer?,
