@@ -22,7 +22,7 @@ Public Class ClientesDescuentosRubros
         Try
             Me.da.OpenConection()
             Me.da.BeginTransaction()
-            Dim da As New BrasaVel.SqlServer.ClientesDescuentosSubRubros(Me.da)
+            Dim daClientesDescuentosSubRubros As New BrasaVel.SqlServer.ClientesDescuentosSubRubros(Me.da)
 
             ' GetChanges returns Nothing when no row is deleted, hence the check.
             If (Not listado.GetChanges(DataRowState.Deleted) Is Nothing) Then
@@ -30,7 +30,7 @@ Public Class ClientesDescuentosRubros
                     If (r.RowState = DataRowState.Deleted) Then
                         ' Deleted rows only expose their Original version. Reading the current
                         ' version would throw.
-                        da.ClientesDescuentosSubRubros_D(Long.Parse(r("IdCliente", DataRowVersion.Original).ToString), Integer.Parse(r("IdSubRubro", DataRowVersion.Original).ToString))
+                        daClientesDescuentosSubRubros.ClientesDescuentosSubRubros_D(Long.Parse(r("IdCliente", DataRowVersion.Original).ToString), Integer.Parse(r("IdSubRubro", DataRowVersion.Original).ToString))
                     End If
                 Next
             End If
@@ -40,7 +40,7 @@ Public Class ClientesDescuentosRubros
             ' statements.
             For Each r As DataRow In listado.Rows
                 If (r.RowState = DataRowState.Added) Then
-                    da.ClientesDescuentosSubRubros_I(Long.Parse(r("IdCliente").ToString), Integer.Parse(r("IdSubRubro").ToString), Decimal.Parse(r("DescuentoRecargo").ToString))
+                    daClientesDescuentosSubRubros.ClientesDescuentosSubRubros_I(Long.Parse(r("IdCliente").ToString), Integer.Parse(r("IdSubRubro").ToString), Decimal.Parse(r("DescuentoRecargo").ToString))
                 End If
             Next
 
