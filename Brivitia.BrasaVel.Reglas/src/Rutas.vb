@@ -55,12 +55,12 @@ Public Class Rutas
         End Try
     End Sub
     Public Overrides Function Buscar(ByVal entidad As Brivitia.BrasaVel.Entidades.Buscar) As System.Data.DataTable
-        Dim n As New Brivitia.BrasaVel.SqlServer.Rutas(da)
-        Return n.Buscar(entidad.Columna, entidad.Valor.ToString())
+        Dim sRutas As New Brivitia.BrasaVel.SqlServer.Rutas(da)
+        Return sRutas.Buscar(entidad.Columna, entidad.Valor.ToString())
     End Function
     Public Overrides Function GetAll() As System.Data.DataTable
-        Dim n As New Brivitia.BrasaVel.SqlServer.Rutas(da)
-        Return n.Rutas_GA()
+        Dim sRutas As New Brivitia.BrasaVel.SqlServer.Rutas(da)
+        Return sRutas.Rutas_GA()
     End Function
     ''' <summary>
     ''' Every step uses the shared da inside the caller's transaction, so a failure in any table
@@ -68,17 +68,17 @@ Public Class Rutas
     ''' </summary>
     Private Sub EjecutaSP(ByVal entidad As Brivitia.Entidades.Entidad, ByVal tipo As TipoSP)
         Dim o As Ruta = entidad
-        Dim n As New Brivitia.BrasaVel.SqlServer.Rutas(da)
+        Dim sRutas As New Brivitia.BrasaVel.SqlServer.Rutas(da)
         Dim movil As New Brivitia.SqlServer.MovilRutas(da)
         Dim rRutasListas As New RutasListasDePrecios(da)
         Dim rRutasClientes As New RutasClientes(da)
         Select Case tipo
             Case Base.TipoSP._I
-                n.Rutas_I(o.IdRuta, o.NombreRuta, o.Vendedor.TipoDocEmpleado, o.Vendedor.NroDocEmpleado, o.Habilitada, o.Usuario, o.Transportista.idTransportista, o.PuedeModificarPrecio, o.PrecioConImpuestos)
+                sRutas.Rutas_I(o.IdRuta, o.NombreRuta, o.Vendedor.TipoDocEmpleado, o.Vendedor.NroDocEmpleado, o.Habilitada, o.Usuario, o.Transportista.idTransportista, o.PuedeModificarPrecio, o.PrecioConImpuestos)
                 InsertaListasDePrecio(rRutasListas, o)
                 movil.MovilRutas_I(o.IdRuta, o.NombreRuta, o.Habilitada, "", o.Vendedor.TipoDocEmpleado, o.Vendedor.NroDocEmpleado, o.Transportista.idTransportista, o.PuedeModificarPrecio, o.PrecioConImpuestos, o.Usuario)
             Case Base.TipoSP._U
-                n.Rutas_U(o.IdRuta, o.NombreRuta, o.Vendedor.TipoDocEmpleado, o.Vendedor.NroDocEmpleado, o.Habilitada, o.Usuario, o.Transportista.idTransportista, o.PuedeModificarPrecio, o.PrecioConImpuestos)
+                sRutas.Rutas_U(o.IdRuta, o.NombreRuta, o.Vendedor.TipoDocEmpleado, o.Vendedor.NroDocEmpleado, o.Habilitada, o.Usuario, o.Transportista.idTransportista, o.PuedeModificarPrecio, o.PrecioConImpuestos)
                 ' Price lists are replaced wholesale: all existing lists are deleted, then the
                 ' entity's lists are inserted again. An empty ListasDePrecio leaves the route
                 ' with no lists.
@@ -98,7 +98,7 @@ Public Class Rutas
                 rRutasListas.Borrar(o)
                 rRutasClientes.Borrar(o)
                 movil.MovilRutas_D(o.IdRuta)
-                n.Rutas_D(o.IdRuta)
+                sRutas.Rutas_D(o.IdRuta)
         End Select
     End Sub
     Private Sub CargarUno(ByVal o As Ruta, ByVal dr As System.Data.DataRow)
