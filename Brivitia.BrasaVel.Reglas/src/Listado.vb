@@ -33,8 +33,8 @@ Public Class Listado
             ' needs. It is read through the same DataAccess.
             Dim local As Brivitia.Entidades.CategoriaFiscal = New Brivitia.Reglas.CategoriasFiscales(da)._GetUno(Brivitia.Reglas.Publicos.CategoriaFiscalEmpresa)
             da.OpenConection()
-            Dim neg As New SqlServer.Listados(da)
-            GetParaImpresionMasiva = neg.GetParaImpresionMasiva(idSucursal, fechaDesde, fechaHasta, impreso, TipoDocCliente, NroDocCliente, idTipoComprobante, letra, centroEmisor, nroDesde, nroHasta, IdEstadoComprobante, local.IvaDiscriminado, GrabaLibro, AfectaCaja, TipoDocVendedor, NroDocVendedor, IdFormasPago, IdUsuario, NumeroReparto)
+            Dim sqlListados As New SqlServer.Listados(da)
+            GetParaImpresionMasiva = sqlListados.GetParaImpresionMasiva(idSucursal, fechaDesde, fechaHasta, impreso, TipoDocCliente, NroDocCliente, idTipoComprobante, letra, centroEmisor, nroDesde, nroHasta, IdEstadoComprobante, local.IvaDiscriminado, GrabaLibro, AfectaCaja, TipoDocVendedor, NroDocVendedor, IdFormasPago, IdUsuario, NumeroReparto)
         Catch ex As Exception
             ' Throw without an argument keeps the original stack trace.
             Throw
