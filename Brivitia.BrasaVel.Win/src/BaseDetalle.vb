@@ -397,7 +397,7 @@ Public Class BaseDetalle
                     mensaje = ValidarDetalle()
                 Else
                     ' Char 13 puts the detail message on its own line under the control messages.
-                    mensaje += Convert.ToChar(13) + ValidarDetalle()
+                    mensaje += ControlChars.Cr + ValidarDetalle()
                 End If
             End If
 

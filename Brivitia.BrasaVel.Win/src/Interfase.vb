@@ -144,7 +144,7 @@ Public Class Interfase
 
     Private Sub btnLimpiarPendientes_Click(sender As System.Object, e As System.EventArgs) Handles btnLimpiarPendientes.Click
         Try
-            If MessageBox.Show("No podra recuperar la información eliminada si limpia la PDA." + Chr(13) + "¿Desea limpiarla de todas maneras?", Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+            If MessageBox.Show("No podra recuperar la información eliminada si limpia la PDA." + ControlChars.Cr + "¿Desea limpiarla de todas maneras?", Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 ' File.Delete does not throw when the file is already absent.
                 File.Delete(_archivoPendientes)
             End If
