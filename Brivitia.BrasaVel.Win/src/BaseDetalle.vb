@@ -161,8 +161,8 @@ Public Class BaseDetalle
             If TypeOf parent Is GroupBox Then
                 For Each child As Control In parent.Controls
                     If TypeOf child Is GroupBox Then
-                        For Each care As Control In child.Controls
-                            mensajeError += config.ValidarControl(care)
+                        For Each grandchild As Control In child.Controls
+                            mensajeError += config.ValidarControl(grandchild)
                         Next
                     Else
                         mensajeError += config.ValidarControl(child)
@@ -175,8 +175,8 @@ Public Class BaseDetalle
                             If TypeOf ctrl Is GroupBox Then
                                 For Each child As Control In ctrl.Controls
                                     If TypeOf child Is GroupBox Then
-                                        For Each care As Control In child.Controls
-                                            mensajeError += config.ValidarControl(care)
+                                        For Each grandchild As Control In child.Controls
+                                            mensajeError += config.ValidarControl(grandchild)
                                         Next
                                     Else
                                         mensajeError += config.ValidarControl(child)
@@ -202,8 +202,8 @@ Public Class BaseDetalle
             If TypeOf parent Is GroupBox Then
                 For Each child As Control In parent.Controls
                     If TypeOf child Is GroupBox Then
-                        For Each care As Control In child.Controls
-                            BindeaControl(care, dataSource, dataSources)
+                        For Each grandchild As Control In child.Controls
+                            BindeaControl(grandchild, dataSource, dataSources)
                         Next
                     Else
                         BindeaControl(child, dataSource, dataSources)
@@ -216,8 +216,8 @@ Public Class BaseDetalle
                             If TypeOf ctrl Is GroupBox Then
                                 For Each child As Control In ctrl.Controls
                                     If TypeOf child Is GroupBox Then
-                                        For Each care As Control In child.Controls
-                                            BindeaControl(care, dataSource, dataSources)
+                                        For Each grandchild As Control In child.Controls
+                                            BindeaControl(grandchild, dataSource, dataSources)
                                         Next
                                     Else
                                         BindeaControl(child, dataSource, dataSources)
@@ -247,8 +247,8 @@ Public Class BaseDetalle
             If TypeOf parent Is GroupBox Then
                 For Each child As Control In parent.Controls
                     If TypeOf child Is GroupBox Then
-                        For Each care As Control In child.Controls
-                            BindeaControl(care, dataSource)
+                        For Each grandchild As Control In child.Controls
+                            BindeaControl(grandchild, dataSource)
                         Next
                     Else
                         BindeaControl(child, dataSource)
@@ -352,8 +352,8 @@ Public Class BaseDetalle
             If TypeOf parent Is GroupBox Then
                 For Each child As Control In parent.Controls
                     If TypeOf child Is GroupBox Then
-                        For Each care As Control In child.Controls
-                            LimpiarControl(care)
+                        For Each grandchild As Control In child.Controls
+                            LimpiarControl(grandchild)
                         Next
                     Else
                         LimpiarControl(child)
@@ -366,8 +366,8 @@ Public Class BaseDetalle
                             If TypeOf ctrl Is GroupBox Then
                                 For Each child As Control In ctrl.Controls
                                     If TypeOf child Is GroupBox Then
-                                        For Each care As Control In child.Controls
-                                            LimpiarControl(care)
+                                        For Each grandchild As Control In child.Controls
+                                            LimpiarControl(grandchild)
                                         Next
                                     Else
                                         LimpiarControl(child)
