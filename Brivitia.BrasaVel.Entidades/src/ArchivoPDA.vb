@@ -33,7 +33,6 @@ Public Class ArchivoPDA
     ''' there. Returns this same instance.
     ''' </summary>
     Public Function GetInfo(ByVal archivoFisico As StreamReader) As ArchivoPDA
-        Dim nuevo As New ArchivoPDADatos
         Dim linea As String = archivoFisico.ReadLine
         Do While Not linea Is Nothing
             Datos.Add(New ArchivoPDADatos().GetDato(linea))
