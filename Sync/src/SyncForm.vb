@@ -406,11 +406,11 @@ Public Class SyncForm
                     Dim response As Boolean = True
                     Dim sError As String = String.Empty
 
-                    Dim NumColumna As Integer = 0
+                    Dim currentRow As Integer = 0
                     Dim DefaultColor As Color
                     For Each linea As String In strArchivo
-                        NumColumna += 1
-                        If NumColumna = 1 Then
+                        currentRow += 1
+                        If currentRow = 1 Then
                             If linea.ToLower().Equals("simovil.rutas") Then
                                 Continue For
                             Else
@@ -459,13 +459,13 @@ Public Class SyncForm
 
                     Dim sb As New System.Text.StringBuilder("Error al cargar archivo de rubros.")
 
-                    Dim numColumna As Integer = 0
+                    Dim currentRow As Integer = 0
                     Dim DefaultColor As Color
                     For Each linea As String In strArchivo
 
-                        numColumna += 1
+                        currentRow += 1
 
-                        If numColumna = 1 Then
+                        If currentRow = 1 Then
                             If linea.ToLower().Equals("simovil.rubros") Then
                                 Continue For
                             Else
@@ -476,7 +476,7 @@ Public Class SyncForm
                         End If
 
                         If String.IsNullOrWhiteSpace(linea) Then Continue For
-                        If numColumna = 2 AndAlso IsNumeric(linea.Split(splitSeparator)(0)) Then Continue For
+                        If currentRow = 2 AndAlso IsNumeric(linea.Split(splitSeparator)(0)) Then Continue For
                         ' Rubros rows need exactly 2 fields. The loop runs to the end, so the
                         ' reported line number is the total line count.
                         If linea.Split(splitSeparator).Count() <> 2 Then
@@ -491,7 +491,7 @@ Public Class SyncForm
                     Else
                         btnRubros.Text = "Cargar Rubros de Productos"
                         btnRubros.ForeColor = DefaultColor
-                        sb.AppendLine().AppendLine().AppendFormat("Linea: {0}", numColumna)
+                        sb.AppendLine().AppendLine().AppendFormat("Linea: {0}", currentRow)
                         ShowError(sb.ToString().Trim())
                         strArchivo = New String() {}
                     End If
@@ -516,12 +516,12 @@ Public Class SyncForm
 
                     Dim sb As New System.Text.StringBuilder("Error al cargar archivo de configuraciones.")
 
-                    Dim NumColumna As Integer = 0
+                    Dim currentRow As Integer = 0
                     Dim DefaultColor As Color
                     For Each linea As String In strArchivo
-                        NumColumna += 1
+                        currentRow += 1
 
-                        If NumColumna = 1 Then
+                        If currentRow = 1 Then
                             If linea.ToLower().Equals("simovil.configuraciones") Then
                                 Continue For
                             Else
@@ -532,7 +532,7 @@ Public Class SyncForm
                         End If
 
                         If String.IsNullOrWhiteSpace(linea) Then Continue For
-                        If NumColumna = 2 AndAlso IsNumeric(linea.Split(splitSeparator)(0)) Then Continue For
+                        If currentRow = 2 AndAlso IsNumeric(linea.Split(splitSeparator)(0)) Then Continue For
                         ' Same rule as rubros: 2 fields per row, and the reported line is the
                         ' file's last line.
                         If linea.Split(splitSeparator).Count() <> 2 Then
@@ -546,7 +546,7 @@ Public Class SyncForm
                     Else
                         btnConfiguraciones.Text = "Cargar Configuraciones"
                         btnConfiguraciones.ForeColor = DefaultColor
-                        sb.AppendLine().AppendLine().AppendFormat("Linea: {0}", NumColumna)
+                        sb.AppendLine().AppendLine().AppendFormat("Linea: {0}", currentRow)
                         ShowError(sb.ToString().Trim())
                         strArchivo = New String() {}
                     End If
