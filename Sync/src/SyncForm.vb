@@ -370,7 +370,7 @@ Public Class SyncForm
                         ' file's last line and cadenaError holds the last bad row.
                         If linea.Split(splitSeparator).Count() <> 12 Then
                             response = False
-                            cadenaError = linea.ToString()
+                            cadenaError = linea
                         End If
                     Next
 
