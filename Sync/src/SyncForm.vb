@@ -561,7 +561,6 @@ Public Class SyncForm
 
     Private Sub btnLimpiar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLimpiar.Click
         Try
-            Dim fechaAHoy = Now.Date.ToString("yyyy-MM-dd")
 
             ' Two confirmations are required before device data is deleted.
             If (MessageBox.Show("¿Esta seguro que desea eliminar todos los registros?", Me.Text, System.Windows.Forms.MessageBoxButtons.YesNo, System.Windows.Forms.MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes) Then
@@ -587,7 +586,6 @@ Public Class SyncForm
 
     Private Sub btnBackup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBackup.Click
         Try
-            Dim fechaAHoy = Now.Date.ToString("yyyy-MM-dd")
             Dim lResultado = Command.Pull(rutaActual)
 
             ' Continues only when the first returned name exists locally under the backup folder.
@@ -704,7 +702,6 @@ Public Class SyncForm
     Private Sub btnExtraer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExtraer.Click
         Try
 
-            Dim fechaAHoy = Now.Date.ToString("yyyy-MM-dd")
             MostrarProgreso("Recuperando archivos anteriores")
             Dim lResultado = Command.Pull(rutaActual)
 
