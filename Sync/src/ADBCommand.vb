@@ -103,13 +103,13 @@ Class ADBCommand
         ' An empty listing gives no file, so that Extraer Ventas asks the device for its export.
         If nombre_archivo() = "" Then Return New String() {}
         Dim argumentos As String = "pull " & adb_ls() & " """ & path & "\backup\" & nombre_archivo() & """"
-        Dim salida As String = comando(argumentos)
+        comando(argumentos)
         Return New String() {nombre_archivo()}
     End Function
 
     Function adb_pull_backup(ByVal path As String) As String
         Dim pull As String = "pull backup_ventas.txt """ & path & "\backup\backup_ventas.txt"""
-        Dim salida As String = comando(pull)
+        comando(pull)
         Return "backup_ventas.txt"
     End Function
 

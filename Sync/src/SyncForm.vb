@@ -810,7 +810,7 @@ Public Class SyncForm
                 System.Threading.Thread.Sleep(5000)
 
                 MostrarProgreso("Recuperando backups")
-                Dim lResultado = Command.Pull(rutaActual)
+                Command.Pull(rutaActual)
                 File.Delete(fullFileBackup)
 
                 MostrarProgreso("Borrando backups del dispositivo")
