@@ -21,11 +21,11 @@ Friend Class MTPCommand : Implements ICommand
 
     ' This lists top-level files only. It throws if the folder does not exist.
     For Each file As String In System.IO.Directory.EnumerateFiles(SinergiaFolder(), "*.*")
-      Dim fixed As New System.IO.FileInfo(file)
+      Dim archivo As New System.IO.FileInfo(file)
       ' The copy goes to path's backup folder, where the callers look for it, and an existing
       ' file with the same name is overwritten.
-      fixed.CopyTo(System.IO.Path.Combine(path, SyncForm.backupFolderName, fixed.Name), True)
-      result.Add(fixed.Name)
+      archivo.CopyTo(System.IO.Path.Combine(path, SyncForm.backupFolderName, archivo.Name), True)
+      result.Add(archivo.Name)
     Next
 
     Return result.ToArray
