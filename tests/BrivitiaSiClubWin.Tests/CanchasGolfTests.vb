@@ -2,11 +2,11 @@ Imports Brivitia.SiClub.Win
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' Group B (courts and golf): each screen opened as its menu entry (or the screen that opens it) opens it, its controls
+''' Courts and golf: each screen opened as its menu entry (or the screen that opens it) opens it, its controls
 ''' filled and its buttons pressed, then what the database, the grid, the report viewer or the written file holds.
 ''' </summary>
 <Collection("siclub_win")>
-Public Class GrupoBCanchasGolfTests
+Public Class CanchasGolfTests
 
     ''' <summary>
     ''' Drives the next modal form of type T when it shows: accion fills and presses it; the form is closed if still open,

@@ -1,14 +1,14 @@
 Imports Brivitia.SiClub.Win
-Imports Brivitia.SiClub.Win.Tests.GrupoBCanchasGolfTests
+Imports Brivitia.SiClub.Win.Tests.CanchasGolfTests
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' Group B, golf: the tournament catalogs, the tournaments' administration and the federation import, each screen opened
+''' Golf: the tournament catalogs, the tournaments' administration and the federation import, each screen opened
 ''' as its menu entry (or the screen that opens it) opens it, filled and pressed, then what the database, the grid, the
 ''' report viewer or the written file holds.
 ''' </summary>
 <Collection("siclub_win")>
-Public Class GrupoBGolfTests
+Public Class GolfTests
 
     Private Shared Sub Buscar(ByVal f As Control, ByVal nombre As String, ByVal texto As String)
         Dim b = Ctl(Of Brivitia.Controles.Buscador)(f, nombre)
@@ -105,7 +105,7 @@ Public Class GrupoBGolfTests
         End Using
     End Sub
 
-    ' ---- Tournaments' administration (tournament 60 and golfer 8201 "Golfista, Beto" of GrupoBCanchasGolfTests) ----
+    ' ---- Tournaments' administration (tournament 60 and golfer 8201 "Golfista, Beto" of CanchasGolfTests) ----
 
     ''' <summary>The federation's golfers: golfer 8201 under matricula 7788 with handicap 9, and another one.</summary>
     Private Shared Sub Federacion()
@@ -180,12 +180,12 @@ Public Class GrupoBGolfTests
 
     <Fact>
     Public Sub UnGolfistaNuevoSeGrabaComoSocioConSuHandicapYMatricula()
-        GrupoASociosTests.Datos()
+        SociosTests.Datos()
         BaseSiClubWin.Consultar("DELETE FROM Clientes WHERE NroDocCliente = 83020202")
         Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("AdministracionTorneos")
             ' The detail is driven once its load (which may show a message) is over, and disposed at the end.
             Dim detalle As SociosGolfDetalle = Nothing
-            GrupoASociosTests.AlAbrir(Of SociosGolfDetalle)(Sub(det)
+            SociosTests.AlAbrir(Of SociosGolfDetalle)(Sub(det)
                                                       detalle = det
                                                       Ctl(Of Brivitia.Controles.TextBox)(det, "txtNombreSocio").Text = "Nuevo, Golfista"
                                                       Ctl(Of Brivitia.Controles.TextBox)(det, "txtNroDocCliente").Text = "83020202"

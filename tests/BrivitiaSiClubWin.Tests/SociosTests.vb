@@ -2,10 +2,10 @@ Imports Brivitia.SiClub.Win
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' Group A (members): the member list and detail as the menu opens them.
+''' The member list and detail as the menu opens them.
 ''' </summary>
 <Collection("siclub_win")>
-Public Class GrupoASociosTests
+Public Class SociosTests
 
     ''' <summary>
     ''' Runs accion on the form of type T that a button opens with ShowDialog, once it has been shown (its load has
@@ -33,7 +33,7 @@ Public Class GrupoASociosTests
     Friend Shared Sub Datos()
         If BaseSiClubWin.Consultar("SELECT 1 FROM CategoriasSocios WHERE IdCategoriaSocio = 1").Rows.Count > 0 Then Return
         Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of CategoriasSociosABM)("CategoriasSociosABM")
-            GrupoACatalogosTests.NuevaCategoria(abm, "1", "Activo", "1000")
+            CatalogosTests.NuevaCategoria(abm, "1", "Activo", "1000")
         End Using
     End Sub
 

@@ -2,17 +2,17 @@ Imports Brivitia.SiClub.Win
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' Group A (members), second round: the member audit reports (InfAuditoriaSocios, InfTRANSITORIO, InfAuditoriaClientes)
+''' The member audit reports (InfAuditoriaSocios, InfTRANSITORIO, InfAuditoriaClientes)
 ''' and the access desk (Ingreso) as the menu opens them.
 ''' </summary>
 <Collection("siclub_win")>
-Public Class GrupoAInformesTests
+Public Class InformesTests
 
     ''' <summary>A new member through the member screen, as the menu opens it (its save writes the audit copy).</summary>
     Private Shared Sub SocioNuevo(ByVal nombre As String, ByVal documento As String)
-        GrupoASociosTests.Datos()
+        SociosTests.Datos()
         Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of SociosABM)("SociosABM")
-            GrupoASociosTests.NuevoSocio(abm, nombre, documento)
+            SociosTests.NuevoSocio(abm, nombre, documento)
         End Using
     End Sub
 

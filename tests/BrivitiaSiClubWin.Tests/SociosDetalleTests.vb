@@ -3,11 +3,11 @@ Imports Brivitia.SiClub.Win
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' Group A (members), second round: the search of the member list and the jobs of the member detail (family group,
+''' The search of the member list and the jobs of the member detail (family group,
 ''' activities, photo, card print) as the menu opens them.
 ''' </summary>
 <Collection("siclub_win")>
-Public Class GrupoASociosDetalleTests
+Public Class SociosDetalleTests
 
     Private Shared Function Nombres(ByVal abm As SociosABM) As List(Of String)
         Return Ctl(Of UltraGrid)(abm, "dgvDatos").Rows.Cast(Of UltraGridRow)().Select(Function(r) r.Cells("NombreCliente").Value.ToString()).ToList()
@@ -22,7 +22,7 @@ Public Class GrupoASociosDetalleTests
     Private Shared Sub Editar(ByVal abm As SociosABM, ByVal nombre As String, ByVal accion As Action(Of SociosDetalle))
         Dim grilla = Ctl(Of UltraGrid)(abm, "dgvDatos")
         grilla.ActiveCell = grilla.Rows.Cast(Of UltraGridRow)().First(Function(r) r.Cells("NombreCliente").Value.ToString() = nombre).Cells("NombreCliente")
-        GrupoASociosTests.AlAbrir(Of SociosDetalle)(Sub(det)
+        SociosTests.AlAbrir(Of SociosDetalle)(Sub(det)
                                                        accion(det)
                                                        Ctl(Of Button)(det, "btnAceptar").PerformClick()
                                                    End Sub)
@@ -37,10 +37,10 @@ Public Class GrupoASociosDetalleTests
 
     <Fact>
     Public Sub LaBusquedaDeSociosDejaSoloLosQueCoinciden()
-        GrupoASociosTests.Datos()
+        SociosTests.Datos()
         Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of SociosABM)("SociosABM")
-            GrupoASociosTests.NuevoSocio(abm, "Buscado, Primero", "22000001")
-            GrupoASociosTests.NuevoSocio(abm, "Otro, Segundo", "22000002")
+            SociosTests.NuevoSocio(abm, "Buscado, Primero", "22000001")
+            SociosTests.NuevoSocio(abm, "Otro, Segundo", "22000002")
             Dim barra = Ctl(Of ToolStrip)(abm, "tstBarra")
             CType(barra.Items("tstColumnas"), ToolStripComboBox).Text = "NombreCliente"
             CType(barra.Items("tstBuscar"), ToolStripTextBox).Text = "Buscado"
@@ -51,10 +51,10 @@ Public Class GrupoASociosDetalleTests
 
     <Fact>
     Public Sub UnFamiliarAgregadoAlTitularQuedaBajoElYVeASuTitular()
-        GrupoASociosTests.Datos()
+        SociosTests.Datos()
         Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of SociosABM)("SociosABM")
-            GrupoASociosTests.NuevoSocio(abm, "Titular, Ana", "22000011")
-            GrupoASociosTests.NuevoSocio(abm, "Hijo, Beto", "22000012")
+            SociosTests.NuevoSocio(abm, "Titular, Ana", "22000011")
+            SociosTests.NuevoSocio(abm, "Hijo, Beto", "22000012")
             Dim titular = Socio("22000011")
             Dim hijo = Socio("22000012")
             Dim familiares As New List(Of String)
@@ -89,12 +89,12 @@ Public Class GrupoASociosDetalleTests
 
     <Fact>
     Public Sub UnaActividadConSuCategoriaSeGrabaEnElSocio()
-        GrupoASociosTests.Datos()
+        SociosTests.Datos()
         BaseSiClubWin.Consultar("DELETE FROM CategoriasActividades WHERE IdActividad = 61; DELETE FROM ActividadesSocios WHERE IdActividad = 61; " &
                                 "INSERT INTO ActividadesSocios (IdActividad, NombreActividad) VALUES (61, 'Tenis'); " &
                                 "INSERT INTO CategoriasActividades (IdActividad, IdCategoriaActividad, NombreCategoriaActividad, ImporteCategoriaActividad) VALUES (61, 2, 'Mayores', 450)")
         Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of SociosABM)("SociosABM")
-            GrupoASociosTests.NuevoSocio(abm, "Tenista, Carla", "22000021")
+            SociosTests.NuevoSocio(abm, "Tenista, Carla", "22000021")
             Editar(abm, "Tenista, Carla", Sub(det)
                                               Ctl(Of Brivitia.Controles.ComboBox)(det, "cboActividad").SelectedValue = 61
                                               Ctl(Of Brivitia.Controles.ComboBox)(det, "cboCategoriaActividad").SelectedValue = 2
@@ -107,7 +107,7 @@ Public Class GrupoASociosDetalleTests
 
     <Fact>
     Public Sub LaFotoCargadaSeGrabaYSeLeeDeNuevo()
-        GrupoASociosTests.Datos()
+        SociosTests.Datos()
         Dim archivo = Path.Combine(Path.GetTempPath(), "foto-socio.png")
         Using bmp As New Bitmap(40, 30)
             Using g = Graphics.FromImage(bmp)
@@ -116,7 +116,7 @@ Public Class GrupoASociosDetalleTests
             bmp.Save(archivo, Imaging.ImageFormat.Png)
         End Using
         Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of SociosABM)("SociosABM")
-            GrupoASociosTests.NuevoSocio(abm, "Retratado, Dario", "22000031")
+            SociosTests.NuevoSocio(abm, "Retratado, Dario", "22000031")
             Editar(abm, "Retratado, Dario", Sub(det)
                                                 Pestania(det, "tbpFoto")
                                                 Using CuotasTests.GuardarComo(archivo)
@@ -151,10 +151,10 @@ Public Class GrupoASociosDetalleTests
 
     <Fact>
     Public Sub LaCredencialDelSocioLlegaAlVisor()
-        GrupoASociosTests.Datos()
+        SociosTests.Datos()
         Dim vistos As New List(Of String)
         Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of SociosABM)("SociosABM")
-            GrupoASociosTests.NuevoSocio(abm, "Carnet, Elena", "22000041")
+            SociosTests.NuevoSocio(abm, "Carnet, Elena", "22000041")
             Using Visores(vistos)
                 Editar(abm, "Carnet, Elena", Sub(det) Ctl(Of ToolStrip)(det, "ToolStrip2").Items("tsbImprimirCredencial").PerformClick())
             End Using

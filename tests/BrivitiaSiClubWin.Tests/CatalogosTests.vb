@@ -2,11 +2,11 @@ Imports Brivitia.SiClub.Win
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' Group A (members): the catalogs of the members (categories, leave reasons, activities and their categories, visitors)
+''' The catalogs of the members (categories, leave reasons, activities and their categories, visitors)
 ''' as the menu opens them: a record typed in the detail is saved and shows in the list.
 ''' </summary>
 <Collection("siclub_win")>
-Public Class GrupoACatalogosTests
+Public Class CatalogosTests
 
     Private Shared Sub Texto(ByVal f As Form, ByVal nombre As String, ByVal valor As String)
         Ctl(Of Brivitia.Controles.TextBox)(f, nombre).Text = valor
@@ -18,7 +18,7 @@ Public Class GrupoACatalogosTests
 
     ''' <summary>Types a member category in the category screen's detail and saves it; returns the category list.</summary>
     Friend Shared Function NuevaCategoria(ByVal abm As CategoriasSociosABM, ByVal id As String, ByVal nombre As String, ByVal importe As String) As List(Of String)
-        GrupoASociosTests.AlAbrir(Of CategoriasSociosDetalle)(Sub(det)
+        SociosTests.AlAbrir(Of CategoriasSociosDetalle)(Sub(det)
                                                                  Texto(det, "txtIdCategoriaSocio", id)
                                                                  Texto(det, "txtNombreCategoriaSocio", nombre)
                                                                  Texto(det, "txtImporteCuota", importe)
@@ -41,7 +41,7 @@ Public Class GrupoACatalogosTests
     <Fact>
     Public Sub UnMotivoDeBajaNuevoApareceEnLaLista()
         Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of MotivosBajasABM)("MotivosBajasABM")
-            GrupoASociosTests.AlAbrir(Of MotivosBajasDetalle)(Sub(det)
+            SociosTests.AlAbrir(Of MotivosBajasDetalle)(Sub(det)
                                                                  Texto(det, "txtIdMotivoBaja", "7")
                                                                  Texto(det, "txtNombreMotivoBaja", "Mudanza")
                                                                  Ctl(Of Button)(det, "btnAceptar").PerformClick()
@@ -55,7 +55,7 @@ Public Class GrupoACatalogosTests
     <Fact>
     Public Sub UnaActividadNuevaConSuCategoriaSeGraban()
         Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of ActividadesSociosABM)("ActividadesSociosABM")
-            GrupoASociosTests.AlAbrir(Of ActividadesSociosDetalle)(Sub(det)
+            SociosTests.AlAbrir(Of ActividadesSociosDetalle)(Sub(det)
                                                                       Texto(det, "txtCategoria", "5")
                                                                       Texto(det, "txtNombreCategoria", "Natación")
                                                                       Ctl(Of Button)(det, "btnAceptar").PerformClick()
@@ -95,9 +95,9 @@ Public Class GrupoACatalogosTests
 
     <Fact>
     Public Sub UnVisitanteNuevoApareceEnLaLista()
-        GrupoASociosTests.Datos()
+        SociosTests.Datos()
         Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of VisitantesABM)("VisitantesABM")
-            GrupoASociosTests.AlAbrir(Of VisitantesDetalle)(Sub(det)
+            SociosTests.AlAbrir(Of VisitantesDetalle)(Sub(det)
                                                                Texto(det, "txtNroDocVisitante", "30111222")
                                                                Texto(det, "txtNombreVisitante", "Gómez, Ana")
                                                                Texto(det, "txtDireccion", "Mitre 10")
