@@ -43,8 +43,8 @@ Public Class CargosTests
         Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("ModificarImporteAdicional")
             AplicarImporteAlMarcado(pantalla, adicional, "ugvCamas", "IdCama", marcada.IdCama)
 
-            Assert.Equal(150D, New Brivitia.CysaBex.Reglas.AdicionalesCamas().GetUno(CInt(marcada.IdCama), adicional.IdAdicionalLiquidacion).Monto)
-            Assert.Equal(100D, New Brivitia.CysaBex.Reglas.AdicionalesCamas().GetUno(CInt(otra.IdCama), adicional.IdAdicionalLiquidacion).Monto)
+            Assert.Equal(150D, New Brivitia.CysaBex.Reglas.AdicionalesCamas().GetUno(marcada.IdCama, adicional.IdAdicionalLiquidacion).Monto)
+            Assert.Equal(100D, New Brivitia.CysaBex.Reglas.AdicionalesCamas().GetUno(otra.IdCama, adicional.IdAdicionalLiquidacion).Monto)
             Assert.Contains(mensajes.Textos, Function(t) t.Contains("grabados exitosamente"))
         End Using
     End Sub

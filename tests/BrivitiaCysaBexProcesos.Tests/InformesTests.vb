@@ -138,7 +138,7 @@ Public Class InformesTests
     Public Sub ElInformeDeAccionesMuestraCadaAccionConSusClientesEnColumnas()
         Dim emb = BaseProcesos.NuevaEmbarcacion("Accionista " & Guid.NewGuid().ToString("N").Substring(0, 6))
         Dim cliente = emb.Clientes.Single().Cliente
-        Dim accion = New Brivitia.CysaBex.Cliente.Acciones().GetUno(CInt(cliente.Acciones.Single().IdAccion))
+        Dim accion = New Brivitia.CysaBex.Cliente.Acciones().GetUno(cliente.Acciones.Single().IdAccion)
 
         Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("InfAcciones")
             Dim fila = Assert.Single(DirectCast(Ctl(Of UltraGrid)(pantalla, "ugDetalle").DataSource, DataTable).Select("IdAccion = " & accion.IdAccion))
