@@ -18,8 +18,7 @@ Public Class EmbarcacionesTests
         Using mensajes As New Mensajes(), abm = Abrir(Of EmbarcacionesABM)("EmbarcacionesABM")
             AlAbrir(Of EmbarcacionesDetalle)(Sub(det)
                                                  For Each c In {"cmbCategoriasEmbarcaciones", "cmbTipoMatricula", "cmbMarcasEmbarcaciones", "cmbModelosEmbarcaciones"}
-                                                     Dim x = Ctl(Of ComboBox)(det, c)
-                                                     x.SelectedIndex = 0
+                                                     Ctl(Of ComboBox)(det, c).SelectedIndex = 0
                                                  Next
                                                  Ctl(Of Control)(det, "txtNombre").Text = "Petrel"
                                                  Ctl(Of Control)(det, "txtEslora").Text = "6"
