@@ -20,13 +20,13 @@ Public Class IngresoPersonasTests
                                                                                      Ctl(Of ComboBox)(det, "cmbTipoAcceso").SelectedValue = "VISITA"
                                                                                      Ctl(Of ComboBox)(det, "cmbTipoAcceso").SelectedValue = "PROPIETARIO"
                                                                                      Ctl(Of CheckBox)(det, "chbCaminando").Checked = True
-                                                                                     Dim p = Ctl(Of Brivitia.Controles.Buscador)(det, "bscPersonaNombre")
-                                                                                     p.Text = "Ignacio"
-                                                                                     p.PresionarBoton()
+                                                                                     Dim persona = Ctl(Of Brivitia.Controles.Buscador)(det, "bscPersonaNombre")
+                                                                                     persona.Text = "Ignacio"
+                                                                                     persona.PresionarBoton()
                                                                                      Ctl(Of Button)(det, "btnInsertarVisitante").PerformClick()
-                                                                                     Dim o = Ctl(Of Control)(det, "bscPropietarioNombre")
-                                                                                     o.Text = "Perez"
-                                                                                     o.GetType().GetMethod("PresionarBoton").Invoke(o, Nothing)
+                                                                                     Dim propietario = Ctl(Of Control)(det, "bscPropietarioNombre")
+                                                                                     propietario.Text = "Perez"
+                                                                                     propietario.GetType().GetMethod("PresionarBoton").Invoke(propietario, Nothing)
                                                                                      ' The access type of the entry: the detail empties the combo once a person is added, and under Mono that first
                                                                                      ' SelectedIndex = -1 on a bound combo lands on its first row (Contratista), so it is picked again.
                                                                                      Ctl(Of ComboBox)(det, "cmbTipoAcceso").SelectedValue = "VISITA"
