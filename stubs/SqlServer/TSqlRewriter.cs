@@ -658,10 +658,10 @@ namespace SqlServerStandIn
                         }
                         if (t[j].Is("COLLATE")) { j = Next(t, j + 1, e); continue; }
                         if (t[j].Is("ROWGUIDCOL") || t[j].Is("SPARSE")) continue;
-                        int k2 = j;
-                        while (k2 < e && !t[k2].Is("IDENTITY") && !t[k2].Is("COLLATE")) k2++;
-                        sb.Append(' ').Append(Sub(t, j, k2));
-                        j = k2 - 1;
+                        int stop = j;
+                        while (stop < e && !t[stop].Is("IDENTITY") && !t[stop].Is("COLLATE")) stop++;
+                        sb.Append(' ').Append(Sub(t, j, stop));
+                        j = stop - 1;
                     }
                     cols.Add(sb.ToString());
                 }
