@@ -6,7 +6,7 @@ Public Class InicioTests
         CuandoAparezca(Of Brivitia.Win.BaseLogin)(Sub(login)
                                                       login.txtUsuario.Text = "admin"
                                                       login.txtPwd.Text = "admin"
-                                                      CType(login.AcceptButton, IButtonControl).PerformClick()
+                                                      login.AcceptButton.PerformClick()
                                                   End Sub)
         Using principal As New Brivitia.Win.BasePrincipal()
             principal.Show()

@@ -14,7 +14,7 @@ Public Class InicioTests
                                    timer.Stop()
                                    login.txtUsuario.Text = "admin"
                                    login.txtPwd.Text = "admin"
-                                   CType(login.AcceptButton, IButtonControl).PerformClick()
+                                   login.AcceptButton.PerformClick()
                                End Sub
         timer.Start()
 

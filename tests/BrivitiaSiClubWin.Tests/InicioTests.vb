@@ -16,7 +16,7 @@ Public Class InicioTests
                                    timer.Stop()
                                    login.txtUsuario.Text = "admin"
                                    login.txtPwd.Text = "admin"
-                                   CType(login.AcceptButton, IButtonControl).PerformClick()
+                                   login.AcceptButton.PerformClick()
                                End Sub
         timer.Start()
 

@@ -59,7 +59,7 @@ namespace Brivitia.Win.Tests
                 login.Show();
                 login.txtUsuario.Text = "vendedor";
                 login.txtPwd.Text = "otra";
-                ((IButtonControl)login.AcceptButton).PerformClick();
+                login.AcceptButton.PerformClick();
 
                 Assert.NotEqual(DialogResult.OK, login.DialogResult);
                 Assert.True(login.Visible);
@@ -83,7 +83,7 @@ namespace Brivitia.Win.Tests
                 timer.Stop();
                 login.txtUsuario.Text = "vendedor";
                 login.txtPwd.Text = "clave";
-                ((IButtonControl)login.AcceptButton).PerformClick();
+                login.AcceptButton.PerformClick();
             };
             timer.Start();
 
