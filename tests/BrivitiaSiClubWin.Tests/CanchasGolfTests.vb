@@ -267,7 +267,7 @@ Public Class CanchasGolfTests
                                                      reservado = celda.Row.Cells("horarioGrabar").Value.ToString() & " " & CDate(celda.Column.Header.Caption).ToString("dd/MM/yyyy")
                                                      grilla.GetType().GetMethod("RaiseDoubleClickCell", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grilla, {celda})
                                                  End Sub)
-                CType(f.Controls.Find("dtpFEcha", True)(0).ContextMenuStrip, ContextMenuStrip).Items("versemana").PerformClick()
+                f.Controls.Find("dtpFEcha", True)(0).ContextMenuStrip.Items("versemana").PerformClick()
             End Using
             Assert.True("9:60 12/03/2025" = reservado, String.Join(" | ", dialogos.Mensajes))
             Assert.Equal(#3/12/2025#, Ctl(Of MonthCalendar)(f, "dtpFEcha").SelectionStart)
