@@ -42,7 +42,7 @@ Public Class BancoSantaFeLinea
         Dim caracter As String = ""
         Dim salida As String = "!"
         ' Reads the line two digits at a time, so it needs an even length of digits only. The
-        ' 42-digit line gives 21 symbols between the "!" start and the Chr(34) end.
+        ' 42-digit line gives 21 symbols between the "!" start and the ControlChars.Quote end.
         For index As Integer = 0 To linea.Length - 1 Step 2
             io = Integer.Parse(linea.Substring(index, 2))
             Select Case io
@@ -70,7 +70,7 @@ Public Class BancoSantaFeLinea
             End Select
             salida += caracter
         Next
-        salida += Chr(34)
+        salida += ControlChars.Quote
         Return salida
     End Function
     ''' <summary>
