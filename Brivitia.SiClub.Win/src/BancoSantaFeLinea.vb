@@ -38,19 +38,19 @@ Public Class BancoSantaFeLinea
 
     Public Function GetLineaParaImprimir() As String
         Dim linea As String = GetLinea()
-        Dim io As Integer
+        Dim par As Integer
         Dim caracter As String = ""
         Dim salida As String = "!"
         ' Reads the line two digits at a time, so it needs an even length of digits only. The
         ' 42-digit line gives 21 symbols between the "!" start and the ControlChars.Quote end.
         For index As Integer = 0 To linea.Length - 1 Step 2
-            io = Integer.Parse(linea.Substring(index, 2))
-            Select Case io
+            par = Integer.Parse(linea.Substring(index, 2))
+            Select Case par
                 ' Pairs 0 to 91 map to codes 35 to 126, for example "07" gives Chr(42). Pairs 92
                 ' to 99 use codes above 127, whose character depends on the ANSI code page Chr
                 ' uses.
                 Case 0 To 91
-                    caracter = Chr(io + 35)
+                    caracter = Chr(par + 35)
                 Case 92
                     caracter = Chr(196)
                 Case 93
