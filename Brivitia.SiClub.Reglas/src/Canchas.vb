@@ -146,15 +146,11 @@ Public Class Canchas
     End Function
 
     Public Function Get1(ByVal idCancha As Integer) As DataTable
-        Dim dt As DataTable
-        dt = New Brivitia.SiClub.SqlServer.Canchas(da).Cancha_G1(idCancha)
-        Return dt
+        Return New Brivitia.SiClub.SqlServer.Canchas(da).Cancha_G1(idCancha)
     End Function
 
     Public Function GetPorNombre(ByVal NombreCancha As String) As Data.DataTable
-        Dim dt As Data.DataTable
-        dt = New Brivitia.SiClub.SqlServer.Canchas(da).GetPorNombre(NombreCancha)
-        Return dt
+        Return New Brivitia.SiClub.SqlServer.Canchas(da).GetPorNombre(NombreCancha)
     End Function
     ''' <summary>
     ''' Returns 0 when the query gives no rows or an empty "maximo". For example, a table with
@@ -177,13 +173,9 @@ Public Class Canchas
     End Function
 
     Public Function TieneTurnosAsociados(ByVal idCancha As Int32) As Boolean
-        Dim res As Boolean
-        res = New Brivitia.SiClub.SqlServer.Canchas(da).TieneTurnosAsociados(idCancha)
-        Return res
+        Return New Brivitia.SiClub.SqlServer.Canchas(da).TieneTurnosAsociados(idCancha)
     End Function
     Public Function GetRangoHorario(ByVal idCancha As Integer) As String
-        Dim dt As String
-        dt = New Brivitia.SiClub.SqlServer.Canchas(da).GetRangoHorario(idCancha)
-        Return dt
+        Return New Brivitia.SiClub.SqlServer.Canchas(da).GetRangoHorario(idCancha)
     End Function
 End Class
