@@ -263,9 +263,7 @@ Public Class Turnos
     End With
 
 
-    Dim dt2 As DataTable = GetDataTable(stb.ToString)
-
-    Return dt2
+    Return GetDataTable(stb.ToString)
   End Function
 
 
