@@ -77,9 +77,7 @@ Public Class CategoriasActividadesDetalle
     End Function
 
     Protected Overrides Function ValidarDetalle() As String
-        Dim returnMessage As String = String.Empty
-
-        Return returnMessage
+        Return String.Empty
     End Function
 #End Region
 
