@@ -15,9 +15,7 @@ Public Class Publicos
     ''' </summary>
     Public Shared ReadOnly Property TipoDocumentoSocio() As String
         Get
-            Dim valor As String
-            valor = New Parametros().GetValorPD("TipoDocumentoSocio", "DNI")
-            Return valor
+            Return New Parametros().GetValorPD("TipoDocumentoSocio", "DNI")
         End Get
     End Property
 
@@ -60,9 +58,7 @@ Public Class Publicos
     End Property
     Public Shared ReadOnly Property ImpresoraEtiquetas() As String
         Get
-            Dim valor As String
-            valor = New Parametros().GetValorPD("IMPRESORAETIQUETAS", "")
-            Return valor
+            Return New Parametros().GetValorPD("IMPRESORAETIQUETAS", "")
         End Get
     End Property
     Public Shared ReadOnly Property SociosVencimientoCuota() As Integer
@@ -99,9 +95,7 @@ Public Class Publicos
     End Property
     Public Shared ReadOnly Property CuotasTipoComprobantes() As String
         Get
-            Dim valor As String
-            valor = New Parametros().GetValorPD("CUOTASEXPENSASTIPOCOMPROBANTE", "FACT-CYO")
-            Return valor
+            Return New Parametros().GetValorPD("CUOTASEXPENSASTIPOCOMPROBANTE", "FACT-CYO")
         End Get
     End Property
     Public Shared ReadOnly Property CuotasFechaFactura() As String
