@@ -123,7 +123,7 @@ Public Class Visitantes
                 ' The stream is not disposed because a GDI+ Bitmap reads from its source stream
                 ' for as long as the image lives.
                 Dim Stream As New System.IO.MemoryStream(bytes)
-                .Foto = CType(New System.Drawing.Bitmap(CType(Stream, System.IO.Stream)), System.Drawing.Image)
+                .Foto = New System.Drawing.Bitmap(Stream)
             End If
 
             .Observacion = dr(Visitante.Columnas.Observacion.ToString).ToString
@@ -131,7 +131,7 @@ Public Class Visitantes
             If Not String.IsNullOrEmpty(dr(Visitante.Columnas.Foto.ToString).ToString) Then
                 Dim bytes As Byte() = CType(dr(Visitante.Columnas.Foto.ToString), Byte())
                 Dim Stream As New System.IO.MemoryStream(bytes)
-                .Foto = CType(New System.Drawing.Bitmap(CType(Stream, System.IO.Stream)), System.Drawing.Image)
+                .Foto = New System.Drawing.Bitmap(Stream)
             End If
 
             If Not String.IsNullOrEmpty(dr(Visitante.Columnas.FechaUltimoAcceso.ToString).ToString) Then
