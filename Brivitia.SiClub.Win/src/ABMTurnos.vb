@@ -281,7 +281,7 @@ Public Class ABMTurnos
 
     End If
   End Sub
-  Private Sub tsmVisitante_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmReservarVisitante.Click
+  Private Sub tsmReservarVisitante_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmReservarVisitante.Click
     If grdTurnos.Selected.Rows.Count = 0 Then
       MessageBox.Show("Seleccione un horario", "Reservas", MessageBoxButtons.OK, MessageBoxIcon.Information)
     Else
@@ -319,7 +319,7 @@ Public Class ABMTurnos
 
     End If
   End Sub
-  Private Sub QuitarReservaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmQuitarReserva.Click
+  Private Sub tsmQuitarReserva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmQuitarReserva.Click
     If grdTurnos.Selected.Rows.Count = 0 Then
       MessageBox.Show("Seleccione un horario", "Reservas", MessageBoxButtons.OK, MessageBoxIcon.Information)
     Else

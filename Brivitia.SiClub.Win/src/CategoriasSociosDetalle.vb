@@ -64,12 +64,12 @@ Public Class CategoriasSociosDetalle
       Exit Sub
     End If
     ' Existing entries are linked only when the stored id is above zero. Unchecking runs
-    ' chbProfesion_CheckedChanged, which clears the combo and the id.
+    ' chbCategoria_CheckedChanged, which clears the combo and the id.
     Me.chbCategoria.Checked = CType(_entidad, CategoriaSocio).IdCategoriaMayorEdad > 0
 
   End Sub
 
-  Private Sub chbProfesion_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chbCategoria.CheckedChanged
+  Private Sub chbCategoria_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chbCategoria.CheckedChanged
     Me.cboCategoria.Enabled = Me.chbCategoria.Checked
     If Me.chbCategoria.Checked Then
       cboCategoria.IsRequired = True

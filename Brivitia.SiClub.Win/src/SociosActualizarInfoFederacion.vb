@@ -87,7 +87,7 @@ Public Class SociosActualizarInfoFederacion
 
     End Sub
 
-    Private Sub tsbActualizarSocios_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbActualizarTablas.Click
+    Private Sub tsbActualizarTablas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbActualizarTablas.Click
 
         Try
 
@@ -168,7 +168,7 @@ Public Class SociosActualizarInfoFederacion
 
     End Sub
 
-    Private Sub tsbConsultarTodos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbConsultar.Click
+    Private Sub tsbConsultar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbConsultar.Click
 
         Try
             Me.Cursor = Cursors.WaitCursor

@@ -328,7 +328,7 @@ Partial Public Class SociosDetalle
 
 #Region "Actividades"
 
-    Private Sub btnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLimpiarCategoria.Click
+    Private Sub btnLimpiarCategoria_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLimpiarCategoria.Click
         Me.TryCatched(Sub()
                           cboCategoriaActividad.SelectedIndex = -1
                           cboActividad.SelectedIndex = -1
@@ -336,7 +336,7 @@ Partial Public Class SociosDetalle
     End Sub
 
 
-    Private Sub btnInsertar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInsertarCategoria.Click
+    Private Sub btnInsertarCategoria_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInsertarCategoria.Click
         Me.TryCatched(Sub()
                           ' Both combos need a selection, and an activity/category pair already in
                           ' the grid is not added twice.
@@ -354,7 +354,7 @@ Partial Public Class SociosDetalle
                       End Sub)
     End Sub
 
-    Private Sub btnEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminarCategoria.Click
+    Private Sub btnEliminarCategoria_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminarCategoria.Click
         Me.TryCatched(Sub()
                           If dgvDetalle.SelectedRows.Count > 0 Then
                               If MessageBox.Show("Esta seguro de eliminar la Actividad seleccionada?",

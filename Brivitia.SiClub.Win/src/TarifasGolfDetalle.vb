@@ -83,7 +83,7 @@ Public Class TarifasGolfDetalle
         Me.txtId.Focus()
     End Sub
 
-    Private Sub bscCategoriaTorneo_BuscadorClick() Handles bscCategoriaSocio.BuscadorClick
+    Private Sub bscCategoriaSocio_BuscadorClick() Handles bscCategoriaSocio.BuscadorClick
         Try
             Dim Categorias As New Brivitia.SiClub.Reglas.CategoriasSocios
 
@@ -99,7 +99,7 @@ Public Class TarifasGolfDetalle
         End Try
     End Sub
 
-    Private Sub bscCategoriaTorneo_BuscadorSeleccion(ByVal sender As Object, ByVal e As Brivitia.Controles.BuscadorEventArgs) Handles bscCategoriaSocio.BuscadorSeleccion
+    Private Sub bscCategoriaSocio_BuscadorSeleccion(ByVal sender As Object, ByVal e As Brivitia.Controles.BuscadorEventArgs) Handles bscCategoriaSocio.BuscadorSeleccion
 
         Try
 
