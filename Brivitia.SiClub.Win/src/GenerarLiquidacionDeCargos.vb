@@ -35,7 +35,7 @@ Public Class GenerarLiquidacionDeCargos
 #Region "Funciones Generales"
 
 
-    Private Sub GeneracionLiquidacion_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub GenerarLiquidacionDeCargos_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         ' The form has KeyPreview set, so F5 reaches this handler even when a grid or the picker
         ' has focus.
         If e.KeyCode = Windows.Forms.Keys.F5 Then

@@ -29,7 +29,7 @@ Public Class InfAuditoriaSocios
     ''' <summary>
     ''' F5 reaches the form even when a child control has focus, because KeyPreview is on.
     ''' </summary>
-    Private Sub InfPendienteDeSocios_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub InfAuditoriaSocios_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         If e.KeyCode = Keys.F5 Then
             tsbRefrescar_Click(tsbRefrescar, New System.EventArgs())
         End If

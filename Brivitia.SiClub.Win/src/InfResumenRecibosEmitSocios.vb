@@ -26,7 +26,7 @@ Public Class InfResumenRecibosEmitSocios
     ''' <summary>
     ''' Reaches here from any control because KeyPreview is set on the form.
     ''' </summary>
-    Private Sub ConsultarResuReciSocios_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub InfResumenRecibosEmitSocios_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         Select Case e.KeyCode
             Case Keys.F5
                 tsbRefrescar_Click(tsbRefrescar, New EventArgs)

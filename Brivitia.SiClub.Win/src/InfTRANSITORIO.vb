@@ -40,7 +40,7 @@ Public Class InfTRANSITORIO
     ''' This fires even when a child control has focus, because the designer sets KeyPreview to
     ''' True.
     ''' </summary>
-    Private Sub InfPendienteDeSocios_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub InfTRANSITORIO_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         If e.KeyCode = Keys.F5 Then
             tsbRefrescar_Click(tsbRefrescar, New EventArgs)
         End If
