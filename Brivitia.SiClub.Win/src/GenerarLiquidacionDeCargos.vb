@@ -363,9 +363,8 @@ Public Class GenerarLiquidacionDeCargos
                 Me.tsbEliminarLiquidacion.Enabled = True
             End If
 
-            Dim intIdLiquidacion3 As Integer = intIdLiq
             Me.tsbGeneracion.Enabled = False
-            _conceptos = olis.GetUltimaLiquidacionPorCliente(Usuario.Actual.Sucursal.IdSucursal, intIdLiquidacion3)
+            _conceptos = olis.GetUltimaLiquidacionPorCliente(Usuario.Actual.Sucursal.IdSucursal, intIdLiq)
             Me.ugCargos.DataSource = _conceptos.Tables("CargosClientes")
             Me.ugCargosDetalle.DataSource = _conceptos.Tables("CargosClientesDetalle")
             ' Only the last-settlement query returns observations. That grid is not bound in the
