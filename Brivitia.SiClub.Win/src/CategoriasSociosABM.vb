@@ -38,7 +38,7 @@ Public Class CategoriasSociosABM
     End Function
 
     Protected Overrides Function GetEntidad() As Brivitia.Entidades.Entidad
-        Dim categoria2 As New Brivitia.SiClub.Entidades.Categoria
+        Dim categoria As New Brivitia.SiClub.Entidades.Categoria
         Dim fila As DataGridViewRow
 
         ' Uses the row of the first selected cell, so at least one cell must be selected or this
@@ -47,9 +47,9 @@ Public Class CategoriasSociosABM
 
         'si mando una Categoria de socio solo me retorna una carga únicamente con la categorua de socio (Código y Nombre)
         'necesito toda la categoría
-        categoria2 = New Brivitia.SiClub.Reglas.Categorias().GetUno(Integer.Parse(fila.Cells(0).Value.ToString()))
+        categoria = New Brivitia.SiClub.Reglas.Categorias().GetUno(Integer.Parse(fila.Cells(0).Value.ToString()))
 
-        Return categoria2
+        Return categoria
     End Function
 
     Protected Overrides Sub FormatearGrilla()
