@@ -397,18 +397,18 @@ Partial Public Class SociosDetalle
 
     Private Sub AgregarActividad()
 
-        Dim dtA = _actividades.NewRow
-        dtA("IdCliente") = CType(_entidad, Brivitia.SiClub.Entidades.Socio).IdCliente
-        dtA("IdActividad") = cboActividad.SelectedValue
-        dtA("NombreActividad") = cboActividad.Text.ToString
+        Dim drActividad = _actividades.NewRow
+        drActividad("IdCliente") = CType(_entidad, Brivitia.SiClub.Entidades.Socio).IdCliente
+        drActividad("IdActividad") = cboActividad.SelectedValue
+        drActividad("NombreActividad") = cboActividad.Text.ToString
         'Guardar el valor de la Categoria de la Actividad
         Dim objCatg As Brivitia.SiClub.Entidades.CategoriaActividad = New Brivitia.SiClub.Reglas.CategoriasActividades().GetUno(
             Integer.Parse(cboCategoriaActividad.SelectedValue.ToString),
             Integer.Parse(cboActividad.SelectedValue.ToString))
-        dtA("IdCategoriaActividad") = cboCategoriaActividad.SelectedValue
-        dtA("NombreCategoriaActividad") = objCatg.NombreCategoriaActividad
-        dtA("ImporteCategoriaActividad") = objCatg.ImporteCategoriaActividad
-        _actividades.Rows.Add(dtA)
+        drActividad("IdCategoriaActividad") = cboCategoriaActividad.SelectedValue
+        drActividad("NombreCategoriaActividad") = objCatg.NombreCategoriaActividad
+        drActividad("ImporteCategoriaActividad") = objCatg.ImporteCategoriaActividad
+        _actividades.Rows.Add(drActividad)
         ' The grid is rebound so the new row appears.
         dgvDetalle.DataSource = _actividades
 
@@ -418,13 +418,13 @@ Partial Public Class SociosDetalle
         ' Every row returned for the Tag's IdCliente is appended. The Tag must hold an IdCliente
         ' set by CargarDatosIntegrante.
         For Each dr As DataRow In New Brivitia.SiClub.Reglas.Socios().Get1(Int64.Parse(bscCodigoGrupoFamiliar.Tag.ToString)).Rows
-            Dim dtA = _grupoFamiliar.NewRow
-            dtA("IdSocio") = dr.Field(Of Int64)("IdCliente")
-            dtA("CodigoSocio") = dr.Field(Of Int64)("CodigoCliente")
-            dtA("TipoDocSocio") = dr.Field(Of String)("TipoDocCliente")
-            dtA("NroDocSocio") = dr.Field(Of Int64)("NroDocCliente")
-            dtA("NombreSocio") = dr.Field(Of String)("NombreCliente")
-            _grupoFamiliar.Rows.Add(dtA)
+            Dim drIntegrante = _grupoFamiliar.NewRow
+            drIntegrante("IdSocio") = dr.Field(Of Int64)("IdCliente")
+            drIntegrante("CodigoSocio") = dr.Field(Of Int64)("CodigoCliente")
+            drIntegrante("TipoDocSocio") = dr.Field(Of String)("TipoDocCliente")
+            drIntegrante("NroDocSocio") = dr.Field(Of Int64)("NroDocCliente")
+            drIntegrante("NombreSocio") = dr.Field(Of String)("NombreCliente")
+            _grupoFamiliar.Rows.Add(drIntegrante)
         Next
 
         dgvGrupoFamiliar.DataSource = _grupoFamiliar
