@@ -400,7 +400,7 @@ Partial Public Class SociosDetalle
         Dim drActividad = _actividades.NewRow
         drActividad("IdCliente") = CType(_entidad, Brivitia.SiClub.Entidades.Socio).IdCliente
         drActividad("IdActividad") = cboActividad.SelectedValue
-        drActividad("NombreActividad") = cboActividad.Text.ToString
+        drActividad("NombreActividad") = cboActividad.Text
         'Guardar el valor de la Categoria de la Actividad
         Dim objCatg As Brivitia.SiClub.Entidades.CategoriaActividad = New Brivitia.SiClub.Reglas.CategoriasActividades().GetUno(
             Integer.Parse(cboCategoriaActividad.SelectedValue.ToString),
