@@ -156,7 +156,7 @@ Public Class ImpresionCredencial
         ' Reads the code from the search box, which CargarCliente filled before enabling this
         ' button. The member and category are looked up again here, so the images are always
         ' current.
-        socio = sociorgl.GetUnoPorCodigo(Long.Parse(Me.bscCodigoCliente.Text.ToString))
+        socio = sociorgl.GetUnoPorCodigo(Long.Parse(Me.bscCodigoCliente.Text))
         CategoriasImagenes = New Reglas.CategoriasImagenes
         categoriaImagen = CategoriasImagenes.GetUnoxCategoria(socio.IdCategoria, Nothing)
 

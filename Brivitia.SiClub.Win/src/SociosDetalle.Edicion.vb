@@ -125,7 +125,7 @@ Partial Public Class SociosDetalle
         If Int64.Parse("0" & txtNroDocCliente.Text) = 0 Then
             txtNroDocCliente.Focus()
             Return "El número de documento no puede ser cero."
-        ElseIf Int64.Parse("0" & txtNroDocCliente.Text) <> 0 And cmbTipoDoc.SelectedIndex <> -1 AndAlso Int64.Parse(txtNroDocCliente.Text.ToString) < 1000000 Then
+        ElseIf Int64.Parse("0" & txtNroDocCliente.Text) <> 0 And cmbTipoDoc.SelectedIndex <> -1 AndAlso Int64.Parse(txtNroDocCliente.Text) < 1000000 Then
             Return "Numero de documento no válido"
         ElseIf Int64.Parse(txtCodigoSocio.Text) = 0 Then
             txtCodigoSocio.Focus()

@@ -61,7 +61,7 @@ Partial Public Class SociosDetalle
             Cursor = Cursors.WaitCursor
             ' A blank or non-numeric member code makes Long.Parse throw, which shows the message
             ' below instead of opening the card dialog.
-            Using fichero As New ImpresionCredencial(Long.Parse(txtCodigoSocio.Text.ToString), _grupoFamiliar)
+            Using fichero As New ImpresionCredencial(Long.Parse(txtCodigoSocio.Text), _grupoFamiliar)
                 fichero.ConsultarAutomaticamente = True
                 fichero.ShowDialog()
             End Using
