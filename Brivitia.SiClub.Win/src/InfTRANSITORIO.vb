@@ -148,7 +148,7 @@ Public Class InfTRANSITORIO
     Private Sub bscNroDoc_BuscadorClick() Handles bscNroDoc.BuscadorClick
         Try
             _publicos.PreparaGrillaSocios(bscNroDoc)
-            Dim mit As New Socios()
+            Dim cReglas As New Socios()
             If bscNroDoc.Text.Trim.Length > 0 Then
                 Dim nro As Long = Long.Parse(bscNroDoc.Text.Trim)
             End If
@@ -170,10 +170,10 @@ Public Class InfTRANSITORIO
         Try
             _publicos.PreparaGrillaSocios(bscSocio)
 
-            Dim mit As New Socios()
+            Dim cReglas As New Socios()
             ' The search uses the trimmed name text, and the results become the rows offered for
             ' selection.
-            bscSocio.Datos = mit.GetPorNombre(bscSocio.Text.Trim)
+            bscSocio.Datos = cReglas.GetPorNombre(bscSocio.Text.Trim)
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
