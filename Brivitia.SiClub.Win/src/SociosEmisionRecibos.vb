@@ -224,7 +224,7 @@ Public Class SociosEmisionRecibos
     ''' <remarks></remarks>
     Private Sub CargaGrillaDetalle()
         Try
-            Dim st As New Brivitia.SiClub.Reglas.Socios
+            Dim reglasSocios As New Brivitia.SiClub.Reglas.Socios
             Dim perDesde As Integer
             Dim perHasta As Integer
             Dim idCliente As Int64
@@ -246,7 +246,7 @@ Public Class SociosEmisionRecibos
                 cobrador = Me.cmbCobrador.SelectedValue.ToString
             End If
 
-            Dim dt1 As DataTable = st.GetImprimirRecibos(perDesde, perHasta, idCliente, cobrador)
+            Dim dtRecibos As DataTable = reglasSocios.GetImprimirRecibos(perDesde, perHasta, idCliente, cobrador)
 
             '******************   Comienzo forma 3 X Lote   ************************
             _TabImpreRecibos = New DataSetSocios.RecibosImpresosDataTable
@@ -256,7 +256,7 @@ Public Class SociosEmisionRecibos
             Dim TotalRecibos As Decimal = 0
             Dim cant As Integer = 0
 
-            For Each dr As DataRow In dt1.Rows
+            For Each dr As DataRow In dtRecibos.Rows
                 ' *** 2019.05.08
                 Dim bsfl As New BancoSantaFeLinea
                 ' NroDocCliente and ImporteTotal must parse as numbers. One bad row aborts the
