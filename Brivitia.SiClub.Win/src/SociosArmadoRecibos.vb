@@ -154,11 +154,11 @@ Public Class SociosArmadoRecibos
         ' The second due date is the first of the month plus the due day minus one, so period
         ' 202403 with day 10 gives 2024-03-10. A day past the month's end rolls into the next
         ' month; day 31 in April gives May 1.
-        Dim fechaSegundoVencimiento As Date = fechaPrimerVencimiento.AddDays(CInt(Int32.Parse(txtDiasVencimento.Text)) - 1)
+        Dim fechaSegundoVencimiento As Date = fechaPrimerVencimiento.AddDays(Int32.Parse(txtDiasVencimento.Text) - 1)
         Dim periodoGeneracion As Integer
         Dim obj As New CuentasCorrientesSocios
 
-        periodoGeneracion = CInt(fechaPrimerVencimiento.Year * 100 + fechaPrimerVencimiento.Month)
+        periodoGeneracion = fechaPrimerVencimiento.Year * 100 + fechaPrimerVencimiento.Month
 
         obj.GeneraCuotasProceso(periodoGeneracion, fechaPrimerVencimiento, fechaSegundoVencimiento)
 
