@@ -45,9 +45,9 @@ Public Class CategoriasTorneosDetalle
 #Region "Métodos Privados"
 
     Private Sub CargarProximoNumero()
-        Dim v As New CategoriasTorneos
+        Dim reglas As New CategoriasTorneos
         ' The format gives a plain integer with no grouping, e.g. 12 shows as "12".
-        Me.txtId.Text = v.GetProximoId.ToString("####0")
+        Me.txtId.Text = reglas.GetProximoId.ToString("####0")
     End Sub
 
 #End Region
