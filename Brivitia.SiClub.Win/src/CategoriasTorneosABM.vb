@@ -58,9 +58,9 @@ Public Class CategoriasTorneosABM
     Protected Overrides Function GetEntidad() As Brivitia.Entidades.Entidad
 
         With dgvDatos.SelectedCells(0).OwningRow
-            Dim r As New CategoriaTorneo
-            r = New CategoriasTorneos().GetUno(Integer.Parse(.Cells(CategoriaTorneo.Columnas.IdCategoriaTorneo.ToString()).Value.ToString()))
-            Return r
+            Dim categoria As New CategoriaTorneo
+            categoria = New CategoriasTorneos().GetUno(Integer.Parse(.Cells(CategoriaTorneo.Columnas.IdCategoriaTorneo.ToString()).Value.ToString()))
+            Return categoria
         End With
 
     End Function
