@@ -426,7 +426,7 @@ Public Class AcuerdosDetalle
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub dgvPlanPagos_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvPeriodosAdeudados.CellContentClick
+    Private Sub dgvPeriodosAdeudados_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvPeriodosAdeudados.CellContentClick
         ' Commits the checkbox edit first; otherwise the totals would read the clicked cell's
         ' previous value.
         dgvPeriodosAdeudados.EndEdit()
@@ -479,7 +479,7 @@ Public Class AcuerdosDetalle
         Dim CuentaCheck As Integer = 0
         For Each item As DataGridViewRow In Me.dgvPeriodosAdeudados.Rows
             ' An unset checkbox counts as unchecked, so right after load every period is pending.
-            If Not CType(item.Cells("CheckBox").Value, Object) Is Nothing Then
+            If Not item.Cells("CheckBox").Value Is Nothing Then
                 If Boolean.Parse(item.Cells("CheckBox").Value.ToString) Then
                     Total += Double.Parse(item.Cells("Importe1").Value.ToString)
                     CuentaCheck += 1

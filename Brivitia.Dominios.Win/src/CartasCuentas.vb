@@ -54,7 +54,7 @@ Public Class CartasCuentas
         _estaCargando = False
     End Sub
 
-    Private Sub btnBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConsultar.Click
+    Private Sub btnConsultar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConsultar.Click
         Try
 
             If Me.cmbTipoCarta.SelectedIndex = -1 Then
@@ -538,7 +538,7 @@ Public Class CartasCuentas
             If tipoImpuesto.CartaGenerica Then
                 Me.cmbTipoCarta.DataSource = _reglasCartasTiposImpuestsMunicipio.GetxTipo(municipio.IdMunicipio, tipoImpuesto.IdTipoImpuesto, Carta.Columnas.Nombre.ToString)
             Else
-                Me.cmbTipoCarta.DataSource = _reglas.GetxTipo(Me.cmbTipoCuenta.Text.ToString(), Carta.Columnas.Nombre.ToString)
+                Me.cmbTipoCarta.DataSource = _reglas.GetxTipo(Me.cmbTipoCuenta.Text, Carta.Columnas.Nombre.ToString)
             End If
 
         End If

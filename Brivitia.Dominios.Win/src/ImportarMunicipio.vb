@@ -245,7 +245,7 @@ Public Class ImportarMunicipio
 
 #Region "Mios"
 
-    Private Sub dtpFecha_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpFechaHasta.ValueChanged
+    Private Sub dtpFechaHasta_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpFechaHasta.ValueChanged
         Try
 
             If Not _estacargando Then
@@ -616,7 +616,7 @@ Public Class ImportarMunicipio
     Private Sub CalcularRangoDeAnios()
         Dim cantidad As Integer = 0
 
-        cantidad = Integer.Parse(txtCantAños.Text.ToString)
+        cantidad = Integer.Parse(txtCantAños.Text)
 
         dtpFechaDesde.Value = dtpFechaHasta.Value.AddYears(0 - cantidad + 1)
 

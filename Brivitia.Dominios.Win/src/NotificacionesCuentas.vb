@@ -186,7 +186,7 @@ Public Class NotificacionesCuentas
 
     ''' <summary>
     ''' Check digit for the 53-character payment string. Each character is multiplied by the weight
-    ''' at the same position in cc. The sum is halved and truncated, and its last digit is returned,
+    ''' at the same position in multiplicadores. The sum is halved and truncated, and its last digit is returned,
     ''' so the result is always 0 to 9. Any length other than 53 raises, and any non-digit character
     ''' makes Decimal.Parse raise FormatException.
     ''' </summary>
@@ -198,21 +198,21 @@ Public Class NotificacionesCuentas
         Dim DV As Long = 0
 
 
-        Dim cc As String = "13579357935793579357935793579357935793579357935793579"
-        Dim bb As Decimal
+        Dim multiplicadores As String = "13579357935793579357935793579357935793579357935793579"
+        Dim resultado As Decimal
         ' The loop starts at index 1, so the first character of numero never enters the sum. The
         ' weights actually used begin 3, 5, 7, 9 and then repeat 3, 5, 7, 9.
         For i As Integer = 1 To numero.Length - 1
-            bb += Decimal.Parse(numero.Chars(i)) * Decimal.Parse(cc.Chars(i))
+            resultado += Decimal.Parse(numero.Chars(i)) * Decimal.Parse(multiplicadores.Chars(i))
         Next
 
         ' Worked example: digits 2 and 1 at positions 1 and 2, all others zero, give 2*3 + 1*5 =
         ' 11. Halving gives 5.5, truncating gives 5, and the check digit is 5.
-        bb = bb / 2
+        resultado = resultado / 2
         Dim res As Long
         Dim resto As Long
 
-        res = Long.Parse(Math.Truncate(bb).ToString)
+        res = Long.Parse(Math.Truncate(resultado).ToString)
 
         ' DivRem returns the quotient, which is discarded. The remainder, the last digit of res,
         ' is written into DV.
@@ -593,13 +593,13 @@ Public Class NotificacionesCuentas
 
             r = ds.NewCuentasRow()
             r = ds.NewCuentasRow()
-            Dim c As String = ""
+            Dim cuentaConDigito As String = ""
 
             ' Shows the account with its last digit after a slash, so 123456 becomes "12345/6".
             ' Cuenta is numeric, so its text is never empty when Remove drops the last character.
-            c = String.Format("{0}/{1}", _dato.Cuenta.ToString().Remove(_dato.Cuenta.ToString().Length - 1), Microsoft.VisualBasic.Right(_dato.Cuenta.ToString, 1))
+            cuentaConDigito = String.Format("{0}/{1}", _dato.Cuenta.ToString().Remove(_dato.Cuenta.ToString().Length - 1), Microsoft.VisualBasic.Right(_dato.Cuenta.ToString, 1))
 
-            r.Cuenta = c.ToString()
+            r.Cuenta = cuentaConDigito
             r.Nombre = _dato.Titular2
             r.Calle = _dato.Calle2
             r.Nro = _dato.Nro2.ToString
@@ -759,18 +759,18 @@ Public Class NotificacionesCuentas
             ' pairs, so the even length is required.
             r.CodigoBarra = String.Concat(NumAInformar, dv)
 
-            Dim _code39 As New BarcodeLib.Barcode()
+            Dim codigoBarras As New BarcodeLib.Barcode()
 
-            _code39.Alignment = BarcodeLib.AlignmentPositions.CENTER
+            codigoBarras.Alignment = BarcodeLib.AlignmentPositions.CENTER
 
             Dim t As BarcodeLib.TYPE = BarcodeLib.TYPE.Interleaved2of5
 
             ' IncludeLabel False keeps the digits out of the image, and the report receives only
             ' the bars as PNG bytes (1000 x 130) in r.CB.
-            _code39.IncludeLabel = False
+            codigoBarras.IncludeLabel = False
 
-            _code39.Encode(t, r.CodigoBarra, Color.Black, Color.White, 1000, 130)
-            Dim b As Byte() = _code39.GetImageData(BarcodeLib.SaveTypes.PNG)
+            codigoBarras.Encode(t, r.CodigoBarra, Color.Black, Color.White, 1000, 130)
+            Dim b As Byte() = codigoBarras.GetImageData(BarcodeLib.SaveTypes.PNG)
 
             r.CB = b
             ds.AddCuentasRow(r)
@@ -785,7 +785,7 @@ Public Class NotificacionesCuentas
                 ' The nominal installment is 0 when no installment is selected, otherwise the
                 ' number shown in cmbCuotas.
                 If cmbCuotas.SelectedIndex <> -1 Then
-                    cuotaNominal = CInt(cmbCuotas.Text.ToString())
+                    cuotaNominal = CInt(cmbCuotas.Text)
                 End If
 
                 Dim rCartas As New Reglas.Cartas()
@@ -845,11 +845,11 @@ Public Class NotificacionesCuentas
 
             r = ds.NewCuentasRow()
             r = ds.NewCuentasRow()
-            Dim c As String = ""
+            Dim cuentaConDigito As String = ""
 
-            c = String.Format("{0}/{1}", _dato.Cuenta.ToString().Remove(_dato.Cuenta.ToString().Length - 1), Microsoft.VisualBasic.Right(_dato.Cuenta.ToString, 1))
+            cuentaConDigito = String.Format("{0}/{1}", _dato.Cuenta.ToString().Remove(_dato.Cuenta.ToString().Length - 1), Microsoft.VisualBasic.Right(_dato.Cuenta.ToString, 1))
 
-            r.Cuenta = c.ToString()
+            r.Cuenta = cuentaConDigito
             r.Nombre = _dato.Titular2
             r.Calle = _dato.Calle2
             r.Nro = _dato.Nro2.ToString
@@ -986,16 +986,16 @@ Public Class NotificacionesCuentas
 
             r.CodigoBarra = String.Concat(NumAInformar, dv)
 
-            Dim _code39 As New BarcodeLib.Barcode()
+            Dim codigoBarras As New BarcodeLib.Barcode()
 
-            _code39.Alignment = BarcodeLib.AlignmentPositions.CENTER
+            codigoBarras.Alignment = BarcodeLib.AlignmentPositions.CENTER
 
             Dim t As BarcodeLib.TYPE = BarcodeLib.TYPE.Interleaved2of5
 
-            _code39.IncludeLabel = False
+            codigoBarras.IncludeLabel = False
 
-            _code39.Encode(t, r.CodigoBarra, Color.Black, Color.White, 1000, 130)
-            Dim b As Byte() = _code39.GetImageData(BarcodeLib.SaveTypes.PNG)
+            codigoBarras.Encode(t, r.CodigoBarra, Color.Black, Color.White, 1000, 130)
+            Dim b As Byte() = codigoBarras.GetImageData(BarcodeLib.SaveTypes.PNG)
 
             r.CB = b
             ds.AddCuentasRow(r)
@@ -1012,7 +1012,7 @@ Public Class NotificacionesCuentas
                     End If
 
                     Dim rCartas As New Reglas.Cartas()
-                    rCartas.EnvioCartasCuentas(_cuentas, _dato.IdTipoImpuesto, _dato.IdMunicipio, idCarta, Brivitia.Entidades.Usuario.Actual.Nombre, diasParaSiguienteCarta, _carta.dtpFechaLiquidacion.Value, _carta.dtpFechaAlertaProxCarta.Value, _carta.dtpFechaAlertaLlamado.Value, cmbCuotas.Text.ToString(), esPromesadePago)
+                    rCartas.EnvioCartasCuentas(_cuentas, _dato.IdTipoImpuesto, _dato.IdMunicipio, idCarta, Brivitia.Entidades.Usuario.Actual.Nombre, diasParaSiguienteCarta, _carta.dtpFechaLiquidacion.Value, _carta.dtpFechaAlertaProxCarta.Value, _carta.dtpFechaAlertaLlamado.Value, cmbCuotas.Text, esPromesadePago)
                 Else
                     Dim rgestion As New Reglas.GestionesCuentas()
                     Dim gestion As New Entidades.GestionCuenta()

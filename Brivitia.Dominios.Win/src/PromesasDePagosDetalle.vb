@@ -283,7 +283,7 @@ Public Class PromesasDePagosDetalle
         DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).FechaCreacion = Now
         DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).IdUsuario = Brivitia.Entidades.Usuario.Actual.Nombre
         DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).IdDato = DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).Dato.IdDato
-        DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).PatenteVehiculo = Me.txtPatente.Text.ToString
+        DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).PatenteVehiculo = Me.txtPatente.Text
         DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).Estado = "ACTIVA"
 
         DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).CantidadCuotas = Int16.Parse(Me.txtNroCuotas.Text)
@@ -714,7 +714,7 @@ Public Class PromesasDePagosDetalle
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub dgvPlanPagos_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvPeriodosAdeudados.CellContentClick
+    Private Sub dgvPeriodosAdeudados_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvPeriodosAdeudados.CellContentClick
         ' A check cell stays in edit mode after a click. Committing first makes the new value
         ' visible to the totals.
         dgvPeriodosAdeudados.EndEdit()

@@ -35,7 +35,7 @@ Public Class GenerarLiquidacionDeCargos
 #Region "Funciones Generales"
 
 
-    Private Sub GeneracionLiquidacion_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub GenerarLiquidacionDeCargos_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         ' The form has KeyPreview set, so F5 reaches this handler even when a grid or the picker
         ' has focus.
         If e.KeyCode = Windows.Forms.Keys.F5 Then
@@ -363,9 +363,8 @@ Public Class GenerarLiquidacionDeCargos
                 Me.tsbEliminarLiquidacion.Enabled = True
             End If
 
-            Dim intIdLiquidacion3 As Integer = intIdLiq
             Me.tsbGeneracion.Enabled = False
-            _conceptos = olis.GetUltimaLiquidacionPorCliente(Usuario.Actual.Sucursal.IdSucursal, intIdLiquidacion3)
+            _conceptos = olis.GetUltimaLiquidacionPorCliente(Usuario.Actual.Sucursal.IdSucursal, intIdLiq)
             Me.ugCargos.DataSource = _conceptos.Tables("CargosClientes")
             Me.ugCargosDetalle.DataSource = _conceptos.Tables("CargosClientesDetalle")
             ' Only the last-settlement query returns observations. That grid is not bound in the

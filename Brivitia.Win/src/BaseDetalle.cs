@@ -247,7 +247,7 @@ namespace Brivitia.Win
             var config = new Configurar();
             foreach (Control c in Controles(this.Controls))
             {
-                config.SetearControl(c, (State.StateFormType)(int)this.StateForm);
+                config.SetearControl(c, (State.StateFormType)this.StateForm);
             }
         }
 
@@ -377,7 +377,7 @@ namespace Brivitia.Win
                 string mensaje = ValidarControles().Trim();
                 if (ValidarDetalle() != "")
                 {
-                    mensaje = mensaje == "" ? ValidarDetalle() : mensaje + Convert.ToChar(13) + ValidarDetalle();
+                    mensaje = mensaje == "" ? ValidarDetalle() : mensaje + Microsoft.VisualBasic.ControlChars.Cr + ValidarDetalle();
                 }
 
                 if (mensaje == "")
@@ -483,7 +483,7 @@ namespace Brivitia.Win
 
         protected void PresionarTab(KeyPressEventArgs e)
         {
-            if (e.KeyChar == Convert.ToChar(13))
+            if (e.KeyChar == (char)Keys.Enter)
             {
                 this.ProcessTabKey(true);
             }

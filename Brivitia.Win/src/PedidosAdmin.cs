@@ -25,17 +25,16 @@ namespace Brivitia.Win
 			{
 				// The layout file name comes from the form name plus the voucher type, so each
 				// voucher type keeps its own saved grid layout.
-				string text = ugDetalle.FindForm().Name + _tipoTipoComprobante + "Grid.xml";
-				if (File.Exists(text))
+				string archivo = ugDetalle.FindForm().Name + _tipoTipoComprobante + "Grid.xml";
+				if (File.Exists(archivo))
 				{
-					ugDetalle.DisplayLayout.LoadFromXml(text);
+					ugDetalle.DisplayLayout.LoadFromXml(archivo);
 				}
 			}
 			catch (Exception ex)
 			{
 				ProjectData.SetProjectError(ex);
-				Exception ex2 = ex;
-				MessageBox.Show(ex2.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk);
+				MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Asterisk);
 				ProjectData.ClearProjectError();
 			}
 		}

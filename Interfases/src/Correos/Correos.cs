@@ -305,7 +305,7 @@ namespace Correos
             return RetMensaje;
         }
 
-        private bool CargaMensajeEnviado(IMailFolder sentFolder, long _idCliente, string _tipoContacto)
+        private bool CargaMensajeEnviado(IMailFolder sentFolder, long _idContacto, string _tipoContacto)
         {
             MimeMessage message = new MimeMessage();
 
@@ -337,12 +337,12 @@ namespace Correos
                 switch (_tipoContacto)
                 {
                     case "CLI":
-                        entMen.IdCliente = _idCliente;
+                        entMen.IdCliente = _idContacto;
                         entMen.IdProveedor = 0;
                         break;
                     case "PRV":
                         entMen.IdCliente = 0;
-                        entMen.IdProveedor = _idCliente;
+                        entMen.IdProveedor = _idContacto;
                         break;
                     default:
                         entMen.IdCliente = 0;
@@ -420,13 +420,13 @@ namespace Correos
                                 switch (bandeja)
                                 {
                                     case "INBOX":
-                                        RecuperaDatosContacto(ref tipoContacto, ref idCliente, ref idProveedor, ExtraerCorreos(entiMessage.Remitente.ToString()));
+                                        RecuperaDatosContacto(ref tipoContacto, ref idCliente, ref idProveedor, ExtraerCorreos(entiMessage.Remitente));
                                         entiMessage.TipoContacto = tipoContacto;
                                         entiMessage.IdCliente = idCliente;
                                         entiMessage.IdProveedor = idProveedor;
                                         break;
                                     case "SENTS":
-                                        RecuperaDatosContacto(ref tipoContacto, ref idCliente, ref idProveedor, ExtraerCorreos(entiMessage.Destinatarios.ToString()));
+                                        RecuperaDatosContacto(ref tipoContacto, ref idCliente, ref idProveedor, ExtraerCorreos(entiMessage.Destinatarios));
                                         entiMessage.TipoContacto = tipoContacto;
                                         entiMessage.IdCliente = idCliente;
                                         entiMessage.IdProveedor = idProveedor;
@@ -665,13 +665,13 @@ namespace Correos
                     switch (entiMessage.IdBandeja)
                     {
                         case "INBOX":
-                            RecuperaDatosContacto(ref _TipoContacto, ref _IdCliente, ref _IdProveedor, ExtraerCorreos(entiMessage.Remitente.ToString()));
+                            RecuperaDatosContacto(ref _TipoContacto, ref _IdCliente, ref _IdProveedor, ExtraerCorreos(entiMessage.Remitente));
                             entiMessage.TipoContacto = _TipoContacto;
                             entiMessage.IdCliente = _IdCliente;
                             entiMessage.IdProveedor = _IdProveedor;
                             break;
                         case "SENTS":
-                            RecuperaDatosContacto(ref _TipoContacto, ref _IdCliente, ref _IdProveedor, ExtraerCorreos(entiMessage.Destinatarios.ToString()));
+                            RecuperaDatosContacto(ref _TipoContacto, ref _IdCliente, ref _IdProveedor, ExtraerCorreos(entiMessage.Destinatarios));
                             entiMessage.TipoContacto = _TipoContacto;
                             entiMessage.IdCliente = _IdCliente;
                             entiMessage.IdProveedor = _IdProveedor;

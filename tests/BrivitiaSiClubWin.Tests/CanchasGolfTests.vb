@@ -2,11 +2,11 @@ Imports Brivitia.SiClub.Win
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' Group B (courts and golf): each screen opened as its menu entry (or the screen that opens it) opens it, its controls
+''' Courts and golf: each screen opened as its menu entry (or the screen that opens it) opens it, its controls
 ''' filled and its buttons pressed, then what the database, the grid, the report viewer or the written file holds.
 ''' </summary>
 <Collection("siclub_win")>
-Public Class GrupoBCanchasGolfTests
+Public Class CanchasGolfTests
 
     ''' <summary>
     ''' Drives the next modal form of type T when it shows: accion fills and presses it; the form is closed if still open,
@@ -267,7 +267,7 @@ Public Class GrupoBCanchasGolfTests
                                                      reservado = celda.Row.Cells("horarioGrabar").Value.ToString() & " " & CDate(celda.Column.Header.Caption).ToString("dd/MM/yyyy")
                                                      grilla.GetType().GetMethod("RaiseDoubleClickCell", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grilla, {celda})
                                                  End Sub)
-                CType(f.Controls.Find("dtpFEcha", True)(0).ContextMenuStrip, ContextMenuStrip).Items("versemana").PerformClick()
+                f.Controls.Find("dtpFEcha", True)(0).ContextMenuStrip.Items("versemana").PerformClick()
             End Using
             Assert.True("9:60 12/03/2025" = reservado, String.Join(" | ", dialogos.Mensajes))
             Assert.Equal(#3/12/2025#, Ctl(Of MonthCalendar)(f, "dtpFEcha").SelectionStart)
