@@ -480,6 +480,7 @@ Public Class Inmobiliario
                                     ByVal CUIT As String, _
                                     ByVal Carta As String) As DataTable
         Dim stb As New System.Text.StringBuilder("")
+        Dim pares As New List(Of Object)
         With stb
             .AppendLine("SELECT ")
             .AppendLine("           C.Partida")
@@ -538,8 +539,11 @@ Public Class Inmobiliario
 
 
             If Deuda <> "" Then
-                .AppendLine(" AND C.Deuda " + Deuda)
-
+                ' Deuda is the operator and the amount, for example ">= 1500".
+                Dim filtroDeuda() As String = Deuda.Split(New Char() {" "c}, 2)
+                If Array.IndexOf(New String() {"<", "<=", "=", ">=", ">"}, filtroDeuda(0)) < 0 Then Throw New ArgumentException("Deuda")
+                .AppendLine(" AND C.Deuda " + filtroDeuda(0) + " @Deuda")
+                pares.AddRange({"@Deuda", Decimal.Parse(filtroDeuda(1), System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture)})
             End If
 
             If LocalidadPostal <> "" Then
@@ -558,7 +562,7 @@ Public Class Inmobiliario
 
         End With
 
-        Return Me.GetDataTable(stb.ToString)
+        Return Brivitia.SqlServer.SqlParametrizado.ConsultarConParametros(_da, stb.ToString, pares.ToArray())
     End Function
 
     Public Function Inmobiliario_G1(ByVal Partida As Int64, ByVal IdTipoImpuesto As Integer, ByVal IdMunicipio As Integer) As DataTable
