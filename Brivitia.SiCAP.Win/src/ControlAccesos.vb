@@ -377,7 +377,7 @@ Public Class ControlAccesos : Inherits BaseForm
         End Try
     End Sub
 
-    Private Sub dgvEnElInterior_ColumnSortModeChanged(sender As Object, e As DataGridViewColumnEventArgs) Handles dgvEnElInterior.ColumnSortModeChanged
+    Private Sub dgvEnElInterior_ColumnSortModeChanged(sender As Object, e As DataGridViewColumnEventArgs)
         Try
             Cursor = Cursors.WaitCursor
             Salida()
