@@ -71,24 +71,6 @@ namespace Brivitia.SiCAP.Win
 				dsMovimientos.AddMovimientosConceptosRow(row);
 			}
 
-			_oMovimiento.BrutoNoGravado = _oMovimiento.BrutoNoGravado * _CoeficienteValores;
-			_oMovimiento.Bruto105 = _oMovimiento.Bruto105 * _CoeficienteValores;
-			_oMovimiento.Bruto210 = _oMovimiento.Bruto210 * _CoeficienteValores;
-			_oMovimiento.Bruto270 = _oMovimiento.Bruto270 * _CoeficienteValores;
-			_oMovimiento.DescuentoRecargo = _oMovimiento.DescuentoRecargo * _CoeficienteValores;
-			_oMovimiento.NetoNoGravado = _oMovimiento.NetoNoGravado * _CoeficienteValores;
-			_oMovimiento.Neto105 = _oMovimiento.Neto105 * _CoeficienteValores;
-			_oMovimiento.Neto210 = _oMovimiento.Neto210 * _CoeficienteValores;
-			_oMovimiento.Neto270 = _oMovimiento.Neto270 * _CoeficienteValores;
-			_oMovimiento.IVA105 = _oMovimiento.IVA105 * _CoeficienteValores;
-			_oMovimiento.IVA210 = _oMovimiento.IVA210 * _CoeficienteValores;
-			_oMovimiento.IVA270 = _oMovimiento.IVA270 * _CoeficienteValores;
-			_oMovimiento.PercepcionIVA = _oMovimiento.PercepcionIVA * _CoeficienteValores;
-			_oMovimiento.PercepcionIB = _oMovimiento.PercepcionIB * _CoeficienteValores;
-			_oMovimiento.PercepcionGanancias = _oMovimiento.PercepcionGanancias * _CoeficienteValores;
-			_oMovimiento.PercepcionVarias = _oMovimiento.PercepcionVarias * _CoeficienteValores;
-			_oMovimiento.ImporteTotal = _oMovimiento.ImporteTotal * _CoeficienteValores;
-
 
 			List<Rpt.ReportParameter> rptPrm = new List<Rpt.ReportParameter>();
 			rptPrm.Add(new Rpt.ReportParameter("NombreEmpresa", Publicos.NombreEmpresa));
@@ -99,24 +81,24 @@ namespace Brivitia.SiCAP.Win
 			rptPrm.Add(new Rpt.ReportParameter("Telefono", _oMovimiento.Proveedor.TelefonoProveedor));
 			rptPrm.Add(new Rpt.ReportParameter("Localidad", _oMovimiento.Proveedor.NombreLocalidad));
 			rptPrm.Add(new Rpt.ReportParameter("Fecha", _oMovimiento.Fecha.ToString()));
-			rptPrm.Add(new Rpt.ReportParameter("BrutoNoGravado", _oMovimiento.BrutoNoGravado.ToString()));
-			rptPrm.Add(new Rpt.ReportParameter("Bruto105", _oMovimiento.Bruto105.ToString()));
-			rptPrm.Add(new Rpt.ReportParameter("Bruto210", _oMovimiento.Bruto210.ToString()));
-			rptPrm.Add(new Rpt.ReportParameter("Bruto270", _oMovimiento.Bruto270.ToString()));
-			rptPrm.Add(new Rpt.ReportParameter("DescuentoRecargo", _oMovimiento.DescuentoRecargo.ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("BrutoNoGravado", (_oMovimiento.BrutoNoGravado * _CoeficienteValores).ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("Bruto105", (_oMovimiento.Bruto105 * _CoeficienteValores).ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("Bruto210", (_oMovimiento.Bruto210 * _CoeficienteValores).ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("Bruto270", (_oMovimiento.Bruto270 * _CoeficienteValores).ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("DescuentoRecargo", (_oMovimiento.DescuentoRecargo * _CoeficienteValores).ToString()));
 			rptPrm.Add(new Rpt.ReportParameter("DescuentoRecargoPorc", _oMovimiento.DescuentoRecargoPorc.ToString()));
-			rptPrm.Add(new Rpt.ReportParameter("NetoNoGravado", _oMovimiento.NetoNoGravado.ToString()));
-			rptPrm.Add(new Rpt.ReportParameter("Neto105", _oMovimiento.Neto105.ToString()));
-			rptPrm.Add(new Rpt.ReportParameter("Neto210", _oMovimiento.Neto210.ToString()));
-			rptPrm.Add(new Rpt.ReportParameter("Neto270", _oMovimiento.Neto270.ToString()));
-			rptPrm.Add(new Rpt.ReportParameter("IVA105", _oMovimiento.IVA105.ToString()));
-			rptPrm.Add(new Rpt.ReportParameter("IVA210", _oMovimiento.IVA210.ToString()));
-			rptPrm.Add(new Rpt.ReportParameter("IVA270", _oMovimiento.IVA270.ToString()));
-			rptPrm.Add(new Rpt.ReportParameter("PercepcionIVA", _oMovimiento.PercepcionIVA.ToString()));
-			rptPrm.Add(new Rpt.ReportParameter("PercepcionIB", _oMovimiento.PercepcionIB.ToString()));
-			rptPrm.Add(new Rpt.ReportParameter("PercepcionGanancias", _oMovimiento.PercepcionGanancias.ToString()));
-			rptPrm.Add(new Rpt.ReportParameter("PercepcionVarias", _oMovimiento.PercepcionVarias.ToString()));
-			rptPrm.Add(new Rpt.ReportParameter("Total", _oMovimiento.ImporteTotal.ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("NetoNoGravado", (_oMovimiento.NetoNoGravado * _CoeficienteValores).ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("Neto105", (_oMovimiento.Neto105 * _CoeficienteValores).ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("Neto210", (_oMovimiento.Neto210 * _CoeficienteValores).ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("Neto270", (_oMovimiento.Neto270 * _CoeficienteValores).ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("IVA105", (_oMovimiento.IVA105 * _CoeficienteValores).ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("IVA210", (_oMovimiento.IVA210 * _CoeficienteValores).ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("IVA270", (_oMovimiento.IVA270 * _CoeficienteValores).ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("PercepcionIVA", (_oMovimiento.PercepcionIVA * _CoeficienteValores).ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("PercepcionIB", (_oMovimiento.PercepcionIB * _CoeficienteValores).ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("PercepcionGanancias", (_oMovimiento.PercepcionGanancias * _CoeficienteValores).ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("PercepcionVarias", (_oMovimiento.PercepcionVarias * _CoeficienteValores).ToString()));
+			rptPrm.Add(new Rpt.ReportParameter("Total", (_oMovimiento.ImporteTotal * _CoeficienteValores).ToString()));
 			rptPrm.Add(new Rpt.ReportParameter("TelefonoEmpresa", Usuario.Actual.Sucursal.Telefono));
 			rptPrm.Add(new Rpt.ReportParameter("DireccionEmpresa", Usuario.Actual.Sucursal.Direccion));
 			rptPrm.Add(new Rpt.ReportParameter("FormaPago", _oMovimiento.FormaPago.DescripcionFormasPago));
