@@ -505,7 +505,7 @@ Partial Class VehiculosCambiarCod
         'txtVencimientoSeguro
         '
         Me.txtVencimientoSeguro.BindearPropiedadControl = "text"
-        Me.txtVencimientoSeguro.BindearPropiedadEntidad = "FechaUltimoIngreso"
+        Me.txtVencimientoSeguro.BindearPropiedadEntidad = "VencimientoSeguro"
         Me.txtVencimientoSeguro.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtVencimientoSeguro.ForeColorFocus = System.Drawing.Color.Red
         Me.txtVencimientoSeguro.ForeColorLostFocus = System.Drawing.SystemColors.WindowText
