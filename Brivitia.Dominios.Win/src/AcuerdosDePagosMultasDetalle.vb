@@ -273,7 +273,7 @@ Public Class AcuerdosDePagosMultasDetalle
                     ' the cap. A period that reaches the cap by itself gets an installment of its
                     ' own.
                     If importeDeCuota + importePeriodo < importeMaximoTotalCuota Then
-                        pila.Push(rowPeriodo.Cells("ppPeriodo").Value.ToString)
+                        pila.Push(rowPeriodo.Cells("IdMulta").Value.ToString)
                         nroCuota = nroCuota
                         importeDeCuota = importeDeCuota + importePeriodo
                     Else
@@ -281,9 +281,9 @@ Public Class AcuerdosDePagosMultasDetalle
                             InsertarDetallePago(pila, nroCuota, importeDeCuota)
                             pila.Clear()
                             importeDeCuota = importePeriodo
-                            pila.Push(rowPeriodo.Cells("ppPeriodo").Value.ToString)
+                            pila.Push(rowPeriodo.Cells("IdMulta").Value.ToString)
                         Else
-                            pila.Push(rowPeriodo.Cells("ppPeriodo").Value.ToString)
+                            pila.Push(rowPeriodo.Cells("IdMulta").Value.ToString)
                             importeDeCuota = importePeriodo
                             InsertarDetallePago(pila, nroCuota, importeDeCuota)
                             pila.Clear()
@@ -326,7 +326,7 @@ Public Class AcuerdosDePagosMultasDetalle
 
     End Sub
     ''' <summary>
-    ''' Adds one schedule row for each owed row whose ppIdPago matches an entry in pila, all with
+    ''' Adds one schedule row for each owed row whose IdMulta matches an entry in pila, all with
     ''' the same installment number and ImporteCuota. Rows follow the stack's last-in-first-out
     ''' order.
     ''' </summary>
@@ -335,11 +335,11 @@ Public Class AcuerdosDePagosMultasDetalle
 
         For Each tempIdPago As Decimal In pila
             For Each rowTemp As DataGridViewRow In dgvPeriodosAdeudados.Rows
-                If tempIdPago = Long.Parse(rowTemp.Cells("ppIdPago").Value.ToString) Then
+                If tempIdPago = Long.Parse(rowTemp.Cells("IdMulta").Value.ToString) Then
                     Dim drDetalleNoPagaCorriente As Data.DataRow = CType(ugvPromesaDePago.DataSource, Data.DataTable).NewRow()
                     drDetalleNoPagaCorriente("Cuota") = nroCuota
-                    drDetalleNoPagaCorriente("Periodo") = rowTemp.Cells("ppPeriodo").Value.ToString
-                    drDetalleNoPagaCorriente("ImporteAproximado") = Decimal.Parse(rowTemp.Cells("ppImporteAproximado").Value.ToString)
+                    drDetalleNoPagaCorriente("Periodo") = nroCuota
+                    drDetalleNoPagaCorriente("ImporteAproximado") = Decimal.Parse(rowTemp.Cells("Contado").Value.ToString)
                     drDetalleNoPagaCorriente("ImporteCuota") = totalCuota
                     If nroCuota > 0 Then
                         drDetalleNoPagaCorriente("FechaVencimiento") = txtPrimerVencimiento.Value.AddMonths(Integer.Parse(drDetalleNoPagaCorriente("Cuota").ToString) - 1)

@@ -67,10 +67,10 @@ Public Module Botones
         Application.DoEvents()
     End Sub
 
-    ''' <summary>In an agreement's or promise's detail: a plan of the given installments by unit, paid online, inserted and accepted.</summary>
-    Public Sub ArmarPlan(ByVal det As Form, ByVal cuotas As Integer)
+    ''' <summary>In an agreement's or promise's detail: a plan of the given installments by unit (or by amount), paid online, inserted and accepted.</summary>
+    Public Sub ArmarPlan(ByVal det As Form, ByVal cuotas As Integer, Optional ByVal porMonto As Boolean = False)
         Ctl(Of Brivitia.Controles.TextBox)(det, "txtNroCuotas").Text = cuotas.ToString()
-        Ctl(Of RadioButton)(det, "rabUnidad").Checked = True
+        Ctl(Of RadioButton)(det, If(porMonto, "rabMonto", "rabUnidad")).Checked = True
         Ctl(Of RadioButton)(det, "rabOnline").Checked = True
         Ctl(Of Button)(det, "btnInsertar").PerformClick()
         Ctl(Of Button)(det, "btnAceptar").PerformClick()

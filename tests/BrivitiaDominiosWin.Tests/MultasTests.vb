@@ -192,4 +192,19 @@ Public Class MultasTests
         Assert.Equal({"1 4200", "2 4200"}, cuotas.Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString() & " " & CDec(r(1)).ToString("0", Globalization.CultureInfo.InvariantCulture)).ToArray())
     End Sub
 
+    <Fact>
+    Public Sub UnAcuerdoNuevoDeUnaMultaSeArmaPorMonto()
+        Multa(408, 7408)
+        BaseDominiosWin.Consultar("UPDATE Multas SET Contado = 4000, Cuotas2 = 4200, FechaHasta = '20240415' WHERE IdMulta = 408; " &
+                                  "DELETE FROM AcuerdosMultas WHERE IdMulta = 408; DELETE FROM AcuerdosMultasDetalle WHERE IdMulta = 408")
+        Using dialogos As New Dialogos(), abm = Mostrar(New Brivitia.Dominios.Win.AcuerdosDePagosMultasABM(New Brivitia.Dominios.Entidades.AcuerdoMulta With {.Multa = New Brivitia.Dominios.Reglas.Multas().GetUno(408)}))
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.AcuerdosDePagosMultasDetalle)(Sub(det) ArmarPlan(det, 2, True))
+            Presionar(abm, "tsbNuevo")
+            Assert.Contains("Se ingreso el registro.", dialogos.Mensajes)
+        End Using
+        ' The fine's cash amount is above the average per installment, so it is one installment of its own.
+        Dim cuotas = BaseDominiosWin.Consultar("SELECT NumeroCuota, Importe FROM AcuerdosMultasDetalle WHERE IdMulta = 408")
+        Assert.Equal({"1 4000"}, cuotas.Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString() & " " & CDec(r(1)).ToString("0", Globalization.CultureInfo.InvariantCulture)).ToArray())
+    End Sub
+
 End Class
