@@ -153,7 +153,7 @@ Partial Class PlanDeCuentasInmobiliarioDetalle
         'dtpVencimientoCuota
         '
         Me.dtpVencimientoCuota.BindearPropiedadControl = "Value"
-        Me.dtpVencimientoCuota.BindearPropiedadEntidad = "FechaCobro"
+        Me.dtpVencimientoCuota.BindearPropiedadEntidad = "FechaVencimiento"
         Me.dtpVencimientoCuota.Checked = False
         Me.dtpVencimientoCuota.CustomFormat = "dd/MM/yyyy"
         Me.dtpVencimientoCuota.ForeColorFocus = System.Drawing.Color.Red

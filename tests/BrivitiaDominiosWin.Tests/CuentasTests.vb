@@ -480,6 +480,17 @@ Public Class CuentasTests
     End Sub
 
     <Fact>
+    Public Sub ElVencimientoDeUnPeriodoInmobiliarioNoPisaSuFechaDeCobro()
+        BaseDominiosWin.Consultar("DELETE FROM InmobiliarioDeuda WHERE Partida = 5502; INSERT INTO InmobiliarioDeuda (Partida, IdTipoImpuesto, IdMunicipio, Periodo, Deuda, FechaCobro, DarDeBaja, Importa) VALUES (5502, 2, 1, '2023-01', 800, '20240310', 0, 1)")
+        Using dialogos As New Dialogos(), det = Mostrar(New Brivitia.Dominios.Win.PlanDeCuentasInmobiliarioDetalle(New Brivitia.Dominios.Reglas.InmobiliarioDeuda().GetUno(5502, 2, 1, "2023-01")) With {.StateForm = Brivitia.Win.StateForm.Update})
+            Ctl(Of Brivitia.Controles.DateTimePicker)(det, "dtpVencimientoCuota").Value = #5/31/2024#
+            Ctl(Of Button)(det, "btnAceptar").PerformClick()
+            Assert.Equal({"Se actualizo el registro."}, dialogos.Mensajes)
+        End Using
+        Assert.Equal(#3/10/2024#, CDate(BaseDominiosWin.Consultar("SELECT FechaCobro FROM InmobiliarioDeuda WHERE Partida = 5502").Rows(0)(0)))
+    End Sub
+
+    <Fact>
     Public Sub UnaDeudaGenericaDeLaFichaDeTasaSeDaDeBajaComoCobrada()
         BaseDominiosWin.Consultar(("DELETE FROM Cuentas WHERE Cuenta = 8904; DELETE FROM DeudasGenericas WHERE Cuenta = 8904; " &
             "INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno) VALUES (8904, 4, 1, 'ORTIZ LEA', 20888333, 7, 2000, 0, 1, 0); " &
