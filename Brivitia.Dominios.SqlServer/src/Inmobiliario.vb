@@ -393,7 +393,7 @@ Public Class Inmobiliario
         Dim stb As New System.Text.StringBuilder("")
         With stb
             SelectTexto(stb)
-            .AppendLine("   WHERE Cuenta = " & Cuenta)
+            .AppendLine("   WHERE Partida = " & Cuenta)
             .AppendLine("  AND IdTipoImpuesto = " & IdTipoImpuesto)
             .AppendLine("  AND IdMunicipio = " & IdMunicipio)
         End With

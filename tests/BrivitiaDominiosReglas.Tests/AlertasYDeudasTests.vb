@@ -126,6 +126,12 @@ Public Class AlertasYDeudasTests
     End Sub
 
     <Fact>
+    Public Sub UnaPartidaSeLeePorSuNumero()
+        BaseDominios.Ejecutar("INSERT INTO Inmobiliario (Partida, IdTipoImpuesto, IdMunicipio, Contribuyente, Deuda) VALUES (7308, 2, 1, 'VEGA LUZ', 700)")
+        Assert.Equal("VEGA LUZ", Assert.Single(New Inmobiliario().GetCuenta(7308, 2, 1).Rows.Cast(Of DataRow)())("Contribuyente"))
+    End Sub
+
+    <Fact>
     Public Sub UnaDeudaOUnaAlertaQueNoEstanDanSuError()
         Assert.Equal("No existe la Deuda.", Assert.ThrowsAny(Of Exception)(Function() New DeudasGenericas().GetUno(7399, 4, 1, 1)).Message)
         Assert.Equal("No existe el Alerta.", Assert.ThrowsAny(Of Exception)(Function() New AlertasCuentas().GetUno(987654)).Message)
