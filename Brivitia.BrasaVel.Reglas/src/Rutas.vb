@@ -107,7 +107,7 @@ Public Class Rutas
             .NombreRuta = dr(Ruta.Columnas.NombreRuta.ToString()).ToString()
             ' The seller is loaded only when a document number is present; otherwise Vendedor
             ' is left as the new Ruta set it.
-            If Not String.IsNullOrEmpty(CStr(dr(Ruta.Columnas.NroDocVendedor.ToString()))) Then .Vendedor = New Brivitia.Reglas.Empleados().GetUno(CStr(dr(Ruta.Columnas.TipoDocVendedor.ToString())), CStr(dr(Ruta.Columnas.NroDocVendedor.ToString())))
+            If Not String.IsNullOrEmpty(dr(Ruta.Columnas.NroDocVendedor.ToString()).ToString()) Then .Vendedor = New Brivitia.Reglas.Empleados().GetUno(CStr(dr(Ruta.Columnas.TipoDocVendedor.ToString())), CStr(dr(Ruta.Columnas.NroDocVendedor.ToString())))
             .Habilitada = dr(Ruta.Columnas.Habilitada.ToString())
             .Usuario = dr(Ruta.Columnas.Usuario.ToString()).ToString()
             ' A null idTransportista turns into an empty string here, so routes without a

@@ -30,6 +30,17 @@ Public Class RutasTests
     End Sub
 
     <Fact>
+    Public Sub UnaRutaSinVendedorSeLeeSinVendedor()
+        Dim rutas As New Rutas()
+        Dim id As Integer = rutas.GetProximoId()
+        Dim r As Ruta = NuevaRuta(id, 1)
+        r.Vendedor = Nothing
+        rutas.Insertar(r)
+
+        Assert.Equal(0L, rutas.GetUno(id).Vendedor.NroDocEmpleado)
+    End Sub
+
+    <Fact>
     Public Sub AlActualizarSeReemplazanLasListasYSusClientesTomanVendedorYTransportista()
         Dim rutas As New Rutas()
         Dim id As Integer = rutas.GetProximoId()
