@@ -38,7 +38,7 @@ Public Class FingerWrapper
     End Enum
 
     ''' <summary>
-    ''' Set and Delete send the member name as the device table name, so renaming a member changes
+    ''' Get, Set and Delete send the member name as the device table name, so renaming a member changes
     ''' the table that is addressed.
     ''' </summary>
     Public Enum Tablas
@@ -163,14 +163,14 @@ Public Class FingerWrapper
     End Function
 
     ''' <summary>
-    ''' Only Tablas.user sets a table name and a field list; every other value leaves tableName
-    ''' empty.
+    ''' Reads the table named by the member name, as SetDataTable writes it: every field, or for
+    ''' Tablas.user the card, pin, password, group and validity fields.
     ''' </summary>
     Public Function GetDataTable(ByVal tabla As Tablas) As String
         Dim ret As Integer = 0
-        Dim tableName As String = ""
-        ' Until it is overwritten for Tablas.user, strReq holds just the enum member name.
-        Dim strReq As String = [Enum].Parse(GetType(Tablas), tabla.ToString).ToString
+        Dim tableName As String = tabla.ToString
+        ' Until it is overwritten for Tablas.user, strReq asks for every field.
+        Dim strReq As String = "*"
 
         Dim buffSize As Integer = 1024 * 1024
         Dim bufferr(buffSize - 1) As Byte
