@@ -97,7 +97,7 @@ Namespace Brivitia.SiCAP.Win
 			Dim rDocumentosPersonas As Reglas.DocumentosPersonas = New Reglas.DocumentosPersonas
 			Dim dtpp As DataTable = rDocumentosPersonas.GetDocumentosPersonas(cmbTipoDocPersona.SelectedValue.ToString, Convert.ToInt64(bscNroDocPersona.Text.ToString), dtpFechaHoraIngreso.Value)
 			' With no required document types the allow button is shown here already; the
-			' induction check further down can still hide it.
+			' supplier and induction checks further down can still hide it.
 			If dtActivas.Rows.Count = 0 Then
 				btnAccesoPermitido.Visible = True
 			Else
