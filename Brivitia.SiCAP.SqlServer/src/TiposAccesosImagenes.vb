@@ -103,7 +103,7 @@ Public Class TiposAccesosImagenes
     End Function
 
     Public Function Buscar(columna As String, valor As String) As DataTable
-        columna = "TAI." & columna
+        columna = "TAI.[" & Replace(columna, "]", "]]") & "]"
         Dim sql As New StringBuilder("")
         SelectTexto(sql)
         With sql
