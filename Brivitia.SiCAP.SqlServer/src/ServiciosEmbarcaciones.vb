@@ -121,6 +121,9 @@ Public Class ServiciosEmbarcaciones
             ElseIf Periodo > 0 Then
                 .AppendLine("   AND MS.PeriodoLiquidacion = " & Periodo.ToString)
             End If
+            If codigoEmbarcacion > 0 Then
+                .AppendLine("   AND MS.IdEmbarcacion = " & codigoEmbarcacion.ToString)
+            End If
             .AppendLine("  ORDER BY MS.Fecha")
         End With
 

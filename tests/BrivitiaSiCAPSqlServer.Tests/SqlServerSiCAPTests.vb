@@ -246,6 +246,19 @@ Public Class SqlServerSiCAPTests
     End Sub
 
     <Fact>
+    Public Sub ServiciosEmbarcaciones_MovimientosDeUnaSolaEmbarcacion()
+        Insertar("INSERT INTO Embarcaciones (IdEmbarcacion, Matricula, NombreEmbarcacion) VALUES (@p0, @p1, @p2)", 60, "M-60", "Gaviota")
+        Insertar("INSERT INTO Embarcaciones (IdEmbarcacion, Matricula, NombreEmbarcacion) VALUES (@p0, @p1, @p2)", 61, "M-61", "Albatros")
+        Insertar("INSERT INTO MovimientosServicios (IdMovimientoServicio, Fecha, IdEmbarcacion, IdUsuario, ImporteTotal) VALUES (@p0, @p1, @p2, 'admin', 100)", 60, New Date(2024, 6, 3), 60)
+        Insertar("INSERT INTO MovimientosServicios (IdMovimientoServicio, Fecha, IdEmbarcacion, IdUsuario, ImporteTotal) VALUES (@p0, @p1, @p2, 'admin', 100)", 61, New Date(2024, 6, 4), 61)
+        da.OpenConection()
+
+        Dim movimientos As DataTable = New ServiciosEmbarcaciones(da).GetPorRangoFechas(New Date(2024, 6, 1), New Date(2024, 6, 30), -1, 61)
+        Assert.Equal("Albatros", movimientos.Rows.Cast(Of DataRow)().Single()("NombreEmbarcacion"))
+        da.CloseConection()
+    End Sub
+
+    <Fact>
     Public Sub DocumentosEmpresas_RangoIncluyeElQueVenceElPrimerDia()
         Insertar("INSERT INTO Proveedores (IdProveedor, NombreProveedor) VALUES (@p0, @p1)", 8, "Fumigaciones SRL")
         Dim desde As New Date(2024, 9, 2, 9, 30, 0)
