@@ -91,7 +91,7 @@ Public Class ExpensasAdicionales
         Try
             da.OpenConection()
             da.BeginTransaction()
-            Dim dt As DataTable = New SqlServer.ExpensasAdicionales(da).GetAdicionales(PeriodoDesde, idInmueble)
+            Dim dt As DataTable = New SqlServer.ExpensasAdicionales(da).GetAdicionalesInforme(PeriodoDesde:=PeriodoDesde, PeriodoHasta:=PeriodoHasta, idInmueble:=idInmueble)
             da.CommitTransaction()
             Return dt
         Catch ex As Exception

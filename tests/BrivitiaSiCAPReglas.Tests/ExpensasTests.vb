@@ -79,6 +79,21 @@ Public Class ExpensasTests
         Assert.Equal(0, SqlPrueba.Consultar("SELECT * FROM Liquidaciones WHERE PeriodoLiquidacion = " & periodo).Rows.Count)
     End Sub
 
+    <Fact>
+    Public Sub InformeDeAdicionalesTraeTodosLosPeriodosDelRango()
+        Dim lote = NuevoInmueble(2)
+        Call New Inmuebles().Insertar(lote)
+        Dim propietario = New Brivitia.Reglas.Clientes().GetUno(NuevoPropietario("Dueño Informe"))
+        For Each periodo As Integer In {203201, 203202}
+            Dim idExpensa As Integer = Integer.Parse(periodo & lote.IdInmueble.ToString("0000"))
+            Call New Expensas().Insertar(New Expensa With {.IdExpensa = idExpensa, .PeriodoLiquidacion = periodo, .IdInmueble = lote.IdInmueble,
+                                                           .Propietario = propietario, .PrimerVto = #2/10/2032#, .SegundoVto = #2/28/2032#})
+            Call New ExpensasAdicionales().Insertar(New ExpensaAdicional With {.IdExpensa = idExpensa, .IdAdicional = 100, .NombreAdicional = "Interés", .ImporteAdicional = 100})
+        Next
+
+        Assert.Equal(2, New ExpensasAdicionales().GetAdicionalesInforme(203201, 203202, lote.IdInmueble).Rows.Count)
+    End Sub
+
     ''' <summary>An infraction charged to an owner, as the infraction screen records it; returns its number.</summary>
     Private Shared Function NuevaInfraccionCargada(ByVal idCliente As Long, ByVal fecha As Date) As Integer
         Dim reglas As New MovimientosInfracciones()
