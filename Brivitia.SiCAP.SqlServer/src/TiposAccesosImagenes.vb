@@ -104,6 +104,7 @@ Public Class TiposAccesosImagenes
 
     Public Function Buscar(columna As String, valor As String) As DataTable
         columna = "TAI.[" & Replace(columna, "]", "]]") & "]"
+        If columna = "TAI.[NombreTipoAcceso]" Then columna = columna.Replace("TAI.", "TA.")
         Dim sql As New StringBuilder("")
         SelectTexto(sql)
         With sql

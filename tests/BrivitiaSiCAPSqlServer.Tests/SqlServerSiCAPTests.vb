@@ -238,10 +238,12 @@ Public Class SqlServerSiCAPTests
         Call New ModelosVehiculos(da).ModelosVehiculos_I(45, "Cronos", 45)
         Call New Vehiculos(da).Vehiculos_I("AA045BB", 45, 45, "Gris", New Date(2025, 1, 1), "EMPLEADO", 0, "", 0, False, Nothing, Nothing, True, "DNI", 30222333)
         Call New InmueblesPropietarios(da).InmueblesPropietarios_I(45, 45, True)
+        Call New TiposAccesosImagenes(da).TipoAccesosImagenes_I(New Brivitia.SiCAP.Entidades.TipoAccesoImagen With {.IdTipoAccesoImagen = 45, .IdTipoAcceso = "CONTRATISTA", .ColorFuente = "Red"})
 
         Assert.Contains(New Personas(da).Buscar("NombreAreaComun", "Plant").Rows.Cast(Of DataRow)(), Function(r) CLng(r("NroDocPersona")) = 30222333)
         Assert.Equal("AA045BB", New Vehiculos(da).Buscar("NombrePersona", "Lopez A").Rows(0)("PatenteVehiculo"))
         Assert.Equal(45, CInt(New InmueblesPropietarios(da).Buscar("NombreCliente", "Suarez").Rows(0)("IdInmueble")))
+        Assert.Equal(45, CInt(New TiposAccesosImagenes(da).Buscar("NombreTipoAcceso", "Contrat").Rows(0)("IdTipoAccesoImagen")))
         da.CloseConection()
     End Sub
 
