@@ -85,11 +85,10 @@ Public Class IngresosEgresos
                         SpIngresosEgresos.IngresosEgresos_Salida(o.NumeroIngresoEgreso, o.Comentarios, o.FechaEgreso, o.CaminandoEgreso, o.PatenteVehiculoEgreso)
                         ' Runs after IngresosEgresos_Salida, so the stored exit keeps the values
                         ' the caller gave. When the entry had a plate, the vehicle status call
-                        ' gets the entry plate and entry date instead, and the caller's object
-                        ' keeps those replaced values afterward.
+                        ' gets the entry plate instead, and the caller's object keeps that
+                        ' replaced plate afterward.
                         If Not String.IsNullOrEmpty(o.PatenteVehiculoIngreso) Then
                             o.PatenteVehiculoEgreso = o.PatenteVehiculoIngreso
-                            o.FechaEgreso = o.FechaIngreso
                         End If
 
                         SpVehiculos.Vehiculos_EstaAdentroS(o.PatenteVehiculoEgreso, o.FechaEgreso, o.VencimientoSeguro, False)
@@ -212,8 +211,8 @@ Public Class IngresosEgresos
 
     ''' <summary>
     ''' All exits share one transaction, so one failing row rolls back every exit in the list.
-    ''' Unlike IndicarSalida, each vehicle is marked outside with the exit plate and exit date
-    ''' exactly as given. An empty list opens and commits a transaction that does nothing.
+    ''' Unlike IndicarSalida, each vehicle is marked outside with the exit plate exactly as given,
+    ''' not the entry plate. An empty list opens and commits a transaction that does nothing.
     ''' </summary>
     Public Sub SalidaMasiva(salidas As List(Of Entidades.IngresoEgreso))
         Try

@@ -34,6 +34,30 @@ Public Class IngresosEgresosTests
     End Sub
 
     <Fact>
+    Public Sub SalidaDeUnVehiculoDeLaPlantaGuardaLaHoraDeSalida()
+        Dim p = NuevaPersona("Vera Camion")
+        Call New Personas().Insertar(p)
+        Dim patente = "PL" & Siguiente() & "AA"
+        Dim v As New Vehiculo With {.PatenteVehiculo = patente, .Color = "Azul", .VencimientoSeguro = Date.Today.AddYears(1), .RUTA = Date.Today.AddYears(1),
+                                    .VTV = Date.Today.AddYears(1), .Activo = True}
+        v.ModeloVehiculo = New ModelosVehiculos().GetUna(1)
+        v.TipoAcceso.IdTipoAcceso = "CONTRATISTA"
+        Call New Vehiculos().Insertar(v)
+        Dim reglas As New IngresosEgresos()
+        Dim ie = NuevoIngreso(p, True, "")
+        ie.FechaIngreso = #3/4/2030 8:00:00 AM#
+        ie.CaminandoIngreso = False
+        ie.PatenteVehiculoIngreso = patente
+        reglas.Insertar(ie)
+
+        Dim leido = reglas.GetUno(ie.NumeroIngresoEgreso)
+        leido.FechaEgreso = #3/4/2030 5:00:00 PM#
+        leido.PatenteVehiculoEgreso = patente
+        reglas.IndicarSalida(leido)
+        Assert.Equal(#3/4/2030 5:00:00 PM#, New Vehiculos().GetUno(patente).FechaUltimoEgreso)
+    End Sub
+
+    <Fact>
     Public Sub InduccionVencidaDejaElIngresoRechazadoEntreLosNoAutorizados()
         Dim p = NuevaPersona("Rita Vencida", Date.Today.AddDays(-1))
         Call New Personas().Insertar(p)
