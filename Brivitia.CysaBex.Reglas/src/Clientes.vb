@@ -149,7 +149,7 @@ Public Class Clientes
                     clte.IdListaPrecios = 0
                     clte.SaldoAcciones = 0
                     clte.AccionesAdquiridas = 0
-                    clte.ClaveWeb = "123"
+                    clte.ClaveWeb = NuevaClaveWeb()
                     clte.CamasAsignadas = 0
                     clte.InscriptoIBStaFe = False
                     clte.LocalIB = False
@@ -1362,7 +1362,7 @@ Public Class Clientes
                         en.IdListaPrecios = 0
                         en.SaldoAcciones = 0
                         en.AccionesAdquiridas = 0
-                        en.ClaveWeb = "123"
+                        en.ClaveWeb = NuevaClaveWeb()
                         en.Estado = "ACTIVO"
                         en.CamasAsignadas = 0
                         en.InscriptoIBStaFe = False
@@ -1427,6 +1427,17 @@ Public Class Clientes
 #End Region
 
 #Region "Metodos Privados"
+
+    ''' <summary>
+    ''' La clave web de un cliente nuevo: 12 bytes al azar (RNGCryptoServiceProvider) en 16 caracteres Base64, una por cliente.
+    ''' </summary>
+    Private Shared Function NuevaClaveWeb() As String
+        Dim bytes(11) As Byte
+        Using rng As New System.Security.Cryptography.RNGCryptoServiceProvider()
+            rng.GetBytes(bytes)
+        End Using
+        Return Convert.ToBase64String(bytes)
+    End Function
 
     ''' <summary>
     ''' Devuelve el estado de la entidad parámetro

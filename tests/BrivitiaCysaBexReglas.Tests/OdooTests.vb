@@ -42,4 +42,15 @@ Public Class OdooTests
         Assert.Equal(7D, CDec(barco("Eslora")))
     End Sub
 
+    <Fact>
+    Public Sub CadaClienteImportadoTieneSuPropiaClaveWeb()
+        Dim socio = Function(id As Integer) New ClientesOdoo With {.id = id, .nombre = "Odoo " & id, .email = New List(Of String) From {id & "@ejemplo.com"},
+                                                                   .direccion = "", .dni = "", .cuit = "", .codigoPostal = "1", .tipoSocio = "SOCIO"}
+        Call New Brivitia.CysaBex.Reglas.Clientes().ImportarDesdeOdoo({socio(9101), socio(9102)})
+
+        Dim claves As DataTable = BaseCysaBex.Consultar("SELECT ClaveWeb FROM Clientes WHERE CodigoCliente IN (9101, 9102)")
+        Assert.Equal(2, claves.Rows.Count)
+        Assert.NotEqual(claves.Rows(0)("ClaveWeb").ToString, claves.Rows(1)("ClaveWeb").ToString)
+    End Sub
+
 End Class
