@@ -37,6 +37,19 @@ Public Class ClientesEmbarcacionesTests
     End Sub
 
     <Fact>
+    Public Sub LaAccionDeUnClienteSeListaYSeBuscaEntreLasAccionesDeClientes()
+        Dim cliente As Cliente = Datos.NuevoCliente("Socio Listado")
+        Dim accion As Accion = Datos.NuevaAccion()
+        cliente.Acciones.Add(New AccionCliente With {.IdAccion = accion.IdAccion, .Tipo = AccionCliente.TipoCliente.T.ToString})
+        Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(cliente)
+
+        Dim vinculo As String = "IdAccion = " & accion.IdAccion & " AND IdCliente = " & cliente.IdCliente
+        Dim reglas As New Brivitia.CysaBex.Cliente.AccionesClientes()
+        Assert.Single(reglas.GetAll().Select(vinculo))
+        Assert.Single(reglas.Buscar(New Brivitia.Entidades.Buscar With {.Columna = "IdAccion", .Valor = accion.IdAccion}).Select(vinculo))
+    End Sub
+
+    <Fact>
     Public Sub ElAvisoDeVencidosTomaLaFechaDeCorteEnLaCulturaDelPais()
         Dim cliente As Cliente = Datos.NuevoCliente("Timonel Vencido")
         cliente.Acciones.Add(New AccionCliente With {.IdAccion = Datos.NuevaAccion().IdAccion, .Tipo = AccionCliente.TipoCliente.T.ToString})
