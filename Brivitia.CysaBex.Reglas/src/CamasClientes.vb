@@ -30,10 +30,10 @@ Public Class CamasClientes
         EjecutaSP(entidad, TipoSP.Borrar)
     End Sub
     Public Overrides Function Buscar(ByVal entidad As Brivitia.Entidades.Buscar) As DataTable
-        Return New CysaBex.SqlServer.Acciones(da).Buscar(entidad.Columna, entidad.Valor.ToString())
+        Return EjecutaConConexion(Function() New CysaBex.SqlServer.CamasClientes(da).Buscar(entidad.Columna, entidad.Valor.ToString()))
     End Function
     Public Overrides Function GetAll() As DataTable
-        Return New CysaBex.SqlServer.Acciones(da).Acciones_GA
+        Return EjecutaConConexion(Function() New CysaBex.SqlServer.CamasClientes(da).AccionesClientes_GA())
     End Function
 
     'Todos

@@ -37,16 +37,22 @@ Public Class ClientesEmbarcacionesTests
     End Sub
 
     <Fact>
-    Public Sub LaAccionDeUnClienteSeListaYSeBuscaEntreLasAccionesDeClientes()
+    Public Sub LaAccionYLaCamaDeUnClienteSeListanYSeBuscanEntreLasDeClientes()
         Dim cliente As Cliente = Datos.NuevoCliente("Socio Listado")
         Dim accion As Accion = Datos.NuevaAccion()
+        Dim cama As Cama = Datos.NuevaCama("L")
         cliente.Acciones.Add(New AccionCliente With {.IdAccion = accion.IdAccion, .Tipo = AccionCliente.TipoCliente.T.ToString})
+        cliente.Camas.Add(New CamaCliente With {.IdCama = cama.IdCama, .Tipo = CamaCliente.TipoCliente.TITULAR.ToString, .Cargos = True})
         Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(cliente)
 
         Dim vinculo As String = "IdAccion = " & accion.IdAccion & " AND IdCliente = " & cliente.IdCliente
         Dim reglas As New Brivitia.CysaBex.Cliente.AccionesClientes()
         Assert.Single(reglas.GetAll().Select(vinculo))
         Assert.Single(reglas.Buscar(New Brivitia.Entidades.Buscar With {.Columna = "IdAccion", .Valor = accion.IdAccion}).Select(vinculo))
+        Dim camaDelCliente As String = "IdCama = " & cama.IdCama & " AND IdCliente = " & cliente.IdCliente
+        Dim camas As New Brivitia.CysaBex.Cliente.CamasClientes()
+        Assert.Single(camas.GetAll().Select(camaDelCliente))
+        Assert.Single(camas.Buscar(New Brivitia.Entidades.Buscar With {.Columna = "IdCama", .Valor = cama.IdCama}).Select(camaDelCliente))
     End Sub
 
     <Fact>
