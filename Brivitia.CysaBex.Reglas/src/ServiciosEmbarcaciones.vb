@@ -236,24 +236,24 @@ Public Class ServiciosEmbarcaciones
         EjecutaSP(entidad, TipoSP.Borrar)
     End Sub
     ''' <summary>
-    ''' The category name belongs to alias R and every other column to the service alias C. This
-    ''' rewrites Columna on the caller's object, so passing the same object again adds a second
-    ''' prefix, for example "C.C.Precio".
+    ''' The category name belongs to alias R and every other column to the service alias C. The
+    ''' caller's Columna is left as it is, so the same object can be passed again.
     ''' </summary>
     Public Overrides Function Buscar(entidad As Brivitia.Entidades.Buscar) As DataTable
         Dim SQLstb As New System.Text.StringBuilder("")
+        Dim columna As String
         Select Case entidad.Columna
             Case "NombreRubroServicioEmbarcacion"
-                entidad.Columna = "R." & entidad.Columna
+                columna = "R." & entidad.Columna
             Case Else
-                entidad.Columna = "C." & entidad.Columna
+                columna = "C." & entidad.Columna
         End Select
         ' The LEFT JOIN keeps services whose category is missing. Their category name is NULL,
         ' so they never match a search on that column.
         SelectFiltrado(SQLstb)
         With SQLstb
             .Append("  WHERE ")
-            .Append(NombreColumna(entidad.Columna))
+            .Append(NombreColumna(columna))
             .Append(" LIKE '%")
             .Append(entidad.Valor.ToString().Replace("'", "''"))
             .Append("%'")

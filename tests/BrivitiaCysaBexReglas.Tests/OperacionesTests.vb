@@ -124,6 +124,16 @@ Public Class OperacionesTests
     End Sub
 
     <Fact>
+    Public Sub UnaBusquedaDeServiciosSeRepiteConElMismoFiltro()
+        Call New Brivitia.CysaBex.Reglas.RubrosServiciosEmbarcaciones().Insertar(New RubroServicioEmbarcacion With {.IdRubroServicioEmbarcacion = 3, .NombreRubroServicioEmbarcacion = "Cuidado"})
+        Dim reglas As New Brivitia.CysaBex.Reglas.ServiciosEmbarcaciones()
+        reglas.Insertar(New ServicioEmbarcacion With {.IdServicioEmbarcacion = 3, .NombreServicioEmbarcacion = "Encerado", .IdRubroServicioEmbarcacion = 3, .Precio = 800D, .Activo = True})
+        Dim filtro As New Brivitia.Entidades.Buscar With {.Columna = "NombreServicioEmbarcacion", .Valor = "Encerado"}
+        Assert.Single(reglas.Buscar(filtro).Rows)
+        Assert.Single(reglas.Buscar(filtro).Rows)
+    End Sub
+
+    <Fact>
     Public Sub UnPrecioConCentavosSeGrabaYSeCambiaConLaCulturaDelPais()
         Dim cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-AR")
