@@ -226,8 +226,9 @@ Public Class CamasDetalle
         Next
         EntidadCama.Clientes = camasClientes
 
-        ' When the state cannot be changed, Estado is left as bound from the read-only text.
-        If _permiteCambiarEstadoCama Then
+        ' When the state cannot be changed, or the combo has no selection (as ValidarDetalle reads it),
+        ' Estado is left as bound from the read-only text.
+        If _permiteCambiarEstadoCama AndAlso cmbEstado.SelectedValue IsNot Nothing Then
             EntidadCama.Estado = cmbEstado.SelectedValue.ToString
         End If
 

@@ -106,6 +106,18 @@ Public Class EmbarcacionesTests
     End Sub
 
     <Fact>
+    Public Sub ConCambioDeEstadoPermitidoUnaCamaSinEstadoAlAceptarlaLoPide()
+        Consultar("DELETE FROM Camas WHERE CodigoCama = 'C-79'; INSERT INTO Camas (IdCama, CodigoCama, IdNave, Lado, Fila, Columna, Posicion, m3, IdCategoriaCama, Coeficiente) VALUES (9790, 'C-79', 1, 'A', '1', '9', 1, 10, 1, 1)")
+        Consultar("DELETE FROM Parametros WHERE IdParametro = 'PERMITECAMBIARESTADOCAMA'; INSERT INTO Parametros (IdEmpresa, IdParametro, ValorParametro) VALUES (1, 'PERMITECAMBIARESTADOCAMA', 'True')")
+        Try
+            ' The state combo offers no state of the rack, so none is selected when it is accepted.
+            Assert.Equal({"Estado es requerido."}, EditarCama("C-79", Sub(det) Assert.Null(Ctl(Of ComboBox)(det, "cmbEstado").SelectedValue)))
+        Finally
+            Consultar("DELETE FROM Parametros WHERE IdParametro = 'PERMITECAMBIARESTADOCAMA'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub LaCamaSeEligeDeUnaListaDeVariasLibresConSusColumnas()
         SocioConEmbarcacion(762, "Titular Goleta", 662, 9703, "Goleta")
         Consultar("DELETE FROM Camas WHERE CodigoCama LIKE 'L-97%'; INSERT INTO Camas (IdCama, CodigoCama, IdNave, Posicion, m3, IdCategoriaCama, Coeficiente, Estado) VALUES (9711, 'L-971', 1, 1, 10, 1, 1, 'ALTA'), (9712, 'L-972', 1, 1, 10, 1, 1, 'ALTA')")
