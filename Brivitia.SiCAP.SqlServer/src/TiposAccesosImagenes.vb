@@ -103,7 +103,8 @@ Public Class TiposAccesosImagenes
     End Function
 
     Public Function Buscar(columna As String, valor As String) As DataTable
-        columna = "TAI." & columna
+        columna = "TAI.[" & Replace(columna, "]", "]]") & "]"
+        If columna = "TAI.[NombreTipoAcceso]" Then columna = columna.Replace("TAI.", "TA.")
         Dim sql As New StringBuilder("")
         SelectTexto(sql)
         With sql
