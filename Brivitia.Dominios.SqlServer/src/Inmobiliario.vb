@@ -562,7 +562,7 @@ Public Class Inmobiliario
 
         End With
 
-        Return Brivitia.SqlServer.SqlParametrizado.ConsultarConParametros(_da, stb.ToString, pares.ToArray())
+        Return Brivitia.SqlServer.ConsultarConParametros(_da, stb.ToString, pares.ToArray())
     End Function
 
     Public Function Inmobiliario_G1(ByVal Partida As Int64, ByVal IdTipoImpuesto As Integer, ByVal IdMunicipio As Integer) As DataTable

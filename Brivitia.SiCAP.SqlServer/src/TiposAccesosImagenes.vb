@@ -103,8 +103,11 @@ Public Class TiposAccesosImagenes
     End Function
 
     Public Function Buscar(columna As String, valor As String) As DataTable
-        columna = "TAI.[" & Replace(columna, "]", "]]") & "]"
-        If columna = "TAI.[NombreTipoAcceso]" Then columna = columna.Replace("TAI.", "TA.")
+        Dim prefijo As String = "TAI."
+        If columna = "NombreTipoAcceso" Then
+            prefijo = "TA."
+        End If
+        columna = prefijo & "[" & Replace(columna, "]", "]]") & "]"
         Dim sql As New StringBuilder("")
         SelectTexto(sql)
         With sql
