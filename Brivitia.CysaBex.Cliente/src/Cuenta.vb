@@ -160,7 +160,7 @@ Public Class Cargos
 	End Sub
 
 	Public Function GetAll(ByVal Periodo As Integer) As System.Data.DataTable
-		Return _reglas.GetAll()
+		Return _reglas.GetCargosPorPeriodo(Periodo, "TODOS", String.Empty)
 	End Function
 
 	Public Overrides Function Buscar(ByVal args As Brivitia.Entidades.Buscar) As System.Data.DataTable

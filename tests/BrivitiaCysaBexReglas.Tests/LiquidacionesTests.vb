@@ -201,6 +201,18 @@ Public Class LiquidacionesTests
     End Sub
 
     <Fact>
+    Public Sub LosCargosDeUnPeriodoSonSoloLosDeEsePeriodo()
+        BaseCysaBex.Ejecutar("DELETE FROM Cargos WHERE PeriodoLiquidacion IN (204101, 204102)")
+        BaseCysaBex.Ejecutar("INSERT INTO Cargos (IdCargo, PeriodoLiquidacion, IdCliente, ImporteTotal) VALUES (904101, 204101, 1, 10), (904102, 204102, 1, 20)")
+        Try
+            Dim cargos As DataTable = New Brivitia.CysaBex.Cliente.Cargos().GetAll(204101)
+            Assert.Equal({904101}, cargos.Rows.Cast(Of DataRow)().Select(Function(r) CInt(r("IdCargo"))))
+        Finally
+            BaseCysaBex.Ejecutar("DELETE FROM Cargos WHERE PeriodoLiquidacion IN (204101, 204102)")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub UnaCompraPasadaALaLiquidacionSeSumaALosGastosOperativosYSeRevierte()
         BaseCysaBex.Ejecutar("INSERT INTO Proveedores (IdProveedor, NombreProveedor, TipoDocProveedor, NroDocProveedor) VALUES (1, 'Limpieza SA', 'CUIT', 30111111110)")
         BaseCysaBex.Ejecutar("INSERT INTO ComprasProductos (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, IdProveedor, Orden, IdConcepto, Importe, Alicuota," &
