@@ -352,7 +352,7 @@ Public Class ComprasLiquidacion
                                     importePasado + importePasadoAlquileres,
                                     cantidadCamas, liq.CantAccionesExpensas,
                                     liq.CantAccionesAlquileres, liq.CantAccionesInversionistas,
-                                    liq.ImporteAdicionalPorAccionOtros,
+                                    liq.ImporteGananciasAdicPorAccion,
                                     liq.ImporteAdicionalPorAccionOtros,
                                             liq.ProcesoAlquileres,
                                             True)

@@ -234,6 +234,22 @@ Public Class LiquidacionesTests
     End Sub
 
     <Fact>
+    Public Sub PasarComprasAUnaLiquidacionDeExpensasConservaLosImportesPorAccion()
+        Const periodo As Integer = 204201
+        BaseCysaBex.Ejecutar("INSERT INTO Liquidaciones (PeriodoLiquidacion, FechaLiquidacion, TotalExpensas, ImporteGananciasAdicPorAccion, ImporteAdicionalPorAccionOtros," &
+                             " ProcesoAlquileres, ProcesoExpensas) VALUES (@p0, @p1, 0, 7, 3, 0, 1)", periodo, Today)
+        Dim compras As New Brivitia.CysaBex.Reglas.ComprasLiquidacion()
+        Try
+            compras.GuardarLiquidacion(compras.GetUltimaLiquidacion(periodo), periodo, Liquidacion.TipoLiquidacion.Expensas)
+            Dim liq As Liquidacion = New Brivitia.CysaBex.Cliente.Liquidaciones().GetUno(periodo)
+            Assert.Equal(7D, liq.ImporteGananciasAdicPorAccion)
+            Assert.Equal(3D, liq.ImporteAdicionalPorAccionOtros)
+        Finally
+            compras.EliminarLiquidacion(periodo, Nothing)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub LaLiquidacionPorCamaRepartePorCamaLasComprasDeSuNaveYSeElimina()
         Const periodo As Integer = 203301
         BaseCysaBex.Ejecutar("INSERT INTO Naves (IdNave, CodigoNave, NombreNave) VALUES (2, 'N2', 'Nave 2')")
