@@ -27,13 +27,16 @@ Public Class OdooTests
         BaseCysaBex.Ejecutar("INSERT INTO Parametros (IdEmpresa, IdParametro, ValorParametro) VALUES (1, 'CYSABEXSINCROODOOTOKEN', 'clave-local')")
 
         Dim errores As New List(Of String)
+        Dim finalizados As New List(Of OdooEndpoints)
         Using New OdooStandIn.Servidor(base & "/", carpeta, "clave-local")
             Dim sincro As New SincronizarOdoo()
             AddHandler sincro.ErrorImportarDesdeOdoo, Sub(s, e) errores.Add(e.IdentificacionRegistro & ": " & e.InnerException.Message)
+            AddHandler sincro.FinalizaImportarDesdeOdoo, Sub(s, e) finalizados.Add(e.Endpoint)
             sincro.SincronizarAutomaticamente(False, True, True)
         End Using
 
         Assert.Empty(errores)
+        Assert.Equal("partners products", String.Join(" ", finalizados))
         Dim cliente As DataRow = BaseCysaBex.Consultar("SELECT NombreCliente, NroDocCliente, CorreoElectronico FROM Clientes WHERE CodigoCliente = 9001").Rows(0)
         Assert.Equal("Odoo Maria", cliente("NombreCliente").ToString)
         Assert.Equal(30111222L, CLng(cliente("NroDocCliente")))

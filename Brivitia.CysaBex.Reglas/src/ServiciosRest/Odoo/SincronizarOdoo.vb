@@ -116,6 +116,7 @@ Namespace ServiciosRest.Odoo
             ' lets its stage, progress and error events be re-raised from this class.
             _rEmbarcaciones = New Embarcaciones
             _rEmbarcaciones.ImportarDesdeOdoo(res.data.products.OrderBy(Function(p) p.nombre))
+            OnFinalizaImportarDesdeOdoo(New ImportarDesdeOdooEventArgs(OdooEndpoints.products, OdooMetodos.GET, "Finalizado", res.data.products.CountSecure()))
         End Sub
 
         Private Sub DescargarClientes()
@@ -125,6 +126,7 @@ Namespace ServiciosRest.Odoo
             End If
             _rClientes = New Clientes
             _rClientes.ImportarDesdeOdoo(res.data.partners.OrderBy(Function(p) p.nombre))
+            OnFinalizaImportarDesdeOdoo(New ImportarDesdeOdooEventArgs(OdooEndpoints.partners, OdooMetodos.GET, "Finalizado", res.data.partners.CountSecure()))
         End Sub
 
         Private Function [Get](endpoint As OdooEndpoints, token As String) As ResultOdoo
