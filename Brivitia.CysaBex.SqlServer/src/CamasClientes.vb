@@ -115,8 +115,8 @@ Public Class CamasClientes
 
         With stb
             SelectTexto(stb)
-            .AppendLine(" WHERE AC.IdAccion = " & IdAccion.ToString)
-            .AppendLine("   AND AC.IdCliente = " & IdCliente.ToString)
+            .AppendLine(" WHERE CAMCLI.IdCama = " & IdAccion.ToString)
+            .AppendLine("   AND CAMCLI.IdCliente = " & IdCliente.ToString)
 
             Return GetDataTable(.ToString)
         End With
@@ -162,7 +162,7 @@ Public Class CamasClientes
 
         With stb
             SelectTexto(stb)
-            .AppendLine(" WHERE AC.IdAccion = " & IdAccion.ToString)
+            .AppendLine(" WHERE CAMCLI.IdCama = " & IdAccion.ToString)
 
             Return GetDataTable(.ToString)
         End With

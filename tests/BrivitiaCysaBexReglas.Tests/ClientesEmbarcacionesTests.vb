@@ -56,6 +56,24 @@ Public Class ClientesEmbarcacionesTests
     End Sub
 
     <Fact>
+    Public Sub ElVinculoDeUnaCamaConSuClienteSeLeePorSusClaves()
+        Dim cliente As Cliente = Datos.NuevoCliente("Socio Vinculo")
+        Dim cama As Cama = Datos.NuevaCama("V")
+        cliente.Camas.Add(New CamaCliente With {.IdCama = cama.IdCama, .Tipo = CamaCliente.TipoCliente.TITULAR.ToString, .Cargos = True})
+        Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(cliente)
+
+        Dim da As New Brivitia.Datos.DataAccess()
+        da.OpenConection()
+        Try
+            Dim vinculos As New Brivitia.CysaBex.SqlServer.CamasClientes(da)
+            Assert.Equal(cliente.IdCliente, CLng(vinculos.AccionesClientes_G1(cama.IdCama, cliente.IdCliente).Rows.Cast(Of DataRow)().Single()("IdCliente")))
+            Assert.Equal(cliente.IdCliente, CLng(vinculos.GetPorAccion(cama.IdCama).Rows.Cast(Of DataRow)().Single()("IdCliente")))
+        Finally
+            da.CloseConection()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ElAvisoDeVencidosTomaLaFechaDeCorteEnLaCulturaDelPais()
         Dim cliente As Cliente = Datos.NuevoCliente("Timonel Vencido")
         cliente.Acciones.Add(New AccionCliente With {.IdAccion = Datos.NuevaAccion().IdAccion, .Tipo = AccionCliente.TipoCliente.T.ToString})
