@@ -342,7 +342,7 @@ Public Class ComprasLiquidacion
         If tipo.HasValue Then
             Dim liq As Entidades.Liquidacion = rLiquidaciones._GetUno(periodo)
             rdLiquidaciones.Liquidaciones_U(periodo, importePasado, importePasadoAlquileres,
-                                        liq.TotalExpensaAdicionalEslora,
+                                        liq.TotalExpensaAdicionalAlturaTotal,
                                         liq.TotalAlquiler, liq.TotalServicios,
                                     liq.TotalGastosAdmin,
                                     liq.TotalGastosIntermAlq,

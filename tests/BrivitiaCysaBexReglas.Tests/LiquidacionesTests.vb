@@ -234,16 +234,17 @@ Public Class LiquidacionesTests
     End Sub
 
     <Fact>
-    Public Sub PasarComprasAUnaLiquidacionDeExpensasConservaLosImportesPorAccion()
+    Public Sub PasarComprasAUnaLiquidacionDeExpensasConservaLosImportesQueNoRecalcula()
         Const periodo As Integer = 204201
-        BaseCysaBex.Ejecutar("INSERT INTO Liquidaciones (PeriodoLiquidacion, FechaLiquidacion, TotalExpensas, ImporteGananciasAdicPorAccion, ImporteAdicionalPorAccionOtros," &
-                             " ProcesoAlquileres, ProcesoExpensas) VALUES (@p0, @p1, 0, 7, 3, 0, 1)", periodo, Today)
+        BaseCysaBex.Ejecutar("INSERT INTO Liquidaciones (PeriodoLiquidacion, FechaLiquidacion, TotalExpensas, TotalExpensaAdicionalEslora, TotalExpensaAdicionalAlturaTotal," &
+                             " ImporteGananciasAdicPorAccion, ImporteAdicionalPorAccionOtros, ProcesoAlquileres, ProcesoExpensas) VALUES (@p0, @p1, 0, 2, 5, 7, 3, 0, 1)", periodo, Today)
         Dim compras As New Brivitia.CysaBex.Reglas.ComprasLiquidacion()
         Try
             compras.GuardarLiquidacion(compras.GetUltimaLiquidacion(periodo), periodo, Liquidacion.TipoLiquidacion.Expensas)
             Dim liq As Liquidacion = New Brivitia.CysaBex.Cliente.Liquidaciones().GetUno(periodo)
             Assert.Equal(7D, liq.ImporteGananciasAdicPorAccion)
             Assert.Equal(3D, liq.ImporteAdicionalPorAccionOtros)
+            Assert.Equal(5D, liq.TotalExpensaAdicionalAlturaTotal)
         Finally
             compras.EliminarLiquidacion(periodo, Nothing)
         End Try
