@@ -599,6 +599,7 @@ Public Class AcuerdosDetalles
           ByVal Titular As String
           ) As DataTable
         Dim stbValores As New System.Text.StringBuilder("")
+        Dim pares As New List(Of Object)
         With stbValores
             .AppendLine("SELECT A.FechaCreacion, *  FROM AcuerdosDetalle AD ")
             .AppendLine(" INNER JOIN Acuerdos A ON A.Cuenta = AD.Cuenta ")
@@ -617,7 +618,8 @@ Public Class AcuerdosDetalles
             .AppendFormat("  AND AD.IdTipoImpuesto = {0}", IdTipoImpuesto)
             .AppendFormat("  AND AD.IdMunicipio = {0}", IdMunicipio)
             If Not String.IsNullOrEmpty(Titular) Then
-                .AppendFormat("  AND  C.Nombre  LIKE '%{0}%'", EscaparTexto(Titular))
+                .Append("  AND EXISTS (SELECT 1 FROM Cuentas C WHERE C.Cuenta = AD.Cuenta AND C.IdTipoImpuesto = AD.IdTipoImpuesto AND C.IdMunicipio = AD.IdMunicipio AND C.Nombre LIKE @Titular)")
+                pares.AddRange({"@Titular", "%" & Titular & "%"})
             End If
             'Numero de cuenta **********
             If Cuenta <> 0 Then
@@ -628,7 +630,7 @@ Public Class AcuerdosDetalles
             .AppendLine(" ORDER BY AD.Cuenta, AD.IdtipoImpuesto, AD.IdMunicipio, AD.Periodo")
         End With
 
-        Return GetDataTable(stbValores.ToString)
+        Return Brivitia.SqlServer.ConsultarConParametros(_da, stbValores.ToString, pares.ToArray())
 
     End Function
 

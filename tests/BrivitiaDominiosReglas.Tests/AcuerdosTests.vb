@@ -85,4 +85,11 @@ Public Class AcuerdosTests
         Assert.Equal(primera.FechaCuota.Date, CDate(BaseDominios.Consultar("SELECT FechaCuota FROM AcuerdosDetalle WHERE Cuenta = 7155 AND Periodo = '" & primera.Periodo & "'").Rows(0)(0)).Date)
     End Sub
 
+    <Fact>
+    Public Sub LaExportacionDeCuotasFiltraPorElNombreDelTitularDeLaCuenta()
+        Call New Acuerdos().Insertar(NuevoAcuerdo(7156))
+        Assert.Equal(3, New AcuerdosDetalles().GetAcuerdosExportacion(Date.MinValue, Date.MinValue, 1, 1, 7156, "LOPEZ").Rows.Count)
+        Assert.Equal(0, New AcuerdosDetalles().GetAcuerdosExportacion(Date.MinValue, Date.MinValue, 1, 1, 7156, "SOSA").Rows.Count)
+    End Sub
+
 End Class
