@@ -360,6 +360,7 @@ Public Class AcuerdosMultasDetalles
 
     Public Function GetAcuerdosExportacion(ByVal FechaDesde As Date, ByVal FechaHasta As Date, ByVal IdMulta As Integer, ByVal Titular As String) As DataTable
         Dim stb As New StringBuilder("")
+        Dim pares As New List(Of Object)
 
         With stb
             .AppendLine("SELECT A.FechaCreacion, * , M.Rebeldia FROM AcuerdosMultasDetalle AD ")
@@ -379,14 +380,15 @@ Public Class AcuerdosMultasDetalles
             End If
 
             If Not String.IsNullOrEmpty(Titular) Then
-                .AppendFormat("  AND  C.Nombre  LIKE '%{0}%'", Replace(Titular, "'", "''"))
+                .Append("  AND  M.Infractor  LIKE @Titular")
+                pares.AddRange({"@Titular", "%" & Titular & "%"})
             End If
 
             .AppendLine(" ORDER BY AD.IdMulta, AD.Periodo")
 
         End With
 
-        Return Me.GetDataTable(stb.ToString)
+        Return Brivitia.SqlServer.ConsultarConParametros(_da, stb.ToString, pares.ToArray())
     End Function
 
 #End Region

@@ -31,4 +31,13 @@ Public Class MultasTests
         Assert.Equal(0D, CDec(multa("ImporteMulta")))
     End Sub
 
+    <Fact>
+    Public Sub LaExportacionDeCuotasDeMultasFiltraPorElNombreDelInfractor()
+        BaseDominios.Ejecutar("INSERT INTO Multas (IdMulta, IdOrigen, NumeroActa, Dominio, Infractor, ImporteMulta, Pago) VALUES (302, '01', 4568, 'AB124CD', 'GOMEZ ANA', 3000, 0)")
+        BaseDominios.Ejecutar("INSERT INTO AcuerdosMultas (IdPromesaDePago, IdMulta, Estado, TipoPromesa) VALUES (1, 302, 'ACTIVA', 'P')")
+        BaseDominios.Ejecutar("INSERT INTO AcuerdosMultasDetalle (IdPromesaDePago, IdMulta, Periodo, Importe, NumeroCuota, FechaCuota) VALUES (1, 302, '1', 3000, 1, '20240301')")
+        Assert.Equal(1, New AcuerdosMultasDetalle().GetAcuerdosExportacion(Date.MinValue, Date.MinValue, 302, "GOMEZ").Rows.Count)
+        Assert.Equal(0, New AcuerdosMultasDetalle().GetAcuerdosExportacion(Date.MinValue, Date.MinValue, 302, "RUIZ").Rows.Count)
+    End Sub
+
 End Class
