@@ -445,9 +445,9 @@ Public Class Pagos
         If columna IsNot Nothing Then columna = New String(columna.Where(Function(ch) Char.IsLetterOrDigit(ch) OrElse ch = "_"c).ToArray())
         columna = "P." & columna
         ' The locality names come from the joined Localidades aliases, not from Pagos, so the
-        ' prefix is swapped to L or L2.
+        ' prefix is swapped to L or L2; NombreLocalidad2 is L2's NombreLocalidad.
         If columna = "P.NombreLocalidad" Then columna = columna.Replace("P.", "L.")
-        If columna = "P.NombreLocalidad2" Then columna = columna.Replace("P.", "L2.")
+        If columna = "P.NombreLocalidad2" Then columna = "L2.NombreLocalidad"
         Dim s = New StringBuilder("")
         With s
             SelectTexto(s)

@@ -126,6 +126,14 @@ Public Class AlertasYDeudasTests
     End Sub
 
     <Fact>
+    Public Sub LosPagosSeBuscanPorElNombreDeSuSegundaLocalidad()
+        BaseDominios.Ejecutar("INSERT INTO Localidades (IdLocalidad, NombreLocalidad, IdProvincia) VALUES (7360, 'CASILDA', 'SF')")
+        BaseDominios.Ejecutar("INSERT INTO Pagos (IdPago, IdDato, Periodo, ImporteAproximado, ImporteCobrado, DarDeBaja, IdLocalidad, IdLocalidad2) VALUES (9560, 560, '2024/01', 500, 0, 0, 1, 7360)")
+        Dim hallados As DataTable = New Pagos().Buscar(New Brivitia.Entidades.Buscar With {.Columna = "NombreLocalidad2", .Valor = "CASILDA"})
+        Assert.Equal(9560L, CLng(Assert.Single(hallados.Rows.Cast(Of DataRow)())("IdPago")))
+    End Sub
+
+    <Fact>
     Public Sub UnaPartidaSeLeePorSuNumero()
         BaseDominios.Ejecutar("INSERT INTO Inmobiliario (Partida, IdTipoImpuesto, IdMunicipio, Contribuyente, Deuda) VALUES (7308, 2, 1, 'VEGA LUZ', 700)")
         Assert.Equal("VEGA LUZ", Assert.Single(New Inmobiliario().GetCuenta(7308, 2, 1).Rows.Cast(Of DataRow)())("Contribuyente"))
