@@ -268,7 +268,10 @@ Public Class Datos
     Public Function Buscar(ByVal columna As String, ByVal valor As String) As DataTable
         Dim tabla As String = "D"
         If columna = "NombreLocalidad" Then tabla = "L"
-        If columna = "NombreLocalidad2" Then tabla = "L2"
+        If columna = "NombreLocalidad2" Then
+            tabla = "L2"
+            columna = "NombreLocalidad"
+        End If
         columna = tabla & ".[" & columna.Replace("]", "]]") & "]"
 
         Dim SQL As New StringBuilder("")

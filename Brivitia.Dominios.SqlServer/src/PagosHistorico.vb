@@ -414,13 +414,13 @@ Public Class PagosHistorico
         ' name leaves just "P.".
         columna = "P." & System.Text.RegularExpressions.Regex.Replace(If(columna, ""), "\W", "")
         ' The two locality names are not PagosHistorico columns. They come from the joins in
-        ' SelectTexto, so they are re-aliased to L and L2. The checks are exact matches, so
-        ' "P.NombreLocalidad2" is not caught by this first one.
+        ' SelectTexto, so they are re-aliased to L and L2 (NombreLocalidad2 is L2's NombreLocalidad).
+        ' The checks are exact matches, so "P.NombreLocalidad2" is not caught by this first one.
         If columna = "P.NombreLocalidad" Then
             columna = columna.Replace("P.", "L.")
         End If
         If columna = "P.NombreLocalidad2" Then
-            columna = columna.Replace("P.", "L2.")
+            columna = "L2.NombreLocalidad"
         End If
         Dim cadena As New System.Text.StringBuilder("")
         With cadena

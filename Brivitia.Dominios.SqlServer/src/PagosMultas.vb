@@ -457,7 +457,7 @@ Public Class PagosMultas
             columna = columna.Replace("P.", "L.")
         End If
         If columna = "P.NombreLocalidad2" Then
-            columna = columna.Replace("P.", "L2.")
+            columna = "L2.NombreLocalidad"
         End If
         Dim stb As New System.Text.StringBuilder("")
 

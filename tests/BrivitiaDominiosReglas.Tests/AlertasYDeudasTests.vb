@@ -134,6 +134,14 @@ Public Class AlertasYDeudasTests
     End Sub
 
     <Fact>
+    Public Sub LosVehiculosSeBuscanPorElNombreDeSuSegundaLocalidad()
+        BaseDominios.Ejecutar("INSERT INTO Localidades (IdLocalidad, NombreLocalidad, IdProvincia) VALUES (7361, 'FIRMAT', 'SF')")
+        BaseDominios.Ejecutar("INSERT INTO Datos (IdDato, Titular, Domicilio, IdLocalidad, IdLocalidad2, PatenteVehiculo, MarcaVehiculo, AnioVehiculo, IdTipoVehiculo, IdEstadoRegistro, TotalDeuda) VALUES (561, 'ROJAS EVA', 'SALTA 6', 1, 7361, 'AC561CD', 'FORD', 2017, 1, 1, 0)")
+        Dim hallados As DataTable = New Datos().Buscar(New Brivitia.Entidades.Buscar With {.Columna = "NombreLocalidad2", .Valor = "FIRMAT"})
+        Assert.Equal(561L, CLng(Assert.Single(hallados.Rows.Cast(Of DataRow)())("IdDato")))
+    End Sub
+
+    <Fact>
     Public Sub UnaPartidaSeLeePorSuNumero()
         BaseDominios.Ejecutar("INSERT INTO Inmobiliario (Partida, IdTipoImpuesto, IdMunicipio, Contribuyente, Deuda) VALUES (7308, 2, 1, 'VEGA LUZ', 700)")
         Assert.Equal("VEGA LUZ", Assert.Single(New Inmobiliario().GetCuenta(7308, 2, 1).Rows.Cast(Of DataRow)())("Contribuyente"))
