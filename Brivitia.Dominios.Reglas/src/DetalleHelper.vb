@@ -154,9 +154,9 @@ Public Class DetalleHelper
     Private Sub LeerNuevasAlertas(ByVal en As List(Of Dominios.Entidades.PromesaDePagoDetalle), ByVal tipo As Base.TipoSP)
         Dim _maxLen As Integer = 150, _dicFecha As New Dictionary(Of Short, Date), _dicMensaje As New Dictionary(Of Short, String), _dicPeriodo As New Dictionary(Of Short, List(Of String))
         For Each p In en
-            ' Every line qualifies on Insert or when nothing is to be deleted. Otherwise only the
-            ' installments queued in _addAlertas qualify.
-            If tipo = Base.TipoSP.Insert Or _deleteAlertas.Count = 0 Or _addAlertas.Contains(p.NumeroCuota) Then
+            ' Every line qualifies on Insert or when the stored promise has no alert to delete or
+            ' keep. Otherwise only the installments queued in _addAlertas qualify.
+            If tipo = Base.TipoSP.Insert Or (_deleteAlertas.Count = 0 And _conservarAlertas.Count = 0) Or _addAlertas.Contains(p.NumeroCuota) Then
                 AddTo(_dicPeriodo, p.NumeroCuota, p.Periodo)
                 If Not _dicFecha.ContainsKey(p.NumeroCuota) Then
                     _dicMensaje(p.NumeroCuota) = p.Periodo.ToString

@@ -185,9 +185,9 @@ Public Class PromesasDePagos
           PromesasDePagosDetalles.PromesasDePagosDetalles_D(o.IdPromesaDePago)
 
           'BorrarAlertas tiene TODAS las alertas de promesas de las cuotas q se van a modificar.
-          If helper.BorrarAlertas.Count = 0 Then
-            ' When the helper lists no alerts to delete, every upcoming alert for this IdDato
-            ' from now on is removed instead.
+          If helper.BorrarAlertas.Count = 0 AndAlso Not o.Detalle.Exists(Function(d) helper.ConservarAlertasFrom(d.Periodo).HasValue) Then
+            ' When the helper lists no alerts to delete or keep, every upcoming alert for this
+            ' IdDato from now on is removed instead.
             Alertas.BorrarAlertasProximas(o.IdDato, DateTime.Now)
           Else
             Alertas.BorrarAlertas(helper.BorrarAlertas)

@@ -148,6 +148,21 @@ Public Class AlertasYDeudasTests
     End Sub
 
     <Fact>
+    Public Sub UnaPromesaModificadaSinCambiosConservaUnaAlertaPorCuota()
+        ' Installment 1 fell due a month ago, so its reminder is past; installment 2 falls due next month.
+        Dim p As New PromesaDePago With {.FechaCreacion = Date.Now, .IdUsuario = "admin", .IdDato = 7311, .PatenteVehiculo = "AA311AA", .Estado = "ACTIVA",
+                                         .CantidadCuotas = 2, .CantidadPeriodos = 2, .FormaVencimiento = "M", .importeTotal = 500D, .TipoPromesa = "O",
+                                         .PrimerVencimiento = Date.Today.AddMonths(-1)}
+        p.Detalle.Add(New PromesaDePagoDetalle With {.Periodo = "2023-11", .importe = 200D, .NumeroCuota = 1, .FechaCuota = Date.Today.AddMonths(-1), .IdUsuario = "admin"})
+        p.Detalle.Add(New PromesaDePagoDetalle With {.Periodo = "2023-12", .importe = 300D, .NumeroCuota = 2, .FechaCuota = Date.Today.AddMonths(1), .IdUsuario = "admin"})
+        Call New PromesasDePagos().Insertar(p)
+        Dim id As Long = CLng(BaseDominios.Consultar("SELECT IdPromesaDePago FROM PromesasDePagos WHERE IdDato = 7311").Rows(0)(0))
+        Call New PromesasDePagos().Actualizar(New PromesasDePagos().GetUno(id))
+        Assert.Equal(2, CInt(BaseDominios.Consultar("SELECT COUNT(*) FROM Alertas WHERE IdDato = 7311").Rows(0)(0)))
+        Assert.Equal(2, CInt(BaseDominios.Consultar("SELECT COUNT(*) FROM PromesasDePagosDetalles D INNER JOIN Alertas A ON A.IdAlerta = D.IdAlerta WHERE D.IdPromesaDePago = " & id).Rows(0)(0)))
+    End Sub
+
+    <Fact>
     Public Sub UnaDeudaOUnaAlertaQueNoEstanDanSuError()
         Assert.Equal("No existe la Deuda.", Assert.ThrowsAny(Of Exception)(Function() New DeudasGenericas().GetUno(7399, 4, 1, 1)).Message)
         Assert.Equal("No existe el Alerta.", Assert.ThrowsAny(Of Exception)(Function() New AlertasCuentas().GetUno(987654)).Message)
