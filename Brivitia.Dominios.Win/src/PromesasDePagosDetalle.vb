@@ -118,7 +118,7 @@ Public Class PromesasDePagosDetalle
                 ' Setting rabDiaFijo above raises its CheckedChanged handler, which overwrites the
                 ' first due date. The stored date therefore has to be written after the radio
                 ' buttons.
-                txtPrimerVencimiento.Text = promesa.PrimerVencimiento.ToString
+                txtPrimerVencimiento.Value = promesa.PrimerVencimiento
 
                 Me.cargarDetalle(promesa.Detalle)
 
