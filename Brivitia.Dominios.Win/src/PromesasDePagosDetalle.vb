@@ -278,13 +278,13 @@ Public Class PromesasDePagosDetalle
         End If
 
 
-        ' Each successful validation stamps the current time, the current user and the ACTIVA
-        ' state, also when an existing promise is modified.
+        ' Each successful validation stamps the current time and the current user, also when an
+        ' existing promise is modified. Only a new promise gets the ACTIVA state.
         DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).FechaCreacion = Now
         DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).IdUsuario = Brivitia.Entidades.Usuario.Actual.Nombre
         DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).IdDato = DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).Dato.IdDato
         DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).PatenteVehiculo = Me.txtPatente.Text
-        DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).Estado = "ACTIVA"
+        If Me.StateForm = Brivitia.Win.StateForm.Insertar Then DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).Estado = "ACTIVA"
 
         DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).CantidadCuotas = Int16.Parse(Me.txtNroCuotas.Text)
         DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).CantidadPeriodos = Int16.Parse(Me.ugvPromesaDePago.Rows.Count.ToString)

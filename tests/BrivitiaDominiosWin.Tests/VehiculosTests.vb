@@ -120,6 +120,32 @@ Public Class VehiculosTests
     End Sub
 
     <Fact>
+    Public Sub UnaPromesaQuebradaModificadaSigueQuebrada()
+        BaseDominiosWin.Consultar("DELETE FROM Datos WHERE IdDato = 905; DELETE FROM PromesasDePagosDetalles WHERE IdPromesaDePago = 9050; DELETE FROM PromesasDePagos WHERE IdPromesaDePago = 9050; " &
+            "INSERT INTO Datos (IdDato, Titular, Titular2, Domicilio, IdLocalidad, IdLocalidad2, PatenteVehiculo, MarcaVehiculo, AnioVehiculo, IdTipoVehiculo, IdEstadoRegistro, TotalDeuda) " &
+            "VALUES (905, 'RIOS ANA', 'RIOS ANA', 'PERU 5', 1, 1, 'FF905FF', 'FIAT', 2016, 1, 1, 0); " &
+            "INSERT INTO PromesasDePagos (IdPromesaDePago, IdDato, IdUsuario, CantidadCuotas, CantidadPeriodos, Estado, FechaCreacion, FormaVencimiento, ImporteTotal, PatenteVehiculo, PrimerVencimiento, TipoPromesa) " &
+            "VALUES (9050, 905, 'admin', 1, 1, 'QUEBRADA', '20240105', 'M', 400, 'FF905FF', '20240131', 'P'); " &
+            "INSERT INTO PromesasDePagosDetalles (IdPromesaDePago, IdUsuario, FechaCuota, Importe, NumeroCuota, Periodo) VALUES (9050, 'admin', '20240131', 400, 1, '2023-11')")
+        Using dialogos As New Dialogos(), ficha = Mostrar(New Brivitia.Dominios.Win.DatosDetalle(New Brivitia.Dominios.Reglas.Datos().GetUno(905)))
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.PromesasDePagosABM)(
+                Sub(abm)
+                    Dim barra = Ctl(Of ToolStrip)(abm, "tstBarra")
+                    CType(barra.Items("tstColumnas"), ToolStripComboBox).SelectedItem = "PatenteVehiculo"
+                    CType(barra.Items("tstBuscar"), ToolStripTextBox).Text = "FF905FF"
+                    Presionar(abm, "tsbFiltrar")
+                    Dim grilla = Ctl(Of UltraGrid)(abm, "dgvDatos")
+                    grilla.ActiveCell = grilla.Rows.Cast(Of UltraGridRow)().Single(Function(r) r.Cells("IdPromesaDePago").Value.ToString() = "9050").Cells(0)
+                    Dialogos.AlAbrir(Of Brivitia.Dominios.Win.PromesasDePagosDetalle)(Sub(det) Ctl(Of Button)(det, "btnAceptar").PerformClick())
+                    Presionar(abm, "tsbEditar")
+                End Sub)
+            Ctl(Of Button)(ficha, "btnPromesas").PerformClick()
+            Assert.Contains("Se actualizo el registro.", dialogos.Mensajes)
+        End Using
+        Assert.Equal("QUEBRADA", BaseDominiosWin.Consultar("SELECT Estado FROM PromesasDePagos WHERE IdPromesaDePago = 9050").Rows(0)(0))
+    End Sub
+
+    <Fact>
     Public Sub UnPeriodoCobradoDesdeLaFichaDelVehiculoSigueEnElVehiculoYBajaSuDeuda()
         BaseDominiosWin.Consultar("DELETE FROM Datos WHERE IdDato = 904; DELETE FROM Pagos WHERE IdPago = 9041; " &
             "INSERT INTO Datos (IdDato, Titular, Domicilio, IdLocalidad, IdLocalidad2, PatenteVehiculo, MarcaVehiculo, AnioVehiculo, IdTipoVehiculo, IdEstadoRegistro, TotalDeuda) " &
