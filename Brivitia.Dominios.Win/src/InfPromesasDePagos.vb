@@ -431,8 +431,8 @@ Public Class InfPromesasDePagos
             Me.Cursor = Cursors.WaitCursor
             ' IdDato is not one of the designer columns, so the table from GetInforme must carry
             ' it for this lookup to succeed.
-            Dim idDeta As Long = Long.Parse(Me.ugDetalle.Rows(e.Cell.Row.Index).Cells("IdDato").Value.ToString)
-            Dim ent As Brivitia.Dominios.Entidades.Dato = New Brivitia.Dominios.Reglas.Datos().GetUno(Long.Parse(Me.ugDetalle.Rows(e.Cell.Row.Index).Cells("IdDato").Value.ToString))
+            Dim idDeta As Long = Long.Parse(e.Cell.Row.Cells("IdDato").Value.ToString)
+            Dim ent As Brivitia.Dominios.Entidades.Dato = New Brivitia.Dominios.Reglas.Datos().GetUno(Long.Parse(e.Cell.Row.Cells("IdDato").Value.ToString))
             ent.Pagos = New Brivitia.Dominios.Reglas.Pagos().GetDeUnDato(idDeta)
             ent.Gestiones = New Brivitia.Dominios.Reglas.Gestiones().GetDeUnDato(idDeta)
             ' Pagos, Gestiones and Alertas are each loaded separately onto the record before the
@@ -476,9 +476,9 @@ Public Class InfPromesasDePagos
             ' caption would stop this button from working.
             If Not e.Cell.Row.Index = -1 And e.Cell.Column.Header.Caption = "Ver" Then
                 'Cargo promesas de ese dato y visualizo
-                Dim ent As Brivitia.Dominios.Entidades.PromesaDePago = New Brivitia.Dominios.Reglas.PromesasDePagos().GetUno(Long.Parse(Me.ugDetalle.Rows(e.Cell.Row.Index).Cells("IdPromesaDePago").Value.ToString))
+                Dim ent As Brivitia.Dominios.Entidades.PromesaDePago = New Brivitia.Dominios.Reglas.PromesasDePagos().GetUno(Long.Parse(e.Cell.Row.Cells("IdPromesaDePago").Value.ToString))
                 ' Only Pagos is attached to the debtor here.
-                Dim dato As Brivitia.Dominios.Entidades.Dato = New Brivitia.Dominios.Reglas.Datos().GetUno(Long.Parse(Me.ugDetalle.Rows(e.Cell.Row.Index).Cells("IdDato").Value.ToString))
+                Dim dato As Brivitia.Dominios.Entidades.Dato = New Brivitia.Dominios.Reglas.Datos().GetUno(Long.Parse(e.Cell.Row.Cells("IdDato").Value.ToString))
                 dato.Pagos = New Brivitia.Dominios.Reglas.Pagos().GetDeUnDato(dato.IdDato)
                 ent.Dato = dato
 
