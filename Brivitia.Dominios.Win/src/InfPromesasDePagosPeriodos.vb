@@ -274,9 +274,9 @@ Public Class InfPromesasDePagosPeriodos
             Dim idd As Int64
             Dim unDato As Dato
             Cursor = Cursors.WaitCursor
-            idd = ugDetalle.Rows(e.Cell.Row.Index).Cells("IdDato").Value
+            idd = e.Cell.Row.Cells("IdDato").Value
 
-            unDato = New Reglas.Datos().GetUno(ugDetalle.Rows(e.Cell.Row.Index).Cells("IdDato").Value)
+            unDato = New Reglas.Datos().GetUno(e.Cell.Row.Cells("IdDato").Value)
             unDato.Pagos = New Reglas.Pagos().GetDeUnDato(IdDato:=idd)
             unDato.Gestiones = New Reglas.Gestiones().GetDeUnDato(IdDato:=idd)
             unDato.Alertas = New Reglas.Alertas().GetDeUnDato(IdDato:=idd)
@@ -317,8 +317,8 @@ Public Class InfPromesasDePagosPeriodos
                     ' is on its caption. Renaming that caption stops this handler from opening
                     ' anything.
                     If e.Cell.Column.Header.Caption = "Ver" Then
-                        Dim promesa As PromesaDePago = New Reglas.PromesasDePagos().GetUno(ugDetalle.Rows(e.Cell.Row.Index).Cells("IdPromesaDePago").Value)
-                        Dim d As Dato = New Reglas.Datos().GetUno(ugDetalle.Rows(e.Cell.Row.Index).Cells("IdDato").Value)
+                        Dim promesa As PromesaDePago = New Reglas.PromesasDePagos().GetUno(e.Cell.Row.Cells("IdPromesaDePago").Value)
+                        Dim d As Dato = New Reglas.Datos().GetUno(e.Cell.Row.Cells("IdDato").Value)
                         d.Pagos = New Reglas.Pagos().GetDeUnDato(IdDato:=d.IdDato)
                         promesa.Dato = d
 

@@ -247,6 +247,27 @@ Public Class InformesTests
     End Sub
 
     <Fact>
+    Public Sub ElInformeDePromesasPorPeriodosAgrupadoAbreElVehiculoDeLaFilaDelGrupo()
+        PromesaDeHoy()
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("InfPromesasDePagosPeriodos")
+            Ctl(Of Button)(f, "btnConsultar").PerformClick()
+            Dim grilla = Ctl(Of UltraGrid)(f, "ugDetalle")
+            grilla.DisplayLayout.Bands(0).SortedColumns.Add("Patente", False, True)
+            Dim fila = grilla.Rows.GetAllNonGroupByRows().Single(Function(r) r.Cells("IdPromesaDePago").Value.ToString() = "8070")
+            grilla.GetType().GetMethod("RaiseDoubleClickCell", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grilla, {fila.Cells(0)})
+            Assert.Empty(dialogos.Mensajes)
+            Dim ficha = Application.OpenForms.OfType(Of Brivitia.Dominios.Win.DatosDetalle)().Single()
+            Assert.Equal("TITULAR 807", Ctl(Of Brivitia.Controles.TextBox)(ficha, "txtTitular").Text)
+            ficha.Close()
+            Dim patente As String = Nothing
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.PromesasDePagosDetalle)(Sub(det) patente = Ctl(Of Brivitia.Controles.TextBox)(det, "txtPatente").Text)
+            grilla.GetType().GetMethod("RaiseClickCellButton", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grilla, {fila.Cells("Ver")})
+            Assert.Empty(dialogos.Mensajes)
+            Assert.Equal("MM807MM", patente)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ElMesCompletoDelInformeDePromesasPorPeriodosVaDelPrimeroAlUltimoDiaDelMes()
         Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("InfPromesasDePagosPeriodos")
             Ctl(Of DateTimePicker)(f, "dtpDesde").Value = New Date(2026, 12, 15)
