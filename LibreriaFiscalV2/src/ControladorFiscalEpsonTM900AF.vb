@@ -41,6 +41,7 @@ Public Class ControladorFiscalEpsonTM900AF : Inherits ControladorFiscal
                 m_comandos.Add("DatosCliente", ComandosFiscales.IMPRIMIR_ITEM_FISCAL_X)
                 m_comandos.Add("FechaYHora", ComandosFiscales.OBTENER_FECHA_HORA)
                 m_comandos.Add("ImprimirItem", ComandosFiscales.IMPRIMIR_ITEM_FISCAL)
+                m_comandos.Add("Subtotal", ComandosFiscales.SUBTOTAL)
                 m_comandos.Add("ImprimirPago", ComandosFiscales.IMPRIMIR_PAGO)
                 m_comandos.Add("CerrarComprobanteFiscal", ComandosFiscales.CERRAR_COMPROBANTE_FISCAL)
                 ' The X and Z reports share one command code. Only the library call differs.
