@@ -84,32 +84,20 @@ Public Class TiposAccesosDocumentos
         Dim sql As New System.Text.StringBuilder("")
         sql.Length = 0
         With sql
-            .AppendLine("SELECT CD.TipoDocumento")
-            .AppendLine("      ,CD.NroDocumento")
-            .AppendLine("      ,C.NombreCliente")
-            .AppendLine("      ,M.IdMarca")
-            .AppendLine("      ,M.NombreMarca")
-            .AppendLine("      ,CD.DescuentoRecargoPorc1")
-            .AppendLine("      ,CD.DescuentoRecargoPorc2")
-            .AppendLine("      ,E.NombreEmpleado")
-            .AppendLine("      ,C.Direccion")
-            .AppendLine("      ,L.NombreLocalidad")
-            .AppendLine("      ,P.NombreProvincia")
-            .AppendLine("      ,C.Telefono")
-            .AppendLine(" FROM ClientesDescuentosMarcas CD ")
-            ' Inner joins keep only clients with a matching seller, locality and province. Any
-            ' missing link drops the row.
-            .AppendLine(" INNER JOIN Clientes C ON C.TipoDocumento = CD.tipodocumento ")
-            .AppendLine("                      AND C.NroDocumento = CD.NroDocumento ")
-            .AppendLine(" INNER JOIN Marcas M ON M.IdMarca = CD.IdMarca ")
-            .AppendLine(" INNER JOIN Empleados E ON E.TipoDocEmpleado = c.TipoDocVendedor ")
-            .AppendLine("                       AND E.NroDocEmpleado = C.NroDocVendedor ")
-            .AppendLine(" INNER JOIN Localidades L ON L.IdLocalidad = C.IdLocalidad ")
-            .AppendLine(" INNER JOIN Provincias  P ON P.IdProvincia = L.IdProvincia ")
-            .AppendLine(" ORDER BY M.NombreMarca")
+            .AppendLine("SELECT TAD.IdTipoAcceso")
+            .AppendLine("      ,TA.NombreTipoAcceso")
+            .AppendLine("      ,TAD.IdTipoDocumentoControl")
+            .AppendLine("      ,TDC.NombreTipoDocumentoControl")
+            .AppendLine("      ,TDC.Tipo")
+            .AppendLine("      ,TAD.Obligatorio")
+            .AppendLine(" FROM TiposAccesosDocumentos TAD ")
+            .AppendLine(" INNER JOIN TiposAccesos TA ON TA.IdTipoAcceso = TAD.IdTipoAcceso")
+            .AppendLine(" INNER JOIN TiposDocumentosControl TDC ON TDC.IdTipoDocumentoControl = TAD.IdTipoDocumentoControl")
+            .AppendLine(" WHERE TAD.IdTipoAcceso = @idTipoAcceso")
+            .AppendLine("   AND TAD.IdTipoDocumentoControl = @idTipoDocumentoControl")
         End With
 
-        Return Me.GetDataTable(sql.ToString)
+        Return Consultar(_da, sql.ToString, "@idTipoAcceso", IdTipoAcceso, "@idTipoDocumentoControl", IdTipoDocumentoControl)
 
 
     End Function

@@ -274,6 +274,23 @@ Public Class SqlServerSiCAPTests
     End Sub
 
     <Fact>
+    Public Sub TiposAccesosDocumentos_InformeDelTipoDeAccesoYDocumentoPedidos()
+        da.OpenConection()
+        Call New TiposDocumentosControl(da).TiposDocumentosControl_I(5, "Carnet", "P")
+        Call New TiposDocumentosControl(da).TiposDocumentosControl_I(6, "Seguro de vida", "P")
+        Dim sql As New TiposAccesosDocumentos(da)
+        sql.TiposAccesosDocumentos_I("VISITA", 5, True)
+        sql.TiposAccesosDocumentos_I("VISITA", 6, False)
+        sql.TiposAccesosDocumentos_I("EMPLEADO", 5, False)
+
+        Dim fila As DataRow = sql.GetInfTiposAccesosDocumentos("VISITA", 5).Rows.Cast(Of DataRow)().Single()
+        Assert.Equal("Visita", fila("NombreTipoAcceso"))
+        Assert.Equal("Carnet", fila("NombreTipoDocumentoControl"))
+        Assert.True(CBool(fila("Obligatorio")))
+        da.CloseConection()
+    End Sub
+
+    <Fact>
     Public Sub Transaccion_RevertidaNoDejaFilas()
         Dim sql As New MotivosIngreso(da)
         da.OpenConection()
