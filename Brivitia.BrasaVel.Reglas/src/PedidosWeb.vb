@@ -16,11 +16,13 @@ Public Class PedidosWeb
                     Return
                 End If
                 Dim serializer As New DataContractJsonSerializer(GetType(List(Of PedidoWeb)))
-                ' e.Result throws when the download failed, so callback runs only on success.
-                Dim r As List(Of PedidoWeb)
-                Using result As Stream = e.Result
-                    r = TryCast(serializer.ReadObject(result), List(Of PedidoWeb))
-                End Using
+                ' A failed or cancelled download has no result: callback gets Nothing, as for an answer that is no list.
+                Dim r As List(Of PedidoWeb) = Nothing
+                If (e.Error Is Nothing AndAlso Not e.Cancelled) Then
+                    Using result As Stream = e.Result
+                        r = TryCast(serializer.ReadObject(result), List(Of PedidoWeb))
+                    End Using
+                End If
                 callback(r)
             End Sub
         webClient.OpenReadAsync(uri)
