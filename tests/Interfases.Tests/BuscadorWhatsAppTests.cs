@@ -80,6 +80,20 @@ namespace Interfases.Tests
         }
 
         [Fact]
+        public void EnterEnUnaListaVaciaNoConfirmaNada()
+        {
+            using (var f = new BuscadorWhatsApp { _tipoContacto = "CLI" })
+            {
+                f.Show();
+                Buscar(f, "uteNombreDestinatario", "Nadie");
+                Invocar(Vista(f.ugDestinatario), "OnKeyPress", new KeyPressEventArgs((char)13));
+
+                Assert.NotEqual(CapaEntidades.Enumeraciones.StateForm.Aceptar, f.StateForm);
+                Assert.True(f.Visible);
+            }
+        }
+
+        [Fact]
         public void ElCodigoDeProveedorBuscaComoTextoYEnterConfirmaLaFilaActiva()
         {
             using (var f = new BuscadorWhatsApp { _tipoContacto = "PRV" })

@@ -312,8 +312,8 @@ namespace Interfases
         private void ugDestinatario_KeyPress(object sender, KeyPressEventArgs e)
         {
             // Enter on the grid confirms the active row exactly like a double click. Both handlers
-            // must stay in step.
-            if (e.KeyChar == (char)Keys.Enter)
+            // must stay in step. With no row active (an empty list) there is nothing to confirm.
+            if (e.KeyChar == (char)Keys.Enter && ugDestinatario.ActiveRow != null)
             {
                 switch (_tipoContacto)
                 {
