@@ -102,6 +102,7 @@ Public Class TorneosSocios
     Private Sub CargarUno(ByVal o As TorneoSocio, ByVal dr As System.Data.DataRow)
         With o
             .Torneo = New Torneos(da)._GetUno(Integer.Parse(dr(TorneoSocio.Columnas.IdTorneo.ToString()).ToString))
+            .Socio = .Torneo.Jugadores.First(Function(s) s.TipoDocSocio.TipoDocumento = dr(TorneoSocio.Columnas.TipoDocSocio.ToString()).ToString AndAlso s.NroDocSocio = Long.Parse(dr(TorneoSocio.Columnas.NroDocSocio.ToString()).ToString))
             .FechaInscripcion = DateTime.Parse(dr(TorneoSocio.Columnas.FechaInscripcion.ToString()).ToString)
             .Pago = Boolean.Parse(dr(TorneoSocio.Columnas.Pago.ToString()).ToString)
             .MontoAbonado = Decimal.Parse(dr(TorneoSocio.Columnas.MontoAbonado.ToString()).ToString)

@@ -61,4 +61,25 @@ Public Class TorneosTests
         Assert.Equal(1200D, torneos.GetUno(torneo.IdTorneo).TarifasGolf.Single().Monto)
     End Sub
 
+    <Fact>
+    Public Sub UnaInscripcionLeidaTraeASuSocioYSeBorra()
+        BaseSiClub.Ejecutar("INSERT INTO TiposTorneos (IdTipoTorneo, NombreTipoTorneo, HandicapAl85) VALUES (8, 'Stableford', 0)")
+        BaseSiClub.Ejecutar("INSERT INTO CategoriasTorneos (IdCategoriaTorneo, NombreCategoriaTorneo) VALUES (8, 'Seniors')")
+        Dim socio As Socio = NuevoSocio("Rios Marta", NuevaCategoria(1200D))
+        Call New Socios().Insertar(socio)
+        Dim torneos As New Torneos()
+        Dim torneo As New Torneo With {.IdTorneo = torneos.GetProximoId(), .NombreTorneo = "Copa Primavera", .Estado = True, .FechaInicio = #9/6/2025#, .FechaFin = #9/6/2025#}
+        torneo.TipoTorneo = New TiposTorneos().GetUno(8)
+        torneo.CategoriasTorneos = New List(Of CategoriaTorneo) From {New CategoriaTorneo With {.IdCategoriaTorneo = 8}}
+        torneos.Insertar(torneo)
+        BaseSiClub.Ejecutar("INSERT INTO TorneosSocios (IdTorneo, TipoDocSocio, NroDocSocio, FechaInscripcion, Pago, MontoAbonado, Handicap, IdCategoriaTorneo) VALUES (@p0, 'DNI', @p1, '2025-09-01', 0, 0, 0, 8)",
+                            torneo.IdTorneo, socio.NroDocCliente)
+
+        ' As the tournaments screen deletes a sign-up: read again by its key, then Borrar.
+        Dim inscripto As TorneoSocio = New TorneosSocios().GetUno(torneo.IdTorneo, "DNI", socio.NroDocCliente)
+        Call New TorneosSocios().Borrar(inscripto)
+        Assert.Equal(0, New TorneosSocios().GetPorTorneo(torneo.IdTorneo).Rows.Count)
+        Assert.Equal("Rios Marta", inscripto.Socio.NombreSocio)
+    End Sub
+
 End Class
