@@ -8,7 +8,7 @@ Public Class ArchivoDebitoRespuestaDatoBSF
     Private _codigoDeOperacion As Integer
     Private _importe As Decimal
     Private _fechaImputacion As Date
-    Private _nroComprobante As Integer
+    Private _nroComprobante As Long
     Private _cuit As Long
     Private _denominacionDeLaCuenta As String
     Private _referenciaUnivocaDebito As String
@@ -65,11 +65,11 @@ Public Class ArchivoDebitoRespuestaDatoBSF
             _fechaImputacion = value
         End Set
     End Property
-    Public Property NroComprobante() As Integer
+    Public Property NroComprobante() As Long
         Get
             Return _nroComprobante
         End Get
-        Set(ByVal value As Integer)
+        Set(ByVal value As Long)
             _nroComprobante = value
         End Set
     End Property
@@ -232,9 +232,8 @@ Public Class ArchivoDebitoRespuestaDatoBSF
         ' Same thousandths encoding as the presentation file: "00000001234500" -> 1234.5.
         resp.Importe = Decimal.Parse(linea.Substring(30, 14)) / 1000
         resp.FechaImputacion = New Date(Integer.Parse(linea.Substring(44, 4)), Integer.Parse(linea.Substring(48, 2)), Integer.Parse(linea.Substring(50, 2)))
-        ' This field is 10 digits, but it is parsed into Integer. Values above 2147483647 throw
-        ' OverflowException.
-        resp.NroComprobante = Integer.Parse(linea.Substring(52, 10))
+        ' 10 digits, read as Long as the presentation file writes it.
+        resp.NroComprobante = Long.Parse(linea.Substring(52, 10))
         ' 11 digits always fit in a Long.
         resp.CUIT = Long.Parse(linea.Substring(62, 11))
         resp.DenominacionDeLaCuenta = linea.Substring(73, 16)

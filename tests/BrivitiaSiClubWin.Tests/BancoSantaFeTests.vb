@@ -59,4 +59,15 @@ Public Class BancoSantaFeTests
         Assert.StartsWith("01", lineas(2))
     End Sub
 
+    <Fact>
+    Public Sub RespuestaDeDebitosLeeUnComprobanteDeDiezCifras()
+        ' Header (46) and one 225-wide detail whose voucher is 9999999999.
+        Dim detalle As String = "000000" & "0110599520000012345678" & "01" & "00000001500250" & "20240313" & "9999999999" & "20123456789" & "PEREZ JUAN      " &
+                                New String(" "c, 31) & "01" & "000" & New String(" "c, 60) & "20240313" & "0123" & "0045" & "20240310" & "000001" & New String(" "c, 10)
+        Using lector As New StreamReader(New MemoryStream(Text.Encoding.ASCII.GetBytes("999601230045" & "20240313" & "000001" & "00000001500250" & "000001" & vbCrLf & detalle)))
+            Dim respuesta = New ArchivoDebitoRespuestaBSF().GetInfo(lector)
+            Assert.Equal(9999999999L, CLng(Assert.Single(respuesta.Datos).NroComprobante))
+        End Using
+    End Sub
+
 End Class
