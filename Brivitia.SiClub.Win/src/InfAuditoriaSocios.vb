@@ -157,10 +157,12 @@ Public Class InfAuditoriaSocios
             _publicos.PreparaGrillaSocios(bscNroDoc)
 
             Dim actBus As New Brivitia.SiClub.Reglas.Socios
+            Dim nro As Long = -1
 
             If bscNroDoc.Text.Trim.Length > 0 Then
-                Long.Parse(bscNroDoc.Text.Trim)
+                nro = Long.Parse(bscNroDoc.Text.Trim)
             End If
+            bscNroDoc.Datos = actBus.GetFiltradoPorTipoYNroDocumento(cmbTipoDoc.Text, nro, True)
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)

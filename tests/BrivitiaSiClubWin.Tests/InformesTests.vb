@@ -31,14 +31,14 @@ Public Class InformesTests
         Return tabla
     End Function
 
-    ''' <summary>The audit of one member, picked by name, with every operation; the list is printed to the viewer.</summary>
-    Private Shared Sub AuditoriaDeUnSocio(ByVal pantalla As String)
-        Dim nombre = "Auditado " & pantalla
-        SocioNuevo(nombre, If(pantalla = "InfTRANSITORIO", "23000002", "23000001"))
+    ''' <summary>The audit of one member, picked by name (or by the document given), with every operation; the list is printed to the viewer.</summary>
+    Private Shared Sub AuditoriaDeUnSocio(ByVal pantalla As String, Optional ByVal documento As String = Nothing)
+        Dim nombre = "Auditado " & If(documento, pantalla)
+        SocioNuevo(nombre, If(documento, If(pantalla = "InfTRANSITORIO", "23000002", "23000001")))
         Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)(pantalla)
             Ctl(Of CheckBox)(f, "chbSocio").Checked = True
-            Dim socio = Ctl(Of Brivitia.Controles.Buscador)(f, "bscSocio")
-            socio.Text = nombre
+            Dim socio = Ctl(Of Brivitia.Controles.Buscador)(f, If(documento Is Nothing, "bscSocio", "bscNroDoc"))
+            socio.Text = If(documento, nombre)
             socio.PresionarBoton()
             Ctl(Of Button)(f, "btnConsultar").PerformClick()
             Assert.Empty(dialogos.Mensajes)
@@ -61,6 +61,11 @@ Public Class InformesTests
     <Fact>
     Public Sub ElInformeTransitorioMuestraElAltaDelSocioYLaImprime()
         AuditoriaDeUnSocio("InfTRANSITORIO")
+    End Sub
+
+    <Fact>
+    Public Sub LaAuditoriaDeSociosBuscaAlSocioPorSuDocumento()
+        AuditoriaDeUnSocio("InfAuditoriaSocios", "23000005")
     End Sub
 
     <Fact>
