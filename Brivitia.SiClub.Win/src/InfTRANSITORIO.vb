@@ -149,9 +149,11 @@ Public Class InfTRANSITORIO
         Try
             _publicos.PreparaGrillaSocios(bscNroDoc)
             Dim cReglas As New Socios()
+            Dim nro As Long = -1
             If bscNroDoc.Text.Trim.Length > 0 Then
-                Dim nro As Long = Long.Parse(bscNroDoc.Text.Trim)
+                nro = Long.Parse(bscNroDoc.Text.Trim)
             End If
+            bscNroDoc.Datos = cReglas.GetFiltradoPorTipoYNroDocumento(cmbTipoDoc.Text, nro, True)
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try

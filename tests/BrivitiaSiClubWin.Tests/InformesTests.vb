@@ -69,6 +69,11 @@ Public Class InformesTests
     End Sub
 
     <Fact>
+    Public Sub ElInformeTransitorioBuscaAlSocioPorSuDocumento()
+        AuditoriaDeUnSocio("InfTRANSITORIO", "23000006")
+    End Sub
+
+    <Fact>
     Public Sub LaAuditoriaDeClientesMuestraLasAltasDelDia()
         SocioNuevo("Auditado Cliente", "23000003")
         Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("InfAuditoriaClientes")
