@@ -163,9 +163,11 @@ Public Class InfPendienteDeSocios
         Try
             _publicos.PreparaGrillaSocios(bscNroDoc)
             Dim reglas As New Socios
+            Dim prueba As Int64 = -1
             If bscNroDoc.Text.Trim.Length > 0 Then
-                Dim prueba As Int64 = Long.Parse(bscNroDoc.Text.Trim)
+                prueba = Long.Parse(bscNroDoc.Text.Trim)
             End If
+            bscNroDoc.Datos = reglas.GetFiltradoPorTipoYNroDocumento(cmbTipoDoc.Text, prueba, True)
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try

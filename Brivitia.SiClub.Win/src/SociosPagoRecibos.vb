@@ -160,9 +160,11 @@ Public Class SociosPagoRecibos
         Try
             _publicos.PreparaGrillaSocios(Me.bscNroDoc)
             Dim RSoc As New Socios
+            Dim NSoc As Long = -1
             If Me.bscNroDoc.Text.Trim.Length > 0 Then
-                Dim NSoc As Long = Long.Parse(Me.bscNroDoc.Text.Trim)
+                NSoc = Long.Parse(Me.bscNroDoc.Text.Trim)
             End If
+            Me.bscNroDoc.Datos = RSoc.GetFiltradoPorTipoYNroDocumento(Me.cmbTipoDoc.Text, NSoc, True)
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try

@@ -156,6 +156,29 @@ Public Class CuotasTests
     End Sub
 
     <Fact>
+    Public Sub PagoDeCuotasBuscaAlSocioPorSuDocumento()
+        Dim id = Socio("Pago Dora", Categoria("Pago D", 1000D))
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("SociosPagoRecibos")
+            Dim documento = Ctl(Of Brivitia.Controles.Buscador)(f, "bscNroDoc")
+            documento.Text = (77000000 + id).ToString()
+            documento.PresionarBoton()
+            Assert.Equal("Pago Dora", Ctl(Of Brivitia.Controles.Buscador)(f, "bscSocio").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InformeDePendientesBuscaAlSocioPorSuDocumento()
+        Dim id = Socio("Pendiente Dora", Categoria("Pendiente D", 800D))
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("InfPendienteDeSocios")
+            Ctl(Of CheckBox)(f, "chbSocio").Checked = True
+            Dim documento = Ctl(Of Brivitia.Controles.Buscador)(f, "bscNroDoc")
+            documento.Text = (77000000 + id).ToString()
+            documento.PresionarBoton()
+            Assert.Equal("Pendiente Dora", Ctl(Of Brivitia.Controles.Buscador)(f, "bscSocio").Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub InformeDePendientesYArchivoDeCobranza()
         Dim cat = Categoria("Pendiente C", 800D)
         Dim id = Socio("Pendiente Carla", cat)
