@@ -213,12 +213,17 @@ Public Class InformesTests
 
     <Fact>
     Public Sub ElInformeDePromesasAgrupadoAbreElVehiculoDeLaFilaDelGrupo()
+        AgrupadoAbreElVehiculoDeLaFilaDelGrupo("InfPromesasDePagos", "PatenteVehiculo", True)
+    End Sub
+
+    ' Groups the report's grid by the plate, then double-clicks a row inside its group and presses its Ver button.
+    Private Sub AgrupadoAbreElVehiculoDeLaFilaDelGrupo(pantalla As String, columnaPatente As String, porPromesa As Boolean)
         PromesaDeHoy()
-        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("InfPromesasDePagos")
-            Ctl(Of RadioButton)(f, "rbPromesa").Checked = True
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)(pantalla)
+            If porPromesa Then Ctl(Of RadioButton)(f, "rbPromesa").Checked = True
             Ctl(Of Button)(f, "btnConsultar").PerformClick()
             Dim grilla = Ctl(Of UltraGrid)(f, "ugDetalle")
-            grilla.DisplayLayout.Bands(0).SortedColumns.Add("PatenteVehiculo", False, True)
+            grilla.DisplayLayout.Bands(0).SortedColumns.Add(columnaPatente, False, True)
             Dim fila = grilla.Rows.GetAllNonGroupByRows().Single(Function(r) r.Cells("IdPromesaDePago").Value.ToString() = "8070")
             grilla.GetType().GetMethod("RaiseDoubleClickCell", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grilla, {fila.Cells(0)})
             Assert.Empty(dialogos.Mensajes)
@@ -248,23 +253,7 @@ Public Class InformesTests
 
     <Fact>
     Public Sub ElInformeDePromesasPorPeriodosAgrupadoAbreElVehiculoDeLaFilaDelGrupo()
-        PromesaDeHoy()
-        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("InfPromesasDePagosPeriodos")
-            Ctl(Of Button)(f, "btnConsultar").PerformClick()
-            Dim grilla = Ctl(Of UltraGrid)(f, "ugDetalle")
-            grilla.DisplayLayout.Bands(0).SortedColumns.Add("Patente", False, True)
-            Dim fila = grilla.Rows.GetAllNonGroupByRows().Single(Function(r) r.Cells("IdPromesaDePago").Value.ToString() = "8070")
-            grilla.GetType().GetMethod("RaiseDoubleClickCell", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grilla, {fila.Cells(0)})
-            Assert.Empty(dialogos.Mensajes)
-            Dim ficha = Application.OpenForms.OfType(Of Brivitia.Dominios.Win.DatosDetalle)().Single()
-            Assert.Equal("TITULAR 807", Ctl(Of Brivitia.Controles.TextBox)(ficha, "txtTitular").Text)
-            ficha.Close()
-            Dim patente As String = Nothing
-            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.PromesasDePagosDetalle)(Sub(det) patente = Ctl(Of Brivitia.Controles.TextBox)(det, "txtPatente").Text)
-            grilla.GetType().GetMethod("RaiseClickCellButton", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grilla, {fila.Cells("Ver")})
-            Assert.Empty(dialogos.Mensajes)
-            Assert.Equal("MM807MM", patente)
-        End Using
+        AgrupadoAbreElVehiculoDeLaFilaDelGrupo("InfPromesasDePagosPeriodos", "Patente", False)
     End Sub
 
     <Fact>
