@@ -342,7 +342,7 @@ Public Class ComprasLiquidacion
         If tipo.HasValue Then
             Dim liq As Entidades.Liquidacion = rLiquidaciones._GetUno(periodo)
             rdLiquidaciones.Liquidaciones_U(periodo, importePasado, importePasadoAlquileres,
-                                        liq.TotalExpensaAdicionalEslora,
+                                        liq.TotalExpensaAdicionalAlturaTotal,
                                         liq.TotalAlquiler, liq.TotalServicios,
                                     liq.TotalGastosAdmin,
                                     liq.TotalGastosIntermAlq,
@@ -352,7 +352,7 @@ Public Class ComprasLiquidacion
                                     importePasado + importePasadoAlquileres,
                                     cantidadCamas, liq.CantAccionesExpensas,
                                     liq.CantAccionesAlquileres, liq.CantAccionesInversionistas,
-                                    liq.ImporteAdicionalPorAccionOtros,
+                                    liq.ImporteGananciasAdicPorAccion,
                                     liq.ImporteAdicionalPorAccionOtros,
                                             liq.ProcesoAlquileres,
                                             True)

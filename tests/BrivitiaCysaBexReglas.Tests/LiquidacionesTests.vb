@@ -201,6 +201,18 @@ Public Class LiquidacionesTests
     End Sub
 
     <Fact>
+    Public Sub LosCargosDeUnPeriodoSonSoloLosDeEsePeriodo()
+        BaseCysaBex.Ejecutar("DELETE FROM Cargos WHERE PeriodoLiquidacion IN (204101, 204102)")
+        BaseCysaBex.Ejecutar("INSERT INTO Cargos (IdCargo, PeriodoLiquidacion, IdCliente, ImporteTotal) VALUES (904101, 204101, 1, 10), (904102, 204102, 1, 20)")
+        Try
+            Dim cargos As DataTable = New Brivitia.CysaBex.Cliente.Cargos().GetAll(204101)
+            Assert.Equal({904101}, cargos.Rows.Cast(Of DataRow)().Select(Function(r) CInt(r("IdCargo"))))
+        Finally
+            BaseCysaBex.Ejecutar("DELETE FROM Cargos WHERE PeriodoLiquidacion IN (204101, 204102)")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub UnaCompraPasadaALaLiquidacionSeSumaALosGastosOperativosYSeRevierte()
         BaseCysaBex.Ejecutar("INSERT INTO Proveedores (IdProveedor, NombreProveedor, TipoDocProveedor, NroDocProveedor) VALUES (1, 'Limpieza SA', 'CUIT', 30111111110)")
         BaseCysaBex.Ejecutar("INSERT INTO ComprasProductos (IdSucursal, IdTipoComprobante, Letra, CentroEmisor, NumeroComprobante, IdProveedor, Orden, IdConcepto, Importe, Alicuota," &
@@ -219,6 +231,23 @@ Public Class LiquidacionesTests
         reglas.RevierteMovimientosLiquidaciones(New List(Of ComprasLiquidacion) From {parte})
         Assert.Equal(antes, reglas.GetTotalComprasLiquidaciones())
         Assert.Equal(1000D, CDec(BaseCysaBex.Consultar("SELECT MontoSaldo FROM ComprasProductos WHERE NumeroComprobante = 77").Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub PasarComprasAUnaLiquidacionDeExpensasConservaLosImportesQueNoRecalcula()
+        Const periodo As Integer = 204201
+        BaseCysaBex.Ejecutar("INSERT INTO Liquidaciones (PeriodoLiquidacion, FechaLiquidacion, TotalExpensas, TotalExpensaAdicionalEslora, TotalExpensaAdicionalAlturaTotal," &
+                             " ImporteGananciasAdicPorAccion, ImporteAdicionalPorAccionOtros, ProcesoAlquileres, ProcesoExpensas) VALUES (@p0, @p1, 0, 2, 5, 7, 3, 0, 1)", periodo, Today)
+        Dim compras As New Brivitia.CysaBex.Reglas.ComprasLiquidacion()
+        Try
+            compras.GuardarLiquidacion(compras.GetUltimaLiquidacion(periodo), periodo, Liquidacion.TipoLiquidacion.Expensas)
+            Dim liq As Liquidacion = New Brivitia.CysaBex.Cliente.Liquidaciones().GetUno(periodo)
+            Assert.Equal(7D, liq.ImporteGananciasAdicPorAccion)
+            Assert.Equal(3D, liq.ImporteAdicionalPorAccionOtros)
+            Assert.Equal(5D, liq.TotalExpensaAdicionalAlturaTotal)
+        Finally
+            compras.EliminarLiquidacion(periodo, Nothing)
+        End Try
     End Sub
 
     <Fact>

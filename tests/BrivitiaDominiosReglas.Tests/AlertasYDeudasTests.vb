@@ -126,9 +126,40 @@ Public Class AlertasYDeudasTests
     End Sub
 
     <Fact>
+    Public Sub LosPagosSeBuscanPorElNombreDeSuSegundaLocalidad()
+        BaseDominios.Ejecutar("INSERT INTO Localidades (IdLocalidad, NombreLocalidad, IdProvincia) VALUES (7360, 'CASILDA', 'SF')")
+        BaseDominios.Ejecutar("INSERT INTO Pagos (IdPago, IdDato, Periodo, ImporteAproximado, ImporteCobrado, DarDeBaja, IdLocalidad, IdLocalidad2) VALUES (9560, 560, '2024/01', 500, 0, 0, 1, 7360)")
+        Dim hallados As DataTable = New Pagos().Buscar(New Brivitia.Entidades.Buscar With {.Columna = "NombreLocalidad2", .Valor = "CASILDA"})
+        Assert.Equal(9560L, CLng(Assert.Single(hallados.Rows.Cast(Of DataRow)())("IdPago")))
+    End Sub
+
+    <Fact>
+    Public Sub LosVehiculosSeBuscanPorElNombreDeSuSegundaLocalidad()
+        BaseDominios.Ejecutar("INSERT INTO Localidades (IdLocalidad, NombreLocalidad, IdProvincia) VALUES (7361, 'FIRMAT', 'SF')")
+        BaseDominios.Ejecutar("INSERT INTO Datos (IdDato, Titular, Domicilio, IdLocalidad, IdLocalidad2, PatenteVehiculo, MarcaVehiculo, AnioVehiculo, IdTipoVehiculo, IdEstadoRegistro, TotalDeuda) VALUES (561, 'ROJAS EVA', 'SALTA 6', 1, 7361, 'AC561CD', 'FORD', 2017, 1, 1, 0)")
+        Dim hallados As DataTable = New Datos().Buscar(New Brivitia.Entidades.Buscar With {.Columna = "NombreLocalidad2", .Valor = "FIRMAT"})
+        Assert.Equal(561L, CLng(Assert.Single(hallados.Rows.Cast(Of DataRow)())("IdDato")))
+    End Sub
+
+    <Fact>
     Public Sub UnaPartidaSeLeePorSuNumero()
         BaseDominios.Ejecutar("INSERT INTO Inmobiliario (Partida, IdTipoImpuesto, IdMunicipio, Contribuyente, Deuda) VALUES (7308, 2, 1, 'VEGA LUZ', 700)")
         Assert.Equal("VEGA LUZ", Assert.Single(New Inmobiliario().GetCuenta(7308, 2, 1).Rows.Cast(Of DataRow)())("Contribuyente"))
+    End Sub
+
+    <Fact>
+    Public Sub UnaPromesaModificadaSinCambiosConservaUnaAlertaPorCuota()
+        ' Installment 1 fell due a month ago, so its reminder is past; installment 2 falls due next month.
+        Dim p As New PromesaDePago With {.FechaCreacion = Date.Now, .IdUsuario = "admin", .IdDato = 7311, .PatenteVehiculo = "AA311AA", .Estado = "ACTIVA",
+                                         .CantidadCuotas = 2, .CantidadPeriodos = 2, .FormaVencimiento = "M", .importeTotal = 500D, .TipoPromesa = "O",
+                                         .PrimerVencimiento = Date.Today.AddMonths(-1)}
+        p.Detalle.Add(New PromesaDePagoDetalle With {.Periodo = "2023-11", .importe = 200D, .NumeroCuota = 1, .FechaCuota = Date.Today.AddMonths(-1), .IdUsuario = "admin"})
+        p.Detalle.Add(New PromesaDePagoDetalle With {.Periodo = "2023-12", .importe = 300D, .NumeroCuota = 2, .FechaCuota = Date.Today.AddMonths(1), .IdUsuario = "admin"})
+        Call New PromesasDePagos().Insertar(p)
+        Dim id As Long = CLng(BaseDominios.Consultar("SELECT IdPromesaDePago FROM PromesasDePagos WHERE IdDato = 7311").Rows(0)(0))
+        Call New PromesasDePagos().Actualizar(New PromesasDePagos().GetUno(id))
+        Assert.Equal(2, CInt(BaseDominios.Consultar("SELECT COUNT(*) FROM Alertas WHERE IdDato = 7311").Rows(0)(0)))
+        Assert.Equal(2, CInt(BaseDominios.Consultar("SELECT COUNT(*) FROM PromesasDePagosDetalles D INNER JOIN Alertas A ON A.IdAlerta = D.IdAlerta WHERE D.IdPromesaDePago = " & id).Rows(0)(0)))
     End Sub
 
     <Fact>
