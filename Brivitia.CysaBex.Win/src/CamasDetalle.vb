@@ -1,4 +1,5 @@
 Imports Brivitia.Win.Extensiones
+Imports Brivitia.Entidades.Extensiones
 Imports Brivitia.CysaBex.Reglas
 Imports Brivitia.CysaBex.Cliente
 Imports Infragistics.Win
@@ -143,8 +144,8 @@ Public Class CamasDetalle
     End Function
 
     Protected Overrides Function ValidarDetalle() As String
-        ' Zero is the database default, so zero means the volume was not entered.
-        If Long.Parse(txtm3.Text) = 0 Then 'DefaultValue =0 en Base de datos
+        ' Zero is the database default, so zero (or an empty box) means the volume was not entered.
+        If txtm3.Text.ValorNumericoPorDefecto(Of Long)(0L) = 0 Then 'DefaultValue =0 en Base de datos
             txtm3.Focus()
             Return "Debe Ingresar los M3."
         End If

@@ -118,6 +118,13 @@ Public Class EmbarcacionesTests
     End Sub
 
     <Fact>
+    Public Sub UnaCamaConLosM3BorradosAlAceptarlaLosPide()
+        Consultar("DELETE FROM Camas WHERE CodigoCama = 'C-81'; INSERT INTO Camas (IdCama, CodigoCama, IdNave, Lado, Fila, Columna, Posicion, m3, IdCategoriaCama, Coeficiente, Estado) VALUES (9810, 'C-81', 1, 'A', '1', '1', 1, 10, 1, 1, 'ALTA')")
+        Dim mensajes = EditarCama("C-81", Sub(det) Ctl(Of Control)(det, "txtm3").Text = "")
+        Assert.Contains("Debe Ingresar los M3.", String.Join("", mensajes))
+    End Sub
+
+    <Fact>
     Public Sub LaCamaSeEligeDeUnaListaDeVariasLibresConSusColumnas()
         SocioConEmbarcacion(762, "Titular Goleta", 662, 9703, "Goleta")
         Consultar("DELETE FROM Camas WHERE CodigoCama LIKE 'L-97%'; INSERT INTO Camas (IdCama, CodigoCama, IdNave, Posicion, m3, IdCategoriaCama, Coeficiente, Estado) VALUES (9711, 'L-971', 1, 1, 10, 1, 1, 'ALTA'), (9712, 'L-972', 1, 1, 10, 1, 1, 'ALTA')")
