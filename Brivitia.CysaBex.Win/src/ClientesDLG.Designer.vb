@@ -144,7 +144,7 @@ Partial Class ClientesDLG
         '
         Me.bscCodigoCliente.ActivarFiltroEnGrilla = True
         Me.bscCodigoCliente.BindearPropiedadControl = "Text"
-        Me.bscCodigoCliente.BindearPropiedadEntidad = "ZonaGeografica.IdZonaGeografica"
+        Me.bscCodigoCliente.BindearPropiedadEntidad = "Cliente.CodigoCliente"
         Me.bscCodigoCliente.ConfigBuscador = Nothing
         Me.bscCodigoCliente.Datos = Nothing
         Me.bscCodigoCliente.FilaDevuelta = Nothing
