@@ -282,7 +282,10 @@ Partial Public Class GeneracionLiquidacion
     ''' but has no invoice date yet. Types other than ALQUILERES and EXPENSAS always give False.
     ''' </summary>
     Public Function ValidaLiquidaFactura(cTipo As Brivitia.Controles.ComboBox) As Boolean
+        ' PeriodoLiquidacion resets chbTomaFoto; the user's choice on it is put back.
+        Dim bTomaFoto As Boolean = Me.chbTomaFoto.Checked
         Dim pPeriodoLiquidacion As Date = Me.PeriodoLiquidacion()
+        Me.chbTomaFoto.Checked = bTomaFoto
         Dim cliLiq As New CysaBex.Cliente.Liquidaciones
         Dim itemLiq As Liquidacion = cliLiq.GetUno(Integer.Parse(pPeriodoLiquidacion.AddMonths(-1).ToString("yyyyMM")))
         Dim cRes As Boolean = False
@@ -399,9 +402,8 @@ Partial Public Class GeneracionLiquidacion
 
     ''' <summary>
     ''' Works out the next period to settle as the month after the last settled one. For example,
-    ''' 202403 becomes 2024-03-01 and 2024-04-01 is returned. Calling this also resets chbTomaFoto,
-    ''' so anything that calls it, including ValidaLiquidaFactura, drops the user's choice on that
-    ''' box.
+    ''' 202403 becomes 2024-03-01 and 2024-04-01 is returned. Calling this also resets chbTomaFoto;
+    ''' ValidaLiquidaFactura puts the user's choice on that box back.
     ''' </summary>
     Private Function PeriodoLiquidacion() As Date
         Dim cliLiq As New CysaBex.Cliente.Liquidaciones

@@ -74,4 +74,36 @@ Public Class LiquidacionTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub LaFotoDesmarcadaDeLasExpensasQuedaDesmarcadaAlConsultar()
+        EmbarcacionConCargo("Foto " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        Dim separado = Brivitia.CysaBex.Entidades.Parametro.Parametros.CARGOSLIQUIDAALQUILEREXPENSASSEPARADO.ToString()
+        BaseProcesos.Parametro(separado, "True")
+        Try
+            Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("GeneracionLiquidacion")
+                Ctl(Of ComboBox)(pantalla, "cmbTipo").SelectedValue = Brivitia.CysaBex.Entidades.Liquidacion.TipoLiquidacion.Expensas
+                Dim foto = Ctl(Of CheckBox)(pantalla, "chbTomaFoto")
+                foto.Checked = False
+                Ctl(Of TextBox)(pantalla, "txtTotalGastosOperativos").Text = "1000"
+                Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+                Assert.NotEmpty(Ctl(Of Infragistics.Win.UltraWinGrid.UltraGrid)(pantalla, "ugDetalle").Rows)
+                Assert.False(foto.Checked)
+            End Using
+        Finally
+            BaseProcesos.Parametro(separado, "False")
+        End Try
+    End Sub
+
+    ''' <summary>A client with a share, holding a boat of the shipped category with a length surcharge, which the next period's charges bill.</summary>
+    Private Shared Function EmbarcacionConCargo(ByVal nombre As String) As Brivitia.CysaBex.Entidades.Embarcacion
+        Dim cliente = Datos.NuevoCliente(nombre)
+        cliente.Acciones.Add(New Brivitia.CysaBex.Entidades.AccionCliente With {.IdAccion = Datos.NuevaAccion().IdAccion,
+                                                                              .Tipo = Brivitia.CysaBex.Entidades.AccionCliente.TipoCliente.T.ToString})
+        Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(cliente)
+        Dim emb = Datos.NuevaEmbarcacion("Barco de " & nombre, cliente, Datos.NuevaCama("L"))
+        emb.ImporteAdicionalEslora = 100D
+        Call New Brivitia.CysaBex.Cliente.Embarcaciones().Insertar(emb)
+        Return emb
+    End Function
+
 End Class
