@@ -152,6 +152,8 @@ Partial Public Class GeneracionLiquidacion
                 Me.UltraGridPrintDocument1.Grid = Me.ugClientes
             ElseIf TabControl1.SelectedTab Is TabPage3 Then
                 Me.UltraGridPrintDocument1.Grid = Me.ugEmbarcaciones
+            ElseIf TabControl1.SelectedTab Is TabPage4 Then
+                Me.UltraGridPrintDocument1.Grid = Me.ugEmbarcacionesClientes
             End If
 
             'CONFIGURACIONES GENERALES DE LA IMPRESION'
@@ -188,6 +190,9 @@ Partial Public Class GeneracionLiquidacion
             ElseIf TabControl1.SelectedTab Is TabPage3 Then
                 ugAux = Me.ugEmbarcaciones
                 Sufijo = "_Embarcaciones"
+            ElseIf TabControl1.SelectedTab Is TabPage4 Then
+                ugAux = Me.ugEmbarcacionesClientes
+                Sufijo = "_EmbarcacionesClientes"
             End If
 
             ' The default file name is the form's Name plus the tab suffix. The .xls extension
@@ -222,6 +227,9 @@ Partial Public Class GeneracionLiquidacion
             ElseIf TabControl1.SelectedTab Is TabPage3 Then
                 ugAux = Me.ugEmbarcaciones
                 Sufijo = "_Embarcaciones"
+            ElseIf TabControl1.SelectedTab Is TabPage4 Then
+                ugAux = Me.ugEmbarcacionesClientes
+                Sufijo = "_EmbarcacionesClientes"
             End If
 
             Me.sfdExportar.FileName = Me.Name + Sufijo + ".pdf"

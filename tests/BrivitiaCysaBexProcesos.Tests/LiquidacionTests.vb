@@ -94,6 +94,53 @@ Public Class LiquidacionTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub LaCuartaSolapaSeExportaConSusEmbarcacionesDeClientes()
+        Dim emb = EmbarcacionConCargo("Solapa " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        Dim archivo = Path.Combine(Path.GetTempPath(), "cysabex_liquidacion_solapa4.xls")
+        File.Delete(archivo)
+        Using mensajes As New Mensajes(), pantalla = Consultada()
+            Ctl(Of TabControl)(pantalla, "TabControl1").SelectedIndex = 3
+            Using reloj = InversionistasTests.GuardarEn(archivo)
+                DirectCast(Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsddExportar"), ToolStripDropDownButton).DropDownItems("tsmiAExcel").PerformClick()
+            End Using
+        End Using
+        Using entrada = File.OpenRead(archivo)
+            Dim hoja = New NPOI.HSSF.UserModel.HSSFWorkbook(entrada).GetSheetAt(0)
+            Dim celdas = Enumerable.Range(0, hoja.LastRowNum + 1).Select(Function(i) hoja.GetRow(i)).Where(Function(r) r IsNot Nothing).
+                SelectMany(Function(r) r.Cells.Select(Function(c) c.ToString()))
+            Assert.Contains(emb.NombreEmbarcacion, celdas)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LaCuartaSolapaSeImprimeConSuGrilla()
+        EmbarcacionConCargo("Impresa " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        Dim impresa As String = Nothing
+        Using mensajes As New Mensajes(), pantalla = Consultada(), reloj As New Timer With {.Interval = 100}
+            AddHandler reloj.Tick, Sub()
+                                       Dim vista = Application.OpenForms.OfType(Of Infragistics.Win.Printing.UltraPrintPreviewDialog)().FirstOrDefault()
+                                       If vista Is Nothing OrElse Not vista.Visible Then Return
+                                       reloj.Stop()
+                                       impresa = DirectCast(vista.Document, Infragistics.Win.UltraWinGrid.UltraGridPrintDocument).Grid.Name
+                                       vista.Close()
+                                   End Sub
+            reloj.Start()
+            Ctl(Of TabControl)(pantalla, "TabControl1").SelectedIndex = 3
+            Ctl(Of ToolStrip)(pantalla, "tstBarra").Items("tsbImprimir").PerformClick()
+        End Using
+        Assert.Equal("ugEmbarcacionesClientes", impresa)
+    End Sub
+
+    ''' <summary>The screen as its menu row opens it, with the next period's charges consulted.</summary>
+    Private Shared Function Consultada() As Form
+        Dim pantalla = Abrir(Of Form)("GeneracionLiquidacion")
+        Ctl(Of TextBox)(pantalla, "txtTotalGastosOperativos").Text = "1000"
+        Ctl(Of TextBox)(pantalla, "txtPagoAdicionalPorAccion").Text = "10"
+        Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+        Return pantalla
+    End Function
+
     ''' <summary>A client with a share, holding a boat of the shipped category with a length surcharge, which the next period's charges bill.</summary>
     Private Shared Function EmbarcacionConCargo(ByVal nombre As String) As Brivitia.CysaBex.Entidades.Embarcacion
         Dim cliente = Datos.NuevoCliente(nombre)
