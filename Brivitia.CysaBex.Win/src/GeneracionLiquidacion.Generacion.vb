@@ -439,7 +439,7 @@ Partial Public Class GeneracionLiquidacion
                 .IdTipoComprobante = "RECUPERO"
                 .LetraFiscal = "X"
                 .CentroEmisor = i
-                .IdSucursal = 1
+                .IdSucursal = Brivitia.Entidades.Usuario.Actual.Sucursal.Id
                 .Numero = NumCtaRecupero - 1
                 .Fecha = DateTime.Now()
                 NVR.Actualizar(NumeroVenta)
@@ -447,7 +447,7 @@ Partial Public Class GeneracionLiquidacion
                 .IdTipoComprobante = "ALQUILER"
                 .LetraFiscal = "X"
                 .CentroEmisor = j
-                .IdSucursal = 1
+                .IdSucursal = Brivitia.Entidades.Usuario.Actual.Sucursal.Id
                 .Numero = NumCtaAlquiler - 1
                 .Fecha = DateTime.Now()
                 NVR.Actualizar(NumeroVenta)
@@ -455,7 +455,7 @@ Partial Public Class GeneracionLiquidacion
                 .IdTipoComprobante = "SERVICIO"
                 .LetraFiscal = "X"
                 .CentroEmisor = k
-                .IdSucursal = 1
+                .IdSucursal = Brivitia.Entidades.Usuario.Actual.Sucursal.Id
                 .Numero = NumCtaServicio - 1
                 .Fecha = DateTime.Now()
                 NVR.Actualizar(NumeroVenta)
