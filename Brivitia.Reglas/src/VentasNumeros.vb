@@ -18,6 +18,11 @@ Public Class VentasNumeros
         EjecutaConTransaccion(Sub() Call New Brivitia.SqlServer.VentasNumeros(da).VentasNumeros_U(numero.IdSucursal, numero.IdTipoComprobante, numero.LetraFiscal, numero.CentroEmisor, numero.Numero, numero.Fecha))
     End Sub
 
+    ''' <summary>The same as ActualizarNumero, for callers that hand the number in as an entity.</summary>
+    Public Overrides Sub Actualizar(ByVal entidad As Entidad)
+        ActualizarNumero(CType(entidad, VentaNumero))
+    End Sub
+
     ''' <summary>The number that follows the last one used (1 for the first document).</summary>
     Public Function GetProximoNumero(ByVal idSucursal As Integer, ByVal idTipoComprobante As String, ByVal letra As String, ByVal centroEmisor As Short) As Long
         Dim dt As DataTable = New Brivitia.SqlServer.VentasNumeros(da).VentasNumeros_G1(idSucursal, idTipoComprobante, letra, centroEmisor)
