@@ -834,7 +834,7 @@ Public Class Deudas
         Try
             da.OpenConection()
             Dim strPeriodo As String = "No existe Periodo pendiente de Cobro."
-            Dim dt As DataTable = (New Dominios.SqlServer.Pagos(da)).Pagos_GPeriodosPendientes(Cuenta)
+            Dim dt As DataTable = (New Dominios.SqlServer.Deudas(da)).Deudas_GTotalDeuda(Cuenta, IdTipoImpuesto, IdMunicipio)
             If dt.Rows.Count > 0 Then
                 Dim dr As DataRow = dt.Rows(0)
                 If String.IsNullOrEmpty(dr(Pago.Columnas.Periodo.ToString()).ToString()) = False Then

@@ -771,7 +771,7 @@ Public Class DeudasGenericas
             ' period instead of throwing.
             Dim Periodo As String = "No existe Periodo pendiente de Cobro."
 
-            Dim dtPeriodos As DataTable = New Dominios.SqlServer.Pagos(da).Pagos_GPeriodosPendientes(Cuenta)
+            Dim dtPeriodos As DataTable = New Dominios.SqlServer.DeudasGenericas(da).DeudasGenericas_GTotalDeuda(Cuenta, IdTipoImpuesto, IdMunicipio)
 
             If dtPeriodos.Rows.Count > 0 Then
 

@@ -450,9 +450,9 @@ Public Class InmobiliarioDeuda
             ' it were a period, while no pending row at all throws. Callers have to handle both
             ' cases.
             Dim Periodo As String = "No existe Periodo pendiente de Cobro."
-            ' Only the account number filters the pending periods, and the first row returned is
-            ' the one used.
-            Dim dt As DataTable = (New Brivitia.Dominios.SqlServer.Pagos(da)).Pagos_GPeriodosPendientes(Cuenta)
+            ' The account's periods neither written off nor paid, in period order: the first row
+            ' returned is the one used.
+            Dim dt As DataTable = (New Brivitia.Dominios.SqlServer.InmobiliarioDeuda(da)).InmobiliarioDeuda_GTotalDeuda(Cuenta, IdTipoImpuesto, IdMunicipio)
             If dt.Rows.Count > 0 Then
                 Dim dr As DataRow = dt.Rows(0)
                 If Not String.IsNullOrEmpty(dr(Brivitia.Dominios.Entidades.Pago.Columnas.Periodo.ToString).ToString) Then

@@ -148,6 +148,17 @@ Public Class AlertasYDeudasTests
     End Sub
 
     <Fact>
+    Public Sub ElPrimerPeriodoPendienteEsElDeLaCuentaConSuImpuestoYMunicipio()
+        ' The same number under another tax type has an earlier unpaid period; the account's own first one is paid.
+        BaseDominios.Ejecutar("INSERT INTO InmobiliarioDeuda (Partida, IdTipoImpuesto, IdMunicipio, Periodo, DarDeBaja, FechaPago) VALUES (7320, 2, 1, '2024/001', 1, '20240210'), (7320, 2, 1, '2024/002', 0, NULL), (7320, 3, 1, '2023/012', 0, NULL)")
+        BaseDominios.Ejecutar("INSERT INTO Deudas (Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, DarDeBaja) VALUES (7320, 1, 1, '2024/003', 0), (7320, 5, 1, '2023/012', 0)")
+        BaseDominios.Ejecutar("INSERT INTO DeudasGenericas (IdDeuda, Cuenta, IdTipoImpuesto, IdMunicipio, Periodo, DarDeBaja) VALUES (1, 7320, 4, 1, '2024/004', 0), (1, 7320, 4, 2, '2023/012', 0)")
+        Assert.Equal("2024/002", New InmobiliarioDeuda().GetPrimerPeriodoPendiente(7320, 2, 1))
+        Assert.Equal("2024/003", New Deudas().GetPrimerPeriodoPendiente(7320, 1, 1))
+        Assert.Equal("2024/004", New DeudasGenericas().GetPrimerPeriodoPendiente(7320, 4, 1))
+    End Sub
+
+    <Fact>
     Public Sub UnaPromesaModificadaSinCambiosConservaUnaAlertaPorCuota()
         ' Installment 1 fell due a month ago, so its reminder is past; installment 2 falls due next month.
         Dim p As New PromesaDePago With {.FechaCreacion = Date.Now, .IdUsuario = "admin", .IdDato = 7311, .PatenteVehiculo = "AA311AA", .Estado = "ACTIVA",
