@@ -375,7 +375,7 @@ Public Class InfPromesasDePagos
                 MessageBox.Show("ATENCION: NO seleccionó una Localidad aunque activó ese Filtro", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.bscCodigoLocalidad.Focus()
 
-            ElseIf (chbTitular.Checked = True And bscDocTitular.Text.Length = 0) Then
+            ElseIf (chbTitular.Checked = True And (Not bscDocTitular.Selecciono And Not bscNombreTitular.Selecciono)) Then
                 MessageBox.Show("ATENCION: NO seleccionó un Titular aunque activó ese Filtro", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.bscDocTitular.Focus()
 

@@ -212,6 +212,17 @@ Public Class InformesTests
     End Sub
 
     <Fact>
+    Public Sub ElInformeDePromesasNoConsultaConUnTitularEscritoSinElegir()
+        PromesaDeHoy()
+        Using dialogos As New Dialogos(), f = PantallaMenu.Abrir(Of Form)("InfPromesasDePagos")
+            Ctl(Of CheckBox)(f, "chbTitular").Checked = True
+            Ctl(Of Brivitia.Controles.Buscador)(f, "bscDocTitular").Text = "30111222"
+            Ctl(Of Button)(f, "btnConsultar").PerformClick()
+            Assert.Equal({"ATENCION: NO seleccionó un Titular aunque activó ese Filtro"}, dialogos.Mensajes)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ElInformeDePromesasAgrupadoAbreElVehiculoDeLaFilaDelGrupo()
         AgrupadoAbreElVehiculoDeLaFilaDelGrupo("InfPromesasDePagos", "PatenteVehiculo", True)
     End Sub
