@@ -147,7 +147,7 @@ Public Class AcuerdosDePagosMultasDetalle
                 Return "Los numero de cuotas deben ser establecidos en un orden continuo. No se encuentra la cuota nro " & n.ToString & "."
             End If
         Next
-        If maximoNumeroCuota > Integer.Parse(txtNroCuotas.Text) Then
+        If maximoNumeroCuota > Integer.Parse(0 & txtNroCuotas.Text) Then
             Return "El numero de cuotas asignadas excede el numero de cuotas establecidas en la Configuracion."
         End If
 

@@ -188,7 +188,7 @@ Public Class AcuerdosDetalle
         Next
         ' The highest instalment number must not exceed the configured count. The entity is filled
         ' only after every check passes.
-        If nroCuotasTotal > Integer.Parse(txtNroCuotas.Text) Then
+        If nroCuotasTotal > Integer.Parse(0 & txtNroCuotas.Text) Then
             Return "El numero de cuotas asignadas excede el numero de cuotas establecidas en la Configuracion."
         ElseIf Me.ugvPromesaDePago.Rows.Count <= 0 Then
             Return "Debe generar una promesa de Pagos antes de Aceptar"

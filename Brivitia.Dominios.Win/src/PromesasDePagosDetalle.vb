@@ -269,7 +269,7 @@ Public Class PromesasDePagosDetalle
 
         ' In Unidad mode the cuota box may already have been lowered to the number of ticked
         ' periods.
-        If MaxNumeroCuota > Integer.Parse(Me.txtNroCuotas.Text) Then
+        If MaxNumeroCuota > Integer.Parse(0 & Me.txtNroCuotas.Text) Then
             Return "El numero de cuotas asignadas excede el numero de cuotas establecidas en la Configuracion."
         End If
 

@@ -146,6 +146,19 @@ Public Class VehiculosTests
     End Sub
 
     <Fact>
+    Public Sub UnaPromesaNuevaSinCuotasNiPlanPideGenerarElPlan()
+        BaseDominiosWin.Consultar("DELETE FROM Datos WHERE IdDato = 907; " &
+            "INSERT INTO Datos (IdDato, Titular, Titular2, Domicilio, IdLocalidad, IdLocalidad2, PatenteVehiculo, MarcaVehiculo, AnioVehiculo, IdTipoVehiculo, IdEstadoRegistro, TotalDeuda) " &
+            "VALUES (907, 'VERA LIA', 'VERA LIA', 'PERU 7', 1, 1, 'GG907GG', 'FIAT', 2016, 1, 1, 0)")
+        Dim nueva As New Brivitia.Dominios.Entidades.PromesaDePago With {.Dato = New Brivitia.Dominios.Reglas.Datos().GetUno(907)}
+        Using dialogos As New Dialogos(), det = Mostrar(New Brivitia.Dominios.Win.PromesasDePagosDetalle(nueva))
+            Ctl(Of Brivitia.Controles.TextBox)(det, "txtNroCuotas").Text = ""
+            Ctl(Of Button)(det, "btnAceptar").PerformClick()
+            Assert.Equal({"Debe generar una promesa de Pagos antes de Aceptar"}, dialogos.Mensajes)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UnPeriodoCobradoDesdeLaFichaDelVehiculoSigueEnElVehiculoYBajaSuDeuda()
         BaseDominiosWin.Consultar("DELETE FROM Datos WHERE IdDato = 904; DELETE FROM Pagos WHERE IdPago = 9041; " &
             "INSERT INTO Datos (IdDato, Titular, Domicilio, IdLocalidad, IdLocalidad2, PatenteVehiculo, MarcaVehiculo, AnioVehiculo, IdTipoVehiculo, IdEstadoRegistro, TotalDeuda) " &
