@@ -278,9 +278,9 @@ Public Class PromesasDePagosDetalle
         End If
 
 
-        ' Each successful validation stamps the current time and the current user, also when an
-        ' existing promise is modified. Only a new promise gets the ACTIVA state.
-        DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).FechaCreacion = Now
+        ' Each successful validation stamps the current user, also when an existing promise is
+        ' modified. Only a new promise gets the current time and the ACTIVA state.
+        If Me.StateForm = Brivitia.Win.StateForm.Insertar Then DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).FechaCreacion = Now
         DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).IdUsuario = Brivitia.Entidades.Usuario.Actual.Nombre
         DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).IdDato = DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).Dato.IdDato
         DirectCast(Me._entidad, Dominios.Entidades.PromesaDePago).PatenteVehiculo = Me.txtPatente.Text

@@ -146,6 +146,24 @@ Public Class VehiculosTests
     End Sub
 
     <Fact>
+    Public Sub UnaPromesaModificadaConservaSuFechaDeCreacion()
+        BaseDominiosWin.Consultar("DELETE FROM Datos WHERE IdDato = 906; DELETE FROM PromesasDePagosDetalles WHERE IdPromesaDePago = 9060; DELETE FROM PromesasDePagos WHERE IdPromesaDePago = 9060; " &
+            "INSERT INTO Datos (IdDato, Titular, Titular2, Domicilio, IdLocalidad, IdLocalidad2, PatenteVehiculo, MarcaVehiculo, AnioVehiculo, IdTipoVehiculo, IdEstadoRegistro, TotalDeuda) " &
+            "VALUES (906, 'RUIZ ANA', 'RUIZ ANA', 'PERU 6', 1, 1, 'FF906FF', 'FIAT', 2016, 1, 1, 0); " &
+            "INSERT INTO PromesasDePagos (IdPromesaDePago, IdDato, IdUsuario, CantidadCuotas, CantidadPeriodos, Estado, FechaCreacion, FormaVencimiento, ImporteTotal, PatenteVehiculo, PrimerVencimiento, TipoPromesa) " &
+            "VALUES (9060, 906, 'admin', 1, 1, 'ACTIVA', '20240105', 'M', 400, 'FF906FF', '20240131', 'P'); " &
+            "INSERT INTO PromesasDePagosDetalles (IdPromesaDePago, IdUsuario, FechaCuota, Importe, NumeroCuota, Periodo) VALUES (9060, 'admin', '20240131', 400, 1, '2023-11')")
+        Dim promesa = New Brivitia.Dominios.Reglas.PromesasDePagos().GetUno(9060)
+        promesa.Dato = New Brivitia.Dominios.Reglas.Datos().GetUno(906)
+        Using dialogos As New Dialogos(), det = New Brivitia.Dominios.Win.PromesasDePagosDetalle(promesa) With {.StateForm = Brivitia.Win.StateForm.Modificar}
+            Mostrar(det)
+            Ctl(Of Button)(det, "btnAceptar").PerformClick()
+            Assert.Contains("Se actualizo el registro.", dialogos.Mensajes)
+        End Using
+        Assert.Equal(#1/5/2024#, CDate(BaseDominiosWin.Consultar("SELECT FechaCreacion FROM PromesasDePagos WHERE IdPromesaDePago = 9060").Rows(0)(0)).Date)
+    End Sub
+
+    <Fact>
     Public Sub UnaPromesaNuevaSinCuotasNiPlanPideGenerarElPlan()
         BaseDominiosWin.Consultar("DELETE FROM Datos WHERE IdDato = 907; " &
             "INSERT INTO Datos (IdDato, Titular, Titular2, Domicilio, IdLocalidad, IdLocalidad2, PatenteVehiculo, MarcaVehiculo, AnioVehiculo, IdTipoVehiculo, IdEstadoRegistro, TotalDeuda) " &
