@@ -73,7 +73,7 @@ Public Class AcuerdosDePagosMultasDetalle
                 rabOnline.Checked = mycomponent.TipoPromesa = "O"
                 rabDiaFijo.Checked = mycomponent.FormaVencimiento = "D"
                 rabFinDeMes.Checked = mycomponent.FormaVencimiento = "M"
-                txtPrimerVencimiento.Text = mycomponent.PrimerVencimiento.ToString
+                txtPrimerVencimiento.Value = mycomponent.PrimerVencimiento
                 cargarDetalle(mycomponent.Detalle)
 
                 If (mycomponent.Estado = "QUEBRADA") Then

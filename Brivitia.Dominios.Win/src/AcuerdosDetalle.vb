@@ -74,7 +74,7 @@ Public Class AcuerdosDetalle
                     rabOnline.Checked = acuerdoActual.TipoPromesa = "O"
                     rabDiaFijo.Checked = acuerdoActual.FormaVencimiento = "D"
                     rabFinDeMes.Checked = acuerdoActual.FormaVencimiento = "M"
-                    txtPrimerVencimiento.Text = acuerdoActual.PrimerVencimiento.ToString
+                    txtPrimerVencimiento.Value = acuerdoActual.PrimerVencimiento
                     cargarDetalle(acuerdoActual.Detalle)
 
                     If acuerdoActual.Estado = "QUEBRADA" Then

@@ -171,6 +171,22 @@ Public Class MultasTests
     End Sub
 
     <Fact>
+    Public Sub UnAcuerdoQuebradoDeUnaMultaSeModificaYSigueQuebrado()
+        Multa(409, 7409)
+        BaseDominiosWin.Consultar("UPDATE Multas SET Contado = 4000, Cuotas2 = 4200 WHERE IdMulta = 409; DELETE FROM AcuerdosMultas WHERE IdMulta = 409; DELETE FROM AcuerdosMultasDetalle WHERE IdMulta = 409; " &
+                                  "INSERT INTO AcuerdosMultas (IdPromesaDePago, IdMulta, FechaCreacion, IdUsuario, Estado, CantidadCuotas, CantidadPeriodos, FormaVencimiento, ImporteTotal, TipoPromesa, PrimerVencimiento) VALUES (1, 409, '20240201', 'admin', 'QUEBRADA', 2, 1, 'M', 4000, 'O', '20240301'); " &
+                                  "INSERT INTO AcuerdosMultasDetalle (IdPromesaDePago, IdMulta, Periodo, Importe, NumeroCuota, FechaCuota, IdUsuario) VALUES (1, 409, '1', 4000, 1, '20240301', 'admin')")
+        Using dialogos As New Dialogos(), abm = Mostrar(New Brivitia.Dominios.Win.AcuerdosDePagosMultasABM(New Brivitia.Dominios.Entidades.AcuerdoMulta With {.Multa = New Brivitia.Dominios.Reglas.Multas().GetUno(409)}))
+            Dim grilla = Ctl(Of UltraGrid)(abm, "dgvDatos")
+            grilla.ActiveCell = grilla.Rows(0).Cells(0)
+            Dialogos.AlAbrir(Of Brivitia.Dominios.Win.AcuerdosDePagosMultasDetalle)(Sub(det) Ctl(Of Button)(det, "btnAceptar").PerformClick())
+            Presionar(abm, "tsbEditar")
+            Assert.Equal({"Se actualizo el registro."}, dialogos.Mensajes)
+        End Using
+        Assert.Equal("QUEBRADA", BaseDominiosWin.Consultar("SELECT Estado FROM AcuerdosMultas WHERE IdMulta = 409").Rows(0)(0))
+    End Sub
+
+    <Fact>
     Public Sub UnAcuerdoNuevoDeUnaMultaSeArmaEnDosCuotas()
         Multa(405, 7405)
         ' The fines' file gives each fine its amounts in cash and in 2 to 6 installments.
