@@ -25,10 +25,10 @@ Public Class ActividadesSociosABM
         MyBase.GetEntidad()
         Dim act As Entidades.ActividadSocio
         act = New Entidades.ActividadSocio()
-        ' Reads the ID from the row of the active cell, so a cell must be active and its value
+        ' Reads the ID from the active row, as the list checks before editing, and its value
         ' must parse as an Integer, or this throws. The entity is then fetched again through the
         ' rules by that ID, not built from the grid's values.
-        Dim id As Integer = Integer.Parse(Me.dgvDatos.ActiveCell.Row.Cells(Entidades.ActividadSocio.Columnas.IdActividad.ToString()).Value.ToString())
+        Dim id As Integer = Integer.Parse(Me.dgvDatos.ActiveRow.Cells(Entidades.ActividadSocio.Columnas.IdActividad.ToString()).Value.ToString())
         Return New Reglas.ActividadesSocios().GetUno(id)
     End Function
 

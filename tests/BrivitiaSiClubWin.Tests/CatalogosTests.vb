@@ -94,6 +94,23 @@ Public Class CatalogosTests
     End Sub
 
     <Fact>
+    Public Sub UnaActividadElegidaPorSuFilaSeEdita()
+        BaseSiClubWin.Consultar("DELETE FROM ActividadesSocios WHERE IdActividad = 64; " &
+                                "INSERT INTO ActividadesSocios (IdActividad, NombreActividad) VALUES (64, 'Hockey')")
+        Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of ActividadesSociosABM)("ActividadesSociosABM")
+            Dim grilla = Ctl(Of UltraGrid)(abm, "dgvDatos")
+            ' Chosen by its row (row selector or keyboard), so no cell is active.
+            grilla.ActiveRow = grilla.Rows.Cast(Of UltraGridRow)().First(Function(r) r.Cells("NombreActividad").Value.ToString() = "Hockey")
+            SociosTests.AlAbrir(Of ActividadesSociosDetalle)(Sub(det)
+                                                                      Texto(det, "txtNombreCategoria", "Hockey Césped")
+                                                                      Ctl(Of Button)(det, "btnAceptar").PerformClick()
+                                                                  End Sub)
+            Boton(abm, "tsbEditar")
+            Assert.Equal("Hockey Césped", BaseSiClubWin.Consultar("SELECT NombreActividad FROM ActividadesSocios WHERE IdActividad = 64").Rows(0)(0))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UnVisitanteNuevoApareceEnLaLista()
         SociosTests.Datos()
         Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of VisitantesABM)("VisitantesABM")
