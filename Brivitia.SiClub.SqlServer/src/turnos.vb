@@ -70,14 +70,16 @@ Public Class Turnos
                          , ByVal turnofijo As Boolean)
     Dim stb As New StringBuilder("")
 
-    ' For a fixed slot, every fixed row on this court and time from fecha onward is removed,
-    ' whatever its weekday. Otherwise only the row on that exact date goes.
+    ' For a fixed slot, every fixed row on this court and time from fecha onward on fecha's
+    ' weekday is removed, as the weekly series was made. Otherwise only the row on that exact
+    ' date goes.
     If turnofijo Then
       With stb
         .AppendLine(" delete ")
         .AppendLine(" from turnoCancha where ")
         .AppendLine(" idCancha=" & idCancha.ToString)
         .AppendLine(" and fechaturno >= '" & Me.ObtenerFecha(fecha) & "'")
+        .AppendLine(" and DATEPART(weekday, fechaturno) = DATEPART(weekday, @fecha)")
         .AppendLine(" and horario = '" & If(horario, "").Replace("'", "''") & "'")
         ' The Boolean concatenates as 'True' or 'False', which SQL Server converts to a bit.
         .AppendLine(" and turnoFijo='" & turnofijo & "'")
@@ -93,7 +95,7 @@ Public Class Turnos
     End If
 
 
-    Execute(stb.ToString)
+    EjecutarConParametros(_da, stb.ToString, "@fecha", fecha)
   End Sub
   Public Sub GrabarTurno(ByVal idCancha As Integer _
                        , ByVal fecha As Date _

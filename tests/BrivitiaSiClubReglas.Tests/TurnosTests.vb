@@ -40,4 +40,17 @@ Public Class TurnosTests
         Assert.Equal(2, turnos.RecuperarturnosSemana(martes, martes.AddDays(364), 2).Rows.Count)
     End Sub
 
+    <Fact>
+    Public Sub LiberarUnTurnoFijoDejaElDeOtroDiaALaMismaHora()
+        BaseSiClub.Ejecutar("INSERT INTO Canchas (idCancha, NombreCancha, capacidad, habilitada, idTipoCancha) VALUES (3, 'Tercera', 2, 1, 1)")
+        Dim turnos As New Turnos()
+        Dim martes As Date = #4/8/2025#
+        turnos.GuardarTurno(3, martes, "19:00", True, "", "", "DNI", "22333444")
+        turnos.GuardarTurno(3, martes.AddDays(2), "19:00", True, "", "", "DNI", "23444555")
+
+        turnos.QuitarTruno(3, martes.AddDays(14), "19:00", True)
+        Assert.Equal(53, BaseSiClub.Consultar("SELECT * FROM turnocancha WHERE idCancha = 3 AND NroDocVisitante = 23444555").Rows.Count)
+        Assert.Equal(2, BaseSiClub.Consultar("SELECT * FROM turnocancha WHERE idCancha = 3 AND NroDocVisitante = 22333444").Rows.Count)
+    End Sub
+
 End Class
