@@ -529,9 +529,11 @@ Public Class Socios
                 If Boolean.Parse(dr("Importa").ToString) Then
                     Dim existe As Boolean = _Socios.ExisteCodigo(Long.Parse(dr("CodigoCliente").ToString))
                     If existe Then
-                        ' For an existing code the stored member replaces the working instance, so
-                        ' fields not assigned below keep their stored values.
-                        socio = _Socios.GetUnoPorCodigo(Long.Parse(dr("CodigoCliente").ToString))
+                        ' For an existing code the stored member, read in full with its photo and
+                        ' its activities, replaces the working instance, so fields not assigned
+                        ' below keep their stored values.
+                        socio = _Socios._GetUno(_Socios.GetUnoPorCodigo(Long.Parse(dr("CodigoCliente").ToString)).IdCliente)
+                        socio.Actividades = New SiClub.SqlServer.SociosActividades(da).GetSociosActividades(socio.IdCliente)
                     Else
                         socio = New SiClub.Entidades.Socio
                         ' IdCliente stays 0 until Inserta assigns the next free Id.

@@ -67,6 +67,36 @@ Public Class SociosTests
         Assert.Equal(socio.IdCliente, CLng(fila("IdFacturarA")))
     End Sub
 
+    ''' <summary>The import's table with one row to import for the member's code.</summary>
+    Private Shared Function FilaAImportar(ByVal socio As Socio) As DataTable
+        BaseSiClub.Ejecutar("INSERT INTO Profesiones (IdProfesion, NombreProfesion) SELECT 1, 'Contador' WHERE NOT EXISTS (SELECT 1 FROM Profesiones WHERE IdProfesion = 1)")
+        Dim columnas = {"Importa", "CodigoCliente", "NombreCategoria", "Sexo", "FechaAlta", "FechaNacimiento", "NombreCobrador", "DireccionCobro", "NombreProfesion",
+                        "TipoDocCliente", "NroDocCliente", "NombreCliente", "Direccion", "IdLocalidad", "Telefono", "CorreoElectronico", "Celular"}
+        Dim dt As New DataTable()
+        For Each c In columnas
+            dt.Columns.Add(c)
+        Next
+        dt.Rows.Add("True", socio.CodigoCliente, "Categoria " & socio.IdCategoria, "M", "2020-03-01", "1980-05-10", "Cobrador", "Cordoba 100", "Contador",
+                    "DNI", socio.NroDocCliente, socio.NombreCliente, "Cordoba 200", "1", "4300000", "", "")
+        Return dt
+    End Function
+
+    <Fact>
+    Public Sub ImportarUnSocioQueYaExisteConservaSusActividadesYSuFoto()
+        BaseSiClub.Ejecutar("INSERT INTO ActividadesSocios (IdActividad, NombreActividad) VALUES (12, 'Natacion')")
+        BaseSiClub.Ejecutar("INSERT INTO CategoriasActividades (IdCategoriaActividad, NombreCategoriaActividad, IdActividad, ImporteCategoriaActividad) VALUES (1, 'Libre', 12, 200)")
+        Dim reglas As New Socios()
+        Dim socio As Socio = NuevoSocio("Sosa Raul", NuevaCategoria(700D))
+        socio.Actividades = Actividades(12, 1)
+        socio.Foto = New Drawing.Bitmap(4, 4)
+        reglas.Insertar(socio)
+
+        reglas.ImportarSocios(1, FilaAImportar(socio), "admin", New Windows.Forms.ProgressBar())
+        Assert.Equal("Cordoba 200", reglas.GetUno(socio.IdCliente).Direccion)
+        Assert.Equal(1, New SociosActividades().GetSociosActividades(socio.IdCliente).Rows.Count)
+        Assert.NotNull(reglas.GetUno(socio.IdCliente).Foto)
+    End Sub
+
     <Fact>
     Public Sub UnSocioQueNoExisteDaNadaPorCodigoYExcepcionPorId()
         Dim reglas As New Socios()
