@@ -352,6 +352,42 @@ Public Class Socios
                 End If
             End If
 
+            ' The single-member read (Socios_G1) also returns these columns, so that an update of
+            ' the loaded member writes back their stored values. A null date keeps the default.
+            If dr.Table.Columns.Contains("IdTipoComprobante") Then
+                .NombreDeFantasia = dr.Field(Of String)("NombreDeFantasia").IfNull
+                .NroOperacion = dr.Field(Of Nullable(Of Integer))("NroOperacion").IfNull
+                .NombreTrabajo = dr.Field(Of String)("NombreTrabajo").IfNull
+                .TelefonoTrabajo = dr.Field(Of String)("TelefonoTrabajo").IfNull
+                .CorreoTrabajo = dr.Field(Of String)("CorreoTrabajo").IfNull
+                .IdLocalidadTrabajo = dr.Field(Of Nullable(Of Integer))("IdLocalidadTrabajo").IfNull
+                .FechaIngresoTrabajo = dr.Field(Of Nullable(Of DateTime))("FechaIngresoTrabajo").IfNull(.FechaIngresoTrabajo)
+                .SaldoPendiente = dr.Field(Of Nullable(Of Decimal))("SaldoPendiente").IfNull
+                .IdClienteGarante = dr.Field(Of Nullable(Of Long))("IdClienteGarante").IfNull
+                .LimiteDeCredito = dr.Field(Of Nullable(Of Decimal))("LimiteDeCredito").IfNull
+                .IdSucursalAsociada = dr.Field(Of Nullable(Of Integer))("IdSucursalAsociada").IfNull
+                .DescuentoRecargoPorc = dr.Field(Of Nullable(Of Decimal))("DescuentoRecargoPorc").IfNull
+                .IdTipoComprobante = dr.Field(Of String)("IdTipoComprobante")
+                .IdFormasPago = dr.Field(Of Nullable(Of Integer))("IdFormasPago").IfNull
+                .IdTransportista = dr.Field(Of Nullable(Of Integer))("IdTransportista").IfNull
+                .IngresosBrutos = dr.Field(Of String)("IngresosBrutos")
+                .InscriptoIBStaFe = dr.Field(Of Nullable(Of Boolean))("InscriptoIBStaFe").IfNull
+                .LocalIB = dr.Field(Of Nullable(Of Boolean))("LocalIB").IfNull
+                .ConvMultilateralIB = dr.Field(Of Nullable(Of Boolean))("ConvMultilateralIB").IfNull
+                .NumeroLote = dr.Field(Of Nullable(Of Long))("NumeroLote").IfNull
+                .IdCaja = dr.Field(Of Nullable(Of Integer))("IdCaja").IfNull
+                .GeoLocalizacionLat = dr.Field(Of Nullable(Of Double))("GeoLocalizacionLat").IfNull
+                .GeoLocalizacionLng = dr.Field(Of Nullable(Of Double))("GeoLocalizacionLng").IfNull
+                .IdTipoDeExension = dr.Field(Of Nullable(Of Short))("IdTipoDeExension").IfNull(-1S)
+                .AnioExension = dr.Field(Of Nullable(Of Integer))("AnioExension").IfNull
+                .NroCertExension = dr.Field(Of String)("NroCertExension")
+                .NroCertPropio = dr.Field(Of String)("NroCertPropio")
+                .DescuentoRecargoPorc2 = dr.Field(Of Nullable(Of Decimal))("DescuentoRecargoPorc2").IfNull
+                .LimiteDiasVtoFactura = dr.Field(Of Nullable(Of Integer))("LimiteDiasVtoFactura").IfNull
+                .ModificarDatos = dr.Field(Of Nullable(Of Boolean))("ModificarDatos").IfNull
+                .EsResidente = dr.Field(Of Nullable(Of Boolean))("EsResidente").IfNull
+            End If
+
             .Observacion = dr.Field(Of String)(Entidades.Socio.Columnas.Observacion.ToString).IfNull
 
             .Matricula = dr.Field(Of Nullable(Of Integer))(Entidades.Socio.Columnas.Matricula.ToString).IfNull

@@ -547,6 +547,13 @@ Public Class Socios
             .AppendLine("      ,S.Observacion")
             If Imagen Then
                 .AppendLine("      ,S.Foto")
+                ' The single-member read also returns the columns that Socios_U writes and the
+                ' member lists leave out, so an update of the loaded member keeps their stored values.
+                .AppendLine("      ,S.NombreDeFantasia, S.NroOperacion, S.NombreTrabajo, S.TelefonoTrabajo, S.CorreoTrabajo, S.IdLocalidadTrabajo, S.FechaIngresoTrabajo")
+                .AppendLine("      ,S.SaldoPendiente, S.IdClienteGarante, S.LimiteDeCredito, S.IdSucursalAsociada, S.DescuentoRecargoPorc, S.IdTipoComprobante, S.IdFormasPago")
+                .AppendLine("      ,S.IdTransportista, S.IngresosBrutos, S.InscriptoIBStaFe, S.LocalIB, S.ConvMultilateralIB, S.NumeroLote, S.IdCaja, S.GeoLocalizacionLat")
+                .AppendLine("      ,S.GeoLocalizacionLng, S.IdTipoDeExension, S.AnioExension, S.NroCertExension, S.NroCertPropio, S.DescuentoRecargoPorc2, S.LimiteDiasVtoFactura")
+                .AppendLine("      ,S.ModificarDatos, S.EsResidente")
             End If
             .AppendLine("     ,S.CBU")
             .AppendLine("     ,S.NombreCuenta")

@@ -98,6 +98,18 @@ Public Class SociosTests
     End Sub
 
     <Fact>
+    Public Sub ImportarUnSocioQueYaExisteConservaSuSaldoPendiente()
+        Dim reglas As New Socios()
+        Dim socio As Socio = NuevoSocio("Ibarra Luz", NuevaCategoria(600D))
+        reglas.Insertar(socio)
+        ' A balance the shared customers table holds and no member screen writes.
+        BaseSiClub.Ejecutar("UPDATE Clientes SET SaldoPendiente = 150 WHERE IdCliente = @p0", socio.IdCliente)
+
+        reglas.ImportarSocios(1, FilaAImportar(socio), "admin", New Windows.Forms.ProgressBar())
+        Assert.Equal(150D, CDec(BaseSiClub.Consultar("SELECT SaldoPendiente FROM Clientes WHERE IdCliente = " & socio.IdCliente).Rows(0)(0)))
+    End Sub
+
+    <Fact>
     Public Sub UnSocioQueNoExisteDaNadaPorCodigoYExcepcionPorId()
         Dim reglas As New Socios()
         Assert.Null(reglas.GetUnoPorCodigo(987654))
