@@ -305,7 +305,7 @@ Public Class Socios
             .CodigoCliente = dr.Field(Of Long)(Entidades.Socio.Columnas.CodigoCliente.ToString)
             .NombreCliente = dr.Field(Of String)(Entidades.Socio.Columnas.NombreCliente.ToString)
             .TipoDocCliente = New TiposDocumento(da).GetUno(dr.Field(Of String)(Entidades.Socio.Columnas.TipoDocCliente.ToString)).TipoDocumento
-            .NroDocCliente = dr.Field(Of Long)(Entidades.Socio.Columnas.NroDocCliente.ToString)
+            .NroDocCliente = dr.Field(Of Nullable(Of Long))(Entidades.Socio.Columnas.NroDocCliente.ToString).IfNull
             .TipoDocSocio.TipoDocumento = .TipoDocCliente
             .NroDocSocio = .NroDocCliente
             .DireccionTrabajo = dr.Field(Of String)(Entidades.Socio.Columnas.DireccionTrabajo.ToString)

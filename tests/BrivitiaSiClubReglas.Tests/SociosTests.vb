@@ -110,6 +110,18 @@ Public Class SociosTests
     End Sub
 
     <Fact>
+    Public Sub UnSocioImportadoSinDocumentoSeLee()
+        Dim reglas As New Socios()
+        Dim socio As Socio = NuevoSocio("Rey Ana", NuevaCategoria(650D))
+        Dim datos As DataTable = FilaAImportar(socio)
+        datos.Rows(0)("TipoDocCliente") = ""
+        datos.Rows(0)("NroDocCliente") = ""
+
+        reglas.ImportarSocios(1, datos, "admin", New Windows.Forms.ProgressBar())
+        Assert.Equal(0L, reglas.GetUnoPorCodigo(socio.CodigoCliente).NroDocCliente)
+    End Sub
+
+    <Fact>
     Public Sub UnSocioQueNoExisteDaNadaPorCodigoYExcepcionPorId()
         Dim reglas As New Socios()
         Assert.Null(reglas.GetUnoPorCodigo(987654))
