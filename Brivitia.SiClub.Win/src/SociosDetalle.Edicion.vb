@@ -422,7 +422,7 @@ Partial Public Class SociosDetalle
             drIntegrante("IdSocio") = dr.Field(Of Int64)("IdCliente")
             drIntegrante("CodigoSocio") = dr.Field(Of Int64)("CodigoCliente")
             drIntegrante("TipoDocSocio") = dr.Field(Of String)("TipoDocCliente")
-            drIntegrante("NroDocSocio") = dr.Field(Of Int64)("NroDocCliente")
+            drIntegrante("NroDocSocio") = dr.Field(Of Int64?)("NroDocCliente").GetValueOrDefault
             drIntegrante("NombreSocio") = dr.Field(Of String)("NombreCliente")
             _grupoFamiliar.Rows.Add(drIntegrante)
         Next

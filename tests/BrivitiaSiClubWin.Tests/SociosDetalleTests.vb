@@ -88,6 +88,26 @@ Public Class SociosDetalleTests
     End Sub
 
     <Fact>
+    Public Sub UnFamiliarSinDocumentoSeAgregaAlTitular()
+        SociosTests.Datos()
+        ' A member the import stored without a document (no type and no number).
+        BaseSiClubWin.Consultar("DELETE FROM Clientes WHERE IdCliente = 8301; " &
+            "INSERT INTO Clientes (IdCliente, CodigoCliente, NombreCliente, IdCategoria, Activo, EsVisitante, FechaNacimiento, FechaAlta, Direccion, DireccionTrabajo, Telefono, Celular, CorreoElectronico, Sexo, IdLocalidad, DebitoDirecto, IdSucursal) " &
+            "VALUES (8301, 8301, 'Sindoc, Eva', 1, 1, 0, '1990-01-01', '2020-01-01', '', '', '', '', '', 'F', 2000, 0, 1)")
+        Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of SociosABM)("SociosABM")
+            SociosTests.NuevoSocio(abm, "Titular, Ciro", "22000051")
+            Editar(abm, "Titular, Ciro", Sub(det)
+                                             Pestania(det, "tbpFamiliar")
+                                             Dim bsc = Ctl(Of Brivitia.Controles.Buscador2)(det, "bscCodigoGrupoFamiliar")
+                                             bsc.Text = "8301"
+                                             bsc.PresionarBoton()
+                                             Ctl(Of Button)(det, "btnInsertarGrupoFamiliar").PerformClick()
+                                         End Sub)
+            Assert.Equal(Socio("22000051")("IdCliente").ToString(), BaseSiClubWin.Consultar("SELECT IdClienteCtaCte FROM Clientes WHERE IdCliente = 8301").Rows(0)(0).ToString())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UnaActividadConSuCategoriaSeGrabaEnElSocio()
         SociosTests.Datos()
         BaseSiClubWin.Consultar("DELETE FROM CategoriasActividades WHERE IdActividad = 61; DELETE FROM ActividadesSocios WHERE IdActividad = 61; " &
