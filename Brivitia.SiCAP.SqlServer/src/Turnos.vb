@@ -94,14 +94,15 @@ Public Class Turnos
 
         Dim SqlStr As New StringBuilder("")
 
-        ' A fixed booking is cut from this date onward, keeping earlier weeks. A single booking
-        ' removes only this date.
+        ' A fixed booking is cut from this date onward on this date's weekday, as the weekly series
+        ' was made, keeping earlier weeks. A single booking removes only this date.
         If turnofijo = True Then 'Lo que se corta, es la cadena de turnos fijos de aqui para adelante
             With SqlStr
                 .AppendLine(" delete ")
                 .AppendLine(" from turnoCancha where ")
                 .AppendLine(" idCancha=" & idCancha.ToString)
                 .AppendLine(" and fechaturno >= '" & ObtenerFecha(fecha, False, False) & "'")
+                .AppendLine(" and DATEPART(weekday, fechaturno) = DATEPART(weekday, @fecha)")
                 .AppendLine(" and horario = '" & Texto(horario) & "'")
                 ' The Boolean is concatenated as 'True' or 'False', which SQL Server converts to
                 ' bit. Matching on it keeps each kind of delete from touching the other kind of
@@ -118,7 +119,7 @@ Public Class Turnos
             End With
         End If
 
-        Execute(SqlStr.ToString)
+        Brivitia.SqlServer.SqlParametrizado.EjecutarConParametros(_da, SqlStr.ToString, "@fecha", fecha)
 
     End Sub
 

@@ -230,6 +230,20 @@ Public Class SqlServerSiCAPTests
     End Sub
 
     <Fact>
+    Public Sub Turnos_QuitarUnTurnoFijoDejaElDeOtroDiaALaMismaHora()
+        Dim sql As New Turnos(da)
+        Dim martes As New Date(2024, 7, 2)
+        da.OpenConection()
+        sql.GrabarTurno(8, martes, "19:00", True, 0, "DNI", "22333444")
+        sql.GrabarTurno(8, martes.AddDays(2), "19:00", True, 0, "DNI", "23444555")
+        sql.QuitarTruno(8, martes.AddDays(14), "19:00", True)
+
+        Assert.Equal(53, sql.GetDataTable("SELECT * FROM TurnoCancha WHERE idCancha = 8 AND NroDocVisitante = 23444555").Rows.Count)
+        Assert.Equal(2, sql.GetDataTable("SELECT * FROM TurnoCancha WHERE idCancha = 8 AND NroDocVisitante = 22333444").Rows.Count)
+        da.CloseConection()
+    End Sub
+
+    <Fact>
     Public Sub Buscar_PorNombresDeTablasUnidas()
         Insertar("INSERT INTO Clientes (IdCliente, NombreCliente) VALUES (@p0, @p1)", 45, "Suarez Marta")
         da.OpenConection()
