@@ -298,10 +298,9 @@ Public Class Pagos
         s = New StringBuilder("")
         With s
             TextSelecCartas(s)
-            ' Only debtors with an active alert whose reason contains "CARTA 2" qualify. Each
-            ' matching alert joins every payment again, so with two such alerts Importe is summed
-            ' twice.
-            .Append(" INNER JOIN Alertas A ON A.IdDato = D.IdDato AND A.Desactivar = 0 AND A.MotivoAlerta LIKE '%CARTA 2%'")
+            ' Only debtors with an active alert whose reason contains "CARTA 2" qualify. The alerts
+            ' are joined once per debtor, so two such alerts do not sum Importe twice.
+            .Append(" INNER JOIN (SELECT DISTINCT IdDato FROM Alertas WHERE Desactivar = 0 AND MotivoAlerta LIKE '%CARTA 2%') A ON A.IdDato = D.IdDato")
             ' Only payments that have no second letter date are listed and summed.
             .Append(" WHERE P.FechaCarta2 is null")
             .AppendFormat(" AND D.idTipoVehiculo = {0}", idTipoVehiculo)
@@ -321,7 +320,7 @@ Public Class Pagos
         With s
             TextSelecCartas(s)
             ' Same as the second letter, but the alert reason must contain "CARTA 3".
-            .Append(" INNER JOIN Alertas A ON A.IdDato = D.IdDato AND A.Desactivar = 0 AND A.MotivoAlerta LIKE '%CARTA 3%'")
+            .Append(" INNER JOIN (SELECT DISTINCT IdDato FROM Alertas WHERE Desactivar = 0 AND MotivoAlerta LIKE '%CARTA 3%') A ON A.IdDato = D.IdDato")
             ' Only payments that have no third letter date are listed and summed.
             .Append(" WHERE P.FechaCarta3 is null")
             .AppendFormat(" AND D.idTipoVehiculo = {0}", idTipoVehiculo)

@@ -306,7 +306,7 @@ Public Class PagosHistorico
             ' The join must be appended before WHERE, because TextSelecCartas ends on the FROM
             ' clause. Only records with an active alert whose reason contains "CARTA 2" are
             ' selected.
-            .Append(" INNER JOIN Alertas A ON A.IdDato = D.IdDato AND A.Desactivar = 0 AND A.MotivoAlerta LIKE '%CARTA 2%'")
+            .Append(" INNER JOIN (SELECT DISTINCT IdDato FROM Alertas WHERE Desactivar = 0 AND MotivoAlerta LIKE '%CARTA 2%') A ON A.IdDato = D.IdDato")
             ' Only payment rows with no second letter date are summed into Importe.
             .Append(" WHERE P.FechaCarta2 is null")
             .AppendFormat(" AND D.idTipoVehiculo = {0}", idTipoVehiculo)
@@ -327,7 +327,7 @@ Public Class PagosHistorico
         With cadena
             TextSelecCartas(cadena)
             ' Same pattern as the second letter, keyed on "CARTA 3" and FechaCarta3.
-            .Append(" INNER JOIN Alertas A ON A.IdDato = D.IdDato AND A.Desactivar = 0 AND A.MotivoAlerta LIKE '%CARTA 3%'")
+            .Append(" INNER JOIN (SELECT DISTINCT IdDato FROM Alertas WHERE Desactivar = 0 AND MotivoAlerta LIKE '%CARTA 3%') A ON A.IdDato = D.IdDato")
             .Append(" WHERE P.FechaCarta3 is null")
             .AppendFormat(" AND D.idTipoVehiculo = {0}", idTipoVehiculo)
 

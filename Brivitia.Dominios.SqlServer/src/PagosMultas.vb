@@ -313,7 +313,7 @@ Public Class PagosMultas
             TextSelecCartas(stb)
 
             ' Only owners with an active alert whose reason contains "CARTA 2" are listed.
-            .Append(" INNER JOIN Alertas A ON A.IdDato = D.IdDato AND A.Desactivar = 0 AND A.MotivoAlerta LIKE '%CARTA 2%'")
+            .Append(" INNER JOIN (SELECT DISTINCT IdDato FROM Alertas WHERE Desactivar = 0 AND MotivoAlerta LIKE '%CARTA 2%') A ON A.IdDato = D.IdDato")
 
             .Append(" WHERE P.FechaCarta2 is null")
             ' A second letter is due only on periods that already have a first one.
@@ -341,7 +341,7 @@ Public Class PagosMultas
 
         With stb
             TextSelecCartas(stb)
-            .Append(" INNER JOIN Alertas A ON A.IdDato = D.IdDato AND A.Desactivar = 0 AND A.MotivoAlerta LIKE '%CARTA 3%'")
+            .Append(" INNER JOIN (SELECT DISTINCT IdDato FROM Alertas WHERE Desactivar = 0 AND MotivoAlerta LIKE '%CARTA 3%') A ON A.IdDato = D.IdDato")
 
             .Append(" WHERE P.FechaCarta3 is null")
             .Append(" AND P.FechaCarta1 is not null")

@@ -30,6 +30,16 @@ Public Class CartasTests
     End Sub
 
     <Fact>
+    Public Sub LasCartas2Y3SumanUnaVezLosPeriodosDeUnTitularConDosAlertas()
+        BaseDominios.Ejecutar("INSERT INTO Datos (IdDato, Titular, PatenteVehiculo, IdLocalidad, IdTipoVehiculo, IdEstadoRegistro) VALUES (502, 'GOMEZ ANA', 'AC124CD', 1, 1, 1)")
+        BaseDominios.Ejecutar("INSERT INTO Pagos (IdPago, IdDato, Periodo, ImporteAproximado, ImporteCobrado, DarDeBaja, IdLocalidad) VALUES (9003, 502, '2024/01', 1000, 0, 0, 1), (9004, 502, '2024/02', 250.5, 0, 0, 1)")
+        BaseDominios.Ejecutar("INSERT INTO Alertas (IdAlerta, IdDato, FechaAlerta, MotivoAlerta, Desactivar, PrioridadAlta, IdTipoNotificacion) VALUES " &
+            "(8002, 502, @p0, 'ENVIAR CARTA 2', 0, 0, 1), (8003, 502, @p0, 'ENVIAR CARTA 2', 0, 0, 1), (8004, 502, @p0, 'ENVIAR CARTA 3', 0, 0, 1), (8005, 502, @p0, 'LLAMADA POSTERIOR CARTA 3', 0, 0, 1)", Date.Today)
+        Assert.Equal(1250.5D, CDec(New Pagos().GetParaCarta2(1, 0).Select("IdDato = 502").Single()("Importe")))
+        Assert.Equal(1250.5D, CDec(New Pagos().GetParaCarta3(1, 0).Select("IdDato = 502").Single()("Importe")))
+    End Sub
+
+    <Fact>
     Public Sub CancelarLaCarta50DeUnaCuentaRegistraLaCarta1YApagaSuLlamada()
         BaseDominios.Ejecutar("INSERT INTO Cuentas (Cuenta, IdTipoImpuesto, IdMunicipio, Nombre, NroDoc, Nro, CP, CP2, Vigente, NumeroAcuerdoExterno) VALUES (7356, 2, 1, 'ROJAS LIA', 20111356, 1, 2000, 0, 1, 0)")
         Call New AlertasCuentas().Crear(Date.Today, "LLAMADA POSTERIOR CARTA 1", False, 7356, 2, 1, False, 2)
