@@ -147,7 +147,10 @@ Public Class AcuerdosDePagosMultasDetalle
                 Return "Los numero de cuotas deben ser establecidos en un orden continuo. No se encuentra la cuota nro " & n.ToString & "."
             End If
         Next
-        If maximoNumeroCuota > Integer.Parse(0 & txtNroCuotas.Text) Then
+        ' A box that holds no whole number (letters pasted in) counts as 0.
+        Dim nroCuotasConfiguradas As Integer
+        Integer.TryParse(txtNroCuotas.Text, nroCuotasConfiguradas)
+        If maximoNumeroCuota > nroCuotasConfiguradas Then
             Return "El numero de cuotas asignadas excede el numero de cuotas establecidas en la Configuracion."
         End If
 
@@ -184,8 +187,9 @@ Public Class AcuerdosDePagosMultasDetalle
     Private Sub btnInsertar_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnInsertar.Click
 
         ' Accepted counts are 0, meaning cash, and 2 to 6, the options that have a Contado or
-        ' CuotasN column in the owed grid. A non-numeric value throws in Integer.Parse.
-        If Integer.Parse(txtNroCuotas.Text) = 1 Or Integer.Parse(txtNroCuotas.Text) > 6 Then
+        ' CuotasN column in the owed grid. A box that holds no whole number gets the message too.
+        Dim nroCuotas As Integer
+        If Not Integer.TryParse(txtNroCuotas.Text, nroCuotas) OrElse nroCuotas = 1 Or nroCuotas > 6 Then
             MessageBox.Show("Número de cuota incorrecto", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
@@ -517,7 +521,8 @@ Public Class AcuerdosDePagosMultasDetalle
     Private Function ValidarParametrosDeGeneracion() As String
         'se debe validar que los campos se ingresen bien
         Dim msgError As String = ""
-        If txtNroCuotas.Text.Length = 0 Or Integer.Parse("0" + txtNroCuotas.Text) <= 0 Then
+        Dim nroCuotas As Integer
+        If Not Integer.TryParse(txtNroCuotas.Text, nroCuotas) OrElse nroCuotas <= 0 Then
             msgError = "Debe establecer un nro de cuotas para generar la Promesa De Pago."
             Return msgError
         End If

@@ -187,8 +187,10 @@ Public Class AcuerdosDetalle
             End If
         Next
         ' The highest instalment number must not exceed the configured count. The entity is filled
-        ' only after every check passes.
-        If nroCuotasTotal > Integer.Parse(0 & txtNroCuotas.Text) Then
+        ' only after every check passes. A box that holds no whole number counts as 0.
+        Dim nroCuotasConfiguradas As Integer
+        Integer.TryParse(txtNroCuotas.Text, nroCuotasConfiguradas)
+        If nroCuotasTotal > nroCuotasConfiguradas Then
             Return "El numero de cuotas asignadas excede el numero de cuotas establecidas en la Configuracion."
         ElseIf Me.ugvPromesaDePago.Rows.Count <= 0 Then
             Return "Debe generar una promesa de Pagos antes de Aceptar"
@@ -542,7 +544,9 @@ Public Class AcuerdosDetalle
     Private Function ValidarParametrosDeGeneracion() As String
         Dim msj As String = ""
         ' Requires only a positive instalment count; the checked periods are not looked at here.
-        If txtNroCuotas.Text.Length = 0 Or Integer.Parse(0 & txtNroCuotas.Text) <= 0 Then
+        ' An empty box or one that holds no whole number (letters pasted in) gets the message.
+        Dim nroCuotas As Integer
+        If Not Integer.TryParse(txtNroCuotas.Text, nroCuotas) OrElse nroCuotas <= 0 Then
             msj = "Debe establecer un nro de cuotas para generar la Promesa De Pago."
             Return msj
         End If

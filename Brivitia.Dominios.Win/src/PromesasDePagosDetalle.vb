@@ -268,8 +268,10 @@ Public Class PromesasDePagosDetalle
         Next
 
         ' In Unidad mode the cuota box may already have been lowered to the number of ticked
-        ' periods.
-        If MaxNumeroCuota > Integer.Parse(0 & Me.txtNroCuotas.Text) Then
+        ' periods. A box that holds no whole number (empty, or letters pasted in) counts as 0.
+        Dim nroCuotasConfiguradas As Integer
+        Integer.TryParse(Me.txtNroCuotas.Text, nroCuotasConfiguradas)
+        If MaxNumeroCuota > nroCuotasConfiguradas Then
             Return "El numero de cuotas asignadas excede el numero de cuotas establecidas en la Configuracion."
         End If
 
@@ -602,9 +604,10 @@ Public Class PromesasDePagosDetalle
     Private Function ValidarParametrosDeGeneracion() As String
 
         Dim Msg As String = ""
-        ' Or evaluates both sides, so the "0" prefix keeps an empty box from reaching Int32.Parse
-        ' as an empty string. An empty box becomes "0" and produces the message.
-        If Me.txtNroCuotas.Text.Length = 0 Or Int32.Parse(0 & Me.txtNroCuotas.Text) <= 0 Then
+        ' An empty box, one that holds no whole number (letters pasted in) or a number below 1
+        ' produces the message.
+        Dim nroCuotas As Int32
+        If Not Int32.TryParse(Me.txtNroCuotas.Text, nroCuotas) OrElse nroCuotas <= 0 Then
             Msg = "Debe establecer un nro de cuotas para generar la Promesa De Pago."
             Return Msg
         End If

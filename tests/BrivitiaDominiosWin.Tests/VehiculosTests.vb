@@ -177,6 +177,23 @@ Public Class VehiculosTests
     End Sub
 
     <Fact>
+    Public Sub UnaPromesaConLetrasPegadasEnLasCuotasPideElNumeroDeCuotas()
+        BaseDominiosWin.Consultar("DELETE FROM Datos WHERE IdDato = 908; " &
+            "INSERT INTO Datos (IdDato, Titular, Titular2, Domicilio, IdLocalidad, IdLocalidad2, PatenteVehiculo, MarcaVehiculo, AnioVehiculo, IdTipoVehiculo, IdEstadoRegistro, TotalDeuda) " &
+            "VALUES (908, 'VERA LUZ', 'VERA LUZ', 'PERU 8', 1, 1, 'GG908GG', 'FIAT', 2016, 1, 1, 0)")
+        Dim nueva As New Brivitia.Dominios.Entidades.PromesaDePago With {.Dato = New Brivitia.Dominios.Reglas.Datos().GetUno(908)}
+        Using dialogos As New Dialogos(), det = Mostrar(New Brivitia.Dominios.Win.PromesasDePagosDetalle(nueva))
+            ' The box takes only digits from the keyboard; a paste (the box's context menu) puts any text in.
+            Dim cuotas = Ctl(Of Brivitia.Controles.TextBox)(det, "txtNroCuotas")
+            cuotas.SelectAll()
+            cuotas.Paste("tres")
+            Ctl(Of Button)(det, "btnInsertar").PerformClick()
+            Ctl(Of Button)(det, "btnAceptar").PerformClick()
+            Assert.Equal({"Debe establecer un nro de cuotas para generar la Promesa De Pago.", "Debe generar una promesa de Pagos antes de Aceptar"}, dialogos.Mensajes)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UnPeriodoCobradoDesdeLaFichaDelVehiculoSigueEnElVehiculoYBajaSuDeuda()
         BaseDominiosWin.Consultar("DELETE FROM Datos WHERE IdDato = 904; DELETE FROM Pagos WHERE IdPago = 9041; " &
             "INSERT INTO Datos (IdDato, Titular, Domicilio, IdLocalidad, IdLocalidad2, PatenteVehiculo, MarcaVehiculo, AnioVehiculo, IdTipoVehiculo, IdEstadoRegistro, TotalDeuda) " &
