@@ -1346,7 +1346,7 @@ Public Class Clientes
             .AppendLine(" INNER JOIN CategoriasFiscales CF ON CF.IdCategoriaFiscal = C.IdCategoriaFiscal")
             .AppendLine(" LEFT OUTER JOIN CondicionesIngresosBrutos CIB ON CIB.IdCondicionIngresosBrutos = C.IdCondicionIngresosBrutos")
             .AppendLine(" LEFT OUTER JOIN CondicionesGanancias CG ON CG.IdCondicionGanancias = C.IdCondicionGanancias")
-            .AppendLine(" LEFT JOIN (SELECT IdCliente FROM Cargos K")
+            .AppendLine(" INNER JOIN (SELECT IdCliente FROM Cargos K")
             .AppendLine("         WHERE K.PeriodoLiquidacion = " & Periodo.ToString)
             .AppendLine("               AND K.IdEmbarcacion IS NULL")
             .AppendLine("             GROUP BY IdCliente) K ON C.IdCliente = K.IdCliente ")

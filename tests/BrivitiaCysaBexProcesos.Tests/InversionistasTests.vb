@@ -75,6 +75,22 @@ Public Class InversionistasTests
     End Sub
 
     <Fact>
+    Public Sub LosBeneficiariosDeLosPagosAInversionistasSonLosClientesConCargosDeInversionistaDelPeriodo()
+        Const periodo As Integer = 204301
+        Dim c = Inversor(periodo)
+        Dim sinCargos As Cliente = Datos.NuevoCliente("Sin cargos " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        Call New Brivitia.CysaBex.Cliente.Clientes().Insertar(sinCargos)
+
+        Using mensajes As New Mensajes(), pantalla = Abrir(Of Form)("GenerarPagosAInversionistas")
+            Ctl(Of DateTimePicker)(pantalla, "dtpPeriodo").Value = New Date(2043, 1, 1)
+            Ctl(Of Button)(pantalla, "btnConsultar").PerformClick()
+            Dim beneficiarios = DirectCast(Ctl(Of UltraGrid)(pantalla, "ugdClientes").DataSource, DataTable)
+            Assert.Single(beneficiarios.Select("NombreCliente = '" & c.NombreCliente & "'"))
+            Assert.Empty(beneficiarios.Select("NombreCliente = '" & sinCargos.NombreCliente & "'"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub LasGananciasDeInversionistasSeGeneranDesdeLaPantalla()
         Const periodo As Integer = 203401
         Dim c = Inversor(periodo)
