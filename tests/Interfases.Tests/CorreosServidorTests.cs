@@ -102,6 +102,19 @@ namespace Interfases.Tests
         }
 
         [Fact]
+        public void LaCopiaDeLasBandejasConOtraClaveNoSeDaPorBuena()
+        {
+            var imap = new Correos.Imap(Servidor, 993, Usuario, "otra", IdUsuario);
+            string mensaje = null;
+            imap.ProcesoFinalizado += (s, e) => mensaje = e.Mensaje;
+
+            Assert.False(imap.GetMensajesBandejas());
+
+            Assert.NotEqual("", mensaje);
+            Assert.Empty(Guardados("INBOX"));
+        }
+
+        [Fact]
         public void UnCorreoSeMarcaLeidoEnElServidorYEnMensajesYSeBorra()
         {
             var imap = Imap();

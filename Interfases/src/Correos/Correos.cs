@@ -158,12 +158,14 @@ namespace Correos
         public bool GetMensajesBandejas()
         {
             var bandejas = new Bandejas();
+            string error = string.Empty;
             foreach (Bandeja item in bandejas.GetTodos("CORREO"))
             {
-                _GetMensajesBandejas(item.IdBandeja, item.RutaBandeja);
+                string retorno = _GetMensajesBandejas(item.IdBandeja, item.RutaBandeja);
+                if (retorno != string.Empty) error = retorno;
             }
-            ProcesoFinalizado?.Invoke(this, new ProcesoFinalizadoEventArgs("", 0, 0, 0));
-            return true;
+            ProcesoFinalizado?.Invoke(this, new ProcesoFinalizadoEventArgs(error, 0, 0, 0));
+            return error == string.Empty;
         }
 
         public int GetUltimoMensajesBandejas(string ruta)
@@ -392,7 +394,7 @@ namespace Correos
             return noLeido;
         }
 
-        public void _GetMensajesBandejas(string bandeja, string ruta)
+        public string _GetMensajesBandejas(string bandeja, string ruta)
         {
             Conectar();
 
@@ -529,6 +531,7 @@ namespace Correos
             {
                 Desconectar();
             }
+            return retorno;
         }
 
         public string _GetAdjuntoMensaje(string rutas, int uid, string nomArchivo)
