@@ -222,9 +222,10 @@ Public Class ControladorFiscalEpsonTM900AF : Inherits ControladorFiscal
             ' The port number is passed to the library as text.
             EpsonDLL.ConfigurarPuerto(CStr(Port))
             EpsonDLL.ConfigurarVelocidad(Velocidad)
-            EpsonDLL.Conectar()
+            If EpsonDLL.Conectar() <> 0 Then Throw New ExcepcionFiscal(ExcepcionFiscal.ExcepcionesFiscales.SIN_CONTACTO_CON_EL_PRINTER)
         Catch ex As Exception
             m_response = EvaluarRespuesta(Reflection.MethodBase.GetCurrentMethod(), EpsonDLL.ObtenerCodigoRetorno)
+            Throw
         End Try
     End Sub
 
