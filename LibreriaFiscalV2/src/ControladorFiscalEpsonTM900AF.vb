@@ -176,6 +176,7 @@ Public Class ControladorFiscalEpsonTM900AF : Inherits ControladorFiscal
         End If
 
         paquete = New PaqueteFiscal(comandos(source.Name), estadoFiscal, estadoImpresora)
+        paquete.CodigoRetorno = CType(codigo, F2G_CodigosRetorno)
 
         paquete.AgregarCampo(estadoFiscal)
         paquete.AgregarCampo(estadoImpresora)
@@ -341,8 +342,9 @@ Public Class ControladorFiscalEpsonTM900AF : Inherits ControladorFiscal
         paquete_epson = EvaluarRespuesta(Reflection.MethodBase.GetCurrentMethod(), EpsonDLL.CerrarComprobante)
 
         ' The returned package keeps only the fields at positions 1 and 2 of the close reply, plus
-        ' the receipt number.
+        ' the receipt number, and the close's return code.
         paquete = New PaqueteFiscal(paquete_epson.Comando)
+        paquete.CodigoRetorno = paquete_epson.CodigoRetorno
         paquete.AgregarCampo(paquete_epson(1))
         paquete.AgregarCampo(paquete_epson(2))
         paquete.AgregarCampo(buffer.ToString)
