@@ -883,7 +883,7 @@ Public Class Socios
     End Function
 
     Public Function Socios_GetNroDocumentoMaximo() As Long
-        Return GetCodigoMaximo("CodigoCliente", "Clientes")
+        Return GetCodigoMaximo("NroDocCliente", "Clientes")
     End Function
 
     Public Function Socios_GetCodigoMaximo(campo As String) As Long

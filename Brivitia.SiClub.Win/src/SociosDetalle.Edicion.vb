@@ -204,11 +204,11 @@ Partial Public Class SociosDetalle
                               Dim tipoDocumento = New Brivitia.Reglas.TiposDocumento().GetUno(cmbTipoDoc.SelectedValue.ToString())
                               If tipoDocumento.EsAutoincremental Then
                                   Dim maxNroDocCliente = New Brivitia.SiClub.Reglas.Socios().GetNroDocumentoMaximo()
-                                  ' The next code is the highest stored document number plus one.
-                                  ' For example, a maximum of 1500 puts "1501" in txtCodigoSocio,
-                                  ' not in the document number field.
+                                  ' The next document number is the highest stored document number plus
+                                  ' one. For example, a maximum of 1500 puts "1501" in the document
+                                  ' number field; the member code stays as proposed.
                                   Dim ProximoNroDocumento As Int64 = maxNroDocCliente + 1
-                                  txtCodigoSocio.Text = ProximoNroDocumento.ToString
+                                  txtNroDocCliente.Text = ProximoNroDocumento.ToString
                               End If
                           End If
                       End Sub)

@@ -108,6 +108,20 @@ Public Class SociosDetalleTests
     End Sub
 
     <Fact>
+    Public Sub UnTipoDeDocumentoAutoincrementalNumeraElDocumentoDelSocioNuevo()
+        SociosTests.Datos()
+        BaseSiClubWin.Consultar("DELETE FROM TiposDocumento WHERE TipoDocumento = 'NUM'; INSERT INTO TiposDocumento (TipoDocumento, NombreTipoDocumento, EsAutoincremental) VALUES ('NUM', 'Numerado', 1)")
+        Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of SociosABM)("SociosABM")
+            SociosTests.NuevoSocio(abm, "Previo, Ines", "22000061")
+            Dim proximo = CLng(BaseSiClubWin.Consultar("SELECT MAX(NroDocCliente) FROM Clientes").Rows(0)(0)) + 1
+            Dim codigo = CLng(BaseSiClubWin.Consultar("SELECT MAX(CodigoCliente) FROM Clientes").Rows(0)(0)) + 1
+            SociosTests.NuevoSocio(abm, "Numerado, Ugo", "", Sub(det) Ctl(Of Brivitia.Controles.ComboBox)(det, "cmbTipoDoc").SelectedValue = "NUM")
+            Dim fila = BaseSiClubWin.Consultar("SELECT NroDocCliente, CodigoCliente FROM Clientes WHERE NombreCliente = 'Numerado, Ugo'").Rows(0)
+            Assert.Equal({proximo, codigo}, {CLng(fila(0)), CLng(fila(1))})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UnaActividadConSuCategoriaSeGrabaEnElSocio()
         SociosTests.Datos()
         BaseSiClubWin.Consultar("DELETE FROM CategoriasActividades WHERE IdActividad = 61; DELETE FROM ActividadesSocios WHERE IdActividad = 61; " &

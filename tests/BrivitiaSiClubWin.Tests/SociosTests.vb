@@ -41,8 +41,8 @@ Public Class SociosTests
         Return Ctl(Of UltraGrid)(abm, "dgvDatos").Rows.Cast(Of UltraGridRow)().Select(Function(r) r.Cells("NombreCliente").Value.ToString()).ToList()
     End Function
 
-    ''' <summary>Presses Nuevo and fills the member detail: name, document, address, collector, category and town.</summary>
-    Friend Shared Sub NuevoSocio(ByVal abm As SociosABM, ByVal nombre As String, ByVal documento As String)
+    ''' <summary>Presses Nuevo and fills the member detail: name, document, address, collector, category and town, then runs accion where given.</summary>
+    Friend Shared Sub NuevoSocio(ByVal abm As SociosABM, ByVal nombre As String, ByVal documento As String, Optional ByVal accion As Action(Of SociosDetalle) = Nothing)
         AlAbrir(Of SociosDetalle)(Sub(det)
                                       Ctl(Of Brivitia.Controles.TextBox)(det, "txtNombreSocio").Text = nombre
                                       Ctl(Of Brivitia.Controles.TextBox)(det, "txtNroDocCliente").Text = documento
@@ -53,6 +53,7 @@ Public Class SociosTests
                                       Dim loc = Ctl(Of Brivitia.Controles.Buscador)(det, "bscCodigoLocalidad")
                                       loc.Text = "2000"
                                       loc.PresionarBoton()
+                                      If accion IsNot Nothing Then accion(det)
                                       Ctl(Of Button)(det, "btnAceptar").PerformClick()
                                   End Sub)
         Ctl(Of ToolStrip)(abm, "tstBarra").Items("tsbNuevo").PerformClick()
