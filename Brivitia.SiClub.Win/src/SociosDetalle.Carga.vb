@@ -123,6 +123,7 @@ Partial Public Class SociosDetalle
         tbcDetalle.SelectedTab = tbpDatos
         If StateForm = Brivitia.Win.StateForm.Insert Then
             ChequeaEstructuraCategorias()
+            ChequeaEstructuraFamiliar()
             ' The picker values are copied into the entity so a new record gets them even if the
             ' user never touches the pickers.
             dtpFechaAlta.Value = System.DateTime.Now

@@ -122,6 +122,30 @@ Public Class SociosDetalleTests
     End Sub
 
     <Fact>
+    Public Sub UnSocioNuevoQueDejaDeSerFamiliarGrabaSusFamiliares()
+        SociosTests.Datos()
+        Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of SociosABM)("SociosABM")
+            SociosTests.NuevoSocio(abm, "Ajeno, Luis", "22000081")
+            SociosTests.NuevoSocio(abm, "Nieto, Pablo", "22000082")
+            SociosTests.NuevoSocio(abm, "Abuela, Rosa", "22000083",
+                                   Sub(det)
+                                       Pestania(det, "tbpFamiliar")
+                                       Dim chb = Ctl(Of Brivitia.Controles.CheckBox)(det, "chbTitular")
+                                       chb.Checked = True
+                                       Dim titular = Ctl(Of Brivitia.Controles.Buscador2)(det, "bscCodigoTitular")
+                                       titular.Text = Socio("22000081")("CodigoCliente").ToString()
+                                       titular.PresionarBoton()
+                                       chb.Checked = False
+                                       Dim bsc = Ctl(Of Brivitia.Controles.Buscador2)(det, "bscCodigoGrupoFamiliar")
+                                       bsc.Text = Socio("22000082")("CodigoCliente").ToString()
+                                       bsc.PresionarBoton()
+                                       Ctl(Of Button)(det, "btnInsertarGrupoFamiliar").PerformClick()
+                                   End Sub)
+            Assert.Equal(Socio("22000083")("IdCliente").ToString(), Socio("22000082")("IdClienteCtaCte").ToString())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UnaActividadConSuCategoriaSeGrabaEnElSocio()
         SociosTests.Datos()
         BaseSiClubWin.Consultar("DELETE FROM CategoriasActividades WHERE IdActividad = 61; DELETE FROM ActividadesSocios WHERE IdActividad = 61; " &
