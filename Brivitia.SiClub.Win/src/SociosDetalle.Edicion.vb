@@ -534,6 +534,12 @@ Partial Public Class SociosDetalle
             bscCodigoTitular.Text = String.Empty
             bscNombreTitular.Text = String.Empty
             bscCodigoTitular.Tag = Nothing
+            ' A stored dependant's grid holds its titular's group (CargaGrupoFamiliar); once it leaves
+            ' that group it has none of its own, so the group is not saved as its dependants.
+            If CType(_entidad, Brivitia.SiClub.Entidades.Socio).IdClienteCtaCte <> 0 Then
+                _grupoFamiliar.Clear()
+                CType(_entidad, Brivitia.SiClub.Entidades.Socio).IdClienteCtaCte = 0
+            End If
 
         End If
 

@@ -146,6 +146,29 @@ Public Class SociosDetalleTests
     End Sub
 
     <Fact>
+    Public Sub UnFamiliarQueDejaElGrupoNoSeLlevaASusHermanos()
+        SociosTests.Datos()
+        Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of SociosABM)("SociosABM")
+            SociosTests.NuevoSocio(abm, "Hermano, Juan", "22000091")
+            SociosTests.NuevoSocio(abm, "Hermana, Sol", "22000092")
+            SociosTests.NuevoSocio(abm, "Madre, Eva", "22000093",
+                                   Sub(det)
+                                       Pestania(det, "tbpFamiliar")
+                                       Dim bsc = Ctl(Of Brivitia.Controles.Buscador2)(det, "bscCodigoGrupoFamiliar")
+                                       For Each documento In {"22000091", "22000092"}
+                                           bsc.Text = Socio(documento)("CodigoCliente").ToString()
+                                           bsc.PresionarBoton()
+                                           Ctl(Of Button)(det, "btnInsertarGrupoFamiliar").PerformClick()
+                                       Next
+                                   End Sub)
+            ' The sister leaves the group: she is no longer a dependant, and her brother stays with his mother.
+            Editar(abm, "Hermana, Sol", Sub(det) Ctl(Of Brivitia.Controles.CheckBox)(det, "chbTitular").Checked = False)
+            Dim madre = Socio("22000093")("IdCliente").ToString()
+            Assert.Equal({"", madre}, {Socio("22000092")("IdClienteCtaCte").ToString(), Socio("22000091")("IdClienteCtaCte").ToString()})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UnaActividadConSuCategoriaSeGrabaEnElSocio()
         SociosTests.Datos()
         BaseSiClubWin.Consultar("DELETE FROM CategoriasActividades WHERE IdActividad = 61; DELETE FROM ActividadesSocios WHERE IdActividad = 61; " &
