@@ -204,11 +204,11 @@ Partial Public Class SociosDetalle
                               Dim tipoDocumento = New Brivitia.Reglas.TiposDocumento().GetUno(cmbTipoDoc.SelectedValue.ToString())
                               If tipoDocumento.EsAutoincremental Then
                                   Dim maxNroDocCliente = New Brivitia.SiClub.Reglas.Socios().GetNroDocumentoMaximo()
-                                  ' The next code is the highest stored document number plus one.
-                                  ' For example, a maximum of 1500 puts "1501" in txtCodigoSocio,
-                                  ' not in the document number field.
+                                  ' The next document number is the highest stored document number plus
+                                  ' one. For example, a maximum of 1500 puts "1501" in the document
+                                  ' number field; the member code stays as proposed.
                                   Dim ProximoNroDocumento As Int64 = maxNroDocCliente + 1
-                                  txtCodigoSocio.Text = ProximoNroDocumento.ToString
+                                  txtNroDocCliente.Text = ProximoNroDocumento.ToString
                               End If
                           End If
                       End Sub)
@@ -534,6 +534,12 @@ Partial Public Class SociosDetalle
             bscCodigoTitular.Text = String.Empty
             bscNombreTitular.Text = String.Empty
             bscCodigoTitular.Tag = Nothing
+            ' A stored dependant's grid holds its titular's group (CargaGrupoFamiliar); once it leaves
+            ' that group it has none of its own, so the group is not saved as its dependants.
+            If CType(_entidad, Brivitia.SiClub.Entidades.Socio).IdClienteCtaCte <> 0 Then
+                _grupoFamiliar.Clear()
+                CType(_entidad, Brivitia.SiClub.Entidades.Socio).IdClienteCtaCte = 0
+            End If
 
         End If
 

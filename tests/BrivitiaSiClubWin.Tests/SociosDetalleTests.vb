@@ -108,6 +108,67 @@ Public Class SociosDetalleTests
     End Sub
 
     <Fact>
+    Public Sub UnTipoDeDocumentoAutoincrementalNumeraElDocumentoDelSocioNuevo()
+        SociosTests.Datos()
+        BaseSiClubWin.Consultar("DELETE FROM TiposDocumento WHERE TipoDocumento = 'NUM'; INSERT INTO TiposDocumento (TipoDocumento, NombreTipoDocumento, EsAutoincremental) VALUES ('NUM', 'Numerado', 1)")
+        Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of SociosABM)("SociosABM")
+            SociosTests.NuevoSocio(abm, "Previo, Ines", "22000061")
+            Dim proximo = CLng(BaseSiClubWin.Consultar("SELECT MAX(NroDocCliente) FROM Clientes").Rows(0)(0)) + 1
+            Dim codigo = CLng(BaseSiClubWin.Consultar("SELECT MAX(CodigoCliente) FROM Clientes").Rows(0)(0)) + 1
+            SociosTests.NuevoSocio(abm, "Numerado, Ugo", "", Sub(det) Ctl(Of Brivitia.Controles.ComboBox)(det, "cmbTipoDoc").SelectedValue = "NUM")
+            Dim fila = BaseSiClubWin.Consultar("SELECT NroDocCliente, CodigoCliente FROM Clientes WHERE NombreCliente = 'Numerado, Ugo'").Rows(0)
+            Assert.Equal({proximo, codigo}, {CLng(fila(0)), CLng(fila(1))})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnSocioNuevoQueDejaDeSerFamiliarGrabaSusFamiliares()
+        SociosTests.Datos()
+        Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of SociosABM)("SociosABM")
+            SociosTests.NuevoSocio(abm, "Ajeno, Luis", "22000081")
+            SociosTests.NuevoSocio(abm, "Nieto, Pablo", "22000082")
+            SociosTests.NuevoSocio(abm, "Abuela, Rosa", "22000083",
+                                   Sub(det)
+                                       Pestania(det, "tbpFamiliar")
+                                       Dim chb = Ctl(Of Brivitia.Controles.CheckBox)(det, "chbTitular")
+                                       chb.Checked = True
+                                       Dim titular = Ctl(Of Brivitia.Controles.Buscador2)(det, "bscCodigoTitular")
+                                       titular.Text = Socio("22000081")("CodigoCliente").ToString()
+                                       titular.PresionarBoton()
+                                       chb.Checked = False
+                                       Dim bsc = Ctl(Of Brivitia.Controles.Buscador2)(det, "bscCodigoGrupoFamiliar")
+                                       bsc.Text = Socio("22000082")("CodigoCliente").ToString()
+                                       bsc.PresionarBoton()
+                                       Ctl(Of Button)(det, "btnInsertarGrupoFamiliar").PerformClick()
+                                   End Sub)
+            Assert.Equal(Socio("22000083")("IdCliente").ToString(), Socio("22000082")("IdClienteCtaCte").ToString())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnFamiliarQueDejaElGrupoNoSeLlevaASusHermanos()
+        SociosTests.Datos()
+        Using dialogos As New Dialogos(), abm = PantallaMenu.Abrir(Of SociosABM)("SociosABM")
+            SociosTests.NuevoSocio(abm, "Hermano, Juan", "22000091")
+            SociosTests.NuevoSocio(abm, "Hermana, Sol", "22000092")
+            SociosTests.NuevoSocio(abm, "Madre, Eva", "22000093",
+                                   Sub(det)
+                                       Pestania(det, "tbpFamiliar")
+                                       Dim bsc = Ctl(Of Brivitia.Controles.Buscador2)(det, "bscCodigoGrupoFamiliar")
+                                       For Each documento In {"22000091", "22000092"}
+                                           bsc.Text = Socio(documento)("CodigoCliente").ToString()
+                                           bsc.PresionarBoton()
+                                           Ctl(Of Button)(det, "btnInsertarGrupoFamiliar").PerformClick()
+                                       Next
+                                   End Sub)
+            ' The sister leaves the group: she is no longer a dependant, and her brother stays with his mother.
+            Editar(abm, "Hermana, Sol", Sub(det) Ctl(Of Brivitia.Controles.CheckBox)(det, "chbTitular").Checked = False)
+            Dim madre = Socio("22000093")("IdCliente").ToString()
+            Assert.Equal({"", madre}, {Socio("22000092")("IdClienteCtaCte").ToString(), Socio("22000091")("IdClienteCtaCte").ToString()})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UnaActividadConSuCategoriaSeGrabaEnElSocio()
         SociosTests.Datos()
         BaseSiClubWin.Consultar("DELETE FROM CategoriasActividades WHERE IdActividad = 61; DELETE FROM ActividadesSocios WHERE IdActividad = 61; " &
